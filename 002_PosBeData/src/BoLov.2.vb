@@ -139,7 +139,7 @@ Partial Public Class BoLov
 
             ' Rows with a Sub_Category_ID of 0 are never fetched, whether the load is forced or
             ' incremental.
-            AppSubCategories.Query.DataQuery.AddCriteria("Sub_Category_ID", 0, DataqueryOps.NOT_EQUAL_TO)
+            AppSubCategories.Query.DataQuery.AddCriteria("Sub_Category_ID", 0, DataqueryOps.NotEqual)
 
             AppSubCategories.Query.DataQuery.OrderBy = "Name_TX"
 

@@ -216,16 +216,16 @@ Partial Public Class BoLov
             ' Each of these codes is excluded by its own NotEq criterion, so none of them is in
             ' the cached price list. A code added here is dropped from every list this class hands
             ' out.
-            .DataQuery.AddCriteria("Ref_Price_CD", "SLPRC", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "COST", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "DISCOUNT", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "DISCOUNTPER", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "SURCHARGE", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "SURCHARGEPER", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "SALEDISCDOL", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "SALEDISCPER", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "ITEMDISCDOL", DataQueryOps.NotEq)
-            .DataQuery.AddCriteria("Ref_Price_CD", "ITEMDISCPER", DataQueryOps.NotEq)
+            .DataQuery.AddCriteria("Ref_Price_CD", "SLPRC", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "COST", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "DISCOUNT", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "DISCOUNTPER", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "SURCHARGE", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "SURCHARGEPER", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "SALEDISCDOL", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "SALEDISCPER", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "ITEMDISCDOL", DataQueryOps.NotEqual)
+            .DataQuery.AddCriteria("Ref_Price_CD", "ITEMDISCPER", DataQueryOps.NotEqual)
 
             .DataQuery.OrderBy = "NAME_TX"
             RefPricesX.LoadDataUsingQuery()

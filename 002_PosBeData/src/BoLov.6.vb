@@ -202,7 +202,7 @@ Partial Public Class BoLov
     Public Function GetRefPymtTypesNoAllOrPayOut() As RefPymtCollection
         Dim col As New RefPymtCollection(m_Datamanager)
         ' Pay-out codes are excluded along with inactive types.
-        col.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "PAYOUT", DataqueryOps.NotEqualTo)
+        col.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "PAYOUT", DataqueryOps.NotEqual)
         col.Query.SetWhere_Activ_YN_Equals("Y")
         col.Query.DataQuery.OrderBy = "NAME_TX"
         col.LoadDataUsingQuery()
@@ -213,8 +213,8 @@ Partial Public Class BoLov
         Dim col As New RefPymtCollection(m_Datamanager)
         ' EBT and EBTDEBIT are left out of the query and added below under their PosSettings
         ' display names, so each appears once with the configured label.
-        col.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBT", DataqueryOps.NotEqualTo)
-        col.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBTDEBIT", DataqueryOps.NotEqualTo)
+        col.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBT", DataqueryOps.NotEqual)
+        col.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBTDEBIT", DataqueryOps.NotEqual)
         col.Query.DataQuery.OrderBy = "NAME_TX"
         col.LoadDataUsingQuery()
 
@@ -254,8 +254,8 @@ Partial Public Class BoLov
         col.LoadDataUsingQuery()
 
         Dim elecCol As New RefPymtCollection(m_Datamanager)
-        elecCol.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBT", DataqueryOps.NotEqualTo)
-        elecCol.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBTDEBIT", DataqueryOps.NotEqualTo)
+        elecCol.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBT", DataqueryOps.NotEqual)
+        elecCol.Query.DataQuery.AddCriteria("Ref_Sale_Pay_CD", "EBTDEBIT", DataqueryOps.NotEqual)
         elecCol.Query.DataQuery.OrderBy = "NAME_TX"
 
         elecCol.LoadDataUsingQuery()

@@ -97,7 +97,7 @@ Partial Public Class BoLov
         SyncLock m_LockDepts
             Dim oSubCats As New SubCategoryCollection(m_Datamanager)
             ' Excluding ID 0 means 0 can only come from the inserted "All" or "No" row.
-            oSubCats.Query.DataQuery.AddCriteria("Sub_Category_ID", 0, DataqueryOps.dotNotEquals)
+            oSubCats.Query.DataQuery.AddCriteria("Sub_Category_ID", 0, DataqueryOps.NotEqual)
             oSubCats.Query.SetWhere_Activ_YN_Equals("Y")
             oSubCats.Query.DataQuery.OrderBy = "Name_TX"
             oSubCats.LoadDataUsingQuery()
@@ -297,9 +297,9 @@ Partial Public Class BoLov
         Dim oRefPrices As New RefPriceCollection(m_Datamanager)
         ' Three separate not-equal criteria drop these three price codes. Every other price code
         ' is returned.
-        oRefPrices.Query.DataQuery.AddCriteria("Ref_Price_CD", "OTSSP", DataqueryOps.dotNotEquals)
-        oRefPrices.Query.DataQuery.AddCriteria("Ref_Price_CD", "COST", DataqueryOps.dotNotEquals)
-        oRefPrices.Query.DataQuery.AddCriteria("Ref_Price_CD", "MIX", DataqueryOps.dotNotEquals)
+        oRefPrices.Query.DataQuery.AddCriteria("Ref_Price_CD", "OTSSP", DataqueryOps.NotEqual)
+        oRefPrices.Query.DataQuery.AddCriteria("Ref_Price_CD", "COST", DataqueryOps.NotEqual)
+        oRefPrices.Query.DataQuery.AddCriteria("Ref_Price_CD", "MIX", DataqueryOps.NotEqual)
         oRefPrices.Query.DataQuery.OrderBy = "NAME_TX"
         oRefPrices.LoadDataUsingQuery()
         Return oRefPrices
@@ -423,7 +423,7 @@ Partial Public Class BoLov
 
         Dim crit As DataQueryCriteria = oRefMixMatchCollection.Query.DataQuery.NewQueryCriteria
         crit.colname = "Ref_Mix_Match_CD"
-        crit.op = DataqueryOps.dotIn
+        crit.op = DataqueryOps.InQuery
         ' The codes are written as quoted SQL literals for the IN list. Keep the quotes and commas
         ' exactly as shown when changing the list.
         crit.NamedSubQuery = "'BOGOF','BXGOF','BXGOP'"

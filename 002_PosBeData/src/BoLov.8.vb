@@ -273,7 +273,7 @@ Partial Public Class BoLov
         Dim qof As New RefTransferStsCollection(Me.m_DataManager)
         qof.Query.DataQuery.OrderBy = RefTransferSts.ColumnNames.Name_TX
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefTransferSts.ColumnNames.Ref_Transfer_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NOT_EQUALS)
+            qof.Query.DataQuery.AddCriteria(RefTransferSts.ColumnNames.Ref_Transfer_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
@@ -311,7 +311,7 @@ Partial Public Class BoLov
         qof.Query.DataQuery.OrderBy = RefMfgOrderSts.ColumnNames.Name_TX
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefMfgOrderSts.ColumnNames.Ref_Mfg_Order_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NOT_EQUALS)
+            qof.Query.DataQuery.AddCriteria(RefMfgOrderSts.ColumnNames.Ref_Mfg_Order_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.LoadDataUsingQuery()
         Return qof
@@ -335,7 +335,7 @@ Partial Public Class BoLov
         qof.Query.DataQuery.OrderBy = RefAdjustSts.ColumnNames.Name_TX
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefAdjustSts.ColumnNames.Ref_Adjust_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NOT_EQUALS)
+            qof.Query.DataQuery.AddCriteria(RefAdjustSts.ColumnNames.Ref_Adjust_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.LoadDataUsingQuery()
         Return qof
@@ -358,7 +358,7 @@ Partial Public Class BoLov
         Dim qof As New RefCountStsCollection(Me.m_DataManager)
         qof.Query.DataQuery.OrderBy = RefCountSts.ColumnNames.Name_TX
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefCountSts.ColumnNames.Ref_Count_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NOT_EQUALS)
+            qof.Query.DataQuery.AddCriteria(RefCountSts.ColumnNames.Ref_Count_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
@@ -467,7 +467,7 @@ Partial Public Class BoLov
         qof.Query.SetWhere_Activ_YN_Equals("Y")
 
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefLotSts.ColumnNames.Ref_Lot_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NOT_EQUALS)
+            qof.Query.DataQuery.AddCriteria(RefLotSts.ColumnNames.Ref_Lot_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.LoadDataUsingQuery()
         Return qof
@@ -494,7 +494,7 @@ Partial Public Class BoLov
         Dim qof As New RefVendorInvoiceStsCollection(Me.m_DataManager)
         qof.Query.DataQuery.OrderBy = RefVendorInvoiceSts.ColumnNames.Name_TX
         If IncludeClose = False Then
-            qof.Query.DataQuery.AddCriteria(RefVendorInvoiceSts.ColumnNames.Ref_Vendor_Invoice_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NOT_EQUALS)
+            qof.Query.DataQuery.AddCriteria(RefVendorInvoiceSts.ColumnNames.Ref_Vendor_Invoice_Sts_CD, "CLOSED", GalriVik.DataqueryOps.NotEqual)
         End If
         qof.Query.SetWhere_Activ_YN_Equals("Y")
         qof.LoadDataUsingQuery()
@@ -636,7 +636,7 @@ Partial Public Class BoLov
     Public Function GetRefAddressTypesNoAll(ByVal Vendor As Boolean) As RefAddressCollection
         Dim qof As New RefAddressCollection(Me.m_DataManager)
         qof.Query.DataQuery.OrderBy = RefAddress.ColumnNames.Name_TX
-        qof.Query.DataQuery.AddCriteria(RefAddress.ColumnNames.Ref_Address_CD, "PRIMARY", GalriVik.DataqueryOps.NOT_EQUALS)
+        qof.Query.DataQuery.AddCriteria(RefAddress.ColumnNames.Ref_Address_CD, "PRIMARY", GalriVik.DataqueryOps.NotEqual)
         If Vendor = True Then
             qof.Query.SetWhere_Vendor_Address_Type_YN_Equals("Y")
         Else

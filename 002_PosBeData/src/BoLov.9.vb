@@ -252,7 +252,7 @@ Partial Public Class BoLov
     Dim lovColl As New RefMixMatchCriteriaCollection(Me.m_Datamanager)
 
     ' Load Query
-    lovColl.Query.DataQuery.AddCriteria(RefMixMatchCriteria.ColumnNames.Ref_Mix_Match_Criteria_CD, "DOL", DataqueryOps.NotEqualTo)
+    lovColl.Query.DataQuery.AddCriteria(RefMixMatchCriteria.ColumnNames.Ref_Mix_Match_Criteria_CD, "DOL", DataqueryOps.NotEqual)
     lovColl.Query.DataQuery.OrderBy = RefMixMatchCriteria.ColumnNames.Ref_Mix_Match_Criteria_CD
     lovColl.Query.SetWhere_Activ_YN_Equals("Y")
     lovColl.LoadDataUsingQuery()

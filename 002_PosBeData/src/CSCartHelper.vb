@@ -48,24 +48,24 @@ Public Class CSCartHelper
 		' Store_ID IS NULL), which is ANDed with the filters below.
 		Dim dNewqueryCriteriaOR As DataQueryCriteria = items.Query.DataQuery.NewQueryCriteria()
 		dNewqueryCriteriaOR.colname = "Store_ID"
-		dNewqueryCriteriaOR.op = DataqueryOps.Equals
+		dNewqueryCriteriaOR.op = DataqueryOps._Equals
 		dNewqueryCriteriaOR.value = m_Datamanager.Settings.WebStoreID(m_WebIntegration)
 		dNewqueryCriteriaOR.StartParen = True
-		dNewqueryCriteriaOR.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+		dNewqueryCriteriaOR.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 		Dim NewqueryCriteriaWhereItemgotweb_0 As DataQueryCriteria = items.Query.DataQuery.NewQueryCriteria()
 		NewqueryCriteriaWhereItemgotweb_0.colname = "Store_ID"
-		NewqueryCriteriaWhereItemgotweb_0.op = DataqueryOps.Equals
+		NewqueryCriteriaWhereItemgotweb_0.op = DataqueryOps._Equals
 		NewqueryCriteriaWhereItemgotweb_0.value = 0
 		NewqueryCriteriaWhereItemgotweb_0.EndParen = False
-		NewqueryCriteriaWhereItemgotweb_0.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+		NewqueryCriteriaWhereItemgotweb_0.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 		Dim NewqueryCriteriaWhereItemgotweb_4 As DataQueryCriteria = items.Query.DataQuery.NewQueryCriteria()
 		NewqueryCriteriaWhereItemgotweb_4.colname = "Store_ID"
-		NewqueryCriteriaWhereItemgotweb_4.op = DataqueryOps.Is_Null
+		NewqueryCriteriaWhereItemgotweb_4.op = DataqueryOps.IsNull
 		NewqueryCriteriaWhereItemgotweb_4.EndParen = True
 		items.Query.SetWhere_Web_Item_YN_Equals("Y")
 		' Items without a web category are excluded because insert and update read
 		' Ref_Web_Category_ID.Value.
-		items.Query.DataQuery.AddCriteria("Ref_Web_Category_ID", Nothing, DataqueryOps.Is_Not_Null)
+		items.Query.DataQuery.AddCriteria("Ref_Web_Category_ID", Nothing, DataqueryOps.IsNotNull)
 		items.Query.SetWhere_Activ_YN_Equals("Y")
 		items.LoadDataUsingQuery()
 		If items.Count > 0 Then

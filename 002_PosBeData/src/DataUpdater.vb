@@ -175,7 +175,7 @@ Public Class DataUpdater
                 If Not String.IsNullOrWhiteSpace(Local_PO_ID) Then
                     LocalPOHeaders.Query.SetWhere_Local_PO_ID_Equals(Local_PO_ID)
                 Else
-                    LocalPOHeaders.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalPOHeader.Enums.Updated_YN.Y)
+                    LocalPOHeaders.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalPOHeader.Enums.Updated_YN.Y, DataqueryOps._Equals)
                 End If
                 LocalPOHeaders.LoadDataUsingQuery()
                 If LocalPOHeaders.Count > 0 Then
@@ -282,7 +282,7 @@ Public Class DataUpdater
                     TabletPurchaseOrders.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletPurchaseOrders.Query.DataQuery.AddCriteria("PO_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletPurchaseOrders.Query.DataQuery.AddCriteria("PO_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 ' VB compares Nothing as equal to String.Empty here, so a Nothing id takes the
                 ' 50000 branch.
@@ -519,7 +519,7 @@ Public Class DataUpdater
                 If Not String.IsNullOrWhiteSpace(Local_PO_ID) Then
                     LocalPODtls.Query.SetWhere_Local_PO_ID_Equals(Local_PO_ID)
                 Else
-                    LocalPODtls.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalPODtl.Enums.Updated_YN.Y)
+                    LocalPODtls.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalPODtl.Enums.Updated_YN.Y, DataqueryOps._Equals)
                 End If
 
                 LocalPODtls.LoadDataUsingQuery()
@@ -625,25 +625,25 @@ Public Class DataUpdater
                     ' COMPLETED and not CANCELLED are taken. Each line must also be active itself.
                     Dim DQParent As GalriVik.DataQueryCriteria = TabletPODtls.Query.DataQuery.NewQueryCriteria
                     DQParent.colname = "PO_ID"
-                    DQParent.op = GalriVik.DataqueryOps.SubQueryEquals
+                    DQParent.op = GalriVik.DataqueryOps._Equals
                     DQParent.NamedSubQuery = "Select PO_ID from PO_Header"
                     Dim DQCompleted As New GalriVik.DataQueryCriteria()
                     DQCompleted.colname = "Ref_PO_Sts_CD"
                     DQCompleted.op = GalriVik.DataqueryOps.NotEqual
                     DQCompleted.value = "COMPLETED"
-                    DQCompleted.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+                    DQCompleted.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                     DQParent.NameSubQueryCriteria.Add(DQCompleted)
                     Dim DQCancelled As New GalriVik.DataQueryCriteria()
                     DQCancelled.colname = "Ref_PO_Sts_CD"
                     DQCancelled.op = GalriVik.DataqueryOps.NotEqual
                     DQCancelled.value = "CANCELLED"
-                    DQCancelled.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+                    DQCancelled.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                     DQParent.NameSubQueryCriteria.Add(DQCancelled)
 
                     TabletPODtls.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletPODtls.Query.DataQuery.AddCriteria("PO_Detail_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletPODtls.Query.DataQuery.AddCriteria("PO_Detail_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 ' As for headers, Nothing counts as String.Empty, so it takes the 50000 branch.
                 If Local_PO_ID <> String.Empty Then
@@ -920,7 +920,7 @@ Public Class DataUpdater
                     TabletItems.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletItems.Query.DataQuery.AddCriteria("Item_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletItems.Query.DataQuery.AddCriteria("Item_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 ' This limit and the full-page test at the end of the page both use 15000. If the
                 ' test is set higher than the limit, paging stops after the first page.
@@ -1059,7 +1059,7 @@ Public Class DataUpdater
                     TabletPrices.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletPrices.Query.DataQuery.AddCriteria("Price_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletPrices.Query.DataQuery.AddCriteria("Price_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 ' A full page here is 50000 rows, and the test at the end of the page uses the
                 ' same number.
@@ -1182,7 +1182,7 @@ Public Class DataUpdater
                     TabletUPCs.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletUPCs.Query.DataQuery.AddCriteria("UPC_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletUPCs.Query.DataQuery.AddCriteria("UPC_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 TabletUPCs.Query.DataQuery.MaxRecords = 50000
                 TabletUPCs.Query.DataQuery.OrderBy = "UPC_ID"
@@ -1318,7 +1318,7 @@ Public Class DataUpdater
                     TabletVendorPartNos.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletVendorPartNos.Query.DataQuery.AddCriteria("Part_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletVendorPartNos.Query.DataQuery.AddCriteria("Part_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 TabletVendorPartNos.Query.DataQuery.MaxRecords = 50000
                 TabletVendorPartNos.Query.DataQuery.OrderBy = "Part_ID"
@@ -1461,7 +1461,7 @@ Public Class DataUpdater
                     TabletVendors2.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletVendors2.Query.DataQuery.AddCriteria("Vendor_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletVendors2.Query.DataQuery.AddCriteria("Vendor_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 TabletVendors2.Query.DataQuery.MaxRecords = 50000
                 TabletVendors2.Query.DataQuery.OrderBy = "Vendor_ID"
@@ -1589,7 +1589,7 @@ Public Class DataUpdater
                     TabletAddresses2.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletAddresses2.Query.DataQuery.AddCriteria("Address_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletAddresses2.Query.DataQuery.AddCriteria("Address_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 TabletAddresses2.Query.DataQuery.MaxRecords = 50000
                 TabletAddresses2.Query.DataQuery.OrderBy = "Address_ID"
@@ -1724,7 +1724,7 @@ Public Class DataUpdater
                     TabletWarehouses.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletWarehouses.Query.DataQuery.AddCriteria("Warehouse_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletWarehouses.Query.DataQuery.AddCriteria("Warehouse_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 TabletWarehouses.Query.DataQuery.MaxRecords = 50000
                 TabletWarehouses.Query.DataQuery.OrderBy = "Warehouse_ID"
@@ -1847,7 +1847,7 @@ Public Class DataUpdater
                     TabletItemTotals.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletItemTotals.Query.DataQuery.AddCriteria("Item_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletItemTotals.Query.DataQuery.AddCriteria("Item_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 ' This limit and the full-page test at the end of the page must both stay 1000.
                 TabletItemTotals.Query.DataQuery.MaxRecords = 1000
@@ -1990,7 +1990,7 @@ Public Class DataUpdater
             If Not InitialLoad Then
                 Dim LocalInventoryCountDtls As New LocalInventoryCountDtlCollection(m_DataManager.GetNewSqliteConn())
                 ' Only lines flagged Y are sent. This upload has no single-record filter.
-                LocalInventoryCountDtls.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalInventoryCountDtl.Enums.Updated_YN.Y)
+                LocalInventoryCountDtls.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalInventoryCountDtl.Enums.Updated_YN.Y, DataqueryOps._Equals)
                 LocalInventoryCountDtls.LoadDataUsingQuery()
                 If LocalInventoryCountDtls.Count > 0 Then
                     Logging.WriteMessage("Uploading to server " & LocalInventoryCountDtls.Count & " InventoryCountDtls", m_DataManager)
@@ -2090,7 +2090,7 @@ Public Class DataUpdater
                     TabletInventoryCountDtls.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletInventoryCountDtls.Query.DataQuery.AddCriteria("Inventory_Count_Dtl_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletInventoryCountDtls.Query.DataQuery.AddCriteria("Inventory_Count_Dtl_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
                 TabletInventoryCountDtls.Query.DataQuery.MaxRecords = 50000
                 TabletInventoryCountDtls.Query.DataQuery.OrderBy = "Inventory_Count_Dtl_ID"
@@ -2265,7 +2265,7 @@ Public Class DataUpdater
 
             If Not InitialLoad Then
                 Dim LocalInventoryCount As New LocalInventoryCountCollection(m_DataManager.GetNewSqliteConn())
-                LocalInventoryCount.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalInventoryCount.Enums.Updated_YN.Y)
+                LocalInventoryCount.Query.DataQuery.AddCriteria("UPDATED_YN", daoLocalInventoryCount.Enums.Updated_YN.Y, DataqueryOps._Equals)
                 LocalInventoryCount.LoadDataUsingQuery()
                 If LocalInventoryCount.Count > 0 Then
 
@@ -2343,7 +2343,7 @@ Public Class DataUpdater
                     TabletInventoryCountHeaders.Query.SetWhere_Activ_YN_Equals("Y")
                 End If
                 If LastId <> "-1" Then
-                    TabletInventoryCountHeaders.Query.DataQuery.AddCriteria("Inventory_Count_ID", LastId, DataqueryOps.GreaterThanEqualTo)
+                    TabletInventoryCountHeaders.Query.DataQuery.AddCriteria("Inventory_Count_ID", LastId, DataqueryOps.GreaterThanOrEqualTo)
                 End If
 
                 TabletInventoryCountHeaders.Query.DataQuery.MaxRecords = 50000

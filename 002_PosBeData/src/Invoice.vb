@@ -369,7 +369,7 @@ Public Class Invoice
                     ' invoice 57 that already carries "INV1042" finds no clash, but a new invoice
                     ' given "INV1042" does.
                     If Invoice_ID > 0 Then
-                        TempList.Query.DataQuery.AddCriteria("Invoice_ID", Invoice_ID, DataqueryOps.NotEqualTo)
+                        TempList.Query.DataQuery.AddCriteria("Invoice_ID", Invoice_ID, DataqueryOps.NotEqual)
                     End If
                     TempList.LoadDataUsingQuery()
                     ' Any row found means another invoice already uses the number.

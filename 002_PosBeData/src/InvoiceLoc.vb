@@ -304,7 +304,7 @@ Public Class InvoiceLoc
                     Test.Query.SetWhere_InvoiceNo_TX_Equals(InvoiceNo_TX)
                     'Added support for serial rows (Invoice_ID)
                     If Invoice_ID > 0 Then
-                        Test.Query.DataQuery.AddCriteria("Invoice_ID", Invoice_ID, GalriVik.DataqueryOps.NotEquals)
+                        Test.Query.DataQuery.AddCriteria("Invoice_ID", Invoice_ID, GalriVik.DataqueryOps.NotEqual)
                     End If
                     ' The where clause and the optional self-exclusion must both be set before
                     ' this load runs.

@@ -14,7 +14,7 @@ Public Class LocalAddressQueryHelper
         ' all rather than matching Address_ID = 0. The value is sent as a Decimal, so "12.0"
         ' becomes 12.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsNumeric([value]) AndAlso CDbl([value]) <> 0 Then
-            m_DataQuery.AddCriteria("Address_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -44,7 +44,7 @@ Public Class LocalAddressQueryHelper
     Public Sub SetWhere_Cust_ID_Equals(ByVal [value] As String)
         ' Same zero rule as Address_ID: "0" adds no Cust_ID filter.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsNumeric([value]) AndAlso CDbl([value]) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -71,7 +71,7 @@ Public Class LocalAddressQueryHelper
     Public Sub SetWhere_User_ID_Equals(ByVal [value] As String)
         ' Same zero rule as Address_ID: "0" adds no User_ID filter.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsNumeric([value]) AndAlso CDbl([value]) <> 0 Then
-            m_DataQuery.AddCriteria("User_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("User_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -99,7 +99,7 @@ Public Class LocalAddressQueryHelper
         ' Only the blank check uses the trimmed text. The value itself is passed untrimmed, so "
         ' Main " is matched with its spaces.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -133,7 +133,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -146,13 +146,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_City_TX_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -202,7 +202,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -214,13 +214,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -237,7 +237,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_State_TX_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -269,7 +269,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -281,13 +281,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -304,7 +304,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zip_TX_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -336,7 +336,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -348,13 +348,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -371,7 +371,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Country_TX_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -403,7 +403,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -415,13 +415,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -442,7 +442,7 @@ Public Class LocalAddressQueryHelper
         ' depending on machine settings. This match leaves TruncDate unset, unlike
         ' SetWhere_Creat_DT_DateTrunc.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsDate([value]) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate([value]), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate([value]), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -476,7 +476,7 @@ Public Class LocalAddressQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -491,7 +491,7 @@ Public Class LocalAddressQueryHelper
             Dim qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate([value])
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -518,7 +518,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -550,7 +550,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -562,13 +562,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -588,7 +588,7 @@ Public Class LocalAddressQueryHelper
         ' IsDate and CDate parse with the current culture, as for Creat_DT. This match leaves
         ' TruncDate unset, unlike SetWhere_Mod_DT_DateTrunc.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsDate([value]) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate([value]), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate([value]), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -619,7 +619,7 @@ Public Class LocalAddressQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -634,7 +634,7 @@ Public Class LocalAddressQueryHelper
             Dim qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate([value])
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -661,7 +661,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -693,7 +693,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -705,13 +705,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -730,7 +730,7 @@ Public Class LocalAddressQueryHelper
         ' Yes/no flags are stored and compared as text. Equals is the case-sensitive form, so use
         ' EqualsNoCase or option "ENC" when either case should match.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -762,7 +762,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -774,13 +774,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -797,7 +797,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Address_CD_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -829,7 +829,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Address_CD_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -841,13 +841,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -865,7 +865,7 @@ Public Class LocalAddressQueryHelper
     Public Sub SetWhere_Vendor_ID_Equals(ByVal [value] As String)
         ' Same zero rule as Address_ID: "0" adds no Vendor_ID filter.
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsNumeric([value]) AndAlso CDbl([value]) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -891,7 +891,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_YN_Equals(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -923,7 +923,7 @@ Public Class LocalAddressQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_YN_EqualsNoCase(ByVal [value] As String)
         If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -935,13 +935,13 @@ Public Class LocalAddressQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_YN", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -19,7 +19,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -51,7 +51,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Inventory_Count_ID",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Inventory_Count_ID",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -77,7 +77,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Item_ID",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Item_ID",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -103,7 +103,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Qty_NR",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Qty_NR",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -129,7 +129,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Cost_NR",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Cost_NR",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -154,7 +154,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Location_ID",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Location_ID",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -176,7 +176,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso IsDate(value)) Then
-				m_DataQuery.AddCriteria("Creat_DT",CDate(value),"DateTime",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Creat_DT",CDate(value),"DateTime",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -201,7 +201,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 					newQueryCriteria0.colname = "Creat_DT"
 					newQueryCriteria0.value = CDate(StartValue)
 					newQueryCriteria0.Endvalue = CDate(EndValue)
-					newQueryCriteria0.op = DataqueryOps.RANGE
+					newQueryCriteria0.op = DataqueryOps.Between
 					newQueryCriteria0.TruncDate = TruncDateField
 				Else
 					' Used when only the start date parses: an exact match on StartValue that
@@ -210,7 +210,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 						Dim newQueryCriteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 						newQueryCriteria1.colname = "Creat_DT"
 						newQueryCriteria1.value = CDate(StartValue)
-						newQueryCriteria1.op = DataqueryOps.EQUALS
+						newQueryCriteria1.op = DataqueryOps._Equals
 						newQueryCriteria1.TruncDate = TruncDateField
 						newQueryCriteria1.DataType = "DateTime"
 					End If
@@ -230,7 +230,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Dim newQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				newQueryCriteria.colname = "Creat_DT"
 				newQueryCriteria.value = CDate(value)
-				newQueryCriteria.op = DataqueryOps.EQUALS
+				newQueryCriteria.op = DataqueryOps._Equals
 				newQueryCriteria.TruncDate = True
 				newQueryCriteria.DataType = "DateTime"
 			End If
@@ -258,7 +258,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 			' Whitespace-only input is ignored, but a non-blank value is passed untrimmed, so
 			' leading and trailing spaces become part of the filter.
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -275,7 +275,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -293,7 +293,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 			If (value.Trim <> String.Empty) Then
 				' Differs from SetWhere_Creat_BY_Equals only by the trailing True argument; the
 				' operator is the same EQUALS.
-				m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -315,10 +315,10 @@ Public Class LocalInventoryCountDtlQueryHelper
 					' ENC, including a lowercase one such as "c", adds no condition.
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.ENDSWITH,True)
@@ -326,7 +326,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 								' ENC is reached only after C, E, SW and EW have failed to match.
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -344,7 +344,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso IsDate(value)) Then
-				m_DataQuery.AddCriteria("Mod_DT",CDate(value),"DateTime",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Mod_DT",CDate(value),"DateTime",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -368,14 +368,14 @@ Public Class LocalInventoryCountDtlQueryHelper
 					newQueryCriteria0.colname = "Mod_DT"
 					newQueryCriteria0.value = CDate(StartValue)
 					newQueryCriteria0.Endvalue = CDate(EndValue)
-					newQueryCriteria0.op = DataqueryOps.RANGE
+					newQueryCriteria0.op = DataqueryOps.Between
 					newQueryCriteria0.TruncDate = TruncDateField
 				Else
 					If IsDate(StartValue) Then
 						Dim newQueryCriteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 						newQueryCriteria1.colname = "Mod_DT"
 						newQueryCriteria1.value = CDate(StartValue)
-						newQueryCriteria1.op = DataqueryOps.EQUALS
+						newQueryCriteria1.op = DataqueryOps._Equals
 						newQueryCriteria1.TruncDate = TruncDateField
 						newQueryCriteria1.DataType = "DateTime"
 					End If
@@ -394,7 +394,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Dim newQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				newQueryCriteria.colname = "Mod_DT"
 				newQueryCriteria.value = CDate(value)
-				newQueryCriteria.op = DataqueryOps.EQUALS
+				newQueryCriteria.op = DataqueryOps._Equals
 				newQueryCriteria.TruncDate = True
 				newQueryCriteria.DataType = "DateTime"
 			End If
@@ -419,7 +419,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -435,7 +435,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -451,7 +451,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -468,17 +468,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -499,7 +499,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -515,7 +515,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -531,7 +531,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -544,17 +544,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -575,7 +575,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Current_Inventory_NR",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Current_Inventory_NR",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -597,7 +597,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso IsDate(value)) Then
-				m_DataQuery.AddCriteria("Current_Inventory_DT",CDate(value),"DateTime",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Current_Inventory_DT",CDate(value),"DateTime",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -617,14 +617,14 @@ Public Class LocalInventoryCountDtlQueryHelper
 					newQueryCriteria0.colname = "Current_Inventory_DT"
 					newQueryCriteria0.value = CDate(StartValue)
 					newQueryCriteria0.Endvalue = CDate(EndValue)
-					newQueryCriteria0.op = DataqueryOps.RANGE
+					newQueryCriteria0.op = DataqueryOps.Between
 					newQueryCriteria0.TruncDate = TruncDateField
 				Else
 					If IsDate(StartValue) Then
 						Dim newQueryCriteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 						newQueryCriteria1.colname = "Current_Inventory_DT"
 						newQueryCriteria1.value = CDate(StartValue)
-						newQueryCriteria1.op = DataqueryOps.EQUALS
+						newQueryCriteria1.op = DataqueryOps._Equals
 						newQueryCriteria1.TruncDate = TruncDateField
 						newQueryCriteria1.DataType = "DateTime"
 					End If
@@ -643,7 +643,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Dim newQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				newQueryCriteria.colname = "Current_Inventory_DT"
 				newQueryCriteria.value = CDate(value)
-				newQueryCriteria.op = DataqueryOps.EQUALS
+				newQueryCriteria.op = DataqueryOps._Equals
 				newQueryCriteria.TruncDate = True
 				newQueryCriteria.DataType = "DateTime"
 			End If
@@ -668,7 +668,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -684,7 +684,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -700,7 +700,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -716,17 +716,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -743,7 +743,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -759,7 +759,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -775,7 +775,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -788,17 +788,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Style_TX",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -815,7 +815,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -831,7 +831,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -847,7 +847,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -860,17 +860,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Size_TX",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -891,7 +891,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -907,7 +907,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Color_ID_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -923,7 +923,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Color_ID_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -939,17 +939,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Color_ID",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -970,7 +970,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Updated_YN_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -986,7 +986,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Updated_YN_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -1002,7 +1002,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Updated_YN_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -1015,17 +1015,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Updated_YN",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -1046,7 +1046,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Mfg_ID",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Mfg_ID",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1067,7 +1067,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1083,7 +1083,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -1099,7 +1099,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -1115,17 +1115,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Vendor_Name_TX",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -1142,7 +1142,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1158,7 +1158,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Color_Name_TX_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -1174,7 +1174,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -1187,17 +1187,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Color_Name_TX",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -1214,7 +1214,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1230,7 +1230,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_ItemNum_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -1246,7 +1246,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -1263,17 +1263,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("ItemNum",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -1295,7 +1295,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 		If (Not (value) Is Nothing) Then
 			If ((value.Trim <> String.Empty) _
 			AndAlso (IsNumeric(value) AndAlso (CDbl(value) <> 0))) Then
-				m_DataQuery.AddCriteria("Ref_Unit_CD",CDec(value),"Decimal",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Ref_Unit_CD",CDec(value),"Decimal",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1320,7 +1320,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Local_Inventory_Count_Dtl_ID_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1336,7 +1336,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Local_Inventory_Count_Dtl_ID_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -1352,7 +1352,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Local_Inventory_Count_Dtl_ID_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -1369,17 +1369,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Local_Inventory_Count_Dtl_ID",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If
@@ -1400,7 +1400,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Local_Inventory_Count_ID_Equals(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.EQUALS)
+				m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1416,7 +1416,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Local_Inventory_Count_ID_StartsWith(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.BEGINSWITH,True)
+				m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.Startswith,True)
 			End If
 		End If
 	End Sub
@@ -1432,7 +1432,7 @@ Public Class LocalInventoryCountDtlQueryHelper
 	Public Sub SetWhere_Local_Inventory_Count_ID_EqualsNoCase(ByVal value As String)
 		If (Not (value) Is Nothing) Then
 			If (value.Trim <> String.Empty) Then
-				m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.EQUALS,True)
+				m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -1448,17 +1448,17 @@ Public Class LocalInventoryCountDtlQueryHelper
 				Else
 					If ((QueryOption = "E") _
 					OrElse (QueryOption = String.Empty)) Then
-						m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.EQUALS)
+						m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps._Equals)
 					Else
 						If (QueryOption = "SW") Then
-							m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.BEGINSWITH,True)
+							m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.Startswith,True)
 						Else
 							If (QueryOption = "EW") Then
 								m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.ENDSWITH,True)
 							Else
 								If ((QueryOption = "ENC") _
 								OrElse (QueryOption = String.Empty)) Then
-									m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps.EQUALS,True)
+									m_DataQuery.AddCriteria("Local_Inventory_Count_ID",value,"String",DataqueryOps._Equals,True)
 								End If
 							End If
 						End If

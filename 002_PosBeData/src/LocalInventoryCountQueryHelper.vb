@@ -15,7 +15,7 @@ Public Class LocalInventoryCountQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This passes no fifth argument, while every other string operator passes
             ' True. That flag is the only difference from SetWhere_Name_TX_EqualsNoCase.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -39,7 +39,7 @@ Public Class LocalInventoryCountQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -52,13 +52,13 @@ Public Class LocalInventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -77,7 +77,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Count_Sts_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -101,7 +101,7 @@ Public Class LocalInventoryCountQueryHelper
 
     Public Sub SetWhere_Ref_Count_Sts_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -114,13 +114,13 @@ Public Class LocalInventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -137,7 +137,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Count_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Inventory_Count_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Count_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -162,14 +162,14 @@ Public Class LocalInventoryCountQueryHelper
                     .colname = "Inventory_Count_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenEquals
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Inventory_Count_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -186,7 +186,7 @@ Public Class LocalInventoryCountQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Inventory_Count_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -222,7 +222,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -242,14 +242,14 @@ Public Class LocalInventoryCountQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenEquals
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -265,7 +265,7 @@ Public Class LocalInventoryCountQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -295,7 +295,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -319,7 +319,7 @@ Public Class LocalInventoryCountQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -331,13 +331,13 @@ Public Class LocalInventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -352,7 +352,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -372,14 +372,14 @@ Public Class LocalInventoryCountQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenEquals
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -395,7 +395,7 @@ Public Class LocalInventoryCountQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -425,7 +425,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -449,7 +449,7 @@ Public Class LocalInventoryCountQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -461,13 +461,13 @@ Public Class LocalInventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -482,7 +482,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -506,7 +506,7 @@ Public Class LocalInventoryCountQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -518,13 +518,13 @@ Public Class LocalInventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -539,7 +539,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Local_Inventory_Count_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -563,7 +563,7 @@ Public Class LocalInventoryCountQueryHelper
 
     Public Sub SetWhere_Local_Inventory_Count_ID_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -575,13 +575,13 @@ Public Class LocalInventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Local_Inventory_Count_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -596,7 +596,7 @@ Public Class LocalInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Updated_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -620,7 +620,7 @@ Public Class LocalInventoryCountQueryHelper
 
     Public Sub SetWhere_Updated_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -632,13 +632,13 @@ Public Class LocalInventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -652,7 +652,7 @@ Public Class LocalInventoryCountQueryHelper
         ' IsNumeric follows the current culture. The zero test uses CDbl, but the value
         ' sent is converted with CDec, so "12" is sent as the Decimal 12.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 

@@ -22,13 +22,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -48,7 +48,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -81,7 +81,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -94,13 +94,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -118,7 +118,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -143,7 +143,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -152,13 +152,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -172,7 +172,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -197,7 +197,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -206,13 +206,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -226,7 +226,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -251,7 +251,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -260,13 +260,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -280,7 +280,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -305,7 +305,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -314,13 +314,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -334,7 +334,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -359,7 +359,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -368,13 +368,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -413,7 +413,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -422,13 +422,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -443,7 +443,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -468,7 +468,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -481,13 +481,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -502,7 +502,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -543,7 +543,7 @@ Partial Public Class LocalItemQueryHelper
                     .value = CDate(StartValue)
                     ' This fallback also applies TruncDateField, so both branches of the range
                     ' method treat the date column the same way. Only this branch sets DataType.
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With

@@ -29,7 +29,7 @@ Partial Public Class LocalItemQueryHelper
         ' different day on a machine with another date order: "03/04" is 4 March under month-first
         ' and 3 April under day-first.
         criteria.value = CDate(value)
-        criteria.op = DataqueryOps.eq
+        criteria.op = DataqueryOps._Equals
         ' TruncDate asks for the date part of the value to be used in the compare, so the time of
         ' day in the input is not meant to narrow the match.
         criteria.TruncDate = True
@@ -47,7 +47,7 @@ Partial Public Class LocalItemQueryHelper
         ' There is no guard here, because a Date cannot be Nothing. An unset Date is midnight on 1
         ' January of year 1, so passing one keeps every row whose Creat_DT is later than that
         ' minimum.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Creat_DT_IsNull()
@@ -59,7 +59,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Creat_DT_IsNull()
         ' This takes no input, so it always adds a condition. Nothing here checks for a condition
         ' already on Creat_DT, and calling it twice adds it twice.
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 #End Region '   Creat_DT WhereClause Methods
 #Region "   Mod_BY WhereClause Methods"
@@ -80,7 +80,7 @@ Partial Public Class LocalItemQueryHelper
             Then Return
         ' This is the case-sensitive exact match. It differs from SetWhere_Mod_BY_EqualsNoCase
         ' only by the missing trailing True.
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Mod_BY_Contains(value)
@@ -140,7 +140,7 @@ Partial Public Class LocalItemQueryHelper
             Then Return
         ' The trailing True is what separates this call from the case-sensitive
         ' SetWhere_Mod_BY_Equals.
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Mod_BY(value, QueryOption)
@@ -173,13 +173,13 @@ Partial Public Class LocalItemQueryHelper
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             ' This branch passes no trailing True, so the default option is case-sensitive, unlike
             ' "ENC".
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -191,7 +191,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_Mod_BY_IsNull()
         ' Each call adds another null test on Mod_BY. Repeated calls are not merged here.
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   Mod_BY WhereClause Methods
 #Region "   Mod_DT WhereClause Methods"
@@ -212,7 +212,7 @@ Partial Public Class LocalItemQueryHelper
             Then Return
         ' IsDate has already accepted the text, so CDate cannot throw here. Both read the text
         ' with the current culture's date order.
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Mod_DT_Range(StartValue, EndValue)
@@ -260,7 +260,7 @@ Partial Public Class LocalItemQueryHelper
             criteria.Endvalue = CDate(EndValue)
             ' Endvalue carries the upper bound. Whether either end is inclusive is left to the rng
             ' op.
-            criteria.op = DataqueryOps.rng
+            criteria.op = DataqueryOps.Between
             '-- use basic trunc date part
             criteria.TruncDate = TruncDateField
         ElseIf Not IsDate(EndValue) _
@@ -272,7 +272,7 @@ Partial Public Class LocalItemQueryHelper
             criteria.value = CDate(StartValue)
             ' With no usable end date, the range falls back to an equality on StartValue alone,
             ' still honouring the caller's TruncDateField.
-            criteria.op = DataqueryOps.eq
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = TruncDateField
             criteria.DataType = "DateTime"
         End If
@@ -296,7 +296,7 @@ Partial Public Class LocalItemQueryHelper
         criteria.colname = "Mod_DT"
         ' The guard above ensures CDate receives text that IsDate accepted under the same culture.
         criteria.value = CDate(value)
-        criteria.op = DataqueryOps.eq
+        criteria.op = DataqueryOps._Equals
         criteria.TruncDate = True
         criteria.DataType = "DateTime"
     End Sub
@@ -311,7 +311,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
         ' A Date argument cannot be Nothing, so no guard is needed. An unset Date, midnight on 1
         ' January of year 1, selects every row with a later Mod_DT.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Mod_DT_IsNull()
@@ -322,7 +322,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_Mod_DT_IsNull()
         ' This always adds a condition, and calling it again adds a second identical null test.
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 #End Region '   Mod_DT WhereClause Methods
 #Region "   Activ_YN WhereClause Methods"
@@ -343,7 +343,7 @@ Partial Public Class LocalItemQueryHelper
             Then Return
         ' This is the case-sensitive exact match: no trailing True is passed, unlike the
         ' EqualsNoCase form.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Activ_YN_Contains(value)
@@ -401,7 +401,7 @@ Partial Public Class LocalItemQueryHelper
         If value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Activ_YN(value, QueryOption)
@@ -428,13 +428,13 @@ Partial Public Class LocalItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -446,7 +446,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_Activ_YN_IsNull()
         ' This always adds a condition, with no check for one already present on Activ_YN.
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   Activ_YN WhereClause Methods
 #Region "   UPC_TX WhereClause Methods"
@@ -466,7 +466,7 @@ Partial Public Class LocalItemQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
         ' This is a case-sensitive exact match on UPC_TX: no trailing True is passed.
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_UPC_TX_Contains(value)
@@ -524,7 +524,7 @@ Partial Public Class LocalItemQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
         ' The trailing True is the only difference from SetWhere_UPC_TX_Equals.
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_UPC_TX(value, QueryOption)
@@ -551,13 +551,13 @@ Partial Public Class LocalItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -569,7 +569,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_UPC_TX_IsNull()
         ' Each call appends another null test on UPC_TX.
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   UPC_TX WhereClause Methods
 #Region "   Color WhereClause Methods"
@@ -590,7 +590,7 @@ Partial Public Class LocalItemQueryHelper
             Then Return
         ' This compare is case-sensitive, so "Red" and "red" differ here. Use
         ' SetWhere_Color_EqualsNoCase when they should match.
-        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Color_Contains(value)
@@ -648,7 +648,7 @@ Partial Public Class LocalItemQueryHelper
         If value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
-        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Color(value, QueryOption)
@@ -675,13 +675,13 @@ Partial Public Class LocalItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -694,7 +694,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Color_IsNull()
         ' This adds a null test on Color on every call. Nothing here removes earlier Color
         ' conditions.
-        m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   Color WhereClause Methods
 #Region "   ItemType WhereClause Methods"
@@ -713,7 +713,7 @@ Partial Public Class LocalItemQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
         ' This is case-sensitive: no trailing True is passed.
-        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_ItemType_Contains(value)
@@ -769,7 +769,7 @@ Partial Public Class LocalItemQueryHelper
         If value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
-        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_ItemType(value, QueryOption)
@@ -796,13 +796,13 @@ Partial Public Class LocalItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -814,7 +814,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_ItemType_IsNull()
         ' This always adds a condition. Calling it twice adds a duplicate.
-        m_DataQuery.AddCriteria("ItemType", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("ItemType", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   ItemType WhereClause Methods
 #Region "   Dept WhereClause Methods"
@@ -833,7 +833,7 @@ Partial Public Class LocalItemQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
         ' This is a case-sensitive exact match on Dept.
-        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Dept_Contains(value)
@@ -889,7 +889,7 @@ Partial Public Class LocalItemQueryHelper
         If value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
-        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Dept(value, QueryOption)
@@ -916,13 +916,13 @@ Partial Public Class LocalItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -934,7 +934,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_Dept_IsNull()
         ' Each call appends a separate null test on Dept.
-        m_DataQuery.AddCriteria("Dept", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Dept", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   Dept WhereClause Methods
 #Region "   Category WhereClause Methods"
@@ -954,7 +954,7 @@ Partial Public Class LocalItemQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
         ' This is case-sensitive, with no trailing True.
-        m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Category_Contains(value)
@@ -1010,7 +1010,7 @@ Partial Public Class LocalItemQueryHelper
         If value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
-        m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Category(value, QueryOption)
@@ -1037,13 +1037,13 @@ Partial Public Class LocalItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -1055,7 +1055,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_Category_IsNull()
         ' This always adds a condition, with no check for an existing Category condition.
-        m_DataQuery.AddCriteria("Category", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Category", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   Category WhereClause Methods
 #Region "   Sub_Category WhereClause Methods"
@@ -1074,7 +1074,7 @@ Partial Public Class LocalItemQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
         ' This is a case-sensitive exact match on Sub_Category.
-        m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Sub_Category_Contains(value)
@@ -1130,7 +1130,7 @@ Partial Public Class LocalItemQueryHelper
         If value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             Then Return
-        m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Sub_Category(value, QueryOption)
@@ -1157,13 +1157,13 @@ Partial Public Class LocalItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '***************************************************************
@@ -1175,7 +1175,7 @@ Partial Public Class LocalItemQueryHelper
     '***************************************************************
     Public Sub SetWhere_Sub_Category_IsNull()
         ' Each call appends another null test on Sub_Category.
-        m_DataQuery.AddCriteria("Sub_Category", String.Empty, "String", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Sub_Category", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region '   Sub_Category WhereClause Methods
 #Region "   Reg_Price_NR WhereClause Methods"
@@ -1201,7 +1201,7 @@ Partial Public Class LocalItemQueryHelper
         ' CDec keeps the decimal value exact for the compare. Both IsNumeric and CDec follow the
         ' current culture, so "1,250.50" becomes 1250.50 under a culture that groups with commas
         ' and uses a point for decimals.
-        m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Reg_Price_NR_GreaterThan(value)
@@ -1220,7 +1220,7 @@ Partial Public Class LocalItemQueryHelper
             Then Return
         ' The value is passed on as the original string, not converted with CDec as in the Equals
         ' form. "Decimal" is given as its data type.
-        m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     '***************************************************************
     'Sub-Routine:       SetWhere_Reg_Price_NR_IsNull()
@@ -1232,7 +1232,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Reg_Price_NR_IsNull()
         ' This always adds a condition. A zero price is not null, so rows with Reg_Price_NR = 0
         ' are not selected by this test.
-        m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", DataqueryOps.eqnull)
+        m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region '   Reg_Price_NR WhereClause Methods
 #Region "   Amnt_NR WhereClause Methods"
@@ -1256,7 +1256,7 @@ Partial Public Class LocalItemQueryHelper
             Then Return
         ' The guard above has already proved the text numeric, so CDec does not throw here. It
         ' parses with the current culture.
-        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 #End Region '   Amnt_NR WhereClause Methods

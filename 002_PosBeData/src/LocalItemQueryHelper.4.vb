@@ -56,7 +56,7 @@ Partial Public Class LocalItemQueryHelper
             ' CType on a String is the same conversion as CDate. No truncation is requested, so a
             ' date-only string converts to midnight of that day. Use the DateTrunc method to
             ' compare by day.
-            m_DataQuery.AddCriteria("PriceChange_DT", CType(value, Date), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PriceChange_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             
         End If
     
@@ -150,7 +150,7 @@ Partial Public Class LocalItemQueryHelper
                 dim LocalCriteria as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 LocalCriteria.colname="PriceChange_DT"
                 LocalCriteria.value = CDate(StartValue)
-                LocalCriteria.op = DataqueryOps.Equal
+                LocalCriteria.op = DataqueryOps._Equals
                 LocalCriteria.TruncDate = TruncDateField
                 LocalCriteria.DataType="DateTime"
 
@@ -175,7 +175,7 @@ Partial Public Class LocalItemQueryHelper
             Dim LocalDataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             LocalDataQueryCriteria.colname = "PriceChange_DT"
             LocalDataQueryCriteria.value = CDate(value)
-            LocalDataQueryCriteria.op = DataqueryOps.Equal
+            LocalDataQueryCriteria.op = DataqueryOps._Equals
             ' Truncation is forced on here whatever the caller wants. This is what separates this
             ' method from the Equals method, which passes no truncation setting.
             LocalDataQueryCriteria.TruncDate = True
@@ -226,7 +226,7 @@ Partial Public Class LocalItemQueryHelper
             
             ' Same conversion as CDate, with no truncation requested. A date-only string becomes
             ' midnight of that day.
-            m_DataQuery.AddCriteria("PriceEnd_DT", CType(value, Date), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PriceEnd_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             
         End If
     
@@ -310,7 +310,7 @@ Partial Public Class LocalItemQueryHelper
                 dim LocalCriteria as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 LocalCriteria.colname="PriceEnd_DT"
                 LocalCriteria.value = CDate(StartValue)
-                LocalCriteria.op = DataqueryOps.Equal
+                LocalCriteria.op = DataqueryOps._Equals
                 LocalCriteria.TruncDate = TruncDateField
                 LocalCriteria.DataType="DateTime"
 
@@ -333,7 +333,7 @@ Partial Public Class LocalItemQueryHelper
             Dim LocalDataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             LocalDataQueryCriteria.colname = "PriceEnd_DT"
             LocalDataQueryCriteria.value = CDate(value)
-            LocalDataQueryCriteria.op = DataqueryOps.Equal
+            LocalDataQueryCriteria.op = DataqueryOps._Equals
             ' Forced on, as in the PriceChange_DT version. Use the Equals method for a comparison
             ' that keeps the time part.
             LocalDataQueryCriteria.TruncDate = True
@@ -382,7 +382,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' No case flag is passed here, unlike EqualsNoCase below.
-            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -446,7 +446,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' The trailing True is the only difference from SetWhere_Mix_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -482,7 +482,7 @@ Partial Public Class LocalItemQueryHelper
 
                 ' This branch takes "E", "" and Nothing. A missing option gives the same call as
                 ' SetWhere_Mix_Name_TX_Equals, without the trailing True flag.
-                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -496,7 +496,7 @@ Partial Public Class LocalItemQueryHelper
 
                 ' Only "ENC" gets here, because the "E" test earlier in the chain already takes
                 ' the empty option.
-                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -531,7 +531,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' Exact match with no case flag. UPC is treated as text, so leading zeros are kept.
-            m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -593,7 +593,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' The trailing True is the only difference from SetWhere_UPC_Equals.
-            m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -623,7 +623,7 @@ Partial Public Class LocalItemQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -636,7 +636,7 @@ Partial Public Class LocalItemQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this branch; the earlier "E" test takes the empty option.
-                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -670,7 +670,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' PLU is tagged "String", so values such as "0042" and "42" are distinct.
-            m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -732,7 +732,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' The trailing True is the only difference from SetWhere_PLU_Equals.
-            m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -761,7 +761,7 @@ Partial Public Class LocalItemQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -774,7 +774,7 @@ Partial Public Class LocalItemQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this branch; the earlier "E" test takes the empty option.
-                m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("PLU", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -807,7 +807,7 @@ Partial Public Class LocalItemQueryHelper
         ' Blank input adds nothing. Non-blank input is passed untrimmed.
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -869,7 +869,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' The trailing True is the only difference from SetWhere_AutoSku_Equals.
-            m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -898,7 +898,7 @@ Partial Public Class LocalItemQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -911,7 +911,7 @@ Partial Public Class LocalItemQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this branch; the earlier "E" test takes the empty option.
-                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -954,7 +954,7 @@ Partial Public Class LocalItemQueryHelper
                 ' IsNumeric and CDbl accept a string of digits far beyond Decimal's range, such as
                 ' 1 followed by 40 zeros. Converting that to Decimal here throws instead of
                 ' skipping the filter.
-                m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 
             End If
 
@@ -1006,7 +1006,7 @@ Partial Public Class LocalItemQueryHelper
         ' Blank input adds nothing. Non-blank input is passed untrimmed.
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -1068,7 +1068,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' The trailing True is the only difference from SetWhere_Custom_Equals.
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -1097,7 +1097,7 @@ Partial Public Class LocalItemQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -1110,7 +1110,7 @@ Partial Public Class LocalItemQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this branch; the earlier "E" test takes the empty option.
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1143,7 +1143,7 @@ Partial Public Class LocalItemQueryHelper
         ' Blank input adds nothing. Non-blank input is passed untrimmed.
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -1205,7 +1205,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' The trailing True is the only difference from SetWhere_Unit_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -1234,7 +1234,7 @@ Partial Public Class LocalItemQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -1247,7 +1247,7 @@ Partial Public Class LocalItemQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this branch; the earlier "E" test takes the empty option.
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1280,7 +1280,7 @@ Partial Public Class LocalItemQueryHelper
         ' Blank input adds nothing. Non-blank input is passed untrimmed.
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -1342,7 +1342,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' The trailing True is the only difference from SetWhere_Mfg_Type_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -1371,7 +1371,7 @@ Partial Public Class LocalItemQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -1384,7 +1384,7 @@ Partial Public Class LocalItemQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this branch; the earlier "E" test takes the empty option.
-                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1419,7 +1419,7 @@ Partial Public Class LocalItemQueryHelper
         If Not ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim())) Then
 
             ' Exact match with no case flag. Blank input was rejected above.
-            m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals)
 
         End If
 

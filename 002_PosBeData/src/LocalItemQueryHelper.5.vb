@@ -45,7 +45,7 @@ Partial Public Class LocalItemQueryHelper
         Else
             ' This is the same call the "ENC" option of SetWhere_Mfg_Type_CD makes. It differs
             ' from the "E" option only in the trailing True.
-            m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -66,10 +66,10 @@ Partial Public Class LocalItemQueryHelper
             ' compares equal to "", so it takes the "E" branch: plain Equals without the trailing
             ' True. Any code not listed here adds no criterion and raises no error.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Equals) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.StartsWith, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.EndsWith, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Equals, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -99,7 +99,7 @@ Partial Public Class LocalItemQueryHelper
             ' The value goes in converted to Decimal, so "12.50" and "12.5" give the same
             ' criterion, 12.5D. This is the only path that adds anything; every other branch
             ' leaves m_DataQuery untouched.
-            m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -141,7 +141,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value))) _
      AndAlso (CType(value, Double) <> 0) Then
             ' "3" and "3.0" both go in as 3D.
-            m_DataQuery.AddCriteria("Tax1_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax1_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -182,7 +182,7 @@ Partial Public Class LocalItemQueryHelper
      AndAlso (CType(value, Double) <> 0) Then
             ' The value is converted to Decimal before it is added. Text that passes IsNumeric and
             ' is nonzero is the only input that gets here.
-            m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -221,7 +221,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value))) _
      AndAlso (CType(value, Double) <> 0) Then
             ' The value is converted to Decimal, so "7" and "7.00" give the same criterion.
-            m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -257,7 +257,7 @@ Partial Public Class LocalItemQueryHelper
         Else
             ' No trailing True here. That flag is the only difference from
             ' SetWhere_Deposit_Item_Name_TX_EqualsNoCase.
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -307,7 +307,7 @@ Partial Public Class LocalItemQueryHelper
         If (value Is Nothing) Then
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -327,10 +327,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching branch runs. A QueryOption of Nothing equals "" in Visual
             ' Basic and therefore takes the plain Equals branch.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Equals) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.StartsWith, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -356,7 +356,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value))) _
      AndAlso (CType(value, Double) <> 0) Then
             ' The value is converted to Decimal. "5" and "5.000" give the same criterion, 5D.
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -397,7 +397,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value))) _
      AndAlso (CType(value, Double) <> 0) Then
             ' Only nonzero numeric text reaches this line, converted to Decimal.
-            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -435,7 +435,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value))) _
      AndAlso (CType(value, Double) <> 0) Then
             ' The value is converted to Decimal, so "1.5" goes in as 1.5D.
-            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -471,7 +471,7 @@ Partial Public Class LocalItemQueryHelper
         If (value Is Nothing) Then
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -521,7 +521,7 @@ Partial Public Class LocalItemQueryHelper
         If (value Is Nothing) Then
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -540,10 +540,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching option runs. Nothing and "" both take the "E" branch, and
             ' unlisted codes add nothing.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -568,7 +568,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
             ' No trailing True here, unlike SetWhere_TransmitToScale_YN_EqualsNoCase.
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -616,7 +616,7 @@ Partial Public Class LocalItemQueryHelper
         If (value Is Nothing) Then
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -634,10 +634,10 @@ Partial Public Class LocalItemQueryHelper
         Else
             ' Only the first matching branch runs. Nothing and "" both take the plain Equals form.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -661,7 +661,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
             ' The only difference from the EqualsNoCase setter is the missing trailing True.
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -709,7 +709,7 @@ Partial Public Class LocalItemQueryHelper
         If (value Is Nothing) Then
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -728,10 +728,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching branch runs. Nothing and "" both take the plain Equals form,
             ' and unlisted codes add nothing.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -755,7 +755,7 @@ Partial Public Class LocalItemQueryHelper
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
             ' No trailing True here, unlike SetWhere_SendSpecialPrices_YN_EqualsNoCase.
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -803,7 +803,7 @@ Partial Public Class LocalItemQueryHelper
         If (value Is Nothing) Then
         ElseIf (String.IsNullOrEmpty(value.Trim())) Then
         Else
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -822,10 +822,10 @@ Partial Public Class LocalItemQueryHelper
             ' Only the first matching branch runs. Nothing equals "" in Visual Basic, so both take
             ' the plain Equals form.
             If (QueryOption = "C") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True) _
-            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals) _
-            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True) _
-            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True) _
-            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+            Else If (QueryOption = "E") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains) _
+            Else If (QueryOption = "SW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "EW") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True) _
+            Else If (QueryOption = "ENC") Or (QueryOption = "") Then m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -851,7 +851,7 @@ Partial Public Class LocalItemQueryHelper
         Else
             ' No trailing True here. That flag is the only difference from
             ' SetWhere_PLU_TX_EqualsNoCase.
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -903,7 +903,7 @@ Partial Public Class LocalItemQueryHelper
         Else
             ' This is the same column and operator as SetWhere_PLU_TX_Equals, plus the trailing
             ' True.
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

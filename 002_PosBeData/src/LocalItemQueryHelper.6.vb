@@ -24,13 +24,13 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("PLU_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality is the only match here called without the trailing True argument.
-                m_DataQuery.AddCriteria("PLU_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PLU_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PLU_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PLU_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PLU_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -50,7 +50,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Override_Desc_YN_Contains(ByVal [value] As String)
@@ -82,7 +82,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -95,13 +95,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -116,7 +116,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Scale_Desc_TX_Contains(ByVal [value] As String)
@@ -144,7 +144,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Scale_Desc_TX(ByVal [value] As String, ByVal QueryOption As String)
@@ -154,13 +154,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -181,7 +181,7 @@ Partial Public Class LocalItemQueryHelper
         Else
             ' The IsNumeric check above ensures CDec gets numeric text. The value is sent as a
             ' Decimal, so "5" and "5.00" give the same criterion.
-            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_GreaterThan(ByVal [value] As String)
@@ -207,7 +207,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_Contains(ByVal [value] As String)
@@ -235,7 +235,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -248,13 +248,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -270,7 +270,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ingredients_TX_Contains(ByVal [value] As String)
@@ -298,7 +298,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -312,13 +312,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -335,7 +335,7 @@ Partial Public Class LocalItemQueryHelper
             Return
         Else
             ' This is converted with CDec only after the IsNumeric and zero checks have passed.
-            m_DataQuery.AddCriteria("Ingredients_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -357,7 +357,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_Contains(ByVal [value] As String)
@@ -385,7 +385,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -398,13 +398,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -416,7 +416,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_Contains(ByVal [value] As String)
@@ -444,7 +444,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -457,13 +457,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -479,7 +479,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) OrElse Not IsNumeric([value]) OrElse [value] = 0 Then
             Return
         Else
-            m_DataQuery.AddCriteria("Dept_Num_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Num_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -506,7 +506,7 @@ Partial Public Class LocalItemQueryHelper
             Return
         Else
             ' The margin is sent as a Decimal, so "12.5" and "12.50" give the same criterion.
-            m_DataQuery.AddCriteria("Target_Margin_NR", CDec([value]), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Target_Margin_NR", CDec([value]), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -527,7 +527,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_Contains(ByVal [value] As String)
@@ -555,7 +555,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -568,13 +568,13 @@ Partial Public Class LocalItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Ingredients_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -590,7 +590,7 @@ Partial Public Class LocalItemQueryHelper
         If [value] Is Nothing OrElse String.IsNullOrEmpty([value].Trim()) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Store_Name_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>

@@ -28,7 +28,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -45,13 +45,13 @@ Partial Public Class LocalItemQueryHelper
                 ' An empty option lands here before the "ENC" case below is tested. It yields the
                 ' exact Equals without the trailing True, not the no-case form.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -69,7 +69,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_No_Name_Overwrite_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -93,7 +93,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_No_Name_Overwrite_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -106,13 +106,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -125,7 +125,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_Contains(ByVal value As String)
@@ -145,7 +145,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -158,13 +158,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -181,7 +181,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Label_Format_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Label_Format_TX_Contains(ByVal value As String)
@@ -201,7 +201,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -214,13 +214,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -233,7 +233,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Force_Tare_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Force_Tare_YN_Contains(ByVal value As String)
@@ -253,7 +253,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -266,13 +266,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -286,7 +286,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Group_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Group_TX_Contains(ByVal value As String)
@@ -306,7 +306,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_Product_Group_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -320,13 +320,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Update_Base_Case_Costs_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Update_Base_Case_Costs_YN_Contains(ByVal value As String)
@@ -356,7 +356,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_Update_Base_Case_Costs_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -369,13 +369,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -385,7 +385,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Auto_Update_Cost_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Auto_Update_Cost_YN_Contains(ByVal value As String)
@@ -405,7 +405,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_Auto_Update_Cost_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -418,13 +418,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Web_Item_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Item_YN_Contains(ByVal value As String)
@@ -454,7 +454,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_Web_Item_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -466,13 +466,13 @@ Partial Public Class LocalItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -495,7 +495,7 @@ Partial Public Class LocalItemQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
             ' The zero test uses CDbl, but the value stored in the criterion is converted with
             ' CDec, so the comparison uses a Decimal.
-            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 

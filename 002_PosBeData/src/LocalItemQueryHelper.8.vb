@@ -22,7 +22,7 @@ Partial Public Class LocalItemQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN_Equals(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN_Contains(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -42,7 +42,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Description_YN_EqualsNoCase(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An empty QueryOption takes the "E" branch, so it gives the same match as the Equals
@@ -56,7 +56,7 @@ Partial Public Class LocalItemQueryHelper
             Return
         End If
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
@@ -68,7 +68,7 @@ Partial Public Class LocalItemQueryHelper
             Return
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals, True)
             Return
         End If
     End Sub
@@ -90,7 +90,7 @@ Public Class LocalItemTotalQueryHelper
         If CDbl(value) = 0 Then Return
         ' A number beyond Decimal's range (about 7.9E28) passes IsNumeric and CDbl, but CDec
         ' then throws OverflowException.
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -105,7 +105,7 @@ Public Class LocalItemTotalQueryHelper
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Last_Ordered_Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Last_Ordered_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Last_Ordered_Qty_NR_GreaterThan(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -117,7 +117,7 @@ Public Class LocalItemTotalQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -133,7 +133,7 @@ Public Class LocalItemTotalQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The codes work as in SetWhere_Prompt_For_Description_YN. An empty code gives EqualTo
@@ -146,7 +146,7 @@ Public Class LocalItemTotalQueryHelper
             Return
         End If
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
@@ -158,7 +158,7 @@ Public Class LocalItemTotalQueryHelper
             Return
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             Return
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class LocalItemTotalQueryHelper
         ' IsDate and CDate both parse with the current culture, so "01/02/2024" may be read as
         ' January 2 or February 1 depending on the machine.
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Date truncation defaults to True.
@@ -198,7 +198,7 @@ Public Class LocalItemTotalQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             crit.colname = "Mod_DT"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.EqualTo
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -213,7 +213,7 @@ Public Class LocalItemTotalQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         crit.colname = "Mod_DT"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.EqualTo
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -230,7 +230,7 @@ Public Class LocalItemTotalQueryHelper
     Public Sub SetWhere_PO_DT_Equals(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("PO_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("PO_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_PO_DT_Range(StartValue As String, EndValue As String)
         SetWhere_PO_DT_Range(StartValue, EndValue, True)
@@ -253,7 +253,7 @@ Public Class LocalItemTotalQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             crit.colname = "PO_DT"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.EqualTo
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -267,7 +267,7 @@ Public Class LocalItemTotalQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         crit.colname = "PO_DT"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.EqualTo
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -285,7 +285,7 @@ Public Class LocalItemTotalQueryHelper
         If Not IsNumeric(value) Then Return
         ' A zero value adds no filter here, the same as in Item_ID Equals.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Sales_History_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Sales_History_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Sales_History_NR_GreaterThan(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -301,7 +301,7 @@ Public Class LocalItemTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_History_Days_Setting_NR_Equals(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_History_Days_Setting_NR_Contains(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -317,7 +317,7 @@ Public Class LocalItemTotalQueryHelper
     End Sub
     Public Sub SetWhere_History_Days_Setting_NR_EqualsNoCase(ByVal value As String)
         If IsNothing(value) OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The codes work as in SetWhere_Activ_YN. An empty code gives the EqualTo match without
@@ -330,7 +330,7 @@ Public Class LocalItemTotalQueryHelper
             Return
         End If
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
@@ -342,7 +342,7 @@ Public Class LocalItemTotalQueryHelper
             Return
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("History_Days_Setting_NR", value, "String", DataqueryOps._Equals, True)
             Return
         End If
     End Sub

@@ -18,7 +18,7 @@ Partial Public Class LocalItemQueryHelper
             If CType(value, Double) <> 0 Then
                 ' The Equals criterion carries a converted Decimal. A string that IsNumeric
                 ' accepts but Decimal cannot hold throws here instead of being skipped.
-                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 
             End If
         End If
@@ -50,7 +50,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -83,7 +83,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -101,7 +101,7 @@ Partial Public Class LocalItemQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' VB string comparison treats Nothing as equal to String.Empty, so a Nothing
                 ' QueryOption also lands here and adds a plain Equals.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -111,7 +111,7 @@ Partial Public Class LocalItemQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' "ENC" adds the same condition as SetWhere_Name_TX_EqualsNoCase.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -133,7 +133,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -161,7 +161,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -176,7 +176,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -185,7 +185,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -204,7 +204,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 
             End If
         End If
@@ -231,7 +231,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 
             End If
         End If
@@ -258,7 +258,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 
             End If
         End If
@@ -284,7 +284,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -312,7 +312,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -335,7 +335,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -352,7 +352,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -380,7 +380,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -394,7 +394,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -403,7 +403,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -420,7 +420,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -448,7 +448,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Ref_Unit_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -462,7 +462,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -471,7 +471,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Unit_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -489,7 +489,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 
             End If
         End If
@@ -516,7 +516,7 @@ Partial Public Class LocalItemQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 
             End If
         End If
@@ -542,7 +542,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -570,7 +570,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -584,7 +584,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -593,7 +593,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -610,7 +610,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -638,7 +638,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -652,7 +652,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -661,7 +661,7 @@ Partial Public Class LocalItemQueryHelper
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -678,7 +678,7 @@ Partial Public Class LocalItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -706,7 +706,7 @@ Partial Public Class LocalItemQueryHelper
 
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub

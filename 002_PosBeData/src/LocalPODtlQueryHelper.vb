@@ -31,7 +31,7 @@ Public Class LocalPODtlQueryHelper
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
 		' Equals sends a Decimal built by CDec, so "12", "12.0" and "012" all produce the same
 		' criterion value of 12.
-		Me.m_DataQuery.AddCriteria("PO_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("PO_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_PO_Dtl_ID_GreaterThan(ByVal value As String)
@@ -53,7 +53,7 @@ Public Class LocalPODtlQueryHelper
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_PO_ID_GreaterThan(ByVal value As String)
@@ -71,7 +71,7 @@ Public Class LocalPODtlQueryHelper
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
@@ -90,7 +90,7 @@ Public Class LocalPODtlQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Return
 		' Whitespace-only text counts as absent, but non-blank text keeps its surrounding spaces.
 		' " ABC" is passed with the leading space intact.
-		Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Vendor_PartNo_TX_Contains(ByVal value As String)
@@ -118,7 +118,7 @@ Public Class LocalPODtlQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Return
 		' This uses the same column and op as Vendor_PartNo_TX_Equals. The only difference is the
 		' trailing True argument.
-		Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -135,13 +135,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -153,7 +153,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Item_Desc_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Item_Desc_TX_Contains(ByVal value As String)
@@ -177,7 +177,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Item_Desc_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -190,13 +190,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -209,7 +209,7 @@ Public Class LocalPODtlQueryHelper
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
@@ -229,7 +229,7 @@ Public Class LocalPODtlQueryHelper
 		' A quantity of zero cannot be selected through Equals because of the zero check. Use
 		' IsNull, or GreaterThan for a lower bound.
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Qty_NR_GreaterThan(ByVal value As String)
@@ -249,7 +249,7 @@ Public Class LocalPODtlQueryHelper
 		' A zero cost is skipped here in the same way. An Equals filter for a cost of 0 adds
 		' nothing.
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
@@ -266,7 +266,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Comments_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Comments_TX_Contains(ByVal value As String)
@@ -290,7 +290,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Comments_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -303,13 +303,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -326,7 +326,7 @@ Public Class LocalPODtlQueryHelper
 		If IsDate(value) = False Then Return
 		' Plain Equals sets no TruncDate. SetWhere_Creat_DT_DateTrunc is the form that sets it to
 		' True.
-		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -355,14 +355,14 @@ Public Class LocalPODtlQueryHelper
 				' text follows the machine's regional settings.
 				.value = CDate(StartValue)
 				.Endvalue = CDate(EndValue)
-				.op = GalriVik.DataqueryOps.Range
+				.op = GalriVik.DataqueryOps.Between
 				.TruncDate = TruncDateField
 			End With
 		ElseIf IsDate(StartValue) = True Then
 			With Me.m_DataQuery.NewQueryCriteria
 				.colname = "Creat_DT"
 				.value = CDate(StartValue)
-				.op = GalriVik.DataqueryOps.Equals
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = TruncDateField
 				' Only this single-date branch sets DataType. The Range branch sets colname,
 				' value, Endvalue, op and TruncDate only.
@@ -384,7 +384,7 @@ Public Class LocalPODtlQueryHelper
 		With Me.m_DataQuery.NewQueryCriteria
 			.colname = "Creat_DT"
 			.value = CDate(value)
-			.op = GalriVik.DataqueryOps.Equals
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With
@@ -405,7 +405,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -429,7 +429,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -442,13 +442,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -463,7 +463,7 @@ Public Class LocalPODtlQueryHelper
 		' Same rule as Creat_DT: the text must parse as a date under the current culture, or
 		' nothing is added.
 		If IsDate(value) = False Then Return
-		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -484,14 +484,14 @@ Public Class LocalPODtlQueryHelper
 				.colname = "Mod_DT"
 				.value = CDate(StartValue)
 				.Endvalue = CDate(EndValue)
-				.op = GalriVik.DataqueryOps.Range
+				.op = GalriVik.DataqueryOps.Between
 				.TruncDate = TruncDateField
 			End With
 		ElseIf IsDate(StartValue) = True Then
 			With Me.m_DataQuery.NewQueryCriteria
 				.colname = "Mod_DT"
 				.value = CDate(StartValue)
-				.op = GalriVik.DataqueryOps.Equals
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = TruncDateField
 				.DataType = "DateTime"
 			End With
@@ -510,7 +510,7 @@ Public Class LocalPODtlQueryHelper
 		With Me.m_DataQuery.NewQueryCriteria
 			.colname = "Mod_DT"
 			.value = CDate(value)
-			.op = GalriVik.DataqueryOps.Equals
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With
@@ -530,7 +530,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -554,7 +554,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -566,13 +566,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -588,7 +588,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -612,7 +612,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -625,13 +625,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -646,7 +646,7 @@ Public Class LocalPODtlQueryHelper
 		' A case quantity of zero is skipped by the zero check, the same as the other numeric
 		' Equals filters.
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Case_Qty_NR_GreaterThan(ByVal value As String)
@@ -666,7 +666,7 @@ Public Class LocalPODtlQueryHelper
 		' A case cost of zero is skipped by the zero check. Only nonzero numeric text adds a
 		' criterion.
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Case_Cost_NR_GreaterThan(ByVal value As String)
@@ -686,7 +686,7 @@ Public Class LocalPODtlQueryHelper
 		' Case_NR follows the same numeric rules: zero and non-numeric text add nothing, and
 		' out-of-range numbers make CDec throw.
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Case_NR_GreaterThan(ByVal value As String)
@@ -707,7 +707,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Local_PO_Dtl_ID_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Local_PO_Dtl_ID_Contains(ByVal value As String)
@@ -731,7 +731,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Local_PO_Dtl_ID_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -744,13 +744,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Local_PO_Dtl_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -765,7 +765,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Updated_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Updated_YN_Contains(ByVal value As String)
@@ -789,7 +789,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Updated_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -801,13 +801,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -822,7 +822,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Discontinued_YN_Contains(ByVal value As String)
@@ -846,7 +846,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -858,13 +858,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -876,7 +876,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -900,7 +900,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -912,13 +912,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -930,7 +930,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Category_Name_Tx_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Category_Name_Tx_Contains(ByVal value As String)
@@ -954,7 +954,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Category_Name_Tx_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -966,13 +966,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -984,7 +984,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Dept_Name_Tx_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Dept_Name_Tx_Contains(ByVal value As String)
@@ -1008,7 +1008,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Dept_Name_Tx_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1020,13 +1020,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -1038,7 +1038,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
@@ -1062,7 +1062,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1074,13 +1074,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -1096,7 +1096,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
@@ -1120,7 +1120,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1132,13 +1132,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -1150,7 +1150,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -1174,7 +1174,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1186,13 +1186,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -1204,7 +1204,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -1228,7 +1228,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1240,13 +1240,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -1258,7 +1258,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -1282,7 +1282,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1294,13 +1294,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub
@@ -1315,7 +1315,7 @@ Public Class LocalPODtlQueryHelper
 		' Mfg_ID follows the numeric Equals rules: zero or non-numeric text adds nothing, and a
 		' value beyond Decimal range makes CDec throw.
 		If IsNumeric(value) = False OrElse CDbl(value) = 0 Then Return
-		Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -1337,7 +1337,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Local_PO_ID_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Local_PO_ID_Contains(ByVal value As String)
@@ -1361,7 +1361,7 @@ Public Class LocalPODtlQueryHelper
 	Public Sub SetWhere_Local_PO_ID_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim()) Then Return
-		Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1373,13 +1373,13 @@ Public Class LocalPODtlQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 		Return
 	End Sub

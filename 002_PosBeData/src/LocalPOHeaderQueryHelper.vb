@@ -18,7 +18,7 @@ Public Class LocalPOHeaderQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The text is converted to Decimal here. The GreaterThan variant passes the raw string
             ' instead.
-            m_DataQuery.AddCriteria("PO_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("PO_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_PO_No_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String")
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -75,7 +75,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_PO_No_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -92,7 +92,7 @@ Public Class LocalPOHeaderQueryHelper
                 ' here. A Nothing QueryOption compares equal to "" in VB string comparison and
                 ' lands here too.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("PO_No_TX", value, "String")
+                    m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
@@ -100,7 +100,7 @@ Public Class LocalPOHeaderQueryHelper
                 ' Only "ENC" reaches this branch, because an empty code has already matched the
                 ' "E" case above.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -116,7 +116,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -138,7 +138,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -158,7 +158,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -171,13 +171,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -190,7 +190,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Vendor_Address_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Address_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_Address_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -211,7 +211,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Ref_PO_Sts_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ref_PO_Sts_CD_Contains(ByVal value As String)
@@ -231,7 +231,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ref_PO_Sts_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -243,13 +243,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String")
+                    m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -265,7 +265,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_PO_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("PO_DT", CType(value, Date), "DateTime")
+            m_DataQuery.AddCriteria("PO_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -288,14 +288,14 @@ Public Class LocalPOHeaderQueryHelper
                     .colname = "PO_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "PO_DT"
                     .value = CType(StartValue, Date)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -311,7 +311,7 @@ Public Class LocalPOHeaderQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "PO_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -338,7 +338,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Ship_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Ship_DT", CType(value, Date), "DateTime")
+            m_DataQuery.AddCriteria("Ship_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -358,14 +358,14 @@ Public Class LocalPOHeaderQueryHelper
                     .colname = "Ship_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Ship_DT"
                     .value = CType(StartValue, Date)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -380,7 +380,7 @@ Public Class LocalPOHeaderQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Ship_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -402,7 +402,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Cancel_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Cancel_DT", CType(value, Date), "DateTime")
+            m_DataQuery.AddCriteria("Cancel_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -422,14 +422,14 @@ Public Class LocalPOHeaderQueryHelper
                     .colname = "Cancel_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Cancel_DT"
                     .value = CType(StartValue, Date)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -444,7 +444,7 @@ Public Class LocalPOHeaderQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Cancel_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -466,7 +466,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Ship_Type_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String")
+            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ship_Type_CD_Contains(ByVal value As String)
@@ -486,7 +486,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ship_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -498,13 +498,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ship_Type_CD", value, "String")
+                    m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -514,7 +514,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Notes_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String")
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Notes_TX_Contains(ByVal value As String)
@@ -534,7 +534,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -546,13 +546,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Notes_TX", value, "String")
+                    m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -565,7 +565,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Ship_To_Warehouse_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ship_To_Warehouse_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Ship_To_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -583,7 +583,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Ship_To_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ship_To_Name_TX_Contains(ByVal value As String)
@@ -603,7 +603,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ship_To_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -615,13 +615,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String")
+                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -634,7 +634,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Ship_To_Address_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ship_To_Address_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Ship_To_Address_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -655,7 +655,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Ref_Terms_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Terms_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Ref_Terms_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -676,7 +676,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Pay_To_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Pay_To_Vendor_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Pay_To_Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -694,7 +694,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Pay_To_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Pay_To_Name_TX_Contains(ByVal value As String)
@@ -714,7 +714,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Pay_To_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -726,13 +726,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String")
+                    m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -745,7 +745,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Pay_To_Address_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Pay_To_Address_ID", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Pay_To_Address_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -766,7 +766,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -786,14 +786,14 @@ Public Class LocalPOHeaderQueryHelper
                     .colname = "Creat_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CType(StartValue, Date)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -808,7 +808,7 @@ Public Class LocalPOHeaderQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -830,7 +830,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -850,7 +850,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -862,13 +862,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -881,7 +881,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -901,14 +901,14 @@ Public Class LocalPOHeaderQueryHelper
                     .colname = "Mod_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CType(StartValue, Date)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -923,7 +923,7 @@ Public Class LocalPOHeaderQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -945,7 +945,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -965,7 +965,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -977,13 +977,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -996,7 +996,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -1016,7 +1016,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1028,13 +1028,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1048,7 +1048,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Own_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Own_BY", CType(value, Decimal), "Decimal")
+            m_DataQuery.AddCriteria("Own_BY", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1066,7 +1066,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Vendor_Order_No_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Order_No_TX_Contains(ByVal value As String)
@@ -1086,7 +1086,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Order_No_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1098,13 +1098,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1114,7 +1114,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Vendor_Account_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Account_TX_Contains(ByVal value As String)
@@ -1134,7 +1134,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1146,13 +1146,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1165,7 +1165,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Updated_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Updated_YN", value, "String")
+            m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Updated_YN_Contains(ByVal value As String)
@@ -1185,7 +1185,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Updated_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1197,13 +1197,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Updated_YN", value, "String")
+                    m_DataQuery.AddCriteria("Updated_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Updated_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1217,7 +1217,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Local_PO_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Local_PO_ID", value, "String")
+            m_DataQuery.AddCriteria("Local_PO_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Local_PO_ID_Contains(ByVal value As String)
@@ -1237,7 +1237,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Local_PO_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1249,13 +1249,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Local_PO_ID", value, "String")
+                    m_DataQuery.AddCriteria("Local_PO_ID", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Local_PO_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1265,7 +1265,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Vendor_Address_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Address_TX_Contains(ByVal value As String)
@@ -1285,7 +1285,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1297,13 +1297,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1313,7 +1313,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Vendor_Address_City_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Address_City_TX_Contains(ByVal value As String)
@@ -1333,7 +1333,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Address_City_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1345,13 +1345,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1361,7 +1361,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Vendor_Address_State_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Address_State_TX_Contains(ByVal value As String)
@@ -1381,7 +1381,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Address_State_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1393,13 +1393,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1412,7 +1412,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Vendor_Address_Zip_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Address_Zip_TX_Contains(ByVal value As String)
@@ -1432,7 +1432,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Address_Zip_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1444,13 +1444,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1460,7 +1460,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Vendor_Address_Country_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Vendor_Address_Country_TX_Contains(ByVal value As String)
@@ -1480,7 +1480,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Vendor_Address_Country_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1492,13 +1492,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String")
+                    m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1508,7 +1508,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Ship_To_Address_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String")
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ship_To_Address_TX_Contains(ByVal value As String)
@@ -1528,7 +1528,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ship_To_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1540,13 +1540,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String")
+                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1556,7 +1556,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Ship_To_Address_City_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String")
+            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ship_To_Address_City_TX_Contains(ByVal value As String)
@@ -1576,7 +1576,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ship_To_Address_City_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1588,13 +1588,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String")
+                    m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1604,7 +1604,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Ship_To_Address_State_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String")
+            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ship_To_Address_State_TX_Contains(ByVal value As String)
@@ -1624,7 +1624,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ship_To_Address_State_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1636,13 +1636,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String")
+                    m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1655,7 +1655,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Ship_To_Address_Zip_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String")
+            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ship_To_Address_Zip_TX_Contains(ByVal value As String)
@@ -1675,7 +1675,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ship_To_Address_Zip_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1687,13 +1687,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String")
+                    m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1703,7 +1703,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Ship_To_Address_Country_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String")
+            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Ship_To_Address_Country_Contains(ByVal value As String)
@@ -1723,7 +1723,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Ship_To_Address_Country_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1735,13 +1735,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String")
+                    m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1751,7 +1751,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Pay_To_Address_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String")
+            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Pay_To_Address_TX_Contains(ByVal value As String)
@@ -1771,7 +1771,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Pay_To_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1783,13 +1783,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String")
+                    m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1799,7 +1799,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Pay_To_Address_City_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String")
+            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Pay_To_Address_City_TX_Contains(ByVal value As String)
@@ -1819,7 +1819,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Pay_To_Address_City_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1831,13 +1831,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String")
+                    m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1847,7 +1847,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Pay_To_Address_State_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String")
+            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Pay_To_Address_State_TX_Contains(ByVal value As String)
@@ -1867,7 +1867,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Pay_To_Address_State_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1879,13 +1879,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String")
+                    m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1898,7 +1898,7 @@ Public Class LocalPOHeaderQueryHelper
     ''' </summary>
     Sub SetWhere_Pay_To_Address_Zip_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String")
+            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Pay_To_Address_Zip_TX_Contains(ByVal value As String)
@@ -1918,7 +1918,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Pay_To_Address_Zip_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1930,13 +1930,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String")
+                    m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1946,7 +1946,7 @@ Public Class LocalPOHeaderQueryHelper
 
     Sub SetWhere_Pay_To_Address_Country_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String")
+            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Pay_To_Address_Country_Contains(ByVal value As String)
@@ -1966,7 +1966,7 @@ Public Class LocalPOHeaderQueryHelper
     End Sub
     Sub SetWhere_Pay_To_Address_Country_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1978,13 +1978,13 @@ Public Class LocalPOHeaderQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String")
+                    m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub

@@ -27,7 +27,7 @@ Public Class LocalPriceQueryHelper
         ' for Decimal: "1E30" passes this check, and then CDec throws an OverflowException because
         ' Decimal tops out near 7.9E28.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Price_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Price_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -55,7 +55,7 @@ Public Class LocalPriceQueryHelper
         ' so " 5" is searched with its leading space. Amnt_NR is tagged "String", so there is no
         ' numeric check.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -82,7 +82,7 @@ Public Class LocalPriceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -95,13 +95,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Amnt_NR", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -118,7 +118,7 @@ Public Class LocalPriceQueryHelper
 #Region "Ref_Price_CD where Clause generation method"
     Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -142,7 +142,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -151,13 +151,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -177,7 +177,7 @@ Public Class LocalPriceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Start_Time_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -201,7 +201,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_Start_Time_DT_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -210,13 +210,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Start_Time_DT", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -236,7 +236,7 @@ Public Class LocalPriceQueryHelper
     ''' </summary>
     Public Sub SetWhere_End_Time_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -260,7 +260,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_End_Time_DT_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -269,13 +269,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("End_Time_DT", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -293,7 +293,7 @@ Public Class LocalPriceQueryHelper
         ' As with Price_ID, zero or blank adds nothing, and a number beyond Decimal range, such as
         ' "1E30", makes CDec throw.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -318,7 +318,7 @@ Public Class LocalPriceQueryHelper
         ' As with Price_ID, zero or blank adds nothing, and a number beyond Decimal range makes
         ' CDec throw.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -343,7 +343,7 @@ Public Class LocalPriceQueryHelper
         ' As with Price_ID, zero or blank adds nothing, and a number beyond Decimal range makes
         ' CDec throw.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Public Class LocalPriceQueryHelper
         ' As with Price_ID, zero or blank adds nothing, and a number beyond Decimal range makes
         ' CDec throw.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -394,7 +394,7 @@ Public Class LocalPriceQueryHelper
         ' IsDate and CDate both follow the current culture, so text like "03/04" can read as
         ' either day-month or month-day. Text that does not parse adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Public Class LocalPriceQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -440,7 +440,7 @@ Public Class LocalPriceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -468,7 +468,7 @@ Public Class LocalPriceQueryHelper
 #Region "Creat_BY where Clause generation method"
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -492,7 +492,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -501,13 +501,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -524,7 +524,7 @@ Public Class LocalPriceQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         ' Parsing follows the current culture, and text that does not parse adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -551,7 +551,7 @@ Public Class LocalPriceQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -568,7 +568,7 @@ Public Class LocalPriceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -593,7 +593,7 @@ Public Class LocalPriceQueryHelper
 #Region "Mod_BY where Clause generation method"
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -617,7 +617,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -626,13 +626,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -652,7 +652,7 @@ Public Class LocalPriceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -676,7 +676,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -685,13 +685,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -709,7 +709,7 @@ Public Class LocalPriceQueryHelper
         ' As with Price_ID, zero or blank adds nothing, and a number beyond Decimal range makes
         ' CDec throw.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -732,7 +732,7 @@ Public Class LocalPriceQueryHelper
 #Region "Ref_Discount_CD where Clause generation method"
     Public Sub SetWhere_Ref_Discount_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -756,7 +756,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_Ref_Discount_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -765,13 +765,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -790,7 +790,7 @@ Public Class LocalPriceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Max_Discount_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -814,7 +814,7 @@ Public Class LocalPriceQueryHelper
 
     Public Sub SetWhere_Max_Discount_NR_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -823,13 +823,13 @@ Public Class LocalPriceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Max_Discount_NR", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If

@@ -28,7 +28,7 @@ Public Class LocalUPCQueryHelper
         End If
         ' CDec turns "12.0" into 12D, so the criterion carries a Decimal rather than the caller's
         ' text.
-        m_DataQuery.AddCriteria("UPC_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("UPC_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_UPC_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -39,12 +39,12 @@ Public Class LocalUPCQueryHelper
         If Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UPC_ID", value, "Decimal", GalriVik.DataqueryOps.cGreaterThan)
+        m_DataQuery.AddCriteria("UPC_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_UPC_ID_IsNull()
         ' A null test takes no operand; String.Empty fills the value argument.
-        m_DataQuery.AddCriteria("UPC_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("UPC_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
@@ -53,7 +53,7 @@ Public Class LocalUPCQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String")
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
@@ -62,21 +62,21 @@ Public Class LocalUPCQueryHelper
         End If
         ' Contains, StartsWith and EndsWith all pass the trailing True flag that EqualsNoCase
         ' uses. Only the plain Equals call leaves it out.
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cContains, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -84,7 +84,7 @@ Public Class LocalUPCQueryHelper
         End If
         ' This uses the same cEquals operator as a plain Equals. Only the trailing True flag
         ' differs, and the method name ties that flag to ignoring case.
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cEquals, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -100,21 +100,21 @@ Public Class LocalUPCQueryHelper
         End If
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cContains, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String")
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.cEquals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -125,7 +125,7 @@ Public Class LocalUPCQueryHelper
         If Not IsNumeric(value) OrElse CDbl(value) = 0.0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -135,45 +135,45 @@ Public Class LocalUPCQueryHelper
         If Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.cGreaterThan)
+        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Primary_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Primary_YN", value, "String")
+        m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Primary_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cContains, True)
+        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Primary_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Primary_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Primary_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cEquals, True)
+        m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -186,54 +186,54 @@ Public Class LocalUPCQueryHelper
         End If
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cContains, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String")
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.cEquals, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
 
     Public Sub SetWhere_Primary_YN_IsNull()
-        m_DataQuery.AddCriteria("Primary_YN", String.Empty, "String", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Primary_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_UPC_CD_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String")
+        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_UPC_CD_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cContains, True)
+        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Ref_UPC_CD_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Ref_UPC_CD_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ref_UPC_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cEquals, True)
+        m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -246,21 +246,21 @@ Public Class LocalUPCQueryHelper
         End If
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cContains, True)
+            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps.cEquals, True)
+            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
 
     Public Sub SetWhere_Ref_UPC_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_UPC_CD", String.Empty, "String", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Ref_UPC_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -270,7 +270,7 @@ Public Class LocalUPCQueryHelper
         ' in the current culture, so day and month order follows the machine's regional settings.
         ' No TruncDate is set here, unlike SetWhere_Creat_DT_DateTrunc.
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -297,13 +297,13 @@ Public Class LocalUPCQueryHelper
             qc.colname = "Creat_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = GalriVik.DataqueryOps.cRange
+            qc.op = GalriVik.DataqueryOps.Between
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.cEquals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -321,7 +321,7 @@ Public Class LocalUPCQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.cEquals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -331,43 +331,43 @@ Public Class LocalUPCQueryHelper
     ''' including one for DateTime.MinValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.cGreaterThan)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String")
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cContains, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cEquals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -380,21 +380,21 @@ Public Class LocalUPCQueryHelper
         End If
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cContains, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.cEquals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -403,7 +403,7 @@ Public Class LocalUPCQueryHelper
         ' Same parsing rules as SetWhere_Creat_DT_Equals: unparsable text adds nothing, and the
         ' current culture decides day and month order.
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -427,13 +427,13 @@ Public Class LocalUPCQueryHelper
             qc.colname = "Mod_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = GalriVik.DataqueryOps.cRange
+            qc.op = GalriVik.DataqueryOps.Between
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.cEquals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -451,7 +451,7 @@ Public Class LocalUPCQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.cEquals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -460,43 +460,43 @@ Public Class LocalUPCQueryHelper
     ''' No parsing or blank check, so every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.cGreaterThan)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String")
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cContains, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cEquals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -509,54 +509,54 @@ Public Class LocalUPCQueryHelper
         End If
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cContains, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.cEquals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String")
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cContains, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cEquals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -569,20 +569,20 @@ Public Class LocalUPCQueryHelper
         End If
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cContains, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cStartsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cEndsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.cEquals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.cISNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 End Class

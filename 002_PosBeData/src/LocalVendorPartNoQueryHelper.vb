@@ -20,7 +20,7 @@ Public Class LocalVendorPartNoQueryHelper
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDbl accepts numbers far beyond the Decimal range of about 7.9E28. A numeric string
             ' such as "1E30" passes every guard above and can still fail in CDec.
-            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class LocalVendorPartNoQueryHelper
         ' Whitespace-only input such as "   " adds no filter. Accepted input is passed as typed,
         ' untrimmed, so " AB12" keeps its leading space and is a different value from "AB12".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String")
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
@@ -74,7 +74,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The trailing True is the only difference from SetWhere_VendorPartNo_Equals. It
             ' selects the case-insensitive exact match.
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -94,7 +94,7 @@ Public Class LocalVendorPartNoQueryHelper
             ' A blank option returns here with the plain exact match. In Visual Basic, Nothing
             ' compares equal to "", so a Nothing option lands here too.
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String")
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -108,7 +108,7 @@ Public Class LocalVendorPartNoQueryHelper
             ' Order matters. A blank option has already returned at the "E" test, so only "ENC"
             ' reaches this call.
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -124,7 +124,7 @@ Public Class LocalVendorPartNoQueryHelper
         ' out-of-range input can still fail in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -149,7 +149,7 @@ Public Class LocalVendorPartNoQueryHelper
         ' exactly.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -174,7 +174,7 @@ Public Class LocalVendorPartNoQueryHelper
             ' Min_Qty_NR is nvarchar and is passed as "String", so matching is on text, not
             ' amount. Equals "5" does not match a stored "5.00", and Contains "5" also matches
             ' "15" and "50".
-            m_DataQuery.AddCriteria("Min_Qty_NR", value, "String")
+            m_DataQuery.AddCriteria("Min_Qty_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Min_Qty_NR_Contains(ByVal value As String)
@@ -197,7 +197,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Min_Qty_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Min_Qty_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Min_Qty_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -211,7 +211,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Min_Qty_NR", value, "String")
+                m_DataQuery.AddCriteria("Min_Qty_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -223,7 +223,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Min_Qty_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Min_Qty_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -238,7 +238,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Order_Qty_NR is also text. Equals "12" does not match "12.0", and StartsWith "1"
             ' matches "1", "10" and "100".
-            m_DataQuery.AddCriteria("Order_Qty_NR", value, "String")
+            m_DataQuery.AddCriteria("Order_Qty_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Order_Qty_NR_Contains(ByVal value As String)
@@ -261,7 +261,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Order_Qty_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Order_Qty_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Order_Qty_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -276,7 +276,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Order_Qty_NR", value, "String")
+                m_DataQuery.AddCriteria("Order_Qty_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -288,7 +288,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Order_Qty_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Order_Qty_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -307,7 +307,7 @@ Public Class LocalVendorPartNoQueryHelper
         AndAlso IsDate(value) Then
             ' No TruncDate flag is set here, unlike SetWhere_Creat_DT_DateTrunc and the Range
             ' methods.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -334,7 +334,7 @@ Public Class LocalVendorPartNoQueryHelper
                 q.colname = "Creat_DT"
                 q.value = CDate(StartValue)
                 q.Endvalue = CDate(EndValue)
-                q.op = DataqueryOps.Range
+                q.op = DataqueryOps.Between
                 ' This passes through the caller's choice. Only the three-argument overload can
                 ' leave truncation off.
                 q.TruncDate = TruncDateField
@@ -342,7 +342,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 q.colname = "Creat_DT"
                 q.value = CDate(StartValue)
-                q.op = DataqueryOps.EqualsTo
+                q.op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -360,7 +360,7 @@ Public Class LocalVendorPartNoQueryHelper
             Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             q.colname = "Creat_DT"
             q.value = CDate(value)
-            q.op = DataqueryOps.EqualsTo
+            q.op = DataqueryOps._Equals
             q.TruncDate = True
             q.DataType = "DateTime"
         End If
@@ -390,7 +390,7 @@ Public Class LocalVendorPartNoQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Any non-blank value is passed on as typed, with its surrounding spaces kept.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -413,7 +413,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -427,7 +427,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -439,7 +439,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -455,7 +455,7 @@ Public Class LocalVendorPartNoQueryHelper
         ' set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
         AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -479,13 +479,13 @@ Public Class LocalVendorPartNoQueryHelper
                 q.colname = "Mod_DT"
                 q.value = CDate(StartValue)
                 q.Endvalue = CDate(EndValue)
-                q.op = DataqueryOps.Range
+                q.op = DataqueryOps.Between
                 q.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 q.colname = "Mod_DT"
                 q.value = CDate(StartValue)
-                q.op = DataqueryOps.EqualsTo
+                q.op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -502,7 +502,7 @@ Public Class LocalVendorPartNoQueryHelper
             Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             q.colname = "Mod_DT"
             q.value = CDate(value)
-            q.op = DataqueryOps.EqualsTo
+            q.op = DataqueryOps._Equals
             q.TruncDate = True
             q.DataType = "DateTime"
         End If
@@ -527,7 +527,7 @@ Public Class LocalVendorPartNoQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Any non-blank value is passed on untrimmed, as for Creat_BY.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -550,7 +550,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -564,7 +564,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -576,7 +576,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -591,7 +591,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Activ_YN is free text to this class. Nothing here limits the value to any set of
             ' codes.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -614,7 +614,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -629,7 +629,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -641,7 +641,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -655,7 +655,7 @@ Public Class LocalVendorPartNoQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Order_YN is free text here too. No set of allowed codes is enforced.
-            m_DataQuery.AddCriteria("Order_YN", value, "String")
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Order_YN_Contains(ByVal value As String)
@@ -678,7 +678,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Order_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Order_YN(ByVal value As String, ByVal QueryOption As String)
@@ -689,7 +689,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Order_YN", value, "String")
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -701,7 +701,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -716,7 +716,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Input is passed untrimmed, so a name typed with a trailing space does not equal the
             ' stored name.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -739,7 +739,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -754,7 +754,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -766,7 +766,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -782,7 +782,7 @@ Public Class LocalVendorPartNoQueryHelper
             ' Cost_NR is nvarchar, so costs compare as strings. Equals "5" misses "5.00", and
             ' Contains "5" also matches "15.00" and "0.50". A greater-than filter is not offered
             ' for this column.
-            m_DataQuery.AddCriteria("Cost_NR", value, "String")
+            m_DataQuery.AddCriteria("Cost_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cost_NR_Contains(ByVal value As String)
@@ -805,7 +805,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Cost_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Cost_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -819,7 +819,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cost_NR", value, "String")
+                m_DataQuery.AddCriteria("Cost_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -831,7 +831,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Cost_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -847,7 +847,7 @@ Public Class LocalVendorPartNoQueryHelper
         ' Same guards as SetWhere_Part_ID_Equals. Zero and non-numeric input add no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -869,7 +869,7 @@ Public Class LocalVendorPartNoQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Extra_Cost_NR is compared as text, so "3" and "3.00" are different values here.
-            m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String")
+            m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Extra_Cost_NR_Contains(ByVal value As String)
@@ -892,7 +892,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Extra_Cost_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Extra_Cost_NR(ByVal value As String, ByVal QueryOption As String)
@@ -903,7 +903,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String")
+                m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -915,7 +915,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Extra_Cost_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -930,7 +930,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Freight_Cost_NR is compared as text. EndsWith ".00" matches every whole-amount entry
             ' stored with two decimals.
-            m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String")
+            m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Freight_Cost_NR_Contains(ByVal value As String)
@@ -953,7 +953,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Freight_Cost_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Freight_Cost_NR(ByVal value As String, ByVal QueryOption As String)
@@ -964,7 +964,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String")
+                m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -976,7 +976,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Freight_Cost_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -991,7 +991,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Cost_Discount_NR is compared as text. Contains "10" matches "10", "110" and "0.10"
             ' alike.
-            m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String")
+            m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cost_Discount_NR_Contains(ByVal value As String)
@@ -1014,7 +1014,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Cost_Discount_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Cost_Discount_NR(ByVal value As String, ByVal QueryOption As String)
@@ -1025,7 +1025,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String")
+                m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1037,7 +1037,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Cost_Discount_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1052,7 +1052,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Sugg_Price_NR is compared as text, so formatting differences such as a trailing zero
             ' defeat Equals.
-            m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String")
+            m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sugg_Price_NR_Contains(ByVal value As String)
@@ -1075,7 +1075,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Sugg_Price_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Sugg_Price_NR(ByVal value As String, ByVal QueryOption As String)
@@ -1086,7 +1086,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String")
+                m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1098,7 +1098,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Sugg_Price_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1113,7 +1113,7 @@ Public Class LocalVendorPartNoQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Sugg_Margin_NR is compared as text, with the same formatting limits as the other _NR
             ' columns.
-            m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String")
+            m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sugg_Margin_NR_Contains(ByVal value As String)
@@ -1136,7 +1136,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Sugg_Margin_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Sugg_Margin_NR(ByVal value As String, ByVal QueryOption As String)
@@ -1147,7 +1147,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String")
+                m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1159,7 +1159,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Sugg_Margin_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1173,7 +1173,7 @@ Public Class LocalVendorPartNoQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Default_Vendor_YN is free text here. Any non-blank value is passed on as typed.
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String")
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Vendor_YN_Contains(ByVal value As String)
@@ -1196,7 +1196,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1210,7 +1210,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String")
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1222,7 +1222,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1236,7 +1236,7 @@ Public Class LocalVendorPartNoQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Case_Cost_NR is compared as text. Equals "24" does not match "24.00".
-            m_DataQuery.AddCriteria("Case_Cost_NR", value, "String")
+            m_DataQuery.AddCriteria("Case_Cost_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Case_Cost_NR_Contains(ByVal value As String)
@@ -1259,7 +1259,7 @@ Public Class LocalVendorPartNoQueryHelper
     End Sub
     Public Sub SetWhere_Case_Cost_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Case_Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Case_Cost_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Case_Cost_NR(ByVal value As String, ByVal QueryOption As String)
@@ -1270,7 +1270,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Case_Cost_NR", value, "String")
+                m_DataQuery.AddCriteria("Case_Cost_NR", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1282,7 +1282,7 @@ Public Class LocalVendorPartNoQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Case_Cost_NR", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Case_Cost_NR", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If

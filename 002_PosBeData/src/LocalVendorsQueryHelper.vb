@@ -26,7 +26,7 @@ Public Class LocalVendorsQueryHelper
     If CDbl(value) = 0 Then Exit Sub
     ' The criterion carries a Decimal, not the caller's string, so the value is tagged "Decimal"
     ' and holds a number of that type.
-    m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -37,7 +37,7 @@ Public Class LocalVendorsQueryHelper
   Public Sub SetWhere_Vendor_ID_GreaterThan(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsNumeric(value) Then Exit Sub
-    m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.Gt)
+    m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
   End Sub
 
   ''' <summary>
@@ -56,7 +56,7 @@ Public Class LocalVendorsQueryHelper
   ''' </summary>
   Public Sub SetWhere_Vendor_Name_TX_Equals(value As String) '#2
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -84,7 +84,7 @@ Public Class LocalVendorsQueryHelper
   ''' </summary>
   Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -100,13 +100,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -117,7 +117,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Vendor_YN_Equals(value As String) '#3
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Vendor_YN_Contains(value As String)
@@ -137,7 +137,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Vendor_YN_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -149,13 +149,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -166,7 +166,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Mfg_YN_Equals(value As String) '#4
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Mfg_YN_Contains(value As String)
@@ -186,7 +186,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Mfg_YN_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -198,13 +198,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -215,7 +215,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Notes_TX_Equals(value As String) '#5
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Notes_TX_Contains(value As String)
@@ -235,7 +235,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Notes_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -247,13 +247,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -272,7 +272,7 @@ Public Class LocalVendorsQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     ' Unparseable text is dropped here instead of letting CDate throw an InvalidCastException.
     If Not IsDate(value) Then Exit Sub
-    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -310,7 +310,7 @@ Public Class LocalVendorsQueryHelper
       With tmpCrit
         .colname = "Creat_DT"
         .value = CDate(StartValue)
-        .op = DataqueryOps.Eq
+        .op = DataqueryOps._Equals
         .TruncDate = TruncDateField
         .DataType = "DateTime"
       End With
@@ -328,7 +328,7 @@ Public Class LocalVendorsQueryHelper
     With tmpCrit
       .colname = "Creat_DT"
       .value = CDate(value)
-      .op = DataqueryOps.Eq
+      .op = DataqueryOps._Equals
       .TruncDate = True
       .DataType = "DateTime"
     End With
@@ -339,7 +339,7 @@ Public Class LocalVendorsQueryHelper
   ''' sends Date.MinValue, which adds a filter rather than skipping.
   ''' </summary>
   Public Sub SetWhere_Creat_DT_GreaterThan(value As Date)
-    m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Gt)
+    m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
   End Sub
 
   ''' <summary>
@@ -357,7 +357,7 @@ Public Class LocalVendorsQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_BY_Equals(value As String) '#7
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -377,7 +377,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -389,13 +389,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -411,7 +411,7 @@ Public Class LocalVendorsQueryHelper
   Public Sub SetWhere_Mod_DT_Equals(value As String) '#8
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsDate(value) Then Exit Sub
-    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -441,7 +441,7 @@ Public Class LocalVendorsQueryHelper
       With tmpCrit
         .colname = "Mod_DT"
         .value = CDate(StartValue)
-        .op = DataqueryOps.Eq
+        .op = DataqueryOps._Equals
         .TruncDate = TruncDateField
         .DataType = "DateTime"
       End With
@@ -458,7 +458,7 @@ Public Class LocalVendorsQueryHelper
     With tmpCrit
       .colname = "Mod_DT"
       .value = CDate(value)
-      .op = DataqueryOps.Eq
+      .op = DataqueryOps._Equals
       .TruncDate = True
       .DataType = "DateTime"
     End With
@@ -468,7 +468,7 @@ Public Class LocalVendorsQueryHelper
   ''' No validation: any Date, including Date.MinValue, adds a filter.
   ''' </summary>
   Public Sub SetWhere_Mod_DT_GreaterThan(value As Date)
-    m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Gt)
+    m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
   End Sub
 
   Public Sub SetWhere_Mod_DT_IsNull()
@@ -478,7 +478,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Mod_BY_Equals(value As String) '#9
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -498,7 +498,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -510,13 +510,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -531,7 +531,7 @@ Public Class LocalVendorsQueryHelper
   ''' </summary>
   Public Sub SetWhere_Activ_YN_Equals(value As String) '#10
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -551,7 +551,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -563,13 +563,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -580,7 +580,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Address_TX_Equals(value As String) '#11
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Address_TX_Contains(value As String)
@@ -600,7 +600,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Address_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -612,13 +612,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -629,7 +629,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_City_TX_Equals(value As String) '#12
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_City_TX_Contains(value As String)
@@ -649,7 +649,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_City_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -661,13 +661,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -678,7 +678,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_State_TX_Equals(value As String) '#13
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_State_TX_Contains(value As String)
@@ -698,7 +698,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_State_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -710,13 +710,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -731,7 +731,7 @@ Public Class LocalVendorsQueryHelper
   ''' </summary>
   Public Sub SetWhere_Zip_TX_Equals(value As String) '#14
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Zip_TX_Contains(value As String)
@@ -751,7 +751,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Zip_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -763,13 +763,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -780,7 +780,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Country_TX_Equals(value As String) '#15
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Country_TX_Contains(value As String)
@@ -800,7 +800,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Country_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -812,13 +812,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -829,7 +829,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Ref_Address_CD_Equals(value As String) '#16
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Ref_Address_CD_Contains(value As String)
@@ -849,7 +849,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Ref_Address_CD_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -861,13 +861,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -882,7 +882,7 @@ Public Class LocalVendorsQueryHelper
   ''' </summary>
   Public Sub SetWhere_Home_Phone_Equals(value As String) '#17
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Home_Phone_Contains(value As String)
@@ -902,7 +902,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Home_Phone_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -914,13 +914,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -931,7 +931,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Cell_Phone_Equals(value As String) '#18
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Cell_Phone_Contains(value As String)
@@ -951,7 +951,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Cell_Phone_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -963,13 +963,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -980,7 +980,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Fax_Phone_Equals(value As String) '#19
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Fax_Phone_Contains(value As String)
@@ -1000,7 +1000,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Fax_Phone_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1012,13 +1012,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1029,7 +1029,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Email_TX_Equals(value As String) '#20
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Email_TX_Contains(value As String)
@@ -1049,7 +1049,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Email_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1061,13 +1061,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1078,7 +1078,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Web_TX_Equals(value As String) '#21
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Web_TX_Contains(value As String)
@@ -1098,7 +1098,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Web_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1110,13 +1110,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1127,7 +1127,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Mfg_Type_CD_Equals(value As String) '#22
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Mfg_Type_CD_Contains(value As String)
@@ -1147,7 +1147,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Mfg_Type_CD_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1159,13 +1159,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Mfg_Type_CD", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1176,7 +1176,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Name_TX_Equals(value As String) '#23
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -1196,7 +1196,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1208,13 +1208,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1231,7 +1231,7 @@ Public Class LocalVendorsQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsNumeric(value) Then Exit Sub
     If CDbl(value) = 0 Then Exit Sub
-    m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -1241,7 +1241,7 @@ Public Class LocalVendorsQueryHelper
   Public Sub SetWhere_Default_Terms_ID_GreaterThan(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsNumeric(value) Then Exit Sub
-    m_DataQuery.AddCriteria("Default_Terms_ID", value, "Decimal", DataqueryOps.Gt)
+    m_DataQuery.AddCriteria("Default_Terms_ID", value, "Decimal", DataqueryOps.GreaterThan)
   End Sub
 
   ''' <summary>
@@ -1259,7 +1259,7 @@ Public Class LocalVendorsQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsNumeric(value) Then Exit Sub
     If CDbl(value) = 0 Then Exit Sub
-    m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -1269,7 +1269,7 @@ Public Class LocalVendorsQueryHelper
   Public Sub SetWhere_Address_ID_GreaterThan(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsNumeric(value) Then Exit Sub
-    m_DataQuery.AddCriteria("Address_ID", value, "Decimal", DataqueryOps.Gt)
+    m_DataQuery.AddCriteria("Address_ID", value, "Decimal", DataqueryOps.GreaterThan)
   End Sub
 
   Public Sub SetWhere_Address_ID_IsNull()
@@ -1279,7 +1279,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Vendor_Account_TX_Equals(value As String) '#26
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Vendor_Account_TX_Contains(value As String)
@@ -1299,7 +1299,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Vendor_Account_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1311,13 +1311,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1332,7 +1332,7 @@ Public Class LocalVendorsQueryHelper
   ''' </summary>
   Public Sub SetWhere_Accounting_Link_ID_Equals(value As String) '#27
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Accounting_Link_ID_Contains(value As String)
@@ -1352,7 +1352,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1364,13 +1364,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1386,7 +1386,7 @@ Public Class LocalVendorsQueryHelper
   Public Sub SetWhere_Last_Sync_DT_Equals(value As String) '#28
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsDate(value) Then Exit Sub
-    m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -1416,7 +1416,7 @@ Public Class LocalVendorsQueryHelper
       With tmpCrit
         .colname = "Last_Sync_DT"
         .value = CDate(StartValue)
-        .op = DataqueryOps.Eq
+        .op = DataqueryOps._Equals
         .TruncDate = TruncDateField
         .DataType = "DateTime"
       End With
@@ -1433,7 +1433,7 @@ Public Class LocalVendorsQueryHelper
     With tmpCrit
       .colname = "Last_Sync_DT"
       .value = CDate(value)
-      .op = DataqueryOps.Eq
+      .op = DataqueryOps._Equals
       .TruncDate = True
       .DataType = "DateTime"
     End With
@@ -1443,7 +1443,7 @@ Public Class LocalVendorsQueryHelper
   ''' No validation: any Date, including Date.MinValue, adds a filter.
   ''' </summary>
   Public Sub SetWhere_Last_Sync_DT_GreaterThan(value As Date)
-    m_DataQuery.AddCriteria("Last_Sync_DT", value, "DateTime", DataqueryOps.Gt)
+    m_DataQuery.AddCriteria("Last_Sync_DT", value, "DateTime", DataqueryOps.GreaterThan)
   End Sub
 
   Public Sub SetWhere_Last_Sync_DT_IsNull()
@@ -1453,7 +1453,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Import_Username_TX_Equals(value As String) '#29
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Import_Username_TX_Contains(value As String)
@@ -1473,7 +1473,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Import_Username_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1485,13 +1485,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1502,7 +1502,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Import_Password_TX_Equals(value As String) '#30
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Import_Password_TX_Contains(value As String)
@@ -1522,7 +1522,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Import_Password_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1534,13 +1534,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1551,7 +1551,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Import_Code_TX_Equals(value As String) '#31
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Import_Code_TX_Contains(value As String)
@@ -1571,7 +1571,7 @@ Public Class LocalVendorsQueryHelper
 
   Public Sub SetWhere_Import_Code_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-    m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Eq, True)
+    m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -1583,13 +1583,13 @@ Public Class LocalVendorsQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1606,7 +1606,7 @@ Public Class LocalVendorsQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsNumeric(value) Then Exit Sub
     If CDbl(value) = 0 Then Exit Sub
-    m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+    m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -1616,7 +1616,7 @@ Public Class LocalVendorsQueryHelper
   Public Sub SetWhere_Default_PayTo_Vendor_ID_GreaterThan(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
     If Not IsNumeric(value) Then Exit Sub
-    m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", value, "Decimal", DataqueryOps.Gt)
+    m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
   End Sub
 
   ''' <summary>

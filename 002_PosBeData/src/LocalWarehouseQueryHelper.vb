@@ -27,7 +27,7 @@ Public Class LocalWarehouseQueryHelper
             Else
                 ' A numeric string beyond Decimal's range, for example "1E+30", passes IsNumeric
                 ' and the CDbl test, but CDec then throws OverflowException.
-                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
         Return
@@ -65,7 +65,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -109,7 +109,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -127,13 +127,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -159,7 +159,7 @@ Public Class LocalWarehouseQueryHelper
             If CDbl(value) = 0 Then
                 'Skip adding criteria
             Else
-                m_DataQuery.AddCriteria("Warehouse_Address_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Warehouse_Address_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
         Return
@@ -195,7 +195,7 @@ Public Class LocalWarehouseQueryHelper
             If CDbl(value) = 0 Then
                 'Skip adding criteria
             Else
-                m_DataQuery.AddCriteria("Warehouse_Phone_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Warehouse_Phone_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
         Return
@@ -231,7 +231,7 @@ Public Class LocalWarehouseQueryHelper
             If CDbl(value) = 0 Then
                 'Skip adding criteria
             Else
-                m_DataQuery.AddCriteria("Warehouse_Fax_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Warehouse_Fax_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
         Return
@@ -259,7 +259,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -295,7 +295,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -312,13 +312,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -332,7 +332,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -368,7 +368,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -384,13 +384,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -412,7 +412,7 @@ Public Class LocalWarehouseQueryHelper
         ElseIf Not (IsDate(value)) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -445,14 +445,14 @@ Public Class LocalWarehouseQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Between_
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals_
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -476,7 +476,7 @@ Public Class LocalWarehouseQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals_
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -508,7 +508,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -544,7 +544,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -561,13 +561,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -587,7 +587,7 @@ Public Class LocalWarehouseQueryHelper
         ElseIf Not (IsDate(value)) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -614,14 +614,14 @@ Public Class LocalWarehouseQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Between_
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals_
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -644,7 +644,7 @@ Public Class LocalWarehouseQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals_
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -671,7 +671,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -707,7 +707,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -724,13 +724,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -748,7 +748,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -787,7 +787,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -804,13 +804,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -828,7 +828,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -864,7 +864,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -880,13 +880,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -903,7 +903,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -939,7 +939,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -956,13 +956,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -980,7 +980,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -1016,7 +1016,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -1032,13 +1032,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -1055,7 +1055,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -1091,7 +1091,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -1108,13 +1108,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -1131,7 +1131,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -1167,7 +1167,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -1183,13 +1183,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -1207,7 +1207,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -1243,7 +1243,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -1259,13 +1259,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -1283,7 +1283,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -1319,7 +1319,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -1335,13 +1335,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -1364,7 +1364,7 @@ Public Class LocalWarehouseQueryHelper
             If CDbl(value) = 0 Then
                 'Skip adding criteria
             Else
-                m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
         Return
@@ -1400,7 +1400,7 @@ Public Class LocalWarehouseQueryHelper
             If CDbl(value) = 0 Then
                 'Skip adding criteria
             Else
-                m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
         Return
@@ -1436,7 +1436,7 @@ Public Class LocalWarehouseQueryHelper
             If CDbl(value) = 0 Then
                 'Skip adding criteria
             Else
-                m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
         Return
@@ -1468,7 +1468,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals_)
+            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals)
         End If
         Return
     End Sub
@@ -1504,7 +1504,7 @@ Public Class LocalWarehouseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Skip adding criteria
         Else
-            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals_, True)
+            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
         Return
     End Sub
@@ -1521,13 +1521,13 @@ Public Class LocalWarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals_)
+                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals_, True)
+                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return

@@ -58,7 +58,7 @@ Public Class PurchaseOrder
                     ' a negative value, every row with that number counts.
                     If PO_ID IsNot Nothing Then
                         If PO_ID > 0 Then
-                            ptr.Query.DataQuery.AddCriteria("PO_ID", PO_ID, DataqueryOps.NotEqualTo)
+                            ptr.Query.DataQuery.AddCriteria("PO_ID", PO_ID, DataqueryOps.NotEqual)
                         End If
                     End If
                     ptr.LoadDataUsingQuery()

@@ -63,14 +63,14 @@ Public Class Taxes
                 .StartParen = True
                 .value = StoreID
                 .colname = "Store_ID"
-                .op = GalriVik.DataqueryOps.Equal
-                .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                .op = GalriVik.DataqueryOps._Equals
+                .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             End With
             With tStoreColl.Query.DataQuery.NewQueryCriteria
                 .EndParen = True
                 .colname = "Store_ID"
                 .op = DataqueryOps.IsNull
-                .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndCriteria
+                .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             End With
             tStoreColl.LoadDataUsingQuery()
             If tStoreColl IsNot Nothing AndAlso tStoreColl.Count > 0 Then

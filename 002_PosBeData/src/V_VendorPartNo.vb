@@ -73,7 +73,7 @@ Public Class V_VendorPartNo
                     ' Part_ID = -1 is used to disregard this constraint.
                     If Me.Part_ID.HasValue Then
                         ' Besides -1, Nothing and zero also leave out the Part_ID criterion.
-                        If Me.Part_ID > 0 Then lst.Query.DataQuery.AddCriteria("Part_ID", Me.Part_ID, GalriVik.DataqueryOps.EqualTo)
+                        If Me.Part_ID > 0 Then lst.Query.DataQuery.AddCriteria("Part_ID", Me.Part_ID, GalriVik.DataqueryOps._Equals)
                     End If
                     If Me.Store_Catalog_ID.HasValue Then
                         ' Store_Catalog_ID narrows the search only when it is positive, the same

@@ -26,7 +26,7 @@ Public Class AccountSetQueryHelper
         End If
 
         ' Converted to Decimal before it is added, e.g. " 42 " becomes 42.
-        m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -38,7 +38,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Account_Set_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Account_Set_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -56,7 +56,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Account_Set_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         ' The list items are assigned as given. No numeric check is made on them, unlike the
         ' single-value methods.
         CriteriaItem.StaticInValues = values
@@ -86,7 +86,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -104,7 +104,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.beginwith, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
@@ -113,7 +113,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.endwith, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
     End Sub
     ''' <summary>
@@ -125,7 +125,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -145,13 +145,13 @@ Public Class AccountSetQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.beginwith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -167,7 +167,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Name_TX"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -190,7 +190,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Sales_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Sales_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -202,7 +202,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Sales_Accounting_Item_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Sales_Accounting_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -213,7 +213,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Sales_Accounting_Item_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -236,7 +236,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("COGS_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("COGS_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -247,7 +247,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("COGS_Accounting_Account_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("COGS_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -258,7 +258,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "COGS_Accounting_Account_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -281,7 +281,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Inventory_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Inventory_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -292,7 +292,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Inventory_Accounting_Account_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Inventory_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -303,7 +303,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Inventory_Accounting_Account_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -326,7 +326,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Cost_Adj_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Cost_Adj_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -337,7 +337,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Cost_Adj_Accounting_Account_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Cost_Adj_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -348,7 +348,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Cost_Adj_Accounting_Account_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -371,7 +371,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Inventory_Rcvd_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Inventory_Rcvd_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -382,7 +382,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Inventory_Rcvd_Accounting_Account_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Inventory_Rcvd_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -393,7 +393,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Inventory_Rcvd_Accounting_Account_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -419,7 +419,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -458,7 +458,7 @@ Public Class AccountSetQueryHelper
             Dim Ci As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Ci.colname = "Creat_DT"
             Ci.value = CDate(StartValue)
-            Ci.op = DataqueryOps.eq
+            Ci.op = DataqueryOps._Equals
             Ci.TruncDate = TruncDateField
             Ci.DataType = "DateTime"
         End If
@@ -477,7 +477,7 @@ Public Class AccountSetQueryHelper
         Dim Ci As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         Ci.colname = "Creat_DT"
         Ci.value = CDate(value)
-        Ci.op = DataqueryOps.eq
+        Ci.op = DataqueryOps._Equals
         Ci.TruncDate = True
         Ci.DataType = "DateTime"
 
@@ -488,7 +488,7 @@ Public Class AccountSetQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
     ''' <summary>
@@ -496,7 +496,7 @@ Public Class AccountSetQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
@@ -519,7 +519,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -537,7 +537,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.beginwith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
@@ -546,7 +546,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.endwith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
@@ -555,7 +555,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -571,13 +571,13 @@ Public Class AccountSetQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.beginwith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -592,7 +592,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Creat_BY"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -614,7 +614,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -649,7 +649,7 @@ Public Class AccountSetQueryHelper
             Dim Ci As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Ci.colname = "Mod_DT"
             Ci.value = CDate(StartValue)
-            Ci.op = DataqueryOps.eq
+            Ci.op = DataqueryOps._Equals
             Ci.TruncDate = TruncDateField
             Ci.DataType = "DateTime"
         End If
@@ -668,7 +668,7 @@ Public Class AccountSetQueryHelper
         Dim Ci As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         Ci.colname = "Mod_DT"
         Ci.value = CDate(value)
-        Ci.op = DataqueryOps.eq
+        Ci.op = DataqueryOps._Equals
         Ci.TruncDate = True
         Ci.DataType = "DateTime"
 
@@ -678,7 +678,7 @@ Public Class AccountSetQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
     ''' <summary>
@@ -686,7 +686,7 @@ Public Class AccountSetQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
@@ -709,7 +709,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -727,7 +727,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.beginwith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
@@ -736,7 +736,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.endwith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
@@ -745,7 +745,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -761,13 +761,13 @@ Public Class AccountSetQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.beginwith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -782,7 +782,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Mod_BY"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -805,7 +805,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -823,7 +823,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.beginwith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
@@ -832,7 +832,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endwith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
@@ -841,7 +841,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -857,13 +857,13 @@ Public Class AccountSetQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.beginwith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -878,7 +878,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Activ_YN"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -901,7 +901,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -912,7 +912,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Accounting_Dept_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Accounting_Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -926,7 +926,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Accounting_Dept_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub
@@ -949,7 +949,7 @@ Public Class AccountSetQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mfg_Labor_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Mfg_Labor_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -960,7 +960,7 @@ Public Class AccountSetQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) OrElse Not IsNumeric(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mfg_Labor_Accounting_Account_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Mfg_Labor_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -974,7 +974,7 @@ Public Class AccountSetQueryHelper
         Dim CriteriaItem As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
         CriteriaItem.colname = "Mfg_Labor_Accounting_Account_ID"
-        CriteriaItem.op = DataqueryOps.in
+        CriteriaItem.op = DataqueryOps.InQuery
         CriteriaItem.StaticInValues = values
 
     End Sub

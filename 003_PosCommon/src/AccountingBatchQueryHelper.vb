@@ -20,12 +20,12 @@ Public Class AccountingBatchQueryHelper
         ' batch row once, because IN only tests membership.
         Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oSearchCriteria.colname = "Accounting_Batch_ID"
-        oSearchCriteria.op = DataqueryOps.InList
+        oSearchCriteria.op = DataqueryOps.InQuery
         ' This subquery is fixed text and takes no caller input. The table and column names
         ' are not checked here and must match the Accounting_Entries schema. It selects on
         ' Accounting_Batch_ID, so it must stay a single-column select to be valid inside IN.
         oSearchCriteria.NamedSubQuery = "Select Accounting_Batch_ID from Accounting_Entries where (House_Pymt_Sale_Dtl_ID is not null or House_Charge_Pymt_ID is not null)"
-        oSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Nothing
+        oSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
     End Sub
 #End Region
@@ -85,9 +85,9 @@ Public Class AccountingBatchQueryHelper
 
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Accounting_Batch_ID"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = id_list.ToList()
-            oSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Nothing
+            oSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         Else
             'Detected an empty list.  Just set something to be queried that will not return a row.
             Me.SetWhere_Accounting_Batch_ID_IsNull()
@@ -107,7 +107,7 @@ Public Class AccountingBatchQueryHelper
         ' only used for the blank test; IsNumeric and CDec see the untrimmed text. Both follow
         ' the current culture for separators.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -139,7 +139,7 @@ Public Class AccountingBatchQueryHelper
         If (values.Count > 0) Then
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Accounting_Batch_ID"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = values
         End If
 
@@ -174,7 +174,7 @@ Public Class AccountingBatchQueryHelper
         ' Trim is only used to reject blank input. The value itself is passed untrimmed, so "
         ' abc" is searched with its leading space.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -219,7 +219,7 @@ Public Class AccountingBatchQueryHelper
     ''' <remarks>Standard EQ condition (ignores case)</remarks>
     Public Sub SetWhere_Batch_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -238,13 +238,13 @@ Public Class AccountingBatchQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Batch_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -260,7 +260,7 @@ Public Class AccountingBatchQueryHelper
         If (values.Count > 0) Then
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Batch_Name_TX"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = values
         End If
 
@@ -294,7 +294,7 @@ Public Class AccountingBatchQueryHelper
         ' condition has no TruncDate, so it matches only a column value at that exact instant.
         ' Use SetWhere_Batch_DT_DateTrunc to match the whole day.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-            m_DataQuery.AddCriteria("Batch_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Batch_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -339,13 +339,13 @@ Public Class AccountingBatchQueryHelper
                 oSearchCriteria.colname = "Batch_DT"
                 oSearchCriteria.value = CDate(StartValue)
                 oSearchCriteria.Endvalue = CDate(EndValue)
-                oSearchCriteria.op = DataqueryOps.RangeCC
+                oSearchCriteria.op = DataqueryOps.Between
                 oSearchCriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 oSearchCriteria.colname = "Batch_DT"
                 oSearchCriteria.value = CDate(StartValue)
-                oSearchCriteria.op = DataqueryOps.Equals
+                oSearchCriteria.op = DataqueryOps._Equals
                 ' With TruncDateField False this branch matches only the exact instant in
                 ' StartValue. A date given without a time is read as midnight.
                 oSearchCriteria.TruncDate = TruncDateField
@@ -367,7 +367,7 @@ Public Class AccountingBatchQueryHelper
             Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Batch_DT"
             oSearchCriteria.value = CDate(value)
-            oSearchCriteria.op = DataqueryOps.Equals
+            oSearchCriteria.op = DataqueryOps._Equals
             oSearchCriteria.TruncDate = True
             oSearchCriteria.DataType = "DateTime"
         End If
@@ -423,7 +423,7 @@ Public Class AccountingBatchQueryHelper
         ' CDate keeps any time of day, so without TruncDate this matches only that exact
         ' instant. Use SetWhere_Import_DT_DateTrunc to match a whole day.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-            m_DataQuery.AddCriteria("Import_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Import_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -464,13 +464,13 @@ Public Class AccountingBatchQueryHelper
                 oSearchCriteria.colname = "Import_DT"
                 oSearchCriteria.value = CDate(StartValue)
                 oSearchCriteria.Endvalue = CDate(EndValue)
-                oSearchCriteria.op = DataqueryOps.RangeCC
+                oSearchCriteria.op = DataqueryOps.Between
                 oSearchCriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 oSearchCriteria.colname = "Import_DT"
                 oSearchCriteria.value = CDate(StartValue)
-                oSearchCriteria.op = DataqueryOps.Equals
+                oSearchCriteria.op = DataqueryOps._Equals
                 oSearchCriteria.TruncDate = TruncDateField
                 oSearchCriteria.DataType = "DateTime"
             End If
@@ -488,7 +488,7 @@ Public Class AccountingBatchQueryHelper
             Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Import_DT"
             oSearchCriteria.value = CDate(value)
-            oSearchCriteria.op = DataqueryOps.Equals
+            oSearchCriteria.op = DataqueryOps._Equals
             oSearchCriteria.TruncDate = True
             oSearchCriteria.DataType = "DateTime"
         End If
@@ -541,7 +541,7 @@ Public Class AccountingBatchQueryHelper
         ' As with the other text fields, Trim only rejects blank input and the value is passed
         ' on untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -586,7 +586,7 @@ Public Class AccountingBatchQueryHelper
     ''' <remarks>Standard EQ condition (ignores case)</remarks>
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -603,13 +603,13 @@ Public Class AccountingBatchQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -625,7 +625,7 @@ Public Class AccountingBatchQueryHelper
         If (values.Count > 0) Then
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Imported_YN"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = values
         End If
 
@@ -658,7 +658,7 @@ Public Class AccountingBatchQueryHelper
         ' CDate keeps any time of day, so without TruncDate this matches only that exact
         ' instant. Use SetWhere_Creat_DT_DateTrunc to match a whole day.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -699,13 +699,13 @@ Public Class AccountingBatchQueryHelper
                 oSearchCriteria.colname = "Creat_DT"
                 oSearchCriteria.value = CDate(StartValue)
                 oSearchCriteria.Endvalue = CDate(EndValue)
-                oSearchCriteria.op = DataqueryOps.RangeCC
+                oSearchCriteria.op = DataqueryOps.Between
                 oSearchCriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 oSearchCriteria.colname = "Creat_DT"
                 oSearchCriteria.value = CDate(StartValue)
-                oSearchCriteria.op = DataqueryOps.Equals
+                oSearchCriteria.op = DataqueryOps._Equals
                 oSearchCriteria.TruncDate = TruncDateField
                 oSearchCriteria.DataType = "DateTime"
             End If
@@ -723,7 +723,7 @@ Public Class AccountingBatchQueryHelper
             Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Creat_DT"
             oSearchCriteria.value = CDate(value)
-            oSearchCriteria.op = DataqueryOps.Equals
+            oSearchCriteria.op = DataqueryOps._Equals
             oSearchCriteria.TruncDate = True
             oSearchCriteria.DataType = "DateTime"
         End If
@@ -776,7 +776,7 @@ Public Class AccountingBatchQueryHelper
         ' As with the other text fields, Trim only rejects blank input and the value is passed
         ' on untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -821,7 +821,7 @@ Public Class AccountingBatchQueryHelper
     ''' <remarks>Standard EQ condition (ignores case)</remarks>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -838,13 +838,13 @@ Public Class AccountingBatchQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -860,7 +860,7 @@ Public Class AccountingBatchQueryHelper
         If (values.Count > 0) Then
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Creat_BY"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = values
         End If
 
@@ -893,7 +893,7 @@ Public Class AccountingBatchQueryHelper
         ' CDate keeps any time of day, so without TruncDate this matches only that exact
         ' instant. Use SetWhere_Mod_DT_DateTrunc to match a whole day.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -934,13 +934,13 @@ Public Class AccountingBatchQueryHelper
                 oSearchCriteria.colname = "Mod_DT"
                 oSearchCriteria.value = CDate(StartValue)
                 oSearchCriteria.Endvalue = CDate(EndValue)
-                oSearchCriteria.op = DataqueryOps.RangeCC
+                oSearchCriteria.op = DataqueryOps.Between
                 oSearchCriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 oSearchCriteria.colname = "Mod_DT"
                 oSearchCriteria.value = CDate(StartValue)
-                oSearchCriteria.op = DataqueryOps.Equals
+                oSearchCriteria.op = DataqueryOps._Equals
                 oSearchCriteria.TruncDate = TruncDateField
                 oSearchCriteria.DataType = "DateTime"
             End If
@@ -958,7 +958,7 @@ Public Class AccountingBatchQueryHelper
             Dim oSearchCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Mod_DT"
             oSearchCriteria.value = CDate(value)
-            oSearchCriteria.op = DataqueryOps.Equals
+            oSearchCriteria.op = DataqueryOps._Equals
             oSearchCriteria.TruncDate = True
             oSearchCriteria.DataType = "DateTime"
         End If
@@ -1011,7 +1011,7 @@ Public Class AccountingBatchQueryHelper
         ' As with the other text fields, Trim only rejects blank input and the value is passed
         ' on untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1056,7 +1056,7 @@ Public Class AccountingBatchQueryHelper
     ''' <remarks>Standard EQ condition (ignores case)</remarks>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1073,13 +1073,13 @@ Public Class AccountingBatchQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1095,7 +1095,7 @@ Public Class AccountingBatchQueryHelper
         If (values.Count > 0) Then
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Mod_BY"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = values
         End If
 
@@ -1128,7 +1128,7 @@ Public Class AccountingBatchQueryHelper
         ' As with the other text fields, Trim only rejects blank input and the value is passed
         ' on untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1173,7 +1173,7 @@ Public Class AccountingBatchQueryHelper
     ''' <remarks>Standard EQ condition (ignores case)</remarks>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1190,13 +1190,13 @@ Public Class AccountingBatchQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1212,7 +1212,7 @@ Public Class AccountingBatchQueryHelper
         If (values.Count > 0) Then
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Activ_YN"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = values
         End If
 
@@ -1246,7 +1246,7 @@ Public Class AccountingBatchQueryHelper
         ' Decimal. "7" does not equal "07", and the value is passed untrimmed after the blank
         ' test.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1292,7 +1292,7 @@ Public Class AccountingBatchQueryHelper
     ''' <remarks>Standard EQ condition (ignores case)</remarks>
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1309,13 +1309,13 @@ Public Class AccountingBatchQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1331,7 +1331,7 @@ Public Class AccountingBatchQueryHelper
         If (values.Count > 0) Then
             Dim oSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             oSearchCriteria.colname = "Accounting_Link_ID"
-            oSearchCriteria.op = DataqueryOps.InList
+            oSearchCriteria.op = DataqueryOps.InQuery
             oSearchCriteria.StaticInValues = values
         End If
 

@@ -28,7 +28,7 @@ Public Class AccountingDeptQueryHelper
 		' Any text that CDbl reads as zero, such as "0", "0.0" or "-0", is treated as "not
 		' specified" and adds no criterion, so this method can never filter on an ID of zero.
 		If (CDbl(value) = 0) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句(比較「>」)をAccounting_Dept_IDに対して設定します.
@@ -42,7 +42,7 @@ Public Class AccountingDeptQueryHelper
 		If (Not IsNumeric(value)) Then Exit Sub
 		' Unlike the Equals method, zero is accepted here. The value is passed as the original
 		' string rather than through CDec, with the type name "Decimal".
-		Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+		Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	''' <summary>
 	''' Where句(IS NULL)をAccounting_Dept_IDに対して設定します.
@@ -52,7 +52,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Accounting_Dept_ID_IsNull()
 		' This takes no input, so it always adds a criterion. The empty string is passed as the
 		' value with the NULL operator.
-		Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	''' <summary>
 	''' Where句をAccounting_Dept_Name_TXに対して設定します.
@@ -66,7 +66,7 @@ Public Class AccountingDeptQueryHelper
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
 		' Leaving out the trailing argument is what makes this match case-sensitive. The NoCase,
 		' Contains, StartsWith and EndsWith forms pass True there.
-		Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句をAccounting_Dept_Name_TX に対して設定します.
@@ -118,7 +118,7 @@ Public Class AccountingDeptQueryHelper
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
 		' The only difference from the Equals method is the trailing True, which selects
 		' case-insensitive equality.
-		Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+		Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Where句をAccounting_Dept_Name_TXに対して設定します.
@@ -138,13 +138,13 @@ Public Class AccountingDeptQueryHelper
 		If (QueryOption = "C") Then
 			Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+			Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf (QueryOption = "SW") Then
 			Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf (QueryOption = "EW") Then
 			Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+			Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -153,7 +153,7 @@ Public Class AccountingDeptQueryHelper
 ' ''' qh.SetWhere_Accounting_Dept_Name_TX_IsNull()</example>
 	''' </summary>
 	Public Sub SetWhere_Accounting_Dept_Name_TX_IsNull()
-		Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	''' <summary>
 	''' Where句をAccounting_List_TXに対して設定します.
@@ -165,7 +165,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Accounting_List_TX_Equals(value As String)
 		If (value Is Nothing) Then Exit Sub
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句をAccounting_List_TX に対して設定します.
@@ -213,7 +213,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Accounting_List_TX_EqualsNoCase(value As String)
 		If (value Is Nothing) Then Exit Sub
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+		Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Where句をAccounting_List_TXに対して設定します.
@@ -233,13 +233,13 @@ Public Class AccountingDeptQueryHelper
 		If (QueryOption = "C") Then
 			Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQ)
+			Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf (QueryOption = "SW") Then
 			Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf (QueryOption = "EW") Then
 			Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+			Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -248,7 +248,7 @@ Public Class AccountingDeptQueryHelper
 ' ''' qh.SetWhere_Accounting_List_TX_IsNull()</example>
 	''' </summary>
 	Public Sub SetWhere_Accounting_List_TX_IsNull()
-		Me.m_DataQuery.AddCriteria("Accounting_List_TX", String.Empty, "String", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Accounting_List_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	''' <summary>
 	''' Where句をCreat_DTに対して設定します.
@@ -265,7 +265,7 @@ Public Class AccountingDeptQueryHelper
 		If (Not IsDate(value)) Then Exit Sub
 		' No TruncDate flag is set here, unlike SetWhere_Creat_DT_DateTrunc, which sets it
 		' explicitly.
-		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句をCreat_DTに対して設定します.
@@ -294,7 +294,7 @@ Public Class AccountingDeptQueryHelper
 			Dim dc As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 			dc.colname = "Creat_DT"
 			dc.value = CDate(StartValue)
-			dc.op = GalriVik.DataqueryOps.EQ
+			dc.op = GalriVik.DataqueryOps._Equals
 			dc.TruncDate = TruncDateField
 			dc.DataType = "DateTime"
 		Else
@@ -315,7 +315,7 @@ Public Class AccountingDeptQueryHelper
 			Dim dc As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 			dc.colname = "Creat_DT"
 			dc.value = CDate(value)
-			dc.op = GalriVik.DataqueryOps.EQ
+			dc.op = GalriVik.DataqueryOps._Equals
 			dc.TruncDate = True
 			dc.DataType = "DateTime"
 		Else
@@ -331,7 +331,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Creat_DT_GreaterThan(value As DateTime)
 		' This takes a DateTime rather than a string, so nothing is skipped. An unassigned Date is
 		' DateTime.MinValue and still adds a criterion.
-		Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+		Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	''' <summary>
 	''' Where句(IS NULL)をCreat_DTに対して設定します.
@@ -341,7 +341,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Creat_DT_IsNull()
 		' The empty string is passed as the value even though the column type is "DateTime". This
 		' method always adds a criterion.
-		Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	''' <summary>
 	''' Where句をCreat_BYに対して設定します.
@@ -353,7 +353,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
 		If (value Is Nothing) Then Exit Sub
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句をCreat_BY に対して設定します.
@@ -401,7 +401,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If (value Is Nothing) Then Exit Sub
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Where句をCreat_BYに対して設定します.
@@ -421,13 +421,13 @@ Public Class AccountingDeptQueryHelper
 		If (QueryOption = "C") Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf (QueryOption = "SW") Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf (QueryOption = "EW") Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -436,7 +436,7 @@ Public Class AccountingDeptQueryHelper
 ' ''' qh.SetWhere_Creat_BY_IsNull()</example>
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_IsNull()
-		Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	''' <summary>
 	''' Where句をMod_DTに対して設定します.
@@ -449,7 +449,7 @@ Public Class AccountingDeptQueryHelper
 		' IsDate guards CDate, and parsing follows the current culture, as in the Creat_DT
 		' methods.
 		If (Not IsDate(value)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句をMod_DTに対して設定します.
@@ -477,7 +477,7 @@ Public Class AccountingDeptQueryHelper
 			Dim dc As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 			dc.colname = "Mod_DT"
 			dc.value = CDate(StartValue)
-			dc.op = GalriVik.DataqueryOps.EQ
+			dc.op = GalriVik.DataqueryOps._Equals
 			dc.TruncDate = TruncDateField
 			dc.DataType = "DateTime"
 		Else
@@ -497,7 +497,7 @@ Public Class AccountingDeptQueryHelper
 			Dim dc As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 			dc.colname = "Mod_DT"
 			dc.value = CDate(value)
-			dc.op = GalriVik.DataqueryOps.EQ
+			dc.op = GalriVik.DataqueryOps._Equals
 			dc.TruncDate = True
 			dc.DataType = "DateTime"
 		Else
@@ -513,7 +513,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Mod_DT_GreaterThan(value As DateTime)
 		' As with Creat_DT, there is no skip here. A default DateTime (DateTime.MinValue) still
 		' adds a criterion.
-		Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+		Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	''' <summary>
 	''' Where句(IS NULL)をMod_DTに対して設定します.
@@ -521,7 +521,7 @@ Public Class AccountingDeptQueryHelper
 ' ''' qh.SetWhere_Mod_DT_IsNull()</example>
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_IsNull()
-		Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	''' <summary>
 	''' Where句をMod_BYに対して設定します.
@@ -533,7 +533,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		If (value Is Nothing) Then Exit Sub
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句をMod_BY に対して設定します.
@@ -581,7 +581,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If (value Is Nothing) Then Exit Sub
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Where句をMod_BYに対して設定します.
@@ -601,13 +601,13 @@ Public Class AccountingDeptQueryHelper
 		If (QueryOption = "C") Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf (QueryOption = "SW") Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf (QueryOption = "EW") Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -616,7 +616,7 @@ Public Class AccountingDeptQueryHelper
 ' ''' qh.SetWhere_Mod_BY_IsNull()</example>
 	''' </summary>
 	Public Sub SetWhere_Mod_BY_IsNull()
-		Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	''' <summary>
 	''' Where句をActiv_YNに対して設定します.
@@ -630,7 +630,7 @@ Public Class AccountingDeptQueryHelper
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
 		' Matching is case-sensitive, so "y" and "Y" are different values here. Use the
 		' EqualsNoCase form to match either.
-		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Where句をActiv_YN に対して設定します.
@@ -678,7 +678,7 @@ Public Class AccountingDeptQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If (value Is Nothing) Then Exit Sub
 		If (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Where句をActiv_YNに対して設定します.
@@ -698,13 +698,13 @@ Public Class AccountingDeptQueryHelper
 		If (QueryOption = "C") Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf (QueryOption = "SW") Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf (QueryOption = "EW") Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -713,6 +713,6 @@ Public Class AccountingDeptQueryHelper
 ' ''' qh.SetWhere_Activ_YN_IsNull()</example>
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_IsNull()
-		Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.NULL)
+		Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 End Class

@@ -20,23 +20,23 @@ Public Class AccountingEntriesDtlQueryHelper
                 ' all this method does to shape the filter.
                 Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                 criteria1.colname = "Debit_Accounting_Account_ID"
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.value = value
                 ' StartParen here and EndParen on criteria2 keep the debit/credit pair in one
                 ' group. The OR between them must not mix with criteria added before or after.
                 criteria1.StartParen = True
                 ' OR sits on the first half of the pair. The second half carries AND, so the
                 ' pair and the criteria around it combine as one bracketed OR.
-                criteria1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+                criteria1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
                 Dim criteria2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                 criteria2.colname = "Credit_Accounting_Account_ID"
-                criteria2.op = GalriVik.DataqueryOps.EQUALS
+                criteria2.op = GalriVik.DataqueryOps._Equals
                 criteria2.value = value
                 criteria2.EndParen = True
                 ' Keep AND here. Changing it alters how the bracketed pair joins the criteria
                 ' that follow it.
-                criteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+                criteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
             End If
         End If
     End Sub
@@ -50,17 +50,17 @@ Public Class AccountingEntriesDtlQueryHelper
             If IsNumeric(value) Then
                 Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                 criteria1.colname = "Debit_Accounting_Item_ID"
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.value = value
                 criteria1.StartParen = True
-                criteria1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+                criteria1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
                 Dim criteria2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                 criteria2.colname = "Credit_Accounting_Item_ID"
-                criteria2.op = GalriVik.DataqueryOps.EQUALS
+                criteria2.op = GalriVik.DataqueryOps._Equals
                 criteria2.value = value
                 criteria2.EndParen = True
-                criteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+                criteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
             End If
         End If
     End Sub
@@ -74,17 +74,17 @@ Public Class AccountingEntriesDtlQueryHelper
             If IsNumeric(value) Then
                 Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                 criteria1.colname = "Debit_Accounting_Dept_ID"
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.value = value
                 criteria1.StartParen = True
-                criteria1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+                criteria1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
                 Dim criteria2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                 criteria2.colname = "Credit_Accounting_Dept_ID"
-                criteria2.op = GalriVik.DataqueryOps.EQUALS
+                criteria2.op = GalriVik.DataqueryOps._Equals
                 criteria2.value = value
                 criteria2.EndParen = True
-                criteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+                criteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
             End If
         End If
     End Sub
@@ -112,7 +112,7 @@ Public Class AccountingEntriesDtlQueryHelper
                     ' amounts of 50 and below.
                     Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
                     criteria1.colname = "Amnt_NR"
-                    criteria1.op = GalriVik.DataqueryOps.LESSEQUAL
+                    criteria1.op = GalriVik.DataqueryOps.LessThanOrEqualTo
                     criteria1.value = value
                 End If
             End If
@@ -134,7 +134,7 @@ Public Class AccountingEntriesDtlQueryHelper
                     ' IsNumeric and CDbl accept values beyond the Decimal range, but CDec
                     ' throws OverflowException on them. For example, "1E30" passes both checks
                     ' and then fails here.
-                    m_DataQuery.AddCriteria("Accounting_Entry_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Accounting_Entry_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -163,7 +163,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Accounting_Entry_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             ' The caller's list object is assigned as it stands.
             criteria1.StaticInValues = values
         End If
@@ -188,7 +188,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -212,7 +212,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Debit_Accounting_Account_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -232,7 +232,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -253,7 +253,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Debit_Accounting_Item_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -273,7 +273,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -294,7 +294,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Credit_Accounting_Account_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -314,7 +314,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -335,7 +335,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Credit_Accounting_Item_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -357,7 +357,7 @@ Public Class AccountingEntriesDtlQueryHelper
             If IsNumeric(value) Then
                 ' Negative amounts pass this check. For example, "-12.5" adds Amnt_NR = -12.5.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -381,7 +381,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Amnt_NR"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -402,7 +402,7 @@ Public Class AccountingEntriesDtlQueryHelper
             ' IsDate and CDate both parse with the current culture, so the same string can
             ' give different dates on machines with different regional settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Entry_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Entry_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -436,7 +436,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Entry_DT"
                 criteria1.value = CDate(StartValue)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = TruncDateField
                 criteria1.DataType = "DateTime"
             End If
@@ -452,7 +452,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Entry_DT"
                 criteria1.value = CDate(value)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = True
                 criteria1.DataType = "DateTime"
             End If
@@ -490,7 +490,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -511,7 +511,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Debit_Accounting_Dept_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -532,7 +532,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -553,7 +553,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Credit_Accounting_Dept_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -572,7 +572,7 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -601,7 +601,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Mod_DT"
                 criteria1.value = CDate(StartValue)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = TruncDateField
                 criteria1.DataType = "DateTime"
             End If
@@ -617,7 +617,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Mod_DT"
                 criteria1.value = CDate(value)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = True
                 criteria1.DataType = "DateTime"
             End If
@@ -652,7 +652,7 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -662,19 +662,19 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -683,7 +683,7 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -696,19 +696,19 @@ Public Class AccountingEntriesDtlQueryHelper
             ' VB string "=" treats Nothing as equal to String.Empty, so a Nothing QueryOption
             ' takes the "E" branch below.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' "E" and the empty code both end here, as a plain EQUALS without the trailing
                 ' True.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only the "ENC" code reaches this branch. The empty code has already been
                 ' taken by the "E" branch.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -720,7 +720,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Mod_BY"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -739,25 +739,25 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -766,7 +766,7 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -777,15 +777,15 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Activ_YN(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -797,7 +797,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Activ_YN"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -815,31 +815,31 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Desc_TX_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Desc_TX_Contains(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Desc_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Desc_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Desc_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -849,15 +849,15 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Accounting_Desc_TX(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -869,7 +869,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Accounting_Desc_TX"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -887,31 +887,31 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Taxable_YN_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_Contains(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -921,15 +921,15 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Taxable_YN(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -941,7 +941,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Taxable_YN"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -962,7 +962,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -986,7 +986,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Accounting_Batch_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1007,7 +1007,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Doc_TX", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Doc_TX", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1032,7 +1032,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Doc_TX"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1050,31 +1050,31 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Source_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Source_Contains(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Source_StartsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Source_EndsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Source_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1084,15 +1084,15 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Source(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Source", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1104,7 +1104,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Source"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1122,31 +1122,31 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Imported_YN_Contains(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Imported_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Imported_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Imported_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1156,15 +1156,15 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Imported_YN(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1176,7 +1176,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Imported_YN"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1195,7 +1195,7 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Import_DT_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Import_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Import_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1224,7 +1224,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Import_DT"
                 criteria1.value = CDate(StartValue)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = TruncDateField
                 criteria1.DataType = "DateTime"
             End If
@@ -1240,7 +1240,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Import_DT"
                 criteria1.value = CDate(value)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = True
                 criteria1.DataType = "DateTime"
             End If
@@ -1275,7 +1275,7 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Batch_DT_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Batch_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Batch_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1304,7 +1304,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Batch_DT"
                 criteria1.value = CDate(StartValue)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = TruncDateField
                 criteria1.DataType = "DateTime"
             End If
@@ -1320,7 +1320,7 @@ Public Class AccountingEntriesDtlQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "Batch_DT"
                 criteria1.value = CDate(value)
-                criteria1.op = GalriVik.DataqueryOps.EQUALS
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = True
                 criteria1.DataType = "DateTime"
             End If
@@ -1355,31 +1355,31 @@ Public Class AccountingEntriesDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Link_ID_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Link_ID_Contains(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Link_ID_StartsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Link_ID_EndsWith(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1390,15 +1390,15 @@ Public Class AccountingEntriesDtlQueryHelper
     Public Sub SetWhere_Accounting_Link_ID(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.WILDCARD_C, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.WILDCARD_SW, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.WILDCARD_EW, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1410,7 +1410,7 @@ Public Class AccountingEntriesDtlQueryHelper
         If values.Count > 0 Then
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria1.colname = "Accounting_Link_ID"
-            criteria1.op = GalriVik.DataqueryOps.IN_LIST
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub

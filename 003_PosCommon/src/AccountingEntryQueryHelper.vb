@@ -26,18 +26,18 @@ Public Class AccountingEntryQueryHelper
         qc = Me.DataQuery.NewQueryCriteria
         'select ID from table where ID in ()
         qc.colname = "Accounting_Batch_ID"
-        qc.op = DataqueryOps.NOT_IN
+        qc.op = DataqueryOps.NotInQuery
         qc.NamedSubQuery = "Select Accounting_Batch_ID " &
                                                   "from Accounting_Batch"
         ' StartParen here and EndParen on the IS NULL criterion keep the OR inside one group.
         ' Dropping either paren lets the OR reach past this pair to other criteria on the
         ' query.
         qc.StartParen = True
-        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         Dim subqCriteria As New DataQueryCriteria
         subqCriteria.colname = "Imported_YN"
-        subqCriteria.op = DataqueryOps.Equals_
+        subqCriteria.op = DataqueryOps._Equals
         ' Compared to the literal "Y". Batches with any other flag value are left out of the
         ' subquery, so their entries still match.
         subqCriteria.value = "Y"
@@ -48,11 +48,11 @@ Public Class AccountingEntryQueryHelper
         qc.colname = "Accounting_Batch_ID"
         ' The IS NULL half is required. In SQL, NOT IN yields unknown for a NULL column, so
         ' without it entries never placed in any batch would be dropped.
-        qc.op = DataqueryOps.IS_NULL
+        qc.op = DataqueryOps.IsNull
         qc.EndParen = True
         ' OR_ joins this test to the NOT IN test inside the parens. With AND_ no row could
         ' match: a NULL batch makes NOT IN unknown, and a set batch makes IS NULL false.
-        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+        qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
     End Sub
     ''' <summary>
@@ -67,21 +67,21 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Debit_Accounting_Dept_ID"
-            qc.op = DataqueryOps.Equals_
+            qc.op = DataqueryOps._Equals
             ' The string goes in as given, untrimmed and with no DataType set. The
             ' single-column Equals methods pass CDec(value) with "Decimal" instead.
             qc.value = value
             ' The paren pair keeps the OR from binding to neighbouring criteria, the same as
             ' in SetWhere_BatchID_NotIN_ImportedBatch.
             qc.StartParen = True
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Credit_Accounting_Dept_ID"
-            qc.op = DataqueryOps.Equals_
+            qc.op = DataqueryOps._Equals
             qc.value = value
             qc.EndParen = True
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End If
     End Sub
 
@@ -126,9 +126,9 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Accounting_Batch_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = l.ToList
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         Else
             SetWhere_Accounting_Batch_ID_IsNull()
         End If
@@ -143,8 +143,8 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Transfer_ID"
-            qc.op = DataqueryOps.IN_
-            qc.StaticInValues = (From v In values Select v.ToString).ToList
+            qc.op = DataqueryOps.InQuery
+            qc.StaticInValues = (From v In values Select Text = v.ToString).ToList
         End If
     End Sub
 
@@ -161,7 +161,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (CDbl(value) <> 0)) Then
 
             ' CDec reads the string with the current culture, as IsNumeric and CDbl did above.
-            m_DataQuery.AddCriteria("Accounting_Entry_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Accounting_Entry_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -173,7 +173,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Accounting_Entry_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Accounting_Entry_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -186,7 +186,7 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Accounting_Entry_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -194,10 +194,10 @@ Public Class AccountingEntryQueryHelper
     ''' IS NULL and IS NOT NULL take no operand, and String.Empty fills the value argument.
     ''' </summary>
     Public Sub SetWhere_Accounting_Entry_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Entry_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Accounting_Entry_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Accounting_Entry_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Entry_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Accounting_Entry_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -210,7 +210,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -221,7 +221,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Account_ID_IN_List(ByVal values As List(Of String))
@@ -229,15 +229,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Debit_Accounting_Account_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Accounting_Account_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -250,7 +250,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Item_ID_GreaterThan(ByVal value As String)
@@ -258,7 +258,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Item_ID_IN_List(ByVal values As List(Of String))
@@ -266,15 +266,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Debit_Accounting_Item_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Accounting_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -287,7 +287,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_GreaterThan(ByVal value As String)
@@ -295,7 +295,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_IN_List(ByVal values As List(Of String))
@@ -303,15 +303,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Credit_Accounting_Account_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -324,7 +324,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Item_ID_GreaterThan(ByVal value As String)
@@ -332,7 +332,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Item_ID_IN_List(ByVal values As List(Of String))
@@ -340,15 +340,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Credit_Accounting_Item_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Accounting_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -361,7 +361,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -372,7 +372,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_IN_List(ByVal values As List(Of String))
@@ -380,15 +380,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Amnt_NR"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Inventory_Receive_ID_Equals(ByVal value As String)
@@ -397,7 +397,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_GreaterThan(ByVal value As String)
@@ -405,7 +405,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_IN_List(ByVal values As List(Of String))
@@ -413,15 +413,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Inventory_Receive_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_IsNull()
-        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Vendor_Invoice_ID_Equals(ByVal value As String)
@@ -430,7 +430,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Invoice_ID_GreaterThan(ByVal value As String)
@@ -438,7 +438,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Vendor_Invoice_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Vendor_Invoice_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Invoice_ID_IN_List(ByVal values As List(Of String))
@@ -446,15 +446,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Vendor_Invoice_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Vendor_Invoice_ID_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_Invoice_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -467,7 +467,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Transfer_ID_GreaterThan(ByVal value As String)
@@ -475,7 +475,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Transfer_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Transfer_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -487,15 +487,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Transfer_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Transfer_ID_IsNull()
-        m_DataQuery.AddCriteria("Transfer_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Transfer_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Transfer_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Transfer_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Transfer_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Inventory_Adjust_ID_Equals(ByVal value As String)
@@ -504,7 +504,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Inventory_Adjust_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Inventory_Adjust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Adjust_ID_GreaterThan(ByVal value As String)
@@ -512,7 +512,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Inventory_Adjust_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Inventory_Adjust_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Adjust_ID_IN_List(ByVal values As List(Of String))
@@ -520,15 +520,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Inventory_Adjust_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Inventory_Adjust_ID_IsNull()
-        m_DataQuery.AddCriteria("Inventory_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Inventory_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Inventory_Adjust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Inventory_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Inventory_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Inventory_Count_ID_Equals(ByVal value As String)
@@ -537,7 +537,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Count_ID_GreaterThan(ByVal value As String)
@@ -545,7 +545,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Inventory_Count_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Inventory_Count_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Count_ID_IN_List(ByVal values As List(Of String))
@@ -553,15 +553,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Inventory_Count_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Inventory_Count_ID_IsNull()
-        m_DataQuery.AddCriteria("Inventory_Count_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Inventory_Count_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Inventory_Count_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Inventory_Count_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Inventory_Count_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Mfg_Order_ID_Equals(ByVal value As String)
@@ -570,7 +570,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Order_ID_GreaterThan(ByVal value As String)
@@ -578,7 +578,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Mfg_Order_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Mfg_Order_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Order_ID_IN_List(ByVal values As List(Of String))
@@ -586,15 +586,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Mfg_Order_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mfg_Order_ID_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_Order_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -607,7 +607,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_GreaterThan(ByVal value As String)
@@ -615,7 +615,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -627,15 +627,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Accounting_Batch_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Reg_Bal_Summary_ID_Equals(ByVal value As String)
@@ -644,7 +644,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Summary_ID_GreaterThan(ByVal value As String)
@@ -652,7 +652,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Summary_ID_IN_List(ByVal values As List(Of String))
@@ -660,15 +660,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Reg_Bal_Summary_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Summary_ID_IsNull()
-        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Reg_Bal_Summary_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -680,7 +680,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsDate(value))) Then
 
-            m_DataQuery.AddCriteria("Entry_DT", CDate(value), "DateTime", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Entry_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -715,7 +715,7 @@ Public Class AccountingEntryQueryHelper
                 qc = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Entry_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.EQUALS_
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -734,7 +734,7 @@ Public Class AccountingEntryQueryHelper
             qc = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Entry_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals_
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -745,20 +745,20 @@ Public Class AccountingEntryQueryHelper
     ''' a criterion.
     ''' </summary>
     Public Sub SetWhere_Entry_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Entry_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Entry_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Strictly less than. Paired with GreaterThan this excludes both ends, while the Range
     ''' overloads use BETWEEN, which in SQL includes both ends.
     ''' </summary>
     Public Sub SetWhere_Entry_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Entry_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Entry_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Entry_DT_IsNull()
-        m_DataQuery.AddCriteria("Entry_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Entry_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Entry_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Entry_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Entry_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -771,7 +771,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
@@ -779,7 +779,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IN_List(ByVal values As List(Of String))
@@ -787,15 +787,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Debit_Accounting_Dept_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -808,7 +808,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
@@ -816,7 +816,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IN_List(ByVal values As List(Of String))
@@ -824,15 +824,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Credit_Accounting_Dept_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -844,7 +844,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsDate(value))) Then
 
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -872,7 +872,7 @@ Public Class AccountingEntryQueryHelper
                 qc = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.EQUALS_
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -888,7 +888,7 @@ Public Class AccountingEntryQueryHelper
             qc = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals_
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -898,16 +898,16 @@ Public Class AccountingEntryQueryHelper
     ''' An unset Date arrives as Date.MinValue and is still added.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -918,7 +918,7 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -937,14 +937,14 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BEGINS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -954,7 +954,7 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS_, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -968,16 +968,16 @@ Public Class AccountingEntryQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS_)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BEGINS_WITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
                 ' An empty QueryOption never gets here because the "E" branch above takes it
                 ' first. Reordering the branches changes which Equals form an empty option
                 ' gets.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS_, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -989,15 +989,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1009,7 +1009,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsDate(value))) Then
 
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -1037,7 +1037,7 @@ Public Class AccountingEntryQueryHelper
                 qc = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.EQUALS_
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -1053,7 +1053,7 @@ Public Class AccountingEntryQueryHelper
             qc = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals_
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -1063,16 +1063,16 @@ Public Class AccountingEntryQueryHelper
     ''' An unset Date arrives as Date.MinValue and is still added.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1083,7 +1083,7 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1098,21 +1098,21 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BEGINS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS_, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1125,13 +1125,13 @@ Public Class AccountingEntryQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS_)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BEGINS_WITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS_, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1140,15 +1140,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1159,7 +1159,7 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1174,21 +1174,21 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BEGINS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS_, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1200,13 +1200,13 @@ Public Class AccountingEntryQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS_)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BEGINS_WITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS_, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1215,15 +1215,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_House_Pymt_Sale_Dtl_ID_Equals(ByVal value As String)
@@ -1232,7 +1232,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_House_Pymt_Sale_Dtl_ID_GreaterThan(ByVal value As String)
@@ -1240,7 +1240,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_House_Pymt_Sale_Dtl_ID_IN_List(ByVal values As List(Of String))
@@ -1248,15 +1248,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "House_Pymt_Sale_Dtl_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_House_Pymt_Sale_Dtl_ID_IsNull()
-        m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_House_Pymt_Sale_Dtl_ID_IsNotNull()
-        m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_House_Charge_Pymt_ID_Equals(ByVal value As String)
@@ -1265,7 +1265,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("House_Charge_Pymt_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("House_Charge_Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_House_Charge_Pymt_ID_GreaterThan(ByVal value As String)
@@ -1273,7 +1273,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("House_Charge_Pymt_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("House_Charge_Pymt_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_House_Charge_Pymt_ID_IN_List(ByVal values As List(Of String))
@@ -1281,15 +1281,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "House_Charge_Pymt_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_House_Charge_Pymt_ID_IsNull()
-        m_DataQuery.AddCriteria("House_Charge_Pymt_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("House_Charge_Pymt_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_House_Charge_Pymt_ID_IsNotNull()
-        m_DataQuery.AddCriteria("House_Charge_Pymt_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("House_Charge_Pymt_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Reg_Bal_Batch_ID_Equals(ByVal value As String)
@@ -1298,7 +1298,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Batch_ID_GreaterThan(ByVal value As String)
@@ -1306,7 +1306,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Batch_ID_IN_List(ByVal values As List(Of String))
@@ -1314,15 +1314,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Reg_Bal_Batch_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Batch_ID_IsNull()
-        m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Reg_Bal_Batch_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1332,7 +1332,7 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1347,21 +1347,21 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.BEGINS_WITH, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Accounting_Desc_TX_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Accounting_Desc_TX_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EQUALS_, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1374,13 +1374,13 @@ Public Class AccountingEntryQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EQUALS_)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.BEGINS_WITH, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EQUALS_, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1389,15 +1389,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Accounting_Desc_TX"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Accounting_Desc_TX_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Desc_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Accounting_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Accounting_Desc_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Desc_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Accounting_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1407,7 +1407,7 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1422,21 +1422,21 @@ Public Class AccountingEntryQueryHelper
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.BEGINS_WITH, True)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Taxable_YN_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Taxable_YN_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) _
             AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQUALS_, True)
+            m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1448,13 +1448,13 @@ Public Class AccountingEntryQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQUALS_)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.BEGINS_WITH, True)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQUALS_, True)
+                m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1463,15 +1463,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Taxable_YN"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Taxable_YN_IsNull()
-        m_DataQuery.AddCriteria("Taxable_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Taxable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Taxable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Taxable_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Taxable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1484,7 +1484,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Lot_ID_GreaterThan(ByVal value As String)
@@ -1492,7 +1492,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Lot_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Lot_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Lot_ID_IN_List(ByVal values As List(Of String))
@@ -1500,15 +1500,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Lot_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Lot_ID_IsNull()
-        m_DataQuery.AddCriteria("Lot_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Lot_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Lot_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Lot_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Lot_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1521,7 +1521,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (IsNumeric(value)) _
             AndAlso (CDbl(value) <> 0)) Then
 
-            m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", CDec(value), "Decimal", DataqueryOps.EQUALS_)
+            m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Cost_Adjust_ID_GreaterThan(ByVal value As String)
@@ -1529,7 +1529,7 @@ Public Class AccountingEntryQueryHelper
             AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
             AndAlso (IsNumeric(value))) Then
 
-            m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Cost_Adjust_ID_IN_List(ByVal values As List(Of String))
@@ -1537,15 +1537,15 @@ Public Class AccountingEntryQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Inventory_Cost_Adjust_ID"
-            qc.op = DataqueryOps.IN_
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Inventory_Cost_Adjust_ID_IsNull()
-        m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Inventory_Cost_Adjust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Inventory_Cost_Adjust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region 'Where Clauses

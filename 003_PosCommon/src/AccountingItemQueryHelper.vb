@@ -16,16 +16,16 @@ Public Class AccountingItemQueryHelper
 		' Duplicates are removed by their text, and Decimal keeps its scale, so 5 and 5.0 stay as
 		' two entries while 5 given twice becomes one.
 		Dim cleanList As New HashSet(Of String)
-		For Each val In ids
+		For Each val As Decimal? In ids
 			' Nothing entries are skipped; for example 5, Nothing, 5, 7 yields the values "5" and
 			' "7".
 			If val.HasValue Then cleanList.Add(val.Value.ToString)
 		Next
 		Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 		qc.colname = "Accounting_Item_ID"
-		qc.op = DataqueryOps.inList
+		qc.op = DataqueryOps.InQuery
         qc.StaticInValues = cleanList.ToList()
-		qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+		qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
 	End Sub
 
@@ -36,7 +36,7 @@ Public Class AccountingItemQueryHelper
 			' Zero, written as "0" or "0.00", adds no criterion, and neither does non-numeric
 			' text; "12" is added as the Decimal 12.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -48,19 +48,19 @@ Public Class AccountingItemQueryHelper
 			If IsNumeric(value) Then
 				' Unlike the Equals filter, zero is accepted here, and the text is passed on as
 				' given rather than converted to Decimal.
-				m_DataQuery.AddCriteria("Accounting_Item_ID", value, "Decimal", DataqueryOps.gt)
+				m_DataQuery.AddCriteria("Accounting_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
 			End If
 		End If
 	End Sub
 	Public Sub SetWhere_Accounting_Item_ID_IsNull()
 		' The IsNull filters take no input and always add a criterion, with String.Empty in the
 		' value slot.
-		m_DataQuery.AddCriteria("Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Accounting_Item_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.eq)
+			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -69,26 +69,26 @@ Public Class AccountingItemQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' Contains, StartsWith, EndsWith and EqualsNoCase pass a trailing True that the plain
 			' Equals methods leave out.
-			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.ct, True)
+			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Accounting_Item_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.sw, True)
+			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Accounting_Item_TX_EndsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.ew, True)
+			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Accounting_Item_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' This is the same as the Equals filter except for the trailing True argument.
-			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.eq, True)
+			m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -102,64 +102,64 @@ Public Class AccountingItemQueryHelper
 			' The options are tested in this order and the first match wins; an option not listed
 			' adds no criterion and raises no error.
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.ct, True)
+				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.Contains, True)
 				Exit Sub
 			End If
 			' An empty option matches here before any other, so it means a plain Equals without
 			' the trailing True argument. In Visual Basic a Nothing string compares equal to
 			' String.Empty, so a Nothing option lands here too.
 			If QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.sw, True)
+				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.Startswith, True)
 				Exit Sub
 			End If
 			If QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.ew, True)
+				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.EndsWith, True)
 				Exit Sub
 			End If
 			' ENC differs from E only in the trailing True argument, as in the EqualsNoCase
 			' method.
 			If QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps.eq, True)
+				m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Accounting_Item_TX_IsNull()
-		m_DataQuery.AddCriteria("Accounting_Item_TX", String.Empty, "String", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Accounting_Item_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ct, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.sw, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ew, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -171,30 +171,30 @@ Public Class AccountingItemQueryHelper
 	Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ct, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 				Exit Sub
 			End If
 			' As for Accounting_Item_TX, an empty or Nothing option means a plain Equals.
 			If QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.sw, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 				Exit Sub
 			End If
 			If QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ew, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
@@ -202,7 +202,7 @@ Public Class AccountingItemQueryHelper
 			' IsDate and CDate read the text by the current culture settings, so the same string
 			' can mean a different day on a machine set up differently.
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -222,7 +222,7 @@ Public Class AccountingItemQueryHelper
 				qc.colname = "Creat_DT"
 				qc.value = CDate(StartValue)
 				qc.Endvalue = CDate(EndValue)
-				qc.op = DataqueryOps.bt
+				qc.op = DataqueryOps.Between
 				qc.TruncDate = TruncDateField
 			Else
 				' When the end is blank or not a date, the range falls back to an equality on the
@@ -231,7 +231,7 @@ Public Class AccountingItemQueryHelper
 					Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 					qc.colname = "Creat_DT"
 					qc.value = CDate(StartValue)
-					qc.op = DataqueryOps.eq
+					qc.op = DataqueryOps._Equals
 					qc.TruncDate = TruncDateField
 					qc.DataType = "DateTime"
 				End If
@@ -247,7 +247,7 @@ Public Class AccountingItemQueryHelper
 				Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Creat_DT"
 				qc.value = CDate(value)
-				qc.op = DataqueryOps.eq
+				qc.op = DataqueryOps._Equals
 				qc.TruncDate = True
 				qc.DataType = "DateTime"
 			End If
@@ -258,41 +258,41 @@ Public Class AccountingItemQueryHelper
 	''' always added.
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.gt)
+		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 
 	Public Sub SetWhere_Creat_DT_IsNull()
-		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ct, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.sw, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ew, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -304,36 +304,36 @@ Public Class AccountingItemQueryHelper
 	Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ct, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 				Exit Sub
 			End If
 			' As for Accounting_Item_TX, an empty or Nothing option means a plain Equals.
 			If QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.sw, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
 				Exit Sub
 			End If
 			If QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ew, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_IsNull()
-		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -352,14 +352,14 @@ Public Class AccountingItemQueryHelper
 				qc.colname = "Mod_DT"
 				qc.value = CDate(StartValue)
 				qc.Endvalue = CDate(EndValue)
-				qc.op = DataqueryOps.bt
+				qc.op = DataqueryOps.Between
 				qc.TruncDate = TruncDateField
 			Else
 				If IsDate(StartValue) Then
 					Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 					qc.colname = "Mod_DT"
 					qc.value = CDate(StartValue)
-					qc.op = DataqueryOps.eq
+					qc.op = DataqueryOps._Equals
 					qc.TruncDate = TruncDateField
 					qc.DataType = "DateTime"
 				End If
@@ -375,7 +375,7 @@ Public Class AccountingItemQueryHelper
 				Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Mod_DT"
 				qc.value = CDate(value)
-				qc.op = DataqueryOps.eq
+				qc.op = DataqueryOps._Equals
 				qc.TruncDate = True
 				qc.DataType = "DateTime"
 			End If
@@ -386,41 +386,41 @@ Public Class AccountingItemQueryHelper
 	''' always added.
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.gt)
+		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 
 	Public Sub SetWhere_Mod_DT_IsNull()
-		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ct, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.sw, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ew, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -432,60 +432,60 @@ Public Class AccountingItemQueryHelper
 	Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ct, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 				Exit Sub
 			End If
 			' As for Accounting_Item_TX, an empty or Nothing option means a plain Equals.
 			If QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.sw, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
 				Exit Sub
 			End If
 			If QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ew, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_IsNull()
-		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ct, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.sw, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ew, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -497,30 +497,30 @@ Public Class AccountingItemQueryHelper
 	Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ct, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 				Exit Sub
 			End If
 			' As for Accounting_Item_TX, an empty or Nothing option means a plain Equals.
 			If QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.sw, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
 				Exit Sub
 			End If
 			If QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ew, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_IsNull()
-		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.isNullOrNoValue)
+		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 End Class

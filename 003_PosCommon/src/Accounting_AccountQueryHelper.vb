@@ -19,7 +19,7 @@ Public Class Accounting_AccountQueryHelper
         ' ignored the same way. The value is sent as Decimal, so "12" becomes 12D. IsNumeric and
         ' CDbl read the text using the current culture's number format.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -27,7 +27,7 @@ Public Class Accounting_AccountQueryHelper
         ' Blank or non-numeric text adds nothing. Unlike the equality filter, zero is accepted
         ' here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Accounting_Account_ID", value, "Decimal", DataqueryOps.opGT_)
+            m_DataQuery.AddCriteria("Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -35,7 +35,7 @@ Public Class Accounting_AccountQueryHelper
     ''' Has no input and no guard, so every call adds an IS criterion for this column.
     ''' </summary>
     Public Sub SetWhere_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -46,7 +46,7 @@ Public Class Accounting_AccountQueryHelper
         ' Text made only of spaces counts as empty and adds nothing. A value that is not blank is
         ' passed on untrimmed, so "  abc " keeps its spaces in the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -55,19 +55,19 @@ Public Class Accounting_AccountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Account_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opLKE_C, True)
+            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Account_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opLKE_SW, True)
+            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Account_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opLKE_EW, True)
+            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -77,7 +77,7 @@ Public Class Accounting_AccountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opEQ_, True)
+            m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -89,26 +89,26 @@ Public Class Accounting_AccountQueryHelper
     Public Sub SetWhere_Accounting_Account_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opLKE_C, True)
+                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             ' A Nothing option compares equal to String.Empty in Visual Basic, so a missing option
             ' and an empty one both give a case-sensitive exact match. Each branch returns, so one
             ' call adds at most one criterion.
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opEQ_)
+                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opLKE_SW, True)
+                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opLKE_EW, True)
+                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps.opEQ_, True)
+                m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -119,7 +119,7 @@ Public Class Accounting_AccountQueryHelper
     ''' column before.
     ''' </summary>
     Public Sub SetWhere_Accounting_Account_TX_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Account_TX", String.Empty, "String", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Accounting_Account_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -128,31 +128,31 @@ Public Class Accounting_AccountQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLKE_C, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLKE_SW, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLKE_EW, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ_, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -163,30 +163,30 @@ Public Class Accounting_AccountQueryHelper
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLKE_C, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ_)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLKE_SW, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLKE_EW, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ_, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -201,7 +201,7 @@ Public Class Accounting_AccountQueryHelper
         ' string can give a different day on machines with different settings. Text that is not a
         ' date adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -230,7 +230,7 @@ Public Class Accounting_AccountQueryHelper
                     .Endvalue = CDate(EndValue)
                     ' The order of the bounds is not checked, so a start later than the end is
                     ' passed on as given.
-                    .op = DataqueryOps.opBTNc
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             Else
@@ -238,7 +238,7 @@ Public Class Accounting_AccountQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.opEQ_
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -255,7 +255,7 @@ Public Class Accounting_AccountQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.opEQ_
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -267,11 +267,11 @@ Public Class Accounting_AccountQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.opGT_)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -280,31 +280,31 @@ Public Class Accounting_AccountQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLKE_C, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLKE_SW, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLKE_EW, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ_, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -315,30 +315,30 @@ Public Class Accounting_AccountQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLKE_C, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ_)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLKE_SW, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLKE_EW, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ_, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -347,7 +347,7 @@ Public Class Accounting_AccountQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -369,7 +369,7 @@ Public Class Accounting_AccountQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.opBTNc
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             Else
@@ -377,7 +377,7 @@ Public Class Accounting_AccountQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.opEQ_
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -394,7 +394,7 @@ Public Class Accounting_AccountQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.opEQ_
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -402,11 +402,11 @@ Public Class Accounting_AccountQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.opGT_)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -415,31 +415,31 @@ Public Class Accounting_AccountQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLKE_C, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLKE_SW, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLKE_EW, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ_, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -450,30 +450,30 @@ Public Class Accounting_AccountQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLKE_C, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ_)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLKE_SW, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLKE_EW, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ_, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -486,31 +486,31 @@ Public Class Accounting_AccountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLKE_C, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLKE_SW, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLKE_EW, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ_, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -521,30 +521,30 @@ Public Class Accounting_AccountQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLKE_C, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ_)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLKE_SW, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLKE_EW, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ_, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -553,31 +553,31 @@ Public Class Accounting_AccountQueryHelper
 
     Public Sub SetWhere_Ref_Accounting_Account_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opEQ_)
+            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Accounting_Account_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opLKE_C, True)
+            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Accounting_Account_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opLKE_SW, True)
+            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Accounting_Account_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opLKE_EW, True)
+            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Accounting_Account_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opEQ_, True)
+            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -588,30 +588,30 @@ Public Class Accounting_AccountQueryHelper
     Public Sub SetWhere_Ref_Accounting_Account_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opLKE_C, True)
+                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opEQ_)
+                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opLKE_SW, True)
+                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opLKE_EW, True)
+                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps.opEQ_, True)
+                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Accounting_Account_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", String.Empty, "String", DataqueryOps.opIS_)
+        m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region

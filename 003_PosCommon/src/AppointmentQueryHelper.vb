@@ -19,7 +19,7 @@ Public Class AppointmentQueryHelper
             ' does not pass it anywhere else.
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Invoice_Dtl_ID"
-            c.op = DataqueryOps.[In]
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = ids
         End If
     End Sub
@@ -35,7 +35,7 @@ Public Class AppointmentQueryHelper
         End If
         ' CDec can still throw for a string that passed IsNumeric, for example one beyond the
         ' range of Decimal.
-        m_DataQuery.AddCriteria("Appointment_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Appointment_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -65,7 +65,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Type_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Type_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -92,7 +92,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -129,7 +129,7 @@ Public Class AppointmentQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Start_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             ''V-15407
             c.DataType = "DateTime"
@@ -146,7 +146,7 @@ Public Class AppointmentQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         c.colname = "Start_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         ''V-15407
         c.DataType = "DateTime"
@@ -178,7 +178,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -211,7 +211,7 @@ Public Class AppointmentQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "End_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             ''V-15407
             c.DataType = "DateTime"
@@ -228,7 +228,7 @@ Public Class AppointmentQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         c.colname = "End_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         ''V-15407
         c.DataType = "DateTime"
@@ -260,7 +260,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("All_Day_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("All_Day_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -285,7 +285,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -317,7 +317,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -334,13 +334,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Subject_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -355,7 +355,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Location_TX_Contains(ByVal value As String)
@@ -383,7 +383,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -397,13 +397,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -418,7 +418,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Description_TX_Contains(ByVal value As String)
@@ -446,7 +446,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -460,13 +460,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -481,7 +481,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Status_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Status_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -505,7 +505,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Label_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Label_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -529,7 +529,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Resource_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Resource_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -553,7 +553,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Resource_IDs_TX_Contains(ByVal value As String)
@@ -581,7 +581,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -595,13 +595,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Resource_IDs_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -613,7 +613,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Reminder_Info_TX_Contains(ByVal value As String)
@@ -641,7 +641,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -655,13 +655,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Reminder_Info_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -673,7 +673,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Recurrence_Info_TX_Contains(ByVal value As String)
@@ -701,7 +701,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -715,13 +715,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Recurrence_Info_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -733,7 +733,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Time_Zone_Id_TX_Contains(ByVal value As String)
@@ -761,7 +761,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -775,13 +775,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Time_Zone_Id_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -793,7 +793,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_CustomField1_TX_Contains(ByVal value As String)
@@ -821,7 +821,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -835,13 +835,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -856,7 +856,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -887,7 +887,7 @@ Public Class AppointmentQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Mod_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             ''V-15407
             c.DataType = "DateTime"
@@ -904,7 +904,7 @@ Public Class AppointmentQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         c.colname = "Mod_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         ''V-15407
         c.DataType = "DateTime"
@@ -932,7 +932,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -960,7 +960,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -974,13 +974,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -992,7 +992,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -1020,7 +1020,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1034,13 +1034,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1055,7 +1055,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1086,7 +1086,7 @@ Public Class AppointmentQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Creat_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             ''V-15407
             c.DataType = "DateTime"
@@ -1103,7 +1103,7 @@ Public Class AppointmentQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         c.colname = "Creat_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         ''V-15407
         c.DataType = "DateTime"
@@ -1135,7 +1135,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -1163,7 +1163,7 @@ Public Class AppointmentQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1177,13 +1177,13 @@ Public Class AppointmentQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1198,7 +1198,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1223,7 +1223,7 @@ Public Class AppointmentQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) OrElse (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>

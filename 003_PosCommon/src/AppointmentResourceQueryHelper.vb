@@ -17,7 +17,7 @@ Public Class AppointmentResourceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Appointment_Resources_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Appointment_Resources_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Appointment_Resources_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -41,7 +41,7 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_Resource_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Resource_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Resource_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -59,7 +59,7 @@ Public Class AppointmentResourceQueryHelper
         ' The blank check trims, but the untrimmed value is what gets matched, so leading or
         ' trailing spaces stay part of the search text.
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -73,13 +73,13 @@ Public Class AppointmentResourceQueryHelper
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
             ' The prefix test is sent with the trailing True flag, which the Contains and EndsWith
             ' setters also pass.
-            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.DotStartsWithDot, True)
+            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Resource_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.DotEndsWithDot, True)
+            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class AppointmentResourceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Resource_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -104,13 +104,13 @@ Public Class AppointmentResourceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.DotStartsWithDot, True)
+                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.DotEndsWithDot, True)
+                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Resource_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class AppointmentResourceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -141,7 +141,7 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_CustomField1_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -153,19 +153,19 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_CustomField1_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.DotStartsWithDot, True)
+            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_CustomField1_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.DotEndsWithDot, True)
+            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_CustomField1_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -178,13 +178,13 @@ Public Class AppointmentResourceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.DotStartsWithDot, True)
+                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.DotEndsWithDot, True)
+                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("CustomField1_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -200,7 +200,7 @@ Public Class AppointmentResourceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -232,7 +232,7 @@ Public Class AppointmentResourceQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -249,7 +249,7 @@ Public Class AppointmentResourceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -274,7 +274,7 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -286,19 +286,19 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.DotStartsWithDot, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.DotEndsWithDot, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -311,13 +311,13 @@ Public Class AppointmentResourceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.DotStartsWithDot, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.DotEndsWithDot, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -328,7 +328,7 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -340,19 +340,19 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.DotStartsWithDot, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.DotEndsWithDot, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -364,13 +364,13 @@ Public Class AppointmentResourceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.DotStartsWithDot, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.DotEndsWithDot, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -384,7 +384,7 @@ Public Class AppointmentResourceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -410,7 +410,7 @@ Public Class AppointmentResourceQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -426,7 +426,7 @@ Public Class AppointmentResourceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -451,7 +451,7 @@ Public Class AppointmentResourceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -463,19 +463,19 @@ Public Class AppointmentResourceQueryHelper
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.DotStartsWithDot, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.DotEndsWithDot, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -488,13 +488,13 @@ Public Class AppointmentResourceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.DotStartsWithDot, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.DotEndsWithDot, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -20,7 +20,7 @@ Public Class CashierTimeQueryHelper
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse value = 0 Then Exit Sub
         ' The text is converted to Decimal before it is passed on, so "007" and "7" give the same
         ' condition.
-        Me.m_DataQuery.AddCriteria("Cashier_Time_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Cashier_Time_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -42,7 +42,7 @@ Public Class CashierTimeQueryHelper
             ' follows.
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Cashier_Time_ID"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -70,7 +70,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse value = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -89,7 +89,7 @@ Public Class CashierTimeQueryHelper
         If values.Count > 0 Then
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Store_ID"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -112,7 +112,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Emp_ID_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse value = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Emp_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Emp_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -131,7 +131,7 @@ Public Class CashierTimeQueryHelper
         If values.Count > 0 Then
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Emp_ID"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -155,7 +155,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Login_DT_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Login_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Login_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -187,7 +187,7 @@ Public Class CashierTimeQueryHelper
             Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             dq.colname = "Login_DT"
             dq.value = CType(StartValue, Date)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = TruncDateField
             dq.DataType = "DateTime"
             Exit Sub
@@ -204,7 +204,7 @@ Public Class CashierTimeQueryHelper
         Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         dq.colname = "Login_DT"
         dq.value = CType(value, Date)
-        dq.op = DataqueryOps.Equals
+        dq.op = DataqueryOps._Equals
         dq.TruncDate = True
         dq.DataType = "DateTime"
     End Sub
@@ -241,7 +241,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_LogOut_DT_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("LogOut_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("LogOut_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -270,7 +270,7 @@ Public Class CashierTimeQueryHelper
             Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             dq.colname = "LogOut_DT"
             dq.value = CType(StartValue, Date)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = TruncDateField
             dq.DataType = "DateTime"
             Exit Sub
@@ -286,7 +286,7 @@ Public Class CashierTimeQueryHelper
         Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         dq.colname = "LogOut_DT"
         dq.value = CType(value, Date)
-        dq.op = DataqueryOps.Equals
+        dq.op = DataqueryOps._Equals
         dq.TruncDate = True
         dq.DataType = "DateTime"
     End Sub
@@ -320,7 +320,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Reg_No_NR_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse value = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Reg_No_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Reg_No_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -339,7 +339,7 @@ Public Class CashierTimeQueryHelper
         If values.Count > 0 Then
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Reg_No_NR"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -362,7 +362,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -388,7 +388,7 @@ Public Class CashierTimeQueryHelper
             Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             dq.colname = "Creat_DT"
             dq.value = CType(StartValue, Date)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = TruncDateField
             dq.DataType = "DateTime"
             Exit Sub
@@ -404,7 +404,7 @@ Public Class CashierTimeQueryHelper
         Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         dq.colname = "Creat_DT"
         dq.value = CType(value, Date)
-        dq.op = DataqueryOps.Equals
+        dq.op = DataqueryOps._Equals
         dq.TruncDate = True
         dq.DataType = "DateTime"
     End Sub
@@ -439,7 +439,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -464,7 +464,7 @@ Public Class CashierTimeQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Differs from SetWhere_Creat_BY_Equals only in the trailing True passed to AddCriteria.
-        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -482,7 +482,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             Exit Sub
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             Exit Sub
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -491,7 +491,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Exit Sub
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -503,7 +503,7 @@ Public Class CashierTimeQueryHelper
         If values.Count > 0 Then
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Creat_BY"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -529,7 +529,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -555,7 +555,7 @@ Public Class CashierTimeQueryHelper
             Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             dq.colname = "Mod_DT"
             dq.value = CType(StartValue, Date)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = TruncDateField
             dq.DataType = "DateTime"
             Exit Sub
@@ -571,7 +571,7 @@ Public Class CashierTimeQueryHelper
         Dim dq As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         dq.colname = "Mod_DT"
         dq.value = CType(value, Date)
-        dq.op = DataqueryOps.Equals
+        dq.op = DataqueryOps._Equals
         dq.TruncDate = True
         dq.DataType = "DateTime"
     End Sub
@@ -605,7 +605,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -632,7 +632,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -646,7 +646,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             Exit Sub
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             Exit Sub
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -655,7 +655,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Exit Sub
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -667,7 +667,7 @@ Public Class CashierTimeQueryHelper
         If values.Count > 0 Then
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Mod_BY"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -690,7 +690,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -717,7 +717,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -731,7 +731,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Exit Sub
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             Exit Sub
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -740,7 +740,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Exit Sub
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -752,7 +752,7 @@ Public Class CashierTimeQueryHelper
         If values.Count > 0 Then
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Activ_YN"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -776,7 +776,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Store_Number_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Store_Number_TX_Contains(ByVal value As String)
@@ -804,7 +804,7 @@ Public Class CashierTimeQueryHelper
     Public Sub SetWhere_Store_Number_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -818,7 +818,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             Exit Sub
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
             Exit Sub
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -827,7 +827,7 @@ Public Class CashierTimeQueryHelper
             Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Exit Sub
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -839,7 +839,7 @@ Public Class CashierTimeQueryHelper
         If values.Count > 0 Then
             Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dq.colname = "Store_Number_TX"
-            dq.op = DataqueryOps.In
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub

@@ -27,7 +27,7 @@ Inherits BaseQueryHelper
         ' Only this Equals path converts the text to Decimal. A numeric string longer than
         ' Decimal can hold passes IsNumeric, because it still parses as a Double, but makes
         ' CType throw OverflowException. Thirty nines in a row is one such string.
-        m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
@@ -36,7 +36,7 @@ Inherits BaseQueryHelper
        ' Unlike Equals, the raw string is handed over under the "Decimal" tag and zero is not
        ' skipped. "0" asks for Category_ID greater than zero, and a negative number is accepted
        ' as well.
-       m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Category_ID_IN_List(ByVal values As List(Of String))
@@ -45,7 +45,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Category_ID")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         ' The caller's list object itself is handed to the criterion, so the caller should not
         ' change it after this call.
         oCriteria.StaticInValues = values
@@ -66,7 +66,7 @@ Inherits BaseQueryHelper
     ' Trim is used only for the blankness test. A non-blank value is passed untrimmed, so "
     ' Bread" is searched with its leading space.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -89,7 +89,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
           ' Same column, operator and value as _Equals. Only the trailing True differs.
-          m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -100,13 +100,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -118,7 +118,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Name_TX")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -139,7 +139,7 @@ Inherits BaseQueryHelper
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
         ' A numeric string beyond Decimal's range passes IsNumeric and then throws here.
-        m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
@@ -147,7 +147,7 @@ Inherits BaseQueryHelper
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
        ' The raw string is passed on and zero is not skipped, so "0" means Dept_ID greater than
        ' zero.
-       m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Dept_ID_IN_List(ByVal values As List(Of String))
@@ -155,7 +155,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Dept_ID")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -172,7 +172,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
     ' Blank input is ignored. Non-blank input is passed untrimmed.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Dept_Name_TX_Contains(ByVal value As String)
@@ -192,7 +192,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Dept_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -202,13 +202,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -217,7 +217,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Dept_Name_TX")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -234,7 +234,7 @@ Inherits BaseQueryHelper
     ' Blank input is ignored. The code is matched exactly as typed, including any spaces around
     ' it.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -254,7 +254,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Ref_Item_CD(ByVal value As String, ByVal QueryOption As String)
@@ -263,13 +263,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -278,7 +278,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Ref_Item_CD")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -296,14 +296,14 @@ Inherits BaseQueryHelper
     ' method.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
        ' Raw string with no zero skip. "0" asks for values above zero.
-       m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Ref_Custom_ID_IN_List(ByVal values As List(Of String))
@@ -311,7 +311,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Ref_Custom_ID")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -328,7 +328,7 @@ Inherits BaseQueryHelper
     ' Y/N column matched exactly as given. The case-sensitive form is used here, so "y" and "Y"
     ' are passed as different values.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Fract_YN_Contains(ByVal value As String)
@@ -350,7 +350,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Fract_YN(ByVal value As String, ByVal QueryOption As String)
@@ -359,13 +359,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -374,7 +374,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Fract_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -390,7 +390,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -410,7 +410,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Tax_YN(ByVal value As String, ByVal QueryOption As String)
@@ -419,13 +419,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -434,7 +434,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Tax_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -450,7 +450,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Prompt_For_Price_YN_Contains(ByVal value As String)
@@ -470,7 +470,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Prompt_For_Price_YN(ByVal value As String, ByVal QueryOption As String)
@@ -479,13 +479,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -494,7 +494,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Prompt_For_Price_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -510,7 +510,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
@@ -530,7 +530,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_POS_Discountable_YN(ByVal value As String, ByVal QueryOption As String)
@@ -539,13 +539,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -554,7 +554,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("POS_Discountable_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -570,7 +570,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Variable_Weight_YN_Contains(ByVal value As String)
@@ -590,7 +590,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Variable_Weight_YN(ByVal value As String, ByVal QueryOption As String)
@@ -599,13 +599,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -614,7 +614,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Variable_Weight_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -630,7 +630,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
@@ -650,7 +650,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Food_Stamps_YN(ByVal value As String, ByVal QueryOption As String)
@@ -659,13 +659,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -674,7 +674,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Food_Stamps_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -690,7 +690,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Rain_Check_YN_Contains(ByVal value As String)
@@ -710,7 +710,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Rain_Check_YN(ByVal value As String, ByVal QueryOption As String)
@@ -719,13 +719,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -734,7 +734,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Rain_Check_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -750,7 +750,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_SubCategoryOverride_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_SubCategoryOverride_YN_Contains(ByVal value As String)
@@ -770,7 +770,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_SubCategoryOverride_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_SubCategoryOverride_YN(ByVal value As String, ByVal QueryOption As String)
@@ -779,13 +779,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -794,7 +794,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("SubCategoryOverride_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -813,7 +813,7 @@ Inherits BaseQueryHelper
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsDate(value)) Then
       ' This path sets no TruncDate, unlike _DateTrunc and the Range overloads. A string with no
       ' time part parses to midnight.
-      m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -840,7 +840,7 @@ Inherits BaseQueryHelper
               Dim oCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
               oCriteria.colname = "Creat_DT"
               oCriteria.value = CType(StartValue, Date)
-              oCriteria.op = DataqueryOps.EqualTo
+              oCriteria.op = DataqueryOps._Equals
               oCriteria.TruncDate = TruncDateField
               ' The equality branch tags the value as DateTime explicitly.
               oCriteria.DataType = "DateTime"
@@ -856,7 +856,7 @@ Inherits BaseQueryHelper
           Dim oCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
           oCriteria.colname = "Creat_DT"
           oCriteria.value = CType(value, Date)
-          oCriteria.op = DataqueryOps.EqualTo
+          oCriteria.op = DataqueryOps._Equals
           oCriteria.TruncDate = True
           oCriteria.DataType = "DateTime"
       End If
@@ -866,13 +866,13 @@ Inherits BaseQueryHelper
   ''' Date.MinValue, which still adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.IsGreaterThan)
+      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
   End Sub
   ''' <summary>
   ''' Same as GreaterThan: no validation, and Nothing becomes Date.MinValue.
   ''' </summary>
   Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.IsLessThan)
+      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
   End Sub
   Public Sub SetWhere_Creat_DT_IsNull()
       ' Adds its criterion on every call. No date input is involved.
@@ -887,7 +887,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
     ' Blank input is ignored. The user name is passed untrimmed and compared exactly.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -907,7 +907,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -916,13 +916,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -931,7 +931,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Creat_BY")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -947,7 +947,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
     ' Current-culture parsing with no truncation. A date-only string becomes midnight.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsDate(value)) Then
-      m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -969,7 +969,7 @@ Inherits BaseQueryHelper
               Dim oCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
               oCriteria.colname = "Mod_DT"
               oCriteria.value = CType(StartValue, Date)
-              oCriteria.op = DataqueryOps.EqualTo
+              oCriteria.op = DataqueryOps._Equals
               oCriteria.TruncDate = TruncDateField
               oCriteria.DataType = "DateTime"
           End If
@@ -983,7 +983,7 @@ Inherits BaseQueryHelper
           Dim oCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
           oCriteria.colname = "Mod_DT"
           oCriteria.value = CType(value, Date)
-          oCriteria.op = DataqueryOps.EqualTo
+          oCriteria.op = DataqueryOps._Equals
           oCriteria.TruncDate = True
           oCriteria.DataType = "DateTime"
       End If
@@ -992,13 +992,13 @@ Inherits BaseQueryHelper
   ''' A Nothing Date arrives as Date.MinValue and still adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.IsGreaterThan)
+      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
   End Sub
   ''' <summary>
   ''' A Nothing Date arrives as Date.MinValue and still adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.IsLessThan)
+      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
   End Sub
   Public Sub SetWhere_Mod_DT_IsNull()
       m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -1012,7 +1012,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
     ' Blank input is ignored. Non-blank input is passed untrimmed.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -1032,7 +1032,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
@@ -1041,13 +1041,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -1056,7 +1056,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Mod_BY")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -1072,7 +1072,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. To match either case, use _EqualsNoCase or option "ENC".
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -1092,7 +1092,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
@@ -1101,13 +1101,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -1116,7 +1116,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Activ_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -1133,14 +1133,14 @@ Inherits BaseQueryHelper
     ' Zero means "no filter" here too, and oversized numeric strings throw at CType.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Account_Set_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Account_Set_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Account_Set_ID_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Account_Set_ID", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Account_Set_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Account_Set_ID_IN_List(ByVal values As List(Of String))
@@ -1148,7 +1148,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Account_Set_ID")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1164,7 +1164,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Product_Group_TX_Equals(ByVal value As String)
     ' Blank input is ignored. Non-blank input is passed untrimmed.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Product_Group_TX_Contains(ByVal value As String)
@@ -1184,7 +1184,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Product_Group_TX_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Product_Group_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1193,13 +1193,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -1208,7 +1208,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Product_Group_TX")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -1226,14 +1226,14 @@ Inherits BaseQueryHelper
     ' oversized numeric string throws.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Default_Tax_ID1", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Default_Tax_ID1", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID1_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip. "0" asks for any Default_Tax_ID1 above zero.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Default_Tax_ID1", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Default_Tax_ID1", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID1_IN_List(ByVal values As List(Of String))
@@ -1241,7 +1241,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Default_Tax_ID1")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1258,14 +1258,14 @@ Inherits BaseQueryHelper
     ' Zero is skipped. Same rules as Default_Tax_ID1.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Default_Tax_ID2", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Default_Tax_ID2", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID2_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Default_Tax_ID2", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Default_Tax_ID2", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID2_IN_List(ByVal values As List(Of String))
@@ -1273,7 +1273,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Default_Tax_ID2")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1290,14 +1290,14 @@ Inherits BaseQueryHelper
     ' Zero is skipped. Same rules as Default_Tax_ID1.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Default_Tax_ID3", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Default_Tax_ID3", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID3_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Default_Tax_ID3", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Default_Tax_ID3", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID3_IN_List(ByVal values As List(Of String))
@@ -1305,7 +1305,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Default_Tax_ID3")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1322,14 +1322,14 @@ Inherits BaseQueryHelper
     ' Zero is skipped. Same rules as Default_Tax_ID1.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Default_Tax_ID4", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Default_Tax_ID4", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID4_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Default_Tax_ID4", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Default_Tax_ID4", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID4_IN_List(ByVal values As List(Of String))
@@ -1337,7 +1337,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Default_Tax_ID4")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1354,14 +1354,14 @@ Inherits BaseQueryHelper
     ' Zero is skipped. Same rules as Default_Tax_ID1.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Default_Tax_ID5", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Default_Tax_ID5", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID5_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Default_Tax_ID5", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Default_Tax_ID5", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID5_IN_List(ByVal values As List(Of String))
@@ -1369,7 +1369,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Default_Tax_ID5")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1386,14 +1386,14 @@ Inherits BaseQueryHelper
     ' Zero is skipped. Same rules as Default_Tax_ID1.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Default_Tax_ID6", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Default_Tax_ID6", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID6_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Default_Tax_ID6", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Default_Tax_ID6", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Default_Tax_ID6_IN_List(ByVal values As List(Of String))
@@ -1401,7 +1401,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Default_Tax_ID6")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1417,7 +1417,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_Exclude_From_Report_YN_Equals(ByVal value As String)
     ' Exact, case-sensitive form. Blank input adds nothing.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Exclude_From_Report_YN_Contains(ByVal value As String)
@@ -1437,7 +1437,7 @@ Inherits BaseQueryHelper
   End Sub
   Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(ByVal value As String)
       If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim())) Then
-          m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo, True)
+          m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
       End If
   End Sub
   Public Sub SetWhere_Exclude_From_Report_YN(ByVal value As String, ByVal QueryOption As String)
@@ -1446,13 +1446,13 @@ Inherits BaseQueryHelper
           If QueryOption = "C" Then
               m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo)
+              m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
               m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.StartsWith, True)
           ElseIf QueryOption = "EW" Then
               m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-              m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo, True)
+              m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
           End If
       End If
   End Sub
@@ -1461,7 +1461,7 @@ Inherits BaseQueryHelper
       If (values.Count > 0) Then
           Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
           oCriteria.colname = ("Exclude_From_Report_YN")
-          oCriteria.op = DataqueryOps.InList
+          oCriteria.op = DataqueryOps.InQuery
           oCriteria.StaticInValues = values
       End If
   End Sub
@@ -1479,14 +1479,14 @@ Inherits BaseQueryHelper
     ' IsNull does not cover a stored zero either.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_StoreLiveCloud_Category_ID_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_StoreLiveCloud_Category_ID_IN_List(ByVal values As List(Of String))
@@ -1494,7 +1494,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("StoreLiveCloud_Category_ID")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1510,7 +1510,7 @@ Inherits BaseQueryHelper
   Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(ByVal value As String)
     ' Current-culture parsing with no truncation, so the time of day takes part in the match.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsDate(value)) Then
-      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -1531,7 +1531,7 @@ Inherits BaseQueryHelper
               Dim oCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
               oCriteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
               oCriteria.value = CType(StartValue, Date)
-              oCriteria.op = DataqueryOps.EqualTo
+              oCriteria.op = DataqueryOps._Equals
               oCriteria.TruncDate = TruncDateField
               oCriteria.DataType = "DateTime"
           End If
@@ -1545,7 +1545,7 @@ Inherits BaseQueryHelper
           Dim oCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
           oCriteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
           oCriteria.value = CType(value, Date)
-          oCriteria.op = DataqueryOps.EqualTo
+          oCriteria.op = DataqueryOps._Equals
           oCriteria.TruncDate = True
           oCriteria.DataType = "DateTime"
       End If
@@ -1554,13 +1554,13 @@ Inherits BaseQueryHelper
   ''' A Nothing Date arrives as Date.MinValue and still adds a criterion.
   ''' </summary>
   Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.IsGreaterThan)
+      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.GreaterThan)
   End Sub
   ''' <summary>
   ''' A Nothing Date arrives as Date.MinValue and still adds a criterion.
   ''' </summary>
   Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.IsLessThan)
+      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.LessThan)
   End Sub
   Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_IsNull()
       m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -1575,14 +1575,14 @@ Inherits BaseQueryHelper
     ' Zero is skipped, and an oversized numeric string throws at CType.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Tax_Code_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Tax_Code_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
   Public Sub SetWhere_Tax_Code_ID_GreaterThan(ByVal value As String)
     ' Raw string with no zero skip.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Tax_Code_ID", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Tax_Code_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Tax_Code_ID_IN_List(ByVal values As List(Of String))
@@ -1590,7 +1590,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Tax_Code_ID")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub
@@ -1608,7 +1608,7 @@ Inherits BaseQueryHelper
     ' Equals. Any other numeric margin, such as "12.5", becomes an exact Decimal filter.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
         If value <> 0 Then
-        m_DataQuery.AddCriteria("Default_Target_Margin_NR", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Default_Target_Margin_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End If
   End Sub
@@ -1616,7 +1616,7 @@ Inherits BaseQueryHelper
     ' Raw string with no zero skip. "0" asks for margins above zero, and "-5" is accepted as
     ' well.
     If (Not value Is Nothing Andalso Not String.IsNullOrEmpty(value.Trim()) Andalso IsNumeric(value)) Then
-       m_DataQuery.AddCriteria("Default_Target_Margin_NR", value, "Decimal", DataqueryOps.IsGreaterThan)
+       m_DataQuery.AddCriteria("Default_Target_Margin_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Default_Target_Margin_NR_IN_List(ByVal values As List(Of String))
@@ -1624,7 +1624,7 @@ Inherits BaseQueryHelper
     If (values.Count > 0) Then
       Dim oCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         oCriteria.colname = ("Default_Target_Margin_NR")
-        oCriteria.op = DataqueryOps.InList
+        oCriteria.op = DataqueryOps.InQuery
         oCriteria.StaticInValues = values
     End If
   End Sub

@@ -13,7 +13,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -45,7 +45,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -65,7 +65,7 @@ Partial Public Class CostChange2QueryHelper
             ' also lands here. The default is therefore the plain Equals without the trailing
             ' True. This test must stay ahead of the ENC test for that default to hold.
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -82,7 +82,7 @@ Partial Public Class CostChange2QueryHelper
             ' Only "ENC" gets here, because an empty option has already returned from the E branch
             ' above.
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -96,7 +96,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim instance As DataQueryCriteria = DataQuery.NewQueryCriteria()
             instance.colname = "Ref_Item_CD"
-            instance.op = DataqueryOps.IN_LIST
+            instance.op = DataqueryOps.InQuery
             instance.StaticInValues = values
         End If
     End Sub
@@ -121,7 +121,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -148,7 +148,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -179,7 +179,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -192,7 +192,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim instance As DataQueryCriteria = DataQuery.NewQueryCriteria()
             instance.colname = "Image_Url_TX"
-            instance.op = DataqueryOps.IN_LIST
+            instance.op = DataqueryOps.InQuery
             instance.StaticInValues = values
         End If
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -241,7 +241,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -257,7 +257,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -272,7 +272,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -285,7 +285,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim instance As DataQueryCriteria = DataQuery.NewQueryCriteria()
             instance.colname = "Tax_YN"
-            instance.op = DataqueryOps.IN_LIST
+            instance.op = DataqueryOps.InQuery
             instance.StaticInValues = values
         End If
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -334,7 +334,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -350,7 +350,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -365,7 +365,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -378,7 +378,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim instance As DataQueryCriteria = DataQuery.NewQueryCriteria()
             instance.colname = "Fract_YN"
-            instance.op = DataqueryOps.IN_LIST
+            instance.op = DataqueryOps.InQuery
             instance.StaticInValues = values
         End If
     End Sub
@@ -396,7 +396,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -439,7 +439,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -454,7 +454,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -467,7 +467,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim instance As DataQueryCriteria = DataQuery.NewQueryCriteria()
             instance.colname = "Prompt_For_Price_YN"
-            instance.op = DataqueryOps.IN_LIST
+            instance.op = DataqueryOps.InQuery
             instance.StaticInValues = values
         End If
     End Sub
@@ -485,7 +485,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -512,7 +512,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -528,7 +528,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -543,7 +543,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -556,7 +556,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim instance As DataQueryCriteria = DataQuery.NewQueryCriteria()
             instance.colname = "POS_Discountable_YN"
-            instance.op = DataqueryOps.IN_LIST
+            instance.op = DataqueryOps.InQuery
             instance.StaticInValues = values
         End If
     End Sub
@@ -574,7 +574,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -601,7 +601,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -617,7 +617,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -632,7 +632,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -645,7 +645,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim instance As DataQueryCriteria = DataQuery.NewQueryCriteria()
             instance.colname = "Variable_Weight_YN"
-            instance.op = DataqueryOps.IN_LIST
+            instance.op = DataqueryOps.InQuery
             instance.StaticInValues = values
         End If
     End Sub
@@ -664,7 +664,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -691,7 +691,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -707,7 +707,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
 
@@ -722,7 +722,7 @@ Partial Public Class CostChange2QueryHelper
             End If
 
             If (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If

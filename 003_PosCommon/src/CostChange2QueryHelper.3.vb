@@ -12,7 +12,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			qryCrit.colname = "Food_Stamps_YN"
-			qryCrit.op = DataqueryOps.IN
+			qryCrit.op = DataqueryOps.InQuery
 			qryCrit.StaticInValues = values
 		End If
 
@@ -33,7 +33,7 @@ Partial Public Class CostChange2QueryHelper
            ' input leaves the query unchanged. The untrimmed value is what gets matched, so " Y"
            ' and "Y" are different filters.
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -60,7 +60,7 @@ Partial Public Class CostChange2QueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
                ' This is the same operator as in the Equals method. The trailing True is the only
                ' difference between the two.
-               m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -74,13 +74,13 @@ Partial Public Class CostChange2QueryHelper
                If QueryOption = "C" Then
                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
                ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
                ElseIf QueryOption = "SW" Then
                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
                ElseIf QueryOption = "EW" Then
                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
                ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
                End If
            End If
        End Sub
@@ -90,7 +90,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Rain_Check_YN"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -106,7 +106,7 @@ Partial Public Class CostChange2QueryHelper
        'Query for Creat_BY = '?'
        Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -130,7 +130,7 @@ Partial Public Class CostChange2QueryHelper
 
        Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -142,13 +142,13 @@ Partial Public Class CostChange2QueryHelper
                If QueryOption = "C" Then
                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                ElseIf QueryOption = "SW" Then
                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                ElseIf QueryOption = "EW" Then
                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                End If
            End If
        End Sub
@@ -158,7 +158,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Creat_BY"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -178,7 +178,7 @@ Partial Public Class CostChange2QueryHelper
                ' "03/04" is read day-first or month-first depending on the thread's locale. An
                ' unparseable string adds nothing rather than throwing.
                If IsDate(value) Then
-                   m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                End If
            End If
        End Sub
@@ -197,7 +197,7 @@ Partial Public Class CostChange2QueryHelper
                        .colname = "Creat_DT"
                        .value = CDate(StartValue)
                        .Endvalue = CDate(EndValue)
-                       .op = DataqueryOps.IsBetween
+                       .op = DataqueryOps.Between
                        .TruncDate = TruncDateField
                    End With
                ElseIf IsDate(StartValue) Then
@@ -205,7 +205,7 @@ Partial Public Class CostChange2QueryHelper
                    With m_DataQuery.NewQueryCriteria()
                        .colname = "Creat_DT"
                        .value = CDate(StartValue)
-                       .op = DataqueryOps.Equals
+                       .op = DataqueryOps._Equals
                        .TruncDate = TruncDateField
                        .DataType = "DateTime"
                    End With
@@ -222,7 +222,7 @@ Partial Public Class CostChange2QueryHelper
                    With m_DataQuery.NewQueryCriteria()
                        .colname = "Creat_DT"
                        .value = CDate(value)
-                       .op = DataqueryOps.Equals
+                       .op = DataqueryOps._Equals
                        .TruncDate = True
                        .DataType = "DateTime"
                    End With
@@ -251,7 +251,7 @@ Partial Public Class CostChange2QueryHelper
        'Query for Mod_BY = '?'
        Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -275,7 +275,7 @@ Partial Public Class CostChange2QueryHelper
 
        Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -284,13 +284,13 @@ Partial Public Class CostChange2QueryHelper
                If QueryOption = "C" Then
                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                ElseIf QueryOption = "SW" Then
                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                ElseIf QueryOption = "EW" Then
                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                End If
            End If
        End Sub
@@ -300,7 +300,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Mod_BY"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -319,7 +319,7 @@ Partial Public Class CostChange2QueryHelper
            ' culture-dependent reading of the string.
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
                If IsDate(value) Then
-                   m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                End If
            End If
        End Sub
@@ -339,7 +339,7 @@ Partial Public Class CostChange2QueryHelper
                        .colname = "Mod_DT"
                        .value = CDate(StartValue)
                        .Endvalue = CDate(EndValue)
-                       .op = DataqueryOps.IsBetween
+                       .op = DataqueryOps.Between
                        .TruncDate = TruncDateField
                    End With
                ElseIf IsDate(StartValue) Then
@@ -347,7 +347,7 @@ Partial Public Class CostChange2QueryHelper
                    With m_DataQuery.NewQueryCriteria()
                        .colname = "Mod_DT"
                        .value = CDate(StartValue)
-                       .op = DataqueryOps.Equals
+                       .op = DataqueryOps._Equals
                        .TruncDate = TruncDateField
                        .DataType = "DateTime"
                    End With
@@ -364,7 +364,7 @@ Partial Public Class CostChange2QueryHelper
                    With m_DataQuery.NewQueryCriteria()
                        .colname = "Mod_DT"
                        .value = CDate(value)
-                       .op = DataqueryOps.Equals
+                       .op = DataqueryOps._Equals
                        .TruncDate = True
                        .DataType = "DateTime"
                    End With
@@ -392,7 +392,7 @@ Partial Public Class CostChange2QueryHelper
        'Query for Activ_YN = '?'
        Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -416,7 +416,7 @@ Partial Public Class CostChange2QueryHelper
 
        Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -427,13 +427,13 @@ Partial Public Class CostChange2QueryHelper
                If QueryOption = "C" Then
                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                ElseIf QueryOption = "SW" Then
                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                ElseIf QueryOption = "EW" Then
                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                End If
            End If
        End Sub
@@ -443,7 +443,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Activ_YN"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -466,7 +466,7 @@ Partial Public Class CostChange2QueryHelper
                    ' "1E30" passes IsNumeric and CDbl, but CDec throws OverflowException because
                    ' Decimal tops out near 7.9E28.
                    If CDbl(value) <> 0 Then
-                       m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                       m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -495,7 +495,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Deposit_Item_ID"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -519,7 +519,7 @@ Partial Public Class CostChange2QueryHelper
                    ' A value past Decimal's range passes this CDbl test but throws
                    ' OverflowException in CDec.
                    If CDbl(value) <> 0 Then
-                       m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                       m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -545,7 +545,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Tax1_ID"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -567,7 +567,7 @@ Partial Public Class CostChange2QueryHelper
                    ' A value past Decimal's range passes this CDbl test but throws
                    ' OverflowException in CDec.
                    If CDbl(value) <> 0 Then
-                       m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                       m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -593,7 +593,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Tax2_ID"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -615,7 +615,7 @@ Partial Public Class CostChange2QueryHelper
                    ' A value past Decimal's range passes this CDbl test but throws
                    ' OverflowException in CDec.
                    If CDbl(value) <> 0 Then
-                       m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                       m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -641,7 +641,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Tax3_ID"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 
@@ -663,7 +663,7 @@ Partial Public Class CostChange2QueryHelper
                    ' A value past Decimal's range passes this CDbl test but throws
                    ' OverflowException in CDec.
                    If CDbl(value) <> 0 Then
-                       m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                       m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -689,7 +689,7 @@ Partial Public Class CostChange2QueryHelper
            If values.Count > 0 Then
                Dim qryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
                qryCrit.colname = "Tax4_ID"
-               qryCrit.op = DataqueryOps.IN
+               qryCrit.op = DataqueryOps.InQuery
                qryCrit.StaticInValues = values
            End If
 

@@ -14,13 +14,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -32,7 +32,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Update_Base_Case_Costs_YN"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
@@ -42,11 +42,11 @@ Partial Public Class CostChange2QueryHelper
     ''' where the column has no value, because the value setters ignore blank input.
     ''' </summary>
     Public Sub SetWhere_Update_Base_Case_Costs_YN_IsNull()
-        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Update_Base_Case_Costs_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Each fixed-operator setter matches one QueryOption branch and uses the same blank-value
@@ -55,7 +55,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Auto_Update_Cost_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Auto_Update_Cost_YN_Contains(ByVal value As String)
@@ -65,12 +65,12 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Auto_Update_Cost_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Auto_Update_Cost_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -79,7 +79,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Auto_Update_Cost_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -91,13 +91,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -108,21 +108,21 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Auto_Update_Cost_YN"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Auto_Update_Cost_YN_IsNull()
-        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Auto_Update_Cost_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Color_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Color_Contains(ByVal value As String)
@@ -132,17 +132,17 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Color_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Color_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -155,13 +155,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -169,21 +169,21 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Color"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Color_IsNull()
-        m_DataQuery.AddCriteria("Color", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Color", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Color_IsNotNull()
-        m_DataQuery.AddCriteria("Color", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Color", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_ItemType_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ItemType_Contains(ByVal value As String)
@@ -193,17 +193,17 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_ItemType_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_ItemType_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_ItemType_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -215,13 +215,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -229,17 +229,17 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "ItemType"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_ItemType_IsNull()
-        m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_ItemType_IsNotNull()
-        m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' The value reaches AddCriteria exactly as given. Only the emptiness test uses the trimmed
@@ -247,7 +247,7 @@ Partial Public Class CostChange2QueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Custom_Contains(ByVal value As String)
@@ -257,17 +257,17 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Custom_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -278,13 +278,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -292,21 +292,21 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Custom"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Custom_IsNull()
-        m_DataQuery.AddCriteria("Custom", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Custom", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Custom_IsNotNull()
-        m_DataQuery.AddCriteria("Custom", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Custom", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -316,17 +316,17 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -338,13 +338,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -352,17 +352,17 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Unit_Name_TX"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         ' IsNumeric is tested before CDec, so non-numeric text such as "abc" is skipped instead of
@@ -373,7 +373,7 @@ Partial Public Class CostChange2QueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' The criterion carries a Decimal here, not the original string. For example, "12.50"
             ' becomes 12.5D.
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -381,7 +381,7 @@ Partial Public Class CostChange2QueryHelper
         ' string itself is passed with type "Decimal" and is not run through CDec, so "1E30" does
         ' not throw at this point.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -392,7 +392,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Dept_ID"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
@@ -402,24 +402,24 @@ Partial Public Class CostChange2QueryHelper
     ''' guard, so each call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mfg_Type_CD_Equals(ByVal value As String)
         ' As with Dept_ID, a zero value adds no criterion and non-numeric text is ignored. A value
         ' outside Decimal's range passes IsNumeric and makes CDec throw OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_CD_GreaterThan(ByVal value As String)
         ' Zero is accepted here, so "0" filters Mfg_Type_CD > 0. Negative input such as "-5" is
         ' also accepted and compared as given.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Mfg_Type_CD", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Mfg_Type_CD", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -429,21 +429,21 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Mfg_Type_CD"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_Type_CD_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mfg_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
@@ -453,17 +453,17 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -475,13 +475,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -492,37 +492,37 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "UPC_TX"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNotNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Average_Margin_Cost_NR_Equals(ByVal value As String)
         ' A zero cost is treated like a blank value and adds no criterion. For example, "0.000"
         ' converts to 0 and is skipped, while "0.001" becomes 0.001D and is compared by EQUALS.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Average_Margin_Cost_NR_GreaterThan(ByVal value As String)
         ' Zero passes, so "0" selects rows with Average_Margin_Cost_NR > 0. The input string is
         ' passed on without CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Average_Margin_Cost_NR_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim querycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             querycriteria.colname = "Average_Margin_Cost_NR"
-            querycriteria.op = GalriVik.DataqueryOps.IN_LIST
+            querycriteria.op = GalriVik.DataqueryOps.InQuery
             querycriteria.StaticInValues = values
         End If
     End Sub
@@ -532,11 +532,11 @@ Partial Public Class CostChange2QueryHelper
     ''' Average_Margin_Cost_NR.
     ''' </summary>
     Public Sub SetWhere_Average_Margin_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Average_Margin_Cost_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 End Class

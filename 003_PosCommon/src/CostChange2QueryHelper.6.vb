@@ -16,7 +16,7 @@ Partial Public Class CostChange2QueryHelper
         ' The zero test uses CDbl while the stored value uses CDec. The two conversions are
         ' applied to the same already-validated string.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Catalog_Margin_Cost_NR_GreaterThan(value As String)
@@ -33,7 +33,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Catalog_Margin_Cost_NR"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         ' List items are not checked with IsNumeric and no DataType is set, so whatever strings
         ' the caller supplies go into the criterion as they are.
         qc.StaticInValues = values
@@ -53,7 +53,7 @@ Partial Public Class CostChange2QueryHelper
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Inventory_Qty_NR_GreaterThan(value As String)
@@ -66,7 +66,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Inventory_Qty_NR"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -85,7 +85,7 @@ Partial Public Class CostChange2QueryHelper
         If Not IsDate(value) Then Exit Sub
         ' No truncation is requested, so this compares the full date and time. Use the DateTrunc
         ' setter to match a whole day.
-        Me.m_DataQuery.AddCriteria("Last_Price_Change_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Last_Price_Change_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Last_Price_Change_DT_Range(StartValue As String, EndValue As String)
@@ -108,7 +108,7 @@ Partial Public Class CostChange2QueryHelper
             qc.colname = "Last_Price_Change_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = DataqueryOps.Range
+            qc.op = DataqueryOps.Between
             ' The Range branch sets no DataType, unlike the Equals branch below. TruncDateField is
             ' applied the same way in both branches.
             qc.TruncDate = TruncDateField
@@ -116,7 +116,7 @@ Partial Public Class CostChange2QueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
             qc.colname = "Last_Price_Change_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -128,7 +128,7 @@ Partial Public Class CostChange2QueryHelper
         Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
         qc.colname = "Last_Price_Change_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         ' TruncDate is forced on, so the time part of the supplied value does not decide the
         ' match.
         qc.TruncDate = True
@@ -160,7 +160,7 @@ Partial Public Class CostChange2QueryHelper
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("PriceStore", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("PriceStore", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_PriceStore_GreaterThan(value As String)
@@ -173,7 +173,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "PriceStore"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -188,7 +188,7 @@ Partial Public Class CostChange2QueryHelper
     Public Sub SetWhere_Start_Time_DT_Equals(value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -209,13 +209,13 @@ Partial Public Class CostChange2QueryHelper
             qc.colname = "Start_Time_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = DataqueryOps.Range
+            qc.op = DataqueryOps.Between
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
             qc.colname = "Start_Time_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -227,7 +227,7 @@ Partial Public Class CostChange2QueryHelper
         Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
         qc.colname = "Start_Time_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         qc.TruncDate = True
         qc.DataType = "DateTime"
     End Sub
@@ -251,7 +251,7 @@ Partial Public Class CostChange2QueryHelper
     Public Sub SetWhere_Cost_Start_Time_DT_Equals(value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Cost_Start_Time_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Cost_Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Cost_Start_Time_DT_Range(StartValue As String, EndValue As String)
@@ -269,13 +269,13 @@ Partial Public Class CostChange2QueryHelper
             qc.colname = "Cost_Start_Time_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = DataqueryOps.Range
+            qc.op = DataqueryOps.Between
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
             qc.colname = "Cost_Start_Time_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -287,7 +287,7 @@ Partial Public Class CostChange2QueryHelper
         Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
         qc.colname = "Cost_Start_Time_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         qc.TruncDate = True
         qc.DataType = "DateTime"
     End Sub
@@ -314,7 +314,7 @@ Partial Public Class CostChange2QueryHelper
         ' A zero ID is skipped like every other numeric Equals, so ID 0 cannot be selected through
         ' this setter.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Min_Max_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Min_Max_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Min_Max_ID_GreaterThan(value As String)
@@ -327,7 +327,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Min_Max_ID"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -345,7 +345,7 @@ Partial Public Class CostChange2QueryHelper
         ' Zero is skipped here too. Use the IN_List setter with "0" if a zero warehouse must be
         ' matched, since that path has no zero check.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Warehouse_ID_GreaterThan(value As String)
@@ -358,7 +358,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Warehouse_ID"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -375,7 +375,7 @@ Partial Public Class CostChange2QueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' A zero minimum is treated as "no filter" rather than as a value to match.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Order_Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Order_Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Order_Min_Qty_NR_GreaterThan(value As String)
@@ -388,7 +388,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Order_Min_Qty_NR"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -405,7 +405,7 @@ Partial Public Class CostChange2QueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' A zero maximum is likewise treated as "no filter".
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Order_Max_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Order_Max_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Order_Max_Qty_NR_GreaterThan(value As String)
@@ -418,7 +418,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Order_Max_Qty_NR"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -435,7 +435,7 @@ Partial Public Class CostChange2QueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' As with the other ID setters, 0 is never matched by Equals.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Primary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Primary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Primary_Item_Location_ID_GreaterThan(value As String)
@@ -448,7 +448,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Primary_Item_Location_ID"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -464,7 +464,7 @@ Partial Public Class CostChange2QueryHelper
         ' The emptiness check uses the trimmed text, but the untrimmed value is what gets passed
         ' on. Leading or trailing spaces therefore remain part of the match text.
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Primary_Item_Location_Name_Tx_Contains(value As String)
@@ -488,7 +488,7 @@ Partial Public Class CostChange2QueryHelper
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
         ' This differs from SetWhere_Primary_Item_Location_Name_Tx_Equals only by the trailing
         ' True argument to AddCriteria.
-        Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -501,13 +501,13 @@ Partial Public Class CostChange2QueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -517,7 +517,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Primary_Item_Location_Name_Tx"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -534,7 +534,7 @@ Partial Public Class CostChange2QueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' A zero secondary location ID is skipped like the primary one.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Secondary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Secondary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Secondary_Item_Location_ID_GreaterThan(value As String)
@@ -547,7 +547,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count = 0 Then Exit Sub
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Secondary_Item_Location_ID"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -563,7 +563,7 @@ Partial Public Class CostChange2QueryHelper
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Exit Sub
         ' The value is passed untrimmed and without the trailing True, which matches the
         ' primary-location Equals.
-        Me.m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Secondary_Item_Location_Name_Tx_Contains(value As String)

@@ -21,7 +21,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Secondary_Item_Location_Name_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps.EqualNoCase, True)
+            m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -34,13 +34,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps.EqualNoCase)
+                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps.EqualNoCase, True)
+                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -55,7 +55,7 @@ Partial Public Class CostChange2QueryHelper
             c_crit.colname = "Secondary_Item_Location_Name_Tx"
             ' The inString operator is also used for the numeric columns below, so their list
             ' entries stay strings.
-            c_crit.op = DataqueryOps.inString
+            c_crit.op = DataqueryOps.InQuery
             c_crit.StaticInValues = values
         End If
     End Sub
@@ -73,7 +73,7 @@ Partial Public Class CostChange2QueryHelper
         ' adds NewPrice = 12.50 as a Decimal. Non-numeric or blank text is also skipped rather
         ' than raising an error.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("NewPrice", CDec(value), "Decimal", DataqueryOps.EqualNoCase)
+            m_DataQuery.AddCriteria("NewPrice", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim c_crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c_crit.colname = "NewPrice"
-            c_crit.op = DataqueryOps.inString
+            c_crit.op = DataqueryOps.InQuery
             c_crit.StaticInValues = values
         End If
     End Sub
@@ -105,7 +105,7 @@ Partial Public Class CostChange2QueryHelper
     Public Sub SetWhere_NewBasePrice_Equals(ByVal value As String)
         ' Same rule as NewPrice: zero, blank or non-numeric input leaves NewBasePrice unfiltered.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("NewBasePrice", CDec(value), "Decimal", DataqueryOps.EqualNoCase)
+            m_DataQuery.AddCriteria("NewBasePrice", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim c_crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c_crit.colname = "NewBasePrice"
-            c_crit.op = DataqueryOps.inString
+            c_crit.op = DataqueryOps.InQuery
             c_crit.StaticInValues = values
         End If
     End Sub
@@ -135,7 +135,7 @@ Partial Public Class CostChange2QueryHelper
     Public Sub SetWhere_NewCost_Equals(ByVal value As String)
         ' Same rule as NewPrice: zero, blank or non-numeric input leaves NewCost unfiltered.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("NewCost", CDec(value), "Decimal", DataqueryOps.EqualNoCase)
+            m_DataQuery.AddCriteria("NewCost", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim c_crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c_crit.colname = "NewCost"
-            c_crit.op = DataqueryOps.inString
+            c_crit.op = DataqueryOps.InQuery
             c_crit.StaticInValues = values
         End If
     End Sub
@@ -166,7 +166,7 @@ Partial Public Class CostChange2QueryHelper
         ' Same rule as NewPrice: zero, blank or non-numeric input leaves Parent_Item_ID
         ' unfiltered. The ID is compared as a Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.EqualNoCase)
+            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -182,7 +182,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim c_crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c_crit.colname = "Parent_Item_ID"
-            c_crit.op = DataqueryOps.inString
+            c_crit.op = DataqueryOps.InQuery
             c_crit.StaticInValues = values
         End If
     End Sub

@@ -28,7 +28,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -37,13 +37,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -53,7 +53,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Scale_Desc_TX"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -72,7 +72,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -87,7 +87,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Wrapped_Tare_Wght_NR"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -106,7 +106,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -121,7 +121,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Unwrapped_Tare_Wght_NR"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -140,7 +140,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -173,13 +173,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -189,7 +189,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Ingredients_TX"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -208,7 +208,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Ingredients_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -223,7 +223,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Ingredients_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -242,7 +242,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -266,7 +266,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -275,13 +275,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -291,7 +291,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Shelf_Life_TX"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -310,7 +310,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Ref_Custom_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -325,7 +325,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Ref_Custom_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -344,7 +344,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -359,7 +359,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Ref_Unit_CD"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -378,7 +378,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Dept_Num_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -393,7 +393,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Dept_Num_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -412,7 +412,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -436,7 +436,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -445,13 +445,13 @@ Partial Public Class CostChange2QueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -461,7 +461,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Product_Life_TX"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -480,7 +480,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Target_Margin_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -495,7 +495,7 @@ Partial Public Class CostChange2QueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = DataQuery.NewQueryCriteria
             crit.colname = "Target_Margin_NR"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -514,7 +514,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Update_Base_Case_Costs_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -538,7 +538,7 @@ Partial Public Class CostChange2QueryHelper
 
     Public Sub SetWhere_Update_Base_Case_Costs_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -10,18 +10,18 @@ Partial Public Class CostChange2QueryHelper
         If PO_ID > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Item_ID"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.NamedSubQuery = "Select Item_ID from PO_Detail"
 
             Dim ro2 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             ro2.colname = "PO_ID"
-            ro2.op = DataqueryOps.Equals
+            ro2.op = DataqueryOps._Equals
             ro2.value = PO_ID
             ro.NameSubQueryCriteria.Add(ro2)
 
             Dim ro3 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             ro3.colname = "Activ_YN"
-            ro3.op = DataqueryOps.Equals
+            ro3.op = DataqueryOps._Equals
             ro3.value = "Y"
             ro.NameSubQueryCriteria.Add(ro3)
         End If
@@ -30,18 +30,18 @@ Partial Public Class CostChange2QueryHelper
         If Receive_ID > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Item_ID"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.NamedSubQuery = "Select Item_ID from Inventory_Receive_Dtl"
 
             Dim ro2 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             ro2.colname = "Inventory_Receive_ID"
-            ro2.op = DataqueryOps.Equals
+            ro2.op = DataqueryOps._Equals
             ro2.value = Receive_ID
             ro.NameSubQueryCriteria.Add(ro2)
 
             Dim ro3 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             ro3.colname = "Activ_YN"
-            ro3.op = DataqueryOps.Equals
+            ro3.op = DataqueryOps._Equals
             ro3.value = "Y"
             ro.NameSubQueryCriteria.Add(ro3)
         End If
@@ -50,41 +50,41 @@ Partial Public Class CostChange2QueryHelper
         Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         ro.colname = "TransmitToScale_YN"
         ro.value = "Y"
-        ro.op = DataqueryOps.Equals
+        ro.op = DataqueryOps._Equals
         ro.StartParen = True
 
-        ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCondition
+        ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         Dim ro2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         ro2.colname = "TransmitToScale_YN"
         ro2.value = "A"
-        ro2.op = DataqueryOps.Equals
+        ro2.op = DataqueryOps._Equals
         ro2.EndParen = True
 
-        ro2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndCondition
+        ro2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End Sub
 
     Public Sub SetWhere_Item_ID_IN_VendorPartNoInSearch(ByVal Vendor_ID As Integer, ByVal InSearch As String)
         Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         ro.colname = "Item_ID"
-        ro.op = DataqueryOps.InSubQuery
+        ro.op = DataqueryOps.InQuery
         ro.NamedSubQuery = "Select Item_ID from VendorPartNo Where VendorPartNo.VendorPartNo IN (" & InSearch & ") and VendorPartNo.Vendor_ID = " & Vendor_ID & " and Activ_YN = 'Y'"
 
     End Sub
 
     Public Sub SetWhere_Style_Search(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Dim queryOp As DataqueryOps = DataqueryOps.ContainsNoCase
+            Dim queryOp As DataqueryOps = DataqueryOps.Contains
             Dim searchList As New List(Of String)
             If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 searchList.Add(value.Substring(1, value.Length - 2))
-                queryOp = DataqueryOps.Equals
+                queryOp = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 searchList.Add(value.Substring(1, value.Length - 1))
-                queryOp = DataqueryOps.EndsWithNoCase
+                queryOp = DataqueryOps.EndsWith
             ElseIf value.Trim.EndsWith("%") Then
                 searchList.Add(value.Substring(0, value.Length - 1))
-                queryOp = DataqueryOps.StartsWithNoCase
+                queryOp = DataqueryOps.Startswith
             Else
                 searchList = value.Split(" ").ToList
             End If
@@ -95,28 +95,28 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_SKUorUPCorVendorPartNum_Contains(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Dim queryOp As DataqueryOps = DataqueryOps.ContainsNoCase
+            Dim queryOp As DataqueryOps = DataqueryOps.Contains
             Dim searchList As New List(Of String)
             If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 searchList.Add(value.Substring(1, value.Length - 2))
-                queryOp = DataqueryOps.Equals
+                queryOp = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 searchList.Add(value.Substring(1, value.Length - 1))
-                queryOp = DataqueryOps.EndsWithNoCase
+                queryOp = DataqueryOps.EndsWith
             ElseIf value.Trim.EndsWith("%") Then
                 searchList.Add(value.Substring(0, value.Length - 1))
-                queryOp = DataqueryOps.StartsWithNoCase
+                queryOp = DataqueryOps.Startswith
             Else
                 searchList = value.Split(" ").ToList
             End If
             For Each s As String In searchList
                 Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
                 ro.colname = "Item_ID"
-                ro.op = DataqueryOps.InSubQuery
+                ro.op = DataqueryOps.InQuery
                 ro.NamedSubQuery = "Select Item_ID from UPC"
                 ro.StartParen = True
 
-                ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCondition
+                ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim ro2 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
                 ro2.colname = "UPC_TX"
@@ -127,16 +127,16 @@ Partial Public Class CostChange2QueryHelper
                 Dim ro3 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
                 ro3.colname = "Activ_YN"
                 ro3.value = "Y"
-                ro3.op = DataqueryOps.Equals
+                ro3.op = DataqueryOps._Equals
                 ro.NameSubQueryCriteria.Add(ro3)
 
                 Dim ro5 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
                 ro5.colname = "Item_ID"
-                ro5.op = DataqueryOps.InSubQuery
+                ro5.op = DataqueryOps.InQuery
                 ro5.NamedSubQuery = "Select Item_ID from VendorPartNo"
                 ro5.EndParen = True
 
-                ro5.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndCondition
+                ro5.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
                 Dim ro4 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
                 ro4.colname = "VendorPartNo"
@@ -147,24 +147,24 @@ Partial Public Class CostChange2QueryHelper
                 Dim ro6 As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
                 ro6.colname = "Activ_YN"
                 ro6.value = "Y"
-                ro6.op = DataqueryOps.Equals
+                ro6.op = DataqueryOps._Equals
                 ro5.NameSubQueryCriteria.Add(ro6)
             Next
         End If
     End Sub
     Public Sub SetWhere_NameStyleDescription_Contains(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Dim queryOp As DataqueryOps = DataqueryOps.ContainsNoCase
+            Dim queryOp As DataqueryOps = DataqueryOps.Contains
             Dim searchList As New List(Of String)
             If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 searchList.Add(value.Substring(1, value.Length - 2))
-                queryOp = DataqueryOps.Equals
+                queryOp = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 searchList.Add(value.Substring(1, value.Length - 1))
-                queryOp = DataqueryOps.EndsWithNoCase
+                queryOp = DataqueryOps.EndsWith
             ElseIf value.Trim.EndsWith("%") Then
                 searchList.Add(value.Substring(0, value.Length - 1))
-                queryOp = DataqueryOps.StartsWithNoCase
+                queryOp = DataqueryOps.Startswith
             Else
                 searchList = value.Split(" ").ToList
             End If
@@ -175,13 +175,13 @@ Partial Public Class CostChange2QueryHelper
                 ro.op = queryOp
                 ro.StartParen = True
 
-                ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCondition
+                ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim ro2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
                 ro2.colname = "Style_TX"
                 ro2.value = s
                 ro2.op = queryOp
-                ro2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCondition
+                ro2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim ro3 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
                 ro3.colname = "Desc_TX"
@@ -189,7 +189,7 @@ Partial Public Class CostChange2QueryHelper
                 ro3.op = queryOp
                 ro3.EndParen = True
 
-                ro3.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndCondition
+                ro3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             Next
         End If
     End Sub
@@ -198,21 +198,21 @@ Partial Public Class CostChange2QueryHelper
         If itemIds.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Item_ID"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             Dim str As String = String.Empty
             For Each id As String In itemIds
                 If str <> String.Empty Then str &= ", "
                 str &= id
             Next
             ro.NamedSubQuery = str
-            ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndCondition
+            ro.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
     End Sub
 
 
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
@@ -224,7 +224,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Item_ID"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.StaticInValues = values
         End If
     End Sub
@@ -237,41 +237,41 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -280,7 +280,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Name_TX"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.StaticInValues = values
         End If
     End Sub
@@ -293,41 +293,41 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Desc_TX"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.StaticInValues = values
         End If
     End Sub
@@ -349,41 +349,41 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -392,7 +392,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Style_TX"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.StaticInValues = values
         End If
     End Sub
@@ -405,41 +405,41 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.ContainsNoCase, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWithNoCase, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWithNoCase, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -448,7 +448,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Size_TX"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.StaticInValues = values
         End If
     End Sub
@@ -461,7 +461,7 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
@@ -473,7 +473,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Color_ID"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.StaticInValues = values
         End If
     End Sub
@@ -486,7 +486,7 @@ Partial Public Class CostChange2QueryHelper
     End Sub
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -498,7 +498,7 @@ Partial Public Class CostChange2QueryHelper
         If values.Count > 0 Then
             Dim ro As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ro.colname = "Mfg_ID"
-            ro.op = DataqueryOps.InSubQuery
+            ro.op = DataqueryOps.InQuery
             ro.StaticInValues = values
         End If
     End Sub

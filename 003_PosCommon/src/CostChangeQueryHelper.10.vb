@@ -17,7 +17,7 @@ Partial Public Class CostChangeQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             qCriteria.colname = "Primary_Item_Location_Name_Tx"
-            qCriteria.op = GalriVik.DataqueryOps.IsInList
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -37,14 +37,14 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Secondary_Item_Location_ID_Equals(ByVal value As String)
         ' Zero means no filter: "0" or "0.00" adds no criteria. Blank and non-numeric input is
         ' skipped as well. Accepted input is converted with CDec before it is added.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Secondary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Secondary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Secondary_Item_Location_ID_GreaterThan(ByVal value As String)
         ' The bound is inclusive (GreaterThanOrEqual), so "5" keeps rows equal to 5. Zero is
         ' accepted here, unlike the Equals method. The value is passed as the raw string with a
         ' "Decimal" type tag.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Secondary_Item_Location_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Secondary_Item_Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Secondary_Item_Location_ID_IN_List(ByVal values As List(Of String))
@@ -52,7 +52,7 @@ Partial Public Class CostChangeQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             qCriteria.colname = "Secondary_Item_Location_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IsInList
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -72,7 +72,7 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Secondary_Item_Location_Name_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds no criteria. A non-blank value is passed untrimmed, so " ab"
         ' keeps its leading space.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps.EqualTo)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Secondary_Item_Location_Name_TX_Contains(ByVal value As String)
@@ -89,7 +89,7 @@ Partial Public Class CostChangeQueryHelper
 
     Public Sub SetWhere_Secondary_Item_Location_Name_TX_EqualsNoCase(ByVal value As String)
         ' This differs from the Equals method only by the trailing True argument.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -102,13 +102,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Secondary_Item_Location_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -119,7 +119,7 @@ Partial Public Class CostChangeQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             qCriteria.colname = "Secondary_Item_Location_Name_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IsInList
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -139,13 +139,13 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Parent_Item_ID_Equals(ByVal value As String)
         ' This follows the same rules as Secondary_Item_Location_ID_Equals: zero, blank or
         ' non-numeric input adds nothing.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Parent_Item_ID_GreaterThan(ByVal value As String)
         ' This is an inclusive lower bound that accepts zero and passes the raw string, as in
         ' Secondary_Item_Location_ID_GreaterThan.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Parent_Item_ID_IN_List(ByVal values As List(Of String))
@@ -153,7 +153,7 @@ Partial Public Class CostChangeQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             qCriteria.colname = "Parent_Item_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IsInList
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub

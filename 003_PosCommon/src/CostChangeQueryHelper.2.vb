@@ -22,7 +22,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX(ByVal value As String, ByVal QueryOption As String)
@@ -36,13 +36,13 @@ Partial Public Class CostChangeQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' No case flag is passed, unlike the ENC branch below. That missing flag is
                 ' the only thing that makes E a case-sensitive exact match.
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -54,7 +54,7 @@ Partial Public Class CostChangeQueryHelper
             ' operator and list are all set on that one object.
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Desc_TX"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -100,7 +100,7 @@ Partial Public Class CostChangeQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -112,13 +112,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -129,7 +129,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Style_TX"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -146,7 +146,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -166,7 +166,7 @@ Partial Public Class CostChangeQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -178,13 +178,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -195,7 +195,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Size_TX"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -213,7 +213,7 @@ Partial Public Class CostChangeQueryHelper
         ' a number, and that comparison cannot fail on text. For example, "15" becomes 15D and
         ' matches Color_ID = 15.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso (IsNumeric(value)) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
@@ -231,7 +231,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Color_ID"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -251,7 +251,7 @@ Partial Public Class CostChangeQueryHelper
         ' Same rule as Color_ID: blank, non-numeric and zero input add no filter, so Mfg_ID =
         ' 0 cannot be searched. "7" becomes 7D and matches Mfg_ID = 7.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso (IsNumeric(value)) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -269,7 +269,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Mfg_ID"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -287,7 +287,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -307,7 +307,7 @@ Partial Public Class CostChangeQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -318,13 +318,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -335,7 +335,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Ref_Item_CD"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -355,7 +355,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Image_Url_TX_Contains(ByVal value As String)
@@ -375,7 +375,7 @@ Partial Public Class CostChangeQueryHelper
     End Sub
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -386,13 +386,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -403,7 +403,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Image_Url_TX"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -423,7 +423,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -443,7 +443,7 @@ Partial Public Class CostChangeQueryHelper
     End Sub
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -455,13 +455,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -472,7 +472,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Tax_YN"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -495,7 +495,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Fract_YN_Contains(ByVal value As String)
@@ -515,7 +515,7 @@ Partial Public Class CostChangeQueryHelper
     End Sub
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -526,13 +526,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -543,7 +543,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim dataquerystruct As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dataquerystruct.colname = "Fract_YN"
-            dataquerystruct.op = DataqueryOps.InList
+            dataquerystruct.op = DataqueryOps.InQuery
             dataquerystruct.StaticInValues = values
         End If
     End Sub
@@ -562,7 +562,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_Contains(ByVal value As String)
@@ -585,7 +585,7 @@ Partial Public Class CostChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 End Class

@@ -26,14 +26,14 @@ Partial Public Class CostChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
             ' For ENC this passes the same trailing True that SetWhere_*_EqualsNoCase uses.
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -52,7 +52,7 @@ Partial Public Class CostChangeQueryHelper
             '**** Create Query Option
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Prompt_For_Price_YN"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
 
         End If
@@ -92,7 +92,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -135,7 +135,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -153,13 +153,13 @@ Partial Public Class CostChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -177,7 +177,7 @@ Partial Public Class CostChangeQueryHelper
             '**** Create Query Option
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "POS_Discountable_YN"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
 
         End If
@@ -216,7 +216,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_Contains(ByVal value As String)
@@ -252,7 +252,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -269,13 +269,13 @@ Partial Public Class CostChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -290,7 +290,7 @@ Partial Public Class CostChangeQueryHelper
             '**** Create Query Option
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Variable_Weight_YN"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
 
         End If
@@ -328,7 +328,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
@@ -364,7 +364,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -381,13 +381,13 @@ Partial Public Class CostChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -402,7 +402,7 @@ Partial Public Class CostChangeQueryHelper
             '**** Create Query Option
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Food_Stamps_YN"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
 
         End If
@@ -440,7 +440,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Rain_Check_YN_Contains(ByVal value As String)
@@ -476,7 +476,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -493,13 +493,13 @@ Partial Public Class CostChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -514,7 +514,7 @@ Partial Public Class CostChangeQueryHelper
             '**** Create Query Option
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Rain_Check_YN"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
 
         End If
@@ -553,7 +553,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -589,7 +589,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -607,13 +607,13 @@ Partial Public Class CostChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -631,7 +631,7 @@ Partial Public Class CostChangeQueryHelper
             '**** Create Query Option
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
 
         End If
@@ -676,7 +676,7 @@ Partial Public Class CostChangeQueryHelper
 
         ' The text must parse to a date. Unlike SetWhere_Creat_DT_DateTrunc, this passes no
         ' truncation setting.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -705,7 +705,7 @@ Partial Public Class CostChangeQueryHelper
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = GalriVik.DataqueryOps.Range
+                .op = GalriVik.DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
 
@@ -715,7 +715,7 @@ Partial Public Class CostChangeQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -736,7 +736,7 @@ Partial Public Class CostChangeQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -794,7 +794,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -830,7 +830,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -847,13 +847,13 @@ Partial Public Class CostChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -871,7 +871,7 @@ Partial Public Class CostChangeQueryHelper
             '**** Create Query Option
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
 
         End If
@@ -912,7 +912,7 @@ Partial Public Class CostChangeQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)

@@ -38,7 +38,7 @@ Return
                 Dim d As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 d.colname = "Mod_DT"
                     d.value = CDate(StartValue)
-                    d.op = GalriVik.DataqueryOps.Equals
+                    d.op = GalriVik.DataqueryOps._Equals
                     d.TruncDate = TruncDateField
                     d.DataType="DateTime"
             End If
@@ -59,7 +59,7 @@ Return
                     Dim d As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     d.colname = "Mod_DT"
                     d.value = CDate(value)
-                    d.op = GalriVik.DataqueryOps.Equals
+                    d.op = GalriVik.DataqueryOps._Equals
                     d.TruncDate = True
                     d.DataType="DateTime"
            End If
@@ -101,7 +101,7 @@ Return
             If value.Trim() <> String.Empty Then
                 ' No operator is given, so the one used is AddCriteria's default for this
                 ' overload.
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -141,7 +141,7 @@ Return
             If value.Trim() <> String.Empty Then
                 ' The only difference from SetWhere_Activ_YN_Equals is the trailing True
                 ' argument, the same flag the Contains, StartsWith and EndsWith filters pass.
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -158,13 +158,13 @@ Return
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -180,7 +180,7 @@ Return
             d.colname = "Activ_YN"
             ' The operator is set before StaticInValues. InStaticList is the operator used
             ' whenever a list of values is supplied.
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -201,7 +201,7 @@ Return
             If value.Trim() <> String.Empty Then
                 ' The barcode is compared as text, so leading zeros are kept and the value is
                 ' not parsed as a number.
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -237,7 +237,7 @@ Return
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -253,13 +253,13 @@ Return
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -271,7 +271,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "UPC_TX"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -290,7 +290,7 @@ Return
     Public Sub SetWhere_Color_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String")
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -326,7 +326,7 @@ Return
     Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -342,13 +342,13 @@ Return
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -360,7 +360,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "Color"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -379,7 +379,7 @@ Return
     Public Sub SetWhere_ItemType_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String")
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -415,7 +415,7 @@ Return
     Public Sub SetWhere_ItemType_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -431,13 +431,13 @@ Return
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -449,7 +449,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "ItemType"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -473,7 +473,7 @@ Return
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
                 If IsDate(value) = True Then
-                    Me.m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime")
+                    Me.m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -509,7 +509,7 @@ Return
                 Dim d As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 d.colname = "Start_Time_DT"
                     d.value = CDate(StartValue)
-                    d.op = GalriVik.DataqueryOps.Equals
+                    d.op = GalriVik.DataqueryOps._Equals
                     d.TruncDate = TruncDateField
                     d.DataType="DateTime"
             End If
@@ -529,7 +529,7 @@ Return
                     Dim d As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     d.colname = "Start_Time_DT"
                     d.value = CDate(value)
-                    d.op = GalriVik.DataqueryOps.Equals
+                    d.op = GalriVik.DataqueryOps._Equals
                         d.TruncDate = True
                     d.DataType="DateTime"
            End If
@@ -572,7 +572,7 @@ Return
                         ' IsNumeric accepts text such as "1E30" that CDbl can read but that
                         ' lies outside Decimal's range. For such text CDec throws an
                         ' OverflowException.
-                        Me.m_DataQuery.AddCriteria("NewPrice", CDec(value), "Decimal")
+                        Me.m_DataQuery.AddCriteria("NewPrice", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -601,7 +601,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "NewPrice"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -627,7 +627,7 @@ Return
                     ' cannot be matched against zero. Text beyond Decimal's range makes CDec
                     ' throw.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("PriceStore", CDec(value), "Decimal")
+                        Me.m_DataQuery.AddCriteria("PriceStore", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -656,7 +656,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "PriceStore"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -675,7 +675,7 @@ Return
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Custom", value, "String")
+                Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -711,7 +711,7 @@ Return
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If value.Trim() <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -727,13 +727,13 @@ Return
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -745,7 +745,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "Custom"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -768,7 +768,7 @@ Return
                     ' Zero is treated as no input, so Ref_Custom_ID = 0 cannot be requested
                     ' through this method.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal")
+                        Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -797,7 +797,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "Ref_Custom_ID"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -820,7 +820,7 @@ Return
                     ' Zero is treated as no input, so Ref_Unit_CD = 0 cannot be requested
                     ' through this method.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal")
+                        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -849,7 +849,7 @@ Return
         If values.Count > 0 Then
             Dim d As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             d.colname = "Ref_Unit_CD"
-            d.op = GalriVik.DataqueryOps.InStaticList
+            d.op = GalriVik.DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub

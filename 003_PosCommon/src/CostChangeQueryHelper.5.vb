@@ -26,7 +26,7 @@ Partial Public Class CostChangeQueryHelper
             ' The blank test above uses a trimmed copy, but the untrimmed value is what gets
             ' passed. A value with surrounding spaces is therefore compared with those spaces.
             ' No trailing True is passed, unlike EqualsNoCase.
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -79,7 +79,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' This is the Equals call with the trailing True added. That flag is the only
             ' thing separating it from SetWhere_Unit_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -108,7 +108,7 @@ Partial Public Class CostChangeQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing option is caught here, before the ENC test, so it always
                 ' means a plain Equals without the True flag.
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -117,7 +117,7 @@ Partial Public Class CostChangeQueryHelper
                 ' Only the exact code "ENC" reaches this call, because an empty option has
                 ' already taken the E branch above. The only difference from the E call is the
                 ' trailing True.
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -136,7 +136,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Unit_Name_TX"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             ' The strings are stored as given. No trimming or blank test is done, unlike the
             ' single-value setters.
             oDataQueryCriteria.StaticInValues = values
@@ -175,7 +175,7 @@ Partial Public Class CostChangeQueryHelper
             ' of this, Equals cannot select rows whose Deposit_Item_ID is 0. A string that
             ' IsNumeric accepts but that lies outside the Decimal range makes this CType throw
             ' rather than be skipped.
-            m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -207,7 +207,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Deposit_Item_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             ' The entries are not checked with IsNumeric, even though the column is filtered
             ' as a number elsewhere.
             oDataQueryCriteria.StaticInValues = values
@@ -245,7 +245,7 @@ Partial Public Class CostChangeQueryHelper
             ' Zero is skipped here, just as it is for Deposit_Item_ID. For example, "0" adds
             ' nothing, while "3" adds Tax1_ID = 3 as a Decimal. An out-of-range numeric string
             ' makes the conversion throw.
-            m_DataQuery.AddCriteria("Tax1_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax1_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -278,7 +278,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Tax1_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -313,7 +313,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' A zero value such as "0" adds nothing. A numeric string outside the Decimal
             ' range throws instead of being skipped.
-            m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -346,7 +346,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Tax2_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -379,7 +379,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' A value of zero adds no criteria. The conversion throws for a numeric string
             ' beyond the Decimal range.
-            m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -409,7 +409,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Tax3_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -442,7 +442,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' A value that converts to zero adds no criteria. An out-of-range numeric string
             ' throws here.
-            m_DataQuery.AddCriteria("Tax4_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax4_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -472,7 +472,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Tax4_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -505,7 +505,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' Zero adds no criteria. A numeric string too large for Decimal throws on
             ' conversion.
-            m_DataQuery.AddCriteria("Tax5_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax5_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -535,7 +535,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Tax5_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -567,7 +567,7 @@ Partial Public Class CostChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
             ' Zero adds no criteria. An out-of-range numeric string throws.
-            m_DataQuery.AddCriteria("Tax6_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax6_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -597,7 +597,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Tax6_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -630,7 +630,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' The value is passed untrimmed, even though a whitespace-only value is rejected
             ' above. No case flag is passed.
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -681,7 +681,7 @@ Partial Public Class CostChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' The trailing True is the only difference from SetWhere_VendorPartNo_Equals.
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -705,7 +705,7 @@ Partial Public Class CostChangeQueryHelper
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing option stops here, so the ENC test below never sees it.
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -713,7 +713,7 @@ Partial Public Class CostChangeQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only the exact code "ENC" gets here. The trailing True is the only
                 ' difference from the Equals call.
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -731,7 +731,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "VendorPartNo"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -764,7 +764,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' A zero Vendor_ID such as "0" adds nothing, so Equals cannot find vendor 0. A
             ' numeric string outside the Decimal range throws.
-            m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -794,7 +794,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Vendor_ID"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -828,7 +828,7 @@ Partial Public Class CostChangeQueryHelper
             ' A zero minimum quantity adds no criteria, so rows with Min_Qty_NR = 0 cannot be
             ' selected through Equals. For example, "0" is ignored while "12" adds Min_Qty_NR
             ' = 12.
-            m_DataQuery.AddCriteria("Min_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Min_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -859,7 +859,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Min_Qty_NR"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -892,7 +892,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' "0" or "0.0" adds nothing, because CDbl gives 0. Any other numeric string is
             ' converted to Decimal, and one outside the Decimal range throws.
-            m_DataQuery.AddCriteria("Order_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -922,7 +922,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Order_Qty_NR"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -956,7 +956,7 @@ Partial Public Class CostChangeQueryHelper
             ' IsDate has already accepted the string, so this conversion does not fail. No
             ' truncation is requested, so the time part takes part in the match. A value with
             ' no time only matches rows stored at midnight.
-            m_DataQuery.AddCriteria("Cost_Start_Time_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_Start_Time_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -989,7 +989,7 @@ Partial Public Class CostChangeQueryHelper
                     .colname = "Cost_Start_Time_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.inclusiveRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -1002,7 +1002,7 @@ Partial Public Class CostChangeQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Cost_Start_Time_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1028,7 +1028,7 @@ Partial Public Class CostChangeQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Cost_Start_Time_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1087,7 +1087,7 @@ Partial Public Class CostChangeQueryHelper
             ' A cost of zero adds no criteria. For example, "0.00" is ignored, while "4.50"
             ' adds Cost = 4.5 as a Decimal. An out-of-range numeric string throws on
             ' conversion.
-            m_DataQuery.AddCriteria("Cost", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1120,7 +1120,7 @@ Partial Public Class CostChangeQueryHelper
             ' create a new instance of a query critera 
             oDataQueryCriteria = DataQuery.NewQueryCriteria
             oDataQueryCriteria.colname = "Cost"
-            oDataQueryCriteria.op = DataqueryOps.INListOf
+            oDataQueryCriteria.op = DataqueryOps.InQuery
             oDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1155,7 +1155,7 @@ Partial Public Class CostChangeQueryHelper
 
             ' A zero new cost adds no criteria. For example, "0" is ignored, while "2.25" adds
             ' NewCost = 2.25.
-            m_DataQuery.AddCriteria("NewCost", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("NewCost", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>

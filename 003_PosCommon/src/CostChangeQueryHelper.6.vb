@@ -14,7 +14,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "NewCost"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -41,7 +41,7 @@ Partial Public Class CostChangeQueryHelper
         ' as the Decimal 12.5.
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Part_ID",
-                CDec(value), "Decimal", DataqueryOps.EQUALS)
+                CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -64,7 +64,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Part_ID"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -86,7 +86,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps.EQUALS)
+                CStr(value), "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith and EndsWith all pass the trailing True, like EqualsNoCase.
@@ -95,7 +95,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps.INEXPR, True)
+                CStr(value), "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_Order_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -116,7 +116,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Order_YN",
-                CStr(value), "String", DataqueryOps.EQUALS, True)
+                CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Chooses the match kind from a short code: "C" contains, "E" exact, "SW" starts-with, "EW"
@@ -131,10 +131,10 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps.INEXPR, True)
+                    CStr(value), "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS)
+                    CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Order_YN",
                     CStr(value), "String", DataqueryOps.STARTSWITH, True)
@@ -143,7 +143,7 @@ Partial Public Class CostChangeQueryHelper
                     CStr(value), "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Order_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS, True)
+                    CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -153,7 +153,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Order_YN"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -172,7 +172,7 @@ Partial Public Class CostChangeQueryHelper
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Order_Item_ID",
-                CDec(value), "Decimal", DataqueryOps.EQUALS)
+                CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -190,7 +190,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Order_Item_ID"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -209,7 +209,7 @@ Partial Public Class CostChangeQueryHelper
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Category_ID",
-                CDec(value), "Decimal", DataqueryOps.EQUALS)
+                CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -227,7 +227,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Category_ID"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -245,7 +245,7 @@ Partial Public Class CostChangeQueryHelper
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Sub_Category_ID",
-                CDec(value), "Decimal", DataqueryOps.EQUALS)
+                CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -263,7 +263,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Sub_Category_ID"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -281,7 +281,7 @@ Partial Public Class CostChangeQueryHelper
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Dept_ID",
-                CDec(value), "Decimal", DataqueryOps.EQUALS)
+                CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -299,7 +299,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Dept_ID"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -318,7 +318,7 @@ Partial Public Class CostChangeQueryHelper
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Mfg_Type_CD",
-                CDec(value), "Decimal", DataqueryOps.EQUALS)
+                CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -336,7 +336,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Mfg_Type_CD"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -353,13 +353,13 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps.EQUALS)
+                CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Discontinued_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps.INEXPR, True)
+                CStr(value), "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_Discontinued_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -377,7 +377,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("Discontinued_YN",
-                CStr(value), "String", DataqueryOps.EQUALS, True)
+                CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An unrecognized code adds nothing.
@@ -388,10 +388,10 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps.INEXPR, True)
+                    CStr(value), "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS)
+                    CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Discontinued_YN",
                     CStr(value), "String", DataqueryOps.STARTSWITH, True)
@@ -400,7 +400,7 @@ Partial Public Class CostChangeQueryHelper
                     CStr(value), "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("Discontinued_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS, True)
+                    CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -410,7 +410,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Discontinued_YN"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -427,13 +427,13 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps.EQUALS)
+                CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps.INEXPR, True)
+                CStr(value), "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -451,7 +451,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("TransmitToScale_YN",
-                CStr(value), "String", DataqueryOps.EQUALS, True)
+                CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An empty code or Nothing gives an exact
@@ -463,10 +463,10 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps.INEXPR, True)
+                    CStr(value), "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS)
+                    CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
                     CStr(value), "String", DataqueryOps.STARTSWITH, True)
@@ -475,14 +475,14 @@ Partial Public Class CostChangeQueryHelper
                     CStr(value), "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("TransmitToScale_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS, True)
+                    CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "TransmitToScale_YN"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -499,13 +499,13 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps.EQUALS)
+                CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps.INEXPR, True)
+                CStr(value), "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -523,7 +523,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                CStr(value), "String", DataqueryOps.EQUALS, True)
+                CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An unrecognized code adds nothing.
@@ -534,10 +534,10 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps.INEXPR, True)
+                    CStr(value), "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS)
+                    CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
                     CStr(value), "String", DataqueryOps.STARTSWITH, True)
@@ -546,14 +546,14 @@ Partial Public Class CostChangeQueryHelper
                     CStr(value), "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS, True)
+                    CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "CalculateQtyFromPrice_YN"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -570,13 +570,13 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps.EQUALS)
+                CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(value As String)
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps.INEXPR, True)
+                CStr(value), "String", DataqueryOps.InQuery, True)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_StartsWith(value As String)
         If (value Is Nothing) Then Return
@@ -594,7 +594,7 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                CStr(value), "String", DataqueryOps.EQUALS, True)
+                CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same codes and fallbacks as SetWhere_Order_YN. An empty code or Nothing gives an exact
@@ -606,10 +606,10 @@ Partial Public Class CostChangeQueryHelper
 
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps.INEXPR, True)
+                    CStr(value), "String", DataqueryOps.InQuery, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS)
+                    CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
                     CStr(value), "String", DataqueryOps.STARTSWITH, True)
@@ -618,14 +618,14 @@ Partial Public Class CostChangeQueryHelper
                     CStr(value), "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN",
-                    CStr(value), "String", DataqueryOps.EQUALS, True)
+                    CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "SendSpecialPrices_YN"
-            crit.op = DataqueryOps.INCLAUSE
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -643,6 +643,6 @@ Partial Public Class CostChangeQueryHelper
         If (value Is Nothing) Then Return
         If (String.IsNullOrEmpty(value.Trim)) Then Return
         m_DataQuery.AddCriteria("PLU_TX",
-                CStr(value), "String", DataqueryOps.EQUALS)
+                CStr(value), "String", DataqueryOps._Equals)
     End Sub
 End Class

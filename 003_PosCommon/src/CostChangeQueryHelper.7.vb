@@ -63,7 +63,7 @@ Inherits BaseQueryHelper
         End If
 
         ' This differs from a plain Equals call only by the trailing True argument.
-        m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -84,7 +84,7 @@ Inherits BaseQueryHelper
             ' This branch catches an empty QueryOption, and also Nothing, because VB string
             ' comparison treats Nothing as an empty string. Both get Equals without the trailing
             ' True.
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
@@ -92,7 +92,7 @@ Inherits BaseQueryHelper
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch, because an empty option is already taken by the "E"
             ' branch above.
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -112,7 +112,7 @@ Inherits BaseQueryHelper
         ' Only the column, the operator and the list are set here; no data type is set.
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "PLU_TX"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' List entries are not trimmed or checked, so blank entries pass through unlike in the
@@ -151,7 +151,7 @@ Inherits BaseQueryHelper
 
         ' This uses the plain Equals call without the trailing True argument that EqualsNoCase
         ' passes.
-        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -206,7 +206,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -223,14 +223,14 @@ Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches here. The empty-string test is already consumed above.
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -247,7 +247,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Override_Desc_YN"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' Entries are used as given, with no blank check.
@@ -283,7 +283,7 @@ Inherits BaseQueryHelper
         End If
 
         ' The value is passed untrimmed.
-        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -338,7 +338,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -356,14 +356,14 @@ Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Reached only by "ENC".
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -380,7 +380,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Scale_Desc_TX"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' List entries are not trimmed or checked.
@@ -418,7 +418,7 @@ Inherits BaseQueryHelper
         End If
 
         ' CDec converts using the current culture. For example, "2.50" becomes 2.5D.
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -450,7 +450,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Wrapped_Tare_Wght_NR"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' Entries stay strings and are not checked with IsNumeric, even though this is a numeric
@@ -489,7 +489,7 @@ Inherits BaseQueryHelper
         End If
 
         ' "12" becomes 12D through CDec, using the current culture.
-        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -520,7 +520,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Unwrapped_Tare_Wght_NR"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' Entries are not checked for being numeric.
@@ -554,7 +554,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -610,7 +610,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -627,14 +627,14 @@ Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch.
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -651,7 +651,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Ingredients_TX"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' Entries are used as given.
@@ -687,7 +687,7 @@ Inherits BaseQueryHelper
         End If
 
         ' CDec turns "7" into 7D, using the current culture.
-        m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -718,7 +718,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Ingredients_ID"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' Entries are not checked with IsNumeric.
@@ -752,7 +752,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -808,7 +808,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -826,14 +826,14 @@ Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches here.
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -850,7 +850,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Shelf_Life_TX"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' List entries are not trimmed or checked.
@@ -886,7 +886,7 @@ Inherits BaseQueryHelper
         End If
 
         ' "15" becomes 15D through CDec, using the current culture.
-        m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -917,7 +917,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Dept_Num_ID"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' Entries stay strings and are not checked for being numeric.
@@ -951,7 +951,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -1007,7 +1007,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -1025,14 +1025,14 @@ Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Reached only by "ENC".
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1049,7 +1049,7 @@ Inherits BaseQueryHelper
 
         Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         crit.colname = "Product_Life_TX"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
 
 
         ' Entries are used as given, with no blank check.
@@ -1085,7 +1085,7 @@ Inherits BaseQueryHelper
         End If
 
         ' CDec turns "0.35" into 0.35D, using the current culture.
-        m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 

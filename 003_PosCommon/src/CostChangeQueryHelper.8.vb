@@ -30,7 +30,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Target_Margin_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -61,7 +61,7 @@ Partial Public Class CostChangeQueryHelper
             ' Unlike the GreaterThan variant, the value is converted with CDec first. A numeric
             ' string beyond the Decimal range, such as "1E30", passes both checks and then makes
             ' CDec throw OverflowException.
-            m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -81,7 +81,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Extra_Cost_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -103,7 +103,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Freight_Cost_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -140,7 +140,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Reg_Price_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -194,7 +194,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Amnt_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -215,7 +215,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -231,7 +231,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Average_Margin_Cost_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -252,7 +252,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -268,7 +268,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Catalog_Margin_Cost_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -290,7 +290,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -306,7 +306,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Inventory_Qty_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -327,7 +327,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -343,7 +343,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Cost_Discount_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -364,7 +364,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -380,7 +380,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Sugg_Price_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -401,7 +401,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -417,7 +417,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Sugg_Margin_NR"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -438,7 +438,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) Then
             ' The value is passed untrimmed; Trim is used only in the blank test. As a result, "
             ' Y" and "Y" produce different conditions.
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -473,7 +473,7 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Update_Base_Case_Costs_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -490,13 +490,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -508,7 +508,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Update_Base_Case_Costs_YN"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -532,7 +532,7 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Auto_Update_Cost_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -563,7 +563,7 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Auto_Update_Cost_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -576,13 +576,13 @@ Partial Public Class CostChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -591,7 +591,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Auto_Update_Cost_YN"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -613,7 +613,7 @@ Partial Public Class CostChangeQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso
             IsNumeric(value) AndAlso
             CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Base_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Base_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -632,7 +632,7 @@ Partial Public Class CostChangeQueryHelper
         If values.Count > 0 Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Base_Item_ID"
-            c.op = DataqueryOps.Inlist
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -652,7 +652,7 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Base_Item_No_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -683,7 +683,7 @@ Partial Public Class CostChangeQueryHelper
     Public Sub SetWhere_Base_Item_No_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

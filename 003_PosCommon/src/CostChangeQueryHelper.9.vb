@@ -20,15 +20,15 @@ Partial Public Class CostChangeQueryHelper
         ' suffix. "ENC" is exact with the trailing True flag. An empty option is taken by the "E"
         ' branch first. Any other code, including Nothing, adds no criterion.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.DATAOPCONTAINS, True)
+            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.DATAOPEQUALS)
+            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.DATAOPSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.DATAOPENDSWITH, True)
+            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps.DATAOPEQUALS, True)
+            m_DataQuery.AddCriteria("Base_Item_No", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -41,7 +41,7 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Base_Item_No"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
@@ -49,10 +49,10 @@ Partial Public Class CostChangeQueryHelper
     ''' No operand is compared. String.Empty only fills the value argument of AddCriteria.
     ''' </summary>
     Public Sub SetWhere_Base_Item_No_IsNull()
-        m_DataQuery.AddCriteria("Base_Item_No", String.Empty, "String", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Base_Item_No", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Base_Item_No_IsNotNull()
-        m_DataQuery.AddCriteria("Base_Item_No", String.Empty, "String", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Base_Item_No", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -67,7 +67,7 @@ Partial Public Class CostChangeQueryHelper
         ' search for zero. "12.50" passes and is sent as Decimal 12.5.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Price_Nr", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Base_Price_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Base_Price_Nr_GreaterThan(ByVal value As String)
@@ -77,7 +77,7 @@ Partial Public Class CostChangeQueryHelper
 
         ' Unlike Equals, zero is allowed here, so "0" filters to values above zero. The original
         ' string is passed rather than a converted Decimal.
-        m_DataQuery.AddCriteria("Base_Price_Nr", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Base_Price_Nr", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     ''' <summary>
@@ -90,7 +90,7 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Base_Price_Nr"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
@@ -99,10 +99,10 @@ Partial Public Class CostChangeQueryHelper
     ''' Decimal.
     ''' </summary>
     Public Sub SetWhere_Base_Price_Nr_IsNull()
-        m_DataQuery.AddCriteria("Base_Price_Nr", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Base_Price_Nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Base_Price_Nr_IsNotNull()
-        m_DataQuery.AddCriteria("Base_Price_Nr", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Base_Price_Nr", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -114,28 +114,28 @@ Partial Public Class CostChangeQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Base_Item_Name_TX_Contains(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPCONTAINS, True)
+        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
 
     End Sub
     Public Sub SetWhere_Base_Item_Name_TX_StartsWith(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Base_Item_Name_TX_EndsWith(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPENDSWITH, True)
+        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
     End Sub
     ''' <summary>
@@ -145,7 +145,7 @@ Partial Public Class CostChangeQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPEQUALS, True)
+        m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -157,15 +157,15 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPCONTAINS, True)
+            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPEQUALS)
+            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPENDSWITH, True)
+            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps.DATAOPEQUALS, True)
+            m_DataQuery.AddCriteria("Base_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -178,15 +178,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Base_Item_Name_TX"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Base_Item_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Base_Item_Name_TX", String.Empty, "String", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Base_Item_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Base_Item_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Base_Item_Name_TX", String.Empty, "String", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Base_Item_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -199,7 +199,7 @@ Partial Public Class CostChangeQueryHelper
         ' this method.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Target_Margin_NR", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Base_Target_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -210,7 +210,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Base_Target_Margin_NR", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Base_Target_Margin_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Base_Target_Margin_NR_IN_List(values As List(Of String))
@@ -219,15 +219,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Base_Target_Margin_NR"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Base_Target_Margin_NR_IsNull()
-        m_DataQuery.AddCriteria("Base_Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Base_Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Base_Target_Margin_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Base_Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Base_Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -239,7 +239,7 @@ Partial Public Class CostChangeQueryHelper
         ' A new base price of 0 is treated as unset and adds no filter.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("NewBasePrice", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("NewBasePrice", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_NewBasePrice_GreaterThan(ByVal value As String)
@@ -247,7 +247,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("NewBasePrice", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("NewBasePrice", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_NewBasePrice_IN_List(values As List(Of String))
@@ -256,15 +256,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "NewBasePrice"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_NewBasePrice_IsNull()
-        m_DataQuery.AddCriteria("NewBasePrice", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("NewBasePrice", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_NewBasePrice_IsNotNull()
-        m_DataQuery.AddCriteria("NewBasePrice", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("NewBasePrice", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -277,7 +277,7 @@ Partial Public Class CostChangeQueryHelper
         ' positive quantity.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Case_Qty_NR_GreaterThan(ByVal value As String)
@@ -285,7 +285,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Case_Qty_NR_IN_List(values As List(Of String))
@@ -294,15 +294,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Case_Qty_NR"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Case_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Case_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -315,7 +315,7 @@ Partial Public Class CostChangeQueryHelper
         ' only be reached through GreaterThan, IN_List or IsNull.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -323,7 +323,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Store_ID_IN_List(values As List(Of String))
@@ -332,15 +332,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Store_ID"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -357,7 +357,7 @@ Partial Public Class CostChangeQueryHelper
 
         ' CDate parses with the current culture. The same text can give a different date on
         ' machines with other regional settings.
-        m_DataQuery.AddCriteria("Last_Price_Change_DT", CDate(value), "DateTime", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Last_Price_Change_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -384,7 +384,7 @@ Partial Public Class CostChangeQueryHelper
                 .colname = "Last_Price_Change_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.DATAOPBETWEEN
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         Else
@@ -392,7 +392,7 @@ Partial Public Class CostChangeQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Last_Price_Change_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.DATAOPEQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -410,7 +410,7 @@ Partial Public Class CostChangeQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Last_Price_Change_DT"
             .value = CDate(value)
-            .op = DataqueryOps.DATAOPEQUALS
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -421,16 +421,16 @@ Partial Public Class CostChangeQueryHelper
     ''' Date.MinValue and still adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Last_Price_Change_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Last_Price_Change_DT", value, "DateTime", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Last_Price_Change_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Last_Price_Change_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Last_Price_Change_DT", value, "DateTime", DataqueryOps.DATAOPLESSTHAN)
+        m_DataQuery.AddCriteria("Last_Price_Change_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Last_Price_Change_DT_IsNull()
-        m_DataQuery.AddCriteria("Last_Price_Change_DT", String.Empty, "DateTime", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Last_Price_Change_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Last_Price_Change_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Last_Price_Change_DT", String.Empty, "DateTime", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Last_Price_Change_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -442,7 +442,7 @@ Partial Public Class CostChangeQueryHelper
         ' A Min_Max_ID of 0 is treated as unset and adds no filter.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Min_Max_ID", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Min_Max_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Min_Max_ID_GreaterThan(ByVal value As String)
@@ -450,7 +450,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Min_Max_ID", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Min_Max_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Min_Max_ID_IN_List(values As List(Of String))
@@ -459,15 +459,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Min_Max_ID"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Min_Max_ID_IsNull()
-        m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Min_Max_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -479,7 +479,7 @@ Partial Public Class CostChangeQueryHelper
         ' A Warehouse_ID of 0 is treated as unset and adds no filter.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
@@ -487,7 +487,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Warehouse_ID_IN_List(values As List(Of String))
@@ -496,15 +496,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Warehouse_ID"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Warehouse_ID_IsNull()
-        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Warehouse_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -517,7 +517,7 @@ Partial Public Class CostChangeQueryHelper
         ' numerically.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Order_Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Order_Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Order_Min_Qty_NR_GreaterThan(ByVal value As String)
@@ -525,7 +525,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Order_Min_Qty_NR", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Order_Min_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Order_Min_Qty_NR_IN_List(values As List(Of String))
@@ -534,15 +534,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Order_Min_Qty_NR"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Order_Min_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Order_Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Order_Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Order_Min_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Order_Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Order_Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -554,7 +554,7 @@ Partial Public Class CostChangeQueryHelper
         ' An order maximum of 0 is treated as unset and adds no filter.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Order_Max_Qty_NR", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Order_Max_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Order_Max_Qty_NR_GreaterThan(ByVal value As String)
@@ -562,7 +562,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Order_Max_Qty_NR", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Order_Max_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Order_Max_Qty_NR_IN_List(values As List(Of String))
@@ -571,15 +571,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Order_Max_Qty_NR"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Order_Max_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Order_Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Order_Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Order_Max_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Order_Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Order_Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -591,7 +591,7 @@ Partial Public Class CostChangeQueryHelper
         ' A Primary_Item_Location_ID of 0 is treated as unset and adds no filter.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Primary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Primary_Item_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Primary_Item_Location_ID_GreaterThan(ByVal value As String)
@@ -599,7 +599,7 @@ Partial Public Class CostChangeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Primary_Item_Location_ID", value, "Decimal", DataqueryOps.DATAOPGREATERTHAN)
+        m_DataQuery.AddCriteria("Primary_Item_Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Primary_Item_Location_ID_IN_List(values As List(Of String))
@@ -608,15 +608,15 @@ Partial Public Class CostChangeQueryHelper
 
         Dim InQueryCriteria = DataQuery.NewQueryCriteria()
         InQueryCriteria.colname = "Primary_Item_Location_ID"
-        InQueryCriteria.op = DataqueryOps.DATAOPIN
+        InQueryCriteria.op = DataqueryOps.InQuery
         InQueryCriteria.StaticInValues = values
 
     End Sub
     Public Sub SetWhere_Primary_Item_Location_ID_IsNull()
-        m_DataQuery.AddCriteria("Primary_Item_Location_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNULL)
+        m_DataQuery.AddCriteria("Primary_Item_Location_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Primary_Item_Location_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Primary_Item_Location_ID", String.Empty, "Decimal", DataqueryOps.DATAOPISNOTNULL)
+        m_DataQuery.AddCriteria("Primary_Item_Location_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -629,35 +629,35 @@ Partial Public Class CostChangeQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPEQUALS)
+        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Primary_Item_Location_Name_Tx_Contains(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPCONTAINS, True)
+        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Contains, True)
 
     End Sub
     Public Sub SetWhere_Primary_Item_Location_Name_Tx_StartsWith(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Primary_Item_Location_Name_Tx_EndsWith(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPENDSWITH, True)
+        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
 
     End Sub
     Public Sub SetWhere_Primary_Item_Location_Name_Tx_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPEQUALS, True)
+        m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -671,15 +671,15 @@ Partial Public Class CostChangeQueryHelper
         ' An empty QueryOption is matched by the "E" branch first, so it gives an exact match
         ' without the trailing True flag.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPCONTAINS, True)
+            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPEQUALS)
+            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPENDSWITH, True)
+            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps.DATAOPEQUALS, True)
+            m_DataQuery.AddCriteria("Primary_Item_Location_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub

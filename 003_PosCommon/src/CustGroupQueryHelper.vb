@@ -15,7 +15,7 @@ Public Sub SetWhere_Cust_Group_ID_Equals(ByVal value As String)
 
 	' CDec converts the text that passed IsNumeric, so "12" becomes the decimal 12. Both IsNumeric
 	' and CDec read the text using the current culture's number format.
-	m_DataQuery.AddCriteria("Cust_Group_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Cust_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Cust_Group_ID_GreaterThan(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
@@ -23,7 +23,7 @@ Public Sub SetWhere_Cust_Group_ID_GreaterThan(ByVal value As String)
 
 	' Unlike _Equals, this method allows zero, so "0" gives ID > 0. The value is passed on as the
 	' original string, not converted with CDec.
-	m_DataQuery.AddCriteria("Cust_Group_ID", value, "Decimal", DataqueryOps.GT)
+	m_DataQuery.AddCriteria("Cust_Group_ID", value, "Decimal", DataqueryOps.GreaterThan)
 End Sub
 Public Sub SetWhere_Cust_Group_ID_IN_List(ByVal values As List(Of String))
 	' values must be a list object, because Count is read without a Nothing check. An empty list
@@ -32,7 +32,7 @@ Public Sub SetWhere_Cust_Group_ID_IN_List(ByVal values As List(Of String))
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Cust_Group_ID"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Cust_Group_ID_IsNull()
@@ -48,7 +48,7 @@ Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 	' Whitespace-only input is skipped, but the value is passed on as given, not trimmed.
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Activ_YN_Contains(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
@@ -74,7 +74,7 @@ Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
 	' This differs from _Equals only by the trailing True argument, which the no-case variants and
 	' Contains/StartsWith/EndsWith all pass.
-	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 End Sub
 Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 	If value Is Nothing Then Exit Sub
@@ -83,13 +83,13 @@ Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 	If QueryOption = "C" Then
 		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 	ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 	ElseIf QueryOption = "SW" Then
 		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 	ElseIf QueryOption = "EW" Then
 		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 	ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 	End If
 End Sub
 Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
@@ -97,7 +97,7 @@ Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Activ_YN"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Activ_YN_IsNull()
@@ -110,7 +110,7 @@ Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Creat_BY_Contains(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
@@ -134,7 +134,7 @@ Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+	m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 End Sub
 Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
 	If value Is Nothing Then Exit Sub
@@ -143,13 +143,13 @@ Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
 	If QueryOption = "C" Then
 		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 	ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 	ElseIf QueryOption = "SW" Then
 		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 	ElseIf QueryOption = "EW" Then
 		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 	ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 	End If
 End Sub
 Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
@@ -157,7 +157,7 @@ Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Creat_BY"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Creat_BY_IsNull()
@@ -173,7 +173,7 @@ Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 	' can give different dates on machines with different regional settings.
 	If String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String ) 
 	' The two-argument form always truncates, because it passes TruncDateField = True.
@@ -197,7 +197,7 @@ Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As
 		Dim Criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 		Criteria.colname = "Creat_DT"
 		Criteria.value = CDate(StartValue)
-		Criteria.op = DataqueryOps.Equals
+		Criteria.op = DataqueryOps._Equals
 		Criteria.TruncDate = TruncDateField
 		Criteria.DataType = "DateTime"
 	End If
@@ -209,7 +209,7 @@ Public Sub SetWhere_Creat_DT_DateTrunc(ByVal value As String)
     Dim Criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
     Criteria.colname = "Creat_DT"
     Criteria.value = CDate(value)
-    Criteria.op = DataqueryOps.Equals
+    Criteria.op = DataqueryOps._Equals
     ' The input rules are the same as for _Equals, but this method always sets TruncDate to True
     ' on the criteria.
     Criteria.TruncDate = True
@@ -218,11 +218,11 @@ End Sub
 Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date) 
 	' A Date parameter cannot be blank, so there is no guard and every call adds a filter. The
 	' comparison is strict, so a row equal to value does not match.
-	m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GT)
+	m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
 End Sub
 Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date) 
 	' The comparison is strict, so a row equal to value does not match.
-	m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LT)
+	m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
 End Sub
 Public Sub SetWhere_Creat_DT_IsNull()
     m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -234,7 +234,7 @@ Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Mod_BY_Contains(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
@@ -258,7 +258,7 @@ Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+	m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 End Sub
 Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
 	If value Is Nothing Then Exit Sub
@@ -267,13 +267,13 @@ Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
 	If QueryOption = "C" Then
 		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 	ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 	ElseIf QueryOption = "SW" Then
 		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 	ElseIf QueryOption = "EW" Then
 		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 	ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 	End If
 End Sub
 Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
@@ -281,7 +281,7 @@ Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Mod_BY"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Mod_BY_IsNull()
@@ -295,7 +295,7 @@ Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String ) 
 	' Defaults TruncDateField to True, the same as the Creat_DT overload.
@@ -318,7 +318,7 @@ Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As S
 		Dim Criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 		Criteria.colname = "Mod_DT"
 		Criteria.value = CDate(StartValue)
-		Criteria.op = DataqueryOps.Equals
+		Criteria.op = DataqueryOps._Equals
 		Criteria.TruncDate = TruncDateField
 		Criteria.DataType = "DateTime"
 	End If
@@ -330,15 +330,15 @@ Public Sub SetWhere_Mod_DT_DateTrunc(ByVal value As String)
     Dim Criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
     Criteria.colname = "Mod_DT"
     Criteria.value = CDate(value)
-    Criteria.op = DataqueryOps.Equals
+    Criteria.op = DataqueryOps._Equals
     Criteria.TruncDate = True
     Criteria.DataType = "DateTime"
 End Sub
 Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date) 
-	m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GT)
+	m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
 End Sub
 Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date) 
-	m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LT)
+	m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
 End Sub
 Public Sub SetWhere_Mod_DT_IsNull()
     m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -351,21 +351,21 @@ Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
 	' Zero counts as no input, as with Cust_Group_ID, so "0" adds no filter.
 	If String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-	m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Exit Sub
 
 	' Zero is allowed here, and the value goes on as the original string.
-	m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GT)
+	m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
 End Sub
 Public Sub SetWhere_Cust_ID_IN_List(ByVal values As List(Of String))
 	If values.Count <= 0 Then Exit Sub
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Cust_ID"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Cust_ID_IsNull()
@@ -379,21 +379,21 @@ Public Sub SetWhere_Ref_Cust_Group_ID_Equals(ByVal value As String)
 	' Zero counts as no input, so "0" adds no filter.
 	If String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-	m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Ref_Cust_Group_ID_GreaterThan(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Exit Sub
 
 	' Zero is allowed here, and the value goes on as the original string.
-	m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", DataqueryOps.GT)
+	m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", DataqueryOps.GreaterThan)
 End Sub
 Public Sub SetWhere_Ref_Cust_Group_ID_IN_List(ByVal values As List(Of String))
 	If values.Count <= 0 Then Exit Sub
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Ref_Cust_Group_ID"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Ref_Cust_Group_ID_IsNull()
@@ -406,7 +406,7 @@ Public Sub SetWhere_Formula_TX_Equals(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Formula_TX_Contains(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
@@ -430,7 +430,7 @@ Public Sub SetWhere_Formula_TX_EqualsNoCase(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals, True)
+	m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals, True)
 End Sub
 Public Sub SetWhere_Formula_TX(ByVal value As String, ByVal QueryOption As String)
 	If value Is Nothing Then Exit Sub
@@ -439,13 +439,13 @@ Public Sub SetWhere_Formula_TX(ByVal value As String, ByVal QueryOption As Strin
 	If QueryOption = "C" Then
 		m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Contains, True)
 	ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals)
 	ElseIf QueryOption = "SW" Then
 		m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.StartsWith, True)
 	ElseIf QueryOption = "EW" Then
 		m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.EndsWith, True)
 	ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals, True)
 	End If
 End Sub
 Public Sub SetWhere_Formula_TX_IN_List(ByVal values As List(Of String))
@@ -453,7 +453,7 @@ Public Sub SetWhere_Formula_TX_IN_List(ByVal values As List(Of String))
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Formula_TX"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Formula_TX_IsNull()
@@ -466,7 +466,7 @@ Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 End Sub
 Public Sub SetWhere_Name_TX_Contains(ByVal value As String) 
 	If value Is Nothing Then Exit Sub
@@ -490,7 +490,7 @@ Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 	If value Is Nothing Then Exit Sub
 	If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 
-	m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+	m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 End Sub
 Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
 	If value Is Nothing Then Exit Sub
@@ -499,13 +499,13 @@ Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
 	If QueryOption = "C" Then
 		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 	ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 	ElseIf QueryOption = "SW" Then
 		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 	ElseIf QueryOption = "EW" Then
 		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 	ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 	End If
 End Sub
 Public Sub SetWhere_Name_TX_IN_List(ByVal values As List(Of String))
@@ -513,7 +513,7 @@ Public Sub SetWhere_Name_TX_IN_List(ByVal values As List(Of String))
 
 	Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 	Criteria.colname = "Name_TX"
-	Criteria.op = DataqueryOps.In
+	Criteria.op = DataqueryOps.InQuery
 	Criteria.StaticInValues = values
 End Sub
 Public Sub SetWhere_Name_TX_IsNull()

@@ -21,7 +21,7 @@ Public Class CustomLabelNameQueryHelper
   	If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
   	' The value is converted with CDec, so the criterion holds a Decimal to match the "Decimal"
   	' data type.
-  	m_DataQuery.AddCriteria("Label_Name_ID", CDec(value), dataType:="Decimal", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Label_Name_ID", CDec(value), dataType:="Decimal", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -55,7 +55,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -66,7 +66,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
   	Return
   End Sub
   
@@ -74,7 +74,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -82,7 +82,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -94,7 +94,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	Return
   End Sub
   
@@ -110,15 +110,15 @@ Public Class CustomLabelNameQueryHelper
     ' string. So a Nothing option takes the Equals branch, because that branch is tested before
     ' "ENC".
     If QueryOption = "C" Then ' Contains
-  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals
-  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Equals)
+  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then ' Start With
-  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
     ElseIf QueryOption = "EW" Then ' Ends With
-  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	End If
   	Return
   End Sub
@@ -136,7 +136,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -144,7 +144,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
   	Return
   End Sub
   
@@ -152,7 +152,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -160,7 +160,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -168,7 +168,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	Return
   End Sub
   
@@ -181,15 +181,15 @@ Public Class CustomLabelNameQueryHelper
   		Return
   	End If
     If QueryOption = "C" Then ' Contains
-  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals
-  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Equals)
+  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then ' Start With
-  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
     ElseIf QueryOption = "EW" Then ' Ends With
-  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Value_TX", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	End If
   	Return
   End Sub
@@ -208,7 +208,7 @@ Public Class CustomLabelNameQueryHelper
   		Return
   	End If
   	If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-  	m_DataQuery.AddCriteria("Store_ID", CDec(value), dataType:="Decimal", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Store_ID", CDec(value), dataType:="Decimal", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -241,7 +241,7 @@ Public Class CustomLabelNameQueryHelper
   	If Not IsDate(value) Then Return
 
   	' No TruncDate is set, so any time part of the value is kept in the comparison.
-  	m_DataQuery.AddCriteria("Creat_DT", CDate(value), dataType:="DateTime", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Creat_DT", CDate(value), dataType:="DateTime", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -277,7 +277,7 @@ Public Class CustomLabelNameQueryHelper
   		With m_DataQuery.NewQueryCriteria()
    			.colname = "Creat_DT"
    			.value = CDate(StartValue)
-   			.op = DataqueryOps.Equals
+   			.op = DataqueryOps._Equals
    			.TruncDate = TruncDateField
    			.DataType = "DateTime"
   		End With
@@ -297,7 +297,7 @@ Public Class CustomLabelNameQueryHelper
   	With m_DataQuery.NewQueryCriteria()
   		.colname = "Creat_DT"
   		.value = CDate(value)
-  		.op = DataqueryOps.Equals
+  		.op = DataqueryOps._Equals
   		.TruncDate = True
   		.DataType = "DateTime"
   	End With
@@ -339,7 +339,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -347,7 +347,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
   	Return
   End Sub
   
@@ -355,7 +355,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -363,7 +363,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -371,7 +371,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	Return
   End Sub
   
@@ -384,15 +384,15 @@ Public Class CustomLabelNameQueryHelper
   		Return
   	End If
     If QueryOption = "C" Then ' Contains
-  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals
-  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Equals)
+  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then ' Start With
-  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
     ElseIf QueryOption = "EW" Then ' Ends With
-  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Creat_BY", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	End If
   	Return
   End Sub
@@ -412,7 +412,7 @@ Public Class CustomLabelNameQueryHelper
   	End If
   	If Not IsDate(value) Then Return
 
-  	m_DataQuery.AddCriteria("Mod_DT", CDate(value), dataType:="DateTime", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Mod_DT", CDate(value), dataType:="DateTime", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -444,7 +444,7 @@ Public Class CustomLabelNameQueryHelper
   		With m_DataQuery.NewQueryCriteria()
    			.colname = "Mod_DT"
    			.value = CDate(StartValue)
-   			.op = DataqueryOps.Equals
+   			.op = DataqueryOps._Equals
    			.TruncDate = TruncDateField
    			.DataType = "DateTime"
   		End With
@@ -463,7 +463,7 @@ Public Class CustomLabelNameQueryHelper
   	With m_DataQuery.NewQueryCriteria()
   		.colname = "Mod_DT"
   		.value = CDate(value)
-  		.op = DataqueryOps.Equals
+  		.op = DataqueryOps._Equals
   		.TruncDate = True
   		.DataType = "DateTime"
   	End With
@@ -497,7 +497,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -505,7 +505,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
   	Return
   End Sub
   
@@ -513,7 +513,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -521,7 +521,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -529,7 +529,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	Return
   End Sub
   
@@ -541,15 +541,15 @@ Public Class CustomLabelNameQueryHelper
   		Return
   	End If
     If QueryOption = "C" Then ' Contains
-  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals
-  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Equals)
+  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then ' Start With
-  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
     ElseIf QueryOption = "EW" Then ' Ends With
-  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Mod_BY", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	End If
   	Return
   End Sub
@@ -568,7 +568,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -576,7 +576,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
   	Return
   End Sub
   
@@ -584,7 +584,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -592,7 +592,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -600,7 +600,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	Return
   End Sub
   
@@ -612,15 +612,15 @@ Public Class CustomLabelNameQueryHelper
   		Return
   	End If
     If QueryOption = "C" Then ' Contains
-  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals
-  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Equals)
+  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then ' Start With
-  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
     ElseIf QueryOption = "EW" Then ' Ends With
-  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Activ_YN", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	End If
   	Return
   End Sub
@@ -635,7 +635,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -643,7 +643,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
   	Return
   End Sub
   
@@ -651,7 +651,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -659,7 +659,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -667,7 +667,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	Return
   End Sub
   
@@ -679,15 +679,15 @@ Public Class CustomLabelNameQueryHelper
   		Return
   	End If
     If QueryOption = "C" Then ' Contains
-  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals
-  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Equals)
+  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then ' Start With
-  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
     ElseIf QueryOption = "EW" Then ' Ends With
-  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Table_Name_TX", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	End If
   	Return
   End Sub
@@ -706,7 +706,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Equals)
+  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps._Equals)
   	Return
   End Sub
   
@@ -714,7 +714,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
   	Return
   End Sub
   
@@ -722,7 +722,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -730,7 +730,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
   	Return
   End Sub
   
@@ -738,7 +738,7 @@ Public Class CustomLabelNameQueryHelper
   	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
   		Return
   	End If
-  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  	m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	Return
   End Sub
   
@@ -750,15 +750,15 @@ Public Class CustomLabelNameQueryHelper
   		Return
   	End If
     If QueryOption = "C" Then ' Contains
-  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Contains, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals
-  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Equals)
+  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then ' Start With
-  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
     ElseIf QueryOption = "EW" Then ' Ends With
-  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps.Equals, TrimValue:=True)
+  		m_DataQuery.AddCriteria("Visible_YN", value, dataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
   	End If
   	Return
   End Sub

@@ -21,7 +21,7 @@ Public Class CustomerCardQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' There is no zero check here, unlike the Equals form, so "0" still adds a criterion. The
@@ -40,7 +40,7 @@ Public Class CustomerCardQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Cust_Card_ID"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -60,7 +60,7 @@ Public Class CustomerCardQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' No zero check and no numeric conversion, as with Cust_Card_ID_GreaterThan.
@@ -77,7 +77,7 @@ Public Class CustomerCardQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Cust_ID"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -94,7 +94,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_TX_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Card_TX_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -114,7 +114,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_TX_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches on a short option code: "C" for contains, "E" or empty for exact, "SW" for
@@ -127,13 +127,13 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -144,7 +144,7 @@ Public Class CustomerCardQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Card_TX"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -159,7 +159,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_Name_TX_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Card_Name_TX_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -175,7 +175,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Card_Name_TX_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Card_TX. An empty or Nothing code gives an exact match,
@@ -186,20 +186,20 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Card_Name_TX_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Card_Name_TX"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -216,7 +216,7 @@ Public Class CustomerCardQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) = False Then Return
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Two-argument overload that passes True for TruncDateField. Callers who need TruncDate
@@ -239,13 +239,13 @@ Public Class CustomerCardQueryHelper
             qc.colname = "Creat_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = DataqueryOps.Range
+            qc.op = DataqueryOps.Between
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -260,7 +260,7 @@ Public Class CustomerCardQueryHelper
         Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         qc.colname = "Creat_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         qc.TruncDate = True
         qc.DataType = "DateTime"
     End Sub
@@ -288,7 +288,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -304,7 +304,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Card_TX. An unknown code leaves Creat_BY unfiltered.
@@ -314,20 +314,20 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -344,7 +344,7 @@ Public Class CustomerCardQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) = False Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
         SetWhere_Mod_DT_Range(StartValue, EndValue, True)
@@ -360,13 +360,13 @@ Public Class CustomerCardQueryHelper
             qc.colname = "Mod_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = DataqueryOps.Range
+            qc.op = DataqueryOps.Between
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -380,7 +380,7 @@ Public Class CustomerCardQueryHelper
         Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         qc.colname = "Mod_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         qc.TruncDate = True
         qc.DataType = "DateTime"
     End Sub
@@ -401,7 +401,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -417,7 +417,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Card_TX. An empty or Nothing code gives an exact match.
@@ -427,20 +427,20 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -456,7 +456,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -472,7 +472,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Card_TX. An unknown code adds nothing.
@@ -482,20 +482,20 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -510,7 +510,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Customer_Card_CD_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_Customer_Card_CD_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -526,7 +526,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Customer_Card_CD_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Card_TX. An empty or Nothing code gives an exact match.
@@ -536,20 +536,20 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Customer_Card_CD_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Customer_Card_CD"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -567,7 +567,7 @@ Public Class CustomerCardQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("StoreLiveCloud_Cust_Card_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("StoreLiveCloud_Cust_Card_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' No zero check and no numeric conversion, so "0" adds a criterion.
@@ -584,7 +584,7 @@ Public Class CustomerCardQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "StoreLiveCloud_Cust_Card_ID"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -599,7 +599,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Primary_Card_YN_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Primary_Card_YN_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -615,7 +615,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Primary_Card_YN_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Card_TX. An unknown code adds nothing.
@@ -625,20 +625,20 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Primary_Card_YN_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Primary_Card_YN"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -654,7 +654,7 @@ Public Class CustomerCardQueryHelper
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) = False Then Return
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Range(StartValue As String, EndValue As String)
         SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Range(StartValue, EndValue, True)
@@ -670,13 +670,13 @@ Public Class CustomerCardQueryHelper
             qc.colname = "StoreLiveCloud_LastLocalUpdate_DT"
             qc.value = CDate(StartValue)
             qc.Endvalue = CDate(EndValue)
-            qc.op = DataqueryOps.Range
+            qc.op = DataqueryOps.Between
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "StoreLiveCloud_LastLocalUpdate_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -690,7 +690,7 @@ Public Class CustomerCardQueryHelper
         Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         qc.colname = "StoreLiveCloud_LastLocalUpdate_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         qc.TruncDate = True
         qc.DataType = "DateTime"
     End Sub
@@ -714,7 +714,7 @@ Public Class CustomerCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Payment_Processor_Card_TX_Equals(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Payment_Processor_Card_TX_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
@@ -730,7 +730,7 @@ Public Class CustomerCardQueryHelper
     End Sub
     Public Sub SetWhere_Payment_Processor_Card_TX_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Card_TX. An empty or Nothing code gives an exact match,
@@ -741,13 +741,13 @@ Public Class CustomerCardQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -757,7 +757,7 @@ Public Class CustomerCardQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Payment_Processor_Card_TX"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -26,7 +26,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                         ' The zero test converts to Double but the filter gets a Decimal, so a
                         ' number beyond Decimal range passes the checks above and makes CDec throw
                         ' an OverflowException.
-                        MyBase.m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -54,7 +54,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Cust_Card_ID"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -71,7 +71,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Cust_Card_ID_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Cust_Card_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Cust_Card_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -86,7 +86,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                     ' As with Cust_Card_ID, "0" or "0.0" adds nothing here, so a search for
                     ' Cust_ID 0 cannot be made through this method.
                     If CDbl(value) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -112,7 +112,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Cust_ID"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -128,7 +128,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -165,13 +165,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -185,7 +185,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Card_TX"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -201,7 +201,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Card_TX_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Card_TX", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Card_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -235,13 +235,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -255,7 +255,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Card_Name_TX"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -271,7 +271,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Card_Name_TX_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Card_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Card_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -285,7 +285,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                 ' IsDate and CDate parse with the current culture, so "03/04/2021" can mean March
                 ' 4 or April 3 depending on the machine settings.
                 If IsDate(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -313,13 +313,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 dq.value = CDate(StartValue)
                 ' Both dates are stored as given; a start later than the end is not swapped.
                 dq.Endvalue = CDate(EndValue)
-                dq.op = GalriVik.DataqueryOps.Range
+                dq.op = GalriVik.DataqueryOps.Between
                 dq.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dq As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                 dq.colname = "Creat_DT"
                 dq.value = CDate(StartValue)
-                dq.op = GalriVik.DataqueryOps.Equals
+                dq.op = GalriVik.DataqueryOps._Equals
                 dq.TruncDate = TruncDateField
                     dq.DataType = "DateTime"
                 End If ' Value2 is a Date
@@ -341,7 +341,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                     Dim dq As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                     dq.colname = "Creat_DT"
                     dq.value = CDate(value)
-                    dq.op = GalriVik.DataqueryOps.Equals
+                    dq.op = GalriVik.DataqueryOps._Equals
                     ' TruncDate is always True here, unlike the Range overload where the caller
                     ' chooses it.
                     dq.TruncDate = True
@@ -376,7 +376,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -409,13 +409,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -429,7 +429,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Creat_BY"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -445,7 +445,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -458,7 +458,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If Not value Is Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
                 If IsDate(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -486,13 +486,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 dq.colname = "Mod_DT"
                 dq.value = CDate(StartValue)
                 dq.Endvalue = CDate(EndValue)
-                dq.op = GalriVik.DataqueryOps.Range
+                dq.op = GalriVik.DataqueryOps.Between
                 dq.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dq As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                 dq.colname = "Mod_DT"
                 dq.value = CDate(StartValue)
-                dq.op = GalriVik.DataqueryOps.Equals
+                dq.op = GalriVik.DataqueryOps._Equals
                 dq.TruncDate = TruncDateField
                     dq.DataType = "DateTime"
                 End If ' Value2 is a Date
@@ -513,7 +513,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                     Dim dq As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                     dq.colname = "Mod_DT"
                     dq.value = CDate(value)
-                    dq.op = GalriVik.DataqueryOps.Equals
+                    dq.op = GalriVik.DataqueryOps._Equals
                     dq.TruncDate = True
                     dq.DataType = "DateTime"
                 End If ' Value is a Date
@@ -541,7 +541,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -573,13 +573,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -593,7 +593,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Mod_BY"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -609,7 +609,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -642,13 +642,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -662,7 +662,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Activ_YN"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -678,7 +678,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -710,13 +710,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -730,7 +730,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Ref_Customer_Card_CD"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -746,7 +746,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Customer_Card_CD_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Ref_Customer_Card_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -761,7 +761,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                     ' A zero value is skipped, the same as the other id Equals methods, so "0"
                     ' leaves StoreLiveCloud_Cust_Card_ID unfiltered.
                     If CDbl(value) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_Cust_Card_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_Cust_Card_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -788,7 +788,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "StoreLiveCloud_Cust_Card_ID"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -804,7 +804,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_StoreLiveCloud_Cust_Card_ID_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_Cust_Card_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_Cust_Card_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -837,13 +837,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -857,7 +857,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Primary_Card_YN"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -873,7 +873,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Primary_Card_YN_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Primary_Card_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -887,7 +887,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                 ' The date is parsed with the current culture; text that does not parse adds no
                 ' filter.
                 If IsDate(value) Then
-                    MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -910,13 +910,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 dq.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                 dq.value = CDate(StartValue)
                 dq.Endvalue = CDate(EndValue)
-                dq.op = GalriVik.DataqueryOps.Range
+                dq.op = GalriVik.DataqueryOps.Between
                 dq.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dq As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                 dq.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                 dq.value = CDate(StartValue)
-                dq.op = GalriVik.DataqueryOps.Equals
+                dq.op = GalriVik.DataqueryOps._Equals
                 dq.TruncDate = TruncDateField
                     dq.DataType = "DateTime"
                 End If ' Value2 is a Date
@@ -937,7 +937,7 @@ Public Class CustomerCardRemoveCharQueryHelper
                     Dim dq As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                     dq.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     dq.value = CDate(value)
-                    dq.op = GalriVik.DataqueryOps.Equals
+                    dq.op = GalriVik.DataqueryOps._Equals
                     ' TruncDate is forced to True for this single-date filter.
                     dq.TruncDate = True
                     dq.DataType = "DateTime"
@@ -966,7 +966,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -998,13 +998,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1018,7 +1018,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Payment_Processor_Card_TX"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -1034,7 +1034,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Payment_Processor_Card_TX_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("Payment_Processor_Card_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1067,13 +1067,13 @@ Public Class CustomerCardRemoveCharQueryHelper
                 If QueryOption = "C" Then
                     MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1088,7 +1088,7 @@ Public Class CustomerCardRemoveCharQueryHelper
         If values.Count > 0 Then
             Dim dq As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "RemoveCharsCard_TX"
-            dq.op = GalriVik.DataqueryOps.InListOfValues
+            dq.op = GalriVik.DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -1104,7 +1104,7 @@ Public Class CustomerCardRemoveCharQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_RemoveCharsCard_TX_IsNotNull()
-        MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", String.Empty, "String", GalriVik.DataqueryOps.NotNull)
+        MyBase.m_DataQuery.AddCriteria("RemoveCharsCard_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 End Class

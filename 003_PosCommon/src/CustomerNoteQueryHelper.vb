@@ -23,7 +23,7 @@ Public Class CustomerNoteQueryHelper
                     ' passes IsNumeric and the zero test, but CType to Decimal then throws
                     ' OverflowException.
                     Dim cv As Decimal = CType(value, Decimal)
-                    m_DataQuery.AddCriteria("Customer_Note_ID", cv, "Decimal", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Customer_Note_ID", cv, "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -55,7 +55,7 @@ Public Class CustomerNoteQueryHelper
             ' follows it.
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Customer_Note_ID"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -80,7 +80,7 @@ Public Class CustomerNoteQueryHelper
                 ' "0" is treated as no filter, so this cannot select rows whose Cust_ID is zero.
                 If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
                     Dim cv As Decimal = CType(value, Decimal)
-                    m_DataQuery.AddCriteria("Cust_ID", cv, "Decimal", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Cust_ID", cv, "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -106,7 +106,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_ID"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -128,7 +128,7 @@ Public Class CustomerNoteQueryHelper
                 ' Decimal overflow noted on Customer_Note_ID.
                 If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
                     Dim cv As Decimal = CType(value, Decimal)
-                    m_DataQuery.AddCriteria("Item_ID", cv, "Decimal", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Item_ID", cv, "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -154,7 +154,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Item_ID"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -175,7 +175,7 @@ Public Class CustomerNoteQueryHelper
             ' matched with its leading space.
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -195,7 +195,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -214,7 +214,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -235,12 +235,12 @@ Public Class CustomerNoteQueryHelper
                 ' takes this exact-match branch.
                 If QueryOption = "E" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps._Equals)
                     Exit Sub
                 End If
                 If QueryOption = "SW" Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.Startswith, True)
                     Exit Sub
                 End If
                 If QueryOption = "EW" Then
@@ -252,7 +252,7 @@ Public Class CustomerNoteQueryHelper
                 ' reached only for "ENC".
                 If QueryOption = "ENC" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("UPC_TX", cv, "String", GalriVik.DataqueryOps._Equals, True)
                     Exit Sub
                 End If
             End If
@@ -265,7 +265,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "UPC_TX"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -287,7 +287,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -306,7 +306,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -325,7 +325,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -345,12 +345,12 @@ Public Class CustomerNoteQueryHelper
                 ' is never what matches.
                 If QueryOption = "E" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps._Equals)
                     Exit Sub
                 End If
                 If QueryOption = "SW" Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.Startswith, True)
                     Exit Sub
                 End If
                 If QueryOption = "EW" Then
@@ -360,7 +360,7 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "ENC" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Note_TX", cv, "String", GalriVik.DataqueryOps._Equals, True)
                     Exit Sub
                 End If
             End If
@@ -373,7 +373,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Note_TX"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -395,7 +395,7 @@ Public Class CustomerNoteQueryHelper
                 ' of throwing.
                 If IsDate(value) = True Then
                     Dim cv As DateTime = CType(value, DateTime)
-                    m_DataQuery.AddCriteria("Creat_DT", cv, "DateTime", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Creat_DT", cv, "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -428,7 +428,7 @@ Public Class CustomerNoteQueryHelper
                     Dim criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Creat_DT"
                     criteria.value = CType(StartValue, DateTime)
-                    criteria.op = GalriVik.DataqueryOps.EqualTo
+                    criteria.op = GalriVik.DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     ' Only the single-date branch sets DataType. The Between branch leaves it as
                     ' NewQueryCriteria returned it.
@@ -447,7 +447,7 @@ Public Class CustomerNoteQueryHelper
                     Dim criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Creat_DT"
                     criteria.value = CType(value, DateTime)
-                    criteria.op = GalriVik.DataqueryOps.EqualTo
+                    criteria.op = GalriVik.DataqueryOps._Equals
                     criteria.TruncDate = True
                     criteria.DataType = "DateTime"
 
@@ -485,7 +485,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -504,7 +504,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -523,7 +523,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -541,12 +541,12 @@ Public Class CustomerNoteQueryHelper
                 ' A Nothing or empty QueryOption is handled as an exact match here.
                 If QueryOption = "E" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps._Equals)
                     Exit Sub
                 End If
                 If QueryOption = "SW" Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.Startswith, True)
                     Exit Sub
                 End If
                 If QueryOption = "EW" Then
@@ -556,7 +556,7 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "ENC" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Creat_BY", cv, "String", GalriVik.DataqueryOps._Equals, True)
                     Exit Sub
                 End If
             End If
@@ -569,7 +569,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Creat_BY"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -588,7 +588,7 @@ Public Class CustomerNoteQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsDate(value) = True Then
                     Dim cv As DateTime = CType(value, DateTime)
-                    m_DataQuery.AddCriteria("Mod_DT", cv, "DateTime", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Mod_DT", cv, "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -617,7 +617,7 @@ Public Class CustomerNoteQueryHelper
                     Dim criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Mod_DT"
                     criteria.value = CType(StartValue, DateTime)
-                    criteria.op = GalriVik.DataqueryOps.EqualTo
+                    criteria.op = GalriVik.DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -634,7 +634,7 @@ Public Class CustomerNoteQueryHelper
                     Dim criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Mod_DT"
                     criteria.value = CType(value, DateTime)
-                    criteria.op = GalriVik.DataqueryOps.EqualTo
+                    criteria.op = GalriVik.DataqueryOps._Equals
                     criteria.TruncDate = True
                     criteria.DataType = "DateTime"
 
@@ -664,7 +664,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -680,7 +680,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -699,7 +699,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -717,12 +717,12 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "E" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps._Equals)
                     Exit Sub
                 End If
                 If QueryOption = "SW" Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.Startswith, True)
                     Exit Sub
                 End If
                 If QueryOption = "EW" Then
@@ -732,7 +732,7 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "ENC" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Mod_BY", cv, "String", GalriVik.DataqueryOps._Equals, True)
                     Exit Sub
                 End If
             End If
@@ -745,7 +745,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Mod_BY"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -764,7 +764,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -784,7 +784,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -803,7 +803,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -820,12 +820,12 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "E" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps._Equals)
                     Exit Sub
                 End If
                 If QueryOption = "SW" Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.Startswith, True)
                     Exit Sub
                 End If
                 If QueryOption = "EW" Then
@@ -835,7 +835,7 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "ENC" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Activ_YN", cv, "String", GalriVik.DataqueryOps._Equals, True)
                     Exit Sub
                 End If
             End If
@@ -848,7 +848,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Activ_YN"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -870,7 +870,7 @@ Public Class CustomerNoteQueryHelper
                 ' nothing.
                 If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
                     Dim cv As Decimal = CType(value, Decimal)
-                    m_DataQuery.AddCriteria("Qty_NR", cv, "Decimal", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Qty_NR", cv, "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -897,7 +897,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Qty_NR"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -917,7 +917,7 @@ Public Class CustomerNoteQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsDate(value) = True Then
                     Dim cv As DateTime = CType(value, DateTime)
-                    m_DataQuery.AddCriteria("Expiration_DT", cv, "DateTime", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Expiration_DT", cv, "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -946,7 +946,7 @@ Public Class CustomerNoteQueryHelper
                     Dim criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Expiration_DT"
                     criteria.value = CType(StartValue, DateTime)
-                    criteria.op = GalriVik.DataqueryOps.EqualTo
+                    criteria.op = GalriVik.DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -963,7 +963,7 @@ Public Class CustomerNoteQueryHelper
                     Dim criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Expiration_DT"
                     criteria.value = CType(value, DateTime)
-                    criteria.op = GalriVik.DataqueryOps.EqualTo
+                    criteria.op = GalriVik.DataqueryOps._Equals
                     criteria.TruncDate = True
                     criteria.DataType = "DateTime"
 
@@ -996,7 +996,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1012,7 +1012,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -1031,7 +1031,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1049,12 +1049,12 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "E" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps._Equals)
                     Exit Sub
                 End If
                 If QueryOption = "SW" Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.Startswith, True)
                     Exit Sub
                 End If
                 If QueryOption = "EW" Then
@@ -1064,7 +1064,7 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "ENC" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Recurring_YN", cv, "String", GalriVik.DataqueryOps._Equals, True)
                     Exit Sub
                 End If
             End If
@@ -1077,7 +1077,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Recurring_YN"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1095,7 +1095,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1114,7 +1114,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -1133,7 +1133,7 @@ Public Class CustomerNoteQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 Dim cv As String = value
-                m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1150,12 +1150,12 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "E" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps._Equals)
                     Exit Sub
                 End If
                 If QueryOption = "SW" Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.Startswith, True)
                     Exit Sub
                 End If
                 If QueryOption = "EW" Then
@@ -1165,7 +1165,7 @@ Public Class CustomerNoteQueryHelper
                 End If
                 If QueryOption = "ENC" Or QueryOption = String.Empty Then
                     Dim cv As String = value
-                    m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Item_Name_TX", cv, "String", GalriVik.DataqueryOps._Equals, True)
                     Exit Sub
                 End If
             End If
@@ -1178,7 +1178,7 @@ Public Class CustomerNoteQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Item_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.IN_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 

@@ -25,7 +25,7 @@ Public Class V_Last_Order_DateQueryHelper
                     AndAlso (IsDate(value) = true))) Then
             ' IsDate and CType both parse with the current culture, so "03/04/2020" means
             ' different days under different regional settings.
-            Me.m_DataQuery.AddCriteria("Last_Order_Dt", CType(value,Date), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Last_Order_Dt", CType(value,Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -60,7 +60,7 @@ Public Class V_Last_Order_DateQueryHelper
                                 Dim crit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                                 crit.colname = "Last_Order_Dt"
                                 crit.value = CType(StartValue,Date)
-                                crit.op = DataqueryOps.Equals
+                                crit.op = DataqueryOps._Equals
                                 crit.TruncDate = TruncDateField
                                 crit.DataType = "DateTime"
                     End If
@@ -78,7 +78,7 @@ Public Class V_Last_Order_DateQueryHelper
                     Dim crit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     crit.colname = "Last_Order_Dt"
                     crit.value = CType(value,Date)
-                    crit.op = DataqueryOps.Equals
+                    crit.op = DataqueryOps._Equals
                     crit.TruncDate = true
                     crit.DataType = "DateTime"
         End If
@@ -112,7 +112,7 @@ Public Class V_Last_Order_DateQueryHelper
                     AndAlso ((String.IsNullOrEmpty(value.Trim) = false)  _
                     AndAlso ((IsNumeric(value) = true)  _
                     AndAlso (CDbl(value) <> 0)))) Then
-            Me.m_DataQuery.AddCriteria("Vendor_ID", CType(value,Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_ID", CType(value,Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -132,7 +132,7 @@ Public Class V_Last_Order_DateQueryHelper
         If (values.Count > 0) Then
                     Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                     crit.colname = "Vendor_ID"
-                    crit.op = DataqueryOps.In
+                    crit.op = DataqueryOps.InQuery
                     crit.StaticInValues = values
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class V_Last_Order_DateQueryHelper
                     AndAlso ((String.IsNullOrEmpty(value.Trim) = false)  _
                     AndAlso ((IsNumeric(value) = true)  _
                     AndAlso (CDbl(value) <> 0)))) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CType(value,Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CType(value,Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -167,7 +167,7 @@ Public Class V_Last_Order_DateQueryHelper
         If (values.Count > 0) Then
                     Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                     crit.colname = "Vendor_Catalog_Header_ID"
-                    crit.op = DataqueryOps.In
+                    crit.op = DataqueryOps.InQuery
                     crit.StaticInValues = values
         End If
     End Sub
@@ -197,7 +197,7 @@ Public Class V_Last_RcvdQueryHelper
         If ((value IsNot Nothing)  _
                     AndAlso ((String.IsNullOrEmpty(value.Trim) = false)  _
                     AndAlso (IsDate(value) = true))) Then
-            Me.m_DataQuery.AddCriteria("inventory_in_dt", CType(value,Date), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("inventory_in_dt", CType(value,Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -230,7 +230,7 @@ Public Class V_Last_RcvdQueryHelper
                                 Dim crit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                                 crit.colname = "inventory_in_dt"
                                 crit.value = CType(StartValue,Date)
-                                crit.op = DataqueryOps.Equals
+                                crit.op = DataqueryOps._Equals
                                 crit.TruncDate = TruncDateField
                                 crit.DataType = "DateTime"
                     End If
@@ -247,7 +247,7 @@ Public Class V_Last_RcvdQueryHelper
                     Dim crit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     crit.colname = "inventory_in_dt"
                     crit.value = CType(value,Date)
-                    crit.op = DataqueryOps.Equals
+                    crit.op = DataqueryOps._Equals
                     crit.TruncDate = true
                     crit.DataType = "DateTime"
         End If
@@ -274,7 +274,7 @@ Public Class V_Last_RcvdQueryHelper
                     AndAlso ((String.IsNullOrEmpty(value.Trim) = false)  _
                     AndAlso ((IsNumeric(value) = true)  _
                     AndAlso (CDbl(value) <> 0)))) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CType(value,Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CType(value,Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -301,7 +301,7 @@ Public Class V_Last_RcvdQueryHelper
                     AndAlso ((String.IsNullOrEmpty(value.Trim) = false)  _
                     AndAlso ((IsNumeric(value) = true)  _
                     AndAlso (CDbl(value) <> 0)))) Then
-            Me.m_DataQuery.AddCriteria("warehouse_id", CType(value,Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("warehouse_id", CType(value,Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     

@@ -28,7 +28,7 @@ Public Class DeptQueryHelper
 
             ' CDec hands on the number rather than the text, so "007" and "7" give the same
             ' criterion.
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -38,7 +38,7 @@ Public Class DeptQueryHelper
         ' The text is passed on unconverted, together with the "Decimal" type name.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 
-            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -52,7 +52,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "Dept_ID"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -84,7 +84,7 @@ Public Class DeptQueryHelper
         ' leading and trailing spaces stay in the search text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Public Class DeptQueryHelper
 
             ' Differs from SetWhere_Name_TX_Equals only by the final True argument, which the
             ' Contains, StartsWith and EndsWith methods also pass.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -152,13 +152,13 @@ Public Class DeptQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the only option that leaves off the final True argument.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -175,7 +175,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "Name_TX"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -205,7 +205,7 @@ Public Class DeptQueryHelper
         ' IsDate guards CDate, so unparsable text adds nothing rather than throwing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -243,7 +243,7 @@ Public Class DeptQueryHelper
 
                     .Endvalue = CDate(EndValue)
 
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
 
                     .TruncDate = TruncDateField
 
@@ -257,7 +257,7 @@ Public Class DeptQueryHelper
 
                     .value = CDate(StartValue)
 
-                    .op = DataqueryOps.EQ
+                    .op = DataqueryOps._Equals
 
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
@@ -282,7 +282,7 @@ Public Class DeptQueryHelper
 
                 .value = CDate(value)
 
-                .op = DataqueryOps.EQ
+                .op = DataqueryOps._Equals
 
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -299,7 +299,7 @@ Public Class DeptQueryHelper
 
         ' There is no blank check because a Date cannot be empty. An unset Date still adds a
         ' criterion.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' SetWhere_Creat_DT_LessThan
@@ -308,7 +308,7 @@ Public Class DeptQueryHelper
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
 
         ' There is no blank check; any Date passed in, including an unset one, adds a criterion.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' SetWhere_Creat_DT_IsNull
@@ -336,7 +336,7 @@ Public Class DeptQueryHelper
         ' Only the blank test trims; the untrimmed value is matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -382,7 +382,7 @@ Public Class DeptQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -400,13 +400,13 @@ Public Class DeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -423,7 +423,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "Creat_BY"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -453,7 +453,7 @@ Public Class DeptQueryHelper
         ' IsDate guards CDate, so unparsable text adds nothing rather than throwing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -488,7 +488,7 @@ Public Class DeptQueryHelper
 
                     .Endvalue = CDate(EndValue)
 
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
 
                     .TruncDate = TruncDateField
 
@@ -500,7 +500,7 @@ Public Class DeptQueryHelper
 
                     .value = CDate(StartValue)
 
-                    .op = DataqueryOps.EQ
+                    .op = DataqueryOps._Equals
 
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
@@ -525,7 +525,7 @@ Public Class DeptQueryHelper
 
                 .value = CDate(value)
 
-                .op = DataqueryOps.EQ
+                .op = DataqueryOps._Equals
 
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -541,7 +541,7 @@ Public Class DeptQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
 
         ' There is no blank check; any Date passed in, including an unset one, adds a criterion.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' SetWhere_Mod_DT_LessThan
@@ -549,7 +549,7 @@ Public Class DeptQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' SetWhere_Mod_DT_IsNull
@@ -576,7 +576,7 @@ Public Class DeptQueryHelper
         ' Only the blank test trims; the untrimmed value is matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -622,7 +622,7 @@ Public Class DeptQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -640,13 +640,13 @@ Public Class DeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -663,7 +663,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "Mod_BY"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -694,7 +694,7 @@ Public Class DeptQueryHelper
         ' between flag forms.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -740,7 +740,7 @@ Public Class DeptQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -758,13 +758,13 @@ Public Class DeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -781,7 +781,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "Activ_YN"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -810,7 +810,7 @@ Public Class DeptQueryHelper
         ' Zero is skipped here as well, so this method cannot select a zero Sq_Ft_NR.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
 
-            m_DataQuery.AddCriteria("Sq_Ft_NR", CDec(value), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sq_Ft_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -819,7 +819,7 @@ Public Class DeptQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 
             ' Zero is accepted here, unlike Equals, and the text is passed on unconverted.
-            m_DataQuery.AddCriteria("Sq_Ft_NR", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Sq_Ft_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -833,7 +833,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "Sq_Ft_NR"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -863,7 +863,7 @@ Public Class DeptQueryHelper
         ' Zero is skipped, so this method cannot select a zero Account_Set_ID.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
 
-            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -872,7 +872,7 @@ Public Class DeptQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 
             ' Zero is accepted here, unlike Equals, and the text is passed on unconverted.
-            m_DataQuery.AddCriteria("Account_Set_ID", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Account_Set_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -886,7 +886,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "Account_Set_ID"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -916,7 +916,7 @@ Public Class DeptQueryHelper
         ' Zero is skipped, so this method cannot select a zero StoreLiveCloud_Dept_ID.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
 
-            m_DataQuery.AddCriteria("StoreLiveCloud_Dept_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("StoreLiveCloud_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -925,7 +925,7 @@ Public Class DeptQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 
             ' Zero is accepted here, unlike Equals, and the text is passed on unconverted.
-            m_DataQuery.AddCriteria("StoreLiveCloud_Dept_ID", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("StoreLiveCloud_Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -939,7 +939,7 @@ Public Class DeptQueryHelper
 
             Dim d As DataQueryCriteria = DataQuery.NewQueryCriteria
             d.colname = "StoreLiveCloud_Dept_ID"
-            d.op = DataqueryOps.INLIST
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
 
@@ -969,7 +969,7 @@ Public Class DeptQueryHelper
         ' IsDate guards CDate, so unparsable text adds nothing rather than throwing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1004,7 +1004,7 @@ Public Class DeptQueryHelper
 
                     .Endvalue = CDate(EndValue)
 
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
 
                     .TruncDate = TruncDateField
 
@@ -1016,7 +1016,7 @@ Public Class DeptQueryHelper
 
                     .value = CDate(StartValue)
 
-                    .op = DataqueryOps.EQ
+                    .op = DataqueryOps._Equals
 
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
@@ -1041,7 +1041,7 @@ Public Class DeptQueryHelper
 
                 .value = CDate(value)
 
-                .op = DataqueryOps.EQ
+                .op = DataqueryOps._Equals
 
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -1057,7 +1057,7 @@ Public Class DeptQueryHelper
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_GreaterThan(ByVal value As Date)
 
         ' There is no blank check; any Date passed in, including an unset one, adds a criterion.
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' SetWhere_StoreLiveCloud_LastLocalUpdate_DT_LessThan
@@ -1065,7 +1065,7 @@ Public Class DeptQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_LessThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' SetWhere_StoreLiveCloud_LastLocalUpdate_DT_IsNull

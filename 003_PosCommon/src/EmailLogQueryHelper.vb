@@ -23,7 +23,7 @@ Public Class EmailLogQueryHelper
         ' CDec raises OverflowException for a number that passes IsNumeric and CDbl but lies
         ' outside the Decimal range. For example, "1E30" is a valid Double, while Decimal stops
         ' near 7.9E28.
-        m_DataQuery.AddCriteria("Email_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Email_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -33,7 +33,7 @@ Public Class EmailLogQueryHelper
         ' Only the numeric check applies here. Zero is kept, so "0" matches every id greater than
         ' zero.
         If IsNumeric(value) = False Then Return
-        m_DataQuery.AddCriteria("Email_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Email_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -43,7 +43,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Email_ID"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -66,7 +66,7 @@ Public Class EmailLogQueryHelper
         ' " abc " is searched with its spaces.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -102,7 +102,7 @@ Public Class EmailLogQueryHelper
 
         ' This is the same call as Equals except for the trailing True. Contains, StartsWith and
         ' EndsWith pass that same flag.
-        m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -122,13 +122,13 @@ Public Class EmailLogQueryHelper
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             ' This branch is tested before the ENC branch, so every empty or Nothing option lands
             ' here.
-            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -141,7 +141,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Description_TX"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -158,7 +158,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -190,7 +190,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -208,13 +208,13 @@ Public Class EmailLogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps.Contains, True)  ' Like
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Receiving_Email_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -223,7 +223,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Receiving_Email_TX"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -243,7 +243,7 @@ Public Class EmailLogQueryHelper
         ' InvalidCastException. Unlike SetWhere_Mod_DT_DateTrunc, this method does not set
         ' TruncDate.
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -267,7 +267,7 @@ Public Class EmailLogQueryHelper
             selcrit.colname = "Mod_DT"
             selcrit.value = CDate(StartValue)
             selcrit.Endvalue = CDate(EndValue)
-            selcrit.op = GalriVik.DataqueryOps.Range
+            selcrit.op = GalriVik.DataqueryOps.Between
             ' TruncDateField is passed through unchanged in both the range case and the
             ' single-value case.
             selcrit.TruncDate = TruncDateField
@@ -276,7 +276,7 @@ Public Class EmailLogQueryHelper
             ' The single-date case sets DataType explicitly, as SetWhere_Mod_DT_DateTrunc does.
             selcrit.colname = "Mod_DT"
             selcrit.value = CDate(StartValue)
-            selcrit.op = GalriVik.DataqueryOps.EQ
+            selcrit.op = GalriVik.DataqueryOps._Equals
             selcrit.TruncDate = TruncDateField
             selcrit.DataType = "DateTime"
         End If
@@ -292,7 +292,7 @@ Public Class EmailLogQueryHelper
         Dim nCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         nCrit.colname = "Mod_DT"
         nCrit.value = CDate(value)
-        nCrit.op = GalriVik.DataqueryOps.EQ
+        nCrit.op = GalriVik.DataqueryOps._Equals
         nCrit.TruncDate = True
         nCrit.DataType = "DateTime"
 
@@ -303,14 +303,14 @@ Public Class EmailLogQueryHelper
     ''' comparison, and the boundary value itself is excluded.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Strict comparison, the same as GreaterThan: a value equal to the bound does not match.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
@@ -325,7 +325,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -357,7 +357,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -373,13 +373,13 @@ Public Class EmailLogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)  ' Like
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -388,7 +388,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Mod_BY"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -405,7 +405,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -437,7 +437,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -453,13 +453,13 @@ Public Class EmailLogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)  ' Like
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -468,7 +468,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Creat_BY"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -487,7 +487,7 @@ Public Class EmailLogQueryHelper
         ' the match includes the time part.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -512,14 +512,14 @@ Public Class EmailLogQueryHelper
             selcrit.colname = "Creat_DT"
             selcrit.value = CDate(StartValue)
             selcrit.Endvalue = CDate(EndValue)
-            selcrit.op = GalriVik.DataqueryOps.Range
+            selcrit.op = GalriVik.DataqueryOps.Between
             selcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim selcrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             ' The single-date case sets DataType explicitly, as SetWhere_Creat_DT_DateTrunc does.
             selcrit.colname = "Creat_DT"
             selcrit.value = CDate(StartValue)
-            selcrit.op = GalriVik.DataqueryOps.EQ
+            selcrit.op = GalriVik.DataqueryOps._Equals
             selcrit.TruncDate = TruncDateField
             selcrit.DataType = "DateTime"
         End If
@@ -534,7 +534,7 @@ Public Class EmailLogQueryHelper
         Dim nCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         nCrit.colname = "Creat_DT"
         nCrit.value = CDate(value)
-        nCrit.op = GalriVik.DataqueryOps.EQ
+        nCrit.op = GalriVik.DataqueryOps._Equals
         nCrit.TruncDate = True
         nCrit.DataType = "DateTime"
 
@@ -545,14 +545,14 @@ Public Class EmailLogQueryHelper
     ''' boundary.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' This is a strict comparison, so a value equal to the bound does not match.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -567,7 +567,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -599,7 +599,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -615,13 +615,13 @@ Public Class EmailLogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)  ' Like
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -630,7 +630,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Activ_YN"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -647,7 +647,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -679,7 +679,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -695,13 +695,13 @@ Public Class EmailLogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps.Contains, True)  ' Like
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Email_Source_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -710,7 +710,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Email_Source_TX"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -734,7 +734,7 @@ Public Class EmailLogQueryHelper
 
         ' A number beyond the Decimal range, such as "1E30", passes the checks above but raises
         ' OverflowException here.
-        m_DataQuery.AddCriteria("Doc_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Doc_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -743,7 +743,7 @@ Public Class EmailLogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero is kept here, unlike in Equals, so "0" matches every document number above zero.
         If IsNumeric(value) = False Then Return
-        m_DataQuery.AddCriteria("Doc_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Doc_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -752,7 +752,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Doc_NR"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -769,7 +769,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -801,7 +801,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -817,13 +817,13 @@ Public Class EmailLogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)  ' Like
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Doc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -832,7 +832,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Doc_TX"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub
@@ -849,7 +849,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -881,7 +881,7 @@ Public Class EmailLogQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -897,13 +897,13 @@ Public Class EmailLogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps.Contains, True)  ' Like
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Postmark_Response_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -912,7 +912,7 @@ Public Class EmailLogQueryHelper
         If values.Count <= 0 Then Return
         Dim nCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         nCrit.colname = "Postmark_Response_TX"
-        nCrit.op = GalriVik.DataqueryOps.IN
+        nCrit.op = GalriVik.DataqueryOps.InQuery
         nCrit.StaticInValues = values
 
     End Sub

@@ -24,7 +24,7 @@ Public Class GiftCardDtlQueryHelper
 			' fail: "1E30" is numeric and fits a Double, but it exceeds the Decimal range of about
 			' 7.9E28 and throws OverflowException.
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("Gift_Card_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Gift_Card_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -47,7 +47,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Gift_Card_Dtl_ID"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -63,7 +63,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Gift_Card_ID_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("Gift_Card_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Gift_Card_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -78,7 +78,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Gift_Card_ID"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -96,7 +96,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Trans_DT_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -120,13 +120,13 @@ Public Class GiftCardDtlQueryHelper
 				qc.colname = "Trans_DT"
 				qc.value = CDate(StartValue)
 				qc.Endvalue = CDate(EndValue)
-				qc.op = GalriVik.DataqueryOps.BetweenInclusive	' between
+				qc.op = GalriVik.DataqueryOps.Between	' between
 				qc.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Trans_DT"
 				qc.value = CDate(StartValue)
-				qc.op = GalriVik.DataqueryOps.Equals
+				qc.op = GalriVik.DataqueryOps._Equals
 				qc.TruncDate = TruncDateField
 				qc.DataType = "DateTime"
 			End If
@@ -142,7 +142,7 @@ Public Class GiftCardDtlQueryHelper
 				Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Trans_DT"
 				qc.value = CDate(value)
-				qc.op = GalriVik.DataqueryOps.Equals
+				qc.op = GalriVik.DataqueryOps._Equals
 				qc.TruncDate = True
 				qc.DataType = "DateTime"
 			End If
@@ -171,7 +171,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Pymt_ID_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -186,7 +186,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Pymt_ID"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -203,7 +203,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Amnt_NR_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -221,7 +221,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Amnt_NR"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -234,7 +234,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Reg_No_NR_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -249,7 +249,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Reg_No_NR"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -265,7 +265,7 @@ Public Class GiftCardDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Desc_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -289,7 +289,7 @@ Public Class GiftCardDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Desc_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -303,13 +303,13 @@ Public Class GiftCardDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -321,7 +321,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Desc_TX"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -334,7 +334,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Sale_ID_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -349,7 +349,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Sale_ID"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -365,7 +365,7 @@ Public Class GiftCardDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Auth_YN_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Auth_YN_Contains(value As String)
@@ -385,7 +385,7 @@ Public Class GiftCardDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Auth_YN_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -396,13 +396,13 @@ Public Class GiftCardDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Auth_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -410,7 +410,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Auth_YN"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -426,7 +426,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -447,13 +447,13 @@ Public Class GiftCardDtlQueryHelper
 				qc.colname = "Creat_DT"
 				qc.value = CDate(StartValue)
 				qc.Endvalue = CDate(EndValue)
-				qc.op = GalriVik.DataqueryOps.BetweenInclusive	' between
+				qc.op = GalriVik.DataqueryOps.Between	' between
 				qc.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Creat_DT"
 				qc.value = CDate(StartValue)
-				qc.op = GalriVik.DataqueryOps.Equals
+				qc.op = GalriVik.DataqueryOps._Equals
 				qc.TruncDate = TruncDateField
 				qc.DataType = "DateTime"
 			End If
@@ -468,7 +468,7 @@ Public Class GiftCardDtlQueryHelper
 				Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Creat_DT"
 				qc.value = CDate(value)
-				qc.op = GalriVik.DataqueryOps.Equals
+				qc.op = GalriVik.DataqueryOps._Equals
 				qc.TruncDate = True
 				qc.DataType = "DateTime"
 			End If
@@ -492,7 +492,7 @@ Public Class GiftCardDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -512,7 +512,7 @@ Public Class GiftCardDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -523,13 +523,13 @@ Public Class GiftCardDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -537,7 +537,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Creat_BY"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -554,7 +554,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Mod_DT_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -572,13 +572,13 @@ Public Class GiftCardDtlQueryHelper
 				qc.colname = "Mod_DT"
 				qc.value = CDate(StartValue)
 				qc.Endvalue = CDate(EndValue)
-				qc.op = GalriVik.DataqueryOps.BetweenInclusive	' between
+				qc.op = GalriVik.DataqueryOps.Between	' between
 				qc.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Mod_DT"
 				qc.value = CDate(StartValue)
-				qc.op = GalriVik.DataqueryOps.Equals
+				qc.op = GalriVik.DataqueryOps._Equals
 				qc.TruncDate = TruncDateField
 				qc.DataType = "DateTime"
 			End If
@@ -590,7 +590,7 @@ Public Class GiftCardDtlQueryHelper
 				Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qc.colname = "Mod_DT"
 				qc.value = CDate(value)
-				qc.op = GalriVik.DataqueryOps.Equals
+				qc.op = GalriVik.DataqueryOps._Equals
 				qc.TruncDate = True
 				qc.DataType = "DateTime"
 			End If
@@ -613,7 +613,7 @@ Public Class GiftCardDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -633,7 +633,7 @@ Public Class GiftCardDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -644,13 +644,13 @@ Public Class GiftCardDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -658,7 +658,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Mod_BY"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -673,7 +673,7 @@ Public Class GiftCardDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -693,7 +693,7 @@ Public Class GiftCardDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -704,13 +704,13 @@ Public Class GiftCardDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -718,7 +718,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Activ_YN"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -735,7 +735,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_Web_Link_ID_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -750,7 +750,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "Web_Link_ID"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -767,7 +767,7 @@ Public Class GiftCardDtlQueryHelper
 	Public Sub SetWhere_GiftCardWebLinkID_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)
 			If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-				m_DataQuery.AddCriteria("GiftCardWebLinkID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("GiftCardWebLinkID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -788,7 +788,7 @@ Public Class GiftCardDtlQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			qc.colname = "GiftCardWebLinkID"
-			qc.op = GalriVik.DataqueryOps.IN_List
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub

@@ -17,7 +17,7 @@ Public Class GiftCardQueryHelper
             ' subquery criteria, not the outer query.
             Dim c1 = Me.DataQuery.NewQueryCriteria
             c1.colname = "GIFT_CARD_ID"
-            c1.op = DataqueryOps.InSubQry
+            c1.op = DataqueryOps.InQuery
             ' Cards match through their detail rows joined to sale, and c2 filters those joined
             ' rows by Store_Id.
             c1.NamedSubQuery = "Select Gift_Card_Id from Gift_Card_Dtl inner join sale on gift_card_dtl.sale_id = sale.sale_id"
@@ -34,7 +34,7 @@ Public Class GiftCardQueryHelper
         ' least one detail row has a Trans_Dt in the range.
         Dim c1 = Me.DataQuery.NewQueryCriteria
         c1.colname = "GIFT_CARD_ID"
-        c1.op = DataqueryOps.InSubQry
+        c1.op = DataqueryOps.InQuery
         c1.NamedSubQuery = "Select Gift_Card_Id from Gift_Card_Dtl"
         Dim c2 = New DataQueryCriteria
         c2.colname = "Trans_Dt"
@@ -53,7 +53,7 @@ Public Class GiftCardQueryHelper
         ' equals Amount.
         Dim c1 = Me.DataQuery.NewQueryCriteria
         c1.colname = "GIFT_CARD_ID"
-        c1.op = DataqueryOps.InSubQry
+        c1.op = DataqueryOps.InQuery
         c1.NamedSubQuery = "Select Gift_Card_Id from Gift_Card_Dtl"
         Dim c2 = New DataQueryCriteria
         c2.colname = "Amnt_NR"
@@ -67,9 +67,9 @@ Public Class GiftCardQueryHelper
         ' True keeps cards with at least one detail row paid by store credit. False uses NOT IN,
         ' which also keeps cards that have no detail rows at all.
         If IsStoreCredit Then
-            c1.op = DataqueryOps.InSubQry
+            c1.op = DataqueryOps.InQuery
         Else
-            c1.op = DataqueryOps.NotInSubQry
+            c1.op = DataqueryOps.NotInQuery
         End If
         ' The subquery text stops after "Where" with the "in (" still open. c2 supplies the
         ' condition that completes it, Ref_Sale_Pay_CD = "STORECREDIT", and EndParen = True closes
@@ -78,7 +78,7 @@ Public Class GiftCardQueryHelper
         Dim c2 = New DataQueryCriteria
         c2.colname = "Ref_Sale_Pay_CD"
         c2.value = "STORECREDIT"
-        c2.op = DataqueryOps.Equals
+        c2.op = DataqueryOps._Equals
         c2.EndParen = True
         c1.NameSubQueryCriteria.Add(c2)
 
@@ -93,7 +93,7 @@ Public Class GiftCardQueryHelper
         ' Zero counts as no filter, like blank text, so "0" or "0.00" adds nothing. CDbl checks
         ' for zero before CDec converts the value that is passed on.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Gift_Card_ID", CDec(value), "Decimal", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Gift_Card_ID", CDec(value), "Decimal", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Gift_Card_ID_GreaterThan(ByVal value As String)
@@ -110,7 +110,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Gift_Card_ID"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -131,7 +131,7 @@ Public Class GiftCardQueryHelper
         ' Whitespace-only text counts as blank because of the Trim, but the untrimmed value is
         ' what gets passed on.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_card_no_tx_Contains(ByVal value As String)
@@ -152,7 +152,7 @@ Public Class GiftCardQueryHelper
     End Sub
     Public Sub SetWhere_card_no_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -172,7 +172,7 @@ Public Class GiftCardQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Empty and Nothing QueryOption both land here, which gives Equals without the
                 ' trailing True flag.
-                m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps.StartsWith, True)
@@ -183,7 +183,7 @@ Public Class GiftCardQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call, because the "E" branch above takes an empty
                 ' QueryOption first.
-                m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("card_no_tx", value, "String", Galrivik.DataqueryOps._Equals, True)
 
             End If
 
@@ -198,7 +198,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "card_no_tx"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -213,7 +213,7 @@ Public Class GiftCardQueryHelper
 
     Public Sub SetWhere_name_tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_name_tx_Contains(ByVal value As String)
@@ -234,7 +234,7 @@ Public Class GiftCardQueryHelper
     End Sub
     Public Sub SetWhere_name_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps.StartsWith, True)
@@ -260,7 +260,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("name_tx", value, "String", Galrivik.DataqueryOps._Equals, True)
 
             End If
 
@@ -272,7 +272,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "name_tx"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -291,7 +291,7 @@ Public Class GiftCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -324,7 +324,7 @@ Public Class GiftCardQueryHelper
                 Dim c1 = m_DataQuery.NewQueryCriteria
                 c1.colname = "Creat_DT"
                 c1.value = CType(StartValue, Date)
-                c1.op = DataqueryOps.Equals
+                c1.op = DataqueryOps._Equals
                 c1.TruncDate = TruncDateField
                 c1.DataType = "DateTime"
             End If
@@ -340,7 +340,7 @@ Public Class GiftCardQueryHelper
             Dim c1 = m_DataQuery.NewQueryCriteria
             c1.colname = "Creat_DT"
             c1.value = CType(value, Date)
-            c1.op = DataqueryOps.Equals
+            c1.op = DataqueryOps._Equals
             c1.TruncDate = True
             c1.DataType = "DateTime"
         End If
@@ -367,7 +367,7 @@ Public Class GiftCardQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -388,7 +388,7 @@ Public Class GiftCardQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -405,7 +405,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps.StartsWith, True)
@@ -414,7 +414,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", Galrivik.DataqueryOps._Equals, True)
 
             End If
 
@@ -426,7 +426,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Creat_BY"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -444,7 +444,7 @@ Public Class GiftCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -467,7 +467,7 @@ Public Class GiftCardQueryHelper
                 Dim c1 = m_DataQuery.NewQueryCriteria
                 c1.colname = "Mod_DT"
                 c1.value = CType(StartValue, Date)
-                c1.op = DataqueryOps.Equals
+                c1.op = DataqueryOps._Equals
                 c1.TruncDate = TruncDateField
                 c1.DataType = "DateTime"
             End If
@@ -480,7 +480,7 @@ Public Class GiftCardQueryHelper
             Dim c1 = m_DataQuery.NewQueryCriteria
             c1.colname = "Mod_DT"
             c1.value = CType(value, Date)
-            c1.op = DataqueryOps.Equals
+            c1.op = DataqueryOps._Equals
             c1.TruncDate = True
             c1.DataType = "DateTime"
         End If
@@ -503,7 +503,7 @@ Public Class GiftCardQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -524,7 +524,7 @@ Public Class GiftCardQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -541,7 +541,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps.StartsWith, True)
@@ -550,7 +550,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", Galrivik.DataqueryOps._Equals, True)
 
             End If
 
@@ -562,7 +562,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Mod_BY"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -580,7 +580,7 @@ Public Class GiftCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -601,7 +601,7 @@ Public Class GiftCardQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -618,7 +618,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps.StartsWith, True)
@@ -627,7 +627,7 @@ Public Class GiftCardQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", Galrivik.DataqueryOps._Equals, True)
 
             End If
 
@@ -639,7 +639,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Activ_YN"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -655,7 +655,7 @@ Public Class GiftCardQueryHelper
     Public Sub SetWhere_Web_Link_ID_Equals(ByVal value As String)
         ' Zero counts as no filter here, as for Gift_Card_ID.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Link_ID_GreaterThan(ByVal value As String)
@@ -669,7 +669,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Web_Link_ID"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -686,7 +686,7 @@ Public Class GiftCardQueryHelper
         ' A zero balance counts as no filter, so "0" adds nothing here. Bal_NR_GreaterThan with a
         ' negative value or IsNull are the other balance filters.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Bal_NR", CDec(value), "Decimal", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bal_NR", CDec(value), "Decimal", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Bal_NR_GreaterThan(ByVal value As String)
@@ -701,7 +701,7 @@ Public Class GiftCardQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Bal_NR"
-            tmpCriteria.op = DataqueryOps.InSubQry
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
 
         End If
@@ -719,7 +719,7 @@ Public Class GiftCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Issue_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Issue_DT", CDate(value), "DateTime", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Issue_DT", CDate(value), "DateTime", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Issue_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -742,7 +742,7 @@ Public Class GiftCardQueryHelper
                 Dim c1 = m_DataQuery.NewQueryCriteria
                 c1.colname = "Issue_DT"
                 c1.value = CType(StartValue, Date)
-                c1.op = DataqueryOps.Equals
+                c1.op = DataqueryOps._Equals
                 c1.TruncDate = TruncDateField
                 c1.DataType = "DateTime"
             End If
@@ -755,7 +755,7 @@ Public Class GiftCardQueryHelper
             Dim c1 = m_DataQuery.NewQueryCriteria
             c1.colname = "Issue_DT"
             c1.value = CType(value, Date)
-            c1.op = DataqueryOps.Equals
+            c1.op = DataqueryOps._Equals
             c1.TruncDate = True
             c1.DataType = "DateTime"
         End If
@@ -781,7 +781,7 @@ Public Class GiftCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Activity_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Activity_DT", CDate(value), "DateTime", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Activity_DT", CDate(value), "DateTime", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Last_Activity_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -804,7 +804,7 @@ Public Class GiftCardQueryHelper
                 Dim c1 = m_DataQuery.NewQueryCriteria
                 c1.colname = "Last_Activity_DT"
                 c1.value = CType(StartValue, Date)
-                c1.op = DataqueryOps.Equals
+                c1.op = DataqueryOps._Equals
                 c1.TruncDate = TruncDateField
                 c1.DataType = "DateTime"
             End If
@@ -817,7 +817,7 @@ Public Class GiftCardQueryHelper
             Dim c1 = m_DataQuery.NewQueryCriteria
             c1.colname = "Last_Activity_DT"
             c1.value = CType(value, Date)
-            c1.op = DataqueryOps.Equals
+            c1.op = DataqueryOps._Equals
             c1.TruncDate = True
             c1.DataType = "DateTime"
         End If
@@ -843,7 +843,7 @@ Public Class GiftCardQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Activity_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Activity_Mod_DT", CDate(value), "DateTime", Galrivik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Activity_Mod_DT", CDate(value), "DateTime", Galrivik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Last_Activity_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -866,7 +866,7 @@ Public Class GiftCardQueryHelper
                 Dim c1 = m_DataQuery.NewQueryCriteria
                 c1.colname = "Last_Activity_Mod_DT"
                 c1.value = CType(StartValue, Date)
-                c1.op = DataqueryOps.Equals
+                c1.op = DataqueryOps._Equals
                 c1.TruncDate = TruncDateField
                 c1.DataType = "DateTime"
             End If
@@ -879,7 +879,7 @@ Public Class GiftCardQueryHelper
             Dim c1 = m_DataQuery.NewQueryCriteria
             c1.colname = "Last_Activity_Mod_DT"
             c1.value = CType(value, Date)
-            c1.op = DataqueryOps.Equals
+            c1.op = DataqueryOps._Equals
             c1.TruncDate = True
             c1.DataType = "DateTime"
         End If

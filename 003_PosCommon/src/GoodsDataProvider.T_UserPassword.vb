@@ -21,7 +21,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_UserPwId_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("UserPwId", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("UserPwId", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -44,7 +44,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "UserPwId"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			' The list items go in as given, with no trimming, numeric check or zero
 			' filtering, unlike Equals.
 			cr.StaticInValues = values
@@ -70,7 +70,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_UserId_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("UserId", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("UserId", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -91,7 +91,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "UserId"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -112,7 +112,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Hash_Tx_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Hash_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Hash_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -147,7 +147,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Hash_Tx_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Hash_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Hash_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -162,13 +162,13 @@ Public Class UserPasswordQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -181,7 +181,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "Hash_Tx"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -205,7 +205,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Salt_Tx_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Salt_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Salt_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -233,7 +233,7 @@ Public Class UserPasswordQueryHelper
 
 	Public Sub SetWhere_Salt_Tx_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Salt_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Salt_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -246,13 +246,13 @@ Public Class UserPasswordQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -264,7 +264,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "Salt_Tx"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -285,7 +285,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Fails_Nr_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Fails_Nr", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Fails_Nr", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -307,7 +307,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "Fails_Nr"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -328,7 +328,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Password_CD_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -356,7 +356,7 @@ Public Class UserPasswordQueryHelper
 
 	Public Sub SetWhere_Ref_Password_CD_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -369,13 +369,13 @@ Public Class UserPasswordQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -384,7 +384,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "Ref_Password_CD"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -407,7 +407,7 @@ Public Class UserPasswordQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-			m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps._Equals)
 
 		End If
 
@@ -435,13 +435,13 @@ Public Class UserPasswordQueryHelper
 				cr.colname = "Creat_DT"
 				cr.value = CType(StartValue, DateTime)
 				cr.Endvalue = CType(EndValue, DateTime)
-				cr.op = GalriVik.DataqueryOps.RangeInclusive
+				cr.op = GalriVik.DataqueryOps.Between
 				cr.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				cr.colname = "Creat_DT"
 				cr.value = CType(StartValue, DateTime)
-				cr.op = GalriVik.DataqueryOps.Equals
+				cr.op = GalriVik.DataqueryOps._Equals
 				cr.TruncDate = TruncDateField
 				cr.DataType = "DateTime"
 			End If
@@ -458,7 +458,7 @@ Public Class UserPasswordQueryHelper
 			Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			cr.colname = "Creat_DT"
 			cr.value = CType(value, DateTime)
-			cr.op = GalriVik.DataqueryOps.Equals
+			cr.op = GalriVik.DataqueryOps._Equals
 			cr.TruncDate = True
 			cr.DataType = "DateTime"
 		End If
@@ -499,7 +499,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -527,7 +527,7 @@ Public Class UserPasswordQueryHelper
 
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -539,13 +539,13 @@ Public Class UserPasswordQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -554,7 +554,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "Creat_BY"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -576,7 +576,7 @@ Public Class UserPasswordQueryHelper
 	Public Sub SetWhere_Mod_DT_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-			m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps._Equals)
 
 		End If
 
@@ -601,13 +601,13 @@ Public Class UserPasswordQueryHelper
 				cr.colname = "Mod_DT"
 				cr.value = CType(StartValue, DateTime)
 				cr.Endvalue = CType(EndValue, DateTime)
-				cr.op = GalriVik.DataqueryOps.RangeInclusive
+				cr.op = GalriVik.DataqueryOps.Between
 				cr.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				cr.colname = "Mod_DT"
 				cr.value = CType(StartValue, DateTime)
-				cr.op = GalriVik.DataqueryOps.Equals
+				cr.op = GalriVik.DataqueryOps._Equals
 				cr.TruncDate = TruncDateField
 				cr.DataType = "DateTime"
 			End If
@@ -623,7 +623,7 @@ Public Class UserPasswordQueryHelper
 			Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			cr.colname = "Mod_DT"
 			cr.value = CType(value, DateTime)
-			cr.op = GalriVik.DataqueryOps.Equals
+			cr.op = GalriVik.DataqueryOps._Equals
 			cr.TruncDate = True
 			cr.DataType = "DateTime"
 		End If
@@ -655,7 +655,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -683,7 +683,7 @@ Public Class UserPasswordQueryHelper
 
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -695,13 +695,13 @@ Public Class UserPasswordQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -710,7 +710,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "Mod_BY"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -731,7 +731,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -759,7 +759,7 @@ Public Class UserPasswordQueryHelper
 
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -771,13 +771,13 @@ Public Class UserPasswordQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -786,7 +786,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "Activ_YN"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -807,7 +807,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_StoreLiveCloud_UserPw_ID_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("StoreLiveCloud_UserPw_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("StoreLiveCloud_UserPw_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -828,7 +828,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "StoreLiveCloud_UserPw_ID"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub
@@ -849,7 +849,7 @@ Public Class UserPasswordQueryHelper
 	Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-			m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps._Equals)
 
 		End If
 
@@ -874,13 +874,13 @@ Public Class UserPasswordQueryHelper
 				cr.colname = "StoreLiveCloud_LastLocalUpdate_DT"
 				cr.value = CType(StartValue, DateTime)
 				cr.Endvalue = CType(EndValue, DateTime)
-				cr.op = GalriVik.DataqueryOps.RangeInclusive
+				cr.op = GalriVik.DataqueryOps.Between
 				cr.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				cr.colname = "StoreLiveCloud_LastLocalUpdate_DT"
 				cr.value = CType(StartValue, DateTime)
-				cr.op = GalriVik.DataqueryOps.Equals
+				cr.op = GalriVik.DataqueryOps._Equals
 				cr.TruncDate = TruncDateField
 				cr.DataType = "DateTime"
 			End If
@@ -896,7 +896,7 @@ Public Class UserPasswordQueryHelper
 			Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			cr.colname = "StoreLiveCloud_LastLocalUpdate_DT"
 			cr.value = CType(value, DateTime)
-			cr.op = GalriVik.DataqueryOps.Equals
+			cr.op = GalriVik.DataqueryOps._Equals
 			cr.TruncDate = True
 			cr.DataType = "DateTime"
 		End If
@@ -928,7 +928,7 @@ Public Class UserPasswordQueryHelper
 	''' </summary>
 	Public Sub SetWhere_RequirePasswordChange_YN_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -956,7 +956,7 @@ Public Class UserPasswordQueryHelper
 
 	Public Sub SetWhere_RequirePasswordChange_YN_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -968,13 +968,13 @@ Public Class UserPasswordQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("RequirePasswordChange_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -986,7 +986,7 @@ Public Class UserPasswordQueryHelper
 		If values.Count > 0 Then
 			Dim cr As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			cr.colname = "RequirePasswordChange_YN"
-			cr.op = GalriVik.DataqueryOps.InList
+			cr.op = GalriVik.DataqueryOps.InQuery
 			cr.StaticInValues = values
 		End If
 	End Sub

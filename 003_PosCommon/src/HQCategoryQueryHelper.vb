@@ -11,7 +11,7 @@ Public Class HQCategoryQueryHelper
 		' Zero means "no filter": "0" or "0.00" pass IsNumeric but fail CDbl(value) <> 0, so
 		' nothing is added. A numeric string beyond the Decimal range, such as "1E30", passes
 		' IsNumeric and CDbl, but CDec throws OverflowException.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Category_ID_GreaterThan(value As String)
@@ -30,7 +30,7 @@ Public Class HQCategoryQueryHelper
 			' of through AddCriteria.
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Category_ID"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -49,7 +49,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Name_TX_Equals(value As String)
 		' The blank check trims, but the value passed on is untrimmed, so " abc " is matched with
 		' its spaces.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(value As String)
 		' Contains, StartsWith, EndsWith and EqualsNoCase pass True as the fifth argument. Plain
@@ -64,7 +64,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
 		' Same operator as _Equals. The only difference is the trailing True.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Dispatches on QueryOption: "C" contains, "E" or empty exact, "SW" starts with, "EW" ends
@@ -76,13 +76,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Name_TX", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -93,7 +93,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Name_TX"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -107,7 +107,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Dept_ID_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing, and values beyond the
 		' Decimal range make CDec throw.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Dept_ID_GreaterThan(value As String)
@@ -122,7 +122,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Dept_ID"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -138,7 +138,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Dept_Name_TX_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed, so surrounding spaces become
 		' part of the match.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Dept_Name_TX_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -151,7 +151,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 	Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(value As String)
 		' Same as _Equals except for the trailing True.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -161,13 +161,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -175,7 +175,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Dept_Name_TX"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -189,7 +189,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Ref_Item_CD_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed, so surrounding spaces become
 		' part of the match.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Ref_Item_CD_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -202,7 +202,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(value As String)
 		' Same as _Equals except for the trailing True.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -212,13 +212,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -226,7 +226,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Ref_Item_CD"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -240,7 +240,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Ref_Custom_ID_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing, and values beyond the
 		' Decimal range make CDec throw.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Ref_Custom_ID_GreaterThan(value As String)
@@ -255,7 +255,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Ref_Custom_ID"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -270,7 +270,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Fract_YN_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed. No check limits it to Y or N.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Fract_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -282,7 +282,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Fract_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. Partial matching is offered on this flag column
@@ -293,13 +293,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Fract_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -307,7 +307,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Fract_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -319,7 +319,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Tax_YN_Equals(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Tax_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -331,7 +331,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Tax_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -341,13 +341,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Tax_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -355,7 +355,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Tax_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -367,7 +367,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Prompt_For_Price_YN_Equals(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Prompt_For_Price_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -379,7 +379,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -389,13 +389,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -403,7 +403,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Prompt_For_Price_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -415,7 +415,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 
 	Public Sub SetWhere_POS_Discountable_YN_Equals(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_POS_Discountable_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -427,7 +427,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -437,13 +437,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -451,7 +451,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "POS_Discountable_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -463,7 +463,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Variable_Weight_YN_Equals(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Variable_Weight_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -475,7 +475,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -485,13 +485,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -499,7 +499,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Variable_Weight_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -511,7 +511,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Food_Stamps_YN_Equals(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Food_Stamps_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -523,7 +523,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -533,13 +533,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -547,7 +547,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Food_Stamps_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -559,7 +559,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Rain_Check_YN_Equals(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Rain_Check_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -571,7 +571,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -581,13 +581,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -595,7 +595,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Rain_Check_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -607,7 +607,7 @@ Public Class HQCategoryQueryHelper
 	End Sub
 
 	Public Sub SetWhere_SubCategoryOverride_YN_Equals(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_SubCategoryOverride_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -619,7 +619,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_SubCategoryOverride_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -629,13 +629,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -643,7 +643,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "SubCategoryOverride_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -657,7 +657,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(value As String)
 		' No truncation flag is set, unlike SetWhere_Creat_DT_DateTrunc, which sets TruncDate True
 		' on the same Equals comparison.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Creat_DT_Range(StartValue As String, EndValue As String)
 		' Defaults TruncDateField to True, so callers of this overload always get truncated dates.
@@ -680,7 +680,7 @@ Public Class HQCategoryQueryHelper
 				' accepted above always converts here.
 				DC.value = CDate(StartValue)
 				DC.Endvalue = CDate(EndValue)
-				DC.op = dataqueryops.Range
+				DC.op = dataqueryops.Between
 				' TruncDateField is passed through unchanged. The two-argument overload always
 				' sends True.
 				DC.TruncDate = TruncDateField
@@ -688,7 +688,7 @@ Public Class HQCategoryQueryHelper
 				Dim DC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria			'If value is Nothing then this criteria should be skipped.
 				DC.colname = "Creat_DT"
 				DC.value = CDate(StartValue)
-				DC.op = dataqueryops.Equals
+				DC.op = dataqueryops._Equals
 				DC.TruncDate = TruncDateField
 				DC.DataType = "DateTime"
 			End If
@@ -702,7 +702,7 @@ Public Class HQCategoryQueryHelper
 			Dim DC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria			'If value is Nothing then this criteria should be skipped.
 			DC.colname = "Creat_DT"
 			DC.value = CDate(value)
-			DC.op = dataqueryops.Equals
+			DC.op = dataqueryops._Equals
 			DC.TruncDate = True
 			DC.DataType = "DateTime"
 		End If
@@ -730,7 +730,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed, so surrounding spaces become
 		' part of the match.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -742,7 +742,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -752,13 +752,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -766,7 +766,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Creat_BY"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -779,7 +779,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Mod_DT_Equals(value As String)
 		' No truncation flag is set. Use SetWhere_Mod_DT_DateTrunc to compare by date only.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
 		' Defaults TruncDateField to True.
@@ -796,13 +796,13 @@ Public Class HQCategoryQueryHelper
 				DC.colname = "Mod_DT"
 				DC.value = CDate(StartValue)
 				DC.Endvalue = CDate(EndValue)
-				DC.op = dataqueryops.Range
+				DC.op = dataqueryops.Between
 				DC.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim DC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria			'If value is Nothing then this criteria should be skipped.
 				DC.colname = "Mod_DT"
 				DC.value = CDate(StartValue)
-				DC.op = dataqueryops.Equals
+				DC.op = dataqueryops._Equals
 				DC.TruncDate = TruncDateField
 				DC.DataType = "DateTime"
 			End If
@@ -816,7 +816,7 @@ Public Class HQCategoryQueryHelper
 			Dim DC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria			'If value is Nothing then this criteria should be skipped.
 			DC.colname = "Mod_DT"
 			DC.value = CDate(value)
-			DC.op = dataqueryops.Equals
+			DC.op = dataqueryops._Equals
 			DC.TruncDate = True
 			DC.DataType = "DateTime"
 		End If
@@ -843,7 +843,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed, so surrounding spaces become
 		' part of the match.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -855,7 +855,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -865,13 +865,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -879,7 +879,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Mod_BY"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -892,7 +892,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed. No check limits it to Y or N.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -904,7 +904,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -914,13 +914,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -928,7 +928,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Activ_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -942,7 +942,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Account_Set_ID_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing, and values beyond the
 		' Decimal range make CDec throw.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Account_Set_ID_GreaterThan(value As String)
@@ -957,7 +957,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Account_Set_ID"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -973,7 +973,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Product_Group_TX_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed, so surrounding spaces become
 		' part of the match.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Product_Group_TX_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -985,7 +985,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Product_Group_TX_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -995,13 +995,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Product_Group_TX", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -1009,7 +1009,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Product_Group_TX"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1023,7 +1023,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_Default_Tax_ID1_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals, so Default_Tax_ID1 cannot be filtered for
 		' 0 through this method.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID1", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID1", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Default_Tax_ID1_GreaterThan(value As String)
@@ -1038,7 +1038,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Default_Tax_ID1"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1053,7 +1053,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Default_Tax_ID2_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID2", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID2", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Default_Tax_ID2_GreaterThan(value As String)
@@ -1064,7 +1064,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Default_Tax_ID2"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1079,7 +1079,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Default_Tax_ID3_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID3", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID3", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Default_Tax_ID3_GreaterThan(value As String)
@@ -1090,7 +1090,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Default_Tax_ID3"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1105,7 +1105,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Default_Tax_ID4_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID4", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID4", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Default_Tax_ID4_GreaterThan(value As String)
@@ -1116,7 +1116,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Default_Tax_ID4"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1131,7 +1131,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Default_Tax_ID5_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID5", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID5", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Default_Tax_ID5_GreaterThan(value As String)
@@ -1142,7 +1142,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Default_Tax_ID5"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1157,7 +1157,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Default_Tax_ID6_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID6", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Default_Tax_ID6", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_Default_Tax_ID6_GreaterThan(value As String)
@@ -1168,7 +1168,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Default_Tax_ID6"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1183,7 +1183,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_Exclude_From_Report_YN_Equals(value As String)
 		' The blank check trims, but the value is passed untrimmed. No check limits it to Y or N.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_Contains(value As String)
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.Contains, True)	'If value is Nothing then this criteria should be skipped.
@@ -1195,7 +1195,7 @@ Public Class HQCategoryQueryHelper
 		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.EndsWith, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(value As String)
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.Equals, True)	'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops._Equals, True)	'If value is Nothing then this criteria should be skipped.
 	End Sub
 	''' <summary>
 	''' Same QueryOption codes as SetWhere_Name_TX. An unrecognised code adds nothing.
@@ -1205,13 +1205,13 @@ Public Class HQCategoryQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.Contains, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.Equals)			   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops._Equals)			   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.StartsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.EndsWith, True)	   'If value is Nothing then this criteria should be skipped.
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops.Equals, True)		   'If value is Nothing then this criteria should be skipped.
+				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", dataqueryops._Equals, True)		   'If value is Nothing then this criteria should be skipped.
 			End If
 		End If
 	End Sub
@@ -1219,7 +1219,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "Exclude_From_Report_YN"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1233,7 +1233,7 @@ Public Class HQCategoryQueryHelper
 	Public Sub SetWhere_StoreLiveCloud_Category_ID_Equals(value As String)
 		' Same zero rule as SetWhere_Category_ID_Equals: "0" adds nothing, and values beyond the
 		' Decimal range make CDec throw.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", CDec(value), "Decimal", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", CDec(value), "Decimal", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 
 	Public Sub SetWhere_StoreLiveCloud_Category_ID_GreaterThan(value As String)
@@ -1248,7 +1248,7 @@ Public Class HQCategoryQueryHelper
 		If values.Count > 0 Then
 			Dim DC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			DC.colname = "StoreLiveCloud_Category_ID"
-			DC.op = dataqueryops.InList
+			DC.op = dataqueryops.InQuery
 			DC.StaticInValues = values
 		End If
 	End Sub
@@ -1263,7 +1263,7 @@ Public Class HQCategoryQueryHelper
 
 	Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(value As String)
 		' No truncation flag is set. Use the _DateTrunc setter to compare by date only.
-		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", dataqueryops.Equals) 'If value is Nothing then this criteria should be skipped.
+		If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", dataqueryops._Equals) 'If value is Nothing then this criteria should be skipped.
 	End Sub
 	Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Range(StartValue As String, EndValue As String)
 		' Defaults TruncDateField to True.
@@ -1280,13 +1280,13 @@ Public Class HQCategoryQueryHelper
 				DC.colname = "StoreLiveCloud_LastLocalUpdate_DT"
 				DC.value = CDate(StartValue)
 				DC.Endvalue = CDate(EndValue)
-				DC.op = dataqueryops.Range
+				DC.op = dataqueryops.Between
 				DC.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim DC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria			'If value is Nothing then this criteria should be skipped.
 				DC.colname = "StoreLiveCloud_LastLocalUpdate_DT"
 				DC.value = CDate(StartValue)
-				DC.op = dataqueryops.Equals
+				DC.op = dataqueryops._Equals
 				DC.TruncDate = TruncDateField
 				DC.DataType = "DateTime"
 			End If
@@ -1300,7 +1300,7 @@ Public Class HQCategoryQueryHelper
 			Dim DC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria			'If value is Nothing then this criteria should be skipped.
 			DC.colname = "StoreLiveCloud_LastLocalUpdate_DT"
 			DC.value = CDate(value)
-			DC.op = dataqueryops.Equals
+			DC.op = dataqueryops._Equals
 			DC.TruncDate = True
 			DC.DataType = "DateTime"
 		End If

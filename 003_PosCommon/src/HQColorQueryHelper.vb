@@ -14,7 +14,7 @@ Public Class HQColorQueryHelper
     Public Sub SetWhere_Color_ID_Equals(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False _
         AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -37,7 +37,7 @@ Public Class HQColorQueryHelper
         Dim dq As GalriVik.DataQueryCriteria
         dq = Me.DataQuery.NewQueryCriteria()
         dq.colname = "Color_ID"
-        dq.op = DataqueryOps.IN_List
+        dq.op = DataqueryOps.InQuery
         dq.StaticInValues = values
     End Sub
     Public Sub SetWhere_Color_ID_IsNull()
@@ -52,7 +52,7 @@ Public Class HQColorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -76,7 +76,7 @@ Public Class HQColorQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -94,7 +94,7 @@ Public Class HQColorQueryHelper
             ' A Nothing QueryOption compares equal to String.Empty in VB, so it lands here as
             ' well.
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Exit Sub
             End If
             If QueryOption = "SW" Then
@@ -107,7 +107,7 @@ Public Class HQColorQueryHelper
             End If
             ' Empty options are already taken at the E branch, so only "ENC" reaches this one.
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -121,7 +121,7 @@ Public Class HQColorQueryHelper
         Dim dq As GalriVik.DataQueryCriteria
         dq = Me.DataQuery.NewQueryCriteria()
         dq.colname = "Name_TX"
-        dq.op = DataqueryOps.IN_List
+        dq.op = DataqueryOps.InQuery
         dq.StaticInValues = values
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
@@ -137,7 +137,7 @@ Public Class HQColorQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False _
         AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -169,7 +169,7 @@ Public Class HQColorQueryHelper
                 dq = Me.m_DataQuery.NewQueryCriteria()
                 dq.colname = "Creat_DT"
                 dq.value = CDate(StartValue)
-                dq.op = DataqueryOps.Equals
+                dq.op = DataqueryOps._Equals
                 dq.TruncDate = TruncDateField
                 dq.DataType = "DateTime"
             End If
@@ -185,7 +185,7 @@ Public Class HQColorQueryHelper
             dq = Me.m_DataQuery.NewQueryCriteria()
             dq.colname = "Creat_DT"
             dq.value = CDate(value)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = True
             dq.DataType = "DateTime"
         End If
@@ -208,7 +208,7 @@ Public Class HQColorQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -228,7 +228,7 @@ Public Class HQColorQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -241,7 +241,7 @@ Public Class HQColorQueryHelper
                 Exit Sub
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 Exit Sub
             End If
             If QueryOption = "SW" Then
@@ -253,7 +253,7 @@ Public Class HQColorQueryHelper
                 Exit Sub
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -266,7 +266,7 @@ Public Class HQColorQueryHelper
         Dim dq As GalriVik.DataQueryCriteria
         dq = Me.DataQuery.NewQueryCriteria()
         dq.colname = "Creat_BY"
-        dq.op = DataqueryOps.IN_List
+        dq.op = DataqueryOps.InQuery
         dq.StaticInValues = values
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -281,7 +281,7 @@ Public Class HQColorQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False _
         AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -312,7 +312,7 @@ Public Class HQColorQueryHelper
                 dq = Me.m_DataQuery.NewQueryCriteria()
                 dq.colname = "Mod_DT"
                 dq.value = CDate(StartValue)
-                dq.op = DataqueryOps.Equals
+                dq.op = DataqueryOps._Equals
                 dq.TruncDate = TruncDateField
                 dq.DataType = "DateTime"
             End If
@@ -328,7 +328,7 @@ Public Class HQColorQueryHelper
             dq = Me.m_DataQuery.NewQueryCriteria()
             dq.colname = "Mod_DT"
             dq.value = CDate(value)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = True
             dq.DataType = "DateTime"
         End If
@@ -350,7 +350,7 @@ Public Class HQColorQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -370,7 +370,7 @@ Public Class HQColorQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -383,7 +383,7 @@ Public Class HQColorQueryHelper
                 Exit Sub
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 Exit Sub
             End If
             If QueryOption = "SW" Then
@@ -395,7 +395,7 @@ Public Class HQColorQueryHelper
                 Exit Sub
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -408,7 +408,7 @@ Public Class HQColorQueryHelper
         Dim dq As GalriVik.DataQueryCriteria
         dq = Me.DataQuery.NewQueryCriteria()
         dq.colname = "Mod_BY"
-        dq.op = DataqueryOps.IN_List
+        dq.op = DataqueryOps.InQuery
         dq.StaticInValues = values
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -423,7 +423,7 @@ Public Class HQColorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -443,7 +443,7 @@ Public Class HQColorQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value <> Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -456,7 +456,7 @@ Public Class HQColorQueryHelper
                 Exit Sub
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Exit Sub
             End If
             If QueryOption = "SW" Then
@@ -468,7 +468,7 @@ Public Class HQColorQueryHelper
                 Exit Sub
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -481,7 +481,7 @@ Public Class HQColorQueryHelper
         Dim dq As GalriVik.DataQueryCriteria
         dq = Me.DataQuery.NewQueryCriteria()
         dq.colname = "Activ_YN"
-        dq.op = DataqueryOps.IN_List
+        dq.op = DataqueryOps.InQuery
         dq.StaticInValues = values
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()

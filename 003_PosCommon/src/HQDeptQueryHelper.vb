@@ -24,7 +24,7 @@ Public Class HQDeptQueryHelper
         ' Zero is treated as "no filter", as are "0.00" and "-0", so equality on 0 cannot be
         ' requested here. Pass "0" through IN_List instead.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -44,7 +44,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "Dept_ID"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         ' The caller's list object is assigned, not a copy, so changing it after this call affects
         ' the criterion.
         c1.StaticInValues = values
@@ -68,7 +68,7 @@ Public Class HQDeptQueryHelper
         ' so "  Deli " must match exactly, padding included.
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -108,7 +108,7 @@ Public Class HQDeptQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
         ' The trailing True is the only difference from SetWhere_Name_TX_Equals.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -124,13 +124,13 @@ Public Class HQDeptQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_IN_List(values As List(Of String))
@@ -139,7 +139,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "Name_TX"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         c1.StaticInValues = values
     End Sub
 
@@ -161,7 +161,7 @@ Public Class HQDeptQueryHelper
         ' The date is kept with its time portion, because TruncDate is not set as it is in
         ' _DateTrunc. A value with a time part therefore needs an exact time match.
         If IsDate(value) = False Then Return
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -197,7 +197,7 @@ Public Class HQDeptQueryHelper
             With dqc
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -218,7 +218,7 @@ Public Class HQDeptQueryHelper
         With dqc
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -259,7 +259,7 @@ Public Class HQDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -294,7 +294,7 @@ Public Class HQDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -310,13 +310,13 @@ Public Class HQDeptQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IN_List(values As List(Of String))
@@ -325,7 +325,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "Creat_BY"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         c1.StaticInValues = values
     End Sub
 
@@ -349,7 +349,7 @@ Public Class HQDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
         If IsDate(value) = False Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -383,7 +383,7 @@ Public Class HQDeptQueryHelper
             With dqc
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -403,7 +403,7 @@ Public Class HQDeptQueryHelper
         With dqc
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -441,7 +441,7 @@ Public Class HQDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -476,7 +476,7 @@ Public Class HQDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -492,13 +492,13 @@ Public Class HQDeptQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IN_List(values As List(Of String))
@@ -507,7 +507,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "Mod_BY"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         c1.StaticInValues = values
     End Sub
 
@@ -531,7 +531,7 @@ Public Class HQDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -566,7 +566,7 @@ Public Class HQDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -582,13 +582,13 @@ Public Class HQDeptQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IN_List(values As List(Of String))
@@ -597,7 +597,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "Activ_YN"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         c1.StaticInValues = values
     End Sub
 
@@ -624,7 +624,7 @@ Public Class HQDeptQueryHelper
         ' Zero counts as "no filter", as do "0.00" and "-0", so an area of exactly 0 cannot be
         ' matched by this method.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Sq_Ft_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sq_Ft_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -643,7 +643,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "Sq_Ft_NR"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         c1.StaticInValues = values
     End Sub
 
@@ -665,7 +665,7 @@ Public Class HQDeptQueryHelper
         If IsNumeric(value) = False Then Return
         ' Zero counts as "no filter", so Account_Set_ID 0 cannot be matched by equality here.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -683,7 +683,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "Account_Set_ID"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         c1.StaticInValues = values
     End Sub
 
@@ -705,7 +705,7 @@ Public Class HQDeptQueryHelper
         If IsNumeric(value) = False Then Return
         ' Zero counts as "no filter", so a cloud id of 0 cannot be matched by equality here.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("StoreLiveCloud_Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("StoreLiveCloud_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -723,7 +723,7 @@ Public Class HQDeptQueryHelper
         If values.Count <= 0 Then Return
         Dim c1 = MyBase.DataQuery.NewQueryCriteria()
         c1.colname = "StoreLiveCloud_Dept_ID"
-        c1.op = DataqueryOps.In
+        c1.op = DataqueryOps.InQuery
         c1.StaticInValues = values
     End Sub
 
@@ -744,7 +744,7 @@ Public Class HQDeptQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Return
         If IsDate(value) = False Then Return
         ' The time portion is kept. Use _DateTrunc to match the whole day.
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -778,7 +778,7 @@ Public Class HQDeptQueryHelper
             With dqc
                 .colname = "StoreLiveCloud_LastLocalUpdate_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -798,7 +798,7 @@ Public Class HQDeptQueryHelper
         With dqc
             .colname = "StoreLiveCloud_LastLocalUpdate_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With

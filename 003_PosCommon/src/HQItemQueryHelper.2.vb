@@ -24,7 +24,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Activ_YN", value, _
-                        "String", DataqueryOps.Equals)
+                        "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, _
                         "String", DataqueryOps.StartsWith, True)
@@ -33,7 +33,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Activ_YN", value, _
-                        "String", DataqueryOps.Equals, True)
+                        "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -47,7 +47,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Activ_YN"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             ' The entries are used as given, with no trimming and no blank check.
             inCriteria.StaticInValues = values
         End If
@@ -70,7 +70,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Serving_Size_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, _
-                        "String", DataqueryOps.Equals)
+                        "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -100,7 +100,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Serving_Size_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, _
-                        "String", DataqueryOps.Equals, True)
+                        "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -115,7 +115,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, _
-                        "String", DataqueryOps.Equals)
+                        "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, _
                         "String", DataqueryOps.StartsWith, True)
@@ -124,7 +124,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, _
-                        "String", DataqueryOps.Equals, True)
+                        "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -137,7 +137,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Serving_Size_Name_TX"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -158,7 +158,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Serving_Size_Per_Container_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, _
-                        "String", DataqueryOps.Equals)
+                        "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX_Contains(ByVal value As String)
@@ -182,7 +182,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Serving_Size_Per_Container_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, _
-                        "String", DataqueryOps.Equals, True)
+                        "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -196,7 +196,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, _
-                        "String", DataqueryOps.Equals)
+                        "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, _
                         "String", DataqueryOps.StartsWith, True)
@@ -205,7 +205,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, _
-                        "String", DataqueryOps.Equals, True)
+                        "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -218,7 +218,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Serving_Size_Per_Container_TX"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -244,7 +244,7 @@ Partial Public Class HQItemQueryHelper
             ' The value is converted to Decimal here. A numeric string beyond the Decimal range,
             ' such as "1E30", passes IsNumeric and CDbl yet makes CDec throw.
             m_DataQuery.AddCriteria("Mfg_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -269,7 +269,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Mfg_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -295,7 +295,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Category_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -318,7 +318,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Category_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -339,7 +339,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -362,7 +362,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Ref_Custom_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -380,7 +380,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             m_DataQuery.AddCriteria("Tax_YN", value, _
-                        "String", DataqueryOps.Equals)
+                        "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -407,7 +407,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             m_DataQuery.AddCriteria("Tax_YN", value, _
-                        "String", DataqueryOps.Equals, True)
+                        "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -422,7 +422,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Tax_YN", value, _
-                        "String", DataqueryOps.Equals)
+                        "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, _
                         "String", DataqueryOps.StartsWith, True)
@@ -431,7 +431,7 @@ Partial Public Class HQItemQueryHelper
                         "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Tax_YN", value, _
-                        "String", DataqueryOps.Equals, True)
+                        "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -444,7 +444,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Tax_YN"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -465,7 +465,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Tax1_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -485,7 +485,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Tax1_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -506,7 +506,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Tax2_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -526,7 +526,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Tax2_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -547,7 +547,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Tax3_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -567,7 +567,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Tax3_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -588,7 +588,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Tax4_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -608,7 +608,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Tax4_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -629,7 +629,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Tax5_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -649,7 +649,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Tax5_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -670,7 +670,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Tax6_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -690,7 +690,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Tax6_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub
@@ -711,7 +711,7 @@ Partial Public Class HQItemQueryHelper
             IsNumeric(value) AndAlso
                 CDbl(value) <> 0 Then
             m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), _
-                        "Decimal", DataqueryOps.Equals)
+                        "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -735,7 +735,7 @@ Partial Public Class HQItemQueryHelper
             inCriteria = Me.DataQuery.NewQueryCriteria
 
             inCriteria.colname = "Sub_Category_ID"
-            inCriteria.op = GalriVik.DataqueryOps.InList
+            inCriteria.op = GalriVik.DataqueryOps.InQuery
             inCriteria.StaticInValues = values
         End If
     End Sub

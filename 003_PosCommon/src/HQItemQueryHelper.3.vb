@@ -31,7 +31,7 @@ Partial Public Class HQItemQueryHelper
 
             ' The text is converted to Decimal before it is stored, so "12.5" and "12.50" give
             ' equal criterion values.
-            m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, System.Decimal), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, System.Decimal), "Decimal", DataQueryOps._Equals)
 
         End If
 
@@ -56,7 +56,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "Deposit_Item_ID"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             ' The caller's list object is assigned here, not a copy of its items.
             qc0.StaticInValues = values
 
@@ -81,7 +81,7 @@ Partial Public Class HQItemQueryHelper
         ' The trim only decides whether to filter. The value itself is passed untrimmed, so
         ' leading or trailing spaces stay part of the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps._Equals)
 
         End If
 
@@ -120,7 +120,7 @@ Partial Public Class HQItemQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This differs from SetWhere_Ref_Item_CD_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps._Equals, True)
 
         End If
 
@@ -140,7 +140,7 @@ Partial Public Class HQItemQueryHelper
 
                 ' An empty QueryOption lands here as a plain exact match. So does Nothing, since
                 ' the VB = operator treats a Nothing string as empty.
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
 
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps.StartsWith, True)
@@ -151,7 +151,7 @@ Partial Public Class HQItemQueryHelper
 
                 ' This is the same operator as the "E" branch, plus the trailing True flag used by
                 ' SetWhere_Ref_Item_CD_EqualsNoCase.
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataQueryOps._Equals, True)
             End If
         End If
 
@@ -165,7 +165,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "Ref_Item_CD"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             qc0.StaticInValues = values
 
         End If
@@ -191,7 +191,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps._Equals)
 
         End If
 
@@ -227,7 +227,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps._Equals, True)
 
         End If
 
@@ -246,7 +246,7 @@ Partial Public Class HQItemQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
                 ' An empty or Nothing QueryOption is handled by this branch.
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
 
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps.StartsWith, True)
@@ -255,7 +255,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
 
@@ -269,7 +269,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "Fract_YN"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             qc0.StaticInValues = values
 
         End If
@@ -296,7 +296,7 @@ Partial Public Class HQItemQueryHelper
 
             ' The text is converted to Decimal before it is stored, so equal numbers written
             ' differently compare equal.
-            m_DataQuery.AddCriteria("Color_ID", CType(value, System.Decimal), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CType(value, System.Decimal), "Decimal", DataQueryOps._Equals)
 
         End If
 
@@ -321,7 +321,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "Color_ID"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             qc0.StaticInValues = values
 
         End If
@@ -344,7 +344,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Prompt_For_Description_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps._Equals)
 
         End If
 
@@ -380,7 +380,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Prompt_For_Description_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps._Equals, True)
 
         End If
 
@@ -399,7 +399,7 @@ Partial Public Class HQItemQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
                 ' An empty or Nothing QueryOption is handled by this branch.
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
 
                 m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps.StartsWith, True)
@@ -408,7 +408,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
 
@@ -422,7 +422,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "Prompt_For_Description_YN"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             qc0.StaticInValues = values
 
         End If
@@ -444,7 +444,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps._Equals)
 
         End If
 
@@ -480,7 +480,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps._Equals, True)
 
         End If
 
@@ -499,7 +499,7 @@ Partial Public Class HQItemQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
                 ' An empty or Nothing QueryOption is handled by this branch.
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
 
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps.StartsWith, True)
@@ -508,7 +508,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
 
@@ -522,7 +522,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "Prompt_For_Price_YN"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             qc0.StaticInValues = values
 
         End If
@@ -544,7 +544,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps._Equals)
 
         End If
 
@@ -580,7 +580,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps._Equals, True)
 
         End If
 
@@ -599,7 +599,7 @@ Partial Public Class HQItemQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
                 ' An empty or Nothing QueryOption is handled by this branch.
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
 
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps.StartsWith, True)
@@ -608,7 +608,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
 
@@ -622,7 +622,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "POS_Discountable_YN"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             qc0.StaticInValues = values
 
         End If
@@ -644,7 +644,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps._Equals)
 
         End If
 
@@ -680,7 +680,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps._Equals, True)
 
         End If
 
@@ -699,7 +699,7 @@ Partial Public Class HQItemQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
                 ' An empty or Nothing QueryOption is handled by this branch.
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
 
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps.StartsWith, True)
@@ -708,7 +708,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
 
@@ -722,7 +722,7 @@ Partial Public Class HQItemQueryHelper
 
             Dim qc0 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc0.colname = "Variable_Weight_YN"
-            qc0.op = DataQueryOps.StaticInList
+            qc0.op = DataQueryOps.InQuery
             qc0.StaticInValues = values
 
         End If
@@ -744,7 +744,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps._Equals)
 
         End If
 
@@ -780,7 +780,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps._Equals, True)
 
         End If
 
@@ -799,7 +799,7 @@ Partial Public Class HQItemQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
                 ' An empty or Nothing QueryOption is handled by this branch.
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
 
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps.StartsWith, True)
@@ -808,7 +808,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
 

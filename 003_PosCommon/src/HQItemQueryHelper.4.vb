@@ -13,7 +13,7 @@ Partial Public Class HQItemQueryHelper
             ' Equals, Contains or QueryOption overloads.
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Food_Stamps_YN"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -41,7 +41,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -61,7 +61,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -69,7 +69,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -81,7 +81,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -99,13 +99,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -118,7 +118,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Rain_Check_YN"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -142,7 +142,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -158,7 +158,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -166,7 +166,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -174,7 +174,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -189,13 +189,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -209,7 +209,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Desc_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -232,7 +232,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -248,7 +248,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -256,7 +256,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -264,7 +264,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -275,13 +275,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -291,7 +291,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Style_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -319,7 +319,7 @@ Partial Public Class HQItemQueryHelper
             ' The text is converted to Decimal to match the "Decimal" type tag. For example,
             ' "12.50" becomes 12.5D. IsNumeric and this conversion both use the current culture,
             ' so "12,5" is read differently under different regional settings.
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -342,7 +342,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Ref_Unit_CD"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -368,7 +368,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -384,7 +384,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -392,7 +392,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -400,7 +400,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -415,13 +415,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Image_Url_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -457,7 +457,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -473,7 +473,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -481,7 +481,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -489,7 +489,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -503,13 +503,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -523,7 +523,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Discontinued_YN"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -546,7 +546,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -565,7 +565,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -573,7 +573,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -581,7 +581,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -596,13 +596,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -615,7 +615,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "PLU_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -637,7 +637,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -653,7 +653,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -661,7 +661,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -669,7 +669,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -684,13 +684,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -703,7 +703,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As  GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Override_Desc_YN"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -726,7 +726,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -742,7 +742,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -750,7 +750,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -762,7 +762,7 @@ Partial Public Class HQItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -17,13 +17,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -37,7 +37,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "TransmitToScale_YN"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -60,7 +60,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scale_Desc_TX_Equals(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -92,7 +92,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -105,13 +105,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -124,7 +124,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "Scale_Desc_TX"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -144,7 +144,7 @@ Partial Public Class HQItemQueryHelper
             ' above guarantees that CDbl here and CDec below do not throw. Both follow the current
             ' culture, so "1.5" becomes 1.5D only where the period is the decimal separator.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "Wrapped_Tare_Wght_NR"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -192,7 +192,7 @@ Partial Public Class HQItemQueryHelper
             ' the conversions do not throw. For example, "0.250" is added as 0.25D, while "0" or
             ' "0.000" adds nothing.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -216,7 +216,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "Unwrapped_Tare_Wght_NR"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -239,7 +239,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Force_Tare_YN_Equals(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -266,7 +266,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -279,13 +279,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -297,7 +297,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "Force_Tare_YN"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -315,7 +315,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -339,7 +339,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -352,13 +352,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -370,7 +370,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "Shelf_Life_TX"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -412,7 +412,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -425,13 +425,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -443,7 +443,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "Product_Life_TX"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -461,7 +461,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Ingredients_TX_Equals(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -485,7 +485,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Store_Ingredients_TX_EqualsNoCase(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -498,13 +498,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -517,7 +517,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "Store_Ingredients_TX"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -535,7 +535,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_No_Name_Overwrite_YN_Equals(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -559,7 +559,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_No_Name_Overwrite_YN_EqualsNoCase(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -572,13 +572,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -591,7 +591,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             q.colname = "No_Name_Overwrite_YN"
-            q.op = DataqueryOps.INList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -609,7 +609,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_Equals(ByVal value As [String])
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 

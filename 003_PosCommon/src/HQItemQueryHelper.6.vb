@@ -37,7 +37,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 #End Region
@@ -58,13 +58,13 @@ Partial Public Class HQItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -79,7 +79,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "No_Ingredients_Overwrite_YN"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -118,7 +118,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Label_Format2_TX_Equals(ByVal value As String)
         ' Whitespace-only input is skipped, but other values are sent with their spaces intact.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -160,7 +160,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Label_Format2_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 #End Region
@@ -177,13 +177,13 @@ Partial Public Class HQItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -198,7 +198,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Label_Format2_TX"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -235,7 +235,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Label_Format_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -274,7 +274,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 #End Region
@@ -291,13 +291,13 @@ Partial Public Class HQItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -312,7 +312,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Label_Format_TX"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -351,7 +351,7 @@ Partial Public Class HQItemQueryHelper
         ' here. IsNumeric runs before CDbl, so text like "abc" exits instead of throwing.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
         ' The checked string is converted before it is sent, so "12" goes in as 12D.
-        m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -378,7 +378,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Desc_Font_Size_NR"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -423,7 +423,7 @@ Partial Public Class HQItemQueryHelper
         ' Zero is skipped, so "0" adds no filter. IsNumeric must stay ahead of CDbl and CDec so
         ' non-numeric text exits instead of throwing.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -447,7 +447,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Ingredient_Font_Size_NR"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -489,7 +489,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Update_Base_Case_Costs_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -528,7 +528,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Update_Base_Case_Costs_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 #End Region
@@ -545,13 +545,13 @@ Partial Public Class HQItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -566,7 +566,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Update_Base_Case_Costs_YN"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -605,7 +605,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Auto_Update_Cost_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -644,7 +644,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Auto_Update_Cost_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 #End Region
@@ -660,13 +660,13 @@ Partial Public Class HQItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -681,7 +681,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Auto_Update_Cost_YN"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -719,7 +719,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Item_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -758,7 +758,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Item_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 #End Region
@@ -774,13 +774,13 @@ Partial Public Class HQItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -795,7 +795,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Web_Item_YN"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -833,7 +833,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serialize_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 #End Region
@@ -872,7 +872,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serialize_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 #End Region
@@ -888,13 +888,13 @@ Partial Public Class HQItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Serialize_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -909,7 +909,7 @@ Partial Public Class HQItemQueryHelper
             criteria = DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Serialize_YN"
-                .op = GalriVik.DataqueryOps.IN_List
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -33,7 +33,7 @@ Partial Public Class HQItemQueryHelper
         ' Nothing, "" or whitespace-only input adds no condition. Otherwise the untrimmed value is
         ' passed on, so " shirt " keeps its spaces in the comparison.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -71,7 +71,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Website_Title_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -89,13 +89,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -109,7 +109,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Website_Title_TX"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -140,7 +140,7 @@ Partial Public Class HQItemQueryHelper
         ' Nothing, "" or whitespace-only input adds no condition. A non-blank value is passed on
         ' untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -176,7 +176,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Website_Handle_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -192,13 +192,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -212,7 +212,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Website_Handle_TX"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -241,7 +241,7 @@ Partial Public Class HQItemQueryHelper
         ' Shipping_Weight_NR = 2.5 as a Decimal. AndAlso short-circuits, so CDbl and CDec only
         ' ever see strings that passed IsNumeric.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -265,7 +265,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Shipping_Weight_NR"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -297,7 +297,7 @@ Partial Public Class HQItemQueryHelper
         ' Zero counts as "no filter": "0" adds nothing, while "12" adds Ship_Length_NR = 12 as a
         ' Decimal. CDbl and CDec only run after IsNumeric has passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -321,7 +321,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Ship_Length_NR"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -350,7 +350,7 @@ Partial Public Class HQItemQueryHelper
         ' Zero counts as "no filter": "0" adds nothing, while "4.75" adds Ship_Height_NR = 4.75 as
         ' a Decimal. CDbl and CDec only run after IsNumeric has passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -374,7 +374,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Ship_Height_NR"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -403,7 +403,7 @@ Partial Public Class HQItemQueryHelper
         ' Zero counts as "no filter": "0" adds nothing, while "8" adds Ship_Width_NR = 8 as a
         ' Decimal. CDbl and CDec only run after IsNumeric has passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -427,7 +427,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Ship_Width_NR"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -456,7 +456,7 @@ Partial Public Class HQItemQueryHelper
         ' Nothing, "" or whitespace-only input adds no condition. A non-blank value is passed on
         ' untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -492,7 +492,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_SEO_Desc_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -508,13 +508,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -528,7 +528,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "SEO_Desc_TX"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -557,7 +557,7 @@ Partial Public Class HQItemQueryHelper
         ' Nothing, "" or whitespace-only input adds no condition. A non-blank value is passed on
         ' untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -593,7 +593,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_SEO_Title_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -609,13 +609,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -629,7 +629,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "SEO_Title_TX"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -658,7 +658,7 @@ Partial Public Class HQItemQueryHelper
         ' Nothing, "" or whitespace-only input adds no condition. A non-blank value is passed on
         ' untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -694,7 +694,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Web_Desc_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -710,13 +710,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -730,7 +730,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Web_Desc_TX"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -761,7 +761,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Depreciation_Item_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -797,7 +797,7 @@ Partial Public Class HQItemQueryHelper
     Public Sub SetWhere_Depreciation_Item_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -813,13 +813,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -833,7 +833,7 @@ Partial Public Class HQItemQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
             qc.colname = "Depreciation_Item_YN"
-            qc.op = GalriVik.DataqueryOps.StaticIn
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 

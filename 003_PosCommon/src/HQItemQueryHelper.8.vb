@@ -27,7 +27,7 @@ Partial Public Class HQItemQueryHelper
       ' No trailing flag is passed here, so this gets whatever AddCriteria uses when the flag is
       ' left out. The "E" option of the selector method passes False explicitly, and EqualsNoCase
       ' passes True.
-      Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -66,7 +66,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_Force_Shelf_Life_YN_EqualsNoCase(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+      Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
   End Sub
@@ -85,13 +85,13 @@ Partial Public Class HQItemQueryHelper
       If QueryOption = "C" Then
         Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS, False)
+        Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, False)
       ElseIf QueryOption = "SW" Then
         Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
       ElseIf QueryOption = "EW" Then
         Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        Call m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -107,7 +107,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "Force_Shelf_Life_YN"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -139,7 +139,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_Force_Product_Life_YN_Equals(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -171,7 +171,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_Force_Product_Life_YN_EqualsNoCase(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+      Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
   End Sub
@@ -185,13 +185,13 @@ Partial Public Class HQItemQueryHelper
       If QueryOption = "C" Then
         Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS, False)
+        Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, False)
       ElseIf QueryOption = "SW" Then
         Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
       ElseIf QueryOption = "EW" Then
         Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        Call m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -205,7 +205,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "Force_Product_Life_YN"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -235,7 +235,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_DeleteFromScale_YN_Equals(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -267,7 +267,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_DeleteFromScale_YN_EqualsNoCase(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+      Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
   End Sub
@@ -281,13 +281,13 @@ Partial Public Class HQItemQueryHelper
       If QueryOption = "C" Then
         Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.EQUALS, False)
+        Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals, False)
       ElseIf QueryOption = "SW" Then
         Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
       ElseIf QueryOption = "EW" Then
         Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        Call m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -301,7 +301,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "DeleteFromScale_YN"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -328,7 +328,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_Dont_Send_Nutrifacts_YN_Equals(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -360,7 +360,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_Dont_Send_Nutrifacts_YN_EqualsNoCase(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+      Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
   End Sub
@@ -374,13 +374,13 @@ Partial Public Class HQItemQueryHelper
       If QueryOption = "C" Then
         Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.EQUALS, False)
+        Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals, False)
       ElseIf QueryOption = "SW" Then
         Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
       ElseIf QueryOption = "EW" Then
         Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        Call m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -394,7 +394,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "Dont_Send_Nutrifacts_YN"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -427,7 +427,7 @@ Partial Public Class HQItemQueryHelper
         ' Zero means "no department filter": "0", "0.00" and " 0 " add nothing. "15" adds
         ' Dept_Num_ID = 15, converted to Decimal to match the "Decimal" type name.
         If CDbl(value) <> 0 Then
-          Call m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+          Call m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
       End If
     End If
@@ -456,7 +456,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "Dept_Num_ID"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -485,7 +485,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -517,7 +517,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+      Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
   End Sub
@@ -531,13 +531,13 @@ Partial Public Class HQItemQueryHelper
       If QueryOption = "C" Then
         Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.EQUALS, False)
+        Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals, False)
       ElseIf QueryOption = "SW" Then
         Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
       ElseIf QueryOption = "EW" Then
         Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        Call m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -551,7 +551,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "CalculateQtyFromPrice_YN"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -578,7 +578,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -610,7 +610,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+      Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
   End Sub
@@ -624,13 +624,13 @@ Partial Public Class HQItemQueryHelper
       If QueryOption = "C" Then
         Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.EQUALS, False)
+        Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals, False)
       ElseIf QueryOption = "SW" Then
         Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
       ElseIf QueryOption = "EW" Then
         Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        Call m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -644,7 +644,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "SendSpecialPrices_YN"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -672,7 +672,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -704,7 +704,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+      Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
   End Sub
@@ -719,13 +719,13 @@ Partial Public Class HQItemQueryHelper
       If QueryOption = "C" Then
         Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, False)
+        Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, False)
       ElseIf QueryOption = "SW" Then
         Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
       ElseIf QueryOption = "EW" Then
         Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        Call m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -739,7 +739,7 @@ Partial Public Class HQItemQueryHelper
     If values.Count > 0 Then
       Dim tmpCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
       tmpCriteria.colname = "Store_Name_TX"
-      tmpCriteria.op = GalriVik.DataqueryOps.[IN]
+      tmpCriteria.op = GalriVik.DataqueryOps.InQuery
       tmpCriteria.StaticInValues = values
     End If
 
@@ -771,7 +771,7 @@ Partial Public Class HQItemQueryHelper
   Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
 
     If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Call m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+      Call m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub

@@ -24,7 +24,7 @@ Partial Public Class HQItemQueryHelper
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.equalsNoCase, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -36,13 +36,13 @@ Partial Public Class HQItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.equalsNoCase)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.equalsNoCase, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -51,7 +51,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "UPC_TX"
-            crit.op = GalriVik.DataqueryOps.in_list
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

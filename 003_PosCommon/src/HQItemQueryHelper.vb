@@ -17,7 +17,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "UPC_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             ' s starts as a lone opening quote, so a length above 1 means a value has already been
             ' written and a separator is due before the next one.
             Dim s As String = "'"
@@ -40,7 +40,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             Dim s As String = "'"
             For Each item In values
                 If s.Length > 1 Then s &= "','"
@@ -60,7 +60,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "PLU_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             Dim s As String = "'"
             For Each item In values
                 If s.Length > 1 Then s &= "','"
@@ -80,7 +80,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -104,7 +104,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -123,7 +123,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -150,7 +150,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -166,7 +166,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 Exit Sub
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Exit Sub
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -175,7 +175,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 Exit Sub
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -189,7 +189,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -208,7 +208,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Target_Margin_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0) Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Target_Margin_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -227,7 +227,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Target_Margin_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -242,7 +242,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -266,7 +266,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -280,7 +280,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Contains, True)
                 Exit Sub
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
                 Exit Sub
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -289,7 +289,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
                 Exit Sub
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -299,7 +299,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Ingredients_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -317,7 +317,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0) Then
-            m_DataQuery.AddCriteria("Ingredients_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -333,7 +333,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Ingredients_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -352,7 +352,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -382,7 +382,7 @@ Partial Public Class HQItemQueryHelper
                 Dim crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Creat_DT"
                 crit.value = CType(StartValue, Date)
-                crit.op = DataqueryOps.Equals
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 ' Only the equality branch sets DataType here; the Between branch leaves whatever
                 ' NewQueryCriteria gave it.
@@ -400,7 +400,7 @@ Partial Public Class HQItemQueryHelper
             Dim crit = m_DataQuery.NewQueryCriteria()
             crit.colname = "Creat_DT"
             crit.value = CType(value, Date)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -431,7 +431,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -455,7 +455,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -469,7 +469,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 Exit Sub
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 Exit Sub
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -478,7 +478,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 Exit Sub
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -491,7 +491,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Creat_BY"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -509,7 +509,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -538,7 +538,7 @@ Partial Public Class HQItemQueryHelper
                 Dim crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Mod_DT"
                 crit.value = CType(StartValue, Date)
-                crit.op = DataqueryOps.Equals
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 ' Only the equality branch sets DataType; the Between branch leaves the default
                 ' from NewQueryCriteria.
@@ -555,7 +555,7 @@ Partial Public Class HQItemQueryHelper
             Dim crit = m_DataQuery.NewQueryCriteria()
             crit.colname = "Mod_DT"
             crit.value = CType(value, Date)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -582,7 +582,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -606,7 +606,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -620,7 +620,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 Exit Sub
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 Exit Sub
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -629,7 +629,7 @@ Partial Public Class HQItemQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 Exit Sub
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -642,7 +642,7 @@ Partial Public Class HQItemQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Mod_BY"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -661,7 +661,7 @@ Partial Public Class HQItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -685,7 +685,7 @@ Partial Public Class HQItemQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -16,7 +16,7 @@ Public Class HQNutritionFactsQueryHelper
             ' equal to zero.
             If CDbl(value) <> 0 Then
                 ' The criterion carries the Decimal produced by CDec, not the caller's text.
-                Me.m_DataQuery.AddCriteria("Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -37,7 +37,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Nutrition_Facts_ID"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' The list items are used as given, with no trimming, numeric check or zero filtering
             ' as in Equals.
             qc.StaticInValues = values
@@ -61,7 +61,7 @@ Public Class HQNutritionFactsQueryHelper
         ' Same zero rule as Nutrition_Facts_ID: an Item_ID that parses to zero adds no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -78,7 +78,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -97,7 +97,7 @@ Public Class HQNutritionFactsQueryHelper
         ' reference is zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -114,7 +114,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Nutrition_Facts_ID"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -132,7 +132,7 @@ Public Class HQNutritionFactsQueryHelper
         ' Text columns accept any non-blank text. The check uses Trim, but the untrimmed value is
         ' the one passed on, so leading or trailing spaces remain part of the search text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -159,7 +159,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Value_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Differs from SetWhere_Value_TX_Equals only by the trailing True argument.
-            Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -173,13 +173,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -188,7 +188,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Value_TX"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' The list is attached as given, with no per-item blank check like the single-value
             ' methods apply.
             qc.StaticInValues = values
@@ -207,7 +207,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Percentage_Value_TX_Equals(value As String)
         ' Same rules as Value_TX: non-blank text is passed on untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -231,7 +231,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Percentage_Value_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -244,13 +244,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -259,7 +259,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Percentage_Value_TX"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -277,7 +277,7 @@ Public Class HQNutritionFactsQueryHelper
         ' This equality has no truncation flag, so it compares the full date and time. To match
         ' every row on a calendar day, use SetWhere_Creat_DT_DateTrunc.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -318,7 +318,7 @@ Public Class HQNutritionFactsQueryHelper
                 ' SetWhere_Creat_DT_DateTrunc builds.
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -335,7 +335,7 @@ Public Class HQNutritionFactsQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -368,7 +368,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         ' Non-blank text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -392,7 +392,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -405,13 +405,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -420,7 +420,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -438,7 +438,7 @@ Public Class HQNutritionFactsQueryHelper
         ' Full date and time equality, with no truncation. Use SetWhere_Mod_DT_DateTrunc for
         ' whole-day matches.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Public Class HQNutritionFactsQueryHelper
                 ' range.
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -486,7 +486,7 @@ Public Class HQNutritionFactsQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -518,7 +518,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         ' Non-blank text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -542,7 +542,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -554,13 +554,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -569,7 +569,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -587,7 +587,7 @@ Public Class HQNutritionFactsQueryHelper
         ' Filtered as free text, not as a flag: any non-blank value is accepted, not only single
         ' letters.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -611,7 +611,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -623,13 +623,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -641,7 +641,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -657,7 +657,7 @@ Public Class HQNutritionFactsQueryHelper
     ' Column Ref_Name_TX
     Public Sub SetWhere_Ref_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -681,7 +681,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Ref_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -690,13 +690,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -705,7 +705,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Name_TX"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -722,7 +722,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Value_YN_Equals(value As String)
         ' Accepts any non-blank text. Nothing restricts the value to a fixed set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -746,7 +746,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Value_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -755,13 +755,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -770,7 +770,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Value_YN"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -787,7 +787,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Percentage_Value_YN_Equals(value As String)
         ' Accepts any non-blank text, passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -811,7 +811,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Percentage_Value_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -820,13 +820,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -835,7 +835,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Percentage_Value_YN"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -852,7 +852,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Unit_Of_Measure_TX_Equals(value As String)
         ' Non-blank text is passed untrimmed, so a search for " g" differs from "g".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -876,7 +876,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Unit_Of_Measure_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -885,13 +885,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -900,7 +900,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Unit_Of_Measure_TX"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -919,7 +919,7 @@ Public Class HQNutritionFactsQueryHelper
         ' accepts "0" instead.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Daily_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Daily_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -935,7 +935,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Daily_NR"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -954,7 +954,7 @@ Public Class HQNutritionFactsQueryHelper
         ' filter, and a value parsing to zero is skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Sort_Order_TX", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Sort_Order_TX", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -971,7 +971,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Sort_Order_TX"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -988,7 +988,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Ref_Nutrition_Facts_Activ_YN_Equals(value As String)
         ' Any non-blank text is accepted and passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1012,7 +1012,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Ref_Nutrition_Facts_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1024,13 +1024,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1039,7 +1039,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Nutrition_Facts_Activ_YN"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1056,7 +1056,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Invatron_CD_Equals(value As String)
         ' Non-blank text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1080,7 +1080,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Invatron_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1092,13 +1092,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1107,7 +1107,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Invatron_CD"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1124,7 +1124,7 @@ Public Class HQNutritionFactsQueryHelper
     Public Sub SetWhere_Eplum_CD_Equals(value As String)
         ' Non-blank text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1148,7 +1148,7 @@ Public Class HQNutritionFactsQueryHelper
 
     Public Sub SetWhere_Eplum_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1161,13 +1161,13 @@ Public Class HQNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1177,7 +1177,7 @@ Public Class HQNutritionFactsQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Eplum_CD"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -20,7 +20,7 @@ Public Class HQPriceQueryHelper
             .StartParen = True
             ' OR is set on the opening criterion and AND on the closing one. Keep each condition
             ' paired with its parenthesis when editing either block.
-            .DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+            .DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
         End With
 
         With DataQuery.NewQueryCriteria
@@ -28,7 +28,7 @@ Public Class HQPriceQueryHelper
             ' No value is set because the test is only for a missing end time.
             .op = GalriVik.DataqueryOps.IsNull
             .EndParen = True
-            .DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+            .DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         End With
 
     End Sub
@@ -42,7 +42,7 @@ Public Class HQPriceQueryHelper
             Dim Criter As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             Criter.colname = "Item_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Dim strTemp As String = String.Empty
             For Each item As String In values
@@ -66,7 +66,7 @@ Public Class HQPriceQueryHelper
         Dim Criter As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
         Criter.colname = "Ref_Price_CD"
-        Criter.op = GalriVik.DataqueryOps.InList
+        Criter.op = GalriVik.DataqueryOps.InQuery
         Criter.NamedSubQuery = codes
 
     End Sub
@@ -86,7 +86,7 @@ Public Class HQPriceQueryHelper
 
         ' IsNumeric accepts text such as "1E30" that fits a Double but exceeds Decimal's range
         ' (about 7.9E28). CType then throws OverflowException instead of skipping.
-        m_DataQuery.AddCriteria("Price_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Price_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -111,7 +111,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Price_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -143,7 +143,7 @@ Public Class HQPriceQueryHelper
         ' passes the zero through.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -163,7 +163,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Amnt_NR"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -191,7 +191,7 @@ Public Class HQPriceQueryHelper
         ' Plain Equals passes no case flag. EqualsNoCase below is the same call with True added.
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -221,7 +221,7 @@ Public Class HQPriceQueryHelper
 
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -239,7 +239,7 @@ Public Class HQPriceQueryHelper
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'Equals
             ' Nothing compares equal to String.Empty in VB, so a missing option also stops here
             ' and gets Equals without the True flag. It does so before the ENC test is reached.
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -248,7 +248,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'IsEqualsNoCase
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -261,7 +261,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Ref_Price_CD"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -295,7 +295,7 @@ Public Class HQPriceQueryHelper
 
         ' No TruncDate is set here, unlike SetWhere_Start_Time_DT_DateTrunc, which sends the same
         ' value with TruncDate True.
-        m_DataQuery.AddCriteria("Start_Time_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Start_Time_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -336,7 +336,7 @@ Public Class HQPriceQueryHelper
                 .colname = "Start_Time_DT"
                 .value = CType(StartValue, DateTime)
 
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -356,7 +356,7 @@ Public Class HQPriceQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Start_Time_DT"
             .value = CType(value, DateTime)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -404,7 +404,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsDate(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("End_Time_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("End_Time_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     'column Label: end_time_dt
@@ -440,7 +440,7 @@ Public Class HQPriceQueryHelper
                 .colname = "End_Time_DT"
                 .value = CType(StartValue, DateTime)
 
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -458,7 +458,7 @@ Public Class HQPriceQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "End_Time_DT"
             .value = CType(value, DateTime)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -500,7 +500,7 @@ Public Class HQPriceQueryHelper
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
         ' Numeric text beyond Decimal's range throws OverflowException here.
-        m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -522,7 +522,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Item_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -552,7 +552,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -572,7 +572,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Store_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -602,7 +602,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mix_Match_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mix_Match_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -622,7 +622,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Mix_Match_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -652,7 +652,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Promo_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Promo_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -672,7 +672,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Promo_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -703,7 +703,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsDate(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -739,7 +739,7 @@ Public Class HQPriceQueryHelper
                 .colname = "Creat_DT"
                 .value = CType(StartValue, DateTime)
 
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -757,7 +757,7 @@ Public Class HQPriceQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CType(value, DateTime)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -797,7 +797,7 @@ Public Class HQPriceQueryHelper
         ' methods.
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -825,7 +825,7 @@ Public Class HQPriceQueryHelper
 
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -840,7 +840,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'Equals
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -849,7 +849,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'IsEqualsNoCase
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -861,7 +861,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Creat_BY"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -891,7 +891,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsDate(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -927,7 +927,7 @@ Public Class HQPriceQueryHelper
                 .colname = "Mod_DT"
                 .value = CType(StartValue, DateTime)
 
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -945,7 +945,7 @@ Public Class HQPriceQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Mod_DT"
             .value = CType(value, DateTime)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -983,7 +983,7 @@ Public Class HQPriceQueryHelper
         ' A blank value adds nothing.
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1011,7 +1011,7 @@ Public Class HQPriceQueryHelper
 
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1026,7 +1026,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'Equals
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1035,7 +1035,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'IsEqualsNoCase
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1047,7 +1047,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Mod_BY"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -1074,7 +1074,7 @@ Public Class HQPriceQueryHelper
         ' Any non-blank text is accepted. No check limits it to particular letters.
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1102,7 +1102,7 @@ Public Class HQPriceQueryHelper
 
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1117,7 +1117,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'Equals
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1126,7 +1126,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'IsEqualsNoCase
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1138,7 +1138,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Activ_YN"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -1166,7 +1166,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Part_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Part_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1186,7 +1186,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Part_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -1214,7 +1214,7 @@ Public Class HQPriceQueryHelper
         ' A blank value adds nothing.
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1242,7 +1242,7 @@ Public Class HQPriceQueryHelper
 
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1257,7 +1257,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'Equals
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1266,7 +1266,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'IsEqualsNoCase
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1278,7 +1278,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Ref_Discount_CD"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -1307,7 +1307,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Max_Discount_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Max_Discount_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1327,7 +1327,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Max_Discount_NR"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -1356,7 +1356,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1376,7 +1376,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Ref_Cust_Group_ID"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -1406,7 +1406,7 @@ Public Class HQPriceQueryHelper
         ' A blank value adds nothing. Equals carries no case flag.
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1436,7 +1436,7 @@ Public Class HQPriceQueryHelper
 
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1449,7 +1449,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'Equals
-            m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf (QueryOption = "SW") Then
             m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1458,7 +1458,7 @@ Public Class HQPriceQueryHelper
             m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'IsEqualsNoCase
-            m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1472,7 +1472,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Formula_TX"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 
@@ -1502,7 +1502,7 @@ Public Class HQPriceQueryHelper
         If value = Nothing OrElse value.Trim() = String.Empty Then Exit Sub
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Qualify_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Qualify_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1526,7 +1526,7 @@ Public Class HQPriceQueryHelper
 
             Criter.colname = "Qualify_Qty_NR"
 
-            Criter.op = GalriVik.DataqueryOps.InList
+            Criter.op = GalriVik.DataqueryOps.InQuery
 
             Criter.StaticInValues = values
 

@@ -17,7 +17,7 @@ Public Class HQRefNutritionFactsQueryHelper
             ' A zero value adds no filter, so "0", "0.0" and "-0" all behave like no ID given.
             ' Only a nonzero number reaches the query, converted to Decimal.
             If CDbl(value) <> 0.0 Then
-                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -37,7 +37,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Ref_Nutrition_Facts_ID"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -56,7 +56,7 @@ Public Class HQRefNutritionFactsQueryHelper
         ' Whitespace-only input adds no filter. The value itself is passed untrimmed, so leading
         ' or trailing spaces stay part of the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -78,7 +78,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The trailing True is the only difference from SetWhere_Name_TX_Equals. Contains,
             ' StartsWith and EndsWith pass it too.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -90,13 +90,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -108,7 +108,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Name_TX"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -121,7 +121,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Zenviria_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Zenviria_CD_Contains(ByVal value As String)
@@ -141,7 +141,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Zenviria_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -152,13 +152,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Zenviria_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -169,7 +169,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Zenviria_CD"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -186,7 +186,7 @@ Public Class HQRefNutritionFactsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Value_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Value_YN_Contains(ByVal value As String)
@@ -206,7 +206,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Value_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -217,13 +217,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -234,7 +234,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Value_YN"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -250,7 +250,7 @@ Public Class HQRefNutritionFactsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Percentage_Value_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Percentage_Value_YN_Contains(ByVal value As String)
@@ -270,7 +270,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Percentage_Value_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -281,13 +281,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -298,7 +298,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Percentage_Value_YN"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -311,7 +311,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Of_Measure_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Of_Measure_TX_Contains(ByVal value As String)
@@ -331,7 +331,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Of_Measure_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -342,13 +342,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -359,7 +359,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Unit_Of_Measure_TX"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -375,7 +375,7 @@ Public Class HQRefNutritionFactsQueryHelper
             ' Same zero rule as the ID column: "0" or "0.00" adds no filter, so this cannot search
             ' for Daily_NR equal to zero.
             If CDbl(value) <> 0.0 Then
-                m_DataQuery.AddCriteria("Daily_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Daily_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -394,7 +394,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Daily_NR"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -413,7 +413,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Same zero rule as the ID column: a zero sort order adds no filter.
             If CDbl(value) <> 0.0 Then
-                m_DataQuery.AddCriteria("Sort_Order_TX", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sort_Order_TX", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -432,7 +432,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Sort_Order_TX"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -451,7 +451,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' IsDate and CType both parse with the current culture, so text that passed the check
             ' above converts here without throwing.
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -485,7 +485,7 @@ Public Class HQRefNutritionFactsQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CType(StartValue, Date)
-                        .op = GalriVik.DataqueryOps.Equals
+                        .op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -502,7 +502,7 @@ Public Class HQRefNutritionFactsQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -537,7 +537,7 @@ Public Class HQRefNutritionFactsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -557,7 +557,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -568,13 +568,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -585,7 +585,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -602,7 +602,7 @@ Public Class HQRefNutritionFactsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -631,7 +631,7 @@ Public Class HQRefNutritionFactsQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CType(StartValue, Date)
-                        .op = GalriVik.DataqueryOps.Equals
+                        .op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -647,7 +647,7 @@ Public Class HQRefNutritionFactsQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -681,7 +681,7 @@ Public Class HQRefNutritionFactsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -701,7 +701,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -712,13 +712,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -729,7 +729,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -745,7 +745,7 @@ Public Class HQRefNutritionFactsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -765,7 +765,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -776,13 +776,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -793,7 +793,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -810,7 +810,7 @@ Public Class HQRefNutritionFactsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Eplum_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Eplum_CD_Contains(ByVal value As String)
@@ -830,7 +830,7 @@ Public Class HQRefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Eplum_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -841,13 +841,13 @@ Public Class HQRefNutritionFactsQueryHelper
             If QueryOption = "C" Then ' Contains
                 m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  ' equals
-                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' starts with
                 m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' ends with
                 m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -858,7 +858,7 @@ Public Class HQRefNutritionFactsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Eplum_CD"
-                .op = GalriVik.DataqueryOps.[In]
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

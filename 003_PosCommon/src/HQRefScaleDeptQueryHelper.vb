@@ -13,7 +13,7 @@ Public Class HQRefScaleDeptQueryHelper
         ' Zero is skipped as well as non-numbers, so "0" or "0.00" adds no condition. Accepted
         ' text is converted with CDec before it is stored.
         If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             Exit Sub
         End If
@@ -38,7 +38,7 @@ Public Class HQRefScaleDeptQueryHelper
             ' m_DataQuery. Both are used only through members of BaseQueryHelper.
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.[NewQueryCriteria]()
             criteria.colname = "Ref_Scale_Dept_ID"
-            criteria.op = DataqueryOps.In
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         Else
             Exit Sub
@@ -57,7 +57,7 @@ Public Class HQRefScaleDeptQueryHelper
     'Field:  StringName_TX
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -80,7 +80,7 @@ Public Class HQRefScaleDeptQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' Identical to Equals except for the trailing True flag.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes: "C" contains, "E" or empty equals, "SW" starts with, "EW" ends with, "ENC"
@@ -94,13 +94,13 @@ Public Class HQRefScaleDeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -108,7 +108,7 @@ Public Class HQRefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.[NewQueryCriteria]()
             criteria.colname = "Name_TX"
-            criteria.op = DataqueryOps.In
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         Else
             Exit Sub
@@ -128,7 +128,7 @@ Public Class HQRefScaleDeptQueryHelper
         ' Text that IsDate rejects is dropped silently rather than raising an error, so a mistyped
         ' date widens the search.
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
             Exit Sub
         End If
@@ -154,7 +154,7 @@ Public Class HQRefScaleDeptQueryHelper
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.Range
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
 
@@ -163,7 +163,7 @@ Public Class HQRefScaleDeptQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -180,7 +180,7 @@ Public Class HQRefScaleDeptQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -213,7 +213,7 @@ Public Class HQRefScaleDeptQueryHelper
     'Field:  StringCreat_BY
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -233,7 +233,7 @@ Public Class HQRefScaleDeptQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Creat_BY(value As String, QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -242,13 +242,13 @@ Public Class HQRefScaleDeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -256,7 +256,7 @@ Public Class HQRefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.[NewQueryCriteria]()
             criteria.colname = "Creat_BY"
-            criteria.op = DataqueryOps.In
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         Else
             Exit Sub
@@ -276,7 +276,7 @@ Public Class HQRefScaleDeptQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
             Exit Sub
         End If
@@ -296,7 +296,7 @@ Public Class HQRefScaleDeptQueryHelper
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.Range
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
 
@@ -304,7 +304,7 @@ Public Class HQRefScaleDeptQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -317,7 +317,7 @@ Public Class HQRefScaleDeptQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -349,7 +349,7 @@ Public Class HQRefScaleDeptQueryHelper
     'Field:  StringMod_BY
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -369,7 +369,7 @@ Public Class HQRefScaleDeptQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Mod_BY(value As String, QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -378,13 +378,13 @@ Public Class HQRefScaleDeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -392,7 +392,7 @@ Public Class HQRefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.[NewQueryCriteria]()
             criteria.colname = "Mod_BY"
-            criteria.op = DataqueryOps.In
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         Else
             Exit Sub
@@ -412,7 +412,7 @@ Public Class HQRefScaleDeptQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' The flag is compared as given, with no case or length check. For example, "y" and "Y"
         ' are treated differently unless EqualsNoCase is used.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -432,7 +432,7 @@ Public Class HQRefScaleDeptQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Activ_YN(value As String, QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -441,13 +441,13 @@ Public Class HQRefScaleDeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -455,7 +455,7 @@ Public Class HQRefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.[NewQueryCriteria]()
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.In
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         Else
             Exit Sub
@@ -475,7 +475,7 @@ Public Class HQRefScaleDeptQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' Same as Activ_YN: the value is stored as given and must match the stored flag text
         ' exactly.
-        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Default_YN_Contains(value As String)
@@ -495,7 +495,7 @@ Public Class HQRefScaleDeptQueryHelper
 
     Public Sub SetWhere_Default_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Default_YN(value As String, QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -504,13 +504,13 @@ Public Class HQRefScaleDeptQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -518,7 +518,7 @@ Public Class HQRefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.[NewQueryCriteria]()
             criteria.colname = "Default_YN"
-            criteria.op = DataqueryOps.In
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         Else
             Exit Sub

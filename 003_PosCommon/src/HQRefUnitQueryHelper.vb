@@ -14,7 +14,7 @@ Public Class HQRefUnitQueryHelper
             ' A parsed value of zero adds no filter, so "0" or "0.00" leaves Unit_ID unrestricted
             ' instead of matching id 0.
             If CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Unit_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -22,7 +22,7 @@ Public Class HQRefUnitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Unit_ID", value, "Decimal", DataqueryOps.Greater)
+            m_DataQuery.AddCriteria("Unit_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Unit_ID_IN_List(values As List(Of String))
@@ -31,7 +31,7 @@ Public Class HQRefUnitQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Unit_ID"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             ' The strings are stored as given, without trimming, numeric parsing or removing
             ' duplicates, even though Unit_ID uses Decimal in the other filters.
             criteria.StaticInValues = values
@@ -50,7 +50,7 @@ Public Class HQRefUnitQueryHelper
         ' Trim is used only for the blank test. The untrimmed value is what gets filtered on, so
         ' leading or trailing spaces stay part of the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(value As String)
@@ -72,7 +72,7 @@ Public Class HQRefUnitQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Differs from SetWhere_Unit_Name_TX_Equals only by the trailing True argument, which
             ' the Contains, StartsWith and EndsWith filters also pass.
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -87,13 +87,13 @@ Public Class HQRefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class HQRefUnitQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Unit_Name_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -117,7 +117,7 @@ Public Class HQRefUnitQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
             ' TruncDate is not set here, unlike SetWhere_Creat_DT_DateTrunc. A date-only string
             ' parses to midnight, so use DateTrunc to match a whole day.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(StartValue As String, EndValue As String)
@@ -149,7 +149,7 @@ Public Class HQRefUnitQueryHelper
                     Dim r As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     r.colname = "Creat_DT"
                     r.value = CDate(StartValue)
-                    r.op = DataqueryOps.Equals
+                    r.op = DataqueryOps._Equals
                     r.TruncDate = TruncDateField
                     r.DataType = "DateTime"
                 End If
@@ -165,7 +165,7 @@ Public Class HQRefUnitQueryHelper
             Dim r As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             r.colname = "Creat_DT"
             r.value = CDate(value)
-            r.op = DataqueryOps.Equals
+            r.op = DataqueryOps._Equals
             r.TruncDate = True
             r.DataType = "DateTime"
         End If
@@ -173,13 +173,13 @@ Public Class HQRefUnitQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(value As DateTime)
         ' A DateTime cannot be Nothing, so every call adds a strict comparison with no input
         ' check. DateTime.MinValue still produces a filter.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Greater)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' The comparison is strict, so a row stamped exactly at value is excluded.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Less)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         m_DataQuery.AddCriteria("Creat_DT", "", "DateTime", DataqueryOps.IsNull)
@@ -191,7 +191,7 @@ Public Class HQRefUnitQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         ' Trim is only for the blank test, and the untrimmed user name is matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -211,7 +211,7 @@ Public Class HQRefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -222,13 +222,13 @@ Public Class HQRefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -237,7 +237,7 @@ Public Class HQRefUnitQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_BY"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -252,7 +252,7 @@ Public Class HQRefUnitQueryHelper
         ' TruncDate is not set here. For a whole-day match on a date-only string, use
         ' SetWhere_Mod_DT_DateTrunc.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
@@ -277,7 +277,7 @@ Public Class HQRefUnitQueryHelper
                     Dim r As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     r.colname = "Mod_DT"
                     r.value = CDate(StartValue)
-                    r.op = DataqueryOps.Equals
+                    r.op = DataqueryOps._Equals
                     r.TruncDate = TruncDateField
                     r.DataType = "DateTime"
                 End If
@@ -292,7 +292,7 @@ Public Class HQRefUnitQueryHelper
             Dim r As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             r.colname = "Mod_DT"
             r.value = CDate(value)
-            r.op = DataqueryOps.Equals
+            r.op = DataqueryOps._Equals
             r.TruncDate = True
             r.DataType = "DateTime"
         End If
@@ -301,10 +301,10 @@ Public Class HQRefUnitQueryHelper
     ''' No input check applies, so every call adds a strict comparison.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Greater)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_LessThan(value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Less)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         m_DataQuery.AddCriteria("Mod_DT", "", "DateTime", DataqueryOps.IsNull)
@@ -316,7 +316,7 @@ Public Class HQRefUnitQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         ' Trim is only for the blank test, and the untrimmed user name is matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -336,7 +336,7 @@ Public Class HQRefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -347,13 +347,13 @@ Public Class HQRefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -362,7 +362,7 @@ Public Class HQRefUnitQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_BY"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -377,7 +377,7 @@ Public Class HQRefUnitQueryHelper
         ' Activ_YN is matched as text. The value is passed as given, with no check that it is Y or
         ' N.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -397,7 +397,7 @@ Public Class HQRefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -409,13 +409,13 @@ Public Class HQRefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -424,7 +424,7 @@ Public Class HQRefUnitQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -438,7 +438,7 @@ Public Class HQRefUnitQueryHelper
     Public Sub SetWhere_Invatron_Code_TX_Equals(value As String)
         ' Trim is only for the blank test, and the untrimmed code is matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Invatron_Code_TX_Contains(value As String)
@@ -458,7 +458,7 @@ Public Class HQRefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Invatron_Code_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -469,13 +469,13 @@ Public Class HQRefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -484,7 +484,7 @@ Public Class HQRefUnitQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Invatron_Code_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -498,7 +498,7 @@ Public Class HQRefUnitQueryHelper
     Public Sub SetWhere_EDI_Code_TX_Equals(value As String)
         ' Trim is only for the blank test, and the untrimmed code is matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_EDI_Code_TX_Contains(value As String)
@@ -518,7 +518,7 @@ Public Class HQRefUnitQueryHelper
     End Sub
     Public Sub SetWhere_EDI_Code_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -529,13 +529,13 @@ Public Class HQRefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -544,7 +544,7 @@ Public Class HQRefUnitQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "EDI_Code_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

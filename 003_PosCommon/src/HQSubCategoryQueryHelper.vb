@@ -20,7 +20,7 @@ Public Class HQSubCategoryQueryHelper
         ' text. Zero is treated as "no filter": "0", "0.00" and " 0 " add nothing, while "0012"
         ' passes and becomes 12D. A non-numeric value is dropped silently, never raising an error.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -38,7 +38,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Sub_Category_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             ' The caller's list object itself is assigned. Changing the list after this call but
             ' before the query runs may change what the condition holds.
             criteria.StaticInValues = values
@@ -58,7 +58,7 @@ Public Class HQSubCategoryQueryHelper
         ' Zero and non-numeric input add no condition, so this cannot filter for a Category_ID of
         ' zero. For example, "5" becomes 5D and "0.0" is skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -73,7 +73,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Category_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -87,7 +87,7 @@ Public Class HQSubCategoryQueryHelper
         ' Trim is used only for the emptiness test. A whitespace-only value adds nothing, but a
         ' padded value such as " Bread " is passed on with its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -110,7 +110,7 @@ Public Class HQSubCategoryQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This differs from SetWhere_Name_TX_Equals only by the trailing True argument, which
             ' is what marks the no-case comparison.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -128,13 +128,13 @@ Public Class HQSubCategoryQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This branch omits the trailing True, so it is the exact-case comparison, unlike
                 ' the ENC branch below.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -144,7 +144,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Name_TX"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -156,7 +156,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -176,7 +176,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -190,13 +190,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -205,7 +205,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Item_CD"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -219,7 +219,7 @@ Public Class HQSubCategoryQueryHelper
         ' Zero and non-numeric input add no condition. CDbl is evaluated only after IsNumeric
         ' succeeds.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
@@ -234,7 +234,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Custom_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -246,7 +246,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Fract_YN_Contains(ByVal value As String)
@@ -266,7 +266,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -279,13 +279,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -294,7 +294,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Fract_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -306,7 +306,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -326,7 +326,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -339,13 +339,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -354,7 +354,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Tax_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -366,7 +366,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_Contains(ByVal value As String)
@@ -386,7 +386,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -399,13 +399,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -414,7 +414,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Prompt_For_Price_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -426,7 +426,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
@@ -446,7 +446,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -459,13 +459,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -474,7 +474,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "POS_Discountable_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -486,7 +486,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_Contains(ByVal value As String)
@@ -506,7 +506,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -519,13 +519,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -534,7 +534,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Variable_Weight_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -546,7 +546,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
@@ -566,7 +566,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -579,13 +579,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -594,7 +594,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Food_Stamps_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -606,7 +606,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Rain_Check_YN_Contains(ByVal value As String)
@@ -626,7 +626,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -639,13 +639,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -654,7 +654,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Rain_Check_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -673,7 +673,7 @@ Public Class HQSubCategoryQueryHelper
         ' read differently on machines with other regional settings. Unparseable text adds no
         ' condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -704,7 +704,7 @@ Public Class HQSubCategoryQueryHelper
                 Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = GalriVik.DataqueryOps.equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -719,7 +719,7 @@ Public Class HQSubCategoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "Creat_DT"
             criteria.value = CDate(value)
-            criteria.op = GalriVik.DataqueryOps.equals
+            criteria.op = GalriVik.DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -747,7 +747,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -767,7 +767,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -780,13 +780,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -795,7 +795,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_BY"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -808,7 +808,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         ' Parsing follows the current culture. Unparseable or blank text adds no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -832,7 +832,7 @@ Public Class HQSubCategoryQueryHelper
                 Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = GalriVik.DataqueryOps.equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -846,7 +846,7 @@ Public Class HQSubCategoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "Mod_DT"
             criteria.value = CDate(value)
-            criteria.op = GalriVik.DataqueryOps.equals
+            criteria.op = GalriVik.DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -867,7 +867,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -887,7 +887,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -900,13 +900,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -915,7 +915,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_BY"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -927,7 +927,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -947,7 +947,7 @@ Public Class HQSubCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary> QueryOptions include
@@ -960,13 +960,13 @@ Public Class HQSubCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -975,7 +975,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Activ_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -989,7 +989,7 @@ Public Class HQSubCategoryQueryHelper
         ' Zero and non-numeric input add no condition. A caller wanting rows whose tax ID is zero
         ' gets no filter instead.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID1", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Default_Tax_ID1", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Tax_ID1_GreaterThan(ByVal value As String)
@@ -1004,7 +1004,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Default_Tax_ID1"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1017,7 +1017,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID2_Equals(ByVal value As String)
         ' Zero and non-numeric input add no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID2", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Default_Tax_ID2", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Tax_ID2_GreaterThan(ByVal value As String)
@@ -1031,7 +1031,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Default_Tax_ID2"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1044,7 +1044,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID3_Equals(ByVal value As String)
         ' Zero and non-numeric input add no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID3", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Default_Tax_ID3", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Tax_ID3_GreaterThan(ByVal value As String)
@@ -1058,7 +1058,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Default_Tax_ID3"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1071,7 +1071,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID4_Equals(ByVal value As String)
         ' Zero and non-numeric input add no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID4", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Default_Tax_ID4", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Tax_ID4_GreaterThan(ByVal value As String)
@@ -1085,7 +1085,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Default_Tax_ID4"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1098,7 +1098,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID5_Equals(ByVal value As String)
         ' Zero and non-numeric input add no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID5", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Default_Tax_ID5", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Tax_ID5_GreaterThan(ByVal value As String)
@@ -1112,7 +1112,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Default_Tax_ID5"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1125,7 +1125,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID6_Equals(ByVal value As String)
         ' Zero and non-numeric input add no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID6", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Default_Tax_ID6", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Tax_ID6_GreaterThan(ByVal value As String)
@@ -1139,7 +1139,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Default_Tax_ID6"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1152,7 +1152,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_StoreLiveCloud_Sub_Category_ID_Equals(ByVal value As String)
         ' Zero and non-numeric input add no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("StoreLiveCloud_Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_StoreLiveCloud_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -1166,7 +1166,7 @@ Public Class HQSubCategoryQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "StoreLiveCloud_Sub_Category_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1179,7 +1179,7 @@ Public Class HQSubCategoryQueryHelper
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(ByVal value As String)
         ' Parsing follows the current culture. Unparseable or blank text adds no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.equals)
+            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -1203,7 +1203,7 @@ Public Class HQSubCategoryQueryHelper
                 Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 criteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = GalriVik.DataqueryOps.equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -1217,7 +1217,7 @@ Public Class HQSubCategoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
             criteria.value = CDate(value)
-            criteria.op = GalriVik.DataqueryOps.equals
+            criteria.op = GalriVik.DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If

@@ -18,7 +18,7 @@ Public Class HQTaxQueryHelper
                 ' or "-0" add no filter at all; an exact search for zero cannot be made through
                 ' this method.
                 If value <> 0 Then
-                    m_DataQuery.AddCriteria("Tax_ID", CDec(value), "Decimal")
+                    m_DataQuery.AddCriteria("Tax_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -40,7 +40,7 @@ Public Class HQTaxQueryHelper
             ' NewQueryCriteria is filled in place.
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Tax_ID"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             ' Entries stay strings and are not checked as numbers here, unlike Equals.
             c.StaticInValues = values
         End If
@@ -65,31 +65,31 @@ Public Class HQTaxQueryHelper
         ' Whitespace-only input counts as no filter, but the untrimmed value is passed on, so
         ' leading and trailing spaces stay in the criterion.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Tax_CD", value)
+            m_DataQuery.AddCriteria("Tax_CD", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_CD_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' The trailing True is the same flag EqualsNoCase sets on its own. Plain Equals leaves
             ' it out.
-            m_DataQuery.AddCriteria("Tax_CD", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Tax_CD", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax_CD_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Tax_CD", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Tax_CD", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_CD_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Tax_CD", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Tax_CD", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Tax_CD", value, , , True)
+            m_DataQuery.AddCriteria("Tax_CD", value, DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -100,23 +100,23 @@ Public Class HQTaxQueryHelper
     Public Sub SetWhere_Tax_CD(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Tax_CD", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Tax_CD", value, GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Also reached when QueryOption is Nothing, since VB string equality treats
                 ' Nothing as an empty string.
-                m_DataQuery.AddCriteria("Tax_CD", value)
+                m_DataQuery.AddCriteria("Tax_CD", value, DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tax_CD", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Tax_CD", value, GalriVik.DataqueryOps.StartsWith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Tax_CD", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Tax_CD", value, GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because an empty option has already matched the
                 ' exact-match branch above. A no-case exact match needs "ENC" given explicitly.
-                m_DataQuery.AddCriteria("Tax_CD", value, , , True)
+                m_DataQuery.AddCriteria("Tax_CD", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -126,17 +126,17 @@ Public Class HQTaxQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Tax_CD"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Tax_CD_IsNull()
-        m_DataQuery.AddCriteria("Tax_CD", String.Empty, , GalriVik.DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Tax_CD", String.Empty, GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Tax_CD", String.Empty, , GalriVik.DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Tax_CD", String.Empty, GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -144,48 +144,48 @@ Public Class HQTaxQueryHelper
 #Region "HQTax.Name_TX"
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Name_TX", value)
+            m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Name_TX", value, , , True)
+            m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value)
+                m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.StartsWith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, , , True)
+                m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -197,17 +197,17 @@ Public Class HQTaxQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Name_TX"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, , GalriVik.DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, , GalriVik.DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -218,7 +218,7 @@ Public Class HQTaxQueryHelper
             If IsNumeric(value) Then
                 ' Same zero rule as Tax_ID: a rate of 0 adds no filter.
                 If value <> 0 Then
-                    m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal")
+                    m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -239,7 +239,7 @@ Public Class HQTaxQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Tax_Rate_NR"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -261,7 +261,7 @@ Public Class HQTaxQueryHelper
                 ' Input that IsDate rejects is dropped without notice. CDate reads with the
                 ' current culture. No truncation is set here, so the time part takes part in the
                 ' match.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -289,7 +289,7 @@ Public Class HQTaxQueryHelper
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -306,7 +306,7 @@ Public Class HQTaxQueryHelper
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Creat_DT"
                 c.value = CDate(value)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -334,48 +334,48 @@ Public Class HQTaxQueryHelper
 #Region "HQTax.Creat_BY"
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , , True)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value)
+                m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.StartsWith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , , True)
+                m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -384,17 +384,17 @@ Public Class HQTaxQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Creat_BY"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, , GalriVik.DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, , GalriVik.DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -403,7 +403,7 @@ Public Class HQTaxQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -427,7 +427,7 @@ Public Class HQTaxQueryHelper
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -443,7 +443,7 @@ Public Class HQTaxQueryHelper
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Mod_DT"
                 c.value = CDate(value)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -471,48 +471,48 @@ Public Class HQTaxQueryHelper
 #Region "HQTax.Mod_BY"
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , , True)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value)
+                m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.StartsWith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , , True)
+                m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -521,17 +521,17 @@ Public Class HQTaxQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Mod_BY"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, , GalriVik.DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, , GalriVik.DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -539,48 +539,48 @@ Public Class HQTaxQueryHelper
 #Region "HQTax.Activ_YN"
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value)
+            m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, , , True)
+            m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value)
+                m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, GalriVik.DataqueryOps.StartsWith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, , , True)
+                m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -590,17 +590,17 @@ Public Class HQTaxQueryHelper
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Activ_YN"
             ' Values are compared as given. No case folding is requested for this list.
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, , GalriVik.DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, , GalriVik.DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -611,7 +611,7 @@ Public Class HQTaxQueryHelper
             If IsNumeric(value) Then
                 ' Same zero rule as Tax_ID: an ID of 0 adds no filter.
                 If value <> 0 Then
-                    m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal")
+                    m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -628,7 +628,7 @@ Public Class HQTaxQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Accounting_Item_ID"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -650,7 +650,7 @@ Public Class HQTaxQueryHelper
                 ' Same zero rule as Tax_ID: a minimum of 0 adds no filter, so rows with zero
                 ' cannot be found this way.
                 If value <> 0 Then
-                    m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal")
+                    m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -668,7 +668,7 @@ Public Class HQTaxQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Min_Taxable_NR"
-            c.op = GalriVik.DataqueryOps.InList
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class HQUPCQueryHelper
             AndAlso  IsNumeric(value) AndAlso value <> 0 Then
             ' Only Equals converts with CDec before adding, so "12.0" is stored as 12D.
             ' GreaterThan hands the text on as given.
-            m_DataQuery.AddCriteria("UPC_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("UPC_ID", CDec(value), "Decimal", DataqueryOps._Equals )
         End If
     End Sub
     ''' <summary>
@@ -54,7 +54,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "UPC_ID"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -81,7 +81,7 @@ Partial Public Class HQUPCQueryHelper
         ' Whitespace-only text is rejected, but the untrimmed value is what gets passed. " 123 "
         ' is matched with its spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -127,7 +127,7 @@ Partial Public Class HQUPCQueryHelper
     ''' <exclude/>
     Public Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, true)
         End If
 	End Sub
 
@@ -147,13 +147,13 @@ Partial Public Class HQUPCQueryHelper
 				' Case clauses are tried in order and the first match wins. An empty option code
 				' lands here, with plain Equals and no trailing flag.
 				Case "E", ""
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 				Case "SW"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, true)
 				Case "EW"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, true)
 				Case "ENC", ""
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, true)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, true)
             End Select
 		End If
 	End Sub
@@ -169,7 +169,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "UPC_TX"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -199,7 +199,7 @@ Partial Public Class HQUPCQueryHelper
             AndAlso  IsNumeric(value) AndAlso value <> 0 Then
             ' CDec is reached only after IsNumeric passed, so it cannot fail on non-numeric text
             ' here.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals )
         End If
     End Sub
     ''' <summary>
@@ -226,7 +226,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "Item_ID"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -253,7 +253,7 @@ Partial Public Class HQUPCQueryHelper
         ' The value is matched as text, so "Y", "y" and "Y " are different inputs here. The
         ' leading and trailing spaces survive because only the check trims.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -298,7 +298,7 @@ Partial Public Class HQUPCQueryHelper
     Public Sub SetWhere_Primary_YN_EqualsNoCase(value As String)
 		' The only difference from SetWhere_Primary_YN_Equals is the trailing True flag.
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-			m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals, true)
         End If
 	End Sub
 
@@ -314,13 +314,13 @@ Partial Public Class HQUPCQueryHelper
 				Case "C"
                     m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Contains, true)
 				Case "E", ""
-                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
 				Case "SW"
                     m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.StartsWith, true)
 				Case "EW"
                     m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.EndsWith, true)
 				Case "ENC", ""
-                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals, true)
+                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals, true)
             End Select
 		End If
 	End Sub
@@ -336,7 +336,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "Primary_YN"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -362,7 +362,7 @@ Partial Public Class HQUPCQueryHelper
     Public Sub SetWhere_Ref_UPC_CD_Equals( value As String )
         ' Whitespace-only input is ignored, and other input is passed untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -406,7 +406,7 @@ Partial Public Class HQUPCQueryHelper
     ''' <exclude/>
     Public Sub SetWhere_Ref_UPC_CD_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-			m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals, true)
         End If
 	End Sub
 
@@ -423,13 +423,13 @@ Partial Public Class HQUPCQueryHelper
 				Case "C"
                     m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Contains, true)
 				Case "E", ""
-                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals)
 				Case "SW"
                     m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.StartsWith, true)
 				Case "EW"
                     m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.EndsWith, true)
 				Case "ENC", ""
-                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals, true)
+                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals, true)
             End Select
 		End If
 	End Sub
@@ -445,7 +445,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "Ref_UPC_CD"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -475,7 +475,7 @@ Partial Public Class HQUPCQueryHelper
         ' kept.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) _
             AndAlso  IsDate( value ) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate( value ), "DateTime", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Creat_DT", CDate( value ), "DateTime", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -519,7 +519,7 @@ Partial Public Class HQUPCQueryHelper
 					Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "Creat_DT"
                     qc.value = CDate(StartValue)
-					qc.op = DataqueryOps.Equals
+					qc.op = DataqueryOps._Equals
 					qc.TruncDate = TruncDateField
                     qc.DataType = "DateTime"
                 End If
@@ -540,7 +540,7 @@ Partial Public Class HQUPCQueryHelper
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -586,7 +586,7 @@ Partial Public Class HQUPCQueryHelper
     Public Sub SetWhere_Creat_BY_Equals( value As String )
         ' Only the presence check trims. The value is forwarded with any surrounding spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -630,7 +630,7 @@ Partial Public Class HQUPCQueryHelper
     ''' <exclude/>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, true)
         End If
 	End Sub
 
@@ -647,13 +647,13 @@ Partial Public Class HQUPCQueryHelper
 				Case "C"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, true)
 				Case "E", ""
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 				Case "SW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, true)
 				Case "EW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, true)
 				Case "ENC", ""
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, true)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, true)
             End Select
 		End If
 	End Sub
@@ -669,7 +669,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "Creat_BY"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -697,7 +697,7 @@ Partial Public Class HQUPCQueryHelper
         ' because TruncDate is not set.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) _
             AndAlso  IsDate( value ) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate( value ), "DateTime", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Mod_DT", CDate( value ), "DateTime", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -738,7 +738,7 @@ Partial Public Class HQUPCQueryHelper
 					Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "Mod_DT"
                     qc.value = CDate(StartValue)
-					qc.op = DataqueryOps.Equals
+					qc.op = DataqueryOps._Equals
 					qc.TruncDate = TruncDateField
                     qc.DataType = "DateTime"
                 End If
@@ -758,7 +758,7 @@ Partial Public Class HQUPCQueryHelper
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -802,7 +802,7 @@ Partial Public Class HQUPCQueryHelper
     Public Sub SetWhere_Mod_BY_Equals( value As String )
         ' Whitespace-only input adds nothing. Other input keeps its spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -846,7 +846,7 @@ Partial Public Class HQUPCQueryHelper
     ''' <exclude/>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, true)
         End If
 	End Sub
 
@@ -862,13 +862,13 @@ Partial Public Class HQUPCQueryHelper
 				Case "C"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, true)
 				Case "E", ""
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 				Case "SW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, true)
 				Case "EW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, true)
 				Case "ENC", ""
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, true)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, true)
             End Select
 		End If
 	End Sub
@@ -884,7 +884,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "Mod_BY"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -911,7 +911,7 @@ Partial Public Class HQUPCQueryHelper
         ' This is a plain text comparison, so case and surrounding spaces in the input are part of
         ' the match value.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -955,7 +955,7 @@ Partial Public Class HQUPCQueryHelper
     ''' <exclude/>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, true)
         End If
 	End Sub
 
@@ -971,13 +971,13 @@ Partial Public Class HQUPCQueryHelper
 				Case "C"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, true)
 				Case "E", ""
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 				Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, true)
 				Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, true)
 				Case "ENC", ""
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, true)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, true)
             End Select
 		End If
 	End Sub
@@ -993,7 +993,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "Activ_YN"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -1023,7 +1023,7 @@ Partial Public Class HQUPCQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) _
             AndAlso  IsNumeric(value) AndAlso value <> 0 Then
             ' CDec runs only after IsNumeric succeeded.
-            m_DataQuery.AddCriteria("StoreLiveCloud_UPC_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("StoreLiveCloud_UPC_ID", CDec(value), "Decimal", DataqueryOps._Equals )
         End If
     End Sub
     ''' <summary>
@@ -1050,7 +1050,7 @@ Partial Public Class HQUPCQueryHelper
 		If Values.Count > 0 Then
 			Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria( )
 			qc.colname = "StoreLiveCloud_UPC_ID"
-			qc.op = DataqueryOps.IN_LIST
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = Values
 		End If
     End Sub
@@ -1078,7 +1078,7 @@ Partial Public Class HQUPCQueryHelper
         ' timestamp is compared.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty( value.Trim ) _
             AndAlso  IsDate( value ) Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate( value ), "DateTime", DataqueryOps.Equals )
+            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate( value ), "DateTime", DataqueryOps._Equals )
         End If
     End Sub
 
@@ -1119,7 +1119,7 @@ Partial Public Class HQUPCQueryHelper
 					Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     qc.value = CDate(StartValue)
-					qc.op = DataqueryOps.Equals
+					qc.op = DataqueryOps._Equals
 					qc.TruncDate = TruncDateField
                     qc.DataType = "DateTime"
                 End If
@@ -1139,7 +1139,7 @@ Partial Public Class HQUPCQueryHelper
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "StoreLiveCloud_LastLocalUpdate_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If

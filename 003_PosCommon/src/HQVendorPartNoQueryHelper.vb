@@ -20,7 +20,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "VendorPartNo"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             ' Seeded with only the opening quote, so Length stays 1 until the first value is
             ' appended. The Length > 1 test keeps a separator off the front.
             Dim SubQuery As String = "'"
@@ -48,7 +48,7 @@ Public Class HQVendorPartNoQueryHelper
 
         Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         QueryCriteria.colname = "Item_ID"
-        QueryCriteria.op = GalriVik.DataqueryOps.In
+        QueryCriteria.op = GalriVik.DataqueryOps.InQuery
         Dim SubQuery As String = "Select Item_ID from Item"
         QueryCriteria.NamedSubQuery = SubQuery
 
@@ -57,7 +57,7 @@ Public Class HQVendorPartNoQueryHelper
         Dim subcrit As New DataQueryCriteria
 
         subcrit.colname = "Activ_YN"
-        subcrit.op = GalriVik.DataqueryOps.Equals
+        subcrit.op = GalriVik.DataqueryOps._Equals
         subcrit.value = "Y"
         QueryCriteria.NameSubQueryCriteria.Add(subcrit)
 
@@ -74,7 +74,7 @@ Public Class HQVendorPartNoQueryHelper
         ' searched this way. CDec throws OverflowException for numbers that IsNumeric accepts but
         ' Decimal cannot hold, such as "1E30".
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -100,7 +100,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Part_ID"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -171,7 +171,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -192,13 +192,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -211,7 +211,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "VendorPartNo"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -236,7 +236,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -259,7 +259,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Item_ID"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -282,7 +282,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -305,7 +305,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Vendor_ID"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -327,7 +327,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -350,7 +350,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Min_Qty_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -372,7 +372,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -395,7 +395,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Order_Qty_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -419,7 +419,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -452,7 +452,7 @@ Public Class HQVendorPartNoQueryHelper
             QueryCriteria.colname = "Creat_DT"
             QueryCriteria.value = CDate(StartValue)
             QueryCriteria.Endvalue = CDate(EndValue)
-            QueryCriteria.op = GalriVik.DataqueryOps.Range
+            QueryCriteria.op = GalriVik.DataqueryOps.Between
             QueryCriteria.TruncDate = TruncDateField
             ' Without this exit the block below would also accept the valid start and add a second
             ' Creat_DT criterion.
@@ -465,7 +465,7 @@ Public Class HQVendorPartNoQueryHelper
             Dim QueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Creat_DT"
             QueryCriteria.value = CDate(StartValue)
-            QueryCriteria.op = GalriVik.DataqueryOps.Equals
+            QueryCriteria.op = GalriVik.DataqueryOps._Equals
             QueryCriteria.TruncDate = TruncDateField
             QueryCriteria.DataType = "DateTime"
         End If
@@ -486,7 +486,7 @@ Public Class HQVendorPartNoQueryHelper
             Dim QueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Creat_DT"
             QueryCriteria.value = CDate(value)
-            QueryCriteria.op = GalriVik.DataqueryOps.Equals
+            QueryCriteria.op = GalriVik.DataqueryOps._Equals
             QueryCriteria.TruncDate = True
             QueryCriteria.DataType = "DateTime"
         End If
@@ -527,7 +527,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -566,7 +566,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -582,13 +582,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -600,7 +600,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Creat_BY"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -624,7 +624,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -653,7 +653,7 @@ Public Class HQVendorPartNoQueryHelper
             QueryCriteria.colname = "Mod_DT"
             QueryCriteria.value = CDate(StartValue)
             QueryCriteria.Endvalue = CDate(EndValue)
-            QueryCriteria.op = GalriVik.DataqueryOps.Range
+            QueryCriteria.op = GalriVik.DataqueryOps.Between
             QueryCriteria.TruncDate = TruncDateField
             ' Without this exit the single-date block would add a second Mod_DT criterion.
             Exit Sub
@@ -663,7 +663,7 @@ Public Class HQVendorPartNoQueryHelper
             Dim QueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Mod_DT"
             QueryCriteria.value = CDate(StartValue)
-            QueryCriteria.op = GalriVik.DataqueryOps.Equals
+            QueryCriteria.op = GalriVik.DataqueryOps._Equals
             QueryCriteria.TruncDate = TruncDateField
             QueryCriteria.DataType = "DateTime"
         End If
@@ -683,7 +683,7 @@ Public Class HQVendorPartNoQueryHelper
             Dim QueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Mod_DT"
             QueryCriteria.value = CDate(value)
-            QueryCriteria.op = GalriVik.DataqueryOps.Equals
+            QueryCriteria.op = GalriVik.DataqueryOps._Equals
             QueryCriteria.TruncDate = True
             QueryCriteria.DataType = "DateTime"
         End If
@@ -713,7 +713,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -752,7 +752,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -768,13 +768,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -783,7 +783,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Mod_BY"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -804,7 +804,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -843,7 +843,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -860,13 +860,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -878,7 +878,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Activ_YN"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -898,7 +898,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Order_YN_Contains(value As String)
@@ -937,7 +937,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -953,13 +953,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -968,7 +968,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Order_YN"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -988,7 +988,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_Contains(value As String)
@@ -1027,7 +1027,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1043,13 +1043,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1058,7 +1058,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Vendor_Name_TX"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1078,7 +1078,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_PO_Description_TX_Contains(value As String)
@@ -1117,7 +1117,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1133,13 +1133,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1148,7 +1148,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Vendor_PO_Description_TX"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1171,7 +1171,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1194,7 +1194,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Cost_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1216,7 +1216,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1236,7 +1236,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Order_Item_ID"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1258,7 +1258,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1278,7 +1278,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Extra_Cost_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1300,7 +1300,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1320,7 +1320,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Freight_Cost_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1342,7 +1342,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1362,7 +1362,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Cost_Discount_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1384,7 +1384,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1404,7 +1404,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Sugg_Price_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1426,7 +1426,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1446,7 +1446,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Sugg_Margin_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1466,7 +1466,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Default_Vendor_YN_Contains(value As String)
@@ -1505,7 +1505,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1521,13 +1521,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1536,7 +1536,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Default_Vendor_YN"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1558,7 +1558,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1578,7 +1578,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Case_Cost_NR"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1595,7 +1595,7 @@ Public Class HQVendorPartNoQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_Unit_TX_Contains(value As String)
@@ -1634,7 +1634,7 @@ Public Class HQVendorPartNoQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1650,13 +1650,13 @@ Public Class HQVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1665,7 +1665,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Vendor_Unit_TX"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1687,7 +1687,7 @@ Public Class HQVendorPartNoQueryHelper
         End If
 
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1713,7 +1713,7 @@ Public Class HQVendorPartNoQueryHelper
         If (values.Count > 0) Then
             Dim QueryCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Store_Catalog_ID"
-            QueryCriteria.op = GalriVik.DataqueryOps.In
+            QueryCriteria.op = GalriVik.DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub

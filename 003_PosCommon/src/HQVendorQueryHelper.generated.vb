@@ -36,7 +36,7 @@ Public Class HQVendorQueryHelper
             ' CDec stores a Decimal rather than the text, so "12.50" goes in as the Decimal 12.50.
             ' Some input passes IsNumeric and CDbl but lies outside Decimal's range, such as
             ' "1E30". That input makes CDec throw OverflowException here instead of being skipped.
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -66,7 +66,7 @@ Public Class HQVendorQueryHelper
             ' non-numeric entries pass as they are, and zero is not skipped as it is in _Equals.
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Vendor_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -99,7 +99,7 @@ Public Class HQVendorQueryHelper
         Else
             ' Passed without the trailing flag that the other text setters here supply.
             ' _EqualsNoCase differs from this call only by that True.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -138,7 +138,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -154,13 +154,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -172,7 +172,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Vendor_Name_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -201,7 +201,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -237,7 +237,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -251,13 +251,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -268,7 +268,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Vendor_YN"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -294,7 +294,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -330,7 +330,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -344,13 +344,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -360,7 +360,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Mfg_YN"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -386,7 +386,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -422,7 +422,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -435,13 +435,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -451,7 +451,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Notes_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -477,7 +477,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -513,7 +513,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -526,13 +526,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -542,7 +542,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Creat_BY"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -572,7 +572,7 @@ Public Class HQVendorQueryHelper
             ' IsDate and CDate both read the text with the current culture's settings. The same
             ' day-and-month string can therefore be accepted, rejected, or read with day and month
             ' swapped on machines with different regional settings.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -597,13 +597,13 @@ Public Class HQVendorQueryHelper
             c.Endvalue = CDate(EndValue)
             ' This branch sets no DataType, while the single-date fallback below sets "DateTime".
             ' Both bounds share the one TruncDateField setting.
-            c.op = DataqueryOps.LessEqualsGreaterThanEqual
+            c.op = DataqueryOps.Between
             c.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Creat_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
         End If
@@ -619,7 +619,7 @@ Public Class HQVendorQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Creat_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -663,7 +663,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -699,7 +699,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -712,13 +712,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -728,7 +728,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Mod_BY"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -755,7 +755,7 @@ Public Class HQVendorQueryHelper
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         ElseIf IsDate(value) Then
             ' The text is parsed with the current culture, as in SetWhere_Creat_DT_Equals.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -776,13 +776,13 @@ Public Class HQVendorQueryHelper
             c.colname = "Mod_DT"
             c.value = CDate(StartValue)
             c.Endvalue = CDate(EndValue)
-            c.op = DataqueryOps.LessEqualsGreaterThanEqual
+            c.op = DataqueryOps.Between
             c.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Mod_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
         End If
@@ -797,7 +797,7 @@ Public Class HQVendorQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Mod_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -837,7 +837,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -873,7 +873,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -887,13 +887,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -903,7 +903,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Activ_YN"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -929,7 +929,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -965,7 +965,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -978,13 +978,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -994,7 +994,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "CreateName"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1020,7 +1020,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1056,7 +1056,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1069,13 +1069,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1085,7 +1085,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "ModName"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1111,7 +1111,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1147,7 +1147,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1160,13 +1160,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1176,7 +1176,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Address_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1201,7 +1201,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1237,7 +1237,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1250,13 +1250,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1266,7 +1266,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "City_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1291,7 +1291,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1327,7 +1327,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1341,13 +1341,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1357,7 +1357,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "State_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1382,7 +1382,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1418,7 +1418,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1432,13 +1432,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1449,7 +1449,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Zip_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1474,7 +1474,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1510,7 +1510,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1523,13 +1523,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1539,7 +1539,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Country_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1565,7 +1565,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1601,7 +1601,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1614,13 +1614,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1630,7 +1630,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Ref_Address_CD"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1656,7 +1656,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1692,7 +1692,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1706,13 +1706,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1722,7 +1722,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Home_Phone"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1747,7 +1747,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1783,7 +1783,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1796,13 +1796,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1812,7 +1812,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Cell_Phone"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1837,7 +1837,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1873,7 +1873,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1886,13 +1886,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1902,7 +1902,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Fax_Phone"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -1927,7 +1927,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1963,7 +1963,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1976,13 +1976,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1992,7 +1992,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Email_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2017,7 +2017,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2053,7 +2053,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2066,13 +2066,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2082,7 +2082,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Web_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2112,7 +2112,7 @@ Public Class HQVendorQueryHelper
         Else
             ' A value outside Decimal's range that IsNumeric accepts makes CDec throw
             ' OverflowException.
-            m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2135,7 +2135,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Mfg_Type_CD"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2160,7 +2160,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2196,7 +2196,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2209,13 +2209,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2225,7 +2225,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Name_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2255,7 +2255,7 @@ Public Class HQVendorQueryHelper
         Else
             ' CDec can throw OverflowException for numeric text beyond Decimal's range, such as
             ' "1E30".
-            m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2277,7 +2277,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Default_Terms_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2305,7 +2305,7 @@ Public Class HQVendorQueryHelper
         ElseIf CDbl(value) = 0 Then
         Else
             ' CDec throws OverflowException for numeric text beyond Decimal's range.
-            m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2327,7 +2327,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Address_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2352,7 +2352,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2388,7 +2388,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2401,13 +2401,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2417,7 +2417,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Vendor_Account_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2444,7 +2444,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2480,7 +2480,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2494,13 +2494,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2510,7 +2510,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Accounting_Link_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2536,7 +2536,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         ElseIf IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2557,13 +2557,13 @@ Public Class HQVendorQueryHelper
             c.colname = "Last_Sync_DT"
             c.value = CDate(StartValue)
             c.Endvalue = CDate(EndValue)
-            c.op = DataqueryOps.LessEqualsGreaterThanEqual
+            c.op = DataqueryOps.Between
             c.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Last_Sync_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
         End If
@@ -2578,7 +2578,7 @@ Public Class HQVendorQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Last_Sync_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -2617,7 +2617,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2653,7 +2653,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2666,13 +2666,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2682,7 +2682,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Import_Username_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2707,7 +2707,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2743,7 +2743,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2756,13 +2756,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2772,7 +2772,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Import_Password_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2797,7 +2797,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2833,7 +2833,7 @@ Public Class HQVendorQueryHelper
         If String.IsNullOrEmpty(value) Then
         ElseIf String.IsNullOrEmpty(value.Trim) Then
         Else
-            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2847,13 +2847,13 @@ Public Class HQVendorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2863,7 +2863,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Import_Code_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -2893,7 +2893,7 @@ Public Class HQVendorQueryHelper
         Else
             ' Stored as a Decimal. CDec throws OverflowException for numeric text beyond Decimal's
             ' range.
-            m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2916,7 +2916,7 @@ Public Class HQVendorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             c.colname = "Default_PayTo_Vendor_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

@@ -18,14 +18,14 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The id is converted with CDec before it is handed over, so the criterion carries a
             ' Decimal value rather than the caller's text.
-            m_DataQuery.AddCriteria("Import_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Import_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_ID_GreaterThan(ByVal value As String)
         ' Unlike Equals, zero is accepted here, so "0" still adds a criterion. The raw string is
         ' passed with the "Decimal" type name instead of a converted number.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Import_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Import_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Import_ID_IN_List(ByVal values As Generic.List(Of String))
@@ -34,17 +34,17 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Import_ID"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Import_ID_IsNull()
         ' IsNull and IsNotNull take no input and always add a criterion. String.Empty only fills
         ' the value slot. The type name matches the one the other Import_ID helpers pass.
-        m_DataQuery.AddCriteria("Import_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Import_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Import_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Import_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Import_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     '
     'Ref_Import_Type_CD
@@ -53,31 +53,31 @@ Public Class ImportQueryHelper
         ' Whitespace-only input counts as blank and adds nothing. Non-blank input is passed
         ' untrimmed, so "  A" is handed over with its leading spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Import_Type_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Every partial-match helper and EqualsNoCase pass a trailing True, as do the matching
             ' branches of SetWhere_Ref_Import_Type_CD. Plain Equals is the only one that omits it.
-            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Import_Type_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Import_Type_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Import_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This passes the numeric code 0 with True. The "ENC" branch of the option-driven
             ' overload gets the same flag through DataqueryOps.Equals.
-            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Import_Type_CD(ByVal value As String, ByVal QueryOption As String)
@@ -89,13 +89,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Import_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -104,17 +104,17 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Ref_Import_Type_CD"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ref_Import_Type_CD_IsNull()
         ' No input is taken, so this always adds a criterion. String.Empty only fills the value
         ' argument.
-        m_DataQuery.AddCriteria("Ref_Import_Type_CD", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Ref_Import_Type_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Import_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Import_Type_CD", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Ref_Import_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Name_TX
@@ -123,27 +123,27 @@ Public Class ImportQueryHelper
         ' Blank or Nothing input adds nothing. Non-blank input is passed untrimmed, so Equals must
         ' match any spaces it carries.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -153,13 +153,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -168,15 +168,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Name_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Source_Match_TX
@@ -184,27 +184,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Source_Match_TX_Equals(ByVal value As String)
         ' Whitespace-only input counts as blank and adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Source_Match_TX", value, "String")
+            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Source_Match_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Source_Match_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Source_Match_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Source_Match_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Source_Match_TX(ByVal value As String, ByVal QueryOption As String)
@@ -213,13 +213,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Source_Match_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -228,15 +228,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Source_Match_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Source_Match_TX_IsNull()
-        m_DataQuery.AddCriteria("Source_Match_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Source_Match_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Source_Match_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Source_Match_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Source_Match_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Destination_Match_TX
@@ -244,27 +244,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Destination_Match_TX_Equals(ByVal value As String)
         ' Blank or Nothing input adds nothing, and non-blank input keeps its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String")
+            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Destination_Match_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Destination_Match_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Destination_Match_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Destination_Match_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Destination_Match_TX(ByVal value As String, ByVal QueryOption As String)
@@ -273,13 +273,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Destination_Match_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -287,15 +287,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Destination_Match_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Destination_Match_TX_IsNull()
-        m_DataQuery.AddCriteria("Destination_Match_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Destination_Match_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Destination_Match_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Destination_Match_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Destination_Match_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Name_TX
@@ -303,27 +303,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Name_TX_Equals(ByVal value As String)
         ' Whitespace-only input counts as blank and adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -332,13 +332,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -346,15 +346,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Name_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Style_TX
@@ -362,27 +362,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Style_TX_Equals(ByVal value As String)
         ' Blank or Nothing input adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Style_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Style_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Style_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Style_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Style_TX(ByVal value As String, ByVal QueryOption As String)
@@ -391,13 +391,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -405,15 +405,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Style_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Style_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Style_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Style_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Style_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Style_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Style_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Size_TX
@@ -421,27 +421,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Size_TX_Equals(ByVal value As String)
         ' Sizes are free text, so each spelling of a size is its own value under Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Size_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Size_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Size_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Size_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Size_TX(ByVal value As String, ByVal QueryOption As String)
@@ -450,13 +450,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -464,15 +464,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Size_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Size_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Size_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Size_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Size_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Size_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Size_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Color_TX
@@ -480,27 +480,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Color_TX_Equals(ByVal value As String)
         ' Whitespace-only input counts as blank and adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Color_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Color_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Color_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Color_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Color_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Color_TX(ByVal value As String, ByVal QueryOption As String)
@@ -509,13 +509,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Color_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -523,15 +523,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Color_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Color_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Color_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Color_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Color_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Color_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Color_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Vendor_No_TX
@@ -539,27 +539,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Vendor_No_TX_Equals(ByVal value As String)
         ' Vendor numbers are compared as text, so leading zeros are significant.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Vendor_No_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Vendor_No_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Vendor_No_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Vendor_No_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Vendor_No_TX(ByVal value As String, ByVal QueryOption As String)
@@ -568,13 +568,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Vendor_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -583,15 +583,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Vendor_No_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Vendor_No_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Vendor_No_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Vendor_No_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Vendor_No_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Vendor_No_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Vendor_No_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Cost_TX
@@ -601,27 +601,27 @@ Public Class ImportQueryHelper
             ' Item_Cost_TX is filtered as "String", so values compare as text. For example, "1.50"
             ' and "1.5" are different values here. Only text operations are offered for this
             ' column, with no range or greater-than helper.
-            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_TX(ByVal value As String, ByVal QueryOption As String)
@@ -632,13 +632,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Cost_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -646,15 +646,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Cost_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Cost_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Cost_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Cost_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Cost_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Cost_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Price_TX
@@ -663,27 +663,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_Price_TX is passed as "String", so "10" and "10.00" do not match each other
             ' under Equals. A Contains search for "1" matches any price text holding that digit.
-            m_DataQuery.AddCriteria("Item_Price_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Price_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Price_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Price_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Price_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Price_TX(ByVal value As String, ByVal QueryOption As String)
@@ -693,13 +693,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Price_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -707,15 +707,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Price_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Price_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Price_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Price_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Price_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Price_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Price_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_UPC_TX
@@ -724,27 +724,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' UPC codes are filtered as text, so leading zeros count. For example, "012345" and
             ' "12345" are different values.
-            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC_TX(ByVal value As String, ByVal QueryOption As String)
@@ -754,13 +754,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -769,15 +769,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_UPC_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_UPC_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_UPC_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_UPC_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_UPC_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_UPC1_TX
@@ -786,27 +786,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_UPC1_TX is matched as text, in the same way as Item_UPC_TX. Leading zeros and
             ' any spacing inside the value are significant.
-            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC1_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC1_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC1_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC1_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC1_TX(ByVal value As String, ByVal QueryOption As String)
@@ -816,13 +816,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_UPC1_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -830,15 +830,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_UPC1_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_UPC1_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_UPC1_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_UPC1_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_UPC1_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_UPC1_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_UPC1_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_UPC2_TX
@@ -846,27 +846,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_UPC2_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_UPC2_TX is compared as text; blank input adds nothing.
-            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC2_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC2_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC2_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC2_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC2_TX(ByVal value As String, ByVal QueryOption As String)
@@ -875,13 +875,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_UPC2_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -889,15 +889,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_UPC2_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_UPC2_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_UPC2_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_UPC2_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_UPC2_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_UPC2_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_UPC2_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_UPC3_TX
@@ -906,27 +906,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_UPC3_TX is compared as text. To search a code across all four UPC columns, call
             ' each column's helper in turn.
-            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC3_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC3_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC3_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC3_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_UPC3_TX(ByVal value As String, ByVal QueryOption As String)
@@ -935,13 +935,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_UPC3_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -949,15 +949,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_UPC3_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_UPC3_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_UPC3_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_UPC3_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_UPC3_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_UPC3_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_UPC3_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Qty_TX
@@ -966,27 +966,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Quantities are passed as "String", so "5" and "5.0" differ. A StartsWith search for
             ' "1" matches "1", "10" and "150" alike.
-            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Qty_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Qty_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Qty_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Qty_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Qty_TX(ByVal value As String, ByVal QueryOption As String)
@@ -996,13 +996,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Qty_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1010,15 +1010,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Qty_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Qty_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Qty_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Qty_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Qty_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Qty_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Qty_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Pkg_Qty_TX
@@ -1027,27 +1027,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_Pkg_Qty_TX is text, just like Item_Qty_TX, and no numeric comparison helper
             ' exists for it.
-            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Pkg_Qty_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Pkg_Qty_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Pkg_Qty_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Pkg_Qty_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Pkg_Qty_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1056,13 +1056,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1070,15 +1070,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Pkg_Qty_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Pkg_Qty_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Pkg_Qty_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Pkg_Qty_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Creat_DT
@@ -1088,7 +1088,7 @@ Public Class ImportQueryHelper
         ' InvalidCastException. Both functions follow the current culture's date format, so the
         ' same string can name different days on differently configured machines.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -1116,7 +1116,7 @@ Public Class ImportQueryHelper
                 Dim cr As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cr.colname = "Creat_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.Equals
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 cr.DataType = "DateTime"
             End If
@@ -1129,7 +1129,7 @@ Public Class ImportQueryHelper
             Dim cr As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Creat_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.Equals
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -1137,20 +1137,20 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
         ' The parameter is a DateTime, not a string, so there is no parsing or blank check.
         ' Passing Nothing from VB gives DateTime.MinValue, and a criterion is still added.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
         ' Like GreaterThan, this always adds a criterion; callers must skip the call themselves
         ' when they have no bound.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         ' The empty string only fills the value slot. The DateTime type name is kept so that all
         ' Creat_DT criteria share one type.
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     '
     'Creat_BY
@@ -1158,27 +1158,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Blank or Nothing input adds nothing. Non-blank input is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -1188,13 +1188,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1203,15 +1203,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Creat_BY"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Mod_DT
@@ -1220,7 +1220,7 @@ Public Class ImportQueryHelper
         ' IsDate must pass before CDate runs. That way bad or blank text adds nothing rather than
         ' raising, and parsing follows the current culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -1245,7 +1245,7 @@ Public Class ImportQueryHelper
                 Dim cr As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cr.colname = "Mod_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.Equals
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 cr.DataType = "DateTime"
             End If
@@ -1257,7 +1257,7 @@ Public Class ImportQueryHelper
             Dim cr As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Mod_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.Equals
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -1265,17 +1265,17 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
         ' DateTime input cannot be blank, so this always adds a criterion. A Nothing argument
         ' arrives as DateTime.MinValue.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
         ' Always adds a criterion, with no validation of the DateTime it receives.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     '
     'Mod_BY
@@ -1283,27 +1283,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Whitespace-only input counts as blank and adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
@@ -1312,13 +1312,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1327,15 +1327,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Mod_BY"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Activ_YN
@@ -1344,27 +1344,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Activ_YN is filtered as free text, so any non-blank string is accepted, not only
             ' single flag letters.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
@@ -1374,13 +1374,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1390,15 +1390,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Activ_YN"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Import_Type_Name_TX
@@ -1406,27 +1406,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Import_Type_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank input adds nothing, and non-blank input is passed with its surrounding spaces.
-            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_Type_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Import_Type_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Import_Type_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Import_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Import_Type_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1435,13 +1435,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Import_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1449,15 +1449,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Import_Type_Name_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Import_Type_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Import_Type_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Import_Type_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Import_Type_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Import_Type_Name_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Import_Type_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Cost_Discount_TX
@@ -1466,27 +1466,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_Cost_Discount_TX is filtered as text, so "5" and "5.00" are different values,
             ' and no range helper exists.
-            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_Discount_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_Discount_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_Discount_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_Discount_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_Discount_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1496,13 +1496,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Cost_Discount_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1510,15 +1510,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Cost_Discount_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Cost_Discount_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Cost_Discount_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Cost_Discount_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Cost_Discount_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Cost_Discount_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Cost_Discount_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Sugg_Price_TX
@@ -1526,27 +1526,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Sugg_Price_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Suggested prices compare as text, so "2.5" does not equal "2.50".
-            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Price_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Price_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Price_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Price_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Price_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1555,13 +1555,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Sugg_Price_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1569,15 +1569,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Sugg_Price_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Price_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Sugg_Price_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Sugg_Price_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Sugg_Price_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Sugg_Price_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Sugg_Price_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Sugg_Margin_TX
@@ -1586,27 +1586,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_Sugg_Margin_TX is text, so a search with or without a trailing "%" gives
             ' different results under Equals.
-            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Margin_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Margin_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Margin_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Margin_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Margin_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1615,13 +1615,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1629,15 +1629,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Sugg_Margin_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Sugg_Margin_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Sugg_Margin_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Sugg_Margin_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Category_TX
@@ -1645,27 +1645,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Category_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank or Nothing input adds nothing. Non-blank input keeps any surrounding spaces.
-            m_DataQuery.AddCriteria("Item_Category_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Category_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Category_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Category_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Category_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Category_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1675,13 +1675,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Category_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1690,15 +1690,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Category_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Category_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Category_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Category_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Category_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Category_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Category_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Dept_TX
@@ -1706,27 +1706,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Dept_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Whitespace-only input counts as blank and adds nothing.
-            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Dept_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Dept_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Dept_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Dept_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Dept_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1735,13 +1735,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Dept_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1749,15 +1749,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Dept_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Dept_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Dept_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Dept_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Dept_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Dept_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Dept_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Ingredients_TX
@@ -1765,27 +1765,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Ingredients_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Long free text suits "C" better than Equals, which needs the whole stored value.
-            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Ingredients_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Ingredients_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Ingredients_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Ingredients_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1794,13 +1794,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1808,15 +1808,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Ingredients_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Ingredients_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Ingredients_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Ingredients_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Ingredients_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Ingredients_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Ingredients_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Mfg_TX
@@ -1824,27 +1824,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Mfg_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank input adds nothing, and non-blank input is passed untrimmed.
-            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Mfg_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Mfg_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Mfg_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Mfg_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Mfg_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1853,13 +1853,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Mfg_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1867,15 +1867,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Mfg_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Mfg_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Mfg_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Mfg_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Mfg_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Mfg_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Mfg_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_PLU_TX
@@ -1884,27 +1884,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' PLU codes are compared as text, so leading zeros are significant. For example,
             ' "04011" and "4011" differ.
-            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_PLU_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_PLU_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_PLU_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_PLU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_PLU_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1913,13 +1913,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1928,15 +1928,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_PLU_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_PLU_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_PLU_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_PLU_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_PLU_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_PLU_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_PLU_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Desc_TX
@@ -1945,27 +1945,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank input adds nothing. Non-blank input keeps its spaces, which an Equals search
             ' then has to match.
-            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX(ByVal value As String, ByVal QueryOption As String)
@@ -1974,13 +1974,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1988,15 +1988,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Desc_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Desc_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Unit_TX
@@ -2005,27 +2005,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Item_Unit_TX is free text, so every spelling of a unit is its own value under
             ' Equals.
-            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Unit_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Unit_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Unit_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Unit_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Unit_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2034,13 +2034,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Unit_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2048,15 +2048,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Unit_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Unit_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Unit_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Unit_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Unit_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Unit_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Unit_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Sub_Category_TX
@@ -2064,27 +2064,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Sub_Category_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Whitespace-only input counts as blank and adds nothing.
-            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Sub_Category_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sub_Category_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sub_Category_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sub_Category_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Sub_Category_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2093,13 +2093,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Sub_Category_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2108,15 +2108,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Sub_Category_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Sub_Category_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Sub_Category_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Sub_Category_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Sub_Category_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Sub_Category_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Sub_Category_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Item_Import_Vendor_TX
@@ -2124,27 +2124,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Item_Import_Vendor_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank or Nothing input adds nothing. Non-blank input is passed as given.
-            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String")
+            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Import_Vendor_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Import_Vendor_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Import_Vendor_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Import_Vendor_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Import_Vendor_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2153,13 +2153,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Import_Vendor_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2167,15 +2167,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Item_Import_Vendor_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_Import_Vendor_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Import_Vendor_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Import_Vendor_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Import_Vendor_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Import_Vendor_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Item_Import_Vendor_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Food_Stamps_YN
@@ -2184,27 +2184,27 @@ Public Class ImportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Food_Stamps_YN is filtered as free text, so any non-blank string is accepted as the
             ' flag value.
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String")
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN(ByVal value As String, ByVal QueryOption As String)
@@ -2214,13 +2214,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2229,15 +2229,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Food_Stamps_YN"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_IsNull()
-        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Tax_YN
@@ -2245,27 +2245,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Tax_YN accepts any non-blank text, not only a single flag letter.
-            m_DataQuery.AddCriteria("Tax_YN", value, "String")
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN(ByVal value As String, ByVal QueryOption As String)
@@ -2274,13 +2274,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2289,15 +2289,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Tax_YN"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_IsNull()
-        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Tax1_TX
@@ -2305,27 +2305,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Tax1_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Tax1_TX is compared as text, so "0" and "0.00" are different values here.
-            m_DataQuery.AddCriteria("Tax1_TX", value, "String")
+            m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax1_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax1_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax1_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax1_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax1_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax1_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax1_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax1_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Tax1_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2334,13 +2334,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax1_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2348,15 +2348,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Tax1_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax1_TX_IsNull()
-        m_DataQuery.AddCriteria("Tax1_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax1_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax1_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Tax1_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Tax1_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Tax2_TX
@@ -2364,27 +2364,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Tax2_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Tax2_TX is compared as text, with no numeric or range helper.
-            m_DataQuery.AddCriteria("Tax2_TX", value, "String")
+            m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax2_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax2_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax2_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax2_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax2_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax2_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax2_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax2_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Tax2_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2393,13 +2393,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax2_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2407,15 +2407,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Tax2_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax2_TX_IsNull()
-        m_DataQuery.AddCriteria("Tax2_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax2_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax2_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Tax2_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Tax2_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Tax3_TX
@@ -2423,27 +2423,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Tax3_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Tax3_TX is matched as text; blank input adds nothing.
-            m_DataQuery.AddCriteria("Tax3_TX", value, "String")
+            m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax3_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax3_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax3_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax3_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax3_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax3_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax3_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax3_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Tax3_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2452,13 +2452,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax3_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2466,15 +2466,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Tax3_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax3_TX_IsNull()
-        m_DataQuery.AddCriteria("Tax3_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax3_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax3_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Tax3_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Tax3_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Tax4_TX
@@ -2482,27 +2482,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Tax4_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Tax4_TX is matched as text, so number formatting must agree exactly under Equals.
-            m_DataQuery.AddCriteria("Tax4_TX", value, "String")
+            m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax4_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax4_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax4_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax4_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax4_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax4_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax4_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax4_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Tax4_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2511,13 +2511,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax4_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2525,15 +2525,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Tax4_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax4_TX_IsNull()
-        m_DataQuery.AddCriteria("Tax4_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax4_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax4_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Tax4_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Tax4_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Tax5_TX
@@ -2541,27 +2541,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Tax5_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Tax5_TX is compared as text; whitespace-only input adds nothing.
-            m_DataQuery.AddCriteria("Tax5_TX", value, "String")
+            m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax5_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax5_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax5_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax5_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax5_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax5_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax5_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax5_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Tax5_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2570,13 +2570,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax5_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2584,15 +2584,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Tax5_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax5_TX_IsNull()
-        m_DataQuery.AddCriteria("Tax5_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax5_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax5_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Tax5_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Tax5_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     '
     'Tax6_TX
@@ -2600,27 +2600,27 @@ Public Class ImportQueryHelper
     Public Sub SetWhere_Tax6_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Tax6_TX is compared as text, just like the other numbered tax columns.
-            m_DataQuery.AddCriteria("Tax6_TX", value, "String")
+            m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax6_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax6_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax6_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax6_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax6_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax6_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax6_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax6_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Tax6_TX(ByVal value As String, ByVal QueryOption As String)
@@ -2629,13 +2629,13 @@ Public Class ImportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax6_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2644,15 +2644,15 @@ Public Class ImportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
             cr.colname = "Tax6_TX"
-            cr.op = DataqueryOps.InStaticList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax6_TX_IsNull()
-        m_DataQuery.AddCriteria("Tax6_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax6_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax6_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Tax6_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Tax6_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 

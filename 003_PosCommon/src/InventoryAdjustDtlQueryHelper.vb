@@ -34,7 +34,7 @@ Public Class InventoryAdjustDtlQueryHelper
         ' CDbl is used only for the zero test. The criterion gets CDec of the same string, so
         ' "007" is stored as 7D.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Inventory_Adjust_Dtl_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Inventory_Adjust_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -56,7 +56,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Inventory_Adjust_Dtl_ID"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -81,7 +81,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Inventory_Adjust_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Inventory_Adjust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Inventory_Adjust_ID_GreaterThan(ByVal value As String)
@@ -94,7 +94,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Inventory_Adjust_ID"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -116,7 +116,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
@@ -129,7 +129,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Item_ID"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -151,7 +151,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -167,7 +167,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Qty_NR"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -188,7 +188,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -204,7 +204,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Cost_NR"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -226,7 +226,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Location_ID_GreaterThan(ByVal value As String)
@@ -239,7 +239,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Location_ID"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -266,7 +266,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsDate(value) = False Then Return
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -301,7 +301,7 @@ Public Class InventoryAdjustDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -318,7 +318,7 @@ Public Class InventoryAdjustDtlQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.EqualTo
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -358,7 +358,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -389,7 +389,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -404,13 +404,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -422,7 +422,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -446,7 +446,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsDate(value) = False Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -475,7 +475,7 @@ Public Class InventoryAdjustDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -491,7 +491,7 @@ Public Class InventoryAdjustDtlQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.EqualTo
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -527,7 +527,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -551,7 +551,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -563,13 +563,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -577,7 +577,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -602,7 +602,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -626,7 +626,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -638,13 +638,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -652,7 +652,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -673,7 +673,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -697,7 +697,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -709,13 +709,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -723,7 +723,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Style_TX"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -744,7 +744,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -768,7 +768,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -780,13 +780,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -794,7 +794,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Size_TX"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -819,7 +819,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -832,7 +832,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Mfg_ID"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -853,7 +853,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
@@ -866,7 +866,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Color_ID"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -887,7 +887,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -911,7 +911,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -923,13 +923,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -937,7 +937,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Vendor_Name_TX"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -958,7 +958,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
@@ -982,7 +982,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -994,13 +994,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1008,7 +1008,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Color_Name_TX"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1029,7 +1029,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
@@ -1053,7 +1053,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1065,13 +1065,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1079,7 +1079,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "ItemNum"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1104,7 +1104,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)
@@ -1117,7 +1117,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Ref_Unit_CD"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1138,7 +1138,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -1162,7 +1162,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1174,13 +1174,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1188,7 +1188,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Name_TX"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1209,7 +1209,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Ref_Adjust_CD_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Adjust_CD_Contains(ByVal value As String)
@@ -1233,7 +1233,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Ref_Adjust_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1245,13 +1245,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1259,7 +1259,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Ref_Adjust_CD"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1284,7 +1284,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) = False Then Return
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Inventory_In_ID_GreaterThan(ByVal value As String)
@@ -1297,7 +1297,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Inventory_In_ID"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1322,7 +1322,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Serial_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Serial_TX_Contains(ByVal value As String)
@@ -1346,7 +1346,7 @@ Public Class InventoryAdjustDtlQueryHelper
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1358,13 +1358,13 @@ Public Class InventoryAdjustDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1372,7 +1372,7 @@ Public Class InventoryAdjustDtlQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Serial_TX"
-                .op = DataqueryOps.IN_list
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

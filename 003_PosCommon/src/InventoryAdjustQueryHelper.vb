@@ -18,7 +18,7 @@ Public Class InventoryAdjustQueryHelper
         ' The outer condition is Inventory_Adjust_ID IN (sub-query), so an adjustment matches when
         ' any of its detail lines matches.
         objQuery.colname = "Inventory_Adjust_ID"
-        objQuery.op = DataqueryOps.IN
+        objQuery.op = DataqueryOps.InQuery
 
 
         ' The join keeps only detail lines whose Item_ID has a UPC row. An adjustment with several
@@ -27,7 +27,7 @@ Public Class InventoryAdjustQueryHelper
         Dim CondtionQuery As New DataQueryCriteria()
         ' Only UPC.UPC_TX is compared. Item_ID takes part only through the join above.
         CondtionQuery.colname = "UPC.UPC_TX"
-        CondtionQuery.op = DataqueryOps.Equals
+        CondtionQuery.op = DataqueryOps._Equals
         CondtionQuery.value = UPC
         ' Added to NameSubQueryCriteria, not to the outer query, so this equality filters rows
         ' inside the sub-query.
@@ -43,7 +43,7 @@ Public Class InventoryAdjustQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' CDec converts the text, so the condition holds a Decimal rather than the raw
                 ' string.
-                Me.m_DataQuery.AddCriteria("Inventory_Adjust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Inventory_Adjust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class InventoryAdjustQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Plain Equals without the trailing True argument that EqualsNoCase passes.
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -92,7 +92,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -105,7 +105,7 @@ Public Class InventoryAdjustQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' VB's = treats Nothing as equal to String.Empty, so a Nothing or empty option
                 ' lands here as plain Equals.
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -113,7 +113,7 @@ Public Class InventoryAdjustQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' An empty option is already taken by the "E" branch above, so only "ENC" reaches
                 ' here.
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Ref_Adjust_Sts_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -149,7 +149,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Ref_Adjust_Sts_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -161,13 +161,13 @@ Public Class InventoryAdjustQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -182,7 +182,7 @@ Public Class InventoryAdjustQueryHelper
             ' on machines with different regional settings.
             If IsDate(value) Then
                 ' No TruncDate is set, unlike SetWhere_Inventory_Adjust_DT_DateTrunc.
-                Me.m_DataQuery.AddCriteria("Inventory_Adjust_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Inventory_Adjust_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -208,7 +208,7 @@ Public Class InventoryAdjustQueryHelper
                 Dim objQuery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 objQuery.colname = "Inventory_Adjust_DT"
                 objQuery.value = CDate(StartValue)
-                objQuery.op = DataqueryOps.Equals
+                objQuery.op = DataqueryOps._Equals
                 objQuery.TruncDate = TruncDateField
                 ' DataType is set in this branch and in the DateTrunc setter. The between branch
                 ' above leaves it as NewQueryCriteria returned it.
@@ -225,7 +225,7 @@ Public Class InventoryAdjustQueryHelper
                 Dim objQuery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 objQuery.colname = "Inventory_Adjust_DT"
                 objQuery.value = CDate(value)
-                objQuery.op = DataqueryOps.Equals
+                objQuery.op = DataqueryOps._Equals
                 ' Always truncated, whatever time part the input text carries.
                 objQuery.TruncDate = True
                 objQuery.DataType = "DateTime"
@@ -248,7 +248,7 @@ Public Class InventoryAdjustQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
                 ' As with Inventory_Adjust_DT_Equals, no TruncDate is set here.
-                Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -272,7 +272,7 @@ Public Class InventoryAdjustQueryHelper
                 Dim objQuery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 objQuery.colname = "Creat_DT"
                 objQuery.value = CDate(StartValue)
-                objQuery.op = DataqueryOps.Equals
+                objQuery.op = DataqueryOps._Equals
                 objQuery.TruncDate = TruncDateField
                 ' DataType is set only in this branch, not in the between branch.
                 objQuery.DataType = "DateTime"
@@ -288,7 +288,7 @@ Public Class InventoryAdjustQueryHelper
                 Dim objQuery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 objQuery.colname = "Creat_DT"
                 objQuery.value = CDate(value)
-                objQuery.op = DataqueryOps.Equals
+                objQuery.op = DataqueryOps._Equals
                 ' Compares by date only, whatever time part the input has.
                 objQuery.TruncDate = True
                 objQuery.DataType = "DateTime"
@@ -308,7 +308,7 @@ Public Class InventoryAdjustQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Plain Equals without the trailing True argument.
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -332,7 +332,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -344,13 +344,13 @@ Public Class InventoryAdjustQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -363,7 +363,7 @@ Public Class InventoryAdjustQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
                 ' No TruncDate here, so the full date-time is compared as given.
-                Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -387,7 +387,7 @@ Public Class InventoryAdjustQueryHelper
                 Dim objQuery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 objQuery.colname = "Mod_DT"
                 objQuery.value = CDate(StartValue)
-                objQuery.op = DataqueryOps.Equals
+                objQuery.op = DataqueryOps._Equals
                 objQuery.TruncDate = TruncDateField
                 ' DataType is set only in this branch.
                 objQuery.DataType = "DateTime"
@@ -403,7 +403,7 @@ Public Class InventoryAdjustQueryHelper
                 Dim objQuery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 objQuery.colname = "Mod_DT"
                 objQuery.value = CDate(value)
-                objQuery.op = DataqueryOps.Equals
+                objQuery.op = DataqueryOps._Equals
                 ' Always truncated to the date.
                 objQuery.TruncDate = True
                 objQuery.DataType = "DateTime"
@@ -422,7 +422,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -446,7 +446,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -458,13 +458,13 @@ Public Class InventoryAdjustQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -479,7 +479,7 @@ Public Class InventoryAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -503,7 +503,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -515,13 +515,13 @@ Public Class InventoryAdjustQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -532,7 +532,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Status_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -556,7 +556,7 @@ Public Class InventoryAdjustQueryHelper
 
     Public Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -569,13 +569,13 @@ Public Class InventoryAdjustQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

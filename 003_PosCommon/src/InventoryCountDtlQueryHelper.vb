@@ -21,7 +21,7 @@ Public Class InventoryCountDtlQueryHelper
         ' Inventory_Count_ID against the named subquery below.
         Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         dqc.colname = "Inventory_Count_ID"
-        dqc.op = GalriVik.DataqueryOps.In
+        dqc.op = GalriVik.DataqueryOps.InQuery
         ' The subquery is literal SQL. The Inventory_Count table, its Ref_Count_Sts_CD column and
         ' the 'CLOSED' literal must match the database exactly, because nothing here checks them.
         dqc.NamedSubQuery = "Select Inventory_Count_ID from Inventory_Count where Ref_Count_Sts_CD = 'CLOSED'"
@@ -38,7 +38,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Item_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             ' Items stay as strings even though Item_ID is numeric. No item is checked with
             ' IsNumeric here, unlike the single-value Equals.
             dqc.StaticInValues = values
@@ -61,7 +61,7 @@ Public Class InventoryCountDtlQueryHelper
             ' A string such as "99999999999999999999999999999999" passes IsNumeric and CDbl, but
             ' CDec raises an OverflowException because it is outside the Decimal range. Callers
             ' must keep ID input within that range.
-            Call m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -97,7 +97,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Inventory_Count_Dtl_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             ' The items are ID strings. No item is validated or converted before being used as In
             ' values.
             dqc.StaticInValues = values
@@ -145,7 +145,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ' Values beyond the Decimal range pass CDbl and then fail here with an
             ' OverflowException.
-            Call m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -178,7 +178,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Inventory_Count_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -219,7 +219,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' CDec after CDbl: a value that fits Double but not Decimal throws here.
-            Call m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -253,7 +253,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Item_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             ' Item strings are not checked for being numeric, although the column is typed Decimal
             ' elsewhere in this class.
             dqc.StaticInValues = values
@@ -296,7 +296,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' Fractional quantities such as "2.5" keep their fraction through CDec.
-            Call m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -330,7 +330,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Qty_NR"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -372,7 +372,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ' Cost text is parsed by CDec with the current culture, so the decimal separator
             ' depends on machine settings.
-            Call m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -405,7 +405,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Cost_NR"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -446,7 +446,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' Out-of-range numeric text throws OverflowException at CDec.
-            Call m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -479,7 +479,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Location_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -519,7 +519,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsDate(value) Then
 
-            Call m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -572,7 +572,7 @@ Public Class InventoryCountDtlQueryHelper
                 Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Creat_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Eq
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -595,7 +595,7 @@ Public Class InventoryCountDtlQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dqc.colname = "Creat_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Eq
+            dqc.op = GalriVik.DataqueryOps._Equals
             ' Fixed to True here. Use the range overload with False to compare the full timestamp.
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
@@ -664,7 +664,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -729,7 +729,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Identical to the exact match except for the ignore-case flag.
-            Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -755,7 +755,7 @@ Public Class InventoryCountDtlQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
                 ' Exact match passes no ignore-case flag, unlike the Contains, StartsWith,
                 ' EndsWith and ENC branches, which all pass True.
-                Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -767,7 +767,7 @@ Public Class InventoryCountDtlQueryHelper
                 ' An empty QueryOption is already taken by the exact-match branch above, so only
                 ' "ENC" reaches this branch. Moving this branch above that one would make an empty
                 ' option case-insensitive.
-                Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -785,7 +785,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Creat_BY"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -824,7 +824,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsDate(value) Then
 
-            Call m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -874,7 +874,7 @@ Public Class InventoryCountDtlQueryHelper
                 Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Mod_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Eq
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -896,7 +896,7 @@ Public Class InventoryCountDtlQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dqc.colname = "Mod_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Eq
+            dqc.op = GalriVik.DataqueryOps._Equals
             ' Fixed truncation. The range overload with False gives a full timestamp comparison.
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
@@ -964,7 +964,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1028,7 +1028,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Only the True flag differs from SetWhere_Mod_BY_Equals.
-            Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -1049,7 +1049,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1060,7 +1060,7 @@ Public Class InventoryCountDtlQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Reached only by "ENC". An empty option is caught by the exact-match branch
                 ' first.
-                Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1078,7 +1078,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Mod_BY"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -1116,7 +1116,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1178,7 +1178,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' An ignore-case exact match, so letter case in the input does not matter.
-            Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -1199,7 +1199,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1210,7 +1210,7 @@ Public Class InventoryCountDtlQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Reached only by "ENC", since the exact-match branch takes the empty option
                 ' first.
-                Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1228,7 +1228,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Activ_YN"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -1266,7 +1266,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1328,7 +1328,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Ignore-case equality.
-            Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -1348,7 +1348,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1358,7 +1358,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Reachable only with "ENC".
-                Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1376,7 +1376,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Style_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -1414,7 +1414,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1476,7 +1476,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Exact match with the ignore-case flag.
-            Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -1496,7 +1496,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1506,7 +1506,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" arrives here.
-                Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1524,7 +1524,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Size_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -1565,7 +1565,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' Overflow past the Decimal range throws here.
-            Call m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1598,7 +1598,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Mfg_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -1639,7 +1639,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' CDec can throw for huge numeric text that CDbl accepted.
-            Call m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1672,7 +1672,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Color_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -1710,7 +1710,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1772,7 +1772,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Ignore-case variant of the exact vendor match.
-            Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -1792,7 +1792,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1802,7 +1802,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" reaches this branch.
-                Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1820,7 +1820,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Vendor_Name_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -1858,7 +1858,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -1920,7 +1920,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Ignore-case equality on the colour name.
-            Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -1940,7 +1940,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1950,7 +1950,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Reached only by "ENC".
-                Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1968,7 +1968,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Color_Name_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -2006,7 +2006,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2070,7 +2070,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Ignore-case equality.
-            Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -2090,7 +2090,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -2100,7 +2100,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" reaches this branch.
-                Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2118,7 +2118,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "ItemNum"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -2159,7 +2159,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' CDec overflow is possible on very large numeric strings.
-            Call m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2192,7 +2192,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Ref_Unit_CD"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -2230,7 +2230,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2292,7 +2292,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' The ignore-case flag is set.
-            Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -2312,7 +2312,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -2322,7 +2322,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" arrives here.
-                Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2340,7 +2340,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Name_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -2379,7 +2379,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsDate(value) Then
 
-            Call m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2427,7 +2427,7 @@ Public Class InventoryCountDtlQueryHelper
                 Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Product_Exp_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Eq
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -2449,7 +2449,7 @@ Public Class InventoryCountDtlQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dqc.colname = "Product_Exp_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Eq
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
 
@@ -2519,7 +2519,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' Oversized numeric text throws at CDec.
-            Call m_DataQuery.AddCriteria("Current_Inventory_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Current_Inventory_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2552,7 +2552,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Current_Inventory_NR"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -2591,7 +2591,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsDate(value) Then
 
-            Call m_DataQuery.AddCriteria("Current_Inventory_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Current_Inventory_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2639,7 +2639,7 @@ Public Class InventoryCountDtlQueryHelper
                 Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Current_Inventory_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Eq
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -2661,7 +2661,7 @@ Public Class InventoryCountDtlQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dqc.colname = "Current_Inventory_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Eq
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
 
@@ -2728,7 +2728,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2790,7 +2790,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Ignore-case equality.
-            Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -2810,7 +2810,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -2820,7 +2820,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" reaches this branch.
-                Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2838,7 +2838,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Serial_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -2876,7 +2876,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -2938,7 +2938,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' The ignore-case flag is set.
-            Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -2958,7 +2958,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -2968,7 +2968,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" reaches this branch.
-                Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Diff_Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2986,7 +2986,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Diff_Serial_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -3024,7 +3024,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -3085,7 +3085,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Case is ignored, so letter case in the input does not matter.
-            Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -3105,7 +3105,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -3115,7 +3115,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" reaches this branch.
-                Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -3133,7 +3133,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Discontinued_YN"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -3174,7 +3174,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' CDec overflow is possible.
-            Call m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -3207,7 +3207,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Qty_Sold_NR"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -3245,7 +3245,7 @@ Public Class InventoryCountDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -3307,7 +3307,7 @@ Public Class InventoryCountDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
             ' Ignore-case equality.
-            Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq, True) ' ignore case
+            Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True) ' ignore case
 
         End If
 
@@ -3327,7 +3327,7 @@ Public Class InventoryCountDtlQueryHelper
                 Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Exact Match
-                Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq)
+                Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then ' StartsWith
                 Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -3337,7 +3337,7 @@ Public Class InventoryCountDtlQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact Match Ignore Case
                 ' Only "ENC" reaches this branch.
-                Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq, True)
+                Call m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -3355,7 +3355,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Ref_Item_CD"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -3397,7 +3397,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' Oversized numeric text throws at CDec.
-            Call m_DataQuery.AddCriteria("case_qty_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("case_qty_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -3430,7 +3430,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "case_qty_nr"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -3471,7 +3471,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' CDec can overflow on huge input.
-            Call m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -3504,7 +3504,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Warehouse_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -3545,7 +3545,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' Fractional multipliers survive CDec.
-            Call m_DataQuery.AddCriteria("Order_Multiplier_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Order_Multiplier_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -3578,7 +3578,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Order_Multiplier_NR"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 
@@ -3619,7 +3619,7 @@ Public Class InventoryCountDtlQueryHelper
              AndAlso CDbl(value) <> 0 Then
 
             ' Oversized numeric text throws at CDec.
-            Call m_DataQuery.AddCriteria("Skid_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq) ' Exact Match
+            Call m_DataQuery.AddCriteria("Skid_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals) ' Exact Match
 
         End If
 
@@ -3652,7 +3652,7 @@ Public Class InventoryCountDtlQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Skid_Qty"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
 

@@ -24,7 +24,7 @@ Public Class InventoryCountQueryHelper
         colCrit.colname = "Inventory_Count_ID"
         ' IN over a subquery returns each count once, even when several of its lines match the
         ' same barcode.
-        colCrit.op = DataQueryOps.INNamedSubQuery
+        colCrit.op = DataQueryOps.InQuery
         ' The join on Item_ID means the barcode selects an item, and every active count line for
         ' that item qualifies.
         colCrit.NamedSubQuery = "Select Inventory_Count_ID from Inventory_Count_Dtl INNER JOIN UPC ON UPC.Item_ID = Inventory_Count_Dtl.Item_ID"
@@ -34,7 +34,7 @@ Public Class InventoryCountQueryHelper
         ' Columns are table-qualified because the subquery joins two tables that both have
         ' Item_ID.
         colCrit2.colname = "UPC.UPC_TX"
-        colCrit2.op = GalriVik.DataqueryOps.Equal
+        colCrit2.op = GalriVik.DataqueryOps._Equals
         colCrit2.value = UPC
         colCrit.NameSubQueryCriteria.Add(colCrit2)
 
@@ -42,7 +42,7 @@ Public Class InventoryCountQueryHelper
         ' Qualified so the flag is read from the count line. A count whose only matching line is
         ' inactive is not returned.
         colCrit3.colname = "Inventory_Count_Dtl.Activ_YN"
-        colCrit3.op = GalriVik.DataqueryOps.Equal
+        colCrit3.op = GalriVik.DataqueryOps._Equals
         colCrit3.value = "Y"
         colCrit.NameSubQueryCriteria.Add(colCrit3)
 
@@ -58,7 +58,7 @@ Public Class InventoryCountQueryHelper
             ' Any numeric text equal to zero is skipped this way, such as "0" or "0.00".
             If CDbl(value) <> 0 Then
                 ' The value is converted to Decimal before it is stored, so "12" is stored as 12D.
-                m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Inventory_Count_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -88,7 +88,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -105,7 +105,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
@@ -120,7 +120,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -135,13 +135,13 @@ Public Class InventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -155,7 +155,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Ref_Count_Sts_CD_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Ref_Count_Sts_CD_StartsWith(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Count_Sts_CD_EndsWith(ByVal value As String)
@@ -180,7 +180,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Ref_Count_Sts_CD_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -191,13 +191,13 @@ Public Class InventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String")
+                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -215,7 +215,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Inventory_Count_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Inventory_Count_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Inventory_Count_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -249,7 +249,7 @@ Public Class InventoryCountQueryHelper
                 Dim CritObject As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 CritObject.colname = "Inventory_Count_DT"
                 CritObject.value = CDate(StartValue)
-                CritObject.op = DataqueryOps.Equal
+                CritObject.op = DataqueryOps._Equals
                 CritObject.TruncDate = TruncDateField
                 CritObject.DataType = "DateTime"
             End If
@@ -267,7 +267,7 @@ Public Class InventoryCountQueryHelper
             Dim CritObject As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             CritObject.colname = "Inventory_Count_DT"
             CritObject.value = CDate(value)
-            CritObject.op = DataqueryOps.Equal
+            CritObject.op = DataqueryOps._Equals
             CritObject.TruncDate = True
             CritObject.DataType = "DateTime"
 
@@ -294,7 +294,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -324,7 +324,7 @@ Public Class InventoryCountQueryHelper
                 Dim CritObject As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 CritObject.colname = "Creat_DT"
                 CritObject.value = CDate(StartValue)
-                CritObject.op = DataqueryOps.Equal
+                CritObject.op = DataqueryOps._Equals
                 CritObject.TruncDate = TruncDateField
                 CritObject.DataType = "DateTime"
             End If
@@ -341,7 +341,7 @@ Public Class InventoryCountQueryHelper
             Dim CritObject As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             CritObject.colname = "Creat_DT"
             CritObject.value = CDate(value)
-            CritObject.op = DataqueryOps.Equal
+            CritObject.op = DataqueryOps._Equals
             CritObject.TruncDate = True
             CritObject.DataType = "DateTime"
 
@@ -364,7 +364,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -377,7 +377,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
@@ -389,7 +389,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -400,13 +400,13 @@ Public Class InventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -420,7 +420,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -449,7 +449,7 @@ Public Class InventoryCountQueryHelper
                 Dim CritObject As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 CritObject.colname = "Mod_DT"
                 CritObject.value = CDate(StartValue)
-                CritObject.op = DataqueryOps.Equal
+                CritObject.op = DataqueryOps._Equals
                 CritObject.TruncDate = TruncDateField
                 CritObject.DataType = "DateTime"
             End If
@@ -466,7 +466,7 @@ Public Class InventoryCountQueryHelper
             Dim CritObject As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             CritObject.colname = "Mod_DT"
             CritObject.value = CDate(value)
-            CritObject.op = DataqueryOps.Equal
+            CritObject.op = DataqueryOps._Equals
             CritObject.TruncDate = True
             CritObject.DataType = "DateTime"
 
@@ -489,7 +489,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -502,7 +502,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
@@ -514,7 +514,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -525,13 +525,13 @@ Public Class InventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -548,7 +548,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -561,7 +561,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
@@ -573,7 +573,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -584,13 +584,13 @@ Public Class InventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -604,7 +604,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Status_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Status", value, "String")
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -617,7 +617,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Status_StartsWith(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Status_EndsWith(ByVal value As String)
@@ -629,7 +629,7 @@ Public Class InventoryCountQueryHelper
     Public Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -640,13 +640,13 @@ Public Class InventoryCountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Status", value, "String")
+                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -23,7 +23,7 @@ Public Class InventoryInQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
         ' Only values that pass the guard reach CDec, so "12.50" is sent as the Decimal 12.5.
-        m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Unlike Equals, zero passes this guard, so "0" adds a criterion for values above zero. The
@@ -49,7 +49,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here, as in every GreaterThan filter on a numeric column.
@@ -70,7 +70,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Inventory_Receive_Dtl_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Inventory_Receive_Dtl_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -89,7 +89,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" adds a criterion here, so this is the way to ask for quantities above zero.
@@ -110,7 +110,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Qty_Available_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Qty_Available_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Qty_Available_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Qty_Available_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -128,7 +128,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -146,7 +146,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Location_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Location_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -165,7 +165,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_In_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Inventory_In_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_In_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' The two-argument overload always passes True for TruncDateField.
@@ -194,7 +194,7 @@ Public Class InventoryInQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Inventory_In_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -209,7 +209,7 @@ Public Class InventoryInQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Inventory_In_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -239,7 +239,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Defaults TruncDateField to True.
@@ -266,7 +266,7 @@ Public Class InventoryInQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -280,7 +280,7 @@ Public Class InventoryInQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -306,7 +306,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith, EndsWith and EqualsNoCase pass a trailing True to AddCriteria; plain
@@ -329,7 +329,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -342,13 +342,13 @@ Public Class InventoryInQueryHelper
         ElseIf QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -363,7 +363,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Defaults TruncDateField to True.
@@ -390,7 +390,7 @@ Public Class InventoryInQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -404,7 +404,7 @@ Public Class InventoryInQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -429,7 +429,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -445,7 +445,7 @@ Public Class InventoryInQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -457,13 +457,13 @@ Public Class InventoryInQueryHelper
         ElseIf QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -478,7 +478,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -494,7 +494,7 @@ Public Class InventoryInQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -505,13 +505,13 @@ Public Class InventoryInQueryHelper
         ElseIf QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
@@ -526,7 +526,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Transfer_Dtl_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted, so "0" selects rows with a value above zero.
@@ -547,7 +547,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Inventory_Count_Dtl_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Inventory_Count_Dtl_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -565,7 +565,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Inventory_Adjust_Dtl_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Inventory_Adjust_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_Adjust_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Inventory_Adjust_Dtl_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -583,7 +583,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Mfg_Order_Dtl_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mfg_Order_Dtl_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -601,7 +601,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Sale_Dtl_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Sale_Dtl_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -619,7 +619,7 @@ Public Class InventoryInQueryHelper
     Public Sub SetWhere_Lot_Dtl_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) _
                 OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Lot_Dtl_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -637,7 +637,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Product_Exp_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         Call SetWhere_Product_Exp_DT_Range(StartValue, EndValue, True)
@@ -661,7 +661,7 @@ Public Class InventoryInQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Product_Exp_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -672,7 +672,7 @@ Public Class InventoryInQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Product_Exp_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -697,7 +697,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discount_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Discount_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         Call SetWhere_Discount_DT_Range(StartValue, EndValue, True)
@@ -721,7 +721,7 @@ Public Class InventoryInQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Discount_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -732,7 +732,7 @@ Public Class InventoryInQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Discount_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -757,7 +757,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Sellable_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Last_Sellable_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         Call SetWhere_Last_Sellable_DT_Range(StartValue, EndValue, True)
@@ -781,7 +781,7 @@ Public Class InventoryInQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Last_Sellable_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -792,7 +792,7 @@ Public Class InventoryInQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Last_Sellable_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -818,7 +818,7 @@ Public Class InventoryInQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Serial_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -834,7 +834,7 @@ Public Class InventoryInQueryHelper
     End Sub
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -846,13 +846,13 @@ Public Class InventoryInQueryHelper
         ElseIf QueryOption = "C" Then
             m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Serial_TX_IsNull()

@@ -24,7 +24,7 @@ Public Class InventoryLocationQueryHelper
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
             ' CDec also uses the current culture, so the value is read with the same separators
             ' that IsNumeric accepted.
-            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -45,7 +45,7 @@ Public Class InventoryLocationQueryHelper
         ' Text filters skip Nothing and whitespace-only input. A value that passes is used as
         ' given, without trimming.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -71,7 +71,7 @@ Public Class InventoryLocationQueryHelper
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' The trailing True is the only difference between this and Warehouse_Name_TX_Equals,
             ' and it is what the other NoCase-style matches pass as well.
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -85,13 +85,13 @@ Public Class InventoryLocationQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -106,7 +106,7 @@ Public Class InventoryLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Inventory_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -138,7 +138,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Warehouse_Location_ID_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -154,7 +154,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -178,7 +178,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -187,13 +187,13 @@ Public Class InventoryLocationQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -204,7 +204,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Loc_Bin_ID_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -220,7 +220,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Bin_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -244,7 +244,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Bin_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -253,13 +253,13 @@ Public Class InventoryLocationQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Bin_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -270,7 +270,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_loc_level_id_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("loc_level_id", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("loc_level_id", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -286,7 +286,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Level_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -310,7 +310,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Level_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -319,13 +319,13 @@ Public Class InventoryLocationQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Level_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -336,7 +336,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Loc_Row_ID_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -352,7 +352,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Row_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -376,7 +376,7 @@ Public Class InventoryLocationQueryHelper
 
     Public Sub SetWhere_Row_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -385,13 +385,13 @@ Public Class InventoryLocationQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Row_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -450,7 +450,7 @@ Public Class InventoryLocationQueryHelper
                     ' Create criteria for the current batch
                     Dim newDQC As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                     newDQC.colname = "Item_ID"
-                    newDQC.op = DataqueryOps.IN_SUBQUERY
+                    newDQC.op = DataqueryOps.InQuery
 
                     ' Add open parenthesis for the first condition
                     If batchStart = 0 Then
@@ -472,7 +472,7 @@ Public Class InventoryLocationQueryHelper
                         ' Only batches before the last get OR_, which chains them to the next
                         ' batch. The last batch keeps its default condition, so it joins any
                         ' following criteria the same way a single criterion would.
-                        newDQC.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+                        newDQC.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     End If
 
                     ' Concatenate the current batch of values with commas
@@ -484,7 +484,7 @@ Public Class InventoryLocationQueryHelper
                 ' "3, 17, 42".
                 Dim newDQC2 As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 newDQC2.colname = "Item_ID"
-                newDQC2.op = DataqueryOps.IN_SUBQUERY
+                newDQC2.op = DataqueryOps.InQuery
 
                 If values.Count > 0 Then
                     Dim ct As String = String.Empty

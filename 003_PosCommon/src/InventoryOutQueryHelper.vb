@@ -20,7 +20,7 @@ Public Class InventoryOutQueryHelper
                     ' zero can't be matched here. CDbl is only used for this test. The criterion
                     ' itself carries the CDec result, e.g. " 42 " goes in as Decimal 42.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Inventory_Out_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Inventory_Out_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -47,7 +47,7 @@ Public Class InventoryOutQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -73,7 +73,7 @@ Public Class InventoryOutQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -97,7 +97,7 @@ Public Class InventoryOutQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -123,7 +123,7 @@ Public Class InventoryOutQueryHelper
                 If Microsoft.VisualBasic.IsDate(value) Then
                     ' No TruncDate is set here. SetWhere_Inventory_Out_DT_DateTrunc is the form
                     ' that sets it True.
-                    Me.m_DataQuery.AddCriteria("Inventory_Out_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Inventory_Out_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -145,7 +145,7 @@ Public Class InventoryOutQueryHelper
                         .colname = "Inventory_Out_DT"
                         .Value = CDate(StartValue)
                         .Endvalue = CDate(EndValue)
-                        .Op = GalriVik.DataqueryOps.BetweenStartandEnd
+                        .Op = GalriVik.DataqueryOps.Between
                         .TruncDate = TruncDateField
                     End With
                     ' Without this Return, the Equal below would be added as a second criterion
@@ -159,7 +159,7 @@ Public Class InventoryOutQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Inventory_Out_DT"
                         .Value = CDate(StartValue)
-                        .Op = GalriVik.DataqueryOps.Equal
+                        .Op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -178,7 +178,7 @@ Public Class InventoryOutQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Inventory_Out_DT"
                         .Value = CDate(value)
-                        .Op = GalriVik.DataqueryOps.Equal
+                        .Op = GalriVik.DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -203,7 +203,7 @@ Public Class InventoryOutQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If Microsoft.VisualBasic.IsDate(value) Then
-                    Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -225,7 +225,7 @@ Public Class InventoryOutQueryHelper
                         .colname = "Creat_DT"
                         .Value = CDate(StartValue)
                         .Endvalue = CDate(EndValue)
-                        .Op = GalriVik.DataqueryOps.BetweenStartandEnd
+                        .Op = GalriVik.DataqueryOps.Between
                         .TruncDate = TruncDateField
                     End With
                     ' Stops the single-date Equal from being added after the range.
@@ -235,7 +235,7 @@ Public Class InventoryOutQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .Value = CDate(StartValue)
-                        .Op = GalriVik.DataqueryOps.Equal
+                        .Op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -253,7 +253,7 @@ Public Class InventoryOutQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .Value = CDate(value)
-                        .Op = GalriVik.DataqueryOps.Equal
+                        .Op = GalriVik.DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -275,7 +275,7 @@ Public Class InventoryOutQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Exact match without the trailing True flag. EqualsNoCase differs from this only
                 ' by passing that flag.
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class InventoryOutQueryHelper
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.BeginingBy, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -305,7 +305,7 @@ Public Class InventoryOutQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -319,13 +319,13 @@ Public Class InventoryOutQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.BeginingBy, True)
+                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -337,7 +337,7 @@ Public Class InventoryOutQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If Microsoft.VisualBasic.IsDate(value) Then
-                    Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -359,7 +359,7 @@ Public Class InventoryOutQueryHelper
                         .colname = "Mod_DT"
                         .Value = CDate(StartValue)
                         .Endvalue = CDate(EndValue)
-                        .Op = GalriVik.DataqueryOps.BetweenStartandEnd
+                        .Op = GalriVik.DataqueryOps.Between
                         .TruncDate = TruncDateField
                     End With
                     ' Stops the single-date Equal from being added after the range.
@@ -369,7 +369,7 @@ Public Class InventoryOutQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .Value = CDate(StartValue)
-                        .Op = GalriVik.DataqueryOps.Equal
+                        .Op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -387,7 +387,7 @@ Public Class InventoryOutQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .Value = CDate(value)
-                        .Op = GalriVik.DataqueryOps.Equal
+                        .Op = GalriVik.DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -406,7 +406,7 @@ Public Class InventoryOutQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Exact match without the trailing True flag that the other Mod_BY text modes
                 ' pass.
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -420,7 +420,7 @@ Public Class InventoryOutQueryHelper
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.BeginingBy, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -434,7 +434,7 @@ Public Class InventoryOutQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -448,13 +448,13 @@ Public Class InventoryOutQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.BeginingBy, True)
+                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -467,7 +467,7 @@ Public Class InventoryOutQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Activ_YN is filtered as free text, so any non-blank string is added as given,
                 ' untrimmed.
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -481,7 +481,7 @@ Public Class InventoryOutQueryHelper
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.BeginingBy, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -495,7 +495,7 @@ Public Class InventoryOutQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -509,13 +509,13 @@ Public Class InventoryOutQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.BeginingBy, True)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -529,7 +529,7 @@ Public Class InventoryOutQueryHelper
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     ' Zero adds no criterion, the same as every Equals on an ID column.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -554,7 +554,7 @@ Public Class InventoryOutQueryHelper
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     ' Zero adds no criterion.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Inventory_Adjust_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Inventory_Adjust_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -578,7 +578,7 @@ Public Class InventoryOutQueryHelper
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     ' Zero adds no criterion.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -602,7 +602,7 @@ Public Class InventoryOutQueryHelper
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     ' Zero adds no criterion.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -626,7 +626,7 @@ Public Class InventoryOutQueryHelper
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     ' Zero adds no criterion.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -650,7 +650,7 @@ Public Class InventoryOutQueryHelper
                 If Microsoft.VisualBasic.IsNumeric(value) Then
                     ' Zero adds no criterion.
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If

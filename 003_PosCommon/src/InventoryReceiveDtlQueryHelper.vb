@@ -22,7 +22,7 @@ Public Class InventoryReceiveDtlQueryHelper
                 ' qcrit.
                 Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 qcrit.colname = "PO_Dtl_ID"
-                qcrit.op = DataqueryOps.IN_LIST
+                qcrit.op = DataqueryOps.InQuery
                 ' Entries go in exactly as the caller gave them: they are not checked as numbers,
                 ' trimmed or de-duplicated.
                 qcrit.StaticInValues = values
@@ -42,7 +42,7 @@ Public Class InventoryReceiveDtlQueryHelper
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec can still throw OverflowException for text that IsNumeric accepts but Decimal
             ' cannot hold. For example, "1E30" parses as a Double, but Decimal stops near 7.9E28.
-            Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -52,7 +52,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_Dtl_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -63,7 +63,7 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Inventory_Receive_Dtl_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
@@ -71,13 +71,13 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' Takes no input and does no check: every call adds a null test on the column.
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_Dtl_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Always adds the not-null test, with no input to validate.
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_Dtl_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -88,7 +88,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PO_Dtl_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("PO_Dtl_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("PO_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -96,7 +96,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PO_Dtl_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("PO_Dtl_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("PO_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -107,15 +107,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "PO_Dtl_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_PO_Dtl_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("PO_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("PO_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_PO_Dtl_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("PO_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("PO_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -126,7 +126,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -134,7 +134,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -144,15 +144,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Qty_NR"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Qty_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -162,7 +162,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -170,7 +170,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -180,15 +180,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Cost_NR"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Cost_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Cost_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -198,7 +198,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -206,22 +206,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Location_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Location_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Location_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Location_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -234,7 +234,7 @@ Public Class InventoryReceiveDtlQueryHelper
         ' IsDate and CDate read the string under the current culture, so day/month order follows
         ' the machine settings.
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -264,7 +264,7 @@ Public Class InventoryReceiveDtlQueryHelper
                 Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qcrit.colname = "Creat_DT"
                 qcrit.value = CDate(StartValue)
-                qcrit.op = DataqueryOps.EQUALS
+                qcrit.op = DataqueryOps._Equals
                 ' TruncDateField applies to this branch too, not only to BETWEEN.
                 qcrit.TruncDate = TruncDateField
                 qcrit.DataType = "DateTime"
@@ -280,7 +280,7 @@ Public Class InventoryReceiveDtlQueryHelper
             Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qcrit.colname = "Creat_DT"
             qcrit.value = CDate(value)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = True
             qcrit.DataType = "DateTime"
         End If
@@ -290,19 +290,19 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' added. Nothing passed here arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Always adds. Like GreaterThan, it does no validation because the argument is already a Date.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -313,7 +313,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -327,12 +327,12 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -341,7 +341,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -356,13 +356,13 @@ Public Class InventoryReceiveDtlQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing option lands here. VB's = treats Nothing as equal to
                 ' String.Empty, and this test comes before the "ENC" branch.
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -373,15 +373,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Creat_BY"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -392,7 +392,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -419,7 +419,7 @@ Public Class InventoryReceiveDtlQueryHelper
                 Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qcrit.colname = "Mod_DT"
                 qcrit.value = CDate(StartValue)
-                qcrit.op = DataqueryOps.EQUALS
+                qcrit.op = DataqueryOps._Equals
                 qcrit.TruncDate = TruncDateField
                 qcrit.DataType = "DateTime"
             End If
@@ -433,7 +433,7 @@ Public Class InventoryReceiveDtlQueryHelper
             Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qcrit.colname = "Mod_DT"
             qcrit.value = CDate(value)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = True
             qcrit.DataType = "DateTime"
         End If
@@ -442,19 +442,19 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' No validation: the Date argument is always added, and Nothing arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Always adds the criterion, whatever Date is given.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -464,7 +464,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -474,17 +474,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -496,13 +496,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -513,15 +513,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Mod_BY"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -531,7 +531,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -541,17 +541,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -563,13 +563,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -577,15 +577,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Activ_YN"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -596,7 +596,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -604,7 +604,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -614,15 +614,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Inventory_Receive_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -632,7 +632,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -640,22 +640,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Item_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Item_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -665,7 +665,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -675,17 +675,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -697,13 +697,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -711,15 +711,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Style_TX"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Style_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Style_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -729,7 +729,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -739,17 +739,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -761,13 +761,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -775,15 +775,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Size_TX"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Size_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Size_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -794,7 +794,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -802,22 +802,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Mfg_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -827,7 +827,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -835,22 +835,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Color_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Color_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Color_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Color_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -860,7 +860,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -873,17 +873,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -895,13 +895,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -909,15 +909,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Vendor_Name_TX"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -927,7 +927,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
@@ -937,17 +937,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Color_Name_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Color_Name_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -959,13 +959,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -973,15 +973,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Color_Name_TX"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Color_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Color_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -992,7 +992,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
@@ -1002,17 +1002,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_ItemNum_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_ItemNum_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1024,13 +1024,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1038,15 +1038,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "ItemNum"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_ItemNum_IsNull()
-        Me.m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_ItemNum_IsNotNull()
-        Me.m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1056,7 +1056,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1064,22 +1064,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Ref_Unit_CD"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1089,7 +1089,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -1099,17 +1099,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1120,13 +1120,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1134,15 +1134,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Name_TX"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1152,7 +1152,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Received_Qty_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Received_Qty", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Received_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1160,22 +1160,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Received_Qty_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Received_Qty", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Received_Qty", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Received_Qty_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Received_Qty"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Received_Qty_IsNull()
-        Me.m_DataQuery.AddCriteria("Received_Qty", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Received_Qty", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Received_Qty_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Received_Qty", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Received_Qty", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1186,7 +1186,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PO_Qty_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("PO_Qty", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("PO_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1194,22 +1194,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PO_Qty_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("PO_Qty", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("PO_Qty", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_PO_Qty_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "PO_Qty"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_PO_Qty_IsNull()
-        Me.m_DataQuery.AddCriteria("PO_Qty", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("PO_Qty", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_PO_Qty_IsNotNull()
-        Me.m_DataQuery.AddCriteria("PO_Qty", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("PO_Qty", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1219,7 +1219,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
@@ -1229,17 +1229,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_VendorPartNo_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1250,13 +1250,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1264,15 +1264,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "VendorPartNo"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_IsNull()
-        Me.m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_VendorPartNo_IsNotNull()
-        Me.m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1282,7 +1282,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1290,22 +1290,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Warehouse_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Warehouse_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Warehouse_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1315,7 +1315,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Case_Qty_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1323,22 +1323,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Case_Qty_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Case_Qty_NR_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Case_Qty_NR"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Case_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Case_Qty_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1349,7 +1349,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1376,7 +1376,7 @@ Public Class InventoryReceiveDtlQueryHelper
                 Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qcrit.colname = "Product_Exp_DT"
                 qcrit.value = CDate(StartValue)
-                qcrit.op = DataqueryOps.EQUALS
+                qcrit.op = DataqueryOps._Equals
                 qcrit.TruncDate = TruncDateField
                 qcrit.DataType = "DateTime"
             End If
@@ -1390,7 +1390,7 @@ Public Class InventoryReceiveDtlQueryHelper
             Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qcrit.colname = "Product_Exp_DT"
             qcrit.value = CDate(value)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = True
             qcrit.DataType = "DateTime"
         End If
@@ -1399,19 +1399,19 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' Always adds; a Date argument has no parse step, and Nothing becomes Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Always adds, with no check on the Date given.
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Product_Exp_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Product_Exp_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1422,7 +1422,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discount_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1449,7 +1449,7 @@ Public Class InventoryReceiveDtlQueryHelper
                 Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qcrit.colname = "Discount_DT"
                 qcrit.value = CDate(StartValue)
-                qcrit.op = DataqueryOps.EQUALS
+                qcrit.op = DataqueryOps._Equals
                 qcrit.TruncDate = TruncDateField
                 qcrit.DataType = "DateTime"
             End If
@@ -1463,7 +1463,7 @@ Public Class InventoryReceiveDtlQueryHelper
             Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qcrit.colname = "Discount_DT"
             qcrit.value = CDate(value)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = True
             qcrit.DataType = "DateTime"
         End If
@@ -1472,16 +1472,16 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' No validation: every call adds the criterion.
     ''' </summary>
     Public Sub SetWhere_Discount_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Discount_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Discount_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Discount_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Discount_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Discount_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Discount_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Discount_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1492,7 +1492,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Sellable_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1519,7 +1519,7 @@ Public Class InventoryReceiveDtlQueryHelper
                 Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qcrit.colname = "Last_Sellable_DT"
                 qcrit.value = CDate(StartValue)
-                qcrit.op = DataqueryOps.EQUALS
+                qcrit.op = DataqueryOps._Equals
                 qcrit.TruncDate = TruncDateField
                 qcrit.DataType = "DateTime"
             End If
@@ -1533,7 +1533,7 @@ Public Class InventoryReceiveDtlQueryHelper
             Dim qcrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qcrit.colname = "Last_Sellable_DT"
             qcrit.value = CDate(value)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = True
             qcrit.DataType = "DateTime"
         End If
@@ -1542,16 +1542,16 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' Always adds; Nothing as the argument arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Last_Sellable_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Last_Sellable_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Last_Sellable_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Last_Sellable_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Last_Sellable_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1561,7 +1561,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Serial_TX_Contains(ByVal value As String)
@@ -1571,17 +1571,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Serial_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Serial_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1592,13 +1592,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1606,15 +1606,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Serial_TX"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Serial_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Serial_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1624,7 +1624,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -1634,17 +1634,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Item_CD_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1655,13 +1655,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1669,15 +1669,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Ref_Item_CD"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Item_CD_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1687,7 +1687,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Discontinued_YN_Contains(ByVal value As String)
@@ -1697,17 +1697,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Discontinued_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Discontinued_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1718,13 +1718,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1732,15 +1732,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Discontinued_YN"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Discontinued_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Discontinued_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1750,7 +1750,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Multiple_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Order_Multiple_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Order_Multiple_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1758,22 +1758,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Multiple_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Order_Multiple_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Order_Multiple_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Order_Multiple_NR_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Order_Multiple_NR"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Order_Multiple_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Order_Multiple_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Order_Multiple_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Order_Multiple_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Order_Multiple_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Order_Multiple_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1783,7 +1783,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Skid_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1791,22 +1791,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Skid_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Skid_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Skid_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Skid_NR_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Skid_NR"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Skid_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Skid_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1816,7 +1816,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Item_Detail_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1824,22 +1824,22 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Item_Detail_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Item_Detail_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Warehouse_Item_Detail_ID"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Item_Detail_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Warehouse_Item_Detail_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1849,7 +1849,7 @@ Public Class InventoryReceiveDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Receive_Sts_CD_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_Contains(ByVal value As String)
@@ -1859,17 +1859,17 @@ Public Class InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1881,13 +1881,13 @@ Public Class InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1898,15 +1898,15 @@ Public Class InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim qcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qcrit.colname = "Ref_Receive_Sts_CD"
-            qcrit.op = GalriVik.DataqueryOps.IN_LIST
+            qcrit.op = GalriVik.DataqueryOps.InQuery
             qcrit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 

@@ -31,7 +31,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' query. So a receipt matches when any one of its detail lines carries an item with this
         ' UPC, and a receipt with several such lines still appears once.
         qc2.colname = "Inventory_Receive_ID"
-        qc2.op = DataqueryOps.IN
+        qc2.op = DataqueryOps.InQuery
         qc2.NamedSubQuery = "Select Inventory_Receive_ID from Inventory_Receive_Dtl INNER JOIN UPC ON UPC.Item_ID = Inventory_Receive_Dtl.Item_ID"
 
         ' Named sub query need DataQueryCriteria object and not just a name and value
@@ -42,7 +42,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' only to qc2's NameSubQueryCriteria, so they filter rows inside the sub query, not the
         ' outer receive rows.
         qc2UPC.colname = "UPC_TX"
-        qc2UPC.op = DataqueryOps.Equals
+        qc2UPC.op = DataqueryOps._Equals
         qc2UPC.value = UPC
         qc2.NameSubQueryCriteria.Add(qc2UPC)
 
@@ -51,12 +51,12 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' Activ_YN would be ambiguous in the join. Only active detail lines and active UPC rows
         ' count, so a barcode found only on inactive lines or inactive UPC rows does not match.
         qc2ActivY.colname = "Inventory_Receive_Dtl.Activ_YN"
-        qc2ActivY.op = DataqueryOps.Equals
+        qc2ActivY.op = DataqueryOps._Equals
         qc2ActivY.value = "Y"
         qc2.NameSubQueryCriteria.Add(qc2ActivY)
         Dim qc3ActivY As New DataQueryCriteria
         qc3ActivY.colname = "UPC.Activ_YN"
-        qc3ActivY.op = DataqueryOps.Equals
+        qc3ActivY.op = DataqueryOps._Equals
         qc3ActivY.value = "Y"
         qc2.NameSubQueryCriteria.Add(qc3ActivY)
 
@@ -77,19 +77,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' Same IN pattern as the UPC filter, without the join: a receipt matches when any active
         ' detail line has this Item_ID.
         qc2.colname = "Inventory_Receive_ID"
-        qc2.op = DataqueryOps.IN
+        qc2.op = DataqueryOps.InQuery
         qc2.NamedSubQuery = "Select Inventory_Receive_ID from Inventory_Receive_Dtl "
 
         Dim qc2ActivY As New DataQueryCriteria
         ' The column is qualified with the detail table, as in the UPC sub query, and only active
         ' detail lines count.
         qc2ActivY.colname = "Inventory_Receive_Dtl.Item_ID"
-        qc2ActivY.op = DataqueryOps.Equals
+        qc2ActivY.op = DataqueryOps._Equals
         qc2ActivY.value = ItemID
         qc2.NameSubQueryCriteria.Add(qc2ActivY)
         Dim qc1ActivY As New DataQueryCriteria
         qc1ActivY.colname = "Inventory_Receive_Dtl.Activ_YN"
-        qc1ActivY.op = DataqueryOps.Equals
+        qc1ActivY.op = DataqueryOps._Equals
         qc1ActivY.value = "Y"
         qc2.NameSubQueryCriteria.Add(qc1ActivY)
 
@@ -107,10 +107,10 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' tighter than OR. Without the group, "x AND status = OPEN OR status = PROCESSING" would
         ' match every PROCESSING row whatever x says.
         qc1.StartParen = True
-        qc1.colname = "Ref_Receive_Sts_CD" : qc1.op = DataqueryOps.Equals : qc1.value = "OPEN"
-        qc1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+        qc1.colname = "Ref_Receive_Sts_CD" : qc1.op = DataqueryOps._Equals : qc1.value = "OPEN"
+        qc1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         Dim qc2 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        qc2.colname = "Ref_Receive_Sts_CD" : qc2.op = DataqueryOps.Equals : qc2.value = "PROCESSING"
+        qc2.colname = "Ref_Receive_Sts_CD" : qc2.op = DataqueryOps._Equals : qc2.value = "PROCESSING"
         qc2.EndParen = True
 
     End Sub
@@ -123,7 +123,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' that passes IsNumeric but is beyond the Decimal range, such as "1E30", gets past the
         ' zero test and then makes CDec throw OverflowException.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Unlike Equals, GreaterThan takes zero, so "0" adds "&gt; 0". The value goes on as the
@@ -142,7 +142,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Inventory_Receive_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Inventory_Receive_ID" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Inventory_Receive_ID" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_IsNull()
@@ -158,7 +158,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' Zero, blank or non-numeric adds nothing, and "1E30"-sized input makes CDec throw
         ' OverflowException.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -167,7 +167,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Vendor_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Vendor_ID" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Vendor_ID" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Vendor_ID_IsNull()
@@ -183,7 +183,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' current culture settings, so the same digits can mean a different day on machines set up
         ' differently.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Inventory_Receive_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         ' This two-argument form always passes True for TruncDateField.
@@ -205,7 +205,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
             Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             ' A start with no usable end is compared with Equals, not as an open-ended range, so
             ' only that one date matches.
-            qc1.colname = "Inventory_Receive_DT" : qc1.value = CDate(StartValue) : qc1.op = DataqueryOps.Equals : qc1.TruncDate = TruncDateField : qc1.DataType = "DateTime"
+            qc1.colname = "Inventory_Receive_DT" : qc1.value = CDate(StartValue) : qc1.op = DataqueryOps._Equals : qc1.TruncDate = TruncDateField : qc1.DataType = "DateTime"
         Else
             Exit Sub
         End If
@@ -217,7 +217,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Inventory_Receive_DT_DateTrunc(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
         Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
-        qc1.colname = "Inventory_Receive_DT" : qc1.value = CDate(value) : qc1.op = DataqueryOps.Equals : qc1.TruncDate = True : qc1.DataType = "DateTime"
+        qc1.colname = "Inventory_Receive_DT" : qc1.value = CDate(value) : qc1.op = DataqueryOps._Equals : qc1.TruncDate = True : qc1.DataType = "DateTime"
     End Sub
     ''' <summary>
     ''' Takes a Date, so there is no parse or blank check. An unset Date, which holds the Date
@@ -243,7 +243,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_PO_ID_Equals(ByVal value As String)
         ' Zero, blank or non-numeric adds nothing, so a PO_ID of 0 can't be searched here.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_PO_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -252,7 +252,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_PO_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "PO_ID" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "PO_ID" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_PO_ID_IsNull()
@@ -265,7 +265,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' Creat_DT 
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Same rules as SetWhere_Inventory_Receive_DT_Range: a blank start means no filter, and a
@@ -284,7 +284,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
             qc1.colname = "Creat_DT" : qc1.value = CDate(StartValue) : qc1.Endvalue = CDate(EndValue) : qc1.op = DataqueryOps.Between : qc1.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
-            qc1.colname = "Creat_DT" : qc1.value = CDate(StartValue) : qc1.op = DataqueryOps.Equals : qc1.TruncDate = TruncDateField : qc1.DataType = "DateTime"
+            qc1.colname = "Creat_DT" : qc1.value = CDate(StartValue) : qc1.op = DataqueryOps._Equals : qc1.TruncDate = TruncDateField : qc1.DataType = "DateTime"
         Else
             Exit Sub
         End If
@@ -292,7 +292,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Creat_DT_DateTrunc(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
         Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
-        qc1.colname = "Creat_DT" : qc1.value = CDate(value) : qc1.op = DataqueryOps.Equals : qc1.TruncDate = True : qc1.DataType = "DateTime"
+        qc1.colname = "Creat_DT" : qc1.value = CDate(value) : qc1.op = DataqueryOps._Equals : qc1.TruncDate = True : qc1.DataType = "DateTime"
     End Sub
     ''' <summary>
     ''' No check on value. The Date default value still adds a criteria.
@@ -316,7 +316,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' " abc" keeps its space. Plain Equals passes no fifth argument, while EqualsNoCase and
         ' the Contains, StartsWith and EndsWith setters pass True.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -334,7 +334,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' QueryOption picks the operator: "C" Contains, "E" Equals, "SW" StartsWith, "EW" EndsWith,
@@ -345,13 +345,13 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -360,7 +360,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Creat_BY_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Creat_BY" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Creat_BY" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -375,7 +375,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' Same parse rules as SetWhere_Inventory_Receive_DT_Equals: the text is read using the
         ' current culture, and non-date text adds nothing.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Mod_DT_Range(StartValue, EndValue, True)
@@ -390,7 +390,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
             qc1.colname = "Mod_DT" : qc1.value = CDate(StartValue) : qc1.Endvalue = CDate(EndValue) : qc1.op = DataqueryOps.Between : qc1.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
-            qc1.colname = "Mod_DT" : qc1.value = CDate(StartValue) : qc1.op = DataqueryOps.Equals : qc1.TruncDate = TruncDateField : qc1.DataType = "DateTime"
+            qc1.colname = "Mod_DT" : qc1.value = CDate(StartValue) : qc1.op = DataqueryOps._Equals : qc1.TruncDate = TruncDateField : qc1.DataType = "DateTime"
         Else
             Exit Sub
         End If
@@ -398,7 +398,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Mod_DT_DateTrunc(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
         Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
-        qc1.colname = "Mod_DT" : qc1.value = CDate(value) : qc1.op = DataqueryOps.Equals : qc1.TruncDate = True : qc1.DataType = "DateTime"
+        qc1.colname = "Mod_DT" : qc1.value = CDate(value) : qc1.op = DataqueryOps._Equals : qc1.TruncDate = True : qc1.DataType = "DateTime"
     End Sub
     ''' <summary>
     ''' No check on value. The Date default value still adds a criteria.
@@ -419,7 +419,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' Mod_BY 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -435,7 +435,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -446,19 +446,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Mod_BY" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Mod_BY" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -472,7 +472,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Any non-blank text is passed as is. The sub queries above compare Activ_YN with "Y".
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -488,7 +488,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -499,19 +499,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Activ_YN" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Activ_YN" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
@@ -525,7 +525,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Ref_Receive_Sts_CD_Equals(ByVal value As String)
         ' Compared as given. OpenOrProcessing compares with "OPEN" and "PROCESSING".
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -541,7 +541,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. SetWhere_Ref_Receive_Sts_CD_OpenOrProcessing
@@ -552,19 +552,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Ref_Receive_Sts_CD" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Ref_Receive_Sts_CD" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_IsNull()
@@ -577,7 +577,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' Status 
     Public Sub SetWhere_Status_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Status_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -593,7 +593,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -604,19 +604,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Status_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Status" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Status" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Status_IsNull()
@@ -629,7 +629,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' Vendor_Name_TX 
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -645,7 +645,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -656,19 +656,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Vendor_Name_TX" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Vendor_Name_TX" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
@@ -681,7 +681,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' PO_No_TX 
     Public Sub SetWhere_PO_No_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_PO_No_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -697,7 +697,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_PO_No_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -708,19 +708,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_PO_No_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "PO_No_TX" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "PO_No_TX" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_PO_No_TX_IsNull()
@@ -735,7 +735,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' Same rules as SetWhere_Inventory_Receive_ID_Equals: zero, blank or non-numeric adds
         ' nothing, and a number beyond the Decimal range makes CDec throw.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -744,7 +744,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Warehouse_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Warehouse_ID" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Warehouse_ID" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Warehouse_ID_IsNull()
@@ -757,7 +757,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' Warehouse_Name_TX 
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -773,7 +773,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -784,19 +784,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Warehouse_Name_TX" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Warehouse_Name_TX" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_IsNull()
@@ -809,7 +809,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' Last_Computer_Name_TX 
     Public Sub SetWhere_Last_Computer_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Last_Computer_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -825,7 +825,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Last_Computer_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -836,19 +836,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Last_Computer_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Last_Computer_Name_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Last_Computer_Name_TX" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Last_Computer_Name_TX" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Last_Computer_Name_TX_IsNull()
@@ -862,7 +862,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Default_Warehouse_ID_Equals(ByVal value As String)
         ' Same zero, blank and non-numeric rules as SetWhere_Warehouse_ID_Equals.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Default_Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Default_Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Default_Warehouse_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Exit Sub
@@ -871,7 +871,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_Default_Warehouse_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Default_Warehouse_ID" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Default_Warehouse_ID" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Default_Warehouse_ID_IsNull()
@@ -884,7 +884,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' Default_Warehouse_Name_TX 
     Public Sub SetWhere_Default_Warehouse_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Default_Warehouse_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -900,7 +900,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Default_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -911,19 +911,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Default_Warehouse_Name_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "Default_Warehouse_Name_TX" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "Default_Warehouse_Name_TX" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Default_Warehouse_Name_TX_IsNull()
@@ -936,7 +936,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     ' PO_Memo_TX 
     Public Sub SetWhere_PO_Memo_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_PO_Memo_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -952,7 +952,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_PO_Memo_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same QueryOption codes as SetWhere_Creat_BY. Nothing or "" gets plain Equals, and an unknown
@@ -963,19 +963,19 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PO_Memo_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_PO_Memo_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "PO_Memo_TX" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "PO_Memo_TX" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_PO_Memo_TX_IsNull()
@@ -990,7 +990,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
         ' Zero counts as no filter, so a receipt whose TotalValue is 0 can't be found through
         ' Equals. SetWhere_TotalValue_IN_List passes "0" through without that check.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("TotalValue", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("TotalValue", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TotalValue_GreaterThan(ByVal value As String)
         ' Zero is taken here, so "0" adds "TotalValue > 0". The value goes on as the caller's
@@ -1001,7 +1001,7 @@ Public Class InventoryReceiveQueryHelper : Inherits BaseQueryHelper
     Public Sub SetWhere_TotalValue_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             Dim qc1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-            qc1.colname = "TotalValue" : qc1.op = DataqueryOps.IN : qc1.StaticInValues = values
+            qc1.colname = "TotalValue" : qc1.op = DataqueryOps.InQuery : qc1.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_TotalValue_IsNull()

@@ -27,7 +27,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
             ' CDec and IsNumeric follow the current culture. A separator valid in one locale may
             ' be rejected or read differently in another.
-            m_DataQuery.AddCriteria("Kit_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Kit_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 
@@ -53,7 +53,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
             ' Same guard as Kit_ID: blank, non-numeric or zero input adds no filter.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 
@@ -76,7 +76,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Kit_Item_ID_Equals(ByVal value As String)
             ' Blank, non-numeric or zero input adds no filter.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Kit_Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Kit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 
@@ -99,7 +99,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             ' A zero quantity cannot be searched for by equality, because "0" is treated as no
             ' filter.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 
@@ -123,7 +123,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             ' IsDate and CDate parse with the current culture, so the same text can give different
             ' dates on machines with different regional settings. Unparseable text adds nothing.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End Sub
 
         ''' <summary>
@@ -144,7 +144,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
                     .ColName = "Creat_DT"
                     .Value = CDate(StartValue)
                     .EndValue = CDate(EndValue)
-                    .op = DataqueryOps.SingleDateRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With 
                 Exit Sub
@@ -152,7 +152,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
                 With  m_DataQuery.NewQueryCriteria
                     .ColName = "Creat_DT"
                     .Value = CDate(StartValue)  
-                    .op = DataqueryOps.EqualTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime" 
                 End With 
@@ -172,7 +172,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             With  m_DataQuery.NewQueryCriteria
                 .ColName = "Creat_DT"
                 .Value = CDate(value)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True 
                 .DataType = "DateTime"
             End With
@@ -209,7 +209,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
             ' This is the only text form without the trailing True flag. EqualsNoCase below is the
             ' same operator with the flag set.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End Sub
 
         Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -229,7 +229,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End Sub
 
         ''' <summary>
@@ -242,13 +242,13 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equal
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equal No Case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
 
@@ -266,7 +266,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             ' Culture-dependent parsing applies as for Creat_DT. Text that does not parse adds
             ' nothing.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End Sub
 
         ''' <summary>
@@ -286,7 +286,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
                     .ColName = "Mod_DT"
                     .Value = CDate(StartValue)
                     .EndValue = CDate(EndValue)
-                    .op = DataqueryOps.SingleDateRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With 
                 Exit Sub
@@ -294,7 +294,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
                 With  m_DataQuery.NewQueryCriteria
                     .ColName = "Mod_DT"
                     .Value = CDate(StartValue)  
-                    .op = DataqueryOps.EqualTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime" 
                 End With 
@@ -311,7 +311,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             With  m_DataQuery.NewQueryCriteria
                 .ColName = "Mod_DT"
                 .Value = CDate(value)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True 
                 .DataType = "DateTime"
             End With
@@ -340,7 +340,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End Sub
 
         Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -360,7 +360,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End Sub
 
         ''' <summary>
@@ -372,13 +372,13 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equal
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equal No Case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
 
@@ -395,7 +395,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             ' Whitespace-only input is skipped. The value is passed untrimmed, so "Y " and "Y" are
             ' different search texts.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End Sub
 
         Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -415,7 +415,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End Sub
 
         ''' <summary>
@@ -426,13 +426,13 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equal
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equal No Case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
 
@@ -449,7 +449,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
             ' Blank input adds no filter. Accepted text is passed untrimmed.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End Sub
 
         Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -469,7 +469,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
 
         ''' <summary>
@@ -481,13 +481,13 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equal
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equal No Case
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
 
@@ -503,7 +503,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
             ' ItemNum is filtered as text, so "0012" and "12" are different values for Equals.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End Sub
 
         Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
@@ -523,7 +523,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End Sub
 
         ''' <summary>
@@ -535,13 +535,13 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equal
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equal No Case
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
 
@@ -557,7 +557,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Base_Name_TX_Equals(ByVal value As String)
             ' Blank input adds no filter. Accepted text is passed untrimmed.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps._Equals)
         End Sub
 
         Public Sub SetWhere_Base_Name_TX_Contains(ByVal value As String)
@@ -577,7 +577,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_Base_Name_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
 
         ''' <summary>
@@ -588,13 +588,13 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equal
-                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equal No Case
-                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
 
@@ -610,7 +610,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_BaseItemNum_Equals(ByVal value As String)
             ' BaseItemNum is compared as text, not as a number, so leading zeros count.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps._Equals)
         End Sub
 
         Public Sub SetWhere_BaseItemNum_Contains(ByVal value As String)
@@ -630,7 +630,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
 
         Public Sub SetWhere_BaseItemNum_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-            m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps._Equals, True)
         End Sub
 
         ''' <summary>
@@ -641,13 +641,13 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equal
-                m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equal No Case
-                m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("BaseItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
 
@@ -663,7 +663,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
             ' A price of exactly zero cannot be matched by equality, because "0" is treated as no
             ' filter. GreaterThan or IsNull covers those searches.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 
@@ -686,7 +686,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Invoice_Dtl_ID_Equals(ByVal value As String)
             ' Blank, non-numeric or zero input adds no filter.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 
@@ -709,7 +709,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Reg_Kit_Dtl_Price_NR_Equals(ByVal value As String)
             ' A zero price is indistinguishable from "no filter" for Equals.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Reg_Kit_Dtl_Price_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Reg_Kit_Dtl_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 
@@ -732,7 +732,7 @@ Public Class InvoiceDtlKitQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
             ' A zero cost cannot be searched by equality. "0" adds no filter.
             If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Exit Sub
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
 
 

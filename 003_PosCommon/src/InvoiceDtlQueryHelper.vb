@@ -23,7 +23,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Invoice_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             ' The ids are used as given. This method does not check them as numbers or trim
             ' them.
             qryCrtra.StaticInValues = ids
@@ -44,7 +44,7 @@ Public Class InvoiceDtlQueryHelper
             qryCrtra.colname = colname
             ' NotInValues instead of InValues is the only difference from
             ' SetWhere_Ref_Invoice_Sts_CD_IN_List.
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlNotInValues
+            qryCrtra.op = GalriVik.DataqueryOps.NotInQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -65,25 +65,25 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qryCrtra.value = value
             qryCrtra.colname = "Ref_Kitchen_Status_CD"
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+            qryCrtra.op = GalriVik.DataqueryOps._Equals
             ' StartParen here and EndParen on qryCrtra2 enclose exactly these two criteria.
             ' Moving either flag would let the OR reach criteria added by other setters.
             qryCrtra.StartParen = True
 
             ' OR joins this equality to the null test created next. With AND, the group would
             ' need a row that is both equal to value and null, which no row can be.
-            qryCrtra.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.IntnlOR
+            qryCrtra.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
             ' Created second so it follows the equality inside the parentheses. Its value is
             ' never set, because a null test needs no operand.
             Dim qryCrtra2 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qryCrtra2.colname = "Ref_Kitchen_Status_CD"
-            qryCrtra2.op = GalriVik.DataqueryOps.IntnlIsNull
+            qryCrtra2.op = GalriVik.DataqueryOps.IsNull
             ' Closing the group here keeps the OR limited to these two tests, so it cannot
             ' widen criteria added before or after this call.
             qryCrtra2.EndParen = True
             ' AND connects the closed group to whatever criterion comes next.
-            qryCrtra2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.IntnlAND
+            qryCrtra2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
         End If
     End Sub
@@ -101,7 +101,7 @@ Public Class InvoiceDtlQueryHelper
             ' example, "1,250.50" becomes 1250.5 under a culture that uses a comma for
             ' thousands. A numeric string beyond Decimal's range, such as "1E+30", passes
             ' IsNumeric but makes CDec throw OverflowException.
-            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -113,7 +113,7 @@ Public Class InvoiceDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' The text is passed on unconverted with DataType "Decimal", whereas the Equals
             ' form converts it with CDec first.
-            m_DataQuery.AddCriteria("Invoice_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Invoice_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -127,7 +127,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Invoice_Dtl_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -137,13 +137,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional: there is no input to validate, so every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Invoice_Dtl_ID_IsNull()
-        m_DataQuery.AddCriteria("Invoice_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Invoice_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional counterpart of SetWhere_Invoice_Dtl_ID_IsNull.
     ''' </summary>
     Public Sub SetWhere_Invoice_Dtl_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Invoice_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Invoice_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -156,7 +156,7 @@ Public Class InvoiceDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' CDec runs only after IsNumeric has passed. A value too large for Decimal still
             ' throws OverflowException here.
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Public Class InvoiceDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Passed as text with DataType "Decimal"; it is not converted with CDec as in the
             ' Equals form.
-            m_DataQuery.AddCriteria("Invoice_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Invoice_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -181,7 +181,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Invoice_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -191,13 +191,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Always adds the criterion; no argument is checked.
     ''' </summary>
     Public Sub SetWhere_Invoice_ID_IsNull()
-        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Always adds the criterion, in the same way as SetWhere_Invoice_ID_IsNull.
     ''' </summary>
     Public Sub SetWhere_Invoice_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -208,7 +208,7 @@ Public Class InvoiceDtlQueryHelper
         ' Because the comparison converts the string to a number, "0", "00" and "0.000" are
         ' all skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -218,7 +218,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -232,7 +232,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Item_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -242,13 +242,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -260,7 +260,7 @@ Public Class InvoiceDtlQueryHelper
         ' IsNumeric runs before the zero comparison, so non-numeric text never reaches the
         ' String-to-number conversion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -270,7 +270,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -284,7 +284,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Order_Qty_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -294,13 +294,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Order_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Order_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -311,7 +311,7 @@ Public Class InvoiceDtlQueryHelper
         ' The comparison value <> 0 converts the text to a number, so any spelling of zero is
         ' skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -320,7 +320,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -334,7 +334,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Qty_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -344,13 +344,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -361,7 +361,7 @@ Public Class InvoiceDtlQueryHelper
         ' The zero test parses the same text that CDec converts below, so "0.00" is rejected
         ' before any criterion is made.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -371,7 +371,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -384,7 +384,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Amnt_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -394,13 +394,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -411,7 +411,7 @@ Public Class InvoiceDtlQueryHelper
         ' The zero comparison runs only after IsNumeric, so text like "main" never reaches the
         ' numeric conversion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -420,7 +420,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Location_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Location_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -434,7 +434,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Location_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -444,13 +444,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Location_ID_IsNull()
-        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Location_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -463,7 +463,7 @@ Public Class InvoiceDtlQueryHelper
             ' CDate gives midnight for text with no time part, and TruncDate is not set here,
             ' so this compares against that exact instant. SetWhere_Creat_DT_DateTrunc is the
             ' form that sets TruncDate.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -494,7 +494,7 @@ Public Class InvoiceDtlQueryHelper
                 qryCrtra.Endvalue = CDate(EndValue)
                 ' Range criteria carry both bounds, value and Endvalue. The bounds are passed
                 ' in the order given.
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlRange
+                qryCrtra.op = GalriVik.DataqueryOps.Between
                 ' TruncDateField is passed through unchanged; the two-argument overload always
                 ' sends True.
                 qryCrtra.TruncDate = TruncDateField
@@ -507,7 +507,7 @@ Public Class InvoiceDtlQueryHelper
                 qryCrtra.value = CDate(StartValue)
                 ' A single date becomes equality, so one filled-in field searches that date
                 ' rather than everything after it.
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+                qryCrtra.op = GalriVik.DataqueryOps._Equals
                 qryCrtra.TruncDate = TruncDateField
                 ' DataType "DateTime" matches what SetWhere_Creat_DT_Equals passes to
                 ' AddCriteria for this column.
@@ -527,7 +527,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qryCrtra.colname = "Creat_DT"
             qryCrtra.value = CDate(value)
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+            qryCrtra.op = GalriVik.DataqueryOps._Equals
             ' Always True here, whereas the range setter lets the caller choose.
             qryCrtra.TruncDate = True
             qryCrtra.DataType = "DateTime"
@@ -540,7 +540,7 @@ Public Class InvoiceDtlQueryHelper
     ''' Creat_DT.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlGreaterThan)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -548,21 +548,21 @@ Public Class InvoiceDtlQueryHelper
     ''' that no ordinary date satisfies.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlLessThan)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -571,7 +571,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -580,7 +580,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -589,7 +589,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -598,7 +598,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -607,7 +607,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -621,26 +621,26 @@ Public Class InvoiceDtlQueryHelper
             ' Codes are compared with =, so they must match these exact strings. A Nothing
             ' value was already rejected above, so only QueryOption can be Nothing here.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Reached for "E", for an empty option and for a Nothing option, because
                 ' Visual Basic's = treats Nothing as an empty string. No trailing True is
                 ' passed here.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 ' "SW" gets the same trailing True as the Contains branch.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 ' "EW" gets the same trailing True as the Contains branch.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, since the earlier branch already takes an
                 ' empty option. It matches exactly with the trailing True.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -656,7 +656,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Creat_BY"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -666,14 +666,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -682,7 +682,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -707,7 +707,7 @@ Public Class InvoiceDtlQueryHelper
                 qryCrtra.colname = "Mod_DT"
                 qryCrtra.value = CDate(StartValue)
                 qryCrtra.Endvalue = CDate(EndValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlRange
+                qryCrtra.op = GalriVik.DataqueryOps.Between
                 qryCrtra.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -716,7 +716,7 @@ Public Class InvoiceDtlQueryHelper
                 Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qryCrtra.colname = "Mod_DT"
                 qryCrtra.value = CDate(StartValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+                qryCrtra.op = GalriVik.DataqueryOps._Equals
                 qryCrtra.TruncDate = TruncDateField
                 qryCrtra.DataType = "DateTime"
             End If
@@ -732,7 +732,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qryCrtra.colname = "Mod_DT"
             qryCrtra.value = CDate(value)
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+            qryCrtra.op = GalriVik.DataqueryOps._Equals
             qryCrtra.TruncDate = True
             qryCrtra.DataType = "DateTime"
         End If
@@ -743,28 +743,28 @@ Public Class InvoiceDtlQueryHelper
     ''' still adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlGreaterThan)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Mod_DT &lt; value. It is always added, whatever Date is passed.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlLessThan)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -773,7 +773,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -782,7 +782,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -791,7 +791,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -800,7 +800,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -809,7 +809,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -820,21 +820,21 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Takes "E", an empty option and Nothing, since Visual Basic's = treats
                 ' Nothing as an empty string.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -848,7 +848,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Mod_BY"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -858,14 +858,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -874,7 +874,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -883,7 +883,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -892,7 +892,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -901,7 +901,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -911,7 +911,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -922,19 +922,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -948,7 +948,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Activ_YN"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -958,14 +958,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -974,7 +974,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -983,7 +983,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -992,7 +992,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1001,7 +1001,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1010,7 +1010,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1021,19 +1021,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Style_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1047,7 +1047,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Style_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1057,14 +1057,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Style_TX_IsNull()
-        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Style_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1073,7 +1073,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1082,7 +1082,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1091,7 +1091,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1100,7 +1100,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1109,7 +1109,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1119,19 +1119,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1145,7 +1145,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Size_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1155,14 +1155,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Size_TX_IsNull()
-        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Size_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1170,7 +1170,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1179,7 +1179,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1188,7 +1188,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1197,7 +1197,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1206,7 +1206,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1216,19 +1216,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Size(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1242,7 +1242,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Size"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1252,14 +1252,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Size_IsNull()
-        m_DataQuery.AddCriteria("Size", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Size", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Size_IsNotNull()
-        m_DataQuery.AddCriteria("Size", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Size", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1267,7 +1267,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1276,7 +1276,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1285,7 +1285,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1294,7 +1294,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1303,7 +1303,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1313,19 +1313,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Unit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1339,7 +1339,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Unit_Name_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1349,14 +1349,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1366,7 +1366,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         ' The zero test converts the string to a number, so "0.0" is rejected as well as "0".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1375,7 +1375,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1388,7 +1388,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Mfg_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1398,13 +1398,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_IsNull()
-        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1414,7 +1414,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         ' Non-numeric text fails IsNumeric before the zero comparison converts it.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1423,7 +1423,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Color_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Color_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1436,7 +1436,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Color_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1446,13 +1446,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Color_ID_IsNull()
-        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Color_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1461,7 +1461,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Ref_Custom_ID_Equals(ByVal value As String)
         ' Any text whose numeric value is zero is rejected.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1470,7 +1470,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1483,7 +1483,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Ref_Custom_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1493,13 +1493,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Custom_ID_IsNull()
-        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Custom_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1508,7 +1508,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1517,7 +1517,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1526,7 +1526,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1535,7 +1535,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1544,7 +1544,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1555,19 +1555,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1581,7 +1581,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Name_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1591,14 +1591,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1606,7 +1606,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1615,7 +1615,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1624,7 +1624,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1633,7 +1633,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1642,7 +1642,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1652,19 +1652,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1679,7 +1679,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Vendor_Name_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1689,14 +1689,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1704,7 +1704,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1713,7 +1713,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1722,7 +1722,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1731,7 +1731,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1740,7 +1740,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1750,19 +1750,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Color_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1776,7 +1776,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Color_Name_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1786,14 +1786,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1802,7 +1802,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1811,7 +1811,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1820,7 +1820,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1829,7 +1829,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1838,7 +1838,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1848,19 +1848,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_ItemNum(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1874,7 +1874,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "ItemNum"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1884,14 +1884,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_ItemNum_IsNull()
-        m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_ItemNum_IsNotNull()
-        m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1901,7 +1901,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         ' The text must pass IsNumeric and be non-zero before CDec runs.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1910,7 +1910,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1923,7 +1923,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Ref_Unit_CD"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -1933,13 +1933,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1947,7 +1947,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustomFieldTX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1956,7 +1956,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustomFieldTX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1965,7 +1965,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustomFieldTX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1974,7 +1974,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustomFieldTX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1983,7 +1983,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustomFieldTX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1993,19 +1993,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_CustomFieldTX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("CustomFieldTX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2019,7 +2019,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "CustomFieldTX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2029,14 +2029,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_CustomFieldTX_IsNull()
-        m_DataQuery.AddCriteria("CustomFieldTX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("CustomFieldTX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_CustomFieldTX_IsNotNull()
-        m_DataQuery.AddCriteria("CustomFieldTX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("CustomFieldTX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2045,7 +2045,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2054,7 +2054,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2063,7 +2063,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2072,7 +2072,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2081,7 +2081,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2091,19 +2091,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Location(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2117,7 +2117,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Location"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2127,14 +2127,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Location_IsNull()
-        m_DataQuery.AddCriteria("Location", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Location", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Location_IsNotNull()
-        m_DataQuery.AddCriteria("Location", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Location", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2143,7 +2143,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2152,7 +2152,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2161,7 +2161,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2170,7 +2170,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2179,7 +2179,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2189,19 +2189,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Tax_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2215,7 +2215,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax_YN"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2225,14 +2225,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax_YN_IsNull()
-        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2241,7 +2241,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2250,7 +2250,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2259,7 +2259,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2268,7 +2268,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2277,7 +2277,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2287,19 +2287,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Item_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2313,7 +2313,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Item_Name_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2323,14 +2323,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2338,7 +2338,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2347,7 +2347,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2356,7 +2356,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2365,7 +2365,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2374,7 +2374,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2384,19 +2384,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Serial_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2410,7 +2410,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Serial_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2420,14 +2420,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Serial_TX_IsNull()
-        m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Serial_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Serial_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2435,7 +2435,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom1_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2444,7 +2444,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom1_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2453,7 +2453,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom1_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2462,7 +2462,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom1_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2471,7 +2471,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom1_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2481,19 +2481,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Custom1_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Custom1_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2507,7 +2507,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Custom1_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2517,14 +2517,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Custom1_TX_IsNull()
-        m_DataQuery.AddCriteria("Custom1_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Custom1_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Custom1_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Custom1_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Custom1_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2532,7 +2532,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2541,7 +2541,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discountable_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2550,7 +2550,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discountable_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2559,7 +2559,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discountable_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2568,7 +2568,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2578,19 +2578,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Discountable_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2604,7 +2604,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Discountable_YN"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2614,14 +2614,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Discountable_YN_IsNull()
-        m_DataQuery.AddCriteria("Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Discountable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2630,7 +2630,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2640,7 +2640,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2649,7 +2649,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2658,7 +2658,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2667,7 +2667,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2677,19 +2677,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Web_Link_ID(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2703,7 +2703,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Web_Link_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2713,14 +2713,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2730,7 +2730,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Tax1_ID_Equals(ByVal value As String)
         ' IsNumeric guards the numeric conversion that the zero comparison performs.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2739,7 +2739,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2752,7 +2752,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax1_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2762,13 +2762,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2776,7 +2776,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2785,7 +2785,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2798,7 +2798,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax2_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2808,13 +2808,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2822,7 +2822,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2831,7 +2831,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2844,7 +2844,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax3_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2854,13 +2854,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2868,7 +2868,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax4_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2877,7 +2877,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax4_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax4_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Tax4_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2890,7 +2890,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax4_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2900,13 +2900,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax4_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax4_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2914,7 +2914,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax5_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2923,7 +2923,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax5_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax5_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Tax5_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2936,7 +2936,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax5_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2946,13 +2946,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax5_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax5_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2960,7 +2960,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax6_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2969,7 +2969,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax6_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax6_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Tax6_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2982,7 +2982,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax6_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -2992,13 +2992,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax6_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax6_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3008,7 +3008,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Ref_Discount_ID_Equals(ByVal value As String)
         ' The zero test sees the numeric value, so "0.0" is skipped too.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Discount_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Ref_Discount_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3017,7 +3017,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Discount_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Discount_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Ref_Discount_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3031,7 +3031,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Ref_Discount_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3041,13 +3041,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Discount_ID_IsNull()
-        m_DataQuery.AddCriteria("Ref_Discount_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Ref_Discount_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Discount_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Discount_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Ref_Discount_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3055,7 +3055,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Note_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3064,7 +3064,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Note_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -3073,7 +3073,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Note_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -3082,7 +3082,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Note_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -3091,7 +3091,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Note_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3101,19 +3101,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Note_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3127,7 +3127,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Note_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3137,14 +3137,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Note_TX_IsNull()
-        m_DataQuery.AddCriteria("Note_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Note_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Note_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Note_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Note_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3153,7 +3153,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3162,7 +3162,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -3171,7 +3171,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -3180,7 +3180,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -3189,7 +3189,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3199,19 +3199,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Ref_Item_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3225,7 +3225,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Ref_Item_CD"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3235,14 +3235,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3252,7 +3252,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Parent_Item_ID_Equals(ByVal value As String)
         ' Zero in any spelling fails the numeric comparison and adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3261,7 +3261,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3274,7 +3274,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Parent_Item_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3284,13 +3284,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3298,7 +3298,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Expanded_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3307,7 +3307,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Expanded_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -3316,7 +3316,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Expanded_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -3325,7 +3325,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Expanded_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -3334,7 +3334,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Expanded_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3344,19 +3344,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Expanded_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Expanded_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3370,7 +3370,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Expanded_YN"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3380,14 +3380,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Expanded_YN_IsNull()
-        m_DataQuery.AddCriteria("Expanded_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Expanded_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Expanded_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Expanded_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Expanded_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3397,7 +3397,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Qty_Before_Expansion_NR_Equals(ByVal value As String)
         ' Any value equal to zero after numeric conversion is rejected.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3406,7 +3406,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Before_Expansion_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3420,7 +3420,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Qty_Before_Expansion_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3430,13 +3430,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Qty_Before_Expansion_NR_IsNull()
-        m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Qty_Before_Expansion_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Qty_Before_Expansion_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3445,7 +3445,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Tags_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3454,7 +3454,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Tags_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -3463,7 +3463,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Tags_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -3472,7 +3472,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Tags_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -3481,7 +3481,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Tags_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3491,19 +3491,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Item_Tags_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Item_Tags_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3518,7 +3518,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Item_Tags_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3528,14 +3528,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Item_Tags_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Tags_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Item_Tags_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Item_Tags_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Tags_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Item_Tags_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3544,7 +3544,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Production_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Production_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Production_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3569,7 +3569,7 @@ Public Class InvoiceDtlQueryHelper
                 qryCrtra.colname = "Production_DT"
                 qryCrtra.value = CDate(StartValue)
                 qryCrtra.Endvalue = CDate(EndValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlRange
+                qryCrtra.op = GalriVik.DataqueryOps.Between
                 qryCrtra.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -3577,7 +3577,7 @@ Public Class InvoiceDtlQueryHelper
                 Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qryCrtra.colname = "Production_DT"
                 qryCrtra.value = CDate(StartValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+                qryCrtra.op = GalriVik.DataqueryOps._Equals
                 qryCrtra.TruncDate = TruncDateField
                 qryCrtra.DataType = "DateTime"
             End If
@@ -3592,7 +3592,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qryCrtra.colname = "Production_DT"
             qryCrtra.value = CDate(value)
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+            qryCrtra.op = GalriVik.DataqueryOps._Equals
             qryCrtra.TruncDate = True
             qryCrtra.DataType = "DateTime"
         End If
@@ -3602,28 +3602,28 @@ Public Class InvoiceDtlQueryHelper
     ''' Takes a Date, so it is always added. An unassigned argument is Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Production_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlGreaterThan)
+        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Production_DT &lt; value. It is always added, whatever Date is passed.
     ''' </summary>
     Public Sub SetWhere_Production_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlLessThan)
+        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Production_DT_IsNull()
-        m_DataQuery.AddCriteria("Production_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Production_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Production_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Production_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Production_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3632,7 +3632,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Order_By_NR_Equals(ByVal value As String)
         ' The zero comparison converts the text to a number only after IsNumeric has passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Order_By_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Order_By_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3641,7 +3641,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_By_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Order_By_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Order_By_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3654,7 +3654,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Order_By_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3664,13 +3664,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Order_By_NR_IsNull()
-        m_DataQuery.AddCriteria("Order_By_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Order_By_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Order_By_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Order_By_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Order_By_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3679,7 +3679,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Depreciation_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Depreciation_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Depreciation_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3703,7 +3703,7 @@ Public Class InvoiceDtlQueryHelper
                 qryCrtra.colname = "Depreciation_DT"
                 qryCrtra.value = CDate(StartValue)
                 qryCrtra.Endvalue = CDate(EndValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlRange
+                qryCrtra.op = GalriVik.DataqueryOps.Between
                 qryCrtra.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -3711,7 +3711,7 @@ Public Class InvoiceDtlQueryHelper
                 Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qryCrtra.colname = "Depreciation_DT"
                 qryCrtra.value = CDate(StartValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+                qryCrtra.op = GalriVik.DataqueryOps._Equals
                 qryCrtra.TruncDate = TruncDateField
                 qryCrtra.DataType = "DateTime"
             End If
@@ -3726,7 +3726,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qryCrtra.colname = "Depreciation_DT"
             qryCrtra.value = CDate(value)
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+            qryCrtra.op = GalriVik.DataqueryOps._Equals
             qryCrtra.TruncDate = True
             qryCrtra.DataType = "DateTime"
         End If
@@ -3736,28 +3736,28 @@ Public Class InvoiceDtlQueryHelper
     ''' Takes a Date, so it is always added, even for Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Depreciation_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Depreciation_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlGreaterThan)
+        m_DataQuery.AddCriteria("Depreciation_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Depreciation_DT &lt; value. It is always added.
     ''' </summary>
     Public Sub SetWhere_Depreciation_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Depreciation_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlLessThan)
+        m_DataQuery.AddCriteria("Depreciation_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Depreciation_DT_IsNull()
-        m_DataQuery.AddCriteria("Depreciation_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Depreciation_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Depreciation_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Depreciation_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Depreciation_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3765,7 +3765,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Start_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3790,7 +3790,7 @@ Public Class InvoiceDtlQueryHelper
                 qryCrtra.colname = "Start_DT"
                 qryCrtra.value = CDate(StartValue)
                 qryCrtra.Endvalue = CDate(EndValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlRange
+                qryCrtra.op = GalriVik.DataqueryOps.Between
                 qryCrtra.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -3798,7 +3798,7 @@ Public Class InvoiceDtlQueryHelper
                 Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qryCrtra.colname = "Start_DT"
                 qryCrtra.value = CDate(StartValue)
-                qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+                qryCrtra.op = GalriVik.DataqueryOps._Equals
                 qryCrtra.TruncDate = TruncDateField
                 qryCrtra.DataType = "DateTime"
             End If
@@ -3813,7 +3813,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qryCrtra.colname = "Start_DT"
             qryCrtra.value = CDate(value)
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlEquals
+            qryCrtra.op = GalriVik.DataqueryOps._Equals
             qryCrtra.TruncDate = True
             qryCrtra.DataType = "DateTime"
         End If
@@ -3823,28 +3823,28 @@ Public Class InvoiceDtlQueryHelper
     ''' Takes a Date, so it is always added. Date.MinValue matches every non-null Start_DT.
     ''' </summary>
     Public Sub SetWhere_Start_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlGreaterThan)
+        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Start_DT &lt; value. It is always added.
     ''' </summary>
     Public Sub SetWhere_Start_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.IntnlLessThan)
+        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Start_DT_IsNull()
-        m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Start_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3854,7 +3854,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         ' Zero is detected after numeric conversion, so "0.00" is skipped as well.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3863,7 +3863,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3876,7 +3876,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Cust_ID"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3886,13 +3886,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Cust_ID_IsNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3901,7 +3901,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3910,7 +3910,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -3919,7 +3919,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -3928,7 +3928,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -3937,7 +3937,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3947,19 +3947,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_InvoiceNo_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3973,7 +3973,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "InvoiceNo_TX"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -3983,14 +3983,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_IsNull()
-        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_IsNotNull()
-        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3999,7 +3999,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Invoice_Sts_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4008,7 +4008,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Invoice_Sts_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -4017,7 +4017,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Invoice_Sts_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -4026,7 +4026,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Invoice_Sts_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -4035,7 +4035,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Invoice_Sts_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -4045,19 +4045,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Ref_Invoice_Sts_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4072,7 +4072,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Ref_Invoice_Sts_CD"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4082,14 +4082,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Invoice_Sts_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Invoice_Sts_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4098,7 +4098,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4107,7 +4107,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -4116,7 +4116,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -4125,7 +4125,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -4134,7 +4134,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -4144,19 +4144,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_FullName(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4170,7 +4170,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "FullName"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4180,14 +4180,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_FullName_IsNull()
-        m_DataQuery.AddCriteria("FullName", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("FullName", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_FullName_IsNotNull()
-        m_DataQuery.AddCriteria("FullName", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("FullName", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4196,7 +4196,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Kitchen_Status_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4205,7 +4205,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Kitchen_Status_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -4214,7 +4214,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Kitchen_Status_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -4223,7 +4223,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Kitchen_Status_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -4232,7 +4232,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Kitchen_Status_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -4243,19 +4243,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Ref_Kitchen_Status_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4269,7 +4269,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Ref_Kitchen_Status_CD"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4279,14 +4279,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Kitchen_Status_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Kitchen_Status_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Ref_Kitchen_Status_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4294,7 +4294,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Kit_DTL_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4303,7 +4303,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Kit_DTL_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -4312,7 +4312,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Kit_DTL_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -4321,7 +4321,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Kit_DTL_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -4330,7 +4330,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Kit_DTL_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -4340,19 +4340,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Has_Kit_DTL_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Has_Kit_DTL_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4366,7 +4366,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Has_Kit_DTL_YN"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4376,14 +4376,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Has_Kit_DTL_YN_IsNull()
-        m_DataQuery.AddCriteria("Has_Kit_DTL_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Has_Kit_DTL_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Has_Kit_DTL_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Has_Kit_DTL_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Has_Kit_DTL_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4391,7 +4391,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4400,7 +4400,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -4409,7 +4409,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -4418,7 +4418,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -4427,7 +4427,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -4437,19 +4437,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4463,7 +4463,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Has_Invoice_Item_Tags_YN"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4473,14 +4473,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN_IsNull()
-        m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Has_Invoice_Item_Tags_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Has_Invoice_Item_Tags_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4490,7 +4490,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Vendor_Case_Qty_NR_Equals(ByVal value As String)
         ' Any value equal to zero after numeric conversion is rejected before CDec runs.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4499,7 +4499,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Case_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -4513,7 +4513,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Vendor_Case_Qty_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4523,13 +4523,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Vendor_Case_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Vendor_Case_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Vendor_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4538,7 +4538,7 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Warehouse_Case_Qty_NR_Equals(ByVal value As String)
         ' The zero check converts the text to a number, so "0.0" is rejected.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4547,7 +4547,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Case_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -4560,7 +4560,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Warehouse_Case_Qty_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4570,13 +4570,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Warehouse_Case_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Warehouse_Case_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4587,7 +4587,7 @@ Public Class InvoiceDtlQueryHelper
         ' "0" and "0.00" fail the zero comparison, so lines with no provider amount need the
         ' IN_List or IsNull form.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4596,7 +4596,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_Provider_Amnt_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.IntnlGreaterThan)
+            m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -4609,7 +4609,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Tax_Provider_Amnt_NR"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4619,13 +4619,13 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax_Provider_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Tax_Provider_Amnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Tax_Provider_Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -4633,7 +4633,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4642,7 +4642,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -4651,7 +4651,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -4660,7 +4660,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -4669,7 +4669,7 @@ Public Class InvoiceDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -4680,19 +4680,19 @@ Public Class InvoiceDtlQueryHelper
     Public Sub SetWhere_Discontinued_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlContains, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlStartsWith, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlEndsWith, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.IntnlEquals, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4707,7 +4707,7 @@ Public Class InvoiceDtlQueryHelper
             Dim qryCrtra As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Dim colname As String = "Discontinued_YN"
             qryCrtra.colname = colname
-            qryCrtra.op = GalriVik.DataqueryOps.IntnlInValues
+            qryCrtra.op = GalriVik.DataqueryOps.InQuery
             qryCrtra.StaticInValues = values
         End If
 
@@ -4717,14 +4717,14 @@ Public Class InvoiceDtlQueryHelper
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_IsNull()
-        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNull)
+        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Unconditional; each call adds its own criterion.
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", GalriVik.DataqueryOps.IntnlIsNotNull)
+        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 End Class

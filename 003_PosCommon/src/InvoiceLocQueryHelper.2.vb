@@ -17,7 +17,7 @@ Partial Public Class InvoiceLocQueryHelper
                 Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 C.colname = "Ship_DT"
                 C.value = CType(StartValue, Date)
-                C.op = DataqueryOps.Equals
+                C.op = DataqueryOps._Equals
                 C.TruncDate = TruncDateField
                 C.DataType = "DateTime"
             End If
@@ -32,7 +32,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             C.colname = "Ship_DT"
             C.value = CType(value, Date)
-            C.op = DataqueryOps.Equals
+            C.op = DataqueryOps._Equals
             C.TruncDate = True
             C.DataType = "DateTime"
         End If
@@ -72,7 +72,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' Unlike DateTrunc, this passes the parsed value without setting TruncDate. A string with
         ' no time part parses to midnight.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Due_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Due_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -106,7 +106,7 @@ Partial Public Class InvoiceLocQueryHelper
                 Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 C.colname = "Due_DT"
                 C.value = CType(StartValue, Date)
-                C.op = DataqueryOps.Equals
+                C.op = DataqueryOps._Equals
                 C.TruncDate = TruncDateField
                 C.DataType = "DateTime"
             End If
@@ -119,7 +119,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             C.colname = "Due_DT"
             C.value = CType(value, Date)
-            C.op = DataqueryOps.Equals
+            C.op = DataqueryOps._Equals
             C.TruncDate = True
             C.DataType = "DateTime"
         End If
@@ -150,7 +150,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -175,7 +175,7 @@ Partial Public Class InvoiceLocQueryHelper
                 Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 C.colname = "Creat_DT"
                 C.value = CType(StartValue, Date)
-                C.op = DataqueryOps.Equals
+                C.op = DataqueryOps._Equals
                 C.TruncDate = TruncDateField
                 C.DataType = "DateTime"
             End If
@@ -188,7 +188,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             C.colname = "Creat_DT"
             C.value = CType(value, Date)
-            C.op = DataqueryOps.Equals
+            C.op = DataqueryOps._Equals
             C.TruncDate = True
             C.DataType = "DateTime"
         End If
@@ -221,7 +221,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' Whitespace-only text is rejected, but accepted text is passed untrimmed, so " Smith " is
         ' compared with its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -258,7 +258,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -272,13 +272,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -290,7 +290,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             DC.colname = "Creat_BY"
-            DC.op = DataqueryOps.IN_LIST
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -308,7 +308,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -333,7 +333,7 @@ Partial Public Class InvoiceLocQueryHelper
                 Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 C.colname = "Mod_DT"
                 C.value = CType(StartValue, Date)
-                C.op = DataqueryOps.Equals
+                C.op = DataqueryOps._Equals
                 C.TruncDate = TruncDateField
                 C.DataType = "DateTime"
             End If
@@ -346,7 +346,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim C As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             C.colname = "Mod_DT"
             C.value = CType(value, Date)
-            C.op = DataqueryOps.Equals
+            C.op = DataqueryOps._Equals
             C.TruncDate = True
             C.DataType = "DateTime"
         End If
@@ -377,7 +377,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -407,7 +407,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -420,13 +420,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -440,7 +440,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             DC.colname = "Mod_BY"
-            DC.op = DataqueryOps.IN_LIST
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -461,7 +461,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -491,7 +491,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -505,13 +505,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -521,7 +521,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             DC.colname = "Activ_YN"
-            DC.op = DataqueryOps.IN_LIST
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -539,7 +539,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Bill_To_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -569,7 +569,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Bill_To_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -582,13 +582,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -602,7 +602,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             DC.colname = "Bill_To_Name_TX"
-            DC.op = DataqueryOps.IN_LIST
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -627,7 +627,7 @@ Partial Public Class InvoiceLocQueryHelper
             If CDbl(value) <> 0 Then
                 ' A number beyond Decimal range still passes IsNumeric and CDbl, but CDec raises
                 ' an exception here.
-                m_DataQuery.AddCriteria("Bill_To_Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -650,7 +650,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             DC.colname = "Bill_To_Address_ID"
-            DC.op = DataqueryOps.IN_LIST
+            DC.op = DataqueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -672,7 +672,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Ship_To_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -702,7 +702,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Ship_To_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub

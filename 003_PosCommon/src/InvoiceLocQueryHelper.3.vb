@@ -21,13 +21,13 @@ Partial Public Class InvoiceLocQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -43,7 +43,7 @@ Partial Public Class InvoiceLocQueryHelper
             ' through AddCriteria like the other filters.
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ship_To_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -75,7 +75,7 @@ Partial Public Class InvoiceLocQueryHelper
                     ' A numeric zero like "0" or "0.00" is treated as no filter, not as a search
                     ' for id 0. A number too large for Decimal passes IsNumeric and CDbl, but then
                     ' makes CDec throw OverflowException.
-                    If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Ship_To_Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Ship_To_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -105,7 +105,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ship_To_Address_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -132,7 +132,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -176,7 +176,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -192,13 +192,13 @@ Partial Public Class InvoiceLocQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -211,7 +211,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Status"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -234,7 +234,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -273,7 +273,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -288,13 +288,13 @@ Partial Public Class InvoiceLocQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -304,7 +304,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ship_To_Address_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -327,7 +327,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -363,7 +363,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -379,13 +379,13 @@ Partial Public Class InvoiceLocQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -395,7 +395,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ship_To_City_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -418,7 +418,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -454,7 +454,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -469,13 +469,13 @@ Partial Public Class InvoiceLocQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -485,7 +485,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ship_To_State_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -508,7 +508,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -544,7 +544,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -559,13 +559,13 @@ Partial Public Class InvoiceLocQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -578,7 +578,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ship_To_Zip_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -600,7 +600,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -636,7 +636,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -652,13 +652,13 @@ Partial Public Class InvoiceLocQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -668,7 +668,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ship_To_Country_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -691,7 +691,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -730,7 +730,7 @@ Partial Public Class InvoiceLocQueryHelper
 
         If value IsNot Nothing Then
             If value.Trim = String.Empty = False Then
-                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 

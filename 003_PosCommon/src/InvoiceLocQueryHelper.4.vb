@@ -18,13 +18,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then   ' Contains Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals Case Sensitive
-                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' Starts with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' Ends with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals No Case
-                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -39,7 +39,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Bill_To_Address_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -66,7 +66,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Bill_To_City_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Equals) ' Equals Case Sensitive
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals) ' Equals Case Sensitive
         End If
     End Sub
 
@@ -90,7 +90,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Bill_To_City_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Equals, True)  ' Equals Not case sensitive
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals, True)  ' Equals Not case sensitive
         End If
     End Sub
 
@@ -103,13 +103,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then   ' Contains Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals Case Sensitive
-                m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' Starts with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' Ends with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals No Case
-                m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -119,7 +119,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Bill_To_City_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -139,7 +139,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Bill_To_State_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Equals) ' Equals Case Sensitive
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals) ' Equals Case Sensitive
         End If
     End Sub
 
@@ -163,7 +163,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Bill_To_State_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Equals, True)  ' Equals Not case sensitive
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals, True)  ' Equals Not case sensitive
         End If
     End Sub
 
@@ -176,13 +176,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then   ' Contains Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals Case Sensitive
-                m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' Starts with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' Ends with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals No Case
-                m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -192,7 +192,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Bill_To_State_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -212,7 +212,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Bill_To_Zip_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Equals) ' Equals Case Sensitive
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals) ' Equals Case Sensitive
         End If
     End Sub
 
@@ -236,7 +236,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Bill_To_Zip_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Equals, True)  ' Equals Not case sensitive
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals, True)  ' Equals Not case sensitive
         End If
     End Sub
 
@@ -249,13 +249,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then   ' Contains Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals Case Sensitive
-                m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' Starts with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' Ends with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals No Case
-                m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -265,7 +265,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Bill_To_Zip_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -285,7 +285,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Bill_To_Country_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Equals) ' Equals Case Sensitive
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals) ' Equals Case Sensitive
         End If
     End Sub
 
@@ -309,7 +309,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Bill_To_Country_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Equals, True)  ' Equals Not case sensitive
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals, True)  ' Equals Not case sensitive
         End If
     End Sub
 
@@ -322,13 +322,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then   ' Contains Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals Case Sensitive
-                m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' Starts with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' Ends with Not case sensitive
                 m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals No Case
-                m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -338,7 +338,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Bill_To_Country_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -358,7 +358,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_FullName_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals) ' Equals Case Sensitive
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals) ' Equals Case Sensitive
         End If
     End Sub
 
@@ -382,7 +382,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_FullName_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)  ' Equals Not case sensitive
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)  ' Equals Not case sensitive
         End If
     End Sub
 
@@ -395,13 +395,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then   ' Contains Not case sensitive
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals Case Sensitive
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' Starts with Not case sensitive
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' Ends with Not case sensitive
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals No Case
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "FullName"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -436,7 +436,7 @@ Partial Public Class InvoiceLocQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' IsNumeric and CDbl accept values beyond the Decimal range, such as "1E30", and CDec
             ' throws OverflowException for them.
-            m_DataQuery.AddCriteria("Taxable_Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Taxable_Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -454,7 +454,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Taxable_Amnt_NR"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -479,7 +479,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' The same rules as SetWhere_Taxable_Amnt_NR_Equals apply. Zero values are skipped, and
         ' CDec throws OverflowException past the Decimal range.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Non_Taxable_Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Non_Taxable_Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -495,7 +495,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Non_Taxable_Amnt_NR"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -517,7 +517,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' A Sale_ID of 0 is never filtered on, because "0" is skipped. "1E30" passes the checks
         ' but makes CDec throw OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -533,7 +533,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Sale_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -553,7 +553,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Note_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals) ' Equals Case Sensitive
+            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals) ' Equals Case Sensitive
         End If
     End Sub
 
@@ -577,7 +577,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Note_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals, True)  ' Equals Not case sensitive
+            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals, True)  ' Equals Not case sensitive
         End If
     End Sub
 
@@ -590,13 +590,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then   ' Contains Not case sensitive
                 m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals Case Sensitive
-                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  ' Starts with Not case sensitive
                 m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  ' Ends with Not case sensitive
                 m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals No Case
-                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -606,7 +606,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Note_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -25,7 +25,7 @@ Partial Public Class InvoiceLocQueryHelper
 	            ' 7.9E28, such as "1E30") passes IsNumeric and this test, but then makes CDec
 	            ' throw OverflowException.
 	            If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	            End If
 	        End If
 	    End If
@@ -52,7 +52,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim c As GalriVik.DataQueryCriteria
             c = DataQuery.NewQueryCriteria()
             c.colname = "Cust_Card_ID"
-            c.op = DataqueryOps.In
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -71,7 +71,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Notes_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -87,7 +87,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Order_Notes_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -101,7 +101,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Notes_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 	''' <summary>
@@ -114,13 +114,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals, True)
             End If
 		End If
 	End Sub
@@ -134,7 +134,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim c As GalriVik.DataQueryCriteria
             c = DataQuery.NewQueryCriteria()
             c.colname = "Order_Notes_TX"
-            c.op = DataqueryOps.In
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -165,7 +165,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_InvoiceNo_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -176,7 +176,7 @@ Partial Public Class InvoiceLocQueryHelper
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -188,13 +188,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -207,7 +207,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim c As GalriVik.DataQueryCriteria
             c = DataQuery.NewQueryCriteria()
             c.colname = "InvoiceNo_TX"
-            c.op = DataqueryOps.In
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -228,7 +228,7 @@ Partial Public Class InvoiceLocQueryHelper
 	Public Sub SetWhere_Pack_DT_Equals(ByVal value As String)
 	    If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 	        If IsDate(value) Then
-	            m_DataQuery.AddCriteria("Pack_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+	            m_DataQuery.AddCriteria("Pack_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 	        End If
 	    End If
 	End Sub
@@ -268,7 +268,7 @@ Partial Public Class InvoiceLocQueryHelper
                     c = m_DataQuery.NewQueryCriteria
                     c.colname = "Pack_DT"
                     c.value = CDate(StartValue)
-                    c.op = DataqueryOps.Equals
+                    c.op = DataqueryOps._Equals
                     c.TruncDate = TruncDateField
                     c.DataType = "DateTime"
                 End If
@@ -289,7 +289,7 @@ Partial Public Class InvoiceLocQueryHelper
                 c = m_DataQuery.NewQueryCriteria
                 c.colname = "Pack_DT"
                 c.value = CDate(value)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -324,7 +324,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Pack_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -336,7 +336,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Pack_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -347,7 +347,7 @@ Partial Public Class InvoiceLocQueryHelper
     End Sub
     Public Sub SetWhere_Pack_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -358,13 +358,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -377,7 +377,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim c As GalriVik.DataQueryCriteria
             c = DataQuery.NewQueryCriteria()
             c.colname = "Pack_BY"
-            c.op = DataqueryOps.In
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -399,7 +399,7 @@ Partial Public Class InvoiceLocQueryHelper
 	    If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 	        If IsNumeric(value) Then
 	            If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Invoice_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Invoice_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	            End If
 	        End If
 	    End If
@@ -425,7 +425,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim c As GalriVik.DataQueryCriteria
             c = DataQuery.NewQueryCriteria()
             c.colname = "Invoice_Discount_NR"
-            c.op = DataqueryOps.In
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -446,7 +446,7 @@ Partial Public Class InvoiceLocQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("EnteredBy_User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("EnteredBy_User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -471,7 +471,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim c As GalriVik.DataQueryCriteria
             c = DataQuery.NewQueryCriteria()
             c.colname = "EnteredBy_User_ID"
-            c.op = DataqueryOps.In
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -491,7 +491,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Order_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Order_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Order_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -528,7 +528,7 @@ Partial Public Class InvoiceLocQueryHelper
                     c = m_DataQuery.NewQueryCriteria
                     c.colname = "Order_DT"
                     c.value = CDate(StartValue)
-                    c.op = DataqueryOps.Equals
+                    c.op = DataqueryOps._Equals
                     c.TruncDate = TruncDateField
                     c.DataType = "DateTime"
                 End If
@@ -548,7 +548,7 @@ Partial Public Class InvoiceLocQueryHelper
                 c = m_DataQuery.NewQueryCriteria
                 c.colname = "Order_DT"
                 c.value = CDate(value)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -583,7 +583,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_RequestedShip_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("RequestedShip_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("RequestedShip_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -620,7 +620,7 @@ Partial Public Class InvoiceLocQueryHelper
                     c = m_DataQuery.NewQueryCriteria
                     c.colname = "RequestedShip_DT"
                     c.value = CDate(StartValue)
-                    c.op = DataqueryOps.Equals
+                    c.op = DataqueryOps._Equals
                     c.TruncDate = TruncDateField
                     c.DataType = "DateTime"
                 End If
@@ -640,7 +640,7 @@ Partial Public Class InvoiceLocQueryHelper
                 c = m_DataQuery.NewQueryCriteria
                 c.colname = "RequestedShip_DT"
                 c.value = CDate(value)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -674,7 +674,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_Contact_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -686,7 +686,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Ship_Contact_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -697,7 +697,7 @@ Partial Public Class InvoiceLocQueryHelper
     End Sub
     Public Sub SetWhere_Ship_Contact_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -708,13 +708,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -727,7 +727,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim c As GalriVik.DataQueryCriteria
             c = DataQuery.NewQueryCriteria()
             c.colname = "Ship_Contact_TX"
-            c.op = DataqueryOps.In
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

@@ -18,7 +18,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' field is simply ignored. The check trims but the stored value does not, so " ab " is
         ' matched with its spaces.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -35,21 +35,21 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries starting with value"
     Public Sub SetWhere_Web_Link_ID_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     ' "Retrieve entries ending with value"
     Public Sub SetWhere_Web_Link_ID_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     ' "Retrieve entries equal to value (case insensitive)"
     Public Sub SetWhere_Web_Link_ID_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -64,13 +64,13 @@ Partial Public Class InvoiceLocQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -84,7 +84,7 @@ Partial Public Class InvoiceLocQueryHelper
             crit.colname = "Web_Link_ID"
             ' The column name and operator are set on the criterion, but no type name is. The
             ' values stay strings even for Decimal columns.
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             ' The caller's list is assigned as given, with no trimming, blank removal or numeric
             ' check on its entries.
             crit.StaticInValues = values
@@ -115,7 +115,7 @@ Partial Public Class InvoiceLocQueryHelper
             ' The text is converted to Decimal before it is stored, following the current
             ' culture's number format. GreaterThan passes the raw string instead, so "12.50" is
             ' stored here as 12.5D but there as "12.50".
-            m_DataQuery.AddCriteria("Tax_NR", CType(value, Decimal), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Tax_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' Unlike Equals, zero passes this check, so "0" adds a filter for values above zero. The
         ' value stays the original string, and only the "Decimal" type name marks it as numeric.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Tax_NR", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Tax_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -137,7 +137,7 @@ Partial Public Class InvoiceLocQueryHelper
             crit.colname = "Tax_NR"
             ' The operator alone marks this criterion as a list match; no "Decimal" type name is
             ' attached, unlike the single-value Tax_NR methods.
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -159,7 +159,7 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries equal to value"
     Public Sub SetWhere_CalcTax_YN_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -173,21 +173,21 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries starting with value"
     Public Sub SetWhere_CalcTax_YN_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     ' "Retrieve entries ending with value"
     Public Sub SetWhere_CalcTax_YN_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     ' "Retrieve entries equal to value (case insensitive)"
     Public Sub SetWhere_CalcTax_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -200,13 +200,13 @@ Partial Public Class InvoiceLocQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -216,7 +216,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "CalcTax_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -239,7 +239,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' Zero is skipped here as in the other numeric Equals methods, so no filter can be set for
         ' a level of zero through this method.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("ref_discount_level_id", CType(value, Decimal), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("ref_discount_level_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -247,7 +247,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_ref_discount_level_id_GreaterThan(ByVal value As String)
         ' Zero passes, so "0" filters for levels above zero. The value stays the caller's string.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("ref_discount_level_id", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("ref_discount_level_id", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -256,7 +256,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "ref_discount_level_id"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -279,7 +279,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' A zero discount amount adds no criterion, so rows without a discount cannot be picked
         ' out this way.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Discount_Amnt_NR", CType(value, Decimal), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Discount_Amnt_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' "0" adds a filter for any amount above zero, which selects only rows with a positive
         ' discount.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Discount_Amnt_NR", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Discount_Amnt_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Discount_Amnt_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -318,7 +318,7 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries equal to value"
     Public Sub SetWhere_Ref_Discount_Type_CD_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -332,21 +332,21 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries starting with value"
     Public Sub SetWhere_Ref_Discount_Type_CD_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     ' "Retrieve entries ending with value"
     Public Sub SetWhere_Ref_Discount_Type_CD_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     ' "Retrieve entries equal to value (case insensitive)"
     Public Sub SetWhere_Ref_Discount_Type_CD_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -359,13 +359,13 @@ Partial Public Class InvoiceLocQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -375,7 +375,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Ref_Discount_Type_CD"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -398,7 +398,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' A total of zero is treated as no input and adds no criterion. Text that is not numeric
         ' is skipped the same way.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("invoice_total_nr", CType(value, Decimal), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("invoice_total_nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -407,7 +407,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' Zero passes this check, so "0" filters for totals above zero. The string is passed
         ' without conversion.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("invoice_total_nr", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("invoice_total_nr", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -416,7 +416,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "invoice_total_nr"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -437,7 +437,7 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries equal to value"
     Public Sub SetWhere_Web_Status_CD_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -451,21 +451,21 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries starting with value"
     Public Sub SetWhere_Web_Status_CD_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     ' "Retrieve entries ending with value"
     Public Sub SetWhere_Web_Status_CD_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     ' "Retrieve entries equal to value (case insensitive)"
     Public Sub SetWhere_Web_Status_CD_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -478,13 +478,13 @@ Partial Public Class InvoiceLocQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -494,7 +494,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Web_Status_CD"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -516,7 +516,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_PrePayments_Equals(ByVal value As String)
         ' Zero prepayments are treated as no input, so "0" adds nothing.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("PrePayments", CType(value, Decimal), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("PrePayments", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -524,7 +524,7 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_PrePayments_GreaterThan(ByVal value As String)
         ' "0" adds a filter for any prepayment above zero.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("PrePayments", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("PrePayments", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -533,7 +533,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "PrePayments"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -554,7 +554,7 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries equal to value"
     Public Sub SetWhere_SalePerson_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -568,21 +568,21 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries starting with value"
     Public Sub SetWhere_SalePerson_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     ' "Retrieve entries ending with value"
     Public Sub SetWhere_SalePerson_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     ' "Retrieve entries equal to value (case insensitive)"
     Public Sub SetWhere_SalePerson_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -595,13 +595,13 @@ Partial Public Class InvoiceLocQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -613,7 +613,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "SalePerson"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -636,7 +636,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' Card_Name_TX offers only the single-value text matches in this file, and each skips
         ' blank input as the other text columns do.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -650,21 +650,21 @@ Partial Public Class InvoiceLocQueryHelper
     ' "Retrieve entries starting with value"
     Public Sub SetWhere_Card_Name_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     ' "Retrieve entries ending with value"
     Public Sub SetWhere_Card_Name_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     ' "Retrieve entries equal to value (case insensitive)"
     Public Sub SetWhere_Card_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -22,13 +22,13 @@ Partial Public Class InvoiceLocQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "Card_Name_TX"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             dQC.StaticInValues = values
         End If
     End Sub
@@ -61,7 +61,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Card_TX_Contains(ByVal value As String)
@@ -85,7 +85,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The option codes work as in SetWhere_Card_Name_TX. E, an empty option or a Nothing
@@ -97,13 +97,13 @@ Partial Public Class InvoiceLocQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -114,7 +114,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "Card_TX"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             dQC.StaticInValues = values
         End If
     End Sub
@@ -135,7 +135,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_ShipVia_Equals(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_ShipVia_Contains(ByVal value As String)
@@ -158,7 +158,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_ShipVia_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The option codes work as in SetWhere_Card_Name_TX. For example, "SW" with "UP" gives
@@ -169,13 +169,13 @@ Partial Public Class InvoiceLocQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "ShipVia"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             dQC.StaticInValues = values
         End If
     End Sub
@@ -208,7 +208,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Terms_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Terms_Name_TX_Contains(ByVal value As String)
@@ -231,7 +231,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_Terms_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' A value of only spaces returns before the option is looked at, so even a valid code adds
@@ -242,13 +242,13 @@ Partial Public Class InvoiceLocQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -259,7 +259,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "Terms_Name_TX"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             dQC.StaticInValues = values
         End If
     End Sub
@@ -279,7 +279,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustsGroup_Equals(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_CustsGroup_Contains(ByVal value As String)
@@ -302,7 +302,7 @@ Partial Public Class InvoiceLocQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustsGroup_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' ENC is reached only by its literal code, because E takes the empty and Nothing cases. An
@@ -313,13 +313,13 @@ Partial Public Class InvoiceLocQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -330,7 +330,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "CustsGroup"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             dQC.StaticInValues = values
         End If
     End Sub

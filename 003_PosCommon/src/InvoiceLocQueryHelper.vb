@@ -12,14 +12,14 @@ Partial Public Class InvoiceLocQueryHelper
         ' Nothing in this method adds SubQuery to a list or query after it is built. Its effect
         ' depends on NewQueryCriteria tying it to the query.
         SubQuery.colname = "Invoice_ID"
-        SubQuery.op = DataqueryOps.In
+        SubQuery.op = DataqueryOps.InQuery
         SubQuery.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl INNER JOIN UPC ON UPC.Item_ID = Invoice_Dtl.Item_ID"
 
         Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
         ' Columns are table-qualified because the subquery joins Invoice_Dtl and UPC. A bare name
         ' would be ambiguous if both tables had that column.
         subcriteria.colname = "UPC.UPC_TX"
-        subcriteria.op = DataqueryOps.Equals
+        subcriteria.op = DataqueryOps._Equals
         subcriteria.value = UPC
         SubQuery.NameSubQueryCriteria.Add(subcriteria)
 
@@ -27,7 +27,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' Only active detail lines count. An invoice whose only matching line is inactive is left
         ' out.
         subcriteria.colname = "Invoice_Dtl.Activ_YN"
-        subcriteria.op = DataqueryOps.Equals
+        subcriteria.op = DataqueryOps._Equals
         subcriteria.value = "Y"
         SubQuery.NameSubQueryCriteria.Add(subcriteria)
     End Sub
@@ -38,18 +38,18 @@ Partial Public Class InvoiceLocQueryHelper
     Public Sub SetWhere_Invoice_ID_IN_ItemID(ByVal ItemID As Decimal)
         Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         SubQuery.colname = "Invoice_ID"
-        SubQuery.op = DataqueryOps.In
+        SubQuery.op = DataqueryOps.InQuery
         SubQuery.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
         Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
         subcriteria.colname = "Item_ID"
-        subcriteria.op = DataqueryOps.Equals
+        subcriteria.op = DataqueryOps._Equals
         subcriteria.value = ItemID
         SubQuery.NameSubQueryCriteria.Add(subcriteria)
 
         subcriteria = New GalriVik.DataQueryCriteria()
         subcriteria.colname = "Invoice_Dtl.Activ_YN"
-        subcriteria.op = DataqueryOps.Equals
+        subcriteria.op = DataqueryOps._Equals
         subcriteria.value = "Y"
         SubQuery.NameSubQueryCriteria.Add(subcriteria)
     End Sub
@@ -61,13 +61,13 @@ Partial Public Class InvoiceLocQueryHelper
 
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Invoice_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
             Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
             ' No Activ_YN criterion is added here, so inactive detail lines also match.
             subcriteria.colname = "Serial_TX"
-            subcriteria.op = DataqueryOps.Equals
+            subcriteria.op = DataqueryOps._Equals
             subcriteria.value = SerialNum
             SubQuery.NameSubQueryCriteria.Add(subcriteria)
 
@@ -79,7 +79,7 @@ Partial Public Class InvoiceLocQueryHelper
 
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Invoice_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
             Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
@@ -101,21 +101,21 @@ Partial Public Class InvoiceLocQueryHelper
             ' This filters the invoice's Cust_ID, not Invoice_ID. An invoice passes when its
             ' customer belongs to the group.
             SubQuery.colname = "Cust_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.NamedSubQuery = "Select Cust_ID from Cust_Group "
 
             Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
             subcriteria.colname = "Ref_Cust_Group_ID"
             subcriteria.value = CustGroup_ID
-            subcriteria.op = DataqueryOps.Equals
+            subcriteria.op = DataqueryOps._Equals
             SubQuery.NameSubQueryCriteria.Add(subcriteria)
 
             subcriteria = New GalriVik.DataQueryCriteria()
             subcriteria.colname = "Activ_YN"
             subcriteria.value = "Y"
-            subcriteria.op = DataqueryOps.Equals
+            subcriteria.op = DataqueryOps._Equals
             ' This is ANDed with the group criterion, so only active group memberships count.
-            subcriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+            subcriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             SubQuery.NameSubQueryCriteria.Add(subcriteria)
 
         End If
@@ -127,12 +127,12 @@ Partial Public Class InvoiceLocQueryHelper
 
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Invoice_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
             Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
             subcriteria.colname = "Custom1_TX"
-            subcriteria.op = DataqueryOps.Equals
+            subcriteria.op = DataqueryOps._Equals
             subcriteria.value = Custom
             SubQuery.NameSubQueryCriteria.Add(subcriteria)
 
@@ -144,7 +144,7 @@ Partial Public Class InvoiceLocQueryHelper
 
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Invoice_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
             Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
@@ -162,20 +162,20 @@ Partial Public Class InvoiceLocQueryHelper
 
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Invoice_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             ' This text stops inside "(Select Item_ID from Item_Options where ". The criteria
             ' below complete that inner select, and the last of them closes it.
             SubQuery.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl where Item_ID in (Select Item_ID from Item_Options where "
 
             Dim subcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria()
             subcriteria.colname = "Options_Value_ID"
-            subcriteria.op = DataqueryOps.Equals
+            subcriteria.op = DataqueryOps._Equals
             subcriteria.value = Option_Value_ID
             SubQuery.NameSubQueryCriteria.Add(subcriteria)
 
             subcriteria = New GalriVik.DataQueryCriteria()
             subcriteria.colname = "Activ_YN"
-            subcriteria.op = DataqueryOps.Equals
+            subcriteria.op = DataqueryOps._Equals
             subcriteria.value = "Y"
             ' Keep this criterion last. EndParen closes the parenthesis left open in
             ' NamedSubQuery, so a criterion added after it falls outside the inner Item_Options
@@ -195,7 +195,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Ref_Invoice_Sts_CD"
-            SubQuery.op = DataqueryOps.NotIn
+            SubQuery.op = DataqueryOps.NotInQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -209,7 +209,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' IsNumeric guards CDbl and CDec against text they cannot convert. Zero means no filter:
         ' "0" and "0.00" add nothing, while "12" adds Invoice_ID = 12.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -229,7 +229,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Invoice_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -247,7 +247,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' This follows the same rule as Invoice_ID: blank, non-numeric or zero text adds no
         ' filter.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -262,7 +262,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Cust_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Ref_Invoice_Sts_CD_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -305,7 +305,7 @@ Partial Public Class InvoiceLocQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This is the plain Equals call with the trailing True added, which is the only
             ' difference from SetWhere_Ref_Invoice_Sts_CD_Equals.
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -321,13 +321,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Ref_Invoice_Sts_CD"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -351,7 +351,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Ref_Ship_CD_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -375,7 +375,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Ref_Ship_CD_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -391,13 +391,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -406,7 +406,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Ref_Ship_CD"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -423,7 +423,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' This follows the same rule as Invoice_ID: blank, non-numeric or zero text adds no
         ' filter.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -437,7 +437,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Ref_Terms_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -452,7 +452,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Cust_PO_TX_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -476,7 +476,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Cust_PO_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -492,13 +492,13 @@ Partial Public Class InvoiceLocQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -507,7 +507,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Cust_PO_TX"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -524,7 +524,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' This follows the same rule as Invoice_ID: blank, non-numeric or zero text adds no
         ' filter.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -539,7 +539,7 @@ Partial Public Class InvoiceLocQueryHelper
         If values.Count > 0 Then
             Dim SubQuery As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             SubQuery.colname = "Store_ID"
-            SubQuery.op = DataqueryOps.In
+            SubQuery.op = DataqueryOps.InQuery
             SubQuery.StaticInValues = values
         End If
     End Sub
@@ -556,7 +556,7 @@ Partial Public Class InvoiceLocQueryHelper
         ' IsDate and CDate read the text using the current culture. The same string can therefore
         ' name different days on machines with different regional settings.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -576,14 +576,14 @@ Partial Public Class InvoiceLocQueryHelper
                 aCriteria.colname = "Invoice_DT"
                 aCriteria.value = CDate(StartValue)
                 aCriteria.Endvalue = CDate(EndValue)
-                aCriteria.op = DataqueryOps.OnOrBetween
+                aCriteria.op = DataqueryOps.Between
                 ' The range includes both ends, as the note above states.
                 aCriteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim aCriteria = m_DataQuery.NewQueryCriteria
                 aCriteria.colname = "Invoice_DT"
                 aCriteria.value = CDate(StartValue)
-                aCriteria.op = DataqueryOps.Equals
+                aCriteria.op = DataqueryOps._Equals
                 aCriteria.TruncDate = TruncDateField
                 aCriteria.DataType = "DateTime"
             End If
@@ -595,7 +595,7 @@ Partial Public Class InvoiceLocQueryHelper
             Dim aCriteria = m_DataQuery.NewQueryCriteria
             aCriteria.colname = "Invoice_DT"
             aCriteria.value = CDate(value)
-            aCriteria.op = DataqueryOps.Equals
+            aCriteria.op = DataqueryOps._Equals
             aCriteria.TruncDate = True
             aCriteria.DataType = "DateTime"
         End If
@@ -626,7 +626,7 @@ Partial Public Class InvoiceLocQueryHelper
 
     Public Sub SetWhere_Ship_DT_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 

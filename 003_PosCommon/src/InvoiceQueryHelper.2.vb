@@ -16,7 +16,7 @@ Partial Public Class InvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Ship_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' This call differs from a plain Equals only by setting TruncDate.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -42,12 +42,12 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_DT_IsNull()
 
-        m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Ship_DT_IsNotNull()
 
-        m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -62,7 +62,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Due_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -88,14 +88,14 @@ Partial Public Class InvoiceQueryHelper
                     .Endvalue = CDate(EndValue)
                     ' Only this branch sets Endvalue. Unlike the Equals branch below, it
                     ' leaves DataType unset.
-                    .op = DataqueryOps.InclusiveRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Due_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -108,7 +108,7 @@ Partial Public Class InvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Due_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -129,12 +129,12 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Due_DT_IsNull()
 
-        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Due_DT_IsNotNull()
 
-        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -167,14 +167,14 @@ Partial Public Class InvoiceQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.InclusiveRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -187,7 +187,7 @@ Partial Public Class InvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -208,12 +208,12 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
 
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
 
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -229,7 +229,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
 
@@ -272,7 +272,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
 
@@ -289,13 +289,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -307,7 +307,7 @@ Partial Public Class InvoiceQueryHelper
         If (values.Count > 0) Then
             With DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -317,12 +317,12 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Creat_BY_IsNull()
 
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
 
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -336,7 +336,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -354,14 +354,14 @@ Partial Public Class InvoiceQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.InclusiveRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -374,7 +374,7 @@ Partial Public Class InvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -395,12 +395,12 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
 
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
 
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -412,7 +412,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
 
@@ -451,7 +451,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
 
@@ -467,13 +467,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -484,7 +484,7 @@ Partial Public Class InvoiceQueryHelper
         If (values.Count > 0) Then
             With DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -494,12 +494,12 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Mod_BY_IsNull()
 
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
 
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -513,7 +513,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
 
@@ -549,7 +549,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
 
@@ -565,13 +565,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -582,7 +582,7 @@ Partial Public Class InvoiceQueryHelper
         If (values.Count > 0) Then
             With DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -592,12 +592,12 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Activ_YN_IsNull()
 
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -611,7 +611,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
 
@@ -651,7 +651,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
 
@@ -667,13 +667,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -684,7 +684,7 @@ Partial Public Class InvoiceQueryHelper
         If (values.Count > 0) Then
             With DataQuery.NewQueryCriteria
                 .colname = "Bill_To_Name_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -694,12 +694,12 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Bill_To_Name_TX_IsNull()
 
-        m_DataQuery.AddCriteria("Bill_To_Name_TX", String.Empty, "String", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Bill_To_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Bill_To_Name_TX_IsNotNull()
 
-        m_DataQuery.AddCriteria("Bill_To_Name_TX", String.Empty, "String", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Bill_To_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -715,7 +715,7 @@ Partial Public Class InvoiceQueryHelper
 
             ' The value goes through CDec here, so it must fit the Decimal range. IsNumeric
             ' alone does not ensure that.
-            m_DataQuery.AddCriteria("Bill_To_Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bill_To_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
 
@@ -739,7 +739,7 @@ Partial Public Class InvoiceQueryHelper
         If (values.Count > 0) Then
             With DataQuery.NewQueryCriteria
                 .colname = "Bill_To_Address_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -749,12 +749,12 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Bill_To_Address_ID_IsNull()
 
-        m_DataQuery.AddCriteria("Bill_To_Address_ID", String.Empty, "Decimal", DataqueryOps.NullCheck)
+        m_DataQuery.AddCriteria("Bill_To_Address_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Bill_To_Address_ID_IsNotNull()
 
-        m_DataQuery.AddCriteria("Bill_To_Address_ID", String.Empty, "Decimal", DataqueryOps.NotNullCheck)
+        m_DataQuery.AddCriteria("Bill_To_Address_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -765,7 +765,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Ship_To_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
 
@@ -805,7 +805,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Ship_To_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
 

@@ -25,7 +25,7 @@ Partial Public Class InvoiceQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
@@ -33,7 +33,7 @@ Partial Public Class InvoiceQueryHelper
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                     ' ENC differs from E only by the trailing True argument. The Contains,
                     ' StartsWith and EndsWith branches pass the same flag.
-                    Me.m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -50,7 +50,7 @@ Partial Public Class InvoiceQueryHelper
             ' column name, InList operator and the static list.
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ship_To_Name_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -82,7 +82,7 @@ Partial Public Class InvoiceQueryHelper
                     Else
                         ' CDec turns "42" into 42D, so the criterion carries a Decimal that
                         ' matches the "Decimal" type string.
-                        Me.m_DataQuery.AddCriteria("Ship_To_Address_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Ship_To_Address_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
 
@@ -114,7 +114,7 @@ Partial Public Class InvoiceQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ship_To_Address_ID"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -137,7 +137,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Status_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -179,13 +179,13 @@ Partial Public Class InvoiceQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -199,7 +199,7 @@ Partial Public Class InvoiceQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Status"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -222,7 +222,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_Header_Message_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -249,7 +249,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_Header_Message_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -264,13 +264,13 @@ Partial Public Class InvoiceQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -284,7 +284,7 @@ Partial Public Class InvoiceQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Invoice_Header_Message_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -306,7 +306,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Address_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -333,7 +333,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -347,13 +347,13 @@ Partial Public Class InvoiceQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -367,7 +367,7 @@ Partial Public Class InvoiceQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ship_To_Address_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -389,7 +389,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_City_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -416,7 +416,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_City_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -431,13 +431,13 @@ Partial Public Class InvoiceQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -451,7 +451,7 @@ Partial Public Class InvoiceQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ship_To_City_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -474,7 +474,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_State_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -501,7 +501,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_State_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -515,13 +515,13 @@ Partial Public Class InvoiceQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -535,7 +535,7 @@ Partial Public Class InvoiceQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ship_To_State_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -558,7 +558,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Zip_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -588,7 +588,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Zip_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -603,13 +603,13 @@ Partial Public Class InvoiceQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -623,7 +623,7 @@ Partial Public Class InvoiceQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ship_To_Zip_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -645,7 +645,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Country_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -672,7 +672,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Country_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 

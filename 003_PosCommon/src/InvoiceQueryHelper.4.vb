@@ -25,13 +25,13 @@ Partial Public Class InvoiceQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", _Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", _Equals, True)
         End If
     End Sub
 
@@ -45,7 +45,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Ship_To_Country_TX"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -72,7 +72,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Address_TX_Equals(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", _Equals)
     End Sub
 
     Public Sub SetWhere_Bill_To_Address_TX_Contains(value As String)
@@ -97,7 +97,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Address_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", _Equals, True)
     End Sub
 
     ''' <summary>
@@ -114,13 +114,13 @@ Partial Public Class InvoiceQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", _Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", _Equals, True)
         End If
     End Sub
 
@@ -133,7 +133,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Bill_To_Address_TX"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -155,7 +155,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_City_TX_Equals(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", _Equals)
     End Sub
 
     Public Sub SetWhere_Bill_To_City_TX_Contains(value As String)
@@ -180,7 +180,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_City_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", _Equals, True)
     End Sub
 
     ''' <summary>
@@ -195,13 +195,13 @@ Partial Public Class InvoiceQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", _Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", _Equals, True)
         End If
     End Sub
 
@@ -211,7 +211,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Bill_To_City_TX"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -233,7 +233,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_State_TX_Equals(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", _Equals)
     End Sub
 
     Public Sub SetWhere_Bill_To_State_TX_Contains(value As String)
@@ -258,7 +258,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_State_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", _Equals, True)
     End Sub
 
     ''' <summary>
@@ -273,13 +273,13 @@ Partial Public Class InvoiceQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", _Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", _Equals, True)
         End If
     End Sub
 
@@ -289,7 +289,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Bill_To_State_TX"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -312,7 +312,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Zip_TX_Equals(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", _Equals)
     End Sub
 
     Public Sub SetWhere_Bill_To_Zip_TX_Contains(value As String)
@@ -337,7 +337,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Zip_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", _Equals, True)
     End Sub
 
     ''' <summary>
@@ -352,13 +352,13 @@ Partial Public Class InvoiceQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", _Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", _Equals, True)
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Bill_To_Zip_TX"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -390,7 +390,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Country_TX_Equals(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", _Equals)
     End Sub
 
     Public Sub SetWhere_Bill_To_Country_TX_Contains(value As String)
@@ -415,7 +415,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Country_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", _Equals, True)
     End Sub
 
     ''' <summary>
@@ -430,13 +430,13 @@ Partial Public Class InvoiceQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", _Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", _Equals, True)
         End If
     End Sub
 
@@ -446,7 +446,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Bill_To_Country_TX"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -470,7 +470,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("FullName", value, "String", EQUALS)
+        m_DataQuery.AddCriteria("FullName", value, "String", _Equals)
     End Sub
 
     Public Sub SetWhere_FullName_Contains(ByVal value As String)
@@ -495,7 +495,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("FullName", value, "String", EQUALS, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", _Equals, True)
     End Sub
 
 
@@ -510,13 +510,13 @@ Partial Public Class InvoiceQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("FullName", value, "String", CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("FullName", value, "String", EQUALS)
+            m_DataQuery.AddCriteria("FullName", value, "String", _Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("FullName", value, "String", STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("FullName", value, "String", ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("FullName", value, "String", EQUALS, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", _Equals, True)
         End If
 
     End Sub
@@ -530,7 +530,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "FullName"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -564,7 +564,7 @@ Partial Public Class InvoiceQueryHelper
 
         ' The value passes IsNumeric and CDbl before CDec. So a number outside Decimal's range,
         ' such as "1E30", still reaches CDec, which throws an OverflowException.
-        m_DataQuery.AddCriteria("Taxable_Amnt_NR", CDec(value), "Decimal", EQUALS)
+        m_DataQuery.AddCriteria("Taxable_Amnt_NR", CDec(value), "Decimal", _Equals)
     End Sub
 
     ''' <summary>
@@ -588,7 +588,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Taxable_Amnt_NR"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -618,7 +618,7 @@ Partial Public Class InvoiceQueryHelper
         If Not IsNumeric(value) Then Return
         If CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Non_Taxable_Amnt_NR", CDec(value), "Decimal", EQUALS)
+        m_DataQuery.AddCriteria("Non_Taxable_Amnt_NR", CDec(value), "Decimal", _Equals)
     End Sub
 
     ''' <summary>
@@ -642,7 +642,7 @@ Partial Public Class InvoiceQueryHelper
             Dim dic As DataQueryCriteria
             dic = Me.DataQuery.NewQueryCriteria
             dic.colname = "Non_Taxable_Amnt_NR"
-            dic.op = DataqueryOps.IN_LIST
+            dic.op = DataqueryOps.InQuery
             dic.StaticInValues = values
         End If
     End Sub
@@ -669,7 +669,7 @@ Partial Public Class InvoiceQueryHelper
         If CDbl(value) = 0 Then Return
 
         ' "1E30" passes IsNumeric and CDbl, but CDec throws an OverflowException on it.
-        m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", EQUALS)
+        m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", _Equals)
     End Sub
 
     ''' <summary>

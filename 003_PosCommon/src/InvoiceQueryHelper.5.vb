@@ -13,7 +13,7 @@ Partial Public Class InvoiceQueryHelper
             ' The criteria is built from DataQuery.NewQueryCriteria. The range and trunc methods
             ' below use Me.m_DataQuery.NewQueryCriteria instead.
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "Sale_ID" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "Sale_ID" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -32,7 +32,7 @@ Partial Public Class InvoiceQueryHelper
         ' The check trims, but the untrimmed value is what gets stored. So " abc " is matched with
         ' its spaces, while "   " adds no filter.
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -67,7 +67,7 @@ Partial Public Class InvoiceQueryHelper
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is identical to Equals except for the trailing True flag.
-            Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -83,13 +83,13 @@ Partial Public Class InvoiceQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -98,7 +98,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Note_TX_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "Note_TX" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "Note_TX" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -115,7 +115,7 @@ Partial Public Class InvoiceQueryHelper
         ' A zero value is treated as "no filter", so "0" and "0.00" add nothing. The value is
         ' converted with CDec so the criteria holds a Decimal and not the text.
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -135,7 +135,7 @@ Partial Public Class InvoiceQueryHelper
         ' here.
         If (values.Count > 0) Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "Cust_Card_ID" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "Cust_Card_ID" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -150,7 +150,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Order_Notes_TX_Equals(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -182,7 +182,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Order_Notes_TX_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -196,13 +196,13 @@ Partial Public Class InvoiceQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Order_Notes_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -211,7 +211,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Order_Notes_TX_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "Order_Notes_TX" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "Order_Notes_TX" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -226,7 +226,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_Equals(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -258,7 +258,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -272,13 +272,13 @@ Partial Public Class InvoiceQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -287,7 +287,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "InvoiceNo_TX" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "InvoiceNo_TX" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -305,7 +305,7 @@ Partial Public Class InvoiceQueryHelper
         ' parse with the current culture, so the same text can give a different date on another
         ' locale.
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) = True Then
-            Me.m_DataQuery.AddCriteria("Pack_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Pack_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -334,7 +334,7 @@ Partial Public Class InvoiceQueryHelper
                 cr.colname = "Pack_DT"
                 cr.value = CDate(StartValue)
                 cr.Endvalue = CDate(EndValue)
-                cr.op = DataqueryOps.Range
+                cr.op = DataqueryOps.Between
                 ' TruncDate applies to both ends of the range. With True, the comparison uses the
                 ' date part of Pack_DT only.
                 cr.TruncDate = TruncDateField
@@ -342,7 +342,7 @@ Partial Public Class InvoiceQueryHelper
                 Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 cr.colname = "Pack_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.Equals
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 ' The range branch leaves DataType unset, while this branch sets it.
                 cr.DataType = "DateTime"
@@ -361,7 +361,7 @@ Partial Public Class InvoiceQueryHelper
             Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             cr.colname = "Pack_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.Equals
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -395,7 +395,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Pack_BY_Equals(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -427,7 +427,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Pack_BY_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -438,13 +438,13 @@ Partial Public Class InvoiceQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Pack_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -453,7 +453,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Pack_BY_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "Pack_BY" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "Pack_BY" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -472,7 +472,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Invoice_Discount_NR_Equals(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Invoice_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Invoice_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -491,7 +491,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Invoice_Discount_NR_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "Invoice_Discount_NR" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "Invoice_Discount_NR" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -509,7 +509,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_EnteredBy_User_ID_Equals(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("EnteredBy_User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("EnteredBy_User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -528,7 +528,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_EnteredBy_User_ID_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria
-            cr.colname = "EnteredBy_User_ID" : cr.op = DataqueryOps.In : cr.StaticInValues = values
+            cr.colname = "EnteredBy_User_ID" : cr.op = DataqueryOps.InQuery : cr.StaticInValues = values
         End If
     End Sub
 
@@ -547,7 +547,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Order_DT_Equals(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) = True Then
-            Me.m_DataQuery.AddCriteria("Order_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Order_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -573,13 +573,13 @@ Partial Public Class InvoiceQueryHelper
                 cr.colname = "Order_DT"
                 cr.value = CDate(StartValue)
                 cr.Endvalue = CDate(EndValue)
-                cr.op = DataqueryOps.Range
+                cr.op = DataqueryOps.Between
                 cr.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 cr.colname = "Order_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.Equals
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 cr.DataType = "DateTime"
             End If
@@ -596,7 +596,7 @@ Partial Public Class InvoiceQueryHelper
             Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             cr.colname = "Order_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.Equals
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -626,7 +626,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_RequestedShip_DT_Equals(ByVal value As String)
 
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) = True Then
-            Me.m_DataQuery.AddCriteria("RequestedShip_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("RequestedShip_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -649,13 +649,13 @@ Partial Public Class InvoiceQueryHelper
                 cr.colname = "RequestedShip_DT"
                 cr.value = CDate(StartValue)
                 cr.Endvalue = CDate(EndValue)
-                cr.op = DataqueryOps.Range
+                cr.op = DataqueryOps.Between
                 cr.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 cr.colname = "RequestedShip_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.Equals
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 cr.DataType = "DateTime"
             End If
@@ -672,7 +672,7 @@ Partial Public Class InvoiceQueryHelper
             Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             cr.colname = "RequestedShip_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.Equals
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If

@@ -15,7 +15,7 @@ Partial Public Class InvoiceQueryHelper
         ' Nothing. Whitespace-only input is skipped, but a non-blank value is passed with its
         ' spaces kept, so " abc " is matched including the spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -42,7 +42,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_Contact_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -56,13 +56,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Ship_Contact_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -73,7 +73,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Ship_Contact_TX"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             ' The caller's List object is assigned here, not a new list built from it. Later
             ' changes the caller makes to that list are seen through StaticInValues.
             dqc.StaticInValues = values
@@ -92,7 +92,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Web_Link_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Link_ID_Contains(value As String)
@@ -112,7 +112,7 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Web_Link_ID_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -124,13 +124,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -141,7 +141,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Web_Link_ID"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -161,7 +161,7 @@ Partial Public Class InvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' Equals passes a Decimal made by CDec, while GreaterThan passes the caller's raw
             ' string. Any change to how one side is parsed has to be matched on the other.
-            m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -169,7 +169,7 @@ Partial Public Class InvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' Unlike Equals, zero is accepted here, so "0" adds a "greater than 0" criterion. The
             ' string is passed unconverted with the "Decimal" type tag.
-            m_DataQuery.AddCriteria("Tax_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            m_DataQuery.AddCriteria("Tax_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -179,7 +179,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Tax_NR"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -192,7 +192,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_CalcTax_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_CalcTax_YN_Contains(value As String)
@@ -212,7 +212,7 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_CalcTax_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -224,13 +224,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("CalcTax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -241,7 +241,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "CalcTax_YN"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -256,14 +256,14 @@ Partial Public Class InvoiceQueryHelper
         ' Same rule as Tax_NR Equals: a zero, blank or non-numeric value adds nothing, and the
         ' match is against a Decimal from CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("ref_discount_level_id", CDec(value), "Decimal", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("ref_discount_level_id", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_ref_discount_level_id_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' As with Tax_NR, zero is accepted and the raw string is passed rather than a Decimal.
-            m_DataQuery.AddCriteria("ref_discount_level_id", value, "Decimal", DataqueryOps.Greater_Than)
+            m_DataQuery.AddCriteria("ref_discount_level_id", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -274,7 +274,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "ref_discount_level_id"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -289,14 +289,14 @@ Partial Public Class InvoiceQueryHelper
         ' Same rule as Tax_NR Equals: a zero, blank or non-numeric value adds nothing, and the
         ' match is against a Decimal from CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Discount_Amnt_NR_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' As with Tax_NR, zero is accepted and the raw string is passed rather than a Decimal.
-            m_DataQuery.AddCriteria("Discount_Amnt_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            m_DataQuery.AddCriteria("Discount_Amnt_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -306,7 +306,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Discount_Amnt_NR"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -319,7 +319,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Ref_Discount_Type_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_Type_CD_Contains(value As String)
@@ -339,7 +339,7 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Discount_Type_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -351,13 +351,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -368,7 +368,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Ref_Discount_Type_CD"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -383,14 +383,14 @@ Partial Public Class InvoiceQueryHelper
         ' Same rule as Tax_NR Equals: an invoice total of zero cannot be searched with this
         ' method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("invoice_total_nr", CDec(value), "Decimal", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("invoice_total_nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_invoice_total_nr_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' As with Tax_NR, zero is accepted, so "0" adds a "total greater than 0" criterion.
-            m_DataQuery.AddCriteria("invoice_total_nr", value, "Decimal", DataqueryOps.Greater_Than)
+            m_DataQuery.AddCriteria("invoice_total_nr", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -400,7 +400,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "invoice_total_nr"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -413,7 +413,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Web_Status_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Status_CD_Contains(value As String)
@@ -433,7 +433,7 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Web_Status_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -445,13 +445,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -462,7 +462,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Web_Status_CD"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -475,7 +475,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Tax_Provider_ID_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_Provider_ID_TX_Contains(value As String)
@@ -495,7 +495,7 @@ Partial Public Class InvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Tax_Provider_ID_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -507,13 +507,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Tax_Provider_ID_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -524,7 +524,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Tax_Provider_ID_TX"
-            dqc.op = GalriVik.DataqueryOps.In_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_TaxProviderUpdated_YN_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String")
+            m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -22,7 +22,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_TaxProviderUpdated_YN_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -44,7 +44,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_TaxProviderUpdated_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", , True)
+            m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -55,15 +55,15 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_TaxProviderUpdated_YN(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String")
+                m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", , True)
+                m_DataQuery.AddCriteria("TaxProviderUpdated_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "TaxProviderUpdated_YN"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -102,7 +102,7 @@ Partial Public Class InvoiceQueryHelper
         ' AndAlso short-circuits, so CDbl runs only after IsNumeric has accepted the string.
         ' Without that order, "abc" would throw InvalidCastException.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("TaxProviderExemptID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("TaxProviderExemptID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -125,7 +125,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "TaxProviderExemptID"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -143,13 +143,13 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fin_Charge_Inv_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String")
+            m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Fin_Charge_Inv_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -167,7 +167,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Fin_Charge_Inv_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -178,15 +178,15 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Fin_Charge_Inv_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String")
+                m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", , True)
+                m_DataQuery.AddCriteria("Fin_Charge_Inv_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -198,7 +198,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Fin_Charge_Inv_TX"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class InvoiceQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
             ' CDec keeps the amount exact, so "19.99" is not rounded the way a Double could round
             ' it.
-            m_DataQuery.AddCriteria("PrePayments", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("PrePayments", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -236,7 +236,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "PrePayments"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -255,7 +255,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_PaymentTotal_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("PaymentTotal", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("PaymentTotal", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -276,7 +276,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "PaymentTotal"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -294,13 +294,13 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_SalePerson_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("SalePerson", value, "String")
+            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_SalePerson_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -318,7 +318,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_SalePerson_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("SalePerson", value, "String", , True)
+            m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -329,15 +329,15 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_SalePerson(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SalePerson", value, "String")
+                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SalePerson", value, "String", , True)
+                m_DataQuery.AddCriteria("SalePerson", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -346,7 +346,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "SalePerson"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -365,13 +365,13 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Card_Name_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -389,7 +389,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Card_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -400,15 +400,15 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Card_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", , True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -420,7 +420,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Card_Name_TX"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -438,13 +438,13 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String")
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Card_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -462,7 +462,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Card_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -473,15 +473,15 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Card_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String")
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", , True)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -493,7 +493,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Card_TX"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -512,13 +512,13 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_ShipVia_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ShipVia", value, "String")
+            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_ShipVia_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -536,7 +536,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_ShipVia_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ShipVia", value, "String", , True)
+            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -546,15 +546,15 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_ShipVia(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ShipVia", value, "String")
+                m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ShipVia", value, "String", , True)
+                m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -567,7 +567,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "ShipVia"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -585,13 +585,13 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Terms_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Terms_Name_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -613,7 +613,7 @@ Partial Public Class InvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Terms_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -12,20 +12,20 @@ Partial Public Class InvoiceQueryHelper
         ' adds the filter.
         Dim tempCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         tempCriteria.colname = "Invoice_ID"
-        tempCriteria.op = DataqueryOps.IN
+        tempCriteria.op = DataqueryOps.InQuery
         ' UPC and Invoice_Dtl are joined in this subquery, so the sub-criteria qualify their
         ' columns with the table name.
         tempCriteria.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl INNER JOIN UPC ON UPC.Item_ID = Invoice_Dtl.Item_ID"
 
         Dim subtempCriteria As DataQueryCriteria = New DataQueryCriteria()
         subtempCriteria.colname = "UPC.UPC_TX"
-        subtempCriteria.op = DataqueryOps.EqualTo
+        subtempCriteria.op = DataqueryOps._Equals
         subtempCriteria.value = UPC
         tempCriteria.NameSubQueryCriteria.Add(subtempCriteria)
 
         Dim subtempCriteria1 As DataQueryCriteria = New DataQueryCriteria()
         subtempCriteria1.colname = "Invoice_Dtl.Activ_YN"
-        subtempCriteria1.op = DataqueryOps.EqualTo
+        subtempCriteria1.op = DataqueryOps._Equals
         ' Only active detail lines count, so an invoice whose only matching line is inactive is
         ' excluded.
         subtempCriteria1.value = "Y"
@@ -37,19 +37,19 @@ Partial Public Class InvoiceQueryHelper
     Sub SetWhere_Invoice_ID_IN_ItemID(ByVal ItemID As Decimal)
         Dim tempCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         tempCriteria.colname = "Invoice_ID"
-        tempCriteria.op = DataqueryOps.IN
+        tempCriteria.op = DataqueryOps.InQuery
         tempCriteria.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
         Dim subtempCriteria As DataQueryCriteria = New DataQueryCriteria()
         subtempCriteria.colname = "Item_ID"
-        subtempCriteria.op = DataqueryOps.EqualTo
+        subtempCriteria.op = DataqueryOps._Equals
         subtempCriteria.value = ItemID
         tempCriteria.NameSubQueryCriteria.Add(subtempCriteria)
 
         Dim subtempCriteria1 As DataQueryCriteria = New DataQueryCriteria()
         subtempCriteria1.colname = "Invoice_Dtl.Activ_YN"
         ' Only active detail lines count when matching the item.
-        subtempCriteria1.op = DataqueryOps.EqualTo
+        subtempCriteria1.op = DataqueryOps._Equals
         subtempCriteria1.value = "Y"
         tempCriteria.NameSubQueryCriteria.Add(subtempCriteria1)
     End Sub
@@ -62,13 +62,13 @@ Partial Public Class InvoiceQueryHelper
 
             Dim tempCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             tempCriteria.colname = "Invoice_ID"
-            tempCriteria.op = DataqueryOps.IN
+            tempCriteria.op = DataqueryOps.InQuery
             tempCriteria.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
             Dim subtempCriteria As DataQueryCriteria = New DataQueryCriteria()
             ' No Activ_YN condition is added, so any detail line with this serial matches.
             subtempCriteria.colname = "Serial_TX"
-            subtempCriteria.op = DataqueryOps.EqualTo
+            subtempCriteria.op = DataqueryOps._Equals
             subtempCriteria.value = SerialNum
             tempCriteria.NameSubQueryCriteria.Add(subtempCriteria)
 
@@ -84,21 +84,21 @@ Partial Public Class InvoiceQueryHelper
         If CustGroup_ID > 0 Then
             Dim tempCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             tempCriteria.colname = "Cust_ID"
-            tempCriteria.op = DataqueryOps.IN
+            tempCriteria.op = DataqueryOps.InQuery
             tempCriteria.NamedSubQuery = "Select Cust_ID from Cust_Group "
 
             Dim subtempCriteria As DataQueryCriteria = New DataQueryCriteria()
             subtempCriteria.colname = "Ref_Cust_Group_ID"
             subtempCriteria.value = CustGroup_ID
-            subtempCriteria.op = DataqueryOps.EqualTo
+            subtempCriteria.op = DataqueryOps._Equals
             tempCriteria.NameSubQueryCriteria.Add(subtempCriteria)
 
             Dim subtempCriteria1 As DataQueryCriteria = New DataQueryCriteria()
             subtempCriteria1.colname = "Activ_YN"
             subtempCriteria1.value = "Y"
-            subtempCriteria1.op = DataqueryOps.EqualTo
+            subtempCriteria1.op = DataqueryOps._Equals
             ' The condition is set explicitly so that group id and active flag must both hold.
-            subtempCriteria1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_CONDITION
+            subtempCriteria1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             tempCriteria.NameSubQueryCriteria.Add(subtempCriteria1)
 
         End If
@@ -113,12 +113,12 @@ Partial Public Class InvoiceQueryHelper
 
             Dim tempCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             tempCriteria.colname = "Invoice_ID"
-            tempCriteria.op = DataqueryOps.IN
+            tempCriteria.op = DataqueryOps.InQuery
             tempCriteria.NamedSubQuery = "Select Invoice_ID from Invoice_Dtl"
 
             Dim subtempCriteria As DataQueryCriteria = New DataQueryCriteria()
             subtempCriteria.colname = "Custom1_TX"
-            subtempCriteria.op = DataqueryOps.EqualTo
+            subtempCriteria.op = DataqueryOps._Equals
             subtempCriteria.value = Custom
             tempCriteria.NameSubQueryCriteria.Add(subtempCriteria)
 
@@ -134,7 +134,7 @@ Partial Public Class InvoiceQueryHelper
 
             Dim tempCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             tempCriteria.colname = "Invoice_ID"
-            tempCriteria.op = DataqueryOps.IN
+            tempCriteria.op = DataqueryOps.InQuery
             ' The subquery text ends inside an open parenthesis after "where", so the criteria
             ' below are written into the inner Item_Options select, and the last one must close
             ' that parenthesis.
@@ -142,13 +142,13 @@ Partial Public Class InvoiceQueryHelper
 
             Dim subtempCriteria As DataQueryCriteria = New DataQueryCriteria()
             subtempCriteria.colname = "Options_Value_ID"
-            subtempCriteria.op = DataqueryOps.EqualTo
+            subtempCriteria.op = DataqueryOps._Equals
             subtempCriteria.value = Option_Value_ID
             tempCriteria.NameSubQueryCriteria.Add(subtempCriteria)
 
             Dim subtempCriteria1 As DataQueryCriteria = New DataQueryCriteria()
             subtempCriteria1.colname = "Activ_YN"
-            subtempCriteria1.op = DataqueryOps.EqualTo
+            subtempCriteria1.op = DataqueryOps._Equals
             subtempCriteria1.value = "Y"
             ' EndParen closes the parenthesis opened in the subquery text; keep this criterion
             ' last, or move the flag to whichever criterion becomes last.
@@ -170,7 +170,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Sale_ID"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             Dim str As String = String.Empty
 
             For Each item As String In values
@@ -191,7 +191,7 @@ Partial Public Class InvoiceQueryHelper
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Invoice_Sts_CD"
             ' NotIN excludes the listed status codes; an empty list adds nothing.
-            criteria.op = DataqueryOps.NotIN
+            criteria.op = DataqueryOps.NotInQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -201,7 +201,7 @@ Partial Public Class InvoiceQueryHelper
         ' Zero counts as "no filter": "0" and "0.00" add nothing. The value is checked as a Double
         ' but stored as a Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -217,7 +217,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Invoice_ID"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -237,7 +237,7 @@ Partial Public Class InvoiceQueryHelper
         ' Zero counts as "no filter", and non-numeric text is ignored rather than raising an
         ' error.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Cust_ID"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -267,7 +267,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Ref_Invoice_Sts_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -291,7 +291,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Ref_Invoice_Sts_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -321,13 +321,13 @@ Partial Public Class InvoiceQueryHelper
                 ' option passes.
                 Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Invoice_Sts_CD"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -352,7 +352,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Ref_Ship_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -376,7 +376,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Ref_Ship_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -403,13 +403,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -418,7 +418,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Ship_CD"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -436,7 +436,7 @@ Partial Public Class InvoiceQueryHelper
         ' Zero counts as "no filter", and non-numeric text is ignored rather than raising an
         ' error.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -450,7 +450,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Terms_ID"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -466,7 +466,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Cust_PO_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -490,7 +490,7 @@ Partial Public Class InvoiceQueryHelper
 
     Public Sub SetWhere_Cust_PO_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -517,13 +517,13 @@ Partial Public Class InvoiceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -532,7 +532,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Cust_PO_TX"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -550,7 +550,7 @@ Partial Public Class InvoiceQueryHelper
         ' Zero counts as "no filter", and non-numeric text is ignored rather than raising an
         ' error.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -564,7 +564,7 @@ Partial Public Class InvoiceQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Store_ID"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -581,7 +581,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Invoice_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' No TruncDate is set here, unlike SetWhere_Invoice_DT_DateTrunc.
-            Me.m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -610,7 +610,7 @@ Partial Public Class InvoiceQueryHelper
                 Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 criteria.colname = "Invoice_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -623,7 +623,7 @@ Partial Public Class InvoiceQueryHelper
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "Invoice_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.EqualTo
+            criteria.op = DataqueryOps._Equals
             ' Truncation is always on, so any time of day in the column matches the given date.
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
@@ -651,7 +651,7 @@ Partial Public Class InvoiceQueryHelper
     Public Sub SetWhere_Ship_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' No TruncDate is set here, unlike the range method's equality fallback.
-            Me.m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -677,7 +677,7 @@ Partial Public Class InvoiceQueryHelper
                 Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 criteria.colname = "Ship_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If

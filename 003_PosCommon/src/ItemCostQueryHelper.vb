@@ -18,7 +18,7 @@ Public Class ItemCostQueryHelper
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The value is converted to Decimal here so it matches the "Decimal" type given for
             ' the column. For example, "12.50" becomes 12.5D.
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -26,7 +26,7 @@ Public Class ItemCostQueryHelper
         ' Unlike the Equals methods, zero is accepted here, so "0" matches every value above zero.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.Gt)
+            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -47,14 +47,14 @@ Public Class ItemCostQueryHelper
         ' exactly zero.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Qty_NR_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.Gt)
+            Me.m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -70,14 +70,14 @@ Public Class ItemCostQueryHelper
         ' Zero adds no condition, so a cost of exactly zero cannot be searched for this way.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.Gt)
+            Me.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -92,14 +92,14 @@ Public Class ItemCostQueryHelper
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.Gt)
+            Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -117,7 +117,7 @@ Public Class ItemCostQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_In_DT_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -127,25 +127,25 @@ Public Class ItemCostQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_In_DT_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Cn, True)
+            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Inventory_In_DT_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Inventory_In_DT_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Inventory_In_DT_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Eq, True)
+            Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -156,15 +156,15 @@ Public Class ItemCostQueryHelper
     Public Sub SetWhere_Inventory_In_DT(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then  'option is contains
-                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Cn, True)
+                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  'option is Exact
-                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Eq)
+                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'option is Starts with
-                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then  'option is Ends with
-                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then  'option is Exact, no case
-                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps.Eq, True)
+                Me.m_DataQuery.AddCriteria("Inventory_In_DT", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -180,14 +180,14 @@ Public Class ItemCostQueryHelper
     Public Sub SetWhere_Inventory_In_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Inventory_In_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Inventory_In_ID", value, "Decimal", DataqueryOps.Gt)
+            Me.m_DataQuery.AddCriteria("Inventory_In_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -202,14 +202,14 @@ Public Class ItemCostQueryHelper
     Public Sub SetWhere_Location_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Location_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso
            IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.Gt)
+            Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -227,31 +227,31 @@ Public Class ItemCostQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serial_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Eq)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Serial_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Cn, True)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Serial_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Serial_TX_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Eq, True)
+            Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -262,15 +262,15 @@ Public Class ItemCostQueryHelper
     Public Sub SetWhere_Serial_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then  'option is contains
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Cn, True)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  'option is Exact
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Eq)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'option is Starts with
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then  'option is Ends with
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then  'option is Exact, no case
-                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Eq, True)
+                Me.m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

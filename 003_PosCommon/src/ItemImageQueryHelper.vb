@@ -15,7 +15,7 @@ Public Sub SetWhere_Item_Image_ID_Equals(ByVal value As String)
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then  
 		' CDec turns the text into a Decimal to match the "Decimal" type name. Both "12" and
 		' "12.0" give 12D. Conversion follows the current culture's number format.
-		m_DataQuery.AddCriteria("Item_Image_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		m_DataQuery.AddCriteria("Item_Image_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 ''' <summary>
@@ -26,7 +26,7 @@ Public Sub SetWhere_Item_Image_ID_GreaterThan(ByVal value As String)
  If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then  
 		' The text is passed as it came in, without CDec. The "Decimal" type name goes alongside
 		' it.
-		m_DataQuery.AddCriteria("Item_Image_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterCriteria)
+		m_DataQuery.AddCriteria("Item_Image_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 ''' <summary>
@@ -37,7 +37,7 @@ Public Sub SetWhere_Item_Image_ID_IN_List(ByVal values As List(Of String))
 If values.Count > 0 Then
 Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
   dqc.colname = "Item_Image_ID"
-  dqc.op = GalriVik.DataqueryOps.InList
+  dqc.op = GalriVik.DataqueryOps.InQuery
   dqc.StaticInValues = values
   End If
 	End Sub
@@ -47,11 +47,11 @@ Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 	''' set.
 	''' </summary>
 	Public Sub SetWhere_Item_Image_ID_IsNull()
-		m_DataQuery.AddCriteria("Item_Image_ID", string.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Item_Image_ID", string.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 	End Sub
 
 Public Sub SetWhere_Item_Image_ID_IsNotNull()
-	m_DataQuery.AddCriteria("Item_Image_ID", string.Empty, "Decimal", GalriVik.DataqueryOps.NOTNullCriteria)
+	m_DataQuery.AddCriteria("Item_Image_ID", string.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 
@@ -61,7 +61,7 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' </summary>
 	Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -70,7 +70,7 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' </summary>
 	Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterCriteria)
+			m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -81,17 +81,17 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Item_ID"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -100,24 +100,24 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Item_Path_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Path_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Contains, StartsWith and EndsWith pass True as the extra last argument. EqualsNoCase
             ' passes it too, and plain Equals leaves it out.
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Path_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Path_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -126,7 +126,7 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Item_Path_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -138,15 +138,15 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     Public Sub SetWhere_Item_Path_TX(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -158,17 +158,17 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Item_Path_TX"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_Path_TX_IsNull()
-        m_DataQuery.AddCriteria("Item_Path_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Item_Path_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_Path_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Item_Path_TX", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Item_Path_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -180,11 +180,11 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' Image_BT is compared under the type name "Byte()" rather than "String" or "Decimal".
 	''' </summary>
 	Public Sub SetWhere_Image_BT_IsNull()
-		m_DataQuery.AddCriteria("Image_BT", string.Empty, "Byte()", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Image_BT", string.Empty, "Byte()", GalriVik.DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Image_BT_IsNotNull()
-		m_DataQuery.AddCriteria("Image_BT", string.Empty, "Byte()", GalriVik.DataqueryOps.NOTNullCriteria)
+		m_DataQuery.AddCriteria("Image_BT", string.Empty, "Byte()", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
     ''' <summary>
@@ -193,28 +193,28 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Primary_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Primary_YN_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Primary_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Primary_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Primary_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -224,15 +224,15 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     Public Sub SetWhere_Primary_YN(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -241,17 +241,17 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Primary_YN"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Primary_YN_IsNull()
-        m_DataQuery.AddCriteria("Primary_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Primary_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Primary_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Primary_YN", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Primary_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 	''' <summary>
@@ -261,7 +261,7 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -285,13 +285,13 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 				dqc.colname = "Creat_DT"
 				dqc.value = CDate(StartValue)
 				dqc.Endvalue = CDate(EndValue)
-				dqc.op = GalriVik.DataqueryOps.RangeCriteria
+				dqc.op = GalriVik.DataqueryOps.Between
 				dqc.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim dqc = m_DataQuery.NewQueryCriteria
 				dqc.colname = "Creat_DT"
 				dqc.value = CDate(StartValue)
-				dqc.op = GalriVik.DataqueryOps.EqualsCriteria
+				dqc.op = GalriVik.DataqueryOps._Equals
 				dqc.TruncDate = TruncDateField
 				' On this path DataType is set to "DateTime" next to the single value.
 				dqc.DataType = "DateTime"
@@ -307,7 +307,7 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 			Dim dqc = m_DataQuery.NewQueryCriteria
 			dqc.colname = "Creat_DT"
 			dqc.value = CDate(value)
-			dqc.op = GalriVik.DataqueryOps.EqualsCriteria
+			dqc.op = GalriVik.DataqueryOps._Equals
 			dqc.TruncDate = True
 			dqc.DataType = "DateTime"
 		End If
@@ -317,24 +317,24 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' condition, including one for a default DateTime value.
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	''' <summary>
 	''' Calling GreaterThan and LessThan together adds two separate conditions. Range builds one
 	''' RangeCriteria with value and Endvalue on a single criteria object.
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 	End Sub
 	''' <summary>
 	''' Like the other IsNull and IsNotNull methods, this takes no input and adds its condition on
 	''' every call.
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_IsNull()
-		m_DataQuery.AddCriteria("Creat_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Creat_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Creat_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.NOTNullCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
     ''' <summary>
@@ -343,28 +343,28 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -374,15 +374,15 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -394,17 +394,17 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Creat_BY"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 	''' <summary>
@@ -413,7 +413,7 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -430,13 +430,13 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 				dqc.colname = "Mod_DT"
 				dqc.value = CDate(StartValue)
 				dqc.Endvalue = CDate(EndValue)
-				dqc.op = GalriVik.DataqueryOps.RangeCriteria
+				dqc.op = GalriVik.DataqueryOps.Between
 				dqc.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim dqc = m_DataQuery.NewQueryCriteria
 				dqc.colname = "Mod_DT"
 				dqc.value = CDate(StartValue)
-				dqc.op = GalriVik.DataqueryOps.EqualsCriteria
+				dqc.op = GalriVik.DataqueryOps._Equals
 				dqc.TruncDate = TruncDateField
 				dqc.DataType = "DateTime"
 			End If
@@ -450,7 +450,7 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 			Dim dqc = m_DataQuery.NewQueryCriteria
 			dqc.colname = "Mod_DT"
 			dqc.value = CDate(value)
-			dqc.op = GalriVik.DataqueryOps.EqualsCriteria
+			dqc.op = GalriVik.DataqueryOps._Equals
 			dqc.TruncDate = True
 			dqc.DataType = "DateTime"
 		End If
@@ -459,16 +459,16 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' There is no validation on the DateTime argument, so every call adds a condition.
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 	End Sub
 	Public Sub SetWhere_Mod_DT_IsNull()
-		m_DataQuery.AddCriteria("Mod_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Mod_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Mod_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.NOTNullCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", string.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
     ''' <summary>
@@ -476,28 +476,28 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -507,15 +507,15 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -527,17 +527,17 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Mod_BY"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 	''' <summary>
@@ -546,28 +546,28 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 			If Not value Is Nothing AndAlso  Not String.IsNullOrEmpty(value.Trim) Then
-					m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria,True)
+					m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
     End Sub
 	''' <summary>
@@ -577,15 +577,15 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
 	Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
   If Not value Is Nothing AndAlso  Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria,True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains,True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria,True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith,True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria,True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria,True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 			End If
 	End Sub
@@ -597,17 +597,17 @@ Public Sub SetWhere_Item_Image_ID_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Activ_YN"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
 	Public Sub SetWhere_Activ_YN_IsNull()
-		m_DataQuery.AddCriteria("Activ_YN", string.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Activ_YN", string.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 
 Public Sub SetWhere_Activ_YN_IsNotNull()
-	m_DataQuery.AddCriteria("Activ_YN", string.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+	m_DataQuery.AddCriteria("Activ_YN", string.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
     ''' <summary>
@@ -616,28 +616,28 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Web_Link_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Link_ID_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Web_Link_ID_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Web_Link_ID_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -647,15 +647,15 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     Public Sub SetWhere_Web_Link_ID(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -667,17 +667,17 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Web_Link_ID"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -686,28 +686,28 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -716,15 +716,15 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -736,17 +736,17 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Name_TX"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -755,28 +755,28 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Alt_Text_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Alt_Text_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Alt_Text_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Alt_Text_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Alt_Text_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -786,15 +786,15 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     Public Sub SetWhere_Alt_Text_TX(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -806,17 +806,17 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Alt_Text_TX"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Alt_Text_TX_IsNull()
-        m_DataQuery.AddCriteria("Alt_Text_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Alt_Text_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Alt_Text_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Alt_Text_TX", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Alt_Text_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -826,28 +826,28 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     ''' </summary>
     Public Sub SetWhere_Image_Dimensions_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Image_Dimensions_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Image_Dimensions_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Image_Dimensions_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Dimensions_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -856,15 +856,15 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
     Public Sub SetWhere_Image_Dimensions_TX(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -876,17 +876,17 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Image_Dimensions_TX"
-            dqc.op = GalriVik.DataqueryOps.InList
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Image_Dimensions_TX_IsNull()
-        m_DataQuery.AddCriteria("Image_Dimensions_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("Image_Dimensions_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Image_Dimensions_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Image_Dimensions_TX", String.Empty, "String", GalriVik.DataqueryOps.NOTNullCriteria)
+        m_DataQuery.AddCriteria("Image_Dimensions_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -897,7 +897,7 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
 	''' </summary>
 	Public Sub SetWhere_Image_FileSize_NR_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then  
-		m_DataQuery.AddCriteria("Image_FileSize_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		m_DataQuery.AddCriteria("Image_FileSize_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 ''' <summary>
@@ -906,7 +906,7 @@ Public Sub SetWhere_Activ_YN_IsNotNull()
 ''' </summary>
 Public Sub SetWhere_Image_FileSize_NR_GreaterThan(ByVal value As String)
  If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then  
-		m_DataQuery.AddCriteria("Image_FileSize_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterCriteria)
+		m_DataQuery.AddCriteria("Image_FileSize_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 ''' <summary>
@@ -917,7 +917,7 @@ Public Sub SetWhere_Image_FileSize_NR_IN_List(ByVal values As List(Of String))
 If values.Count > 0 Then
 Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
   dqc.colname = "Image_FileSize_NR"
-  dqc.op = GalriVik.DataqueryOps.InList
+  dqc.op = GalriVik.DataqueryOps.InQuery
   dqc.StaticInValues = values
   End If
 	End Sub
@@ -926,11 +926,11 @@ Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 	''' This takes no input and adds its null test on every call, under the type name "Decimal".
 	''' </summary>
 	Public Sub SetWhere_Image_FileSize_NR_IsNull()
-		m_DataQuery.AddCriteria("Image_FileSize_NR", string.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Image_FileSize_NR", string.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 	End Sub
 
 Public Sub SetWhere_Image_FileSize_NR_IsNotNull()
-	m_DataQuery.AddCriteria("Image_FileSize_NR", string.Empty, "Decimal", GalriVik.DataqueryOps.NOTNullCriteria)
+	m_DataQuery.AddCriteria("Image_FileSize_NR", string.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 End Class

@@ -22,14 +22,14 @@ Public Class ItemLocationQueryHelper
             ' are built with New and live only in this criterion's NameSubQueryCriteria list.
             Dim Criteria_Parent = MyBase.DataQuery.NewQueryCriteria()
             Criteria_Parent.colname = "Item_ID"
-            Criteria_Parent.op = DataqueryOps.InValuesNamedSubQuery
+            Criteria_Parent.op = DataqueryOps.InQuery
             Criteria_Parent.NamedSubQuery = "Select Item_ID from VendorPartNo"
 
             ' Vendor_ID is a VendorPartNo column inside the subquery, not a column of the
             ' item-location rows.
             Dim Criteria_Child = New DataQueryCriteria
             Criteria_Child.colname = "Vendor_ID"
-            Criteria_Child.op = DataqueryOps.Equals
+            Criteria_Child.op = DataqueryOps._Equals
             Criteria_Child.value = Vendor_ID
 
             'and Activ_YN='Y'
@@ -39,7 +39,7 @@ Public Class ItemLocationQueryHelper
             ' vendor part links and does not filter the location rows' own Activ_YN.
             Dim Activ_Criteria = New DataQueryCriteria
             Activ_Criteria.colname = "Activ_YN"
-            Activ_Criteria.op = DataqueryOps.Equals
+            Activ_Criteria.op = DataqueryOps._Equals
             Activ_Criteria.value = "Y"
             Criteria_Parent.NameSubQueryCriteria.Add(Activ_Criteria)
         End If
@@ -59,7 +59,7 @@ Public Class ItemLocationQueryHelper
             ' the given strings are the IN values themselves.
             Dim Criteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Item_ID"
-            Criteria.op = DataqueryOps.InValuesNamedSubQuery
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
 
@@ -70,7 +70,7 @@ Public Class ItemLocationQueryHelper
         ' the text to a number and would fail on non-numeric text. Any zero, such as "0" or
         ' "0.00", adds no criterion, so 0 works as "no filter".
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Item_Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -97,7 +97,7 @@ Public Class ItemLocationQueryHelper
 
         ' Zero counts as "no filter", as for Item_Location_ID.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -120,7 +120,7 @@ Public Class ItemLocationQueryHelper
 
         ' Zero counts as "no filter", as for Item_Location_ID.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -143,7 +143,7 @@ Public Class ItemLocationQueryHelper
         ' The trimmed text is used only for the emptiness check. The untrimmed value is what gets
         ' compared.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -173,7 +173,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Receive_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -189,13 +189,13 @@ Public Class ItemLocationQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Receive_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -209,7 +209,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Sale_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -238,7 +238,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Sale_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -252,13 +252,13 @@ Public Class ItemLocationQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -274,7 +274,7 @@ Public Class ItemLocationQueryHelper
         ' Text that IsDate rejects adds no criterion. CDate keeps any time part, so an exact match
         ' with a time is required unless SetWhere_Creat_DT_DateTrunc is used.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -304,7 +304,7 @@ Public Class ItemLocationQueryHelper
                 Dim Criteria_Start = m_DataQuery.NewQueryCriteria()
                 Criteria_Start.colname = "Creat_DT"
                 Criteria_Start.value = CDate(StartValue)
-                Criteria_Start.op = DataqueryOps.Equals
+                Criteria_Start.op = DataqueryOps._Equals
                 Criteria_Start.TruncDate = TruncDateField
                 Criteria_Start.DataType = "DateTime"
             End If
@@ -320,7 +320,7 @@ Public Class ItemLocationQueryHelper
             Dim Criteria = m_DataQuery.NewQueryCriteria()
             Criteria.colname = "Creat_DT"
             Criteria.value = CDate(value)
-            Criteria.op = DataqueryOps.Equals
+            Criteria.op = DataqueryOps._Equals
             Criteria.TruncDate = True
             Criteria.DataType = "DateTime"
         End If
@@ -347,7 +347,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -376,7 +376,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -390,13 +390,13 @@ Public Class ItemLocationQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -411,7 +411,7 @@ Public Class ItemLocationQueryHelper
 
         ' Text that IsDate rejects adds no criterion. Any time part is kept.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -439,7 +439,7 @@ Public Class ItemLocationQueryHelper
                 Dim Criteria_Start = m_DataQuery.NewQueryCriteria()
                 Criteria_Start.colname = "Mod_DT"
                 Criteria_Start.value = CDate(StartValue)
-                Criteria_Start.op = DataqueryOps.Equals
+                Criteria_Start.op = DataqueryOps._Equals
                 Criteria_Start.TruncDate = TruncDateField
                 Criteria_Start.DataType = "DateTime"
             End If
@@ -455,7 +455,7 @@ Public Class ItemLocationQueryHelper
             Dim Criteria = m_DataQuery.NewQueryCriteria()
             Criteria.colname = "Mod_DT"
             Criteria.value = CDate(value)
-            Criteria.op = DataqueryOps.Equals
+            Criteria.op = DataqueryOps._Equals
             Criteria.TruncDate = True
             Criteria.DataType = "DateTime"
         End If
@@ -479,7 +479,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -508,7 +508,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -522,13 +522,13 @@ Public Class ItemLocationQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -542,7 +542,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -571,7 +571,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -586,13 +586,13 @@ Public Class ItemLocationQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -607,7 +607,7 @@ Public Class ItemLocationQueryHelper
 
         ' Zero counts as "no filter", as for the other ID columns.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -630,7 +630,7 @@ Public Class ItemLocationQueryHelper
 
         ' Zero counts as "no filter", so order number 0 cannot be searched with Equals.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -652,7 +652,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -681,7 +681,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -695,13 +695,13 @@ Public Class ItemLocationQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -716,7 +716,7 @@ Public Class ItemLocationQueryHelper
 
         ' Zero counts as "no filter", as for the other ID columns.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -738,7 +738,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -767,7 +767,7 @@ Public Class ItemLocationQueryHelper
     Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -781,13 +781,13 @@ Public Class ItemLocationQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If

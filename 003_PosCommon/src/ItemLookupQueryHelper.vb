@@ -24,14 +24,14 @@ Public Class ItemLookupQueryHelper
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.value = value
             p1.colname = "Vendor_ID"
-            p1.op = DataqueryOps.Equals
+            p1.op = DataqueryOps._Equals
             p1.StartParen = True
-            p1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.ConditionOr
+            p1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             Dim p2 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p2.colname = "Vendor_ID"
             p2.op = DataqueryOps.IsNull
             p2.EndParen = True
-            p2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.ConditionAND
+            p2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         End If
     End Sub
@@ -43,7 +43,7 @@ Public Class ItemLookupQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Plain Equals passes no trailing flag. SetWhere_ItemNum_EqualsNoCase differs only by
             ' passing True.
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -73,7 +73,7 @@ Public Class ItemLookupQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -94,7 +94,7 @@ Public Class ItemLookupQueryHelper
             ' plain Equals without True. Moving this test below the "ENC" test would switch blank
             ' options to the True form.
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -106,7 +106,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -119,7 +119,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "ItemNum"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -137,7 +137,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -161,7 +161,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -178,7 +178,7 @@ Public Class ItemLookupQueryHelper
             ' Empty and Nothing are caught here, so they get the plain Equals, not the "ENC" form
             ' below.
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -190,7 +190,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Name_TX"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -224,7 +224,7 @@ Public Class ItemLookupQueryHelper
         ' IsNumeric runs before CDbl so non-numeric text never reaches the conversion, which would
         ' throw InvalidCastException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -245,7 +245,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Item_ID"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -264,7 +264,7 @@ Public Class ItemLookupQueryHelper
     Public Sub SetWhere_Vendor_ID_Equals(value As String)
         ' IsNumeric must precede CDbl and CDec, which throw on text such as "abc".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -285,7 +285,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Vendor_ID"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -300,7 +300,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Style_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -324,7 +324,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -339,7 +339,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -351,7 +351,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -363,7 +363,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Style_TX"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -378,7 +378,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_SizeUnit_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -402,7 +402,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_SizeUnit_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -417,7 +417,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -429,7 +429,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SizeUnit", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -441,7 +441,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "SizeUnit"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -456,7 +456,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Color_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -480,7 +480,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Color_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -495,7 +495,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -507,7 +507,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -519,7 +519,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Color"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -534,7 +534,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -558,7 +558,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -573,7 +573,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -585,7 +585,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -597,7 +597,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Ref_Item_CD"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -612,7 +612,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -636,7 +636,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -651,7 +651,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -663,7 +663,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -675,7 +675,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Activ_YN"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -690,7 +690,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_LookupSource_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -714,7 +714,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_LookupSource_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -729,7 +729,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -741,7 +741,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("LookupSource", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -753,7 +753,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "LookupSource"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -773,7 +773,7 @@ Public Class ItemLookupQueryHelper
     Public Sub SetWhere_Category_ID_Equals(value As String)
         ' IsNumeric must precede CDbl and CDec, which throw on non-numeric text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -793,7 +793,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Category_ID"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -813,7 +813,7 @@ Public Class ItemLookupQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(value As String)
         ' IsNumeric must precede CDbl and CDec, which throw on non-numeric text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -833,7 +833,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Dept_ID"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -848,7 +848,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -872,7 +872,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -887,7 +887,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -899,7 +899,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -911,7 +911,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Category_Name_TX"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -926,7 +926,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -950,7 +950,7 @@ Public Class ItemLookupQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -965,7 +965,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -977,7 +977,7 @@ Public Class ItemLookupQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -989,7 +989,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Dept_Name_TX"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub
@@ -1009,7 +1009,7 @@ Public Class ItemLookupQueryHelper
     Public Sub SetWhere_Current_Inventory_NR_Equals(value As String)
         ' IsNumeric must precede CDbl and CDec, which throw on non-numeric text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Current_Inventory_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Current_Inventory_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1030,7 +1030,7 @@ Public Class ItemLookupQueryHelper
         If values.Count > 0 Then
             Dim p1 As DataQueryCriteria = DataQuery.NewQueryCriteria
             p1.colname = "Current_Inventory_NR"
-            p1.op = DataqueryOps.InList
+            p1.op = DataqueryOps.InQuery
             p1.StaticInValues = values
         End If
     End Sub

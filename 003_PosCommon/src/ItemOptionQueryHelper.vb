@@ -21,16 +21,16 @@ Public Class ItemOptionQueryHelper
         If Invoice_Dtl_ID > 0 Then
             Dim sq As DataQueryCriteria = DataQuery.NewQueryCriteria
             sq.colname = "Options_Value_ID"
-            sq.op = DataqueryOps.In_
+            sq.op = DataqueryOps.InQuery
             ' The subquery selects Options_Value_ID, the same column named in colname, so the IN
             ' compares like with like.
             sq.NamedSubQuery = "Select Options_Value_ID from Invoice_Item_Tags"
-            sq.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            sq.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             ' These sub-criteria apply inside the subquery, not to the outer option rows.
             Dim sqc As New DataQueryCriteria
             ' Only tag rows of the given invoice line take part.
             sqc.colname = "Invoice_Dtl_ID"
-            sqc.op = DataqueryOps.Equals_
+            sqc.op = DataqueryOps._Equals
             sqc.value = Invoice_Dtl_ID
             sq.NameSubQueryCriteria.Add(sqc)
 
@@ -38,7 +38,7 @@ Public Class ItemOptionQueryHelper
             ' Tag rows whose Activ_YN is anything other than "Y" are left out of the subquery, so
             ' tags on that line that are not active do not make an option match.
             sqc2.colname = "Activ_YN"
-            sqc2.op = DataqueryOps.Equals_
+            sqc2.op = DataqueryOps._Equals
             sqc2.value = "Y"
             sq.NameSubQueryCriteria.Add(sqc2)
         End If
@@ -55,9 +55,9 @@ Public Class ItemOptionQueryHelper
         If itemids <> String.Empty Then
             Dim sq As DataQueryCriteria = DataQuery.NewQueryCriteria
             sq.colname = "Item_ID"
-            sq.op = DataqueryOps.In_
+            sq.op = DataqueryOps.InQuery
             sq.NamedSubQuery = itemids
-            sq.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            sq.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         End If
     End Sub
@@ -69,9 +69,9 @@ Public Class ItemOptionQueryHelper
         If itemids.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Item_ID"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = itemids
-            dataqueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            dataqueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class ItemOptionQueryHelper
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' IsNumeric accepts text outside the Decimal range, such as "1e300", and CDec then
             ' throws OverflowException.
-            Me.m_DataQuery.AddCriteria("Item_Options_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Item_Options_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -109,7 +109,7 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Item_Options_ID"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -119,10 +119,10 @@ Public Class ItemOptionQueryHelper
     ''' only fills the value argument.
     ''' </summary>
     Public Sub SetWhere_Item_Options_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Options_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Options_Category_ID "
@@ -133,7 +133,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Category_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -152,16 +152,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Options_Category_ID"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Category_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Options_Category_Name_TX "
@@ -174,7 +174,7 @@ Public Class ItemOptionQueryHelper
         ' The Nothing test must come before Trim. AndAlso stops at the first False, so Trim never
         ' runs on Nothing.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String")
+            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_Contains(ByVal value As String)
@@ -199,7 +199,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -211,13 +211,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -230,16 +230,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Options_Category_Name_TX"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Item_ID "
@@ -250,7 +250,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -269,16 +269,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Item_ID"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Item_Name_TX "
@@ -288,7 +288,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String")
+            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Name_TX_Contains(ByVal value As String)
@@ -308,7 +308,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -320,13 +320,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -339,16 +339,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Item_Name_TX"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Item_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Options_Value_ID "
@@ -359,7 +359,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Value_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -377,16 +377,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Options_Value_ID"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Value_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Options_Values_Name_TX "
@@ -396,7 +396,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Values_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String")
+            Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Options_Values_Name_TX_Contains(ByVal value As String)
@@ -416,7 +416,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Options_Values_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -428,13 +428,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -447,16 +447,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Options_Values_Name_TX"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Values_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Values_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Options_Values_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Options_Value_TX "
@@ -466,7 +466,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Value_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String")
+            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Options_Value_TX_Contains(ByVal value As String)
@@ -486,7 +486,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Options_Value_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -498,13 +498,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -517,16 +517,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Options_Value_TX"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Value_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Order_BY_NR "
@@ -537,7 +537,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_BY_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Order_BY_NR", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Order_BY_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -555,16 +555,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Order_BY_NR"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Order_BY_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Order_BY_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Creat_DT "
@@ -575,7 +575,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -597,13 +597,13 @@ Public Class ItemOptionQueryHelper
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.Between_
+                qc.op = DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals_
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -620,7 +620,7 @@ Public Class ItemOptionQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals_
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -639,10 +639,10 @@ Public Class ItemOptionQueryHelper
     ''' No input; always adds the IS NULL condition.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -653,7 +653,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -673,7 +673,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -685,13 +685,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -704,16 +704,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Creat_BY"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Mod_DT "
@@ -723,7 +723,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -745,13 +745,13 @@ Public Class ItemOptionQueryHelper
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.Between_
+                qc.op = DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals_
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -767,7 +767,7 @@ Public Class ItemOptionQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals_
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -782,10 +782,10 @@ Public Class ItemOptionQueryHelper
         Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -796,7 +796,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -816,7 +816,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -828,13 +828,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -847,16 +847,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Mod_BY"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Activ_YN "
@@ -867,7 +867,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -887,7 +887,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -899,13 +899,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -918,16 +918,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Activ_YN"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Store_ID "
@@ -938,7 +938,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -956,16 +956,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Store_ID"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Store_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Default_YN "
@@ -975,7 +975,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Default_YN", value, "String")
+            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_YN_Contains(ByVal value As String)
@@ -995,7 +995,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Default_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1007,13 +1007,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Default_YN", value, "String")
+                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1026,16 +1026,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Default_YN"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Default_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Default_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Required_YN "
@@ -1045,7 +1045,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Required_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Required_YN", value, "String")
+            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Required_YN_Contains(ByVal value As String)
@@ -1065,7 +1065,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Required_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1077,13 +1077,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Required_YN", value, "String")
+                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1096,16 +1096,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Required_YN"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Required_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Required_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Multi_Select_YN "
@@ -1115,7 +1115,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Multi_Select_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String")
+            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Multi_Select_YN_Contains(ByVal value As String)
@@ -1135,7 +1135,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Multi_Select_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1147,13 +1147,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String")
+                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1166,16 +1166,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Multi_Select_YN"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Multi_Select_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Multi_Select_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Default_Qty_NR "
@@ -1186,7 +1186,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Qty_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Default_Qty_NR", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Default_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1205,16 +1205,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Default_Qty_NR"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Default_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Default_Qty_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Adjust_Price_NR "
@@ -1225,7 +1225,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Adjust_Price_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1243,16 +1243,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Adjust_Price_NR"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Adjust_Price_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Adjust_Price_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Options_Item_ID "
@@ -1263,7 +1263,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Item_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Options_Item_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Options_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1281,16 +1281,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Options_Item_ID"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Item_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Option_Item_Name_TX "
@@ -1300,7 +1300,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Option_Item_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String")
+            Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Option_Item_Name_TX_Contains(ByVal value As String)
@@ -1320,7 +1320,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Option_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1332,13 +1332,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1351,16 +1351,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Option_Item_Name_TX"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Option_Item_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Option_Item_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Option_Item_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Option_Item_UPC_TX "
@@ -1371,7 +1371,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Option_Item_UPC_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String")
+            Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Option_Item_UPC_TX_Contains(ByVal value As String)
@@ -1391,7 +1391,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Option_Item_UPC_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1403,13 +1403,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1422,16 +1422,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Option_Item_UPC_TX"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Option_Item_UPC_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Option_Item_UPC_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Option_Item_UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region " CRITERIA for Show_On_POS_YN "
@@ -1441,7 +1441,7 @@ Public Class ItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Show_On_POS_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String")
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_Contains(ByVal value As String)
@@ -1461,7 +1461,7 @@ Public Class ItemOptionQueryHelper
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals_, True)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1473,13 +1473,13 @@ Public Class ItemOptionQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String")
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals_, True)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1492,16 +1492,16 @@ Public Class ItemOptionQueryHelper
         If values.Count > 0 Then
             Dim dataqueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             dataqueryCriteria.colname = "Show_On_POS_YN"
-            dataqueryCriteria.op = DataqueryOps.In_
+            dataqueryCriteria.op = DataqueryOps.InQuery
             dataqueryCriteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Show_On_POS_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.Isnull_)
+        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNotNull_)
+        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 End Class

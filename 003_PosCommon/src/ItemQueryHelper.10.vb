@@ -12,7 +12,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Nutrition_Facts_ID"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -33,7 +33,7 @@ Partial Public Class ItemQueryHelper
         ' Whitespace-only text counts as absent, but the untrimmed value is what gets compared, so
         ' " Y" keeps its leading space.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -45,13 +45,13 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Dont_Send_Nutrifacts_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.STARTSW, True)
+            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dont_Send_Nutrifacts_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -59,7 +59,7 @@ Partial Public Class ItemQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The trailing True is the only difference between this and the plain Equals variant;
             ' Contains, StartsWith and EndsWith always pass it.
-            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -74,13 +74,13 @@ Partial Public Class ItemQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.STARTSW, True)
+                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Dont_Send_Nutrifacts_YN"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -110,7 +110,7 @@ Partial Public Class ItemQueryHelper
         ' "no filter", so an ID of 0 adds nothing. Numeric text beyond the Decimal range, for
         ' example 1E30, passes both tests but makes CDec throw OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Partial Public Class ItemQueryHelper
         ' Unlike Equals, zero and negative values are accepted here, and the original text is
         ' passed on rather than a converted Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -128,7 +128,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Store_Catalog_ID"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -146,14 +146,14 @@ Partial Public Class ItemQueryHelper
         ' Same rules as the Store_Catalog_ID equality: blank, non-numeric and zero input add
         ' nothing, and out-of-range numbers throw in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Parent_Item_ID_GreaterThan(value As String)
         ' Zero and negative values pass, and the text is handed on unconverted.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -161,7 +161,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Parent_Item_ID"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -179,7 +179,7 @@ Partial Public Class ItemQueryHelper
         ' Same blank-input rule as the other string columns: null or whitespace adds nothing, and
         ' any other value is used untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -191,19 +191,19 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Show_Description_On_Invoice_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.STARTSW, True)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Show_Description_On_Invoice_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Show_Description_On_Invoice_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -216,13 +216,13 @@ Partial Public Class ItemQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.STARTSW, True)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -231,7 +231,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Show_Description_On_Invoice_YN"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -249,7 +249,7 @@ Partial Public Class ItemQueryHelper
         ' Null or whitespace-only input adds nothing; any other value is compared exactly as
         ' given.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -261,19 +261,19 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Web_Deactivate_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.STARTSW, True)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Web_Deactivate_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Web_Deactivate_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -285,13 +285,13 @@ Partial Public Class ItemQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.STARTSW, True)
+                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -300,7 +300,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Web_Deactivate_YN"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -318,7 +318,7 @@ Partial Public Class ItemQueryHelper
         ' The GUID is compared as text, so its letter case and brace format must match the stored
         ' form unless the EqualsNoCase variant is used.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -330,19 +330,19 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_EBMS_GUID_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.STARTSW, True)
+            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_EBMS_GUID_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_EBMS_GUID_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -355,13 +355,13 @@ Partial Public Class ItemQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.STARTSW, True)
+                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -371,7 +371,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "EBMS_GUID"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -26,7 +26,7 @@ Partial Public Class ItemQueryHelper
             ' element by element.
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Ref_Unit_CD"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -45,7 +45,7 @@ Partial Public Class ItemQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The value is passed as a Decimal from CDec, unlike the GreaterThan method, which
             ' passes the original string. The type name given is "Decimal".
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), GetType(System.Decimal).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), GetType(System.Decimal).Name, DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -61,7 +61,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Color_ID"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), GetType(System.Decimal).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), GetType(System.Decimal).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -88,7 +88,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Mfg_ID"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -104,7 +104,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -130,7 +130,7 @@ Partial Public Class ItemQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The Trim check only rejects blank input. The value passed on keeps any leading or
             ' trailing spaces.
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -143,13 +143,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, GetType(System.String).Name, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -161,7 +161,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Ref_Item_CD"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -181,7 +181,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Custom_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), GetType(System.Decimal).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), GetType(System.Decimal).Name, DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -196,7 +196,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Ref_Custom_ID"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -212,7 +212,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Image_Url_TX_Contains(ByVal value As String)
@@ -232,7 +232,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -244,13 +244,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, GetType(System.String).Name, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -261,7 +261,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Image_Url_TX"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -297,7 +297,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -308,13 +308,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Tax_YN"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -345,7 +345,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Fract_YN_Contains(ByVal value As String)
@@ -365,7 +365,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -376,13 +376,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -393,7 +393,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Fract_YN"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -408,7 +408,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_Contains(ByVal value As String)
@@ -428,7 +428,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -440,13 +440,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -457,7 +457,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "Prompt_For_Price_YN"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -473,7 +473,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
@@ -493,7 +493,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -505,13 +505,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, GetType(System.String).Name, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -522,7 +522,7 @@ Partial Public Class ItemQueryHelper
         If values.Count > 0 Then
             Dim newcriteris = Me.DataQuery.NewQueryCriteria
             newcriteris.colname = "POS_Discountable_YN"
-            newcriteris.op = DataqueryOps.InValues
+            newcriteris.op = DataqueryOps.InQuery
             newcriteris.StaticInValues = values
         End If
     End Sub
@@ -538,7 +538,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, GetType(System.String).Name, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, GetType(System.String).Name, DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>

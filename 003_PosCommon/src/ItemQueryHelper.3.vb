@@ -10,7 +10,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -26,13 +26,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -46,7 +46,7 @@ Partial Public Class ItemQueryHelper
             Dim NewCriteria = DataQuery.NewQueryCriteria
             With NewCriteria
                 .colname = "Variable_Weight_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -68,7 +68,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -80,7 +80,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -96,7 +96,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -109,13 +109,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -128,7 +128,7 @@ Partial Public Class ItemQueryHelper
             Dim NewCriteria = DataQuery.NewQueryCriteria
             With NewCriteria
                 .colname = "Food_Stamps_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -144,7 +144,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -180,13 +180,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -199,7 +199,7 @@ Partial Public Class ItemQueryHelper
             Dim NewCriteria = DataQuery.NewQueryCriteria
             With NewCriteria
                 .colname = "Rain_Check_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -217,7 +217,7 @@ Partial Public Class ItemQueryHelper
         ' IsDate guards CDate, so text that does not parse as a date is dropped silently instead
         ' of throwing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Partial Public Class ItemQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -268,7 +268,7 @@ Partial Public Class ItemQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -300,7 +300,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -312,7 +312,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -324,7 +324,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -337,13 +337,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -356,7 +356,7 @@ Partial Public Class ItemQueryHelper
             Dim NewCriteria = DataQuery.NewQueryCriteria
             With NewCriteria
                 .colname = "Creat_BY"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -373,7 +373,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         ' Unparseable or blank text adds no criterion. No error reaches the caller.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -402,7 +402,7 @@ Partial Public Class ItemQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -418,7 +418,7 @@ Partial Public Class ItemQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -446,7 +446,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -458,7 +458,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -482,13 +482,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -501,7 +501,7 @@ Partial Public Class ItemQueryHelper
             Dim NewCriteria = DataQuery.NewQueryCriteria
             With NewCriteria
                 .colname = "Mod_BY"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -517,7 +517,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -529,7 +529,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -541,7 +541,7 @@ Partial Public Class ItemQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -553,13 +553,13 @@ Partial Public Class ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -572,7 +572,7 @@ Partial Public Class ItemQueryHelper
             Dim NewCriteria = DataQuery.NewQueryCriteria
             With NewCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -591,7 +591,7 @@ Partial Public Class ItemQueryHelper
         ' has passed, so non-numeric text cannot make it throw. CDec makes the criterion carry a
         ' Decimal to match the "Decimal" type name.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -614,7 +614,7 @@ Partial Public Class ItemQueryHelper
             Dim NewCriteria = DataQuery.NewQueryCriteria
             With NewCriteria
                 .colname = "Deposit_Item_ID"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -632,7 +632,7 @@ Partial Public Class ItemQueryHelper
         ' Same rule as Deposit_Item_ID_Equals: zero, blank or non-numeric input adds no criterion,
         ' and a valid value is converted with CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 

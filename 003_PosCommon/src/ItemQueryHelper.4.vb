@@ -36,7 +36,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "Tax1_ID"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             ' The caller's list is handed over as is. The strings are not trimmed, checked for
             ' being numeric, or checked for duplicates.
             sStaticInValue.StaticInValues = values
@@ -72,7 +72,7 @@ Partial Public Class ItemQueryHelper
                         ' The criteria gets a Decimal here, not the raw string. A string can
                         ' pass IsNumeric and CDbl and still lie outside Decimal range. For
                         ' example, "1E30" makes CDec throw OverflowException.
-                        Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal")
+                        Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -103,7 +103,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "Tax2_ID"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -133,7 +133,7 @@ Partial Public Class ItemQueryHelper
                         ' CDec turns the text into a Decimal, so "7" and "7.0" give the same
                         ' criteria value. A value above Decimal range, such as "1E30", throws
                         ' OverflowException here.
-                        Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal")
+                        Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -164,7 +164,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "Tax3_ID"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -188,7 +188,7 @@ Partial Public Class ItemQueryHelper
                 ' The trimmed value is used only for the blank test. The original string is
                 ' passed on, so " Y" is compared with its leading space. This overload gives
                 ' no type or operator.
-                Me.m_DataQuery.AddCriteria("Discontinued_YN", value)
+                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, DataqueryOps._Equals)
             End If
         End If
         Return
@@ -232,7 +232,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_Discontinued_YN_Equals only in using the full
                 ' overload with the trailing True argument.
-                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -253,13 +253,13 @@ Partial Public Class ItemQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -276,7 +276,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "Discontinued_YN"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -299,7 +299,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' The value is passed untrimmed. Nothing, empty or whitespace-only input adds
                 ' no criteria.
-                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value)
+                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, DataqueryOps._Equals)
             End If
         End If
         Return
@@ -341,7 +341,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This is the same as the plain Equals setter above, apart from the "String"
                 ' type and the trailing True argument.
-                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -359,13 +359,13 @@ Partial Public Class ItemQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -382,7 +382,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "TransmitToScale_YN"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -405,7 +405,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' The value is passed untrimmed. Nothing, empty or whitespace-only input adds
                 ' no criteria.
-                Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value)
+                Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, DataqueryOps._Equals)
             End If
         End If
         Return
@@ -445,7 +445,7 @@ Partial Public Class ItemQueryHelper
 
         If Not String.IsNullOrEmpty(value) Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -462,13 +462,13 @@ Partial Public Class ItemQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -485,7 +485,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "CalculateQtyFromPrice_YN"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -508,7 +508,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' The value is passed untrimmed. Nothing, empty or whitespace-only input adds
                 ' no criteria.
-                Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value)
+                Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, DataqueryOps._Equals)
             End If
         End If
         Return
@@ -548,7 +548,7 @@ Partial Public Class ItemQueryHelper
 
         If Not String.IsNullOrEmpty(value) Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -565,13 +565,13 @@ Partial Public Class ItemQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -588,7 +588,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "SendSpecialPrices_YN"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -611,7 +611,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' PLU_TX is text, so codes are not checked for being numeric. "00123" and
                 ' "123" are passed as different strings, and spaces are kept.
-                Me.m_DataQuery.AddCriteria("PLU_TX", value)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, DataqueryOps._Equals)
             End If
         End If
         Return
@@ -653,7 +653,7 @@ Partial Public Class ItemQueryHelper
 
         If Not String.IsNullOrEmpty(value) Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -671,13 +671,13 @@ Partial Public Class ItemQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -695,7 +695,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "PLU_TX"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -718,7 +718,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' The value is passed untrimmed. Nothing, empty or whitespace-only input adds
                 ' no criteria.
-                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value)
+                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, DataqueryOps._Equals)
             End If
         End If
         Return
@@ -758,7 +758,7 @@ Partial Public Class ItemQueryHelper
 
         If Not String.IsNullOrEmpty(value) Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return
@@ -776,13 +776,13 @@ Partial Public Class ItemQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -799,7 +799,7 @@ Partial Public Class ItemQueryHelper
             Dim sStaticInValue As DataQueryCriteria
             sStaticInValue = MyBase.DataQuery.NewQueryCriteria
             sStaticInValue.colname = "Override_Desc_YN"
-            sStaticInValue.op = DataqueryOps.EqualsInList
+            sStaticInValue.op = DataqueryOps.InQuery
             sStaticInValue.StaticInValues = values
         End If
 
@@ -822,7 +822,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' The value is passed untrimmed, so trailing spaces in a description are part
                 ' of the compared value.
-                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value)
+                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, DataqueryOps._Equals)
             End If
         End If
         Return
@@ -866,7 +866,7 @@ Partial Public Class ItemQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_Scale_Desc_TX_Equals only by the "String" type
                 ' and the trailing True argument.
-                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
         Return

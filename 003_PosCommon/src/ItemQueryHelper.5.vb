@@ -20,7 +20,7 @@ Partial Public Class ItemQueryHelper
             ' A Nothing QueryOption also lands here, because VB treats Nothing as equal to
             ' String.Empty in a string comparison. This is the only branch that leaves out the
             ' trailing True argument.
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
@@ -29,7 +29,7 @@ Partial Public Class ItemQueryHelper
             ' Reached only for "ENC", because an empty code is already taken by the E branch. It
             ' differs from E only by the trailing True, the same flag the EqualsNoCase setters
             ' pass.
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -45,7 +45,7 @@ Partial Public Class ItemQueryHelper
         ' its column, operator and value list directly instead of calling m_DataQuery.AddCriteria.
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Scale_Desc_TX"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         ' The list stays a List(Of String). Entries are not trimmed, checked or converted here,
         ' and the same holds for the Decimal columns below.
         Criteria.StaticInValues = values
@@ -73,7 +73,7 @@ Partial Public Class ItemQueryHelper
         End If
         ' For equality the string is converted to Decimal. GreaterThan passes the raw string under
         ' the same "Decimal" type name.
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CType(value, [Decimal]), "Decimal", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Wrapped_Tare_Wght_NR
@@ -84,7 +84,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' The caller's string is passed through untrimmed, with "Decimal" naming the column type.
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     'Method to set WHERE clause on Wrapped_Tare_Wght_NR
@@ -96,7 +96,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Wrapped_Tare_Wght_NR"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -119,7 +119,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0.0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CType(value, [Decimal]), "Decimal", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Unwrapped_Tare_Wght_NR
@@ -128,7 +128,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     'Method to set WHERE clause on Unwrapped_Tare_Wght_NR
@@ -140,7 +140,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Unwrapped_Tare_Wght_NR"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -159,7 +159,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Ingredients_TX
@@ -194,7 +194,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' Same column, operator and value as Equals. Only the trailing True differs.
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -209,13 +209,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -228,7 +228,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Ingredients_TX"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -248,7 +248,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' Converted to Decimal only after IsNumeric and the zero test have passed.
-        m_DataQuery.AddCriteria("Ingredients_ID", CType(value, [Decimal]), "Decimal", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ingredients_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Ingredients_ID
@@ -257,7 +257,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' The raw string is passed, not the converted Decimal.
-        m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     'Method to set WHERE clause on Ingredients_ID
@@ -269,7 +269,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Ingredients_ID"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -287,7 +287,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Shelf_Life_TX
@@ -319,7 +319,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -334,13 +334,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -353,7 +353,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Shelf_Life_TX"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -371,7 +371,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Product_Life_TX
@@ -404,7 +404,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' Same as Equals apart from the trailing True.
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -419,13 +419,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -438,7 +438,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Product_Life_TX"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -457,7 +457,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0.0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Dept_Num_ID", CType(value, [Decimal]), "Decimal", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Dept_Num_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Dept_Num_ID
@@ -466,7 +466,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' The raw string is passed, not the converted Decimal.
-        m_DataQuery.AddCriteria("Dept_Num_ID", value, "Decimal", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Dept_Num_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     'Method to set WHERE clause on Dept_Num_ID
@@ -478,7 +478,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Dept_Num_ID"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -497,7 +497,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0.0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Target_Margin_NR", CType(value, [Decimal]), "Decimal", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Target_Margin_NR", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Target_Margin_NR
@@ -506,7 +506,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' Zero is accepted here. "0" adds a greater-than-0 criterion on the margin.
-        m_DataQuery.AddCriteria("Target_Margin_NR", value, "Decimal", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Target_Margin_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     'Method to set WHERE clause on Target_Margin_NR
@@ -518,7 +518,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Target_Margin_NR"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -536,7 +536,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Store_Ingredients_TX
@@ -569,7 +569,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' Same as Equals apart from the trailing True.
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -584,13 +584,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -603,7 +603,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Store_Ingredients_TX"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -621,7 +621,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     'Method to set WHERE clause on Store_Name_TX
@@ -654,7 +654,7 @@ Partial Public Class ItemQueryHelper
             Return
         End If
         ' Same as Equals apart from the trailing True.
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -669,13 +669,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -688,7 +688,7 @@ Partial Public Class ItemQueryHelper
 
         Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Store_Name_TX"
-        Criteria.op = DataqueryOps.IN
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 

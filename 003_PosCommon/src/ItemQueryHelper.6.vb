@@ -39,7 +39,7 @@ Partial Public Class ItemQueryHelper
             ' This is the only single-value string operator here that omits the trailing True
             ' argument. That flag is the sole difference between this call and the EqualsNoCase
             ' setter.
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -108,7 +108,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_No_Name_Overwrite_YN_EqualsNoCase(ByVal value As String)
         ' Same guard as Equals. The only change in the call below is the extra True argument.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class ItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
@@ -141,7 +141,7 @@ Partial Public Class ItemQueryHelper
                 ' already claimed by the "E" case above, so an empty option never gets the flagged
                 ' Equals.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
                 ' Any code not listed above falls through here and adds no criterion and raises no
                 ' error. A mistyped option therefore leaves the column unfiltered rather than
                 ' failing.
@@ -167,7 +167,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "No_Name_Overwrite_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' Entries are taken as given. Blank strings, duplicates and untrimmed values are
                 ' not filtered out here.
                 .StaticInValues = values
@@ -220,7 +220,7 @@ Partial Public Class ItemQueryHelper
         ' spaces intact.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' Plain Equals without the trailing True flag, unlike the EqualsNoCase setter below.
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -286,7 +286,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_EqualsNoCase(ByVal value As String)
         ' Identical guard to Equals; the call differs only by the trailing True.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -309,7 +309,7 @@ Partial Public Class ItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
@@ -317,7 +317,7 @@ Partial Public Class ItemQueryHelper
                 ' Reached only by "ENC". The String.Empty here never matches, because the "E" case
                 ' above takes it first.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
                 Case Else
             End Select
         End If
@@ -337,7 +337,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "No_Ingredients_Overwrite_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' No per-entry check is made. Whitespace or duplicate entries stay in the IN list
                 ' exactly as the caller supplied them.
                 .StaticInValues = values
@@ -388,7 +388,7 @@ Partial Public Class ItemQueryHelper
         ' through.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' The value is stored untrimmed; only the emptiness test uses Trim.
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -454,7 +454,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
         ' The only difference from the Equals setter is the True argument.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -476,7 +476,7 @@ Partial Public Class ItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
@@ -484,7 +484,7 @@ Partial Public Class ItemQueryHelper
                 ' The String.Empty in this case is unreachable; empty input has already matched
                 ' the "E" branch.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
                 Case Else
             End Select
         End If
@@ -504,7 +504,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "Label_Format_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' Entries are not validated, trimmed or de-duplicated before being assigned.
                 .StaticInValues = values
             End With
@@ -552,7 +552,7 @@ Partial Public Class ItemQueryHelper
         ' skipped.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' This is the Equals form without the trailing True flag.
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -612,7 +612,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Update_Base_Case_Costs_YN_EqualsNoCase(ByVal value As String)
         ' Same as the Equals setter apart from the trailing True argument.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -633,14 +633,14 @@ Partial Public Class ItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Only "ENC" gets here; an empty option was already handled by the "E" case.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", DataqueryOps._Equals, True)
                 Case Else
             End Select
         End If
@@ -660,7 +660,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "Update_Base_Case_Costs_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' The caller's entries are used unchanged; no blank or duplicate removal happens
                 ' here.
                 .StaticInValues = values
@@ -707,7 +707,7 @@ Partial Public Class ItemQueryHelper
         ' Blank or Nothing input adds no filter; other input is kept exactly, including
         ' surrounding spaces.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -771,7 +771,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Auto_Update_Cost_YN_EqualsNoCase(ByVal value As String)
         ' The extra True is the only change from the Equals setter.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -793,14 +793,14 @@ Partial Public Class ItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Unreachable for an empty option; only the literal "ENC" selects this branch.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals, True)
                 Case Else
             End Select
         End If
@@ -820,7 +820,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "Auto_Update_Cost_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' Entries are assigned without trimming or duplicate checks.
                 .StaticInValues = values
             End With
@@ -867,7 +867,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Force_Tare_YN_Equals(ByVal value As String)
         ' Nothing and whitespace-only values are skipped silently.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -931,7 +931,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(ByVal value As String)
         ' The trailing True distinguishes this from the Equals setter; the guard is identical.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -953,14 +953,14 @@ Partial Public Class ItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Only "ENC" reaches here; String.Empty is matched earlier by the "E" case.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
                 Case Else
             End Select
         End If
@@ -981,7 +981,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "Force_Tare_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' The list is taken as supplied, with no validation of individual entries.
                 .StaticInValues = values
             End With
@@ -1029,7 +1029,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Web_Item_YN_Equals(ByVal value As String)
         ' Blank input adds nothing. Non-blank input is compared as passed, without trimming.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1093,7 +1093,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Web_Item_YN_EqualsNoCase(ByVal value As String)
         ' Same guard and column as Equals; only the trailing True differs.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1115,14 +1115,14 @@ Partial Public Class ItemQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Only the literal "ENC" selects this branch; empty input has already gone to "E".
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals, True)
                 Case Else
             End Select
         End If
@@ -1142,7 +1142,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "Web_Item_YN"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' Entries are not trimmed or checked against any allowed set before use.
                 .StaticInValues = values
             End With
@@ -1195,7 +1195,7 @@ Partial Public Class ItemQueryHelper
             ' The value is converted with CDec before it is stored, so "12.0" and "12" give the
             ' same Decimal 12. A digit string beyond the Decimal range, about 7.9E28, still passes
             ' IsNumeric and CDbl. CDec then throws an OverflowException here.
-            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1237,7 +1237,7 @@ Partial Public Class ItemQueryHelper
             Dim mqryCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             With mqryCrit
                 .colname = "Ref_Web_Category_ID"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' The list entries are strings even though the column is Decimal. Nothing in this
                 ' method checks that they are numeric, trims them or removes duplicates.
                 .StaticInValues = values
@@ -1290,7 +1290,7 @@ Partial Public Class ItemQueryHelper
         ' input adds nothing.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' This call omits the trailing True flag, like the other plain Equals setters.
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 

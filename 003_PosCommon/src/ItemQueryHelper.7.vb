@@ -13,7 +13,7 @@ Partial Public Class ItemQueryHelper
         ' Whitespace-only text counts as empty, but only this test trims. The value is passed with
         ' its padding, so " ab" searches for the leading space.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive)
+        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive)
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
@@ -25,7 +25,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.equality, True) 'Case In-Sensitive) 
+        m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True) 'Case In-Sensitive) 
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
@@ -34,16 +34,16 @@ Partial Public Class ItemQueryHelper
         ' the ENC branch is reached only by the literal "ENC". Any other code adds no criterion at
         ' all.
         If QueryOption = "C" Then 'Contains  
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive) 
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals , default to equals
             ' E passes no case-insensitive flag, unlike ENC and the Contains, SW and EW branches.
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.equality)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.startswith, True) 'Case In-Sensitive)  
         ElseIf QueryOption = "EW" Then ' Ends With
             m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.endswith, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps.equality, True) ' Case In-Sensitive 
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True) ' Case In-Sensitive 
         End If
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN_IN_List(ByVal values As System.Collections.Generic.List(Of String))
@@ -52,7 +52,7 @@ Partial Public Class ItemQueryHelper
         ' Unlike the single-value setters, this takes a criterion from NewQueryCriteria on
         ' MyBase.DataQuery and fills it in place; no AddCriteria call follows.
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Prompt_For_Description_YN" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Prompt_For_Description_YN" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN_IsNull()
         ' There is no input here. String.Empty only fills the value slot; the condition is on the
@@ -65,11 +65,11 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Serving_Size_Per_Container_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
         ' Equality without the case-insensitive flag; EqualsNoCase is the variant that sets it.
-        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive)
+        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive)
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
@@ -81,7 +81,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.equality, True) 'Case In-Sensitive) 
+        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True) 'Case In-Sensitive) 
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX(ByVal value As String, ByVal QueryOption As String)
         ' Same trimming rule as above: padding survives into the criterion.
@@ -90,22 +90,22 @@ Partial Public Class ItemQueryHelper
         ' gives equality without the case flag, "ENC" alone reaches the last branch, and unknown
         ' codes add nothing.
         If QueryOption = "C" Then 'Contains  
-            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive) 
+            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals , default to equals
-            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.equality)
+            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.startswith, True) 'Case In-Sensitive)  
         ElseIf QueryOption = "EW" Then ' Ends With
             m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.endswith, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps.equality, True) ' Case In-Sensitive 
+            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True) ' Case In-Sensitive 
         End If
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         ' A Nothing list throws here; an empty one is skipped.
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Serving_Size_Per_Container_TX" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Serving_Size_Per_Container_TX" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX_IsNull()
         m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", String.Empty, "String", Global.GalriVik.DataqueryOps.isnull)
@@ -115,11 +115,11 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive)
+        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive)
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
@@ -131,29 +131,29 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.equality, True) 'Case In-Sensitive) 
+        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True) 'Case In-Sensitive) 
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
         ' Same dispatch rules as the other QueryOption setters, with empty or Nothing falling to
         ' E.
         If QueryOption = "C" Then 'Contains  
-            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive) 
+            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals , default to equals
-            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.equality)
+            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.startswith, True) 'Case In-Sensitive)  
         ElseIf QueryOption = "EW" Then ' Ends With
             m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.endswith, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps.equality, True) ' Case In-Sensitive 
+            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True) ' Case In-Sensitive 
         End If
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         ' A Nothing list throws on Count; only an empty list is ignored.
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Serving_Size_Name_TX" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Serving_Size_Name_TX" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_IsNull()
         m_DataQuery.AddCriteria("Serving_Size_Name_TX", String.Empty, "String", Global.GalriVik.DataqueryOps.isnull)
@@ -163,11 +163,11 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Label_Format2_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Label_Format2_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive)
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive)
     End Sub
     Public Sub SetWhere_Label_Format2_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
@@ -179,29 +179,29 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Label_Format2_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.equality, True) 'Case In-Sensitive) 
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True) 'Case In-Sensitive) 
     End Sub
     Public Sub SetWhere_Label_Format2_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
         ' Empty or Nothing QueryOption ends in the E branch, and unrecognised codes add no
         ' criterion.
         If QueryOption = "C" Then 'Contains  
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive) 
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals , default to equals
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.equality)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.startswith, True) 'Case In-Sensitive)  
         ElseIf QueryOption = "EW" Then ' Ends With
             m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.endswith, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps.equality, True) ' Case In-Sensitive 
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True) ' Case In-Sensitive 
         End If
     End Sub
     Public Sub SetWhere_Label_Format2_TX_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         ' The list entries are not trimmed or checked, unlike the single-value setters.
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Label_Format2_TX" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Label_Format2_TX" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Label_Format2_TX_IsNull()
         m_DataQuery.AddCriteria("Label_Format2_TX", String.Empty, "String", Global.GalriVik.DataqueryOps.isnull)
@@ -217,7 +217,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse (Not IsNumeric(value)) OrElse value = 0 Then Return ' ignore empty value
         ' CDec turns, for example, "12.50" into 12.5D, so this criterion carries a Decimal, not
         ' the text.
-        m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Web_Link_ID_GreaterThan(ByVal value As String)
         ' Unlike Equals, zero and negative numbers pass this check. "0" therefore asks for IDs
@@ -231,7 +231,7 @@ Partial Public Class ItemQueryHelper
         ' IsNumeric, unlike Equals.
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Web_Link_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Web_Link_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Web_Link_ID_IsNull()
         ' String.Empty only fills the value slot; nothing is converted for the Decimal type.
@@ -242,11 +242,11 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Serialize_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Serialize_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive)
+        m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive)
     End Sub
     Public Sub SetWhere_Serialize_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
@@ -258,7 +258,7 @@ Partial Public Class ItemQueryHelper
     End Sub
     Public Sub SetWhere_Serialize_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.equality, True) 'Case In-Sensitive) 
+        m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True) 'Case In-Sensitive) 
     End Sub
     Public Sub SetWhere_Serialize_YN(ByVal value As String, ByVal QueryOption As String)
         ' Same trimming rule: the value is passed untrimmed.
@@ -266,22 +266,22 @@ Partial Public Class ItemQueryHelper
         ' Same dispatch as the other QueryOption setters. Empty or Nothing gives equality without
         ' the case flag, and unknown codes add nothing.
         If QueryOption = "C" Then 'Contains  
-            m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.containstext, True) 'Case In-Sensitive) 
+            m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' Equals , default to equals
-            m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.equality)
+            m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.startswith, True) 'Case In-Sensitive)  
         ElseIf QueryOption = "EW" Then ' Ends With
             m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.endswith, True) 'Case In-Sensitive) 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Equals No Case
-            m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps.equality, True) ' Case In-Sensitive 
+            m_DataQuery.AddCriteria("Serialize_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True) ' Case In-Sensitive 
         End If
     End Sub
     Public Sub SetWhere_Serialize_YN_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         ' A Nothing list throws on Count; only an empty list is skipped.
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Serialize_YN" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Serialize_YN" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Serialize_YN_IsNull()
         m_DataQuery.AddCriteria("Serialize_YN", String.Empty, "String", Global.GalriVik.DataqueryOps.isnull)
@@ -293,7 +293,7 @@ Partial Public Class ItemQueryHelper
         ' IsNumeric comes before value = 0 so that non-numeric text never reaches the numeric
         ' comparison. Any text equal to zero, such as "0.00", is skipped.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse (Not IsNumeric(value)) OrElse value = 0 Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Master_Mfg_Template_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Master_Mfg_Template_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Master_Mfg_Template_ID_GreaterThan(ByVal value As String)
         ' Zero is allowed here, so "0" selects IDs above zero; the text is passed unconverted.
@@ -304,7 +304,7 @@ Partial Public Class ItemQueryHelper
         ' A Nothing list throws on Count; the entries are not checked for being numeric.
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Master_Mfg_Template_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Master_Mfg_Template_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Master_Mfg_Template_ID_IsNull()
         m_DataQuery.AddCriteria("Master_Mfg_Template_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.isnull)
@@ -316,7 +316,7 @@ Partial Public Class ItemQueryHelper
         ' The same order of checks as the other ID Equals setters. Non-numeric text stops at
         ' IsNumeric, and a zero value adds no criterion.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse (Not IsNumeric(value)) OrElse value = 0 Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Tax4_ID_GreaterThan(ByVal value As String)
         ' Zero and negative values pass; the text goes in as given with type "Decimal".
@@ -326,7 +326,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Tax4_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Tax4_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Tax4_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Tax4_ID_IsNull()
         m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.isnull)
@@ -338,7 +338,7 @@ Partial Public Class ItemQueryHelper
         ' IsNumeric must precede the zero test, and any text equal to zero, such as "00", is
         ' skipped.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse (Not IsNumeric(value)) OrElse value = 0 Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Tax5_ID_GreaterThan(ByVal value As String)
         ' Unlike Equals, no zero check: "0" gives IDs above zero.
@@ -348,7 +348,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Tax5_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Tax5_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Tax5_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Tax5_ID_IsNull()
         m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.isnull)
@@ -360,7 +360,7 @@ Partial Public Class ItemQueryHelper
         ' The check order matters: OrElse stops at IsNumeric before value = 0 converts the text. A
         ' zero ID is never filtered for.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse (Not IsNumeric(value)) OrElse value = 0 Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Tax6_ID_GreaterThan(ByVal value As String)
         ' The text is not converted with CDec here, unlike Equals.
@@ -370,7 +370,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Tax6_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "Tax6_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "Tax6_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Tax6_ID_IsNull()
         m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.isnull)
@@ -382,7 +382,7 @@ Partial Public Class ItemQueryHelper
         ' IsNumeric must come before value = 0 so that the comparison only sees numeric text. Zero
         ' in any spelling, such as "0.0", adds no criterion.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse (Not IsNumeric(value)) OrElse value = 0 Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("StoreLiveCloud_Item_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("StoreLiveCloud_Item_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_StoreLiveCloud_Item_ID_GreaterThan(ByVal value As String)
         ' Zero and negative values are accepted; the text is passed unconverted with type
@@ -394,7 +394,7 @@ Partial Public Class ItemQueryHelper
         ' A Nothing list throws on Count; the string entries are not validated as numbers.
         If values.Count <= 0 Then Return ' no values ignore
         Dim rowcrit As Global.GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
-        rowcrit.colname = "StoreLiveCloud_Item_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.INLIST : rowcrit.StaticInValues = values
+        rowcrit.colname = "StoreLiveCloud_Item_ID" : rowcrit.op = Global.GalriVik.DataqueryOps.InQuery : rowcrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_StoreLiveCloud_Item_ID_IsNull()
         m_DataQuery.AddCriteria("StoreLiveCloud_Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.isnull)
@@ -408,7 +408,7 @@ Partial Public Class ItemQueryHelper
         ' under different regional settings. Text without a time becomes midnight, and equality is
         ' against that exact instant.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse (Not IsDate(value)) Then Return ' ignore empty value
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps.equality)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps._Equals)
     End Sub
 #End Region
 

@@ -34,7 +34,7 @@ Partial Public Class ItemQueryHelper
                     criteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     criteria.value = CDate(StartValue)
                     criteria.Endvalue = CDate(EndValue)
-                    criteria.op = DataqueryOps.OpRange
+                    criteria.op = DataqueryOps.Between
                     ' TruncDateField is passed through unchanged; the two-argument overload always
                     ' supplies True.
                     criteria.TruncDate = TruncDateField
@@ -43,7 +43,7 @@ Partial Public Class ItemQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     criteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.OpEquals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -63,7 +63,7 @@ Partial Public Class ItemQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     criteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     criteria.value = CDate(value)
-                    criteria.op = DataqueryOps.OpEquals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = True
                     criteria.DataType = "DateTime"
                 End If
@@ -77,13 +77,13 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_GreaterThan(ByVal value As DateTime)
 
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.OpGreaterThan)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
 
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_LessThan(ByVal value As DateTime)
 
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.OpLessThan)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
@@ -92,11 +92,11 @@ Partial Public Class ItemQueryHelper
     ''' nothing.
     ''' </summary>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_IsNull()
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_IsNotNull()
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -106,7 +106,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Web_Inventory_Item_ID_Equals(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpEquals)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -115,7 +115,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Web_Inventory_Item_ID_Contains(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpContains, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -123,7 +123,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Web_Inventory_Item_ID_StartsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpStartsWith, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -131,7 +131,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Web_Inventory_Item_ID_EndsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpEndsWith, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -143,7 +143,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Web_Inventory_Item_ID_EqualsNoCase(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpEquals, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -159,15 +159,15 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (QueryOption = "C") Then
-                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpContains, True)
+                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpEquals)
+                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
                 ElseIf (QueryOption = "SW") Then
-                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpStartsWith, True)
+                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Startswith, True)
                 ElseIf (QueryOption = "EW") Then
-                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpEndsWith, True)
+                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.OpEquals, True)
+                    m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -184,7 +184,7 @@ Partial Public Class ItemQueryHelper
             ' handed over as is, with no trimming or per-item checks.
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Web_Inventory_Item_ID"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             ' Items are not checked for duplicates or blanks.
             criteria.StaticInValues = values
         End If
@@ -192,11 +192,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Web_Inventory_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Web_Inventory_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -205,7 +205,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Title_TX_Equals(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpEquals)
+                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -214,7 +214,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Title_TX_Contains(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpContains, True)
+                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -222,7 +222,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Title_TX_StartsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpStartsWith, True)
+                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -230,7 +230,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Title_TX_EndsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpEndsWith, True)
+                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -238,7 +238,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Title_TX_EqualsNoCase(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpEquals, True)
+                m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -251,15 +251,15 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (QueryOption = "C") Then
-                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpContains, True)
+                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpEquals)
+                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals)
                 ElseIf (QueryOption = "SW") Then
-                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpStartsWith, True)
+                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Startswith, True)
                 ElseIf (QueryOption = "EW") Then
-                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpEndsWith, True)
+                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.OpEquals, True)
+                    m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -274,24 +274,24 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Website_Title_TX"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_IsNull()
-        m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_Equals(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpEquals)
+                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -300,7 +300,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Handle_TX_Contains(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpContains, True)
+                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -308,7 +308,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Handle_TX_StartsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpStartsWith, True)
+                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -316,7 +316,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Handle_TX_EndsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpEndsWith, True)
+                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -324,7 +324,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_Website_Handle_TX_EqualsNoCase(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpEquals, True)
+                m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -337,15 +337,15 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (QueryOption = "C") Then
-                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpContains, True)
+                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpEquals)
+                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals)
                 ElseIf (QueryOption = "SW") Then
-                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpStartsWith, True)
+                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Startswith, True)
                 ElseIf (QueryOption = "EW") Then
-                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpEndsWith, True)
+                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.OpEquals, True)
+                    m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -360,18 +360,18 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Website_Handle_TX"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_IsNull()
-        m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -388,7 +388,7 @@ Partial Public Class ItemQueryHelper
                     If (CDbl(value) <> 0) Then
                         ' The criterion value is a Decimal here. The GreaterThan method passes the
                         ' original string instead.
-                        m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", DataqueryOps.OpEquals)
+                        m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -403,7 +403,7 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
-                    m_DataQuery.AddCriteria("Shipping_Weight_NR", value, "Decimal", DataqueryOps.OpGreaterThan)
+                    m_DataQuery.AddCriteria("Shipping_Weight_NR", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -418,18 +418,18 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Shipping_Weight_NR"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Shipping_Weight_NR_IsNull()
-        m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Shipping_Weight_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -441,7 +441,7 @@ Partial Public Class ItemQueryHelper
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
                     If (CDbl(value) <> 0) Then
-                        m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps.OpEquals)
+                        m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -456,7 +456,7 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
-                    m_DataQuery.AddCriteria("Ref_Web_Template_ID", value, "Decimal", DataqueryOps.OpGreaterThan)
+                    m_DataQuery.AddCriteria("Ref_Web_Template_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -467,18 +467,18 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Web_Template_ID"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Ref_Web_Template_ID_IsNull()
-        m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ref_Web_Template_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -490,7 +490,7 @@ Partial Public Class ItemQueryHelper
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
                     If (CDbl(value) <> 0) Then
-                        m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", DataqueryOps.OpEquals)
+                        m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -501,7 +501,7 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
-                    m_DataQuery.AddCriteria("Ship_Length_NR", value, "Decimal", DataqueryOps.OpGreaterThan)
+                    m_DataQuery.AddCriteria("Ship_Length_NR", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -512,18 +512,18 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Ship_Length_NR"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Ship_Length_NR_IsNull()
-        m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ship_Length_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -535,7 +535,7 @@ Partial Public Class ItemQueryHelper
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
                     If (CDbl(value) <> 0) Then
-                        m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", DataqueryOps.OpEquals)
+                        m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -546,7 +546,7 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
-                    m_DataQuery.AddCriteria("Ship_Width_NR", value, "Decimal", DataqueryOps.OpGreaterThan)
+                    m_DataQuery.AddCriteria("Ship_Width_NR", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -557,18 +557,18 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Ship_Width_NR"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Ship_Width_NR_IsNull()
-        m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ship_Width_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -580,7 +580,7 @@ Partial Public Class ItemQueryHelper
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
                     If (CDbl(value) <> 0) Then
-                        m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", DataqueryOps.OpEquals)
+                        m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -591,7 +591,7 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (IsNumeric(value)) Then
-                    m_DataQuery.AddCriteria("Ship_Height_NR", value, "Decimal", DataqueryOps.OpGreaterThan)
+                    m_DataQuery.AddCriteria("Ship_Height_NR", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -602,24 +602,24 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Ship_Height_NR"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Ship_Height_NR_IsNull()
-        m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ship_Height_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_Equals(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpEquals)
+                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -628,7 +628,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Title_TX_Contains(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpContains, True)
+                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -636,7 +636,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Title_TX_StartsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpStartsWith, True)
+                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -644,7 +644,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Title_TX_EndsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpEndsWith, True)
+                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -652,7 +652,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Title_TX_EqualsNoCase(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpEquals, True)
+                m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -665,15 +665,15 @@ Partial Public Class ItemQueryHelper
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
                 If (QueryOption = "C") Then
-                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpContains, True)
+                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpEquals)
+                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals)
                 ElseIf (QueryOption = "SW") Then
-                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpStartsWith, True)
+                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Startswith, True)
                 ElseIf (QueryOption = "EW") Then
-                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpEndsWith, True)
+                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.OpEquals, True)
+                    m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -688,18 +688,18 @@ Partial Public Class ItemQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "SEO_Title_TX"
-            criteria.op = DataqueryOps.OpIn
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_IsNull()
-        m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.OpIsNull)
+        m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_IsNotNull()
-        m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -708,7 +708,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Desc_TX_Equals(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.OpEquals)
+                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -717,7 +717,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Desc_TX_Contains(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.OpContains, True)
+                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -725,7 +725,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Desc_TX_StartsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.OpStartsWith, True)
+                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
     End Sub
@@ -733,7 +733,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Desc_TX_EndsWith(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.OpEndsWith, True)
+                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             End If
         End If
     End Sub
@@ -741,7 +741,7 @@ Partial Public Class ItemQueryHelper
     Public Sub SetWhere_SEO_Desc_TX_EqualsNoCase(ByVal value As String)
         If (Not (value) Is Nothing) Then
             If (value.Trim.Length > 0) Then
-                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.OpEquals, True)
+                m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 

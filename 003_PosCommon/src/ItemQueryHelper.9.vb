@@ -18,28 +18,28 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             ' The trailing True is the only difference between the Equals and EqualsNoCase calls,
             ' so it marks the case-insensitive form.
-            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Contains, True)
             Exit Sub
         End If
         ' An empty QueryOption means case-sensitive equality. This test comes before the ENC test,
         ' so reordering them would change what an empty option selects.
         If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         ' Option codes are matched exactly and case-sensitively; "sw" or any unknown code falls
         ' through every branch and adds no criterion.
         If QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Startswith, True)
             Exit Sub
         End If
         If QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             Exit Sub
         End If
         If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
             'ENC
-            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub	'SetWhere_SEO_Desc_TX
@@ -62,11 +62,11 @@ Partial Public Class ItemQueryHelper
     ''' null.
     ''' </summary>
     Public Sub SetWhere_SEO_Desc_TX_IsNull()
-        m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub 'SetWhere_SEO_Desc_TX_IsNull
 
     Public Sub SetWhere_SEO_Desc_TX_IsNotNull()
-        m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_SEO_Desc_TX_IsNotNull
 
     ''' <summary>
@@ -76,7 +76,7 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 0)
+        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub 'SetWhere_Web_Desc_TX_Equals
 
     ''' <summary>
@@ -86,21 +86,21 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Contains, True)
     End Sub 'SetWhere_Web_Desc_TX_Contains
 
     Public Sub SetWhere_Web_Desc_TX_StartsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub 'SetWhere_Web_Desc_TX_StartsWith
 
     Public Sub SetWhere_Web_Desc_TX_EndsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub 'SetWhere_Web_Desc_TX_EndsWith
 
     ''' <summary>
@@ -110,7 +110,7 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub 'SetWhere_Web_Desc_TX_EqualsNoCase
 
     ''' <summary>
@@ -122,24 +122,24 @@ Partial Public Class ItemQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Contains, True)
             Exit Sub
         End If
         If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Startswith, True)
             Exit Sub
         End If
         If QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             Exit Sub
         End If
         If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
             'ENC
-            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub	'SetWhere_Web_Desc_TX
@@ -157,11 +157,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Web_Desc_TX_IsNull()
-        m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub 'SetWhere_Web_Desc_TX_IsNull
 
     Public Sub SetWhere_Web_Desc_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Web_Desc_TX_IsNotNull
 
     ''' <summary>
@@ -172,35 +172,35 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 0)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals)
     End Sub 'SetWhere_Depreciation_Item_YN_Equals
 
     Public Sub SetWhere_Depreciation_Item_YN_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Contains, True)
     End Sub 'SetWhere_Depreciation_Item_YN_Contains
 
     Public Sub SetWhere_Depreciation_Item_YN_StartsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub 'SetWhere_Depreciation_Item_YN_StartsWith
 
     Public Sub SetWhere_Depreciation_Item_YN_EndsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub 'SetWhere_Depreciation_Item_YN_EndsWith
 
     Public Sub SetWhere_Depreciation_Item_YN_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals, True)
     End Sub 'SetWhere_Depreciation_Item_YN_EqualsNoCase
 
     ''' <summary>
@@ -212,24 +212,24 @@ Partial Public Class ItemQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Contains, True)
             Exit Sub
         End If
         If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Startswith, True)
             Exit Sub
         End If
         If QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.EndsWith, True)
             Exit Sub
         End If
         If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
             'ENC
-            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub	'SetWhere_Depreciation_Item_YN
@@ -244,11 +244,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Depreciation_Item_YN_IsNull()
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub 'SetWhere_Depreciation_Item_YN_IsNull
 
     Public Sub SetWhere_Depreciation_Item_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Depreciation_Item_YN_IsNotNull
 
     ''' <summary>
@@ -270,7 +270,7 @@ Partial Public Class ItemQueryHelper
             Exit Sub  ' no need to add 0
         End If
         ' CDec turns the text into a Decimal to match the "Decimal" type, e.g. "12" becomes 12D.
-        m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", 0)
+        m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub 'SetWhere_Desc_Font_Size_NR_Equals
 
     ''' <summary>
@@ -284,7 +284,7 @@ Partial Public Class ItemQueryHelper
         If (Not IsNumeric(value)) Then
             Exit Sub 'not numeric.. so exit
         End If
-        m_DataQuery.AddCriteria("Desc_Font_Size_NR", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Desc_Font_Size_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub 'SetWhere_Desc_Font_Size_NR_GreaterThan
 
     ''' <summary>
@@ -304,11 +304,11 @@ Partial Public Class ItemQueryHelper
     ''' String.Empty only fills the value slot; the "Decimal" type is still given for the null test.
     ''' </summary>
     Public Sub SetWhere_Desc_Font_Size_NR_IsNull()
-        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub 'SetWhere_Desc_Font_Size_NR_IsNull
 
     Public Sub SetWhere_Desc_Font_Size_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Desc_Font_Size_NR_IsNotNull
 
     ''' <summary>
@@ -324,7 +324,7 @@ Partial Public Class ItemQueryHelper
         If (value = 0) Then
             Exit Sub  ' no need to add 0
         End If
-        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", 0)
+        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub 'SetWhere_Ingredient_Font_Size_NR_Equals
 
     ''' <summary>
@@ -337,7 +337,7 @@ Partial Public Class ItemQueryHelper
         If (Not IsNumeric(value)) Then
             Exit Sub 'not numeric.. so exit
         End If
-        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub 'SetWhere_Ingredient_Font_Size_NR_GreaterThan
 
     Public Sub SetWhere_Ingredient_Font_Size_NR_IN_List(values As List(Of String))
@@ -350,11 +350,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Ingredient_Font_Size_NR_IsNull()
-        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub 'SetWhere_Ingredient_Font_Size_NR_IsNull
 
     Public Sub SetWhere_Ingredient_Font_Size_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Ingredient_Font_Size_NR_IsNotNull
 
     ''' <summary>
@@ -370,7 +370,7 @@ Partial Public Class ItemQueryHelper
         If (value = 0) Then
             Exit Sub  ' no need to add 0
         End If
-        m_DataQuery.AddCriteria("Web_Variant_Item_ID", CDec(value), "Decimal", 0)
+        m_DataQuery.AddCriteria("Web_Variant_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub 'SetWhere_Web_Variant_Item_ID_Equals
 
     ''' <summary>
@@ -384,7 +384,7 @@ Partial Public Class ItemQueryHelper
         If (Not IsNumeric(value)) Then
             Exit Sub 'not numeric.. so exit
         End If
-        m_DataQuery.AddCriteria("Web_Variant_Item_ID", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Web_Variant_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub 'SetWhere_Web_Variant_Item_ID_GreaterThan
 
     Public Sub SetWhere_Web_Variant_Item_ID_IN_List(values As List(Of String))
@@ -397,11 +397,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Web_Variant_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub 'SetWhere_Web_Variant_Item_ID_IsNull
 
     Public Sub SetWhere_Web_Variant_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Web_Variant_Item_ID_IsNotNull
 
     ''' <summary>
@@ -412,28 +412,28 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 0)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
     End Sub 'SetWhere_Force_Shelf_Life_YN_Equals
 
     Public Sub SetWhere_Force_Shelf_Life_YN_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Contains, True)
     End Sub 'SetWhere_Force_Shelf_Life_YN_Contains
 
     Public Sub SetWhere_Force_Shelf_Life_YN_StartsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub 'SetWhere_Force_Shelf_Life_YN_StartsWith
 
     Public Sub SetWhere_Force_Shelf_Life_YN_EndsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub 'SetWhere_Force_Shelf_Life_YN_EndsWith
 
     ''' <summary>
@@ -443,7 +443,7 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
     End Sub 'SetWhere_Force_Shelf_Life_YN_EqualsNoCase
 
     ''' <summary>
@@ -454,24 +454,24 @@ Partial Public Class ItemQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Contains, True)
             Exit Sub
         End If
         If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Startswith, True)
             Exit Sub
         End If
         If QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.EndsWith, True)
             Exit Sub
         End If
         If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
             'ENC
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub	'SetWhere_Force_Shelf_Life_YN
@@ -486,11 +486,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Force_Shelf_Life_YN_IsNull()
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub 'SetWhere_Force_Shelf_Life_YN_IsNull
 
     Public Sub SetWhere_Force_Shelf_Life_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Force_Shelf_Life_YN_IsNotNull
 
     ''' <summary>
@@ -500,35 +500,35 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 0)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
     End Sub 'SetWhere_Force_Product_Life_YN_Equals
 
     Public Sub SetWhere_Force_Product_Life_YN_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Contains, True)
     End Sub 'SetWhere_Force_Product_Life_YN_Contains
 
     Public Sub SetWhere_Force_Product_Life_YN_StartsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub 'SetWhere_Force_Product_Life_YN_StartsWith
 
     Public Sub SetWhere_Force_Product_Life_YN_EndsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub 'SetWhere_Force_Product_Life_YN_EndsWith
 
     Public Sub SetWhere_Force_Product_Life_YN_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
     End Sub 'SetWhere_Force_Product_Life_YN_EqualsNoCase
 
     ''' <summary>
@@ -539,24 +539,24 @@ Partial Public Class ItemQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Contains, True)
             Exit Sub
         End If
         If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Startswith, True)
             Exit Sub
         End If
         If QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.EndsWith, True)
             Exit Sub
         End If
         If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
             'ENC
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub	'SetWhere_Force_Product_Life_YN
@@ -571,11 +571,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Force_Product_Life_YN_IsNull()
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub 'SetWhere_Force_Product_Life_YN_IsNull
 
     Public Sub SetWhere_Force_Product_Life_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Force_Product_Life_YN_IsNotNull
 
     ''' <summary>
@@ -591,7 +591,7 @@ Partial Public Class ItemQueryHelper
         If (value = 0) Then
             Exit Sub  ' no need to add 0
         End If
-        m_DataQuery.AddCriteria("Tax_Category_Code_ID", CDec(value), "Decimal", 0)
+        m_DataQuery.AddCriteria("Tax_Category_Code_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub 'SetWhere_Tax_Category_Code_ID_Equals
 
     ''' <summary>
@@ -605,7 +605,7 @@ Partial Public Class ItemQueryHelper
         If (Not IsNumeric(value)) Then
             Exit Sub 'not numeric.. so exit
         End If
-        m_DataQuery.AddCriteria("Tax_Category_Code_ID", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Tax_Category_Code_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub 'SetWhere_Tax_Category_Code_ID_GreaterThan
 
     Public Sub SetWhere_Tax_Category_Code_ID_IN_List(values As List(Of String))
@@ -618,11 +618,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Tax_Category_Code_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax_Category_Code_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Tax_Category_Code_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub 'SetWhere_Tax_Category_Code_ID_IsNull
 
     Public Sub SetWhere_Tax_Category_Code_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax_Category_Code_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Tax_Category_Code_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_Tax_Category_Code_ID_IsNotNull
 
     ''' <summary>
@@ -632,35 +632,35 @@ Partial Public Class ItemQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 0)
+        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals)
     End Sub 'SetWhere_DeleteFromScale_YN_Equals
 
     Public Sub SetWhere_DeleteFromScale_YN_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 2, True)
+        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Contains, True)
     End Sub 'SetWhere_DeleteFromScale_YN_Contains
 
     Public Sub SetWhere_DeleteFromScale_YN_StartsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 1, True)
+        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub 'SetWhere_DeleteFromScale_YN_StartsWith
 
     Public Sub SetWhere_DeleteFromScale_YN_EndsWith(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 3, True)
+        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub 'SetWhere_DeleteFromScale_YN_EndsWith
 
     Public Sub SetWhere_DeleteFromScale_YN_EqualsNoCase(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 0, True)
+        m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals, True)
     End Sub 'SetWhere_DeleteFromScale_YN_EqualsNoCase
 
     ''' <summary>
@@ -672,24 +672,24 @@ Partial Public Class ItemQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Contains, True)
             Exit Sub
         End If
         If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Startswith, True)
             Exit Sub
         End If
         If QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EndsWith, True)
             Exit Sub
         End If
         If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
             'ENC
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub	'SetWhere_DeleteFromScale_YN
@@ -704,11 +704,11 @@ Partial Public Class ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_DeleteFromScale_YN_IsNull()
-        m_DataQuery.AddCriteria("DeleteFromScale_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("DeleteFromScale_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub 'SetWhere_DeleteFromScale_YN_IsNull
 
     Public Sub SetWhere_DeleteFromScale_YN_IsNotNull()
-        m_DataQuery.AddCriteria("DeleteFromScale_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("DeleteFromScale_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub 'SetWhere_DeleteFromScale_YN_IsNotNull
 
     ''' <summary>
@@ -725,7 +725,7 @@ Partial Public Class ItemQueryHelper
         If (value = 0) Then
             Exit Sub  ' no need to add 0
         End If
-        m_DataQuery.AddCriteria("Nutrition_Facts_ID", CDec(value), "Decimal", 0)
+        m_DataQuery.AddCriteria("Nutrition_Facts_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub 'SetWhere_Nutrition_Facts_ID_Equals
 
     ''' <summary>
@@ -738,7 +738,7 @@ Partial Public Class ItemQueryHelper
         If (Not IsNumeric(value)) Then
             Exit Sub 'not numeric.. so exit
         End If
-        m_DataQuery.AddCriteria("Nutrition_Facts_ID", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Nutrition_Facts_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub 'SetWhere_Nutrition_Facts_ID_GreaterThan
 
 End Class

@@ -15,7 +15,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_OnSaleNow(ByVal StoreId As Integer)
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
-        qc.op = DataqueryOps.NameSubQuery
+        qc.op = DataqueryOps.InQuery
         qc.colname = "Item_ID"
         qc.NamedSubQuery = "Select Item_ID from price"
 
@@ -31,7 +31,7 @@ Partial Public Class ItemQueryHelper
         ' ticks.
         qcp.value = Now
         qcp.TruncDate = False
-        qcp.op = DataqueryOps.LessThanOrEquals
+        qcp.op = DataqueryOps.LessThanOrEqualTo
         qc.NameSubQueryCriteria.Add(qcp)
 
         ' This test and the IsNull test below form one parenthesized Or group. A price row with no
@@ -40,9 +40,9 @@ Partial Public Class ItemQueryHelper
         qcp.colname = "End_Time_DT"
         qcp.value = Now
         qcp.TruncDate = False
-        qcp.op = DataqueryOps.GreaterThanOrEquals
+        qcp.op = DataqueryOps.GreaterThanOrEqualTo
         qcp.StartParen = True
-        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.[Or]
+        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         qc.NameSubQueryCriteria.Add(qcp)
 
         qcp = New DataQueryCriteria
@@ -67,7 +67,7 @@ Partial Public Class ItemQueryHelper
             qcp.colname = "Store_ID"
             qcp.value = StoreId
             qcp.StartParen = True
-            qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.[Or]
+            qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             qc.NameSubQueryCriteria.Add(qcp)
 
             qcp = New DataQueryCriteria
@@ -87,7 +87,7 @@ Partial Public Class ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_InMixMatchNow(ByVal StoreId As Integer)
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
-        qc.op = DataqueryOps.NameSubQuery
+        qc.op = DataqueryOps.InQuery
         qc.colname = "Item_ID"
         qc.NamedSubQuery = "Select Item_ID from price"
 
@@ -101,7 +101,7 @@ Partial Public Class ItemQueryHelper
         qcp.colname = "Start_Time_DT"
         qcp.value = Now
         qcp.TruncDate = False
-        qcp.op = DataqueryOps.LessThanOrEquals
+        qcp.op = DataqueryOps.LessThanOrEqualTo
         qc.NameSubQueryCriteria.Add(qcp)
 
         ' An open End_Time_DT (null) is treated as a deal with no end, through the parenthesized
@@ -110,9 +110,9 @@ Partial Public Class ItemQueryHelper
         qcp.colname = "End_Time_DT"
         qcp.value = Now
         qcp.TruncDate = False
-        qcp.op = DataqueryOps.GreaterThanOrEquals
+        qcp.op = DataqueryOps.GreaterThanOrEqualTo
         qcp.StartParen = True
-        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.[Or]
+        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         qc.NameSubQueryCriteria.Add(qcp)
 
         qcp = New DataQueryCriteria
@@ -135,7 +135,7 @@ Partial Public Class ItemQueryHelper
             qcp.colname = "Store_ID"
             qcp.value = StoreId
             qcp.StartParen = True
-            qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.[Or]
+            qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             qc.NameSubQueryCriteria.Add(qcp)
 
             qcp = New DataQueryCriteria
@@ -159,27 +159,27 @@ Partial Public Class ItemQueryHelper
 
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Item_ID"
-        qc.op = DataqueryOps.NameSubQuery
+        qc.op = DataqueryOps.InQuery
         qc.NamedSubQuery = "Select Item_ID from Price "
 
         Dim qcp As DataQueryCriteria
         qcp = New DataQueryCriteria
         qcp.colname = "Ref_Cust_Group_ID"
         qcp.value = value
-        qcp.op = DataqueryOps.Equals
+        qcp.op = DataqueryOps._Equals
         qc.NameSubQueryCriteria.Add(qcp)
 
         qcp = New DataQueryCriteria
         qcp.colname = "Activ_YN"
         qcp.value = "Y"
-        qcp.op = DataqueryOps.Equals
-        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+        qcp.op = DataqueryOps._Equals
+        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         qc.NameSubQueryCriteria.Add(qcp)
 
         qcp = New DataQueryCriteria
         qcp.colname = "Ref_Price_CD"
         qcp.value = "SLPRC"
-        qcp.op = DataqueryOps.Equals
+        qcp.op = DataqueryOps._Equals
         qc.NameSubQueryCriteria.Add(qcp)
 
         ' An end time that is null, or not yet passed, both count. The pair is kept in one
@@ -188,9 +188,9 @@ Partial Public Class ItemQueryHelper
         qcp.colname = "End_Time_DT"
         qcp.value = Now
         qcp.TruncDate = False
-        qcp.op = DataqueryOps.GreaterThanOrEquals
+        qcp.op = DataqueryOps.GreaterThanOrEqualTo
         qcp.StartParen = True
-        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.[Or]
+        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         qc.NameSubQueryCriteria.Add(qcp)
 
         qcp = New DataQueryCriteria
@@ -214,21 +214,21 @@ Partial Public Class ItemQueryHelper
 
         Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Item_ID"
-        qc.op = DataqueryOps.NameSubQuery
+        qc.op = DataqueryOps.InQuery
         qc.NamedSubQuery = "Select Item_ID from Inventory_In "
 
         Dim qcp As DataQueryCriteria
         qcp = New DataQueryCriteria
         qcp.colname = "Serial_TX"
         qcp.value = value
-        qcp.op = DataqueryOps.Equals
+        qcp.op = DataqueryOps._Equals
         qc.NameSubQueryCriteria.Add(qcp)
 
         qcp = New DataQueryCriteria
         qcp.colname = "Activ_YN"
         qcp.value = "Y"
-        qcp.op = DataqueryOps.Equals
-        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+        qcp.op = DataqueryOps._Equals
+        qcp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         qc.NameSubQueryCriteria.Add(qcp)
 
     End Sub
@@ -260,7 +260,7 @@ Partial Public Class ItemQueryHelper
         ' '.' gives PATINDEX a non-zero character to find, so it never returns 0, even when PLU_TX
         ' is all zeros.
         qcp.colname = "SUBSTRING(PLU_TX, PATINDEX('%[^0]%', PLU_TX+'.'), LEN(PLU_TX))"
-        qcp.op = DataqueryOps.Equals
+        qcp.op = DataqueryOps._Equals
         qcp.value = cvalue
 
     End Sub
@@ -275,7 +275,7 @@ Partial Public Class ItemQueryHelper
             ' entry passes, with an empty list.
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Category_ID"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
 
             Dim sbuilder As String = String.Empty
             For Each svalue In values
@@ -307,7 +307,7 @@ Partial Public Class ItemQueryHelper
         If CDbl(value) = 0 Then Exit Sub
 
         ' CDec keeps the Decimal value exact for the Decimal column type.
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -331,7 +331,7 @@ Partial Public Class ItemQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -351,7 +351,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String")
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -381,7 +381,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", , True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -395,13 +395,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Sub SetWhere_Name_TX_IN_List(ByVal values As List(Of String))
@@ -409,7 +409,7 @@ Partial Public Class ItemQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Name_TX"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -428,7 +428,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Desc_TX", value, "String")
+        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Desc_TX_Contains(ByVal value As String)
@@ -456,7 +456,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Desc_TX", value, "String", , True)
+        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -469,13 +469,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String")
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -484,7 +484,7 @@ Partial Public Class ItemQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Desc_TX"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -507,7 +507,7 @@ Partial Public Class ItemQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -523,7 +523,7 @@ Partial Public Class ItemQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Category_ID"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -545,7 +545,7 @@ Partial Public Class ItemQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -561,7 +561,7 @@ Partial Public Class ItemQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Sub_Category_ID"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -580,7 +580,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Style_TX", value, "String")
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -608,7 +608,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Style_TX", value, "String", , True)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -621,13 +621,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String")
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Sub SetWhere_Style_TX_IN_List(ByVal values As List(Of String))
@@ -635,7 +635,7 @@ Partial Public Class ItemQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Style_TX"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -654,7 +654,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Size_TX", value, "String")
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -682,7 +682,7 @@ Partial Public Class ItemQueryHelper
         If value Is Nothing Then Exit Sub
         If value.Trim = String.Empty Then Exit Sub
 
-        m_DataQuery.AddCriteria("Size_TX", value, "String", , True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -695,13 +695,13 @@ Partial Public Class ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String")
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", , True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Sub SetWhere_Size_TX_IN_List(ByVal values As List(Of String))
@@ -709,7 +709,7 @@ Partial Public Class ItemQueryHelper
             Dim qc As DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Size_TX"
-            qc.op = DataqueryOps.NameSubQuery
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -731,7 +731,7 @@ Partial Public Class ItemQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 #End Region

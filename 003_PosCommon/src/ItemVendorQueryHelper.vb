@@ -25,7 +25,7 @@ Public Sub SetWhere_UPC_TX_In(upcs As IEnumerable(Of String))
             .colname = "UPC_TX"
             ' This criterion uses op SubQuery with the list in NamedSubQuery. No value or DataType
             ' is set on it, unlike the AddCriteria calls elsewhere in this class.
-            .op = DataqueryOps.SubQuery
+            .op = DataqueryOps.InQuery
             ' Each UPC has its single quotes doubled and is wrapped in single quotes, then the
             ' entries are joined with commas. For example, {"123", "O'K"} becomes '123','O''K'. No
             ' spaces are added between entries.
@@ -43,7 +43,7 @@ End Sub
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
             ' The value is converted with CDec and sent as a Decimal. IsNumeric, CDbl and CDec all
             ' parse using the current culture's number format.
-            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Part_ID_GreaterThan(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Return
@@ -62,7 +62,7 @@ End Sub
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
             ' Plain Equals leaves off the trailing True argument. EqualsNoCase and the Contains,
             ' StartsWith and EndsWith variants all pass it.
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -81,7 +81,7 @@ End Sub
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
             ' Same operator as SetWhere_VendorPartNo_Equals; the trailing True argument is the
             ' only difference.
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Dispatches on an option code. "C" means contains, "E" or empty means equals, "SW" means
@@ -97,13 +97,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_VendorPartNo_IsNull()
@@ -114,7 +114,7 @@ End Sub
             ' Blank, non-numeric or zero input adds nothing, the same rule as
             ' SetWhere_Part_ID_Equals.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
             ' Zero is accepted here, and the raw string is passed with DataType "Decimal".
@@ -127,7 +127,7 @@ End Sub
         Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
             ' Zero is skipped, so Equals cannot select Vendor_ID 0.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
             ' Zero is accepted here, and the raw string is passed with DataType "Decimal".
@@ -140,7 +140,7 @@ End Sub
         Public Sub SetWhere_Min_Qty_NR_Equals(ByVal value As String)
             ' Zero is skipped, so Equals cannot select rows whose Min_Qty_NR is exactly 0.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Min_Qty_NR_GreaterThan(ByVal value As String)
             ' "0" passes this guard and gives Min_Qty_NR greater than 0.
@@ -153,7 +153,7 @@ End Sub
         Public Sub SetWhere_Order_Qty_NR_Equals(ByVal value As String)
             ' Zero is skipped, so Equals cannot select rows whose Order_Qty_NR is exactly 0.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Order_Qty_NR_GreaterThan(ByVal value As String)
             ' "0" passes this guard and gives Order_Qty_NR greater than 0.
@@ -168,7 +168,7 @@ End Sub
             ' days under different regional settings. This Equals sets no TruncDate, unlike
             ' SetWhere_Creat_DT_DateTrunc.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then Return
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
             ' The two-argument form always passes True for TruncDateField.
@@ -197,7 +197,7 @@ End Sub
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -213,7 +213,7 @@ End Sub
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -233,7 +233,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -249,7 +249,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -260,13 +260,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Creat_BY_IsNull()
@@ -275,7 +275,7 @@ End Sub
         Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then Return
             ' Parses with the current culture, and sets no TruncDate.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
             ' The two-argument form always passes True for TruncDateField.
@@ -297,7 +297,7 @@ End Sub
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -312,7 +312,7 @@ End Sub
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -329,7 +329,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -345,7 +345,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -356,13 +356,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Mod_BY_IsNull()
@@ -371,7 +371,7 @@ End Sub
         Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
             ' The flag value is passed as given, without trimming or case change.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -387,7 +387,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes as SetWhere_VendorPartNo. "C", "SW" and "EW" apply to this
@@ -399,13 +399,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Activ_YN_IsNull()
@@ -413,7 +413,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Order_YN_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Order_YN_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -429,7 +429,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Order_YN_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -440,13 +440,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Order_YN_IsNull()
@@ -455,7 +455,7 @@ End Sub
         Public Sub SetWhere_Order_Item_ID_Equals(ByVal value As String)
             ' Zero is skipped, so Equals cannot select Order_Item_ID 0.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Order_Item_ID_GreaterThan(ByVal value As String)
             ' "0" passes this guard and gives Order_Item_ID greater than 0.
@@ -467,7 +467,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -483,7 +483,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -494,13 +494,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Name_TX_IsNull()
@@ -508,7 +508,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -524,7 +524,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -535,13 +535,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Style_TX_IsNull()
@@ -549,7 +549,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -565,7 +565,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -576,13 +576,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Size_TX_IsNull()
@@ -591,7 +591,7 @@ End Sub
         Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
             ' Color_ID is numeric here. The text column Color has its own methods below.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Return
@@ -603,7 +603,7 @@ End Sub
         Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
             ' Ref_Unit_CD is handled as Decimal. Blank, non-numeric or zero input adds nothing.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Return
@@ -616,7 +616,7 @@ End Sub
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
             ' Single-value UPC match. The value is not quoted or escaped here, unlike in
             ' SetWhere_UPC_TX_In.
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -632,7 +632,7 @@ End Sub
         End Sub
         Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -643,13 +643,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_UPC_TX_IsNull()
@@ -657,7 +657,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Color_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Color_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -673,7 +673,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -684,13 +684,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Color_IsNull()
@@ -698,7 +698,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -714,7 +714,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -725,13 +725,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Unit_Name_TX_IsNull()
@@ -740,7 +740,7 @@ End Sub
         Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
             ' Zero is skipped, so Equals cannot select rows whose Amnt_NR is exactly 0.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
             ' "0" passes this guard and gives Amnt_NR greater than 0.
@@ -753,7 +753,7 @@ End Sub
         Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
             ' Zero is skipped, so Equals cannot select rows whose Cost_NR is exactly 0.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
             ' "0" passes this guard and gives Cost_NR greater than 0.
@@ -766,7 +766,7 @@ End Sub
         Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
             ' Blank, non-numeric or zero input adds nothing.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Return
@@ -777,7 +777,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Mfg_Name_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Mfg_Name_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -793,7 +793,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Mfg_Name_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -804,13 +804,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Mfg_Name_TX_IsNull()
@@ -819,7 +819,7 @@ End Sub
         Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
             ' PLU_TX is compared as a string, so leading zeros in the value are significant.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -835,7 +835,7 @@ End Sub
         End Sub
         Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -846,13 +846,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_PLU_TX_IsNull()
@@ -860,7 +860,7 @@ End Sub
         End Sub
         Public Sub SetWhere_CategoryName_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_CategoryName_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -876,7 +876,7 @@ End Sub
         End Sub
         Public Sub SetWhere_CategoryName_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -887,13 +887,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("CategoryName_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_CategoryName_TX_IsNull()
@@ -901,7 +901,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Dept_Name_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -917,7 +917,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -928,13 +928,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Dept_Name_TX_IsNull()
@@ -943,7 +943,7 @@ End Sub
         Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
             ' Zero is skipped, so Equals cannot select Dept_ID 0.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Return
@@ -955,7 +955,7 @@ End Sub
         Public Sub SetWhere_Dept_Num_ID_Equals(ByVal value As String)
             ' Dept_Num_ID is filtered separately from Dept_ID. Zero is skipped here too.
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Dept_Num_ID_GreaterThan(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) Then Return
@@ -966,7 +966,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Default_Vendor_YN_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Default_Vendor_YN_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -982,7 +982,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes as SetWhere_VendorPartNo, applied to this flag column.
@@ -993,13 +993,13 @@ End Sub
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Default_Vendor_YN_IsNull()
@@ -1007,7 +1007,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End Sub
         Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
@@ -1023,7 +1023,7 @@ End Sub
         End Sub
         Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
             If value Is Nothing OrElse [String].IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Sub
         ''' <summary>
         ''' Uses the same option codes and fall-through rules as SetWhere_VendorPartNo.
@@ -1034,13 +1034,13 @@ End Sub
            If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End Sub
         Public Sub SetWhere_Vendor_Name_TX_IsNull()

@@ -30,7 +30,7 @@ Public Class KeyMapQueryHelper
         ' IsNumeric accepted. A numeric string past Decimal range, such as "1E30", passes these
         ' checks and CDec raises OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Key_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Key_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -38,7 +38,7 @@ Public Class KeyMapQueryHelper
         ' Unlike Equals, zero is accepted here, and the string is handed to AddCriteria as given
         ' rather than converted to Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Key_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Key_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -54,7 +54,7 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Action_TX_Equals(ByVal value As String)
         ' Same zero-skipping and Decimal conversion rules as SetWhere_Key_ID_Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Action_TX", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Action_TX", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Public Class KeyMapQueryHelper
         ' Same rules as SetWhere_Key_ID_GreaterThan: zero is allowed and the string is passed
         ' unconverted.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Action_TX", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Action_TX", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -77,13 +77,13 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Scancode_NR_Equals(ByVal value As String)
         ' Same zero-skipping and Decimal conversion rules as SetWhere_Key_ID_Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Scancode_NR", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Scancode_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Scancode_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Scancode_NR", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Scancode_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -98,13 +98,13 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Flag_NR_Equals(ByVal value As String)
         ' Same zero-skipping and Decimal conversion rules as SetWhere_Key_ID_Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Flag_NR", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Flag_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Flag_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Flag_NR", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Flag_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -120,13 +120,13 @@ Public Class KeyMapQueryHelper
         ' Same zero-skipping rule, so a Security_ID of 0 can only be matched through GreaterThan
         ' or not at all.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Security_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Security_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Security_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Security_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Security_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -141,13 +141,13 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         ' Same zero-skipping and Decimal conversion rules as SetWhere_Key_ID_Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -162,13 +162,13 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_RegNum_NR_Equals(ByVal value As String)
         ' Same zero-skipping rule, so register number 0 adds no filter here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("RegNum_NR", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("RegNum_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_RegNum_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("RegNum_NR", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("RegNum_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -184,7 +184,7 @@ Public Class KeyMapQueryHelper
         ' Compares the full parsed value; see SetWhere_Creat_DT_DateTrunc for the truncated
         ' comparison.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -215,7 +215,7 @@ Public Class KeyMapQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -231,7 +231,7 @@ Public Class KeyMapQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -242,7 +242,7 @@ Public Class KeyMapQueryHelper
     ''' Takes a Date, so there is no parsing or empty check and every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -257,7 +257,7 @@ Public Class KeyMapQueryHelper
         ' Whitespace-only input adds nothing, but a non-blank value is passed untrimmed, so
         ' leading or trailing spaces become part of the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -265,26 +265,26 @@ Public Class KeyMapQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' The trailing True is passed for contains, starts-with, ends-with and EqualsNoCase,
             ' but not for Equals.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.c, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Differs from SetWhere_Creat_BY_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -296,15 +296,15 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.c, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -319,7 +319,7 @@ Public Class KeyMapQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -348,7 +348,7 @@ Public Class KeyMapQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -364,7 +364,7 @@ Public Class KeyMapQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -375,7 +375,7 @@ Public Class KeyMapQueryHelper
     ''' Takes a Date, so there is no parsing or empty check and every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
@@ -389,31 +389,31 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing; a non-blank value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.c, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -424,15 +424,15 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.c, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -448,31 +448,31 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing; a non-blank value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.c, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -483,15 +483,15 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.c, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -508,31 +508,31 @@ Public Class KeyMapQueryHelper
         ' UPC_TX is matched as a string, so the numeric zero-skipping of the Decimal columns does
         ' not apply and "0" adds a criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -543,15 +543,15 @@ Public Class KeyMapQueryHelper
     Public Sub SetWhere_UPC_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -22,7 +22,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Item_ID"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -35,7 +35,7 @@ Public Class KitQueryHelper
         ' The Nothing test must stay first, because Trim on Nothing would throw. AndAlso also
         ' stops before CDbl runs on text that IsNumeric rejected.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Kit_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Kit_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -55,7 +55,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Kit_ID"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -73,7 +73,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -92,7 +92,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Item_ID"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -107,7 +107,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Kit_Item_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Kit_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Kit_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Kit_Item_ID_GreaterThan(ByVal value As String)
@@ -122,7 +122,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Kit_Item_ID"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -156,7 +156,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Qty_NR"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -173,7 +173,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -197,7 +197,7 @@ Public Class KitQueryHelper
                 aCrit.colname = "Creat_DT"
                 aCrit.value = CDate(StartValue)
                 aCrit.Endvalue = CDate(EndValue)
-                aCrit.op = GalriVik.DataqueryOps.IsBetween
+                aCrit.op = GalriVik.DataqueryOps.Between
                 aCrit.TruncDate = TruncDateField
             Else
                 ' Reached only when EndValue failed IsDate, so this branch compares against the
@@ -206,7 +206,7 @@ Public Class KitQueryHelper
                     Dim aCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     aCrit.colname = "Creat_DT"
                     aCrit.value = CDate(StartValue)
-                    aCrit.op = GalriVik.DataqueryOps.Equals
+                    aCrit.op = GalriVik.DataqueryOps._Equals
                     aCrit.TruncDate = TruncDateField
                     ' DataType is set in this branch and not in the IsBetween branch above.
                     aCrit.DataType = "DateTime"
@@ -223,7 +223,7 @@ Public Class KitQueryHelper
             Dim aCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             aCrit.colname = "Creat_DT"
             aCrit.value = CDate(value)
-            aCrit.op = GalriVik.DataqueryOps.Equals
+            aCrit.op = GalriVik.DataqueryOps._Equals
             aCrit.TruncDate = True
             aCrit.DataType = "DateTime"
         End If
@@ -253,7 +253,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -280,7 +280,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -294,13 +294,13 @@ Public Class KitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -312,7 +312,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Creat_BY"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -328,7 +328,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -348,14 +348,14 @@ Public Class KitQueryHelper
                 aCrit.colname = "Mod_DT"
                 aCrit.value = CDate(StartValue)
                 aCrit.Endvalue = CDate(EndValue)
-                aCrit.op = GalriVik.DataqueryOps.IsBetween
+                aCrit.op = GalriVik.DataqueryOps.Between
                 aCrit.TruncDate = TruncDateField
             Else
                 If IsDate(StartValue) Then
                     Dim aCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     aCrit.colname = "Mod_DT"
                     aCrit.value = CDate(StartValue)
-                    aCrit.op = GalriVik.DataqueryOps.Equals
+                    aCrit.op = GalriVik.DataqueryOps._Equals
                     aCrit.TruncDate = TruncDateField
                     aCrit.DataType = "DateTime"
                 End If
@@ -370,7 +370,7 @@ Public Class KitQueryHelper
             Dim aCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             aCrit.colname = "Mod_DT"
             aCrit.value = CDate(value)
-            aCrit.op = GalriVik.DataqueryOps.Equals
+            aCrit.op = GalriVik.DataqueryOps._Equals
             aCrit.TruncDate = True
             aCrit.DataType = "DateTime"
         End If
@@ -395,7 +395,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -415,7 +415,7 @@ Public Class KitQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -427,13 +427,13 @@ Public Class KitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -441,7 +441,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Mod_BY"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -457,7 +457,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -477,7 +477,7 @@ Public Class KitQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -488,13 +488,13 @@ Public Class KitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -502,7 +502,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Activ_YN"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -518,7 +518,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -538,7 +538,7 @@ Public Class KitQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -549,13 +549,13 @@ Public Class KitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -563,7 +563,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Name_TX"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -578,7 +578,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
@@ -598,7 +598,7 @@ Public Class KitQueryHelper
     End Sub
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -609,13 +609,13 @@ Public Class KitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -626,7 +626,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "ItemNum"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -638,7 +638,7 @@ Public Class KitQueryHelper
     End Sub
     Public Sub SetWhere_Base_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Base_Name_TX_Contains(ByVal value As String)
@@ -658,7 +658,7 @@ Public Class KitQueryHelper
     End Sub
     Public Sub SetWhere_Base_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -669,13 +669,13 @@ Public Class KitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Base_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -683,7 +683,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Base_Name_TX"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -698,7 +698,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_BaseItemNum_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_BaseItemNum_Contains(ByVal value As String)
@@ -718,7 +718,7 @@ Public Class KitQueryHelper
     End Sub
     Public Sub SetWhere_BaseItemNum_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -729,13 +729,13 @@ Public Class KitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("BaseItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -743,7 +743,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "BaseItemNum"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -758,7 +758,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Kit_Target_Margin_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Kit_Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Kit_Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -774,7 +774,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Kit_Target_Margin_NR"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -789,7 +789,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Price_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -804,7 +804,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Reg_Price_NR"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -819,7 +819,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_Dtl_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Invoice_Dtl_ID_GreaterThan(ByVal value As String)
@@ -831,7 +831,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Invoice_Dtl_ID"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -846,7 +846,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Kit_Dtl_Price_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Reg_Kit_Dtl_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Kit_Dtl_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_Kit_Dtl_Price_NR_GreaterThan(ByVal value As String)
@@ -858,7 +858,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Reg_Kit_Dtl_Price_NR"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -873,7 +873,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ext_Price_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ext_Price_NR_GreaterThan(ByVal value As String)
@@ -885,7 +885,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Ext_Price_NR"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub
@@ -900,7 +900,7 @@ Public Class KitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -918,7 +918,7 @@ Public Class KitQueryHelper
         If values.Count > 0 Then
             Dim aCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             aCrit.colname = "Cost_NR"
-            aCrit.op = GalriVik.DataqueryOps.InStaticList
+            aCrit.op = GalriVik.DataqueryOps.InQuery
             aCrit.StaticInValues = values
         End If
     End Sub

@@ -24,7 +24,7 @@ Public Class LotDtlQueryHelper
             AndAlso CDbl(value) <> 0 Then
             ' The string is converted with CDec here, while the GreaterThan variant below passes
             ' the raw string.
-            Me.m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -53,7 +53,7 @@ Public Class LotDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -77,7 +77,7 @@ Public Class LotDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -102,7 +102,7 @@ Public Class LotDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' No fifth argument here, while the Contains, StartsWith, EndsWith and EqualsNoCase
             ' variants pass True.
-            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Scan_TX_Contains(ByVal value As String)
@@ -129,7 +129,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -143,13 +143,13 @@ Public Class LotDtlQueryHelper
             If QueryOption = "C" Then 'contains
                 Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'equals
-                Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'equals no case
-                Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -164,7 +164,7 @@ Public Class LotDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -188,7 +188,7 @@ Public Class LotDtlQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -215,7 +215,7 @@ Public Class LotDtlQueryHelper
             AndAlso IsDate(value) Then
             ' TruncDate is left unset here, unlike SetWhere_Creat_DT_DateTrunc and the range
             ' methods.
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -237,14 +237,14 @@ Public Class LotDtlQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = InRange
+                    .op = Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -261,7 +261,7 @@ Public Class LotDtlQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -284,7 +284,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -311,7 +311,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -324,13 +324,13 @@ Public Class LotDtlQueryHelper
             If QueryOption = "C" Then 'contains
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'equals
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'equals no case
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -345,7 +345,7 @@ Public Class LotDtlQueryHelper
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -366,14 +366,14 @@ Public Class LotDtlQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = InRange
+                    .op = Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -390,7 +390,7 @@ Public Class LotDtlQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -412,7 +412,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -436,7 +436,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -449,13 +449,13 @@ Public Class LotDtlQueryHelper
             If QueryOption = "C" Then 'contains
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'equals
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'equals no case
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -468,7 +468,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -492,7 +492,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -505,13 +505,13 @@ Public Class LotDtlQueryHelper
             If QueryOption = "C" Then 'contains
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'equals
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'equals no case
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -524,7 +524,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Session_ID_TX_Equals(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Session_ID_TX_Contains(ByVal value As String)
@@ -548,7 +548,7 @@ Public Class LotDtlQueryHelper
     Public Sub SetWhere_Session_ID_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -561,13 +561,13 @@ Public Class LotDtlQueryHelper
             If QueryOption = "C" Then 'contains
                 Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'equals
-                Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'equals no case
-                Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

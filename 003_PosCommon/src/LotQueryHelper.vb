@@ -22,7 +22,7 @@ Public Class LotQueryHelper
             Else
                 ' The value is stored as a Decimal here, while GreaterThan stores the string as
                 ' typed. Both use the "Decimal" type tag.
-                m_DataQuery.AddCriteria("Lot_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Lot_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -51,7 +51,7 @@ Public Class LotQueryHelper
     ''' </summary>
     Public Sub SetWhere_Lot_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -79,7 +79,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Lot_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -93,13 +93,13 @@ Public Class LotQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.startsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -116,7 +116,7 @@ Public Class LotQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then
             Else
-                m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -137,7 +137,7 @@ Public Class LotQueryHelper
     ''' </summary>
     Public Sub SetWhere_Receipt_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Receipt_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Receipt_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Public Class LotQueryHelper
                 QueryCriteria.colname = "Receipt_DT"
                 QueryCriteria.value = CDate(StartValue)
                 QueryCriteria.Endvalue = CDate(EndValue)
-                QueryCriteria.op = DataqueryOps.Range
+                QueryCriteria.op = DataqueryOps.Between
                 ' The flag is copied as given, so callers of the three-argument overload control
                 ' truncation for the whole range.
                 QueryCriteria.TruncDate = TruncDateField
@@ -173,7 +173,7 @@ Public Class LotQueryHelper
                 Dim QueryCriteria = m_DataQuery.NewQueryCriteria()
                 QueryCriteria.colname = "Receipt_DT"
                 QueryCriteria.value = CDate(StartValue)
-                QueryCriteria.op = DataqueryOps.Equals
+                QueryCriteria.op = DataqueryOps._Equals
                 QueryCriteria.TruncDate = TruncDateField
                 QueryCriteria.DataType = "DateTime"
             End If
@@ -189,7 +189,7 @@ Public Class LotQueryHelper
             Dim QueryCriteria = m_DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Receipt_DT"
             QueryCriteria.value = CDate(value)
-            QueryCriteria.op = DataqueryOps.Equals
+            QueryCriteria.op = DataqueryOps._Equals
             QueryCriteria.TruncDate = True
             QueryCriteria.DataType = "DateTime"
         End If
@@ -215,7 +215,7 @@ Public Class LotQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then
             Else
-                m_DataQuery.AddCriteria("Lot_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Lot_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -241,7 +241,7 @@ Public Class LotQueryHelper
     ''' </summary>
     Public Sub SetWhere_Lot_Completed_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -265,7 +265,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Lot_Completed_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -278,13 +278,13 @@ Public Class LotQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.startsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class LotQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then
             Else
-                m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class LotQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -344,14 +344,14 @@ Public Class LotQueryHelper
                 QueryCriteria.colname = "Creat_DT"
                 QueryCriteria.value = CDate(StartValue)
                 QueryCriteria.Endvalue = CDate(EndValue)
-                QueryCriteria.op = DataqueryOps.Range
+                QueryCriteria.op = DataqueryOps.Between
                 QueryCriteria.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
                 Dim QueryCriteria = m_DataQuery.NewQueryCriteria()
                 QueryCriteria.colname = "Creat_DT"
                 QueryCriteria.value = CDate(StartValue)
-                QueryCriteria.op = DataqueryOps.Equals
+                QueryCriteria.op = DataqueryOps._Equals
                 QueryCriteria.TruncDate = TruncDateField
                 QueryCriteria.DataType = "DateTime"
             End If
@@ -366,7 +366,7 @@ Public Class LotQueryHelper
             Dim QueryCriteria = m_DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Creat_DT"
             QueryCriteria.value = CDate(value)
-            QueryCriteria.op = DataqueryOps.Equals
+            QueryCriteria.op = DataqueryOps._Equals
             QueryCriteria.TruncDate = True
             QueryCriteria.DataType = "DateTime"
         End If
@@ -389,7 +389,7 @@ Public Class LotQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -413,7 +413,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -426,13 +426,13 @@ Public Class LotQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.startsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -448,7 +448,7 @@ Public Class LotQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -470,14 +470,14 @@ Public Class LotQueryHelper
                 QueryCriteria.colname = "Mod_DT"
                 QueryCriteria.value = CDate(StartValue)
                 QueryCriteria.Endvalue = CDate(EndValue)
-                QueryCriteria.op = DataqueryOps.Range
+                QueryCriteria.op = DataqueryOps.Between
                 QueryCriteria.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
                 Dim QueryCriteria = m_DataQuery.NewQueryCriteria()
                 QueryCriteria.colname = "Mod_DT"
                 QueryCriteria.value = CDate(StartValue)
-                QueryCriteria.op = DataqueryOps.Equals
+                QueryCriteria.op = DataqueryOps._Equals
                 QueryCriteria.TruncDate = TruncDateField
                 QueryCriteria.DataType = "DateTime"
             End If
@@ -492,7 +492,7 @@ Public Class LotQueryHelper
             Dim QueryCriteria = m_DataQuery.NewQueryCriteria()
             QueryCriteria.colname = "Mod_DT"
             QueryCriteria.value = CDate(value)
-            QueryCriteria.op = DataqueryOps.Equals
+            QueryCriteria.op = DataqueryOps._Equals
             QueryCriteria.TruncDate = True
             QueryCriteria.DataType = "DateTime"
         End If
@@ -512,7 +512,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -536,7 +536,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -548,13 +548,13 @@ Public Class LotQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.startsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -570,7 +570,7 @@ Public Class LotQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -594,7 +594,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -607,13 +607,13 @@ Public Class LotQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -630,7 +630,7 @@ Public Class LotQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then
             Else
-                m_DataQuery.AddCriteria("Inventory_Receive_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Inventory_Receive_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -657,7 +657,7 @@ Public Class LotQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then
             Else
-                m_DataQuery.AddCriteria("Box_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Box_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -678,7 +678,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Ref_Lot_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -702,7 +702,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Ref_Lot_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -715,13 +715,13 @@ Public Class LotQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps.startsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -734,7 +734,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Loc_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -758,7 +758,7 @@ Public Class LotQueryHelper
 
     Public Sub SetWhere_Loc_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -771,13 +771,13 @@ Public Class LotQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps.startsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Loc_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -22,7 +22,7 @@ Public Class ManagerSessionQueryHelper
         QC.op = GalriVik.DataqueryOps.IsNull
         QC.DataType = "DateTime"
         ' OrLogic on this first criterion links it to QC2, so a row passes when either test holds.
-        QC.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OrLogic
+        QC.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
         Dim QC2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         QC2.EndParen = True
@@ -46,17 +46,17 @@ Public Class ManagerSessionQueryHelper
         Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         QC.colname = "Session_Code_TX"
         QC.value = value
-        QC.op = GalriVik.DataqueryOps.Equals
+        QC.op = GalriVik.DataqueryOps._Equals
         ' OrLogic links this Equals test to the IsNull test that follows inside the same
         ' parentheses.
-        QC.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OrLogic
+        QC.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
         ' The parenthesis opened here is closed by QC2, so the two must stay in this order.
         QC.StartParen = True
 
         Dim QC2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         QC2.colname = "Session_Code_TX"
         QC2.op = GalriVik.DataqueryOps.IsNull
-        QC2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AndLogic
+        QC2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         QC2.EndParen = True
 
     End Sub
@@ -93,7 +93,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Manager_Session_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Manager_Session_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -136,7 +136,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Manager_Session_ID"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -204,7 +204,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -245,7 +245,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Store_ID"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -312,7 +312,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Emp_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Emp_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -355,7 +355,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Emp_ID"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -418,7 +418,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Login_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Login_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -474,7 +474,7 @@ Public Class ManagerSessionQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Login_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -505,7 +505,7 @@ Public Class ManagerSessionQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Login_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -593,7 +593,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("LogOut_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("LogOut_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -646,7 +646,7 @@ Public Class ManagerSessionQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "LogOut_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -677,7 +677,7 @@ Public Class ManagerSessionQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "LogOut_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -760,7 +760,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -829,7 +829,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -857,7 +857,7 @@ Public Class ManagerSessionQueryHelper
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
 			' E is the only branch here that leaves off the trailing True.
-			m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
 
@@ -869,7 +869,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Computer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 		End If
 
@@ -888,7 +888,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Computer_Name_TX"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -945,7 +945,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1010,7 +1010,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1035,7 +1035,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
 
@@ -1047,7 +1047,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 		End If
 
@@ -1065,7 +1065,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "IP_Address_TX"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -1125,7 +1125,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1178,7 +1178,7 @@ Public Class ManagerSessionQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1209,7 +1209,7 @@ Public Class ManagerSessionQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -1290,7 +1290,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1355,7 +1355,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1380,7 +1380,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
 
@@ -1392,7 +1392,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 		End If
 
@@ -1410,7 +1410,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Creat_BY"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -1469,7 +1469,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1522,7 +1522,7 @@ Public Class ManagerSessionQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1553,7 +1553,7 @@ Public Class ManagerSessionQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -1634,7 +1634,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1699,7 +1699,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1723,7 +1723,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
 
@@ -1735,7 +1735,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 		End If
 
@@ -1753,7 +1753,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Mod_BY"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -1812,7 +1812,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Last_Query_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Query_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1865,7 +1865,7 @@ Public Class ManagerSessionQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Last_Query_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1896,7 +1896,7 @@ Public Class ManagerSessionQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Last_Query_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps.Equals
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -1979,7 +1979,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -2047,7 +2047,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -2072,7 +2072,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
 
@@ -2084,7 +2084,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Active_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 		End If
 
@@ -2103,7 +2103,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Active_YN"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -2160,7 +2160,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -2225,7 +2225,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -2249,7 +2249,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
 
@@ -2261,7 +2261,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Session_Hash_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -2279,7 +2279,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Session_Hash_TX"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -2333,7 +2333,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -2398,7 +2398,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -2422,7 +2422,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
 
@@ -2434,7 +2434,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Windows_User_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -2452,7 +2452,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Windows_User_TX"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -2507,7 +2507,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -2572,7 +2572,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -2596,7 +2596,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
 
@@ -2608,7 +2608,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Session_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -2626,7 +2626,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Session_Code_TX"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -2680,7 +2680,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -2745,7 +2745,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -2769,7 +2769,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
 
@@ -2781,7 +2781,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Logout_Reason_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -2799,7 +2799,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Logout_Reason_TX"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -2854,7 +2854,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -2919,7 +2919,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -2943,7 +2943,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
 
@@ -2955,7 +2955,7 @@ Public Class ManagerSessionQueryHelper
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 		End If
 
@@ -2973,7 +2973,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Name"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -3027,7 +3027,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -3092,7 +3092,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -3116,7 +3116,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
 
@@ -3128,7 +3128,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -3146,7 +3146,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "UserName"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 
@@ -3201,7 +3201,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -3266,7 +3266,7 @@ Public Class ManagerSessionQueryHelper
         End If
 
         ' Add the query
-        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -3290,7 +3290,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
 
@@ -3302,7 +3302,7 @@ Public Class ManagerSessionQueryHelper
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-            m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -3321,7 +3321,7 @@ Public Class ManagerSessionQueryHelper
         If values.Count > 0 Then
             Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "UserNum"
-            QC.op = GalriVik.DataqueryOps.InStaticList
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
 

@@ -20,7 +20,7 @@ Public Class MfgOrderDtlQueryHelper
 				' Zero counts as "no filter". "0", "0.00" and "-0" all give CDbl = 0 and leave the
 				' query unchanged, so a row whose value is zero cannot be found through this
 				' method. The value is sent as a Decimal, not as the caller's string.
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -45,7 +45,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Mfg_Order_Dtl_ID"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -72,7 +72,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Mfg_Order_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -90,7 +90,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Mfg_Order_ID"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -110,7 +110,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -125,7 +125,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Item_ID"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -145,7 +145,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -164,7 +164,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Qty_NR"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -184,7 +184,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -203,7 +203,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Cost_NR"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -222,7 +222,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -237,7 +237,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Warehouse_ID"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -256,7 +256,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Location_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -271,7 +271,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Location_ID"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -291,7 +291,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -321,7 +321,7 @@ Public Class MfgOrderDtlQueryHelper
 				Dim MyCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				MyCriteria.colname = "Creat_DT"
 				MyCriteria.value = CDate(StartValue)
-				MyCriteria.op = DataqueryOps.Equals
+				MyCriteria.op = DataqueryOps._Equals
 				MyCriteria.TruncDate = TruncDateField
 				MyCriteria.DataType = "DateTime"
 			End If
@@ -338,7 +338,7 @@ Public Class MfgOrderDtlQueryHelper
 				Dim MyCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				MyCriteria.colname = "Creat_DT"
 				MyCriteria.value = CDate(value)
-				MyCriteria.op = DataqueryOps.Equals
+				MyCriteria.op = DataqueryOps._Equals
 				MyCriteria.TruncDate = True
 				MyCriteria.DataType = "DateTime"
 			End If
@@ -375,7 +375,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -391,7 +391,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -406,7 +406,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -420,7 +420,7 @@ Public Class MfgOrderDtlQueryHelper
 			' VB's = treats Nothing as equal to String.Empty, so a QueryOption of Nothing takes
 			' the "E" branch. Only the first matching branch runs. Empty is caught by the Equals
 			' branch without the flag, so it never reaches the ENC branch.
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -431,7 +431,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Creat_BY"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -449,7 +449,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -477,7 +477,7 @@ Public Class MfgOrderDtlQueryHelper
 				Dim MyCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				MyCriteria.colname = "Mod_DT"
 				MyCriteria.value = CDate(StartValue)
-				MyCriteria.op = DataqueryOps.Equals
+				MyCriteria.op = DataqueryOps._Equals
 				MyCriteria.TruncDate = TruncDateField
 				MyCriteria.DataType = "DateTime"
 			End If
@@ -493,7 +493,7 @@ Public Class MfgOrderDtlQueryHelper
 				Dim MyCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				MyCriteria.colname = "Mod_DT"
 				MyCriteria.value = CDate(value)
-				MyCriteria.op = DataqueryOps.Equals
+				MyCriteria.op = DataqueryOps._Equals
 				MyCriteria.TruncDate = True
 				MyCriteria.DataType = "DateTime"
 			End If
@@ -524,7 +524,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -536,7 +536,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -548,7 +548,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -558,7 +558,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -566,7 +566,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Mod_BY"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -585,7 +585,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -601,7 +601,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -613,7 +613,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -622,7 +622,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -630,7 +630,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Activ_YN"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -648,7 +648,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -660,7 +660,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -672,7 +672,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -682,7 +682,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -690,7 +690,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Style_TX"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -708,7 +708,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -720,7 +720,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -732,7 +732,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -741,7 +741,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -749,7 +749,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Size_TX"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -768,7 +768,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -783,7 +783,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Mfg_ID"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -803,7 +803,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -818,7 +818,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Color_ID"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -837,7 +837,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -849,7 +849,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -861,7 +861,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -870,7 +870,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -878,7 +878,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Vendor_Name_TX"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -896,7 +896,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -908,7 +908,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Color_Name_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -920,7 +920,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -929,7 +929,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_Name_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -937,7 +937,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Color_Name_TX"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -955,7 +955,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -970,7 +970,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_ItemNum_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -982,7 +982,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -991,7 +991,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ItemNum(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -999,7 +999,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "ItemNum"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -1018,7 +1018,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1036,7 +1036,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Ref_Unit_CD"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -1054,7 +1054,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1066,7 +1066,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -1078,7 +1078,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1087,7 +1087,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -1095,7 +1095,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Name_TX"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -1114,7 +1114,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Location_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1126,7 +1126,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Location_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -1138,7 +1138,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Location_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1147,7 +1147,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Location(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Location", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -1155,7 +1155,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Location"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -1174,7 +1174,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Size_Units_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Size_Units_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Size_Units_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1189,7 +1189,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Size_Units_NR"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -1208,7 +1208,7 @@ Public Class MfgOrderDtlQueryHelper
 	Public Sub SetWhere_Catalog_Cost_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) Then
-				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Catalog_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+				If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Catalog_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1226,7 +1226,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Catalog_Cost_NR"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub
@@ -1245,7 +1245,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1257,7 +1257,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Ref_Item_CD_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.BeginsWith, True)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
@@ -1269,7 +1269,7 @@ Public Class MfgOrderDtlQueryHelper
 
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1278,7 +1278,7 @@ Public Class MfgOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			If QueryOption = "C" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.BeginsWith, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+			If QueryOption = "C" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains) Else If QueryOption = "SW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "EW" Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True) Else If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -1289,7 +1289,7 @@ Public Class MfgOrderDtlQueryHelper
 		If values.Count > 0 Then
 			Dim MyCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			MyCriteria.colname = "Ref_Item_CD"
-			MyCriteria.op = DataqueryOps.IN_List
+			MyCriteria.op = DataqueryOps.InQuery
 			MyCriteria.StaticInValues = values
 		End If
 	End Sub

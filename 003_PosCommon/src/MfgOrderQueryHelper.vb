@@ -19,14 +19,14 @@ Public Class MfgOrderQueryHelper
         Dim subquery As DataQueryCriteria
         subquery = Me.DataQuery.NewQueryCriteria
         subquery.colname = "Mfg_Order_ID"
-        subquery.op = DataqueryOps.IN_LIST
+        subquery.op = DataqueryOps.InQuery
         subquery.NamedSubQuery = "Select Mfg_Order_ID from Mfg_Order_Dtl INNER JOIN UPC ON UPC.Item_ID = Mfg_Order_Dtl.Item_ID"
         Dim subcr As DataQueryCriteria
         ' This condition is built with New and attached only through NameSubQueryCriteria. It
         ' therefore filters the rows of the joined subquery, not the order columns.
         subcr = New DataQueryCriteria
         subcr.colname = "UPC.UPC_TX"
-        subcr.op = DataqueryOps.Equals
+        subcr.op = DataqueryOps._Equals
         subcr.value = UPC
         subquery.NameSubQueryCriteria.Add(subcr)
 
@@ -41,14 +41,14 @@ Public Class MfgOrderQueryHelper
             Dim subquery As DataQueryCriteria
             subquery = Me.DataQuery.NewQueryCriteria
             subquery.colname = "Mfg_Order_ID"
-            subquery.op = DataqueryOps.IN_LIST
+            subquery.op = DataqueryOps.InQuery
             subquery.NamedSubQuery = "Select Master_Mfg_Template_ID from Item"
             Dim subcr As DataQueryCriteria
             ' This condition sits inside the subquery, so the unqualified Item_ID names the column
             ' of the Item table selected there.
             subcr = New DataQueryCriteria
             subcr.colname = "Item_ID"
-            subcr.op = DataqueryOps.Equals
+            subcr.op = DataqueryOps._Equals
             subcr.value = Item_ID
             subquery.NameSubQueryCriteria.Add(subcr)
         End If
@@ -63,7 +63,7 @@ Public Class MfgOrderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -90,7 +90,7 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Mfg_Order_ID"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             ' The entries stay strings even though this column is numeric. They are not checked
             ' with IsNumeric.
             subcr.StaticInValues = values
@@ -101,12 +101,12 @@ Public Class MfgOrderQueryHelper
     ''' This takes no input; the condition depends only on the operator.
     ''' </summary>
     Sub SetWhere_Mfg_Order_ID_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Mfg_Order_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Mfg_Order_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -117,7 +117,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Mfg_Order_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mfg_Order_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Order_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -148,7 +148,7 @@ Public Class MfgOrderQueryHelper
             Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Mfg_Order_DT"
             cr.value = CDate(StartValue)
-            cr.op = GalriVik.DataqueryOps.Equals
+            cr.op = GalriVik.DataqueryOps._Equals
             cr.TruncDate = TruncDateField
             cr.DataType = "DateTime"
         End If
@@ -165,7 +165,7 @@ Public Class MfgOrderQueryHelper
             Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Mfg_Order_DT"
             cr.value = CDate(value)
-            cr.op = GalriVik.DataqueryOps.Equals
+            cr.op = GalriVik.DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -188,12 +188,12 @@ Public Class MfgOrderQueryHelper
         m_DataQuery.AddCriteria("Mfg_Order_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Sub SetWhere_Mfg_Order_DT_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Order_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Mfg_Order_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Mfg_Order_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Order_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Mfg_Order_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -204,7 +204,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Ref_Mfg_Order_Sts_CD_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -236,7 +236,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Ref_Mfg_Order_Sts_CD_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 
@@ -255,13 +255,13 @@ Public Class MfgOrderQueryHelper
             ' does Nothing, because VB compares Nothing equal to an empty string. Both therefore
             ' get the plain Equals without the trailing True.
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -276,18 +276,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Ref_Mfg_Order_Sts_CD"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Ref_Mfg_Order_Sts_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Ref_Mfg_Order_Sts_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -299,7 +299,7 @@ Public Class MfgOrderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -325,18 +325,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Source_Warehouse_ID"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Source_Warehouse_ID_IsNull()
-        m_DataQuery.AddCriteria("Source_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Source_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Source_Warehouse_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Source_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Source_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -347,7 +347,7 @@ Public Class MfgOrderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Dest_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dest_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -372,18 +372,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Dest_Warehouse_ID"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Dest_Warehouse_ID_IsNull()
-        m_DataQuery.AddCriteria("Dest_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Dest_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Dest_Warehouse_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Dest_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Dest_Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -393,7 +393,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Creat_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Creat_DT_Range(StartValue As String, EndValue As String)
@@ -418,7 +418,7 @@ Public Class MfgOrderQueryHelper
             Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Creat_DT"
             cr.value = CDate(StartValue)
-            cr.op = GalriVik.DataqueryOps.Equals
+            cr.op = GalriVik.DataqueryOps._Equals
             cr.TruncDate = TruncDateField
             cr.DataType = "DateTime"
         End If
@@ -434,7 +434,7 @@ Public Class MfgOrderQueryHelper
             Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Creat_DT"
             cr.value = CDate(value)
-            cr.op = GalriVik.DataqueryOps.Equals
+            cr.op = GalriVik.DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -452,12 +452,12 @@ Public Class MfgOrderQueryHelper
         m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -467,7 +467,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Creat_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -495,7 +495,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 
@@ -511,13 +511,13 @@ Public Class MfgOrderQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -532,18 +532,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Creat_BY"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -553,7 +553,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Mod_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
@@ -578,7 +578,7 @@ Public Class MfgOrderQueryHelper
             Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Mod_DT"
             cr.value = CDate(StartValue)
-            cr.op = GalriVik.DataqueryOps.Equals
+            cr.op = GalriVik.DataqueryOps._Equals
             cr.TruncDate = TruncDateField
             cr.DataType = "DateTime"
         End If
@@ -594,7 +594,7 @@ Public Class MfgOrderQueryHelper
             Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             cr.colname = "Mod_DT"
             cr.value = CDate(value)
-            cr.op = GalriVik.DataqueryOps.Equals
+            cr.op = GalriVik.DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -612,12 +612,12 @@ Public Class MfgOrderQueryHelper
         m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -627,7 +627,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Mod_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -655,7 +655,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 
@@ -671,13 +671,13 @@ Public Class MfgOrderQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -692,18 +692,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Mod_BY"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -713,7 +713,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Activ_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -741,7 +741,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 
@@ -756,13 +756,13 @@ Public Class MfgOrderQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -777,18 +777,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Activ_YN"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -798,7 +798,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Mfg_Order_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -826,7 +826,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Mfg_Order_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 
@@ -841,13 +841,13 @@ Public Class MfgOrderQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -862,18 +862,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Mfg_Order_Name_TX"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Mfg_Order_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Mfg_Order_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Mfg_Order_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -884,7 +884,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Status_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -912,7 +912,7 @@ Public Class MfgOrderQueryHelper
     Sub SetWhere_Status_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
 
@@ -927,13 +927,13 @@ Public Class MfgOrderQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -948,18 +948,18 @@ Public Class MfgOrderQueryHelper
             Dim subcr As DataQueryCriteria
             subcr = Me.DataQuery.NewQueryCriteria
             subcr.colname = "Status"
-            subcr.op = DataqueryOps.IN_LIST
+            subcr.op = DataqueryOps.InQuery
             subcr.StaticInValues = values
         End If
     End Sub
 
     Sub SetWhere_Status_IsNull()
-        m_DataQuery.AddCriteria("Status", String.Empty, "String", GalriVik.DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Status", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
     Sub SetWhere_Status_IsNotNull()
-        m_DataQuery.AddCriteria("Status", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Status", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 

@@ -19,7 +19,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ' CDec parses with the current culture, so "12.5" becomes 12.5D where the decimal
                 ' separator is a period.
-                m_DataQuery.AddCriteria("Mix_Match_Group_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Mix_Match_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
             End If
 
@@ -58,7 +58,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) AndAlso _
                IsNumeric(value) AndAlso value <> 0 Then
 
-                m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
             End If
 
@@ -95,7 +95,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) AndAlso _
                IsNumeric(value) AndAlso value <> 0 Then
 
-                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
 
             End If
 
@@ -132,7 +132,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
             ' surrounding spaces.
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -187,7 +187,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
 
                 ' This differs from SetWhere_Name_TX_Equals only by the trailing True flag.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -210,7 +210,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Name_TX", value, "String")
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
                 ElseIf QueryOption = "SW" Then
 
@@ -222,7 +222,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
                 End If
 
@@ -247,7 +247,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
                IsDate(value) Then
 
                 ' TruncDate is not set here, unlike the DateTrunc and Range methods.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
             End If
 
@@ -286,7 +286,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.EQUALS
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -306,7 +306,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -333,7 +333,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -385,7 +385,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -405,7 +405,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
                 ElseIf QueryOption = "SW" Then
 
@@ -417,7 +417,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
                 End If
 
@@ -441,7 +441,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) AndAlso _
                IsDate(value) Then
 
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
             End If
 
@@ -474,7 +474,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.EQUALS
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -493,7 +493,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -519,7 +519,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -571,7 +571,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -591,7 +591,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
                 ElseIf QueryOption = "SW" Then
 
@@ -603,7 +603,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
                 End If
 
@@ -625,7 +625,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -677,7 +677,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -697,7 +697,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
                 ElseIf QueryOption = "SW" Then
 
@@ -709,7 +709,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
                 End If
 
@@ -732,7 +732,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String")
+                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -784,7 +784,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
 
-                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -805,7 +805,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String")
+                    m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals)
 
                 ElseIf QueryOption = "SW" Then
 
@@ -817,7 +817,7 @@ Public Class MixMatchCriteriaQueryHelper : Inherits BaseQueryHelper
 
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
-                    m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals, True)
 
                 End If
 

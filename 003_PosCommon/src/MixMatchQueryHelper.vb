@@ -33,7 +33,7 @@ Public Class MixMatchQueryHelper
 		' whitespace-only text also adds nothing.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			' The value goes in as a Decimal, so "12" and "12.0" build the same condition.
-			m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -80,7 +80,7 @@ Public Class MixMatchQueryHelper
 		' Blank or whitespace-only text adds no condition. The text passed on is the untrimmed
 		' original, so " Spring " keeps its spaces in the comparison.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -140,7 +140,7 @@ Public Class MixMatchQueryHelper
 		' This is the Equals form plus the trailing True, which makes it the no-case equality
 		' listed as "ENC" in the option table.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -179,7 +179,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Name_TX", value, "String", Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", StartsWith, True)
@@ -190,7 +190,7 @@ Public Class MixMatchQueryHelper
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' An empty option never reaches this test because the "E" branch above has already
 				' taken it. Only "ENC" selects the no-case equality.
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
 			End If
 		End If
@@ -221,7 +221,7 @@ Public Class MixMatchQueryHelper
 		' Same rules as the Name_TX filters: blank text adds nothing and the untrimmed text is
 		' what gets compared.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -277,7 +277,7 @@ Public Class MixMatchQueryHelper
 	''' -----------------------------------------------------------------------------
 	Public Sub SetWhere_Ref_Mix_Match_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -313,7 +313,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", StartsWith, True)
@@ -323,7 +323,7 @@ Public Class MixMatchQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only with "ENC", since an empty option was taken by the "E" branch.
-				m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
 
 			End If
 		End If
@@ -355,7 +355,7 @@ Public Class MixMatchQueryHelper
 		' parse with the current culture, so the same text can be read as a different day on
 		' machines with other regional settings.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -404,7 +404,7 @@ Public Class MixMatchQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -426,7 +426,7 @@ Public Class MixMatchQueryHelper
 			With m_DataQuery.NewQueryCriteria()
 				.colname = "Creat_DT"
 				.value = CDate(value)
-				.op = DataqueryOps.Equals
+				.op = DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -474,7 +474,7 @@ Public Class MixMatchQueryHelper
 		' Same rules as the other text filters: whitespace-only input adds nothing and the value
 		' is not trimmed.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -530,7 +530,7 @@ Public Class MixMatchQueryHelper
 	''' -----------------------------------------------------------------------------
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -566,7 +566,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", StartsWith, True)
@@ -576,7 +576,7 @@ Public Class MixMatchQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only with "ENC", since an empty option was taken by the "E" branch.
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
 			End If
 		End If
@@ -607,7 +607,7 @@ Public Class MixMatchQueryHelper
 		' Same parsing rules as SetWhere_Creat_DT_Equals. Unparsable text is dropped silently, and
 		' parsing follows the current culture.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -651,7 +651,7 @@ Public Class MixMatchQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -673,7 +673,7 @@ Public Class MixMatchQueryHelper
 			With m_DataQuery.NewQueryCriteria()
 				.colname = "Mod_DT"
 				.value = CDate(value)
-				.op = DataqueryOps.Equals
+				.op = DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -718,7 +718,7 @@ Public Class MixMatchQueryHelper
 		' Same rules as the other text filters: whitespace-only input adds nothing and the value
 		' is not trimmed.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -774,7 +774,7 @@ Public Class MixMatchQueryHelper
 	''' -----------------------------------------------------------------------------
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -809,7 +809,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", StartsWith, True)
@@ -818,7 +818,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", EndsWith, True)
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
 			End If
 		End If
@@ -849,7 +849,7 @@ Public Class MixMatchQueryHelper
 		' The YN columns take free text here and the value is not checked against any fixed set.
 		' Lowercase text only matches through the no-case forms.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -905,7 +905,7 @@ Public Class MixMatchQueryHelper
 	''' -----------------------------------------------------------------------------
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -941,7 +941,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", StartsWith, True)
@@ -950,7 +950,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", EndsWith, True)
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
 			End If
 		End If
@@ -981,7 +981,7 @@ Public Class MixMatchQueryHelper
 		' Same rules as the other text filters: whitespace-only input adds nothing and the value
 		' is not trimmed.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1037,7 +1037,7 @@ Public Class MixMatchQueryHelper
 	''' -----------------------------------------------------------------------------
 	Public Sub SetWhere_Coupon_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1072,7 +1072,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Coupon_TX", value, "String", Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Coupon_TX", value, "String", StartsWith, True)
@@ -1081,7 +1081,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Coupon_TX", value, "String", EndsWith, True)
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals, True)
 
 			End If
 		End If
@@ -1114,7 +1114,7 @@ Public Class MixMatchQueryHelper
 		' to select records with no discount value.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			' Converted to Decimal, so "7" and "7.00" build the same condition.
-			m_DataQuery.AddCriteria("Ref_Discount_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Discount_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1159,7 +1159,7 @@ Public Class MixMatchQueryHelper
 		' Same rules as the other text filters, with no check that the flag text is one of a fixed
 		' set.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1215,7 +1215,7 @@ Public Class MixMatchQueryHelper
 	''' -----------------------------------------------------------------------------
 	Public Sub SetWhere_Discount_All_Items_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1250,7 +1250,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", StartsWith, True)
@@ -1259,7 +1259,7 @@ Public Class MixMatchQueryHelper
 				m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", EndsWith, True)
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals, True)
 
 			End If
 		End If

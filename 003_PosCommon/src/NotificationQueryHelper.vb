@@ -25,7 +25,7 @@ Public Class NotificationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not value = 0 Then
             ' CDec converts the text before it is stored, so this criterion carries a Decimal and
             ' not the caller's string.
-            m_DataQuery.AddCriteria("Notification_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Notification_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -51,7 +51,7 @@ Public Class NotificationQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Notification_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -87,7 +87,7 @@ Public Class NotificationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
             ' This uses the two-argument AddCriteria. EqualsNoCase on the same column passes
             ' "String", DataqueryOps.Equal and True instead.
-            m_DataQuery.AddCriteria("Message_TX", value)
+            m_DataQuery.AddCriteria("Message_TX", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -131,7 +131,7 @@ Public Class NotificationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
             ' This differs from SetWhere_Message_TX_Equals only in passing the type, the Equal
             ' operator and True to AddCriteria.
-            m_DataQuery.AddCriteria("Message_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Message_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -151,13 +151,13 @@ Public Class NotificationQueryHelper
                 ' both Nothing and "" take this branch and add the plain two-argument criterion.
                 ' Any option other than C, E, SW, EW or ENC adds nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Message_TX", value)
+                    m_DataQuery.AddCriteria("Message_TX", value, DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Message_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Message_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Message_TX", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Message_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -172,7 +172,7 @@ Public Class NotificationQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Message_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -203,7 +203,7 @@ Public Class NotificationQueryHelper
     Public Sub SetWhere_Read_YN_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, and other input is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Read_YN", value)
+            m_DataQuery.AddCriteria("Read_YN", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -243,7 +243,7 @@ Public Class NotificationQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_Read_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Read_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Read_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -261,13 +261,13 @@ Public Class NotificationQueryHelper
                 ' Nothing and "" both reach this branch. Options other than C, E, SW, EW or ENC
                 ' add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Read_YN", value)
+                    m_DataQuery.AddCriteria("Read_YN", value, DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Read_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Read_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Read_YN", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Read_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -282,7 +282,7 @@ Public Class NotificationQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Read_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -313,7 +313,7 @@ Public Class NotificationQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, and other input is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Activ_YN", value)
+            m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -353,7 +353,7 @@ Public Class NotificationQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -371,13 +371,13 @@ Public Class NotificationQueryHelper
                 ' Nothing and "" both reach this branch. Options other than C, E, SW, EW or ENC
                 ' add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value)
+                    m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -392,7 +392,7 @@ Public Class NotificationQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -424,7 +424,7 @@ Public Class NotificationQueryHelper
         ' Text that IsDate rejects adds no criterion. No TruncDate flag is set here, unlike in
         ' SetWhere_Mod_DT_DateTrunc.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -472,7 +472,7 @@ Public Class NotificationQueryHelper
                     .value = CDate(StartValue)
                     ' When EndValue is missing or not a date, the range narrows to equality on
                     ' StartValue alone, with the same TruncDate setting as a full range.
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -491,7 +491,7 @@ Public Class NotificationQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -545,7 +545,7 @@ Public Class NotificationQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         ' Text that IsDate rejects adds no criterion, and no TruncDate flag is set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -587,7 +587,7 @@ Public Class NotificationQueryHelper
                     .value = CDate(StartValue)
                     ' Without a usable EndValue, the range narrows to equality on StartValue, with
                     ' the TruncDate setting kept.
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -605,7 +605,7 @@ Public Class NotificationQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -658,7 +658,7 @@ Public Class NotificationQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, and other input is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Creat_BY", value)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -698,7 +698,7 @@ Public Class NotificationQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -716,13 +716,13 @@ Public Class NotificationQueryHelper
                 ' Nothing and "" both reach this branch. Options other than C, E, SW, EW or ENC
                 ' add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value)
+                    m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -737,7 +737,7 @@ Public Class NotificationQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -768,7 +768,7 @@ Public Class NotificationQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, and other input is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Mod_BY", value)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -808,7 +808,7 @@ Public Class NotificationQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -826,13 +826,13 @@ Public Class NotificationQueryHelper
                 ' Nothing and "" both reach this branch. Options other than C, E, SW, EW or ENC
                 ' add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value)
+                    m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -847,7 +847,7 @@ Public Class NotificationQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -878,7 +878,7 @@ Public Class NotificationQueryHelper
     Public Sub SetWhere_Priority_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, and other input is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Priority_TX", value)
+            m_DataQuery.AddCriteria("Priority_TX", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -918,7 +918,7 @@ Public Class NotificationQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_Priority_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then  ' is it valid data?
-            m_DataQuery.AddCriteria("Priority_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Priority_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -936,13 +936,13 @@ Public Class NotificationQueryHelper
                 ' Nothing and "" both reach this branch. Options other than C, E, SW, EW or ENC
                 ' add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Priority_TX", value)
+                    m_DataQuery.AddCriteria("Priority_TX", value, DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Priority_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Priority_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Priority_TX", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Priority_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -957,7 +957,7 @@ Public Class NotificationQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Priority_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

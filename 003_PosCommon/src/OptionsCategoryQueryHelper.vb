@@ -28,13 +28,13 @@ Public Class OptionsCategoryQueryHelper
         ' This column and the subquery columns all carry a table name, because Item_Options
         ' and Options_Category both have an Options_Category_ID column.
         dq.colname = "Options_Category.Options_Category_ID"
-        dq.op = DataqueryOps.InList
+        dq.op = DataqueryOps.InQuery
         dq.NamedSubQuery = "Select Item_Options.Options_Category_ID from Item_Options INNER JOIN Options_Category ON  Options_Category.Options_Category_ID = Item_Options.Options_Category_ID"
 
         'Add Criterirs for the subquery
         Dim dqsub As New DataQueryCriteria
         dqsub.colname = "Item_Options.Item_ID"
-        dqsub.op = DataqueryOps.Equals
+        dqsub.op = DataqueryOps._Equals
         dqsub.value = ItemId
         dq.NameSubQueryCriteria.Add(dqsub)
 
@@ -44,7 +44,7 @@ Public Class OptionsCategoryQueryHelper
         ' Needs a numeric, non-zero value. "0", blanks and non-numbers add no filter, so zero
         ' means no filter on the id. CDec turns "12" into the decimal 12 before it is stored.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -63,22 +63,22 @@ Public Class OptionsCategoryQueryHelper
             Dim dq As DataQueryCriteria
             dq = Me.DataQuery.NewQueryCriteria
             dq.colname = "Options_Category_ID"
-            dq.op = DataqueryOps.InList
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Options_Category_ID_IsNull()
         ' The null checks take no input, so each call always adds its criterion.
-        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Category_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. Otherwise the text goes in untrimmed, so leading
         ' and trailing spaces stay part of the match.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -102,7 +102,7 @@ Public Class OptionsCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -115,13 +115,13 @@ Public Class OptionsCategoryQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -131,21 +131,21 @@ Public Class OptionsCategoryQueryHelper
             Dim dq As DataQueryCriteria
             dq = Me.DataQuery.NewQueryCriteria
             dq.colname = "Name_TX"
-            dq.op = DataqueryOps.InList
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         ' IsDate and CDate parse with the current culture, so the day and month order of the
         ' text depends on the machine's regional settings.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -169,14 +169,14 @@ Public Class OptionsCategoryQueryHelper
                 dd.colname = "Creat_DT"
                 dd.value = CDate(StartValue)
                 dd.Endvalue = CDate(EndValue)
-                dd.op = DataqueryOps.BetweenEqual
+                dd.op = DataqueryOps.Between
                 dd.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim dd As DataQueryCriteria
                 dd = Me.m_DataQuery.NewQueryCriteria
                 dd.colname = "Creat_DT"
                 dd.value = CDate(StartValue)
-                dd.op = DataqueryOps.Equals
+                dd.op = DataqueryOps._Equals
                 dd.TruncDate = TruncDateField
                 dd.DataType = "DateTime"
             End If
@@ -193,7 +193,7 @@ Public Class OptionsCategoryQueryHelper
             dq = Me.m_DataQuery.NewQueryCriteria
             dq.colname = "Creat_DT"
             dq.value = CDate(value)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = True
             dq.DataType = "DateTime"
         End If
@@ -207,14 +207,14 @@ Public Class OptionsCategoryQueryHelper
         Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -235,7 +235,7 @@ Public Class OptionsCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -246,13 +246,13 @@ Public Class OptionsCategoryQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -262,19 +262,19 @@ Public Class OptionsCategoryQueryHelper
             Dim dq As DataQueryCriteria
             dq = Me.DataQuery.NewQueryCriteria
             dq.colname = "Creat_BY"
-            dq.op = DataqueryOps.InList
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -291,14 +291,14 @@ Public Class OptionsCategoryQueryHelper
                 dd.colname = "Mod_DT"
                 dd.value = CDate(StartValue)
                 dd.Endvalue = CDate(EndValue)
-                dd.op = DataqueryOps.BetweenEqual
+                dd.op = DataqueryOps.Between
                 dd.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim dd As DataQueryCriteria
                 dd = Me.m_DataQuery.NewQueryCriteria
                 dd.colname = "Mod_DT"
                 dd.value = CDate(StartValue)
-                dd.op = DataqueryOps.Equals
+                dd.op = DataqueryOps._Equals
                 dd.TruncDate = TruncDateField
                 dd.DataType = "DateTime"
             End If
@@ -315,7 +315,7 @@ Public Class OptionsCategoryQueryHelper
             dq = Me.m_DataQuery.NewQueryCriteria
             dq.colname = "Mod_DT"
             dq.value = CDate(value)
-            dq.op = DataqueryOps.Equals
+            dq.op = DataqueryOps._Equals
             dq.TruncDate = True
             dq.DataType = "DateTime"
         End If
@@ -327,14 +327,14 @@ Public Class OptionsCategoryQueryHelper
         Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -355,7 +355,7 @@ Public Class OptionsCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -366,13 +366,13 @@ Public Class OptionsCategoryQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -382,21 +382,21 @@ Public Class OptionsCategoryQueryHelper
             Dim dq As DataQueryCriteria
             dq = Me.DataQuery.NewQueryCriteria
             dq.colname = "Mod_BY"
-            dq.op = DataqueryOps.InList
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' The value is sent as given. Nothing here limits which letters are allowed, and
             ' the pattern filters below treat this column as ordinary text.
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -417,7 +417,7 @@ Public Class OptionsCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -428,13 +428,13 @@ Public Class OptionsCategoryQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -444,20 +444,20 @@ Public Class OptionsCategoryQueryHelper
             Dim dq As DataQueryCriteria
             dq = Me.DataQuery.NewQueryCriteria
             dq.colname = "Activ_YN"
-            dq.op = DataqueryOps.InList
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         ' Same zero rule as SetWhere_Options_Category_ID_Equals, so "0" adds no store filter.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -473,20 +473,20 @@ Public Class OptionsCategoryQueryHelper
             Dim dq As DataQueryCriteria
             dq = Me.DataQuery.NewQueryCriteria
             dq.colname = "Store_ID"
-            dq.op = DataqueryOps.InList
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Store_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' Sent as given. Nothing here limits the value to particular letters.
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -507,7 +507,7 @@ Public Class OptionsCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -518,13 +518,13 @@ Public Class OptionsCategoryQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -534,15 +534,15 @@ Public Class OptionsCategoryQueryHelper
             Dim dq As DataQueryCriteria
             dq = Me.DataQuery.NewQueryCriteria
             dq.colname = "Show_On_POS_YN"
-            dq.op = DataqueryOps.InList
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.NullValue)
+        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.NotNullValue)
+        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 End Class

@@ -31,7 +31,7 @@ Public Class OptionsValuesQueryHelper
         If value = 0 Then exit sub
         ' CDec turns the text into a Decimal to match the Decimal type tag, e.g. "12.0" becomes
         ' 12.
-        m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Options_Value_ID
@@ -71,7 +71,7 @@ Public Class OptionsValuesQueryHelper
         ' Whitespace-only text adds no filter. The value is passed untrimmed, so leading or
         ' trailing spaces stay part of the search text.
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String")
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Name_TX
@@ -119,7 +119,7 @@ Public Class OptionsValuesQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' Same operator as the plain Equals, with True added so case is ignored.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Name_TX
@@ -138,13 +138,13 @@ Public Class OptionsValuesQueryHelper
         If QueryOption = "C" Then 
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)       
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         Else
         End If    
     End Sub
@@ -172,7 +172,7 @@ Public Class OptionsValuesQueryHelper
         ' As with the key, zero in any numeric spelling means no category filter. This line relies
         ' on the IsNumeric guard before it to avoid an invalid cast.
         If value = 0 Then exit sub
-        m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Options_Category_ID
@@ -213,7 +213,7 @@ Public Class OptionsValuesQueryHelper
         If Not IsDate(value) Then Exit Sub
         ' No TruncDate is set, so the time part of the value takes part in the match. For a
         ' whole-day match use SetWhere_Creat_DT_DateTrunc.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     '''<summary>
     '''Set Query Criteria for OptionsValuesRecord.Creat_DT
@@ -261,7 +261,7 @@ Public Class OptionsValuesQueryHelper
                 .Endvalue = CDate(EndValue)
                 ' Both endpoints are included. TruncDate decides whether the times on the two
                 ' dates take part.
-                .op = DataqueryOps.BetweenInclusive
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         Else
@@ -271,7 +271,7 @@ Public Class OptionsValuesQueryHelper
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -294,7 +294,7 @@ Public Class OptionsValuesQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             ' Truncation is forced on, so "7/5/2011 9:00:00" matches every time on 7/5/2011.
             .TruncDate = True
             .DataType = "DateTime"
@@ -344,7 +344,7 @@ Public Class OptionsValuesQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' Blank text is skipped, but surrounding spaces in non-blank text are kept in the
         ' comparison.
-        m_DataQuery.AddCriteria("Creat_BY", value, "String")
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Creat_BY
@@ -388,7 +388,7 @@ Public Class OptionsValuesQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Creat_BY
@@ -406,13 +406,13 @@ Public Class OptionsValuesQueryHelper
         If QueryOption = "C" Then 
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)       
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         Else
         End If    
     End Sub
@@ -439,7 +439,7 @@ Public Class OptionsValuesQueryHelper
         ' settings.
         If Not IsDate(value) Then Exit Sub
         ' The time is not truncated here. "7/5/2011" means midnight exactly, not the whole day.
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     '''<summary>
     '''Set Query Criteria for OptionsValuesRecord.Mod_DT
@@ -486,7 +486,7 @@ Public Class OptionsValuesQueryHelper
                 .Endvalue = CDate(EndValue)
                 ' Inclusive at both ends. TruncDateField passes through unchanged to control time
                 ' truncation.
-                .op = DataqueryOps.BetweenInclusive
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         Else
@@ -496,7 +496,7 @@ Public Class OptionsValuesQueryHelper
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -519,7 +519,7 @@ Public Class OptionsValuesQueryHelper
         With Me.m_DataQuery.NewQueryCriteria
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             ' Always truncated, regardless of the time in the value. Use Mod_DT_Equals to keep the
             ' time.
             .TruncDate = True
@@ -567,7 +567,7 @@ Public Class OptionsValuesQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' Trim is used only for the blank test. The untrimmed value is what gets matched.
-        m_DataQuery.AddCriteria("Mod_BY", value, "String")
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Mod_BY
@@ -611,7 +611,7 @@ Public Class OptionsValuesQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Mod_BY
@@ -629,13 +629,13 @@ Public Class OptionsValuesQueryHelper
         If QueryOption = "C" Then 
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)       
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         Else
         End If    
     End Sub
@@ -660,7 +660,7 @@ Public Class OptionsValuesQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' Activ_YN is matched as text, not as a Boolean, so callers pass the stored flag text
         ' itself.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String")
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Activ_YN
@@ -705,7 +705,7 @@ Public Class OptionsValuesQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Activ_YN
@@ -723,13 +723,13 @@ Public Class OptionsValuesQueryHelper
         If QueryOption = "C" Then 
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)       
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         Else
         End If    
     End Sub
@@ -756,7 +756,7 @@ Public Class OptionsValuesQueryHelper
         ' Zero, however it is written, adds no store filter. Moving this above the IsNumeric test
         ' would make non-numeric input throw instead of being skipped.
         If value = 0 Then exit sub
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Set Query Criteria for OptionsValuesRecord.Store_ID

@@ -14,7 +14,7 @@ Public Class OrderKitQueryHelper
         ' Whitespace-only input adds no condition, but a value that passes is sent untrimmed,
         ' so surrounding spaces stay part of the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -43,7 +43,7 @@ Public Class OrderKitQueryHelper
     Public Sub SetWhere_Item_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' The trailing True is the only difference from the exact-match method above.
-            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -59,13 +59,13 @@ Public Class OrderKitQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -85,7 +85,7 @@ Public Class OrderKitQueryHelper
             ' match on zero can't be requested here. Example: "0" and "0.00" add nothing, "5"
             ' adds Qty_NR = 5.
             If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -114,7 +114,7 @@ Public Class OrderKitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -142,7 +142,7 @@ Public Class OrderKitQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -156,13 +156,13 @@ Public Class OrderKitQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -177,7 +177,7 @@ Public Class OrderKitQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Zero adds no condition, the same as blank input.
             If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -206,7 +206,7 @@ Public Class OrderKitQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Zero adds no condition, the same as blank input.
             If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Kit_Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Kit_Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
 
         End If

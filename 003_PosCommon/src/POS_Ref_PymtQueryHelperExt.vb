@@ -23,7 +23,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' This call has no trailing True flag. EqualsNoCase passes the same arguments plus
             ' True, and that flag is the only difference between the two.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -34,7 +34,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         ' IsNullOrWhiteSpace has the same effect as the trimmed IsNullOrEmpty check in the other
         ' setters: blank input adds nothing.
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -74,7 +74,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         ' The same blank-input rule applies here; only the True flag sets this apart from the
         ' Equals setter.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -101,7 +101,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
                 ' An empty QueryOption lands here, and so does Nothing, because VB string "="
                 ' treats Nothing as "". Either gives Equals without the True flag.
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -113,7 +113,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -132,7 +132,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ' instead of through AddCriteria.
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Ref_Sale_Pay_CD"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -161,7 +161,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         ' Same rule as the Ref_Sale_Pay_CD setters: null or whitespace adds nothing, and the value
         ' is matched untrimmed.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -171,7 +171,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Name_TX_NotEquals(ByVal value As String)
         ' Blank input adds nothing, the same as the trimmed check used by the other setters.
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -209,7 +209,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' The trailing True flag is all that separates this from SetWhere_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' Empty and Nothing option codes both end up here as plain Equals.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -247,7 +247,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -264,7 +264,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Name_TX"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -292,7 +292,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         ' This is a Y/N column, but any non-blank text is accepted as given, including lower-case
         ' "y".
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -301,7 +301,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_NotEquals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -322,7 +322,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_Is_Y()
         ' This always adds a criterion. It uses the fixed upper-case "Y" with plain Equals,
         ' without the True flag.
-        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "Y", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -331,7 +331,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_Is_N()
         ' This always adds a criterion. It uses the fixed upper-case "N" with plain Equals,
         ' without the True flag.
-        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "N", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "N", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -358,7 +358,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' EqualsNoCase is the setter to use when the stored flag's letter case is not known.
-            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -384,7 +384,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' An empty or Nothing option code lands here.
-                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -396,7 +396,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -413,7 +413,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Reg_Bal_Card_Pymt_YN"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -445,7 +445,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ' TruncDate is not set on this path. SetWhere_Creat_DT_DateTrunc is the setter that
             ' forces it on.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -456,7 +456,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Creat_DT_NotEquals(ByVal value As String)
         ' A string that is not a date is skipped, so NotEquals never throws on bad input.
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -485,7 +485,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
                 tmpCriteria.colname = "Creat_DT"
                 tmpCriteria.value = CDate(StartValue)
                 tmpCriteria.Endvalue = CDate(EndValue)
-                tmpCriteria.op = DataqueryOps.Range
+                tmpCriteria.op = DataqueryOps.Between
                 ' TruncDateField comes from the caller; passing False keeps the time part in the
                 ' range bounds.
                 tmpCriteria.TruncDate = TruncDateField
@@ -497,7 +497,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
                 Dim tmpCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tmpCriteria.colname = "Creat_DT"
                 tmpCriteria.value = CDate(StartValue)
-                tmpCriteria.op = DataqueryOps.Equals
+                tmpCriteria.op = DataqueryOps._Equals
                 tmpCriteria.TruncDate = TruncDateField
                 tmpCriteria.DataType = "DateTime"
 
@@ -521,7 +521,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
                 Dim tmpCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tmpCriteria.colname = "Creat_DT"
                 tmpCriteria.value = CDate(value)
-                tmpCriteria.op = DataqueryOps.Equals
+                tmpCriteria.op = DataqueryOps._Equals
                 tmpCriteria.TruncDate = True
                 tmpCriteria.DataType = "DateTime"
             End If
@@ -570,7 +570,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Same blank-input rule as the other text columns; the value is matched untrimmed.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -579,7 +579,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_NotEquals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -617,7 +617,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' The trailing True flag is all that separates this from SetWhere_Creat_BY_Equals.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -643,7 +643,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' An empty or Nothing option code lands here as plain Equals.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -655,7 +655,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -672,7 +672,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Creat_BY"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -701,7 +701,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
 
             ' TruncDate is left unset here; SetWhere_Mod_DT_DateTrunc sets it.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -712,7 +712,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Mod_DT_NotEquals(ByVal value As String)
         ' A string that is not a date is skipped rather than passed to CDate.
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -741,7 +741,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
                 tmpCriteria.colname = "Mod_DT"
                 tmpCriteria.value = CDate(StartValue)
                 tmpCriteria.Endvalue = CDate(EndValue)
-                tmpCriteria.op = DataqueryOps.Range
+                tmpCriteria.op = DataqueryOps.Between
                 ' TruncDateField comes from the caller; False keeps the time part.
                 tmpCriteria.TruncDate = TruncDateField
 
@@ -752,7 +752,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
                 Dim tmpCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tmpCriteria.colname = "Mod_DT"
                 tmpCriteria.value = CDate(StartValue)
-                tmpCriteria.op = DataqueryOps.Equals
+                tmpCriteria.op = DataqueryOps._Equals
                 tmpCriteria.TruncDate = TruncDateField
                 tmpCriteria.DataType = "DateTime"
 
@@ -775,7 +775,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
                 Dim tmpCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tmpCriteria.colname = "Mod_DT"
                 tmpCriteria.value = CDate(value)
-                tmpCriteria.op = DataqueryOps.Equals
+                tmpCriteria.op = DataqueryOps._Equals
                 tmpCriteria.TruncDate = True
                 tmpCriteria.DataType = "DateTime"
             End If
@@ -821,7 +821,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Blank input adds nothing; the untrimmed value is matched.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -830,7 +830,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_NotEquals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -868,7 +868,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' Only the True flag separates this from SetWhere_Mod_BY_Equals.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -894,7 +894,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' An empty or Nothing option code is handled here.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -906,7 +906,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -923,7 +923,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Mod_BY"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -951,7 +951,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         ' This flag column accepts any non-blank text as given; Is_Y and Is_N give the fixed
         ' upper-case letters.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -960,7 +960,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_NotEquals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -978,7 +978,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Is_Y()
         ' This always adds Equals "Y", upper case, without the True flag.
-        m_DataQuery.AddCriteria("Activ_YN", "Y", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -986,7 +986,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Is_N()
         ' This always adds Equals "N", upper case, without the True flag.
-        m_DataQuery.AddCriteria("Activ_YN", "N", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", "N", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1013,7 +1013,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' EqualsNoCase is the setter to use when the flag's letter case may vary.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1039,7 +1039,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' An empty or Nothing option code lands here.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -1051,7 +1051,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1068,7 +1068,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Activ_YN"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -1101,7 +1101,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             If (CDbl(value) <> 0) Then
                 ' A numeric string beyond the Decimal range, such as "1E30", passes IsNumeric and
                 ' CDbl but makes CDec throw OverflowException.
-                m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -1114,7 +1114,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value)) Then
             ' Zero is allowed here, so "0" adds a <> 0 criterion. CDec throws OverflowException
             ' for values beyond the Decimal range.
-            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1179,7 +1179,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
            values.Any Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tmpCriteria.colname = "Accounting_Item_ID"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             ' DataType is "String" whatever T is, because every element is stored through
             ' ToString.
             tmpCriteria.DataType = "String"
@@ -1221,7 +1221,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Created_By_Accounting_YN_Equals(ByVal value As String)
         ' Any non-blank text is accepted on this flag column, matched as given.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1230,7 +1230,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Created_By_Accounting_YN_NotEquals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1248,7 +1248,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Created_By_Accounting_YN_Is_Y()
         ' This always adds Equals "Y", upper case, with no input check.
-        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "Y", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1256,7 +1256,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Created_By_Accounting_YN_Is_N()
         ' This always adds Equals "N", upper case, with no input check.
-        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "N", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "N", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1283,7 +1283,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Created_By_Accounting_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' Only the trailing True flag separates this from the Equals setter.
-            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1309,7 +1309,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' An empty or Nothing option code lands here.
-                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -1321,7 +1321,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1338,7 +1338,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Created_By_Accounting_YN"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -1365,7 +1365,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Invoice_Supported_YN_Equals(ByVal value As String)
         ' Any non-blank text is accepted on this flag column, untrimmed.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1374,7 +1374,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_Supported_YN_NotEquals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1392,7 +1392,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_Supported_YN_Is_Y()
         ' This always adds Equals "Y", upper case, with no input check.
-        m_DataQuery.AddCriteria("Invoice_Supported_YN", "Y", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Invoice_Supported_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1400,7 +1400,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_Supported_YN_Is_N()
         ' This always adds Equals "N", upper case, with no input check.
-        m_DataQuery.AddCriteria("Invoice_Supported_YN", "N", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Invoice_Supported_YN", "N", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1427,7 +1427,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Invoice_Supported_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' Only the True flag separates this from the Equals setter.
-            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1453,7 +1453,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' An empty or Nothing option code lands here.
-                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -1465,7 +1465,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1482,7 +1482,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Invoice_Supported_YN"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 
@@ -1509,7 +1509,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Custom_Payment_YN_Equals(ByVal value As String)
         ' Any non-blank text is accepted on this flag column, untrimmed.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1518,7 +1518,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Payment_YN_NotEquals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value)) Then
-            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1536,7 +1536,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Payment_YN_Is_Y()
         ' This always adds Equals "Y", upper case, with no input check.
-        m_DataQuery.AddCriteria("Custom_Payment_YN", "Y", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Custom_Payment_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1544,7 +1544,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Payment_YN_Is_N()
         ' This always adds Equals "N", upper case, with no input check.
-        m_DataQuery.AddCriteria("Custom_Payment_YN", "N", "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Custom_Payment_YN", "N", "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1571,7 +1571,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
     Public Sub SetWhere_Custom_Payment_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
             ' Only the True flag separates this from the Equals setter.
-            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1597,7 +1597,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
 
                 ' An empty or Nothing option code lands here.
-                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -1609,7 +1609,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
 
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -1626,7 +1626,7 @@ Partial Public Class POS_Ref_PymtQueryHelper
         If values.Count > 0 Then
             Dim tmpCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCriteria.colname = "Custom_Payment_YN"
-            tmpCriteria.op = DataqueryOps.In
+            tmpCriteria.op = DataqueryOps.InQuery
             tmpCriteria.StaticInValues = values
         End If
 

@@ -27,7 +27,7 @@ Public Class PosAdminSettingQueryHelper
         DataQueryCriteria = DataQuery.NewQueryCriteria()
         DataQueryCriteria.colname = "Activ_YN"
         DataQueryCriteria.value = "Y"
-        DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+        DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
 
 
 
@@ -37,20 +37,20 @@ Public Class PosAdminSettingQueryHelper
         DataQueryCriteria2.colname = "Name_TX"
         DataQueryCriteria2.op = GalriVik.DataqueryOps.StartsWith
         DataQueryCriteria2.value = "SUBMENUNAME"
-        DataQueryCriteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+        DataQueryCriteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
         DataQueryCriteria2.StartParen = True
 
         DataQueryCriteria3 = DataQuery.NewQueryCriteria()
         DataQueryCriteria3.colname = "Name_TX"
-        DataQueryCriteria3.op = GalriVik.DataqueryOps.Equals
+        DataQueryCriteria3.op = GalriVik.DataqueryOps._Equals
         DataQueryCriteria3.value = "SALEDISCOUNTNAME"
-        DataQueryCriteria3.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+        DataQueryCriteria3.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
         DataQueryCriteria4 = DataQuery.NewQueryCriteria()
         DataQueryCriteria4.colname = "Name_TX"
-        DataQueryCriteria4.op = GalriVik.DataqueryOps.Equals
+        DataQueryCriteria4.op = GalriVik.DataqueryOps._Equals
         DataQueryCriteria4.value = "SALEDISCOUNTNAME"
-        DataQueryCriteria4.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+        DataQueryCriteria4.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
         ' This closes the bracket opened on DataQueryCriteria2. Any Name_TX test added to the
         ' group must go between the two.
         DataQueryCriteria4.EndParen = True
@@ -73,8 +73,8 @@ Public Class PosAdminSettingQueryHelper
             DataQueryCriteria = DataQuery.NewQueryCriteria()
             DataQueryCriteria.colname = "Store_ID"
             DataQueryCriteria.value = value
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
-            DataQueryCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
+            DataQueryCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             ' Opens the bracket that DataQueryCriteria2 closes, so both Store_ID tests are read as
             ' one group.
             DataQueryCriteria.StartParen = True
@@ -83,7 +83,7 @@ Public Class PosAdminSettingQueryHelper
             DataQueryCriteria2.colname = "Store_ID"
             ' No value is assigned to this criterion, only the IsNULL operator.
             DataQueryCriteria2.op = GalriVik.DataqueryOps.IsNULL
-            DataQueryCriteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+            DataQueryCriteria2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
             DataQueryCriteria2.EndParen = True
 
         End If
@@ -105,7 +105,7 @@ Public Class PosAdminSettingQueryHelper
             If Not CDbl(value) = 0 Then
                 ' A numeric string beyond the Decimal range passes IsNumeric and the CDbl test,
                 ' but CDec then throws an OverflowException.
-                m_DataQuery.AddCriteria("Setting_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Setting_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -131,7 +131,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Setting_ID"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -165,19 +165,19 @@ Public Class PosAdminSettingQueryHelper
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Contains, StartsWith and EndsWith all pass TruncWildcards:=True. Exact Equals does
             ' not.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -187,7 +187,7 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -199,15 +199,15 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
      AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -220,7 +220,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Name_TX"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -244,31 +244,31 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Value_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Value_TX_Contains(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Value_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Value_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Value_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -279,15 +279,15 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
      AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -299,7 +299,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Value_TX"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class PosAdminSettingQueryHelper
        AndAlso Not String.IsNullOrEmpty(value.Trim()) _
           AndAlso IsNumeric(value) Then
             If Not CDbl(value) = 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -345,7 +345,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Store_ID"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -371,7 +371,7 @@ Public Class PosAdminSettingQueryHelper
        AndAlso Not String.IsNullOrEmpty(value.Trim()) _
           AndAlso IsNumeric(value) Then
             If Not CDbl(value) = 0 Then
-                m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -394,7 +394,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Reg_No_NR"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -417,31 +417,31 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Encrypt_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Encrypt_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Encrypt_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Encrypt_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Encrypt_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -451,15 +451,15 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
      AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -471,7 +471,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Encrypt_YN"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -494,7 +494,7 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) _
           AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -521,7 +521,7 @@ Public Class PosAdminSettingQueryHelper
                 Criteria1.colname = "Creat_DT"
                 Criteria1.value = CDate(StartValue)
                 Criteria1.Endvalue = CDate(EndValue)
-                Criteria1.op = GalriVik.DataqueryOps.Range
+                Criteria1.op = GalriVik.DataqueryOps.Between
                 Criteria1.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -529,7 +529,7 @@ Public Class PosAdminSettingQueryHelper
                 Criteria1 = m_DataQuery.NewQueryCriteria
                 Criteria1.colname = "Creat_DT"
                 Criteria1.value = CDate(StartValue)
-                Criteria1.op = GalriVik.DataqueryOps.Equals
+                Criteria1.op = GalriVik.DataqueryOps._Equals
                 Criteria1.TruncDate = TruncDateField
                 Criteria1.DataType = "DateTime"
 
@@ -548,7 +548,7 @@ Public Class PosAdminSettingQueryHelper
             criteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "Creat_DT"
             criteria.value = CDate(value)
-            criteria.op = GalriVik.DataqueryOps.Equals
+            criteria.op = GalriVik.DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
 
@@ -581,31 +581,31 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -615,15 +615,15 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
      AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -635,7 +635,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Creat_BY"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -657,7 +657,7 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) _
           AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -678,7 +678,7 @@ Public Class PosAdminSettingQueryHelper
                 Criteria1.colname = "Mod_DT"
                 Criteria1.value = CDate(StartValue)
                 Criteria1.Endvalue = CDate(EndValue)
-                Criteria1.op = GalriVik.DataqueryOps.Range
+                Criteria1.op = GalriVik.DataqueryOps.Between
                 Criteria1.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -686,7 +686,7 @@ Public Class PosAdminSettingQueryHelper
                 Criteria1 = m_DataQuery.NewQueryCriteria
                 Criteria1.colname = "Mod_DT"
                 Criteria1.value = CDate(StartValue)
-                Criteria1.op = GalriVik.DataqueryOps.Equals
+                Criteria1.op = GalriVik.DataqueryOps._Equals
                 Criteria1.TruncDate = TruncDateField
                 Criteria1.DataType = "DateTime"
 
@@ -701,7 +701,7 @@ Public Class PosAdminSettingQueryHelper
             criteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "Mod_DT"
             criteria.value = CDate(value)
-            criteria.op = GalriVik.DataqueryOps.Equals
+            criteria.op = GalriVik.DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
 
@@ -730,31 +730,31 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -764,15 +764,15 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
      AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -784,7 +784,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Mod_BY"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -804,31 +804,31 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -838,15 +838,15 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
      AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -858,7 +858,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Activ_YN"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -879,31 +879,31 @@ Public Class PosAdminSettingQueryHelper
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_Equals(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_Contains(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_StartsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_EndsWith(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) _
        AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
     ''' <summary>
@@ -913,15 +913,15 @@ Public Class PosAdminSettingQueryHelper
         If Not (value Is Nothing) _
      AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, TruncWildcards:=True)
+                m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -933,7 +933,7 @@ Public Class PosAdminSettingQueryHelper
         If values.Count > 0 Then
             DataQueryCriteria = DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Ref_POS_Settings_Type_CD"
-            DataQueryCriteria.op = GalriVik.DataqueryOps.INLIST
+            DataQueryCriteria.op = GalriVik.DataqueryOps.InQuery
             DataQueryCriteria.StaticInValues = values
         End If
     End Sub

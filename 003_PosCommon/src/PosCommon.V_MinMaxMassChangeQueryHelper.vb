@@ -15,7 +15,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If Items_IDs.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             Dim concatString As String = String.Empty
             For Each item As String In Items_IDs
                 ' Any entry that is not a plain number throws, and the loop stops part way.
@@ -38,15 +38,15 @@ Public Class V_MinMaxMassChangeQueryHelper
             ' The joined numbers go into NamedSubQuery, not StaticInValues as in the IN_List
             ' methods, so only this method sends text parsed and rebuilt here.
             qc.NamedSubQuery = concatString
-            qc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+            qc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         Else
             ' An empty selection becomes Item_ID = 0 instead of being skipped. The IN_List methods
             ' skip an empty list.
             Dim qc1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc1.colname = "Item_ID"
-            qc1.op = GalriVik.DataqueryOps.Equals
+            qc1.op = GalriVik.DataqueryOps._Equals
             qc1.value = 0
-            qc1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+            qc1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -58,7 +58,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
             ' Equals converts the value to Decimal before passing it. GreaterThan passes the
             ' original text.
-            m_DataQuery.AddCriteria("Min_Max_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Min_Max_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -81,7 +81,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Min_Max_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -104,7 +104,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Warehouse_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -137,7 +137,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -178,13 +178,13 @@ Public Class V_MinMaxMassChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -193,7 +193,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Warehouse_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -212,7 +212,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -230,7 +230,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -245,7 +245,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Item_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -269,7 +269,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -282,13 +282,13 @@ Public Class V_MinMaxMassChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -297,7 +297,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Item_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -315,7 +315,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -329,7 +329,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Category_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -344,7 +344,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -380,13 +380,13 @@ Public Class V_MinMaxMassChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -395,7 +395,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Category_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -413,7 +413,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -427,7 +427,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Dept_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -442,7 +442,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -466,7 +466,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -478,13 +478,13 @@ Public Class V_MinMaxMassChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -493,7 +493,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Dept_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -513,7 +513,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Start_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -544,7 +544,7 @@ Public Class V_MinMaxMassChangeQueryHelper
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Start_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -560,7 +560,7 @@ Public Class V_MinMaxMassChangeQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Start_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -588,7 +588,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_End_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -613,7 +613,7 @@ Public Class V_MinMaxMassChangeQueryHelper
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "End_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -628,7 +628,7 @@ Public Class V_MinMaxMassChangeQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "End_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -659,7 +659,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Min_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Min_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Min_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -676,7 +676,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Min_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -694,7 +694,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Max_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Max_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Max_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -708,7 +708,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Max_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -726,7 +726,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Min_Order_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Min_Order_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Min_Order_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -740,7 +740,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Min_Order_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -758,7 +758,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Multiplier_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso Not CType(value, Double) = 0 Then
-            m_DataQuery.AddCriteria("Order_Multiplier_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Multiplier_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -772,7 +772,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Order_Multiplier_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -791,7 +791,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -815,7 +815,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -827,13 +827,13 @@ Public Class V_MinMaxMassChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -842,7 +842,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -857,7 +857,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -881,7 +881,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -893,13 +893,13 @@ Public Class V_MinMaxMassChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -908,7 +908,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -927,7 +927,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -951,7 +951,7 @@ Public Class V_MinMaxMassChangeQueryHelper
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -963,7 +963,7 @@ Public Class V_MinMaxMassChangeQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -990,7 +990,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1014,7 +1014,7 @@ Public Class V_MinMaxMassChangeQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1026,13 +1026,13 @@ Public Class V_MinMaxMassChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1041,7 +1041,7 @@ Public Class V_MinMaxMassChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1059,7 +1059,7 @@ Public Class V_MinMaxMassChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1083,7 +1083,7 @@ Public Class V_MinMaxMassChangeQueryHelper
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -1095,7 +1095,7 @@ Public Class V_MinMaxMassChangeQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If

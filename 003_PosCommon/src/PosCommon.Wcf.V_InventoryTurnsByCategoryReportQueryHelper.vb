@@ -19,7 +19,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
         ' accepted.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The text is converted with CDec before it is added, so "12.50" is passed as 12.5D.
-            m_DataQuery.AddCriteria("Value_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Value_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -42,7 +42,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Value_Nr"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -65,7 +65,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
 
         ' Same rule as Value_Nr: zero, blank or non-numeric input adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("COGS", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("COGS", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -86,7 +86,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "COGS"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -106,7 +106,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
 
         ' Same rule as Value_Nr: Warehouse_ID 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -126,7 +126,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Warehouse_ID"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -147,7 +147,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
         ' Trim is used only for the blank test. The value goes to AddCriteria untrimmed, so " Main
         ' " keeps its spaces. Text made only of spaces adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -183,7 +183,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -198,13 +198,13 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals or Empty default
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case or Empty default
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -217,7 +217,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Warehouse_Name_TX"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -237,7 +237,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
 
         ' Same rule as Value_Nr: Category_ID 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -258,7 +258,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Category_ID"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -277,7 +277,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
     Public Sub SetWhere_Category_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -309,7 +309,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
     Public Sub SetWhere_Category_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -324,13 +324,13 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals or Empty default
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case or Empty default
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -343,7 +343,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Category"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -363,7 +363,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
 
         ' Same rule as Value_Nr: Dept_ID 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -384,7 +384,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Dept_ID"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -403,7 +403,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
     Public Sub SetWhere_Dept_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -435,7 +435,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
     Public Sub SetWhere_Dept_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -450,13 +450,13 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals or Empty default
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case or Empty default
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -469,7 +469,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Dept"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 
@@ -490,7 +490,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
         ' A turn rate of exactly zero cannot be selected here, because "0" or "0.0" adds no
         ' criterion. Use SetWhere_Turns_GreaterThan for a lower bound instead.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Turns", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Turns", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -511,7 +511,7 @@ Public Class V_InventoryTurnsByCategoryReportQueryHelper
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
             dqc.colname = "Turns"
-            dqc.op = GalriVik.DataqueryOps.Is_In
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             dqc.StaticInValues = values
 

@@ -21,7 +21,7 @@ Public Class PosCshrLogQueryHelper
         ' cannot be filtered through this method. CDec uses the current culture, so "42" becomes
         ' the Decimal 42.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("EMP_ID", CDec(value), DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("EMP_ID", CDec(value), DataqueryOps._Equals)
             End If
     End Sub
 
@@ -29,7 +29,7 @@ Public Class PosCshrLogQueryHelper
         ' Unlike Equals, zero is accepted here, and the raw string is passed on rather than a
         ' Decimal.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("EMP_ID", value, DataqueryOps.IsGreaterThan)
+                m_DataQuery.AddCriteria("EMP_ID", value, DataqueryOps.GreaterThan)
             End If
     End Sub
 
@@ -43,25 +43,25 @@ Public Class PosCshrLogQueryHelper
         ' The blank check uses trimmed text, but the untrimmed value is what gets matched, so " A1
         ' " keeps its spaces.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                  m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsEqualTo)
+                  m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps._Equals)
               End If
     End Sub
 
     Public Sub SetWhere_REF_CD_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                      m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsContaining, True)
+                      m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.Contains, True)
                   End If
     End Sub
 
     Public Sub SetWhere_REF_CD_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                      m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsBeginningWith, True)
+                      m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.Startswith, True)
                   End If
     End Sub
 
     Public Sub SetWhere_REF_CD_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                      m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsEndingWith, True)
+                      m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.EndsWith, True)
                   End If
     End Sub
 
@@ -71,7 +71,7 @@ Public Class PosCshrLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_REF_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                    m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsEqualTo, True)
+                    m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps._Equals, True)
                 End If
     End Sub
 
@@ -82,19 +82,19 @@ Public Class PosCshrLogQueryHelper
             ' so is Nothing, because VB string equality treats Nothing as empty. Any other code
             ' adds no criterion and raises no error.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsContaining, True)
+                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.Contains, True)
                 Return
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps._Equals)
                 Return
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsBeginningWith, True)
+                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.Startswith, True)
                 Return
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsEndingWith, True)
+                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.EndsWith, True)
                 Return
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps.IsEqualTo, True)
+                m_DataQuery.AddCriteria("REF_CD", value, DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -108,7 +108,7 @@ Public Class PosCshrLogQueryHelper
         ' Unlike the DateTrunc method, this sets no TruncDate flag. IsDate is checked first so
         ' CDate never throws here.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-                      m_DataQuery.AddCriteria("LOG_DT", CDate(value), DataqueryOps.IsEqualTo)
+                      m_DataQuery.AddCriteria("LOG_DT", CDate(value), DataqueryOps._Equals)
                   End If
     End Sub
 
@@ -129,14 +129,14 @@ Public Class PosCshrLogQueryHelper
                     .colname = "LOG_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.IsRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf (IsDate(StartValue)) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "LOG_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.IsEqualTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                 End With
             End If
@@ -152,7 +152,7 @@ Public Class PosCshrLogQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "LOG_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.IsEqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
             End With
         End If
@@ -163,7 +163,7 @@ Public Class PosCshrLogQueryHelper
     ''' Date.MinValue and is still added as a criterion.
     ''' </summary>
     Public Sub SetWhere_LOG_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("LOG_DT", value, DataqueryOps.IsGreaterThan)
+        m_DataQuery.AddCriteria("LOG_DT", value, DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_LOG_DT_IsNull()
@@ -173,13 +173,13 @@ Public Class PosCshrLogQueryHelper
     Public Sub SetWhere_REG_NO_NR_Equals(ByVal value As String)
         ' Same rules as SetWhere_EMP_ID_Equals: blank, non-numeric or zero input adds nothing.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps._Equals)
             End If
     End Sub
 
     Public Sub SetWhere_REG_NO_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("REG_NO_NR", value, DataqueryOps.IsGreaterThan)
+                m_DataQuery.AddCriteria("REG_NO_NR", value, DataqueryOps.GreaterThan)
             End If
     End Sub
 
@@ -190,13 +190,13 @@ Public Class PosCshrLogQueryHelper
     Public Sub SetWhere_STORE_ID_Equals(ByVal value As String)
         ' Same rules as SetWhere_EMP_ID_Equals: blank, non-numeric or zero input adds nothing.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("STORE_ID", CDec(value), DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("STORE_ID", CDec(value), DataqueryOps._Equals)
             End If
     End Sub
 
     Public Sub SetWhere_STORE_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("STORE_ID", value, DataqueryOps.IsGreaterThan)
+                m_DataQuery.AddCriteria("STORE_ID", value, DataqueryOps.GreaterThan)
             End If
     End Sub
 
@@ -207,13 +207,13 @@ Public Class PosCshrLogQueryHelper
     Public Sub SetWhere_AUTH_ID_Equals(ByVal value As String)
         ' Same rules as SetWhere_EMP_ID_Equals: blank, non-numeric or zero input adds nothing.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("AUTH_ID", CDec(value), DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("AUTH_ID", CDec(value), DataqueryOps._Equals)
             End If
     End Sub
 
     Public Sub SetWhere_AUTH_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("AUTH_ID", value, DataqueryOps.IsGreaterThan)
+                m_DataQuery.AddCriteria("AUTH_ID", value, DataqueryOps.GreaterThan)
             End If
     End Sub
 
@@ -224,13 +224,13 @@ Public Class PosCshrLogQueryHelper
     Public Sub SetWhere_LOG_ID_Equals(ByVal value As String)
         ' Same rules as SetWhere_EMP_ID_Equals: blank, non-numeric or zero input adds nothing.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-                      m_DataQuery.AddCriteria("LOG_ID", CDec(value), DataqueryOps.IsEqualTo)
+                      m_DataQuery.AddCriteria("LOG_ID", CDec(value), DataqueryOps._Equals)
                   End If
     End Sub
 
     Public Sub SetWhere_LOG_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
-                      m_DataQuery.AddCriteria("LOG_ID", value, DataqueryOps.IsGreaterThan)
+                      m_DataQuery.AddCriteria("LOG_ID", value, DataqueryOps.GreaterThan)
                   End If
     End Sub
 
@@ -241,31 +241,31 @@ Public Class PosCshrLogQueryHelper
     Public Sub SetWhere_IP_ADDRESS_Equals(ByVal value As String)
         ' The blank check uses trimmed text, but the untrimmed value is what gets matched.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps._Equals)
             End If
     End Sub
 
     Public Sub SetWhere_IP_ADDRESS_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                      m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsContaining, True)
+                      m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.Contains, True)
                   End If
     End Sub
 
     Public Sub SetWhere_IP_ADDRESS_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                      m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsBeginningWith, True)
+                      m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.Startswith, True)
                   End If
     End Sub
 
     Public Sub SetWhere_IP_ADDRESS_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                      m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsEndingWith, True)
+                      m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.EndsWith, True)
                   End If
     End Sub
 
     Public Sub SetWhere_IP_ADDRESS_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                    m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsEqualTo, True)
+                    m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps._Equals, True)
                 End If
     End Sub
 
@@ -274,19 +274,19 @@ Public Class PosCshrLogQueryHelper
             ' Same option codes and fall-through rules as SetWhere_REF_CD. An unknown code adds
             ' nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsContaining, True)
+                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.Contains, True)
                 Return
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps._Equals)
                 Return
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsBeginningWith, True)
+                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.Startswith, True)
                 Return
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsEndingWith, True)
+                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.EndsWith, True)
                 Return
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps.IsEqualTo, True)
+                m_DataQuery.AddCriteria("IP_ADDRESS", value, DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -298,7 +298,7 @@ Public Class PosCshrLogQueryHelper
 
     Public Sub SetWhere_CHANGE_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-                      m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps.IsEqualTo)
+                      m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps._Equals)
                   End If
     End Sub
 
@@ -316,14 +316,14 @@ Public Class PosCshrLogQueryHelper
                     .colname = "CHANGE_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.IsRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf (IsDate(StartValue)) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "CHANGE_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.IsEqualTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                 End With
             End If
@@ -339,7 +339,7 @@ Public Class PosCshrLogQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "CHANGE_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.IsEqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
             End With
         End If
@@ -350,7 +350,7 @@ Public Class PosCshrLogQueryHelper
     ''' Date.MinValue and is still added as a criterion.
     ''' </summary>
     Public Sub SetWhere_CHANGE_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("CHANGE_DT", value, DataqueryOps.IsGreaterThan)
+        m_DataQuery.AddCriteria("CHANGE_DT", value, DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_CHANGE_DT_IsNull()
@@ -360,31 +360,31 @@ Public Class PosCshrLogQueryHelper
     Public Sub SetWhere_UPLOAD_STS_CD_Equals(ByVal value As String)
         ' The blank check uses trimmed text, but the untrimmed value is what gets matched.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                        m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsEqualTo)
+                        m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps._Equals)
                     End If
     End Sub
 
     Public Sub SetWhere_UPLOAD_STS_CD_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                                  m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsContaining, True)
+                                  m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.Contains, True)
                               End If
     End Sub
 
     Public Sub SetWhere_UPLOAD_STS_CD_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                                  m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsBeginningWith, True)
+                                  m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.Startswith, True)
                               End If
     End Sub
 
     Public Sub SetWhere_UPLOAD_STS_CD_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                                  m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsEndingWith, True)
+                                  m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.EndsWith, True)
                               End If
     End Sub
 
     Public Sub SetWhere_UPLOAD_STS_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-                    m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsEqualTo, True)
+                    m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps._Equals, True)
                 End If
     End Sub
 
@@ -393,19 +393,19 @@ Public Class PosCshrLogQueryHelper
             ' Same option codes and fall-through rules as SetWhere_REF_CD. An unknown code adds
             ' nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsContaining, True)
+                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.Contains, True)
                 Return
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps._Equals)
                 Return
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsBeginningWith, True)
+                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.Startswith, True)
                 Return
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsEndingWith, True)
+                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.EndsWith, True)
                 Return
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps.IsEqualTo, True)
+                m_DataQuery.AddCriteria("UPLOAD_STS_CD", value, DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -418,13 +418,13 @@ Public Class PosCshrLogQueryHelper
     Public Sub SetWhere_CSHR_LOG_ID_Equals(ByVal value As String)
         ' Same rules as SetWhere_EMP_ID_Equals: blank, non-numeric or zero input adds nothing.
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("CSHR_LOG_ID", CDec(value), DataqueryOps.IsEqualTo)
+                m_DataQuery.AddCriteria("CSHR_LOG_ID", CDec(value), DataqueryOps._Equals)
             End If
     End Sub
 
     Public Sub SetWhere_CSHR_LOG_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("CSHR_LOG_ID", value, DataqueryOps.IsGreaterThan)
+                m_DataQuery.AddCriteria("CSHR_LOG_ID", value, DataqueryOps.GreaterThan)
             End If
     End Sub
 

@@ -31,7 +31,7 @@ Public Class PosCshrTimeQueryHelper
             If CDbl(value) <> 0 Then
                 ' A numeric string beyond Decimal range, such as "1E30", passes IsNumeric and CDbl
                 ' but makes CDec throw OverflowException.
-                m_DataQuery.AddCriteria("CSHR_TIME_ID", CDec(value), DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("CSHR_TIME_ID", CDec(value), DataqueryOps._Equals)
             End If
 
         End If
@@ -59,7 +59,7 @@ Public Class PosCshrTimeQueryHelper
     '</summary>
     Public Sub SetWhere_CSHR_TIME_ID_IsNull()
 
-        m_DataQuery.AddCriteria("CSHR_TIME_ID", String.Empty, DataqueryOps.IsNothing)
+        m_DataQuery.AddCriteria("CSHR_TIME_ID", String.Empty, DataqueryOps.IsNull)
 
     End Sub
 
@@ -76,7 +76,7 @@ Public Class PosCshrTimeQueryHelper
            AndAlso IsNumeric(value) Then
             ' Zero is treated as "no store filter", the same as a blank value.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("STORE_ID", CDec(value), DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("STORE_ID", CDec(value), DataqueryOps._Equals)
             End If
 
         End If
@@ -102,7 +102,7 @@ Public Class PosCshrTimeQueryHelper
     '</summary>
     Public Sub SetWhere_STORE_ID_IsNull()
 
-        m_DataQuery.AddCriteria("STORE_ID", String.Empty, DataqueryOps.IsNothing)
+        m_DataQuery.AddCriteria("STORE_ID", String.Empty, DataqueryOps.IsNull)
 
     End Sub
 
@@ -119,7 +119,7 @@ Public Class PosCshrTimeQueryHelper
            AndAlso IsNumeric(value) Then
             ' Zero is treated as "no employee filter", the same as a blank value.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("EMP_ID", CDec(value), DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("EMP_ID", CDec(value), DataqueryOps._Equals)
             End If
 
         End If
@@ -145,7 +145,7 @@ Public Class PosCshrTimeQueryHelper
     '</summary>
     Public Sub SetWhere_EMP_ID_IsNull()
 
-        m_DataQuery.AddCriteria("EMP_ID", String.Empty, DataqueryOps.IsNothing)
+        m_DataQuery.AddCriteria("EMP_ID", String.Empty, DataqueryOps.IsNull)
 
     End Sub
 
@@ -163,7 +163,7 @@ Public Class PosCshrTimeQueryHelper
         If Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim())) _
            AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("LOGIN_DT", CDate(value), DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("LOGIN_DT", CDate(value), DataqueryOps._Equals)
         End If
 
     End Sub
@@ -186,13 +186,13 @@ Public Class PosCshrTimeQueryHelper
                 nCriteria.colname = "LOGIN_DT"
                 nCriteria.value = CDate(StartValue)
                 nCriteria.Endvalue = CDate(EndValue)
-                nCriteria.op = DataqueryOps.Range
+                nCriteria.op = DataqueryOps.Between
                 nCriteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim nCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 nCriteria.colname = "LOGIN_DT"
                 nCriteria.value = CDate(StartValue)
-                nCriteria.op = DataqueryOps.Equals
+                nCriteria.op = DataqueryOps._Equals
                 nCriteria.TruncDate = TruncDateField
             End If
         End If
@@ -212,7 +212,7 @@ Public Class PosCshrTimeQueryHelper
             Dim nCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             nCriteria.colname = "LOGIN_DT"
             nCriteria.value = CDate(value)
-            nCriteria.op = DataqueryOps.Equals
+            nCriteria.op = DataqueryOps._Equals
             nCriteria.TruncDate = True
         End If
 
@@ -238,7 +238,7 @@ Public Class PosCshrTimeQueryHelper
     '</summary>
     Public Sub SetWhere_LOGIN_DT_IsNull()
 
-        m_DataQuery.AddCriteria("LOGIN_DT", String.Empty, DataqueryOps.IsNothing)
+        m_DataQuery.AddCriteria("LOGIN_DT", String.Empty, DataqueryOps.IsNull)
 
     End Sub
 
@@ -254,7 +254,7 @@ Public Class PosCshrTimeQueryHelper
         If Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim())) _
            AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("LOGOUT_DT", CDate(value), DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("LOGOUT_DT", CDate(value), DataqueryOps._Equals)
         End If
 
     End Sub
@@ -276,13 +276,13 @@ Public Class PosCshrTimeQueryHelper
                 nCriteria.colname = "LOGOUT_DT"
                 nCriteria.value = CDate(StartValue)
                 nCriteria.Endvalue = CDate(EndValue)
-                nCriteria.op = DataqueryOps.Range
+                nCriteria.op = DataqueryOps.Between
                 nCriteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim nCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 nCriteria.colname = "LOGOUT_DT"
                 nCriteria.value = CDate(StartValue)
-                nCriteria.op = DataqueryOps.Equals
+                nCriteria.op = DataqueryOps._Equals
                 nCriteria.TruncDate = TruncDateField
             End If
         End If
@@ -301,7 +301,7 @@ Public Class PosCshrTimeQueryHelper
             Dim nCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             nCriteria.colname = "LOGOUT_DT"
             nCriteria.value = CDate(value)
-            nCriteria.op = DataqueryOps.Equals
+            nCriteria.op = DataqueryOps._Equals
             nCriteria.TruncDate = True
         End If
 
@@ -326,7 +326,7 @@ Public Class PosCshrTimeQueryHelper
     '</summary>
     Public Sub SetWhere_LOGOUT_DT_IsNull()
 
-        m_DataQuery.AddCriteria("LOGOUT_DT", String.Empty, DataqueryOps.IsNothing)
+        m_DataQuery.AddCriteria("LOGOUT_DT", String.Empty, DataqueryOps.IsNull)
 
     End Sub
 
@@ -343,7 +343,7 @@ Public Class PosCshrTimeQueryHelper
            AndAlso IsNumeric(value) Then
             ' Zero is treated as "no register filter", the same as a blank value.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps._Equals)
             End If
 
         End If
@@ -369,7 +369,7 @@ Public Class PosCshrTimeQueryHelper
     '</summary>
     Public Sub SetWhere_REG_NO_NR_IsNull()
 
-        m_DataQuery.AddCriteria("REG_NO_NR", String.Empty, DataqueryOps.IsNothing)
+        m_DataQuery.AddCriteria("REG_NO_NR", String.Empty, DataqueryOps.IsNull)
 
     End Sub
 
@@ -385,7 +385,7 @@ Public Class PosCshrTimeQueryHelper
         If Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim())) _
            AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps._Equals)
         End If
 
     End Sub
@@ -407,13 +407,13 @@ Public Class PosCshrTimeQueryHelper
                 nCriteria.colname = "CHANGE_DT"
                 nCriteria.value = CDate(StartValue)
                 nCriteria.Endvalue = CDate(EndValue)
-                nCriteria.op = DataqueryOps.Range
+                nCriteria.op = DataqueryOps.Between
                 nCriteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim nCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 nCriteria.colname = "CHANGE_DT"
                 nCriteria.value = CDate(StartValue)
-                nCriteria.op = DataqueryOps.Equals
+                nCriteria.op = DataqueryOps._Equals
                 nCriteria.TruncDate = TruncDateField
             End If
         End If
@@ -432,7 +432,7 @@ Public Class PosCshrTimeQueryHelper
             Dim nCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             nCriteria.colname = "CHANGE_DT"
             nCriteria.value = CDate(value)
-            nCriteria.op = DataqueryOps.Equals
+            nCriteria.op = DataqueryOps._Equals
             nCriteria.TruncDate = True
         End If
 
@@ -457,7 +457,7 @@ Public Class PosCshrTimeQueryHelper
     '</summary>
     Public Sub SetWhere_CHANGE_DT_IsNull()
 
-        m_DataQuery.AddCriteria("CHANGE_DT", String.Empty, DataqueryOps.IsNothing)
+        m_DataQuery.AddCriteria("CHANGE_DT", String.Empty, DataqueryOps.IsNull)
 
     End Sub
 

@@ -33,7 +33,7 @@ Public Class PosCustomerCardQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' IsNumeric accepts any numeric text, but the header lists Cust_Card_ID as int. It is
             ' still sent as "Decimal".
-            m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -58,7 +58,7 @@ Public Class PosCustomerCardQueryHelper
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' Same zero and fraction rules as Cust_Card_ID: a "0" customer id is ignored.
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -81,7 +81,7 @@ Public Class PosCustomerCardQueryHelper
         ' a missing value.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' The value is passed untrimmed, so surrounding spaces take part in the match.
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -108,7 +108,7 @@ Public Class PosCustomerCardQueryHelper
     Public Sub SetWhere_Card_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This differs from _Equals only by the trailing True passed to AddCriteria.
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -119,13 +119,13 @@ Public Class PosCustomerCardQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Card_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -162,7 +162,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Card_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -171,13 +171,13 @@ Public Class PosCustomerCardQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -190,7 +190,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Ref_Customer_Card_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -214,7 +214,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Ref_Customer_Card_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -223,13 +223,13 @@ Public Class PosCustomerCardQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Customer_Card_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -242,7 +242,7 @@ Public Class PosCustomerCardQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
             ' CDate of a date-only string gives midnight of that day, and no TruncDate flag is set
             ' here. Use _DateTrunc or _Range to ask for a whole day.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -277,7 +277,7 @@ Public Class PosCustomerCardQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -294,7 +294,7 @@ Public Class PosCustomerCardQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -320,7 +320,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -344,7 +344,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -353,13 +353,13 @@ Public Class PosCustomerCardQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -372,7 +372,7 @@ Public Class PosCustomerCardQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
             ' A date-only string becomes midnight, and no TruncDate is set. Use _DateTrunc for a
             ' whole day.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -403,7 +403,7 @@ Public Class PosCustomerCardQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -416,7 +416,7 @@ Public Class PosCustomerCardQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -441,7 +441,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -465,7 +465,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -474,13 +474,13 @@ Public Class PosCustomerCardQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -495,7 +495,7 @@ Public Class PosCustomerCardQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' Activ_YN is listed as varchar(1), so Contains, StartsWith and EndsWith with one
             ' character match the same rows as this Equals, apart from the trailing True flag.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -519,7 +519,7 @@ Public Class PosCustomerCardQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -528,13 +528,13 @@ Public Class PosCustomerCardQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -32,7 +32,7 @@ Public Class PosCustomerQueryHelper
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
       ' The text is converted to Decimal here. For example, " 42 " passes IsNumeric and becomes
       ' 42.
-      Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -69,7 +69,7 @@ Public Class PosCustomerQueryHelper
 
     ' Trim is used only for the blank test and does not change the value that is passed on.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -115,7 +115,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_First_Name_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -135,13 +135,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -162,7 +162,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_MI_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -206,7 +206,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_MI_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -222,13 +222,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("MI_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -249,7 +249,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Last_Name_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -293,7 +293,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Last_Name_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -309,13 +309,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -336,7 +336,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Company_Name_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -380,7 +380,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Company_Name_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -396,13 +396,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -424,7 +424,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_SalesTax_FEIN_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -468,7 +468,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_SalesTax_FEIN_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -483,13 +483,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -512,7 +512,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_DOB_DT_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-      Me.m_DataQuery.AddCriteria("DOB_DT", CDate(value), "DateTime", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("DOB_DT", CDate(value), "DateTime", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -550,7 +550,7 @@ Public Class PosCustomerQueryHelper
         With Me.m_DataQuery.NewQueryCriteria()
           .colname = "DOB_DT"
           .value = CType(StartValue, Date)
-          .op = DataQueryOps.equals
+          .op = DataQueryOps._Equals
           .TruncDate = TruncDateField
           ' This branch sets DataType explicitly to "DateTime".
           .DataType = "DateTime"
@@ -570,7 +570,7 @@ Public Class PosCustomerQueryHelper
       With Me.m_DataQuery.NewQueryCriteria()
         .colname = "DOB_DT"
         .value = CType(value, Date)
-        .op = DataQueryOps.equals
+        .op = DataQueryOps._Equals
         .TruncDate = True
         .DataType = "DateTime"
       End With
@@ -599,7 +599,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_DL_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -643,7 +643,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_DL_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -658,13 +658,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("DL_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -686,7 +686,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Accept_Checks_YN_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -731,7 +731,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Accept_Checks_YN_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -746,13 +746,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -773,7 +773,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Notes_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -818,7 +818,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -833,13 +833,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -861,7 +861,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Last_Sale_DT_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-      Me.m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -895,7 +895,7 @@ Public Class PosCustomerQueryHelper
         With Me.m_DataQuery.NewQueryCriteria()
           .colname = "Last_Sale_DT"
           .value = CType(StartValue, Date)
-          .op = DataQueryOps.equals
+          .op = DataQueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = "DateTime"
         End With
@@ -913,7 +913,7 @@ Public Class PosCustomerQueryHelper
       With Me.m_DataQuery.NewQueryCriteria()
         .colname = "Last_Sale_DT"
         .value = CType(value, Date)
-        .op = DataQueryOps.equals
+        .op = DataQueryOps._Equals
         .TruncDate = True
         .DataType = "DateTime"
       End With
@@ -945,7 +945,7 @@ Public Class PosCustomerQueryHelper
 
     ' IsNumeric guards CDbl and CDec. Both then follow the current culture's decimal separator.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-      Me.m_DataQuery.AddCriteria("Balance_NR", CDec(value), "Decimal", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Balance_NR", CDec(value), "Decimal", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -978,7 +978,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Credit_Limit_NR_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-      Me.m_DataQuery.AddCriteria("Credit_Limit_NR", CDec(value), "Decimal", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Credit_Limit_NR", CDec(value), "Decimal", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1010,7 +1010,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1054,7 +1054,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1069,13 +1069,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1096,7 +1096,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-      Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1128,7 +1128,7 @@ Public Class PosCustomerQueryHelper
         With Me.m_DataQuery.NewQueryCriteria()
           .colname = "Creat_DT"
           .value = CType(StartValue, Date)
-          .op = DataQueryOps.equals
+          .op = DataQueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = "DateTime"
         End With
@@ -1146,7 +1146,7 @@ Public Class PosCustomerQueryHelper
       With Me.m_DataQuery.NewQueryCriteria()
         .colname = "Creat_DT"
         .value = CType(value, Date)
-        .op = DataQueryOps.equals
+        .op = DataQueryOps._Equals
         .TruncDate = True
         .DataType = "DateTime"
       End With
@@ -1174,7 +1174,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1218,7 +1218,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1233,13 +1233,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1260,7 +1260,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-      Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1291,7 +1291,7 @@ Public Class PosCustomerQueryHelper
         With Me.m_DataQuery.NewQueryCriteria()
           .colname = "Mod_DT"
           .value = CType(StartValue, Date)
-          .op = DataQueryOps.equals
+          .op = DataQueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = "DateTime"
         End With
@@ -1309,7 +1309,7 @@ Public Class PosCustomerQueryHelper
       With Me.m_DataQuery.NewQueryCriteria()
         .colname = "Mod_DT"
         .value = CType(value, Date)
-        .op = DataQueryOps.equals
+        .op = DataQueryOps._Equals
         .TruncDate = True
         .DataType = "DateTime"
       End With
@@ -1337,7 +1337,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1381,7 +1381,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1396,13 +1396,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1423,7 +1423,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Email_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1467,7 +1467,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Email_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1482,13 +1482,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1509,7 +1509,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Web_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1553,7 +1553,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Web_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1568,13 +1568,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1595,7 +1595,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1639,7 +1639,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1654,13 +1654,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1681,7 +1681,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_City_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1725,7 +1725,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1740,13 +1740,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1767,7 +1767,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_State_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1811,7 +1811,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1826,13 +1826,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1853,7 +1853,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1897,7 +1897,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1912,13 +1912,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -1939,7 +1939,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -1983,7 +1983,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -1998,13 +1998,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2025,7 +2025,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Ref_Address_CD_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2069,7 +2069,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Ref_Address_CD_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2084,13 +2084,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2111,7 +2111,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Home_Phone_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2156,7 +2156,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Home_Phone_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2171,13 +2171,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2198,7 +2198,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Cell_Phone_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2242,7 +2242,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Cell_Phone_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2257,13 +2257,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2284,7 +2284,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Fax_Phone_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2328,7 +2328,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Fax_Phone_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2343,13 +2343,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2371,7 +2371,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2415,7 +2415,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2430,13 +2430,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2457,7 +2457,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Last_Sync_DT_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-      Me.m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2489,7 +2489,7 @@ Public Class PosCustomerQueryHelper
         With Me.m_DataQuery.NewQueryCriteria()
           .colname = "Last_Sync_DT"
           .value = CType(StartValue, Date)
-          .op = DataQueryOps.equals
+          .op = DataQueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = "DateTime"
         End With
@@ -2507,7 +2507,7 @@ Public Class PosCustomerQueryHelper
       With Me.m_DataQuery.NewQueryCriteria()
         .colname = "Last_Sync_DT"
         .value = CType(value, Date)
-        .op = DataQueryOps.equals
+        .op = DataQueryOps._Equals
         .TruncDate = True
         .DataType = "DateTime"
       End With
@@ -2536,7 +2536,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Default_Terms_ID_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-      Me.m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2567,7 +2567,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Address_ID_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-      Me.m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2598,7 +2598,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Ref_Discount_Level_ID_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-      Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2629,7 +2629,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Tax_Exempt_YN_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2673,7 +2673,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Tax_Exempt_YN_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2688,13 +2688,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2715,7 +2715,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Tax_Exempt_TX_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2759,7 +2759,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Tax_Exempt_TX_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2774,13 +2774,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2801,7 +2801,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_PrintReceipt_YN_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2845,7 +2845,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_PrintReceipt_YN_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2860,13 +2860,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 
@@ -2888,7 +2888,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Discount_Level_Percnt_NR_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-      Me.m_DataQuery.AddCriteria("Discount_Level_Percnt_NR", CDec(value), "Decimal", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Discount_Level_Percnt_NR", CDec(value), "Decimal", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2919,7 +2919,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Ref_Customer_CD_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps.equals)
+      Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps._Equals)
     End If
 
   End Sub
@@ -2963,7 +2963,7 @@ Public Class PosCustomerQueryHelper
   Public Sub SetWhere_Ref_Customer_CD_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps.equals, True)
+      Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps._Equals, True)
     End If
 
   End Sub
@@ -2978,13 +2978,13 @@ Public Class PosCustomerQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps.contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps.equals)
+        Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps.startswith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps.endswith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps.equals, True)
+        Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataQueryOps._Equals, True)
       End If
     End If
 

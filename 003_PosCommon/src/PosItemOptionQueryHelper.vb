@@ -19,7 +19,7 @@ Public Class PosItemOptionQueryHelper
             ' the value that is stored. IsNumeric and CDec follow the current culture, so the
             ' thread's number format decides which separators are accepted.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Item_Options_ID", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Item_Options_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -33,7 +33,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Item_Options_ID", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Item_Options_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -48,7 +48,7 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Item_Options_ID"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -59,12 +59,12 @@ Public Class PosItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Options_ID_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_Options_ID_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Item_Options_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Zero is skipped here as in Item_Options_ID_Equals, and a culture-dependent parse decides
@@ -74,7 +74,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -86,7 +86,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Options_Category_ID", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Options_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -99,19 +99,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Options_Category_ID"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_ID_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Options_Category_ID_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' "0" adds no criterion, so an unset Item_ID cannot be found this way.
@@ -120,7 +120,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -132,7 +132,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -145,19 +145,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Zero is skipped, and CDec gives the stored value.
@@ -166,7 +166,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -178,7 +178,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Options_Value_ID", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Options_Value_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -191,19 +191,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Options_Value_ID"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_ID_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Options_Value_ID_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match on the text as given, with no trailing flag. Surrounding spaces are kept, so "
@@ -212,7 +212,7 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Options_Value_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -223,21 +223,21 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Options_Value_TX_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -247,7 +247,7 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Options_Value_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -261,15 +261,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -282,19 +282,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Options_Value_TX"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_TX_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Options_Value_TX_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Options_Value_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' This follows the same zero rule as the ID columns: "0" adds no filter on Order_BY_NR.
@@ -303,7 +303,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Order_BY_NR", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Order_BY_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -315,7 +315,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Order_BY_NR", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Order_BY_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -328,19 +328,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Order_BY_NR"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Order_BY_NR_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Order_BY_NR_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Order_BY_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' No TruncDate is set here, unlike DateTrunc. The parsed value, including any time part in the
@@ -350,7 +350,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -378,13 +378,13 @@ Public Class PosItemOptionQueryHelper
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.OpBetween
+                qc.op = DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.OpEqual
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -402,7 +402,7 @@ Public Class PosItemOptionQueryHelper
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Creat_DT"
                 qc.value = CDate(value)
-                qc.op = DataqueryOps.OpEqual
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -415,7 +415,7 @@ Public Class PosItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
 
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.OpGreaterThan)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -423,7 +423,7 @@ Public Class PosItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
 
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.OpLessThan)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -431,12 +431,12 @@ Public Class PosItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match with no trailing flag. The untrimmed value is passed.
@@ -444,35 +444,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -483,15 +483,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -504,19 +504,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' This behaves the same as Creat_DT_Equals: there is no truncation, and text that IsDate
@@ -526,7 +526,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -551,13 +551,13 @@ Public Class PosItemOptionQueryHelper
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.OpBetween
+                qc.op = DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.OpEqual
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -574,7 +574,7 @@ Public Class PosItemOptionQueryHelper
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CDate(value)
-                qc.op = DataqueryOps.OpEqual
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -586,7 +586,7 @@ Public Class PosItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
 
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.OpGreaterThan)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -594,7 +594,7 @@ Public Class PosItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
 
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.OpLessThan)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -602,12 +602,12 @@ Public Class PosItemOptionQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match with no trailing flag, on the untrimmed text.
@@ -615,35 +615,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -654,15 +654,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -675,19 +675,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Activ_YN is stored and matched as text. Every text match mode applies to it, even though the
@@ -696,35 +696,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -735,15 +735,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -756,19 +756,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Store_ID is treated as text. Unlike the Decimal ID columns there is no numeric check, and
@@ -777,35 +777,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -817,15 +817,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -838,19 +838,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Store_ID"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Default_YN is matched as text, with no check that the value is a yes or no code.
@@ -858,35 +858,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Default_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Default_YN_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Default_YN_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Default_YN_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Default_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -897,15 +897,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -918,19 +918,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Default_YN"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Default_YN_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Default_YN_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Default_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Required_YN is matched as text, and any non-blank value is accepted.
@@ -938,35 +938,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Required_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Required_YN_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Required_YN_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Required_YN_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Required_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -977,15 +977,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Required_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -998,19 +998,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Required_YN"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Required_YN_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Required_YN_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Required_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Multi_Select_YN is matched as text, and any non-blank value is accepted.
@@ -1018,35 +1018,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Multi_Select_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Multi_Select_YN_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Multi_Select_YN_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Multi_Select_YN_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Multi_Select_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1057,15 +1057,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Multi_Select_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1078,19 +1078,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Multi_Select_YN"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Multi_Select_YN_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Multi_Select_YN_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Multi_Select_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' The zero rule also applies to a quantity: "0" adds no criterion, so a zero default quantity
@@ -1100,7 +1100,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Default_Qty_NR", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Default_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1112,7 +1112,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Default_Qty_NR", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Default_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1125,19 +1125,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Default_Qty_NR"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Default_Qty_NR_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Default_Qty_NR_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Default_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' The zero rule also applies to a price adjustment: "0" adds nothing, while negative values
@@ -1147,7 +1147,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Adjust_Price_NR", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Adjust_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1159,7 +1159,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Adjust_Price_NR", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Adjust_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1172,19 +1172,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Adjust_Price_NR"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Adjust_Price_NR_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Adjust_Price_NR_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Adjust_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match with no trailing flag, on the untrimmed text.
@@ -1192,35 +1192,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Options_Value_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_Name_TX_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_Name_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_Name_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1231,15 +1231,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1252,19 +1252,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Options_Value_Name_TX"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Value_Name_TX_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Options_Value_Name_TX_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Options_Value_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match with no trailing flag, on the untrimmed text.
@@ -1272,35 +1272,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Options_Category_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_Name_TX_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_Name_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_Name_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1311,15 +1311,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1332,19 +1332,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Options_Category_Name_TX"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Category_Name_TX_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Options_Category_Name_TX_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Zero is skipped as for the other Decimal IDs.
@@ -1353,7 +1353,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                Me.m_DataQuery.AddCriteria("Options_Item_ID", CDec(value), "Decimal", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Options_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1365,7 +1365,7 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Options_Item_ID", value, "Decimal", DataqueryOps.OpGreaterThan)
+                Me.m_DataQuery.AddCriteria("Options_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1378,19 +1378,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Options_Item_ID"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Options_Item_ID_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Options_Item_ID_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Options_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Show_On_POS_YN is matched as text, so "Y" and "y" differ under Equals but use the trailing
@@ -1399,35 +1399,35 @@ Public Class PosItemOptionQueryHelper
     Public Sub SetWhere_Show_On_POS_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpEqual)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Show_On_POS_YN_Contains(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpContains, True)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Show_On_POS_YN_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpStarts, True)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Show_On_POS_YN_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpEnds, True)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Show_On_POS_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpEqual, True)
+            Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1438,15 +1438,15 @@ Public Class PosItemOptionQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpContains, True)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpEqual)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpStarts, True)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpEnds, True)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = "") Then
-                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.OpEqual, True)
+                Me.m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1459,19 +1459,19 @@ Public Class PosItemOptionQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Show_On_POS_YN"
-            qc.op = DataqueryOps.OpInList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Show_On_POS_YN_IsNull()
 
-        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.OpIsNull)
+        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Show_On_POS_YN_IsNotNull()
 
-        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.OpIsNotNull)
+        Me.m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 End Class

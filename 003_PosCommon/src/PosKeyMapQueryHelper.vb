@@ -19,12 +19,12 @@ Public Class PosKeyMapQueryHelper
     ''' </summary>
     Public Overloads Sub SetWhere_ACTION_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("ACTION", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_ACTION_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.Contains, True)
         End If
     End Sub
     Public Overloads Sub SetWhere_ACTION_StartsWith(ByVal value As String)
@@ -43,7 +43,7 @@ Public Class PosKeyMapQueryHelper
     ''' </summary>
     Public Overloads Sub SetWhere_ACTION_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("ACTION", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -55,15 +55,15 @@ Public Class PosKeyMapQueryHelper
     Public Overloads Sub SetWhere_ACTION(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("ACTION", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ACTION", value, DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("ACTION", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -76,12 +76,12 @@ Public Class PosKeyMapQueryHelper
     End Sub
     Public Overloads Sub SetWhere_SCANCODE_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_SCANCODE_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.Contains, True)
         End If
     End Sub
     Public Overloads Sub SetWhere_SCANCODE_StartsWith(ByVal value As String)
@@ -96,7 +96,7 @@ Public Class PosKeyMapQueryHelper
     End Sub
     Public Overloads Sub SetWhere_SCANCODE_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -105,15 +105,15 @@ Public Class PosKeyMapQueryHelper
     Public Overloads Sub SetWhere_SCANCODE(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("SCANCODE", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -122,12 +122,12 @@ Public Class PosKeyMapQueryHelper
     End Sub
     Public Overloads Sub SetWhere_FLAG_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("FLAG", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_FLAG_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.Contains, True)
         End If
     End Sub
     Public Overloads Sub SetWhere_FLAG_StartsWith(ByVal value As String)
@@ -142,7 +142,7 @@ Public Class PosKeyMapQueryHelper
     End Sub
     Public Overloads Sub SetWhere_FLAG_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("FLAG", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -151,15 +151,15 @@ Public Class PosKeyMapQueryHelper
     Public Overloads Sub SetWhere_FLAG(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("FLAG", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("FLAG", value, DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("FLAG", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class PosKeyMapQueryHelper
         ' Zero and non-numeric text add no condition, so "0" or "0.0" means no filter rather than
         ' id zero. A numeric string outside the Decimal range passes IsNumeric but fails in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("SECURITYID", CDec(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("SECURITYID", CDec(value), DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -189,7 +189,7 @@ Public Class PosKeyMapQueryHelper
         ' IsDate and CDate read the string with the current culture's date format, so the same
         ' text can give different dates on machines set up differently.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -216,7 +216,7 @@ Public Class PosKeyMapQueryHelper
                 Dim NewCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 NewCriteria.colname = "CHANGE_DT"
                 NewCriteria.value = CDate(StartValue)
-                NewCriteria.op = DataqueryOps.Eq
+                NewCriteria.op = DataqueryOps._Equals
                 NewCriteria.TruncDate = TruncDateField
             End If
         End If
@@ -229,7 +229,7 @@ Public Class PosKeyMapQueryHelper
             Dim NewCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             NewCriteria.colname = "CHANGE_DT"
             NewCriteria.value = CDate(value)
-            NewCriteria.op = DataqueryOps.Eq
+            NewCriteria.op = DataqueryOps._Equals
             NewCriteria.TruncDate = True
         End If
     End Sub
@@ -247,7 +247,7 @@ Public Class PosKeyMapQueryHelper
     ''' </summary>
     Public Overloads Sub SetWhere_KEY_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("KEY_ID", CDec(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("KEY_ID", CDec(value), DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -266,7 +266,7 @@ Public Class PosKeyMapQueryHelper
     ''' </summary>
     Public Overloads Sub SetWhere_STUFF_WE_SELL_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CDec(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CDec(value), DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_STUFF_WE_SELL_ID_GreaterThan(ByVal value As String)
@@ -282,12 +282,12 @@ Public Class PosKeyMapQueryHelper
     ''' </summary>
     Public Overloads Sub SetWhere_ACTIV_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_ACTIV_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Contains, True)
         End If
     End Sub
     Public Overloads Sub SetWhere_ACTIV_YN_StartsWith(ByVal value As String)
@@ -302,7 +302,7 @@ Public Class PosKeyMapQueryHelper
     End Sub
     Public Overloads Sub SetWhere_ACTIV_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -311,15 +311,15 @@ Public Class PosKeyMapQueryHelper
     Public Overloads Sub SetWhere_ACTIV_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -331,7 +331,7 @@ Public Class PosKeyMapQueryHelper
     ''' </summary>
     Public Overloads Sub SetWhere_REG_NO_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>

@@ -19,7 +19,7 @@ Public Class PosLoyaltyPointsQueryHelper
                 ' CDec can still throw OverflowException on input that IsNumeric accepts. For
                 ' example, "1E30" parses as a Double, but it is larger than the Decimal maximum of
                 ' about 7.9E28.
-                m_DataQuery.AddCriteria("points_id", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("points_id", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -46,7 +46,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_cust_id_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("cust_id", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("cust_id", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -71,7 +71,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_pos_sale_nr_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -94,7 +94,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_points_earned_nr_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("points_earned_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("points_earned_nr", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -122,7 +122,7 @@ Public Class PosLoyaltyPointsQueryHelper
             ' "03/04" may therefore become a different day on machines with other regional
             ' settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class PosLoyaltyPointsQueryHelper
                     .colname = "creat_dt"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -161,7 +161,7 @@ Public Class PosLoyaltyPointsQueryHelper
                     ' single-date Equals on StartValue and keeps the caller's TruncDate choice.
                     .colname = "creat_dt"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -182,7 +182,7 @@ Public Class PosLoyaltyPointsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "creat_dt"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -213,7 +213,7 @@ Public Class PosLoyaltyPointsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Only this exact-match call leaves out the trailing True. That argument is what
             ' separates Equals here from EqualsNoCase.
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_creat_by_Contains(ByVal value As String)
@@ -235,7 +235,7 @@ Public Class PosLoyaltyPointsQueryHelper
     End Sub
     Public Sub SetWhere_creat_by_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -255,13 +255,13 @@ Public Class PosLoyaltyPointsQueryHelper
                 ' The blank option is taken by this first matching case, so it always gives the
                 ' case-sensitive Equals.
                 Case "E", String.Empty  'E-exact match, blank - default to this option
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty  'ENC-exact match, Not case sensitive
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
 
                 ' An unrecognised code, such as lowercase "c" or "sw", adds no criterion at all.
                 ' The search is then wider, not empty.
@@ -284,7 +284,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_mod_dt_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -305,7 +305,7 @@ Public Class PosLoyaltyPointsQueryHelper
                     .colname = "mod_dt"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -316,7 +316,7 @@ Public Class PosLoyaltyPointsQueryHelper
                     ' StartValue.
                     .colname = "mod_dt"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -333,7 +333,7 @@ Public Class PosLoyaltyPointsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "mod_dt"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -356,7 +356,7 @@ Public Class PosLoyaltyPointsQueryHelper
 
     Public Sub SetWhere_mod_by_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_mod_by_Contains(ByVal value As String)
@@ -376,7 +376,7 @@ Public Class PosLoyaltyPointsQueryHelper
     End Sub
     Public Sub SetWhere_mod_by_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -392,13 +392,13 @@ Public Class PosLoyaltyPointsQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty  'E-exact match, blank - default to this option
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty  'ENC-exact match, Not case sensitive
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
 
                 Case Else
                     'invalid query option, do nothing
@@ -419,7 +419,7 @@ Public Class PosLoyaltyPointsQueryHelper
     ''' </summary>
     Public Sub SetWhere_activ_yn_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_activ_yn_Contains(ByVal value As String)
@@ -439,7 +439,7 @@ Public Class PosLoyaltyPointsQueryHelper
     End Sub
     Public Sub SetWhere_activ_yn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -454,13 +454,13 @@ Public Class PosLoyaltyPointsQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty  'E-exact match, blank - default to this option
-                    m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty  'ENC-exact match, Not case sensitive
-                    m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
 
                 Case Else
                     'invalid query option, do nothing
@@ -483,7 +483,7 @@ Public Class PosLoyaltyPointsQueryHelper
             ' Decimal text such as "12.50" passes IsNumeric and is compared after CDbl. CDec then
             ' keeps the decimal digits for the stored value.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("sale_amnt_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("sale_amnt_nr", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -507,7 +507,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_expiration_dt_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("expiration_dt", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("expiration_dt", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -527,7 +527,7 @@ Public Class PosLoyaltyPointsQueryHelper
                     .colname = "expiration_dt"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -537,7 +537,7 @@ Public Class PosLoyaltyPointsQueryHelper
                     ' This branch is used when EndValue is missing or not a date.
                     .colname = "expiration_dt"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -557,7 +557,7 @@ Public Class PosLoyaltyPointsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "expiration_dt"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -584,7 +584,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_sale_dt_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("sale_dt", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("sale_dt", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -606,7 +606,7 @@ Public Class PosLoyaltyPointsQueryHelper
                     .colname = "sale_dt"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenRange
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -615,7 +615,7 @@ Public Class PosLoyaltyPointsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "sale_dt"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -635,7 +635,7 @@ Public Class PosLoyaltyPointsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "sale_dt"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -661,7 +661,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_reward_id_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("reward_id", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("reward_id", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -687,7 +687,7 @@ Public Class PosLoyaltyPointsQueryHelper
     ''' </summary>
     Public Sub SetWhere_bonus_cd_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_bonus_cd_Contains(ByVal value As String)
@@ -707,7 +707,7 @@ Public Class PosLoyaltyPointsQueryHelper
     End Sub
     Public Sub SetWhere_bonus_cd_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -722,13 +722,13 @@ Public Class PosLoyaltyPointsQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty  'E-exact match, blank - default to this option
-                    m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty  'ENC-exact match, Not case sensitive
-                    m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("bonus_cd", value, "String", DataqueryOps._Equals, True)
 
                 Case Else
                     'invalid query option, do nothing
@@ -748,7 +748,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_reg_nr_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("reg_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("reg_nr", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -772,7 +772,7 @@ Public Class PosLoyaltyPointsQueryHelper
     ''' </summary>
     Public Sub SetWhere_post_void_yn_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_post_void_yn_Contains(ByVal value As String)
@@ -792,7 +792,7 @@ Public Class PosLoyaltyPointsQueryHelper
     End Sub
     Public Sub SetWhere_post_void_yn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -807,13 +807,13 @@ Public Class PosLoyaltyPointsQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty  'E-exact match, blank - default to this option
-                    m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty  'ENC-exact match, Not case sensitive
-                    m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("post_void_yn", value, "String", DataqueryOps._Equals, True)
 
                 Case Else
                     'invalid query option, do nothing
@@ -834,7 +834,7 @@ Public Class PosLoyaltyPointsQueryHelper
     ''' </summary>
     Public Sub SetWhere_notes_tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_notes_tx_Contains(ByVal value As String)
@@ -854,7 +854,7 @@ Public Class PosLoyaltyPointsQueryHelper
     End Sub
     Public Sub SetWhere_notes_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -869,13 +869,13 @@ Public Class PosLoyaltyPointsQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty  'E-exact match, blank - default to this option
-                    m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty  'ENC-exact match, Not case sensitive
-                    m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals, True)
 
                 Case Else
                     'invalid query option, do nothing
@@ -896,7 +896,7 @@ Public Class PosLoyaltyPointsQueryHelper
     ''' </summary>
     Public Sub SetWhere_card_no_tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_card_no_tx_Contains(ByVal value As String)
@@ -916,7 +916,7 @@ Public Class PosLoyaltyPointsQueryHelper
     End Sub
     Public Sub SetWhere_card_no_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -931,13 +931,13 @@ Public Class PosLoyaltyPointsQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty  'E-exact match, blank - default to this option
-                    m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty  'ENC-exact match, Not case sensitive
-                    m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("card_no_tx", value, "String", DataqueryOps._Equals, True)
 
                 Case Else
                     'invalid query option, do nothing
@@ -957,7 +957,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_balance_nr_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("balance_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("balance_nr", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method
@@ -983,7 +983,7 @@ Public Class PosLoyaltyPointsQueryHelper
     Public Sub SetWhere_points_earning_period_id_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("points_earning_period_id", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("points_earning_period_id", CDec(value), "Decimal", DataqueryOps._Equals)
             Else
                 'skip zero values on numeric search
                 'if zero is needed, use custom search method

@@ -18,7 +18,7 @@ Public Class PosLoyaltyRewardsQueryHelper
             ' reward_id = 0.001. IsNumeric follows the current culture. A number beyond the
             ' Decimal range passes IsNumeric but makes the Decimal conversion throw.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("reward_id", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("reward_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -32,13 +32,13 @@ Public Class PosLoyaltyRewardsQueryHelper
     Public Sub SetWhere_reward_id_IsNull()
         ' String.Empty only fills the value slot. IsNull methods take no input and add a criterion
         ' on every call.
-        m_DataQuery.AddCriteria("reward_id", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("reward_id", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_creat_dt_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Text that IsDate rejects is ignored rather than raising an error. Parsing follows
             ' the current culture.
-            m_DataQuery.AddCriteria("creat_dt", CType(value, Date), "DateTime", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("creat_dt", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_creat_dt_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -62,7 +62,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ.colname = "creat_dt"
                 oDQ.value = CDate(StartValue)
                 oDQ.Endvalue = CDate(EndValue)
-                oDQ.op = DataqueryOps.Range
+                oDQ.op = DataqueryOps.Between
                 oDQ.TruncDate = TruncDateField
                 ' Leaving here stops the equality block below from also running. Without it, a
                 ' valid pair would add both a range and an equality criterion for the same column.
@@ -75,7 +75,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ = m_DataQuery.NewQueryCriteria
                 oDQ.colname = "creat_dt"
                 oDQ.value = CDate(StartValue)
-                oDQ.op = DataqueryOps.EqualsCriteria
+                oDQ.op = DataqueryOps._Equals
                 oDQ.TruncDate = TruncDateField
                 oDQ.DataType = "DateTime"
             End If
@@ -91,7 +91,7 @@ Public Class PosLoyaltyRewardsQueryHelper
             oDQ = m_DataQuery.NewQueryCriteria
             oDQ.colname = "creat_dt"
             oDQ.value = CDate(value)
-            oDQ.op = DataqueryOps.EqualsCriteria
+            oDQ.op = DataqueryOps._Equals
             oDQ.TruncDate = True
             oDQ.DataType = "DateTime"
         End If
@@ -103,13 +103,13 @@ Public Class PosLoyaltyRewardsQueryHelper
         m_DataQuery.AddCriteria("creat_dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_creat_dt_IsNull()
-        m_DataQuery.AddCriteria("creat_dt", String.Empty, "DateTime", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("creat_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_creat_by_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. Otherwise the value is passed untrimmed, so leading
         ' or trailing spaces stay part of the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_creat_by_Contains(ByVal value As String)
@@ -131,7 +131,7 @@ Public Class PosLoyaltyRewardsQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_creat_by_Equals only by the final True argument, which
             ' the partial-match forms also pass.
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_creat_by(ByVal value As String, ByVal QueryOption As String)
@@ -142,22 +142,22 @@ Public Class PosLoyaltyRewardsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_creat_by_IsNull()
-        m_DataQuery.AddCriteria("creat_by", String.Empty, "String", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("creat_by", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_mod_dt_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("mod_dt", CType(value, Date), "DateTime", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("mod_dt", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_mod_dt_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -176,7 +176,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ.colname = "mod_dt"
                 oDQ.value = CDate(StartValue)
                 oDQ.Endvalue = CDate(EndValue)
-                oDQ.op = DataqueryOps.Range
+                oDQ.op = DataqueryOps.Between
                 oDQ.TruncDate = TruncDateField
                 ' Leaving here keeps the equality block below from adding a second criterion.
                 Exit Sub
@@ -186,7 +186,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ = m_DataQuery.NewQueryCriteria
                 oDQ.colname = "mod_dt"
                 oDQ.value = CDate(StartValue)
-                oDQ.op = DataqueryOps.EqualsCriteria
+                oDQ.op = DataqueryOps._Equals
                 oDQ.TruncDate = TruncDateField
                 oDQ.DataType = "DateTime"
             End If
@@ -201,7 +201,7 @@ Public Class PosLoyaltyRewardsQueryHelper
             oDQ = m_DataQuery.NewQueryCriteria
             oDQ.colname = "mod_dt"
             oDQ.value = CDate(value)
-            oDQ.op = DataqueryOps.EqualsCriteria
+            oDQ.op = DataqueryOps._Equals
             oDQ.TruncDate = True
             oDQ.DataType = "DateTime"
         End If
@@ -213,11 +213,11 @@ Public Class PosLoyaltyRewardsQueryHelper
         m_DataQuery.AddCriteria("mod_dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_mod_dt_IsNull()
-        m_DataQuery.AddCriteria("mod_dt", String.Empty, "DateTime", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("mod_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_mod_by_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_mod_by_Contains(ByVal value As String)
@@ -237,7 +237,7 @@ Public Class PosLoyaltyRewardsQueryHelper
     End Sub
     Public Sub SetWhere_mod_by_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_mod_by(ByVal value As String, ByVal QueryOption As String)
@@ -247,24 +247,24 @@ Public Class PosLoyaltyRewardsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_mod_by_IsNull()
-        m_DataQuery.AddCriteria("mod_by", String.Empty, "String", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("mod_by", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_activ_yn_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. Any other text is matched untrimmed and is not
         ' limited to particular values.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_activ_yn_Contains(ByVal value As String)
@@ -284,7 +284,7 @@ Public Class PosLoyaltyRewardsQueryHelper
     End Sub
     Public Sub SetWhere_activ_yn_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_activ_yn(ByVal value As String, ByVal QueryOption As String)
@@ -294,22 +294,22 @@ Public Class PosLoyaltyRewardsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_activ_yn_IsNull()
-        m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_name_tx_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_name_tx_Contains(ByVal value As String)
@@ -329,7 +329,7 @@ Public Class PosLoyaltyRewardsQueryHelper
     End Sub
     Public Sub SetWhere_name_tx_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_name_tx(ByVal value As String, ByVal QueryOption As String)
@@ -339,22 +339,22 @@ Public Class PosLoyaltyRewardsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_name_tx_IsNull()
-        m_DataQuery.AddCriteria("name_tx", String.Empty, "String", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("name_tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_ref_reward_cd_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ref_reward_cd_Contains(ByVal value As String)
@@ -374,7 +374,7 @@ Public Class PosLoyaltyRewardsQueryHelper
     End Sub
     Public Sub SetWhere_ref_reward_cd_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_ref_reward_cd(ByVal value As String, ByVal QueryOption As String)
@@ -384,25 +384,25 @@ Public Class PosLoyaltyRewardsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("ref_reward_cd", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_ref_reward_cd_IsNull()
-        m_DataQuery.AddCriteria("ref_reward_cd", String.Empty, "String", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("ref_reward_cd", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_amnt_nr_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Zero counts as no filter, as for reward_id. Values outside the Decimal range pass
             ' IsNumeric but throw on conversion.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("amnt_nr", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("amnt_nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -413,13 +413,13 @@ Public Class PosLoyaltyRewardsQueryHelper
         End If
     End Sub
     Public Sub SetWhere_amnt_nr_IsNull()
-        m_DataQuery.AddCriteria("amnt_nr", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("amnt_nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_balance_nr_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Zero counts as no filter, so a zero balance cannot be matched through this method.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("balance_nr", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("balance_nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -430,13 +430,13 @@ Public Class PosLoyaltyRewardsQueryHelper
         End If
     End Sub
     Public Sub SetWhere_balance_nr_IsNull()
-        m_DataQuery.AddCriteria("balance_nr", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("balance_nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_max_discount_nr_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Zero counts as no filter, as for reward_id.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("max_discount_nr", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("max_discount_nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -446,11 +446,11 @@ Public Class PosLoyaltyRewardsQueryHelper
         End If
     End Sub
     Public Sub SetWhere_max_discount_nr_IsNull()
-        m_DataQuery.AddCriteria("max_discount_nr", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("max_discount_nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_expiration_dt_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("expiration_dt", CType(value, Date), "DateTime", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("expiration_dt", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_expiration_dt_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -469,7 +469,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ.colname = "expiration_dt"
                 oDQ.value = CDate(StartValue)
                 oDQ.Endvalue = CDate(EndValue)
-                oDQ.op = DataqueryOps.Range
+                oDQ.op = DataqueryOps.Between
                 oDQ.TruncDate = TruncDateField
                 ' Leaving here keeps the equality block below from adding a second criterion.
                 Exit Sub
@@ -479,7 +479,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ = m_DataQuery.NewQueryCriteria
                 oDQ.colname = "expiration_dt"
                 oDQ.value = CDate(StartValue)
-                oDQ.op = DataqueryOps.EqualsCriteria
+                oDQ.op = DataqueryOps._Equals
                 oDQ.TruncDate = TruncDateField
                 oDQ.DataType = "DateTime"
             End If
@@ -494,7 +494,7 @@ Public Class PosLoyaltyRewardsQueryHelper
             oDQ = m_DataQuery.NewQueryCriteria
             oDQ.colname = "expiration_dt"
             oDQ.value = CDate(value)
-            oDQ.op = DataqueryOps.EqualsCriteria
+            oDQ.op = DataqueryOps._Equals
             oDQ.TruncDate = True
             oDQ.DataType = "DateTime"
         End If
@@ -506,13 +506,13 @@ Public Class PosLoyaltyRewardsQueryHelper
         m_DataQuery.AddCriteria("expiration_dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_expiration_dt_IsNull()
-        m_DataQuery.AddCriteria("expiration_dt", String.Empty, "DateTime", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("expiration_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_cust_id_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Zero counts as no filter, so "0" adds no cust_id criterion.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("cust_id", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("cust_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -522,13 +522,13 @@ Public Class PosLoyaltyRewardsQueryHelper
         End If
     End Sub
     Public Sub SetWhere_cust_id_IsNull()
-        m_DataQuery.AddCriteria("cust_id", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("cust_id", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_points_amnt_nr_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Zero counts as no filter, as for reward_id.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("points_amnt_nr", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("points_amnt_nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -538,13 +538,13 @@ Public Class PosLoyaltyRewardsQueryHelper
         End If
     End Sub
     Public Sub SetWhere_points_amnt_nr_IsNull()
-        m_DataQuery.AddCriteria("points_amnt_nr", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("points_amnt_nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_reward_rule_id_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Zero counts as no filter, as for reward_id.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("reward_rule_id", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("reward_rule_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -554,13 +554,13 @@ Public Class PosLoyaltyRewardsQueryHelper
         End If
     End Sub
     Public Sub SetWhere_reward_rule_id_IsNull()
-        m_DataQuery.AddCriteria("reward_rule_id", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("reward_rule_id", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_points_earning_period_id_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Zero counts as no filter, as for reward_id.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("points_earning_period_id", CType(value, Decimal), "Decimal", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("points_earning_period_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -570,11 +570,11 @@ Public Class PosLoyaltyRewardsQueryHelper
         End If
     End Sub
     Public Sub SetWhere_points_earning_period_id_IsNull()
-        m_DataQuery.AddCriteria("points_earning_period_id", String.Empty, "Decimal", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("points_earning_period_id", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_points_expiration_dt_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("points_expiration_dt", CType(value, Date), "DateTime", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("points_expiration_dt", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_points_expiration_dt_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -593,7 +593,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ.colname = "points_expiration_dt"
                 oDQ.value = CDate(StartValue)
                 oDQ.Endvalue = CDate(EndValue)
-                oDQ.op = DataqueryOps.Range
+                oDQ.op = DataqueryOps.Between
                 oDQ.TruncDate = TruncDateField
                 ' Leaving here keeps the equality block below from adding a second criterion.
                 Exit Sub
@@ -603,7 +603,7 @@ Public Class PosLoyaltyRewardsQueryHelper
                 oDQ = m_DataQuery.NewQueryCriteria
                 oDQ.colname = "points_expiration_dt"
                 oDQ.value = CDate(StartValue)
-                oDQ.op = DataqueryOps.EqualsCriteria
+                oDQ.op = DataqueryOps._Equals
                 oDQ.TruncDate = TruncDateField
                 oDQ.DataType = "DateTime"
             End If
@@ -618,7 +618,7 @@ Public Class PosLoyaltyRewardsQueryHelper
             oDQ = m_DataQuery.NewQueryCriteria
             oDQ.colname = "points_expiration_dt"
             oDQ.value = CDate(value)
-            oDQ.op = DataqueryOps.EqualsCriteria
+            oDQ.op = DataqueryOps._Equals
             oDQ.TruncDate = True
             oDQ.DataType = "DateTime"
         End If
@@ -630,11 +630,11 @@ Public Class PosLoyaltyRewardsQueryHelper
         m_DataQuery.AddCriteria("points_expiration_dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_points_expiration_dt_IsNull()
-        m_DataQuery.AddCriteria("points_expiration_dt", String.Empty, "DateTime", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("points_expiration_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_nextreward_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps.EqualsCriteria)
+            m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_nextreward_Contains(ByVal value As String)
@@ -654,7 +654,7 @@ Public Class PosLoyaltyRewardsQueryHelper
     End Sub
     Public Sub SetWhere_nextreward_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps.EqualsCriteria, True)
+            m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_nextreward(ByVal value As String, ByVal QueryOption As String)
@@ -664,18 +664,18 @@ Public Class PosLoyaltyRewardsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps.EqualsCriteria)
+                m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps.EqualsCriteria, True)
+                m_DataQuery.AddCriteria("nextreward", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_nextreward_IsNull()
-        m_DataQuery.AddCriteria("nextreward", String.Empty, "String", DataqueryOps.IsNullCriteria)
+        m_DataQuery.AddCriteria("nextreward", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 End Class

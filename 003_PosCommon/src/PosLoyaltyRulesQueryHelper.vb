@@ -29,7 +29,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Decimal range, such as "1E30", passes both checks and then makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("rule_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("rule_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -50,7 +50,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "rule_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -70,7 +70,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' IsDate and CDate parse with the current culture, so the same text can give different
 			' dates under different regional settings.
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("creat_dt",CDate(value),"DateTime")
+				m_DataQuery.AddCriteria("creat_dt",CDate(value),"DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -106,7 +106,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				cr.colname = "creat_dt"
 				cr.value = CDate(StartValue)
-				cr.op = GalriVik.DataqueryOps.Equals
+				cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
 				cr.DataType="DateTime"
 
@@ -126,7 +126,7 @@ Public Class PosLoyaltyRulesQueryHelper
                 Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cr.colname = "creat_dt"
                 cr.value = CDate(value)
-                cr.op = GalriVik.DataqueryOps.Equals
+                cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = True
                 cr.DataType="DateTime"
 
@@ -170,7 +170,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_creat_by_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			
-			m_DataQuery.AddCriteria("creat_by",value,"String")
+			m_DataQuery.AddCriteria("creat_by",value,"String", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -197,7 +197,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_creat_by_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-			m_DataQuery.AddCriteria("creat_by",value,"String",GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("creat_by",value,"String",GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -212,13 +212,13 @@ Public Class PosLoyaltyRulesQueryHelper
 			If QueryOption="C" Then 
 				m_DataQuery.AddCriteria("creat_by",value,"String",GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption="E" Or QueryOption=String.Empty Then 
-				m_DataQuery.AddCriteria("creat_by",value,"String")
+				m_DataQuery.AddCriteria("creat_by",value,"String", DataqueryOps._Equals)
 			ElseIf QueryOption="SW" Then
 				m_DataQuery.AddCriteria("creat_by",value,"String",GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption="EW" Then
 				m_DataQuery.AddCriteria("creat_by",value,"String",GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption="ENC" Or QueryOption=String.Empty Then
-				m_DataQuery.AddCriteria("creat_by",value,"String",GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("creat_by",value,"String",GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -230,7 +230,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "creat_by"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -247,7 +247,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_mod_dt_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("mod_dt",CDate(value),"DateTime")
+				m_DataQuery.AddCriteria("mod_dt",CDate(value),"DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -279,7 +279,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				cr.colname = "mod_dt"
 				cr.value = CDate(StartValue)
-				cr.op = GalriVik.DataqueryOps.Equals
+				cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
 				cr.DataType="DateTime"
 
@@ -298,7 +298,7 @@ Public Class PosLoyaltyRulesQueryHelper
                 Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cr.colname = "mod_dt"
                 cr.value = CDate(value)
-                cr.op = GalriVik.DataqueryOps.Equals
+                cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = True
                 cr.DataType="DateTime"
 
@@ -337,7 +337,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_mod_by_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			
-			m_DataQuery.AddCriteria("mod_by",value,"String")
+			m_DataQuery.AddCriteria("mod_by",value,"String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_mod_by_Contains(ByVal value As String)
@@ -361,7 +361,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_mod_by_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-			m_DataQuery.AddCriteria("mod_by",value,"String",GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("mod_by",value,"String",GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -373,13 +373,13 @@ Public Class PosLoyaltyRulesQueryHelper
 			If QueryOption="C" Then 
 				m_DataQuery.AddCriteria("mod_by",value,"String",GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption="E" Or QueryOption=String.Empty Then 
-				m_DataQuery.AddCriteria("mod_by",value,"String")
+				m_DataQuery.AddCriteria("mod_by",value,"String", DataqueryOps._Equals)
 			ElseIf QueryOption="SW" Then
 				m_DataQuery.AddCriteria("mod_by",value,"String",GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption="EW" Then
 				m_DataQuery.AddCriteria("mod_by",value,"String",GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption="ENC" Or QueryOption=String.Empty Then
-				m_DataQuery.AddCriteria("mod_by",value,"String",GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("mod_by",value,"String",GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -391,7 +391,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "mod_by"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -411,7 +411,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_activ_yn_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			
-			m_DataQuery.AddCriteria("activ_yn",value,"String")
+			m_DataQuery.AddCriteria("activ_yn",value,"String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_activ_yn_Contains(ByVal value As String)
@@ -435,7 +435,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_activ_yn_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-			m_DataQuery.AddCriteria("activ_yn",value,"String",GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("activ_yn",value,"String",GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -447,13 +447,13 @@ Public Class PosLoyaltyRulesQueryHelper
 			If QueryOption="C" Then 
 				m_DataQuery.AddCriteria("activ_yn",value,"String",GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption="E" Or QueryOption=String.Empty Then 
-				m_DataQuery.AddCriteria("activ_yn",value,"String")
+				m_DataQuery.AddCriteria("activ_yn",value,"String", DataqueryOps._Equals)
 			ElseIf QueryOption="SW" Then
 				m_DataQuery.AddCriteria("activ_yn",value,"String",GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption="EW" Then
 				m_DataQuery.AddCriteria("activ_yn",value,"String",GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption="ENC" Or QueryOption=String.Empty Then
-				m_DataQuery.AddCriteria("activ_yn",value,"String",GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("activ_yn",value,"String",GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -465,7 +465,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "activ_yn"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -482,7 +482,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_ref_rule_cd_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			
-			m_DataQuery.AddCriteria("ref_rule_cd",value,"String")
+			m_DataQuery.AddCriteria("ref_rule_cd",value,"String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_ref_rule_cd_Contains(ByVal value As String)
@@ -506,7 +506,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_ref_rule_cd_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-			m_DataQuery.AddCriteria("ref_rule_cd",value,"String",GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("ref_rule_cd",value,"String",GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -518,13 +518,13 @@ Public Class PosLoyaltyRulesQueryHelper
 			If QueryOption="C" Then 
 				m_DataQuery.AddCriteria("ref_rule_cd",value,"String",GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption="E" Or QueryOption=String.Empty Then 
-				m_DataQuery.AddCriteria("ref_rule_cd",value,"String")
+				m_DataQuery.AddCriteria("ref_rule_cd",value,"String", DataqueryOps._Equals)
 			ElseIf QueryOption="SW" Then
 				m_DataQuery.AddCriteria("ref_rule_cd",value,"String",GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption="EW" Then
 				m_DataQuery.AddCriteria("ref_rule_cd",value,"String",GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption="ENC" Or QueryOption=String.Empty Then
-				m_DataQuery.AddCriteria("ref_rule_cd",value,"String",GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("ref_rule_cd",value,"String",GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -536,7 +536,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "ref_rule_cd"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -555,7 +555,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' A zero point amount cannot be matched through Equals, since zero is treated as "no
 			' filter". Out-of-range numeric text makes CDec raise OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("point_amnt_nr",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("point_amnt_nr",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -576,7 +576,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "point_amnt_nr"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -595,7 +595,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("dept_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("dept_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -612,7 +612,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "dept_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -631,7 +631,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("category_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("category_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -648,7 +648,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "category_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -667,7 +667,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("sub_category_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("sub_category_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -684,7 +684,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "sub_category_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -703,7 +703,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("item_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("item_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -720,7 +720,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "item_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -739,7 +739,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("store_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("store_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -756,7 +756,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "store_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -775,7 +775,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' A zero qualifier amount cannot be matched through Equals, since zero is treated as
 			' "no filter".
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("qualifier_amnt_nr",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("qualifier_amnt_nr",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -792,7 +792,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "qualifier_amnt_nr"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -811,7 +811,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' A zero maximum cannot be matched through Equals, since zero is treated as "no
 			' filter".
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("max_points_amnt_nr",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("max_points_amnt_nr",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -828,7 +828,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "max_points_amnt_nr"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -847,7 +847,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("promo_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("promo_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -864,7 +864,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "promo_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -883,7 +883,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("coupon_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("coupon_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -900,7 +900,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "coupon_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -919,7 +919,7 @@ Public Class PosLoyaltyRulesQueryHelper
 			' Zero is treated as "no filter". Out-of-range numeric text makes CDec raise
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("mfg_id",CDec(value),"Decimal")
+				m_DataQuery.AddCriteria("mfg_id",CDec(value),"Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -936,7 +936,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				
 				Dim cr As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 				cr.colname = "mfg_id"
-				cr.op = GalriVik.DataqueryOps.InList
+				cr.op = GalriVik.DataqueryOps.InQuery
 				cr.StaticInValues = values
 		End If
 	End Sub
@@ -953,7 +953,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_start_dt_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("start_dt",CDate(value),"DateTime")
+				m_DataQuery.AddCriteria("start_dt",CDate(value),"DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -984,7 +984,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				cr.colname = "start_dt"
 				cr.value = CDate(StartValue)
-				cr.op = GalriVik.DataqueryOps.Equals
+				cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
 				cr.DataType="DateTime"
 
@@ -1003,7 +1003,7 @@ Public Class PosLoyaltyRulesQueryHelper
                 Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cr.colname = "start_dt"
                 cr.value = CDate(value)
-                cr.op = GalriVik.DataqueryOps.Equals
+                cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = True
                 cr.DataType="DateTime"
 
@@ -1039,7 +1039,7 @@ Public Class PosLoyaltyRulesQueryHelper
 	Public Sub SetWhere_end_dt_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("end_dt",CDate(value),"DateTime")
+				m_DataQuery.AddCriteria("end_dt",CDate(value),"DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1070,7 +1070,7 @@ Public Class PosLoyaltyRulesQueryHelper
 				Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				cr.colname = "end_dt"
 				cr.value = CDate(StartValue)
-				cr.op = GalriVik.DataqueryOps.Equals
+				cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
 				cr.DataType="DateTime"
 
@@ -1089,7 +1089,7 @@ Public Class PosLoyaltyRulesQueryHelper
                 Dim cr As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cr.colname = "end_dt"
                 cr.value = CDate(value)
-                cr.op = GalriVik.DataqueryOps.Equals
+                cr.op = GalriVik.DataqueryOps._Equals
                 cr.TruncDate = True
                 cr.DataType="DateTime"
 

@@ -17,7 +17,7 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
         ' Zero or non-numeric text adds no condition, so "0" does not find id zero. A numeric
         ' string outside the Decimal range fails in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("MIX_MATCH_DTL_ID", CDec(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("MIX_MATCH_DTL_ID", CDec(value), DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -34,7 +34,7 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
     Public Overloads Sub SetWhere_MIX_MATCH_GROUP_ID_Equals(ByVal value As String)
         ' Same zero rule: "0" adds no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("MIX_MATCH_GROUP_ID", CDec(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("MIX_MATCH_GROUP_ID", CDec(value), DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_MIX_MATCH_GROUP_ID_GreaterThan(ByVal value As String)
@@ -48,7 +48,7 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
     Public Overloads Sub SetWhere_STUFF_WE_SELL_ID_Equals(ByVal value As String)
         ' Same zero rule: "0" adds no condition.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CDec(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CDec(value), DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_STUFF_WE_SELL_ID_GreaterThan(ByVal value As String)
@@ -62,7 +62,7 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
     Public Overloads Sub SetWhere_CHANGE_DT_Equals(ByVal value As String)
         ' The string is parsed with the current culture's date format.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_CHANGE_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -86,7 +86,7 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
                 Dim NewCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 NewCriteria.colname = "CHANGE_DT"
                 NewCriteria.value = CDate(StartValue)
-                NewCriteria.op = DataqueryOps.Eq
+                NewCriteria.op = DataqueryOps._Equals
                 NewCriteria.TruncDate = TruncDateField
             End If
         End If
@@ -99,7 +99,7 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
             Dim NewCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             NewCriteria.colname = "CHANGE_DT"
             NewCriteria.value = CDate(value)
-            NewCriteria.op = DataqueryOps.Eq
+            NewCriteria.op = DataqueryOps._Equals
             NewCriteria.TruncDate = True
         End If
     End Sub
@@ -120,12 +120,12 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
     ''' </summary>
     Public Overloads Sub SetWhere_ACTIV_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Overloads Sub SetWhere_ACTIV_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Contains, True)
         End If
     End Sub
     Public Overloads Sub SetWhere_ACTIV_YN_StartsWith(ByVal value As String)
@@ -140,7 +140,7 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
     End Sub
     Public Overloads Sub SetWhere_ACTIV_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -150,15 +150,15 @@ Public Class PosMixMatchCriteriaDtlQueryHelper
     Public Overloads Sub SetWhere_ACTIV_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -30,7 +30,7 @@ If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
                 ' CDbl is used only for the zero test. The stored value goes through CDec, so it
                 ' keeps its decimal precision.
                 If CDbl(value) <> 0 Then
-                    Me.m_DataQuery.AddCriteria("mix_match_group_id", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("mix_match_group_id", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
     End If
@@ -55,7 +55,7 @@ Public Sub SetWhere_mix_match_id_Equals(ByVal value As String)
 If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    Me.m_DataQuery.AddCriteria("mix_match_id", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("mix_match_id", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
     End If
@@ -72,7 +72,7 @@ Public Sub SetWhere_qty_Equals(ByVal value As String)
 If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    Me.m_DataQuery.AddCriteria("qty", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("qty", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
     End If
@@ -91,7 +91,7 @@ End Sub
 ''' </summary>
 Public Sub SetWhere_name_tx_Equals(ByVal value As String)
     If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        Me.m_DataQuery.AddCriteria("name_tx", value, "String")
+        Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
     End If
 End Sub
 Public Sub SetWhere_name_tx_Contains(ByVal value As String)
@@ -113,7 +113,7 @@ Public Sub SetWhere_name_tx_EndsWith(ByVal value As String)
 End Sub
 Public Sub SetWhere_name_tx_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
     End If
 End Sub
 ''' <summary>
@@ -125,13 +125,13 @@ Public Sub SetWhere_name_tx(ByVal value As String, ByVal QueryOption As String)
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("name_tx", value, "String")
+            Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -140,7 +140,7 @@ Public Sub SetWhere_name_tx_IsNull()
 End Sub
 Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_Equals(ByVal value As String)
     If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String")
+        Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals)
     End If
 End Sub
 Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_Contains(ByVal value As String)
@@ -160,7 +160,7 @@ Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_EndsWith(ByVal value As String)
 End Sub
 Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals, True)
     End If
 End Sub
 Public Sub SetWhere_Ref_Mix_Match_Criteria_CD(ByVal value As String, ByVal QueryOption As String)
@@ -168,13 +168,13 @@ Public Sub SetWhere_Ref_Mix_Match_Criteria_CD(ByVal value As String, ByVal Query
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String")
+            Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -185,7 +185,7 @@ Public Sub SetWhere_change_dt_Equals(ByVal value As String)
 If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
     ' CDate of a date with no time part gives midnight, so this exact comparison includes the
     ' time. For whole-day matching use DateTrunc.
-    Me.m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime")
+    Me.m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataqueryOps._Equals)
 End If
 End Sub
 ''' <summary>
@@ -213,7 +213,7 @@ Public Sub SetWhere_change_dt_Range(ByVal StartValue As String, ByVal EndValue A
             de = Me.m_DataQuery.NewQueryCriteria
             de.colname = "change_dt"
             de.value = CDate(StartValue)
-            de.op = DataqueryOps.Equals
+            de.op = DataqueryOps._Equals
             de.TruncDate = TruncDateField
             de.DataType = "DateTime"
         End If
@@ -228,7 +228,7 @@ Public Sub SetWhere_change_dt_DateTrunc(ByVal value As String)
         de = Me.m_DataQuery.NewQueryCriteria
         de.colname = "change_dt"
         de.value = CDate(value)
-        de.op = DataqueryOps.Equals
+        de.op = DataqueryOps._Equals
         de.TruncDate = True
         de.DataType = "DateTime"
     End If
@@ -249,7 +249,7 @@ End Sub
 ''' </summary>
 Public Sub SetWhere_activ_yn_Equals(ByVal value As String)
     If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        Me.m_DataQuery.AddCriteria("activ_yn", value, "String")
+        Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
     End If
 End Sub
 Public Sub SetWhere_activ_yn_Contains(ByVal value As String)
@@ -269,7 +269,7 @@ Public Sub SetWhere_activ_yn_EndsWith(ByVal value As String)
 End Sub
 Public Sub SetWhere_activ_yn_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
     End If
 End Sub
 Public Sub SetWhere_activ_yn(ByVal value As String, ByVal QueryOption As String)
@@ -277,13 +277,13 @@ Public Sub SetWhere_activ_yn(ByVal value As String, ByVal QueryOption As String)
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("activ_yn", value, "String")
+            Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub

@@ -21,7 +21,7 @@ Public Class PosMixMatchQueryHelper
     ' Blank or non-numeric text is ignored instead of raising a conversion error.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
       m_DataQuery.AddCriteria("mix_match_id",
-        CDec(value), "Decimal", DataqueryOps.Eq)
+        CDec(value), "Decimal", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_mix_match_id_GreaterThan(value As String)
@@ -29,7 +29,7 @@ Public Class PosMixMatchQueryHelper
     ' passed on as given, not converted with CDec.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
       m_DataQuery.AddCriteria("mix_match_id",
-          value, "Decimal", DataqueryOps.GT)
+          value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   ''' <summary>
@@ -37,7 +37,7 @@ Public Class PosMixMatchQueryHelper
   ''' to every IsNull method below.
   ''' </summary>
   Public Sub SetWhere_mix_match_id_IsNull()
-    m_DataQuery.AddCriteria("mix_match_id", String.Empty, "Decimal", DataqueryOps.NULL)
+    m_DataQuery.AddCriteria("mix_match_id", String.Empty, "Decimal", DataqueryOps.IsNull)
   End Sub
 #End Region
 
@@ -46,7 +46,7 @@ Public Class PosMixMatchQueryHelper
     ' Whitespace-only text counts as empty and adds no filter. A value that passes is kept
     ' untrimmed, so leading or trailing spaces become part of the match.
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
-      m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_name_tx_Contains(value As String)
@@ -68,7 +68,7 @@ Public Class PosMixMatchQueryHelper
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
       ' The trailing True is the only difference from the Equals method above, and it makes this
       ' match ignore case.
-      m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -82,25 +82,25 @@ Public Class PosMixMatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
   Public Sub SetWhere_name_tx_IsNull()
-    m_DataQuery.AddCriteria("name_tx", String.Empty, "String", DataqueryOps.NULL)
+    m_DataQuery.AddCriteria("name_tx", String.Empty, "String", DataqueryOps.IsNull)
   End Sub
 #End Region
 
 #Region "Methods for query Coupon_TX"
   Public Sub SetWhere_Coupon_TX_Equals(value As String)
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
-      m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Coupon_TX_Contains(value As String)
@@ -120,7 +120,7 @@ Public Class PosMixMatchQueryHelper
   End Sub
   Public Sub SetWhere_Coupon_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
-      m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -134,18 +134,18 @@ Public Class PosMixMatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("Coupon_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
   Public Sub SetWhere_Coupon_TX_IsNull()
-    m_DataQuery.AddCriteria("Coupon_TX", String.Empty, "String", DataqueryOps.NULL)
+    m_DataQuery.AddCriteria("Coupon_TX", String.Empty, "String", DataqueryOps.IsNull)
   End Sub
 #End Region
 
@@ -155,24 +155,24 @@ Public Class PosMixMatchQueryHelper
     ' searched with Equals.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
       m_DataQuery.AddCriteria("Ref_Discount_ID",
-        CDec(value), "Decimal", DataqueryOps.Eq)
+        CDec(value), "Decimal", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Ref_Discount_ID_GreaterThan(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
       m_DataQuery.AddCriteria("Ref_Discount_ID",
-          value, "Decimal", DataqueryOps.GT)
+          value, "Decimal", DataqueryOps.GreaterThan)
     End If
   End Sub
   Public Sub SetWhere_Ref_Discount_ID_IsNull()
-    m_DataQuery.AddCriteria("Ref_Discount_ID", String.Empty, "Decimal", DataqueryOps.NULL)
+    m_DataQuery.AddCriteria("Ref_Discount_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
   End Sub
 #End Region
 
 #Region "Methods for query Discount_All_Items_YN"
   Public Sub SetWhere_Discount_All_Items_YN_Equals(value As String)
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
-      m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Discount_All_Items_YN_Contains(value As String)
@@ -192,7 +192,7 @@ Public Class PosMixMatchQueryHelper
   End Sub
   Public Sub SetWhere_Discount_All_Items_YN_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
-      m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -205,25 +205,25 @@ Public Class PosMixMatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("Discount_All_Items_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
   Public Sub SetWhere_Discount_All_Items_YN_IsNull()
-    m_DataQuery.AddCriteria("Discount_All_Items_YN", String.Empty, "String", DataqueryOps.NULL)
+    m_DataQuery.AddCriteria("Discount_All_Items_YN", String.Empty, "String", DataqueryOps.IsNull)
   End Sub
 #End Region
 
 #Region "Methods for query activ_yn"
   Public Sub SetWhere_activ_yn_Equals(value As String)
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
-      m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_activ_yn_Contains(value As String)
@@ -243,7 +243,7 @@ Public Class PosMixMatchQueryHelper
   End Sub
   Public Sub SetWhere_activ_yn_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty Then
-      m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -256,18 +256,18 @@ Public Class PosMixMatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
   Public Sub SetWhere_activ_yn_IsNull()
-    m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.NULL)
+    m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.IsNull)
   End Sub
 #End Region
 
@@ -277,7 +277,7 @@ Public Class PosMixMatchQueryHelper
     ' parsed value is kept.
     If value IsNot Nothing AndAlso Not value.Trim = String.Empty AndAlso IsDate(value) Then
       m_DataQuery.AddCriteria("change_dt",
-        CDate(value), "DateTime", DataqueryOps.Eq)
+        CDate(value), "DateTime", DataqueryOps._Equals)
     End If
   End Sub
   ''' <summary>
@@ -295,13 +295,13 @@ Public Class PosMixMatchQueryHelper
         criteria.colname = "change_dt"
         criteria.value = CDate(StartValue)
         criteria.Endvalue = CDate(EndValue)
-        criteria.op = DataqueryOps.ValueIsBetween
+        criteria.op = DataqueryOps.Between
         criteria.TruncDate = TruncDateField
       ElseIf IsDate(StartValue) Then
         Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         criteria.colname = "change_dt"
         criteria.value = CDate(StartValue)
-        criteria.op = DataqueryOps.Eq
+        criteria.op = DataqueryOps._Equals
         criteria.TruncDate = TruncDateField
         criteria.DataType = "DateTime"
       End If
@@ -315,7 +315,7 @@ Public Class PosMixMatchQueryHelper
       Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
       criteria.colname = "change_dt"
       criteria.value = CDate(value)
-      criteria.op = DataqueryOps.Eq
+      criteria.op = DataqueryOps._Equals
       criteria.TruncDate = True
       criteria.DataType = "DateTime"
     End If
@@ -325,10 +325,10 @@ Public Class PosMixMatchQueryHelper
   ''' added.
   ''' </summary>
   Public Sub SetWhere_change_dt_GreaterThan(value As Date)
-    m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.GT)
+    m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.GreaterThan)
   End Sub
   Public Sub SetWhere_change_dt_IsNull()
-    m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.NULL)
+    m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
   End Sub
 #End Region
 

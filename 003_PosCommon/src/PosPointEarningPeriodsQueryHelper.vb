@@ -25,7 +25,7 @@ End Sub
 			' value past the Decimal range, such as 1E30, passes both checks, and then CDec throws
 			' OverflowException.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0.0 then
-				m_DataQuery.AddCriteria("point_earning_period_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("point_earning_period_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			end if
 		End If
 	End Sub
@@ -53,7 +53,7 @@ End Sub
 			' Zero is skipped here as well, so "0" adds no customer filter. Values past the
 			' Decimal range throw in CDec.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0.0 then
-				m_DataQuery.AddCriteria("cust_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("cust_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			end if
 		End If
 	End Sub
@@ -79,7 +79,7 @@ End Sub
 			' Zero is skipped here as well, so "0" adds no balance filter. Values past the Decimal
 			' range throw in CDec.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0.0 then
-				m_DataQuery.AddCriteria("balance_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("balance_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			end if
 		End If
 	End Sub
@@ -104,7 +104,7 @@ End Sub
 			If IsDate(value) then
 				' IsDate and CDate parse with the current culture, so the same text can give a
 				' different date, or be rejected, on another machine.
-				m_DataQuery.AddCriteria("period_start_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("period_start_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -136,7 +136,7 @@ End Sub
 				newC.colname = "period_start_dt"
 				newC.value = CDate(StartValue)
 				newC.Endvalue = CDate(EndValue)
-				newC.op = GalriVik.DataqueryOps.Range
+				newC.op = GalriVik.DataqueryOps.Between
 				newC.TruncDate = TruncDateField
 			Else
 				' This fallback keeps the caller's TruncDateField, so with True a lone start value
@@ -145,7 +145,7 @@ End Sub
 					Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 					newC.colname = "period_start_dt"
 					newC.value = CDate(StartValue)
-					newC.op = GalriVik.DataqueryOps.Equals
+					newC.op = GalriVik.DataqueryOps._Equals
 					newC.TruncDate = TruncDateField
 					newC.DataType = "DateTime"
 				End If
@@ -161,7 +161,7 @@ End Sub
 				Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				newC.colname = "period_start_dt"
 				newC.value = CDate(value)
-				newC.op = GalriVik.DataqueryOps.Equals
+				newC.op = GalriVik.DataqueryOps._Equals
 				newC.TruncDate = True
 				newC.DataType = "DateTime"
 			End If
@@ -187,7 +187,7 @@ End Sub
 	Public Sub SetWhere_period_end_dt_Equals(ByVal value as String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			If IsDate(value) then
-				m_DataQuery.AddCriteria("period_end_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("period_end_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -217,14 +217,14 @@ End Sub
 				newC.colname = "period_end_dt"
 				newC.value = CDate(StartValue)
 				newC.Endvalue = CDate(EndValue)
-				newC.op = GalriVik.DataqueryOps.Range
+				newC.op = GalriVik.DataqueryOps.Between
 				newC.TruncDate = TruncDateField
 			Else
 				if isdate(StartValue) then
 					Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 					newC.colname = "period_end_dt"
 					newC.value = CDate(StartValue)
-					newC.op = GalriVik.DataqueryOps.Equals
+					newC.op = GalriVik.DataqueryOps._Equals
 					newC.TruncDate = TruncDateField
 					newC.DataType = "DateTime"
 				End If
@@ -238,7 +238,7 @@ End Sub
 				Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				newC.colname = "period_end_dt"
 				newC.value = CDate(value)
-				newC.op = GalriVik.DataqueryOps.Equals
+				newC.op = GalriVik.DataqueryOps._Equals
 				newC.TruncDate = True
 				newC.DataType = "DateTime"
 			End If
@@ -264,7 +264,7 @@ End Sub
 	Public Sub SetWhere_creat_dt_Equals(ByVal value as String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			If IsDate(value) then
-				m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -294,14 +294,14 @@ End Sub
 				newC.colname = "creat_dt"
 				newC.value = CDate(StartValue)
 				newC.Endvalue = CDate(EndValue)
-				newC.op = GalriVik.DataqueryOps.Range
+				newC.op = GalriVik.DataqueryOps.Between
 				newC.TruncDate = TruncDateField
 			Else
 				if isdate(StartValue) then
 					Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 					newC.colname = "creat_dt"
 					newC.value = CDate(StartValue)
-					newC.op = GalriVik.DataqueryOps.Equals
+					newC.op = GalriVik.DataqueryOps._Equals
 					newC.TruncDate = TruncDateField
 					newC.DataType = "DateTime"
 				End If
@@ -315,7 +315,7 @@ End Sub
 				Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				newC.colname = "creat_dt"
 				newC.value = CDate(value)
-				newC.op = GalriVik.DataqueryOps.Equals
+				newC.op = GalriVik.DataqueryOps._Equals
 				newC.TruncDate = True
 				newC.DataType = "DateTime"
 			End If
@@ -342,7 +342,7 @@ End Sub
 		' The blank check uses a trimmed copy, but the value is passed as given, so " abc" is
 		' searched with its leading space.
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     ''' <summary>
@@ -383,7 +383,7 @@ End Sub
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' The trailing True is the only difference from SetWhere_creat_by_Equals. It is what
 			' makes this match ignore case.
-			m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
      ''' <summary>
@@ -411,13 +411,13 @@ End Sub
 			If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Contains,True)
 			elseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals)
 			elseIf QueryOption = "SW" Then
 					m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			elseif	QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			elseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -432,7 +432,7 @@ End Sub
 	Public Sub SetWhere_mod_dt_Equals(ByVal value as String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			If IsDate(value) then
-				m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -462,14 +462,14 @@ End Sub
 				newC.colname = "mod_dt"
 				newC.value = CDate(StartValue)
 				newC.Endvalue = CDate(EndValue)
-				newC.op = GalriVik.DataqueryOps.Range
+				newC.op = GalriVik.DataqueryOps.Between
 				newC.TruncDate = TruncDateField
 			Else
 				if isdate(StartValue) then
 					Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 					newC.colname = "mod_dt"
 					newC.value = CDate(StartValue)
-					newC.op = GalriVik.DataqueryOps.Equals
+					newC.op = GalriVik.DataqueryOps._Equals
 					newC.TruncDate = TruncDateField
 					newC.DataType = "DateTime"
 				End If
@@ -483,7 +483,7 @@ End Sub
 				Dim newC as GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				newC.colname = "mod_dt"
 				newC.value = CDate(value)
-				newC.op = GalriVik.DataqueryOps.Equals
+				newC.op = GalriVik.DataqueryOps._Equals
 				newC.TruncDate = True
 				newC.DataType = "DateTime"
 			End If
@@ -508,7 +508,7 @@ End Sub
     ''' <param name="value">Value to search for</param>
 	Public Sub SetWhere_mod_by_Equals(ByVal value as String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     ''' <summary>
@@ -547,7 +547,7 @@ End Sub
 	Public Sub SetWhere_mod_by_EqualsNoCase(ByVal value as String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' The trailing True is the only difference from SetWhere_mod_by_Equals.
-			m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
      ''' <summary>
@@ -575,13 +575,13 @@ End Sub
 			If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Contains,True)
 			elseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals)
 			elseIf QueryOption = "SW" Then
 					m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			elseif	QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			elseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -597,7 +597,7 @@ End Sub
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' Equals without the trailing True is case-sensitive, so "y" and "Y" are separate
 			' filters. Use EqualsNoCase to match either.
-			m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     ''' <summary>
@@ -634,7 +634,7 @@ End Sub
 	Public Sub SetWhere_activ_yn_EqualsNoCase(ByVal value as String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' The trailing True is the only difference from SetWhere_activ_yn_Equals.
-			m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
      ''' <summary>
@@ -662,13 +662,13 @@ End Sub
 			If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Contains,True)
 			elseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
 			elseIf QueryOption = "SW" Then
 					m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			elseif	QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			elseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub

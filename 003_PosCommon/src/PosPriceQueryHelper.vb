@@ -27,7 +27,7 @@ Public Class PosPriceQueryHelper
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' The value is converted to Decimal first, so "12.50" and "12.5" give the same value,
             ' 12.5.
-            MyBase.m_DataQuery.AddCriteria("price_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("price_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -60,7 +60,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "price_id"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -96,7 +96,7 @@ Public Class PosPriceQueryHelper
         ' reads the text with the current culture, so the same string can give a different date
         ' under other regional settings.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            MyBase.m_DataQuery.AddCriteria("start_time_tx", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("start_time_tx", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -143,7 +143,7 @@ Public Class PosPriceQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "start_time_tx"
                 criteria1.value = CDate(StartValue)
-                criteria1.op = GalriVik.DataqueryOps.Equals
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = TruncDateField
                 criteria1.DataType = "DateTime"
             End If
@@ -159,7 +159,7 @@ Public Class PosPriceQueryHelper
             Dim criteria1 As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria()
             criteria1.colname = "start_time_tx"
             criteria1.value = CDate(value)
-            criteria1.op = GalriVik.DataqueryOps.Equals
+            criteria1.op = GalriVik.DataqueryOps._Equals
             criteria1.TruncDate = True
             criteria1.DataType = "DateTime"
         End If
@@ -213,7 +213,7 @@ Public Class PosPriceQueryHelper
 
         ' Unparseable or blank text adds nothing. Parsing follows the current culture.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            MyBase.m_DataQuery.AddCriteria("end_time_tx", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("end_time_tx", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -256,7 +256,7 @@ Public Class PosPriceQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "end_time_tx"
                 criteria1.value = CDate(StartValue)
-                criteria1.op = GalriVik.DataqueryOps.Equals
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = TruncDateField
                 criteria1.DataType = "DateTime"
             End If
@@ -271,7 +271,7 @@ Public Class PosPriceQueryHelper
             Dim criteria1 As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria()
             criteria1.colname = "end_time_tx"
             criteria1.value = CDate(value)
-            criteria1.op = GalriVik.DataqueryOps.Equals
+            criteria1.op = GalriVik.DataqueryOps._Equals
             criteria1.TruncDate = True
             criteria1.DataType = "DateTime"
         End If
@@ -325,7 +325,7 @@ Public Class PosPriceQueryHelper
         ' An amount of 0 adds no criterion, so records with a zero amount cannot be found through
         ' Equals. Nonzero text is converted to Decimal, so "3.50" becomes 3.5.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            MyBase.m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -355,7 +355,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "amnt_nr"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -387,7 +387,7 @@ Public Class PosPriceQueryHelper
 
         ' A zero or non-numeric id adds no criterion. Other values are converted to Decimal.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            MyBase.m_DataQuery.AddCriteria("stuff_we_sell_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("stuff_we_sell_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -416,7 +416,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "stuff_we_sell_id"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -449,7 +449,7 @@ Public Class PosPriceQueryHelper
         ' This is the case-sensitive form, with no trailing flag, unlike EqualsNoCase, which
         ' passes True. The original string, not the trimmed one, is matched.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            MyBase.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -496,7 +496,7 @@ Public Class PosPriceQueryHelper
     Public Sub SetWhere_ref_price_cd_EqualsNoCase(ByVal value As [String])
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Equals method only by the trailing True.
-            Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -522,13 +522,13 @@ Public Class PosPriceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then  '20081021 As String.Empty will return True if else allowed
-                Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("ref_price_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -545,7 +545,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "ref_price_cd"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -578,7 +578,7 @@ Public Class PosPriceQueryHelper
         ' Any non-blank text is accepted, and no fixed set of values is enforced here. The match
         ' is case-sensitive, while EqualsNoCase passes True.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            MyBase.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -622,7 +622,7 @@ Public Class PosPriceQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_activ_yn_EqualsNoCase(ByVal value As [String])
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -645,13 +645,13 @@ Public Class PosPriceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then  '20081021 As String.Empty will return True if else allowed
-                Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -668,7 +668,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "activ_yn"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -700,7 +700,7 @@ Public Class PosPriceQueryHelper
 
         ' Unparseable or blank text adds nothing. Parsing follows the current culture.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            MyBase.m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -743,7 +743,7 @@ Public Class PosPriceQueryHelper
                 Dim criteria1 As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria()
                 criteria1.colname = "change_dt"
                 criteria1.value = CDate(StartValue)
-                criteria1.op = GalriVik.DataqueryOps.Equals
+                criteria1.op = GalriVik.DataqueryOps._Equals
                 criteria1.TruncDate = TruncDateField
                 criteria1.DataType = "DateTime"
             End If
@@ -758,7 +758,7 @@ Public Class PosPriceQueryHelper
             Dim criteria1 As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria()
             criteria1.colname = "change_dt"
             criteria1.value = CDate(value)
-            criteria1.op = GalriVik.DataqueryOps.Equals
+            criteria1.op = GalriVik.DataqueryOps._Equals
             criteria1.TruncDate = True
             criteria1.DataType = "DateTime"
         End If
@@ -812,7 +812,7 @@ Public Class PosPriceQueryHelper
         ' Store_ID is filtered as a string, so "0" is a valid match here, unlike the numeric
         ' columns, where Equals ignores zero.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            MyBase.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -856,7 +856,7 @@ Public Class PosPriceQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_ID_EqualsNoCase(ByVal value As [String])
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -879,13 +879,13 @@ Public Class PosPriceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then  '20081021 As String.Empty will return True if else allowed
-                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Store_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -902,7 +902,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "Store_ID"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -935,7 +935,7 @@ Public Class PosPriceQueryHelper
         ' A zero or non-numeric mix_match_id adds no criterion. Other values are converted to
         ' Decimal.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            MyBase.m_DataQuery.AddCriteria("mix_match_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("mix_match_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -964,7 +964,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "mix_match_id"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -996,7 +996,7 @@ Public Class PosPriceQueryHelper
 
         ' The match is case-sensitive, and the untrimmed value is passed.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            MyBase.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1040,7 +1040,7 @@ Public Class PosPriceQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Discount_CD_EqualsNoCase(ByVal value As [String])
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1063,13 +1063,13 @@ Public Class PosPriceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then  '20081021 As String.Empty will return True if else allowed
-                Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1086,7 +1086,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "Ref_Discount_CD"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -1119,7 +1119,7 @@ Public Class PosPriceQueryHelper
         ' A maximum discount of 0 adds no criterion, so records with a zero Max_Discount_NR cannot
         ' be found through Equals.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            MyBase.m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1148,7 +1148,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "Max_Discount_NR"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -1180,7 +1180,7 @@ Public Class PosPriceQueryHelper
 
         ' A zero or non-numeric group id adds no criterion. Other values are converted to Decimal.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            MyBase.m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1209,7 +1209,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "Ref_Cust_Group_ID"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -1241,7 +1241,7 @@ Public Class PosPriceQueryHelper
 
         ' The match is case-sensitive, and the untrimmed value is passed.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            MyBase.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1285,7 +1285,7 @@ Public Class PosPriceQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Formula_TX_EqualsNoCase(ByVal value As [String])
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1308,13 +1308,13 @@ Public Class PosPriceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then  '20081021 As String.Empty will return True if else allowed
-                Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Formula_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1331,7 +1331,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "Formula_TX"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -1363,7 +1363,7 @@ Public Class PosPriceQueryHelper
 
         ' The match is case-sensitive, and the untrimmed value is passed.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            MyBase.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1407,7 +1407,7 @@ Public Class PosPriceQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_PriceLevelName_EqualsNoCase(ByVal value As [String])
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1430,13 +1430,13 @@ Public Class PosPriceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then  '20081021 As String.Empty will return True if else allowed
-                Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("PriceLevelName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1453,7 +1453,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "PriceLevelName"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub
@@ -1485,7 +1485,7 @@ Public Class PosPriceQueryHelper
 
         ' The match is case-sensitive, and the untrimmed value is passed.
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            MyBase.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1529,7 +1529,7 @@ Public Class PosPriceQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_PriceLevelColor_EqualsNoCase(ByVal value As [String])
         If (Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1552,13 +1552,13 @@ Public Class PosPriceQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then  '20081021 As String.Empty will return True if else allowed
-                Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("PriceLevelColor", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1575,7 +1575,7 @@ Public Class PosPriceQueryHelper
             Dim WhereCriteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 
             WhereCriteria.colname = "PriceLevelColor"
-            WhereCriteria.op = GalriVik.DataqueryOps.IN
+            WhereCriteria.op = GalriVik.DataqueryOps.InQuery
             WhereCriteria.StaticInValues = values
         End If
     End Sub

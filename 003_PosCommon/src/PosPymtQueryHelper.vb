@@ -22,7 +22,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String) ' criteria for Amnt_NR column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -50,7 +50,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_errcrct_ny_Equals(ByVal value As String) ' criteria for errcrct_ny column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -87,7 +87,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_errcrct_ny_EqualsNoCase(ByVal value As String) ' criteria for errcrct_ny column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -102,13 +102,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("errcrct_ny", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -126,7 +126,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_pos_sale_nr_Equals(ByVal value As String) ' criteria for pos_sale_nr column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -151,7 +151,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_APROVCODE_TX_Equals(ByVal value As String) ' criteria for APROVCODE_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -187,7 +187,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_APROVCODE_TX_EqualsNoCase(ByVal value As String) ' criteria for APROVCODE_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -200,13 +200,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -223,7 +223,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_APROVMSG_TX_Equals(ByVal value As String) ' criteria for APROVMSG_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -259,7 +259,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_APROVMSG_TX_EqualsNoCase(ByVal value As String) ' criteria for APROVMSG_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -271,13 +271,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("APROVMSG_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -294,7 +294,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Check_TX_Equals(ByVal value As String) ' criteria for Check_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -330,7 +330,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Check_TX_EqualsNoCase(ByVal value As String) ' criteria for Check_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -342,13 +342,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -366,7 +366,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String) ' criteria for Cust_ID column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -392,7 +392,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String) ' criteria for Store_ID column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -417,7 +417,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Doc_Num_TX_Equals(ByVal value As String) ' criteria for Doc_Num_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -453,7 +453,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Doc_Num_TX_EqualsNoCase(ByVal value As String) ' criteria for Doc_Num_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -465,13 +465,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -488,7 +488,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Pay_DT_Equals(ByVal value As String) ' criteria for Pay_DT column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -522,7 +522,7 @@ Public Class PosPymtQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Pay_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equal
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -538,7 +538,7 @@ Public Class PosPymtQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Pay_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equal
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -572,7 +572,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Pymt_ID_Equals(ByVal value As String) ' criteria for Pymt_ID column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -597,7 +597,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Card_CO_CD_Equals(ByVal value As String) ' criteria for Ref_Card_CO_CD column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -633,7 +633,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Card_CO_CD_EqualsNoCase(ByVal value As String) ' criteria for Ref_Card_CO_CD column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -645,13 +645,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -668,7 +668,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Pay_CD_Equals(ByVal value As String) ' criteria for Ref_Sale_Pay_CD column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -704,7 +704,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String) ' criteria for Ref_Sale_Pay_CD column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -716,13 +716,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -739,7 +739,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_TX_Equals(ByVal value As String) ' criteria for Ref_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -775,7 +775,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_TX_EqualsNoCase(ByVal value As String) ' criteria for Ref_TX column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -787,13 +787,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -810,7 +810,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String) ' criteria for Reg_Num_NR column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -835,7 +835,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransactionUID_Equals(ByVal value As String) ' criteria for TransactionUID column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -871,7 +871,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransactionUID_EqualsNoCase(ByVal value As String) ' criteria for TransactionUID column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -883,13 +883,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("TransactionUID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -907,7 +907,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_On_GC_Equals(ByVal value As String) ' criteria for Amnt_On_GC column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_On_GC", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Amnt_On_GC", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -932,7 +932,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Name_Equals(ByVal value As String) ' criteria for Cust_Name column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -968,7 +968,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Name_EqualsNoCase(ByVal value As String) ' criteria for Cust_Name column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -980,13 +980,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Cust_Name", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1003,7 +1003,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_ID_Equals(ByVal value As String) ' criteria for Sale_ID column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1028,7 +1028,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_change_dt_Equals(ByVal value As String) ' criteria for change_dt column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1058,7 +1058,7 @@ Public Class PosPymtQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "change_dt"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equal
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1074,7 +1074,7 @@ Public Class PosPymtQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "change_dt"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equal
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1107,7 +1107,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_ProcessData_Equals(ByVal value As String) ' criteria for ProcessData column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1143,7 +1143,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_ProcessData_EqualsNoCase(ByVal value As String) ' criteria for ProcessData column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1155,13 +1155,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("ProcessData", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1179,7 +1179,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_AcqRefData_Equals(ByVal value As String) ' criteria for AcqRefData column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1206,7 +1206,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_AcqRefData_EqualsNoCase(ByVal value As String) ' criteria for AcqRefData column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1218,13 +1218,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("AcqRefData", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1242,7 +1242,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_TVR_Data_Equals(ByVal value As String) ' criteria for TVR_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1269,7 +1269,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_TVR_Data_EqualsNoCase(ByVal value As String) ' criteria for TVR_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1281,13 +1281,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("TVR_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1305,7 +1305,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_AID_Data_Equals(ByVal value As String) ' criteria for AID_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1332,7 +1332,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_AID_Data_EqualsNoCase(ByVal value As String) ' criteria for AID_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1344,13 +1344,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("AID_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1368,7 +1368,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_IAD_Data_Equals(ByVal value As String) ' criteria for IAD_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1395,7 +1395,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_IAD_Data_EqualsNoCase(ByVal value As String) ' criteria for IAD_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1407,13 +1407,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("IAD_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1431,7 +1431,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_TSI_Data_Equals(ByVal value As String) ' criteria for TSI_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1458,7 +1458,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_TSI_Data_EqualsNoCase(ByVal value As String) ' criteria for TSI_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1470,13 +1470,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("TSI_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1493,7 +1493,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_ARC_Data_Equals(ByVal value As String) ' criteria for ARC_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1520,7 +1520,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_ARC_Data_EqualsNoCase(ByVal value As String) ' criteria for ARC_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1532,13 +1532,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("ARC_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1555,7 +1555,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_CVM_Data_Equals(ByVal value As String) ' criteria for CVM_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1582,7 +1582,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_CVM_Data_EqualsNoCase(ByVal value As String) ' criteria for CVM_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1594,13 +1594,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("CVM_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1617,7 +1617,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Entry_Method_Equals(ByVal value As String) ' criteria for Entry_Method column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1644,7 +1644,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_Entry_Method_EqualsNoCase(ByVal value As String) ' criteria for Entry_Method column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1656,13 +1656,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Entry_Method", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1679,7 +1679,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_TC_Data_Equals(ByVal value As String) ' criteria for TC_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1706,7 +1706,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_TC_Data_EqualsNoCase(ByVal value As String) ' criteria for TC_Data column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1718,13 +1718,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("TC_Data", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1742,7 +1742,7 @@ Public Class PosPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_EMVApplicationPreferredName_Equals(ByVal value As String) ' criteria for EMVApplicationPreferredName column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1769,7 +1769,7 @@ Public Class PosPymtQueryHelper
 
     Public Sub SetWhere_EMVApplicationPreferredName_EqualsNoCase(ByVal value As String) ' criteria for EMVApplicationPreferredName column
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1782,13 +1782,13 @@ Public Class PosPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -34,7 +34,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_Ref_Discount_Level_ID_GreaterThan(ByVal value As String)
@@ -58,7 +58,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -97,7 +97,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -113,13 +113,13 @@ Public Class PosRefDiscountLevelQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 	End Sub
@@ -138,7 +138,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_Discount_Amnt_NR_GreaterThan(ByVal value As String)
@@ -161,7 +161,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_Ref_Discount_Type_CD_Contains(ByVal value As String)
@@ -197,7 +197,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -213,13 +213,13 @@ Public Class PosRefDiscountLevelQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 	End Sub
@@ -234,7 +234,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -270,7 +270,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -285,13 +285,13 @@ Public Class PosRefDiscountLevelQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 	End Sub
@@ -308,7 +308,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		If Not IsDate(value) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	''' <summary>
@@ -332,7 +332,7 @@ Public Class PosRefDiscountLevelQueryHelper
 				.colname = "change_dt"
 				.value = CDate(StartValue)
 				.Endvalue = CDate(EndValue)
-				.op = GalriVik.DataqueryOps.Within
+				.op = GalriVik.DataqueryOps.Between
 				' TruncDate carries the caller's choice into the range criterion.
 				.TruncDate = TruncDateField
 			End With
@@ -341,7 +341,7 @@ Public Class PosRefDiscountLevelQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "change_dt"
 					.value = CDate(StartValue)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -362,7 +362,7 @@ Public Class PosRefDiscountLevelQueryHelper
 		With m_DataQuery.NewQueryCriteria()
 			.colname = "change_dt"
 			.value = CDate(value)
-			.op = GalriVik.DataqueryOps.Equals
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With

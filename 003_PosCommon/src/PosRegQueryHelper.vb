@@ -32,7 +32,7 @@ Public Class PosRegQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_REG_NO_NR_GreaterThan(ByVal value As String)
@@ -58,7 +58,7 @@ Public Class PosRegQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("STORE_ID", CDec(value), GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("STORE_ID", CDec(value), GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_STORE_ID_GreaterThan(ByVal value As String)
@@ -81,7 +81,7 @@ Public Class PosRegQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_IP_TX_Contains(ByVal value As String)
@@ -117,7 +117,7 @@ Public Class PosRegQueryHelper
 		If String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -133,13 +133,13 @@ Public Class PosRegQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-			m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("IP_TX", value, GalriVik.DataqueryOps._Equals, True)
 		End If
 
 	End Sub
@@ -155,7 +155,7 @@ Public Class PosRegQueryHelper
 		If Not IsDate(value) Then Exit Sub
 		
 		'Add Criteria to Data Query
-		m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_CHANGE_DT_Range(StartValue As String, EndValue As String)
@@ -176,7 +176,7 @@ Public Class PosRegQueryHelper
 				.colname = "CHANGE_DT"
 				.value = CDate(StartValue)
 				.Endvalue = CDate(EndValue)
-				.op = GalriVik.DataqueryOps.Within
+				.op = GalriVik.DataqueryOps.Between
 				.TruncDate = TruncDateField
 			End With
 		Else
@@ -184,7 +184,7 @@ Public Class PosRegQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "CHANGE_DT"
 					.value = CDate(StartValue)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = TruncDateField
 				End With
 			End If
@@ -204,7 +204,7 @@ Public Class PosRegQueryHelper
 		With m_DataQuery.NewQueryCriteria()
 			.colname = "CHANGE_DT"
 			.value = CDate(value)
-			.op = GalriVik.DataqueryOps.Equals
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 		End With
 	End Sub

@@ -24,7 +24,7 @@ Public Class PosRewardRulesQueryHelper
                 ' The zero test uses a Double conversion, while the stored criterion uses a
                 ' Decimal conversion of the same text.
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("reward_rule_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("reward_rule_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -54,7 +54,7 @@ Public Class PosRewardRulesQueryHelper
             ' The single-value methods go through AddCriteria instead.
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "reward_rule_id"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -76,7 +76,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             ' No trailing flag is passed here. EqualsNoCase below differs from this call only by
             ' passing True.
-            m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -104,7 +104,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_name_tx_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -121,13 +121,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -140,7 +140,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "name_tx"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -161,7 +161,7 @@ Public Class PosRewardRulesQueryHelper
     Public Sub SetWhere_creat_dt_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsDate(value)
-                m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -194,7 +194,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "creat_dt"
                 tDQC.value = CDate(StartValue)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = TruncDateField
                 tDQC.DataType = "DateTime"
             End If
@@ -211,7 +211,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "creat_dt"
                 tDQC.value = CDate(value)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = True
                 tDQC.DataType = "DateTime"
             End If
@@ -248,7 +248,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_creat_by_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -275,7 +275,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_creat_by_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -288,13 +288,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("creat_by", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -307,7 +307,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "creat_by"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -327,7 +327,7 @@ Public Class PosRewardRulesQueryHelper
     Public Sub SetWhere_mod_dt_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsDate(value)
-                m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -356,7 +356,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "mod_dt"
                 tDQC.value = CDate(StartValue)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = TruncDateField
                 tDQC.DataType = "DateTime"
             End If
@@ -373,7 +373,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "mod_dt"
                 tDQC.value = CDate(value)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = True
                 tDQC.DataType = "DateTime"
             End If
@@ -404,7 +404,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_mod_by_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -428,7 +428,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_mod_by_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -441,13 +441,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("mod_by", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -459,7 +459,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "mod_by"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -478,7 +478,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_activ_yn_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -506,7 +506,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_activ_yn_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -518,13 +518,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -536,7 +536,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "activ_yn"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -554,7 +554,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_ref_reward_cd_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -578,7 +578,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_ref_reward_cd_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -591,13 +591,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ref_reward_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -609,7 +609,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "ref_reward_cd"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -630,7 +630,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("points_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("points_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -655,7 +655,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "points_amnt_nr"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -676,7 +676,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("max_discount_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("max_discount_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -700,7 +700,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "max_discount_nr"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -721,7 +721,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -746,7 +746,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "amnt_nr"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -764,7 +764,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_expiration_cd_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -788,7 +788,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_expiration_cd_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -800,13 +800,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("expiration_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -818,7 +818,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "expiration_cd"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -836,7 +836,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_allow_compounding_yn_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -860,7 +860,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_allow_compounding_yn_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -872,13 +872,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("allow_compounding_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -890,7 +890,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "allow_compounding_yn"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -908,7 +908,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_points_cap_yn_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -932,7 +932,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_points_cap_yn_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -945,13 +945,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("points_cap_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -963,7 +963,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "points_cap_yn"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -984,7 +984,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("dept_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("dept_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1008,7 +1008,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "dept_id"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1028,7 +1028,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("category_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("category_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1052,7 +1052,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "category_id"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1073,7 +1073,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("sub_category_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("sub_category_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1097,7 +1097,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "sub_category_id"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1117,7 +1117,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("item_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("item_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1141,7 +1141,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "item_id"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1161,7 +1161,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("store_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("store_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1185,7 +1185,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "store_id"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1206,7 +1206,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("qualifier_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("qualifier_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1230,7 +1230,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "qualifier_amnt_nr"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1250,7 +1250,7 @@ Public Class PosRewardRulesQueryHelper
     Public Sub SetWhere_start_dt_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsDate(value)
-                m_DataQuery.AddCriteria("start_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("start_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1279,7 +1279,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "start_dt"
                 tDQC.value = CDate(StartValue)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = TruncDateField
                 tDQC.DataType = "DateTime"
             End If
@@ -1296,7 +1296,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "start_dt"
                 tDQC.value = CDate(value)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = True
                 tDQC.DataType = "DateTime"
             End If
@@ -1329,7 +1329,7 @@ Public Class PosRewardRulesQueryHelper
     Public Sub SetWhere_end_dt_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsDate(value)
-                m_DataQuery.AddCriteria("end_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("end_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1358,7 +1358,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "end_dt"
                 tDQC.value = CDate(StartValue)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = TruncDateField
                 tDQC.DataType = "DateTime"
             End If
@@ -1374,7 +1374,7 @@ Public Class PosRewardRulesQueryHelper
                 Dim tDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tDQC.colname = "end_dt"
                 tDQC.value = CDate(value)
-                tDQC.op = GalriVik.DataqueryOps.Equals
+                tDQC.op = GalriVik.DataqueryOps._Equals
                 tDQC.TruncDate = True
                 tDQC.DataType = "DateTime"
             End If
@@ -1405,7 +1405,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_earn_unit_cd_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1429,7 +1429,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_earn_unit_cd_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1442,13 +1442,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("earn_unit_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1460,7 +1460,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "earn_unit_cd"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1480,7 +1480,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("earn_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("earn_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1504,7 +1504,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "earn_amnt_nr"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1522,7 +1522,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_redeem_unit_cd_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1546,7 +1546,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_redeem_unit_cd_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1558,13 +1558,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("redeem_unit_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1576,7 +1576,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "redeem_unit_cd"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1596,7 +1596,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("redeem_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("redeem_amnt_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1620,7 +1620,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "redeem_amnt_nr"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1638,7 +1638,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_end_on_sunday_yn_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1662,7 +1662,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_end_on_sunday_yn_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1674,13 +1674,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("end_on_sunday_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1692,7 +1692,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "end_on_sunday_yn"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1710,7 +1710,7 @@ Public Class PosRewardRulesQueryHelper
     ''' </summary>
     Public Sub SetWhere_start_date_cd_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1734,7 +1734,7 @@ Public Class PosRewardRulesQueryHelper
 
     Public Sub SetWhere_start_date_cd_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
-            m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1747,13 +1747,13 @@ Public Class PosRewardRulesQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("start_date_cd", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1765,7 +1765,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "start_date_cd"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub
@@ -1785,7 +1785,7 @@ Public Class PosRewardRulesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())
             If IsNumeric(value) Then
                 If CDbl(value) <> 0
-                    m_DataQuery.AddCriteria("rollover_months_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("rollover_months_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1809,7 +1809,7 @@ Public Class PosRewardRulesQueryHelper
         If values.Count > 0
             Dim tDQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             tDQC.colname = "rollover_months_nr"
-            tDQC.op = GalriVik.DataqueryOps.StaticList
+            tDQC.op = GalriVik.DataqueryOps.InQuery
             tDQC.StaticInValues = values
         End If
     End Sub

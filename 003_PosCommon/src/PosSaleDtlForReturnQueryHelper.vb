@@ -27,7 +27,7 @@ Public Class PosSaleDtlForReturnQueryHelper
             ' adds Unit_Price_NR = 12.5 as a Decimal, while "0", "0.00" and "abc" add nothing. A
             ' number past Decimal's range, such as 1E30, passes IsNumeric and CDbl but makes CDec
             ' throw.
-            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -40,7 +40,7 @@ Public Class PosSaleDtlForReturnQueryHelper
             OrElse IsNumeric(value) = False) Then
             ' The text goes in unconverted, not as the Decimal the Equals method sends, so " 5 "
             ' reaches AddCriteria with its spaces.
-            Me.m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -48,7 +48,7 @@ Public Class PosSaleDtlForReturnQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Price_NR_IsNull()
         ' Is_Null compares against no value, so String.Empty only fills the value argument.
-        Me.m_DataQuery.AddCriteria("Unit_Price_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Unit_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Only Nothing and all-blank text are refused. Any other text, including "Y " with a trailing
@@ -62,7 +62,7 @@ Public Class PosSaleDtlForReturnQueryHelper
             ' Trim is used only for the blank test, so the untrimmed value is what gets compared.
             ' No fifth argument is passed, which is what sets this apart from the EqualsNoCase
             ' method.
-            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_errcrct_ny_Contains(ByVal value As String)
@@ -78,7 +78,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' Passes the same True flag as Contains.
-            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_errcrct_ny_EndsWith(ByVal value As String)
@@ -86,7 +86,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' Passes the same True flag as Contains.
-            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -98,7 +98,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
             ' This line differs from the Equals method only in the True argument.
-            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -122,20 +122,20 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' as equal to String.Empty, and Select Case runs only the first Case that matches.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals)
                 ' Starts with, with the True flag.
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Startswith, True)
                 ' Ends with, with the True flag.
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.EndsWith, True)
                 ' Only "ENC" reaches this branch, because String.Empty already matched the "E"
                 ' case above.
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -143,7 +143,7 @@ Public Class PosSaleDtlForReturnQueryHelper
     ''' Adds its criterion on every call.
     ''' </summary>
     Public Sub SetWhere_errcrct_ny_IsNull()
-        Me.m_DataQuery.AddCriteria("errcrct_ny", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("errcrct_ny", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Same rules as the errcrct_ny Equals method. Blank or Nothing adds nothing, and other text is
@@ -154,7 +154,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -174,7 +174,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     ''' <summary>
@@ -184,7 +184,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -195,7 +195,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -217,17 +217,17 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' match.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC", since the case above already takes String.Empty.
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -235,7 +235,7 @@ Public Class PosSaleDtlForReturnQueryHelper
     ''' Adds its criterion on every call.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing. A price of zero cannot be filtered through
@@ -248,7 +248,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' The value goes in as a Decimal. "9.99" gives old_price = 9.99.
-            Me.m_DataQuery.AddCriteria("old_price", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("old_price", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -260,11 +260,11 @@ Public Class PosSaleDtlForReturnQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
             ' The raw text is passed, not a Decimal.
-            Me.m_DataQuery.AddCriteria("old_price", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("old_price", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_old_price_IsNull()
-        Me.m_DataQuery.AddCriteria("old_price", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("old_price", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so "0" does not select rows that have no
@@ -277,7 +277,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' The key goes in as a Decimal. "42" gives Parent_POS_Sale_Dtl_ID = 42.
-            Me.m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -289,14 +289,14 @@ Public Class PosSaleDtlForReturnQueryHelper
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
             ' The raw text is passed, not a Decimal.
-            Me.m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
     ''' Adds its criterion on every call.
     ''' </summary>
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so a rate of zero cannot be matched here.
@@ -308,7 +308,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "7.5" gives pcnt_nr = 7.5 as a Decimal.
-            Me.m_DataQuery.AddCriteria("pcnt_nr", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("pcnt_nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -319,11 +319,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("pcnt_nr", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("pcnt_nr", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_pcnt_nr_IsNull()
-        Me.m_DataQuery.AddCriteria("pcnt_nr", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("pcnt_nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -335,7 +335,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "42" gives POS_Sale_Dtl_ID = 42 as a Decimal.
-            Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -346,11 +346,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_POS_Sale_Dtl_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -361,7 +361,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -372,11 +372,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("POS_Sale_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("POS_Sale_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_POS_Sale_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so a sold quantity of zero cannot be matched.
@@ -389,7 +389,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "2" gives Qty_Sold_NR = 2 as a Decimal.
-            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -400,11 +400,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Qty_Sold_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Qty_Sold_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Qty_Sold_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. Other text is compared untrimmed, with no fifth argument.
@@ -414,7 +414,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -431,14 +431,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
@@ -446,7 +446,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -466,22 +466,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. Scanned text is compared exactly as passed, spaces included.
@@ -491,7 +491,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Scan_TX_Contains(ByVal value As String)
@@ -505,14 +505,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Scan_TX_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
@@ -520,7 +520,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -540,22 +540,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Scan_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Scan_TX", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Scan_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. A code with leading zeros or spaces is compared exactly as
@@ -566,7 +566,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sku_TX_Contains(ByVal value As String)
@@ -580,14 +580,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Sku_TX_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
@@ -595,7 +595,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -615,22 +615,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Sku_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -641,7 +641,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("stuff_we_sell_id", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("stuff_we_sell_id", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -652,11 +652,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("stuff_we_sell_id", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("stuff_we_sell_id", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_stuff_we_sell_id_IsNull()
-        Me.m_DataQuery.AddCriteria("stuff_we_sell_id", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("stuff_we_sell_id", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. The flag is compared as a string, untrimmed.
@@ -666,7 +666,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_tax_ny_Contains(ByVal value As String)
@@ -680,14 +680,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_tax_ny_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_tax_ny_EqualsNoCase(ByVal value As String)
@@ -695,7 +695,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -715,22 +715,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_tax_ny_IsNull()
-        Me.m_DataQuery.AddCriteria("tax_ny", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("tax_ny", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so an amount of zero cannot be matched.
@@ -742,7 +742,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "3.25" gives amnt_nr = 3.25 as a Decimal.
-            Me.m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -753,11 +753,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("amnt_nr", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("amnt_nr", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_amnt_nr_IsNull()
-        Me.m_DataQuery.AddCriteria("amnt_nr", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("amnt_nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing. This is the column the constructor orders by.
@@ -768,7 +768,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -779,11 +779,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Sale_Dtl_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing.
@@ -793,7 +793,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Account_Tx_Contains(ByVal value As String)
@@ -807,14 +807,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Account_Tx_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
@@ -822,7 +822,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -842,22 +842,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Account_Tx_IsNull()
-        Me.m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. The flag is compared as a string, untrimmed.
@@ -867,7 +867,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
@@ -881,14 +881,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
@@ -896,7 +896,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -916,22 +916,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. The flag is compared as a string, untrimmed.
@@ -941,7 +941,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
@@ -955,14 +955,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
@@ -970,7 +970,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -990,22 +990,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -1016,7 +1016,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("reg_sell_price", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("reg_sell_price", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1027,11 +1027,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("reg_sell_price", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("reg_sell_price", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_reg_sell_price_IsNull()
-        Me.m_DataQuery.AddCriteria("reg_sell_price", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("reg_sell_price", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -1042,7 +1042,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1053,11 +1053,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Sale_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so "0" does not select lines with a zero
@@ -1069,7 +1069,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("returned_id", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("returned_id", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1080,14 +1080,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("returned_id", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("returned_id", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
     ''' Adds its criterion on every call.
     ''' </summary>
     Public Sub SetWhere_returned_id_IsNull()
-        Me.m_DataQuery.AddCriteria("returned_id", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("returned_id", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so lines with nothing returned cannot be found
@@ -1100,7 +1100,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "1" gives Qty_Returned_Nr = 1 as a Decimal.
-            Me.m_DataQuery.AddCriteria("Qty_Returned_Nr", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Qty_Returned_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1111,11 +1111,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Qty_Returned_Nr", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Qty_Returned_Nr", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Qty_Returned_Nr_IsNull()
-        Me.m_DataQuery.AddCriteria("Qty_Returned_Nr", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Qty_Returned_Nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' IsDate runs before CDate, so text that is not a date adds nothing instead of throwing. CDate
@@ -1128,7 +1128,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsDate(value) = False) Then
             ' Unlike the DateTrunc method, no TruncDate flag is set here.
-            Me.m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1165,7 +1165,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 qcriteria = Me.m_DataQuery.NewQueryCriteria
                 qcriteria.colname = "change_dt"
                 qcriteria.value = CDate(StartValue)
-                qcriteria.op = DataqueryOps.Equal_To
+                qcriteria.op = DataqueryOps._Equals
                 qcriteria.TruncDate = TruncDateField
                 ' DataType is set only in this branch. The Between branch leaves it as
                 ' NewQueryCriteria returned it.
@@ -1188,7 +1188,7 @@ Public Class PosSaleDtlForReturnQueryHelper
             qcriteria = Me.m_DataQuery.NewQueryCriteria
             qcriteria.colname = "change_dt"
             qcriteria.value = CDate(value)
-            qcriteria.op = DataqueryOps.Equal_To
+            qcriteria.op = DataqueryOps._Equals
             qcriteria.TruncDate = True
             qcriteria.DataType = "DateTime"
         End If
@@ -1198,19 +1198,19 @@ Public Class PosSaleDtlForReturnQueryHelper
     ''' value.
     ''' </summary>
     Public Sub SetWhere_change_dt_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.Greater_Than)
+        Me.m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Same as GreaterThan, with no blank check.
     ''' </summary>
     Public Sub SetWhere_change_dt_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.Less_Than)
+        Me.m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Adds its criterion on every call.
     ''' </summary>
     Public Sub SetWhere_change_dt_IsNull()
-        Me.m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. The flag is compared as a string, untrimmed.
@@ -1220,7 +1220,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -1234,14 +1234,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
@@ -1249,7 +1249,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1269,22 +1269,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -1296,7 +1296,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "3" gives Store_ID = 3 as a Decimal.
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1307,11 +1307,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -1322,7 +1322,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Mix_Match_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Mix_Match_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1333,11 +1333,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Mix_Match_Qty_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Mix_Match_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Mix_Match_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Mix_Match_Qty_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Mix_Match_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so a line price of zero cannot be matched.
@@ -1348,7 +1348,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1359,11 +1359,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Ext_Price_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Ext_Price_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Ext_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing. Tax2_ID through Tax6_ID below follow the same
@@ -1376,7 +1376,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "4" gives Tax1_ID = 4 as a Decimal.
-            Me.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1387,11 +1387,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Tax1_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Same rules as Tax1_ID.
@@ -1402,7 +1402,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax2_ID_GreaterThan(ByVal value As String)
@@ -1410,11 +1410,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Tax2_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Same rules as Tax1_ID.
@@ -1425,7 +1425,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax3_ID_GreaterThan(ByVal value As String)
@@ -1433,11 +1433,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Tax3_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Same rules as Tax1_ID.
@@ -1448,7 +1448,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax4_ID_GreaterThan(ByVal value As String)
@@ -1456,11 +1456,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Tax4_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Tax4_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Tax4_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Same rules as Tax1_ID.
@@ -1471,7 +1471,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax5_ID_GreaterThan(ByVal value As String)
@@ -1479,11 +1479,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Tax5_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Tax5_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Tax5_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Same rules as Tax1_ID.
@@ -1494,7 +1494,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax6_ID_GreaterThan(ByVal value As String)
@@ -1502,11 +1502,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Tax6_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Tax6_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Tax6_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so a returned amount of zero cannot be
@@ -1518,7 +1518,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Dol_Returned_Nr", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Dol_Returned_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1529,11 +1529,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Dol_Returned_Nr", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Dol_Returned_Nr", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Dol_Returned_Nr_IsNull()
-        Me.m_DataQuery.AddCriteria("Dol_Returned_Nr", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Dol_Returned_Nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. Other text is compared untrimmed.
@@ -1543,7 +1543,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_Contains(ByVal value As String)
@@ -1557,14 +1557,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
@@ -1572,7 +1572,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1592,22 +1592,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -1618,7 +1618,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1629,11 +1629,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_Level_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Ref_Discount_Level_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so "0" cannot select lines stored with a zero
@@ -1646,7 +1646,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "1001" gives Cust_ID = 1001 as a Decimal.
-            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1657,11 +1657,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Cust_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -1672,7 +1672,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Discount_Item_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Discount_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1683,11 +1683,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Discount_Item_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Discount_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Discount_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Discount_Item_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Discount_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. Other text is compared untrimmed.
@@ -1697,7 +1697,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1708,7 +1708,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1735,21 +1735,21 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_CD_StartsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_CD_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_CD_EqualsNoCase(ByVal value As String)
@@ -1757,7 +1757,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1777,25 +1777,25 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Discount_CD", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Ref_Discount_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Modifiers_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -1806,7 +1806,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1817,11 +1817,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Max_Discount_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Max_Discount_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Max_Discount_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Max_Discount_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Max_Discount_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' IsDate runs before CDate, so non-date text adds nothing. Parsing follows the current
@@ -1832,7 +1832,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsDate(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1866,7 +1866,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 qcriteria = Me.m_DataQuery.NewQueryCriteria
                 qcriteria.colname = "Creat_DT"
                 qcriteria.value = CDate(StartValue)
-                qcriteria.op = DataqueryOps.Equal_To
+                qcriteria.op = DataqueryOps._Equals
                 qcriteria.TruncDate = TruncDateField
                 ' Set in this branch only, as in the change_dt Range method.
                 qcriteria.DataType = "DateTime"
@@ -1886,7 +1886,7 @@ Public Class PosSaleDtlForReturnQueryHelper
             qcriteria = Me.m_DataQuery.NewQueryCriteria
             qcriteria.colname = "Creat_DT"
             qcriteria.value = CDate(value)
-            qcriteria.op = DataqueryOps.Equal_To
+            qcriteria.op = DataqueryOps._Equals
             qcriteria.TruncDate = True
             qcriteria.DataType = "DateTime"
         End If
@@ -1895,16 +1895,16 @@ Public Class PosSaleDtlForReturnQueryHelper
     ''' No blank check is possible on a Date, and Nothing arrives as Date's default value.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Greater_Than)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Same as GreaterThan, with no blank check.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Less_Than)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing, so a tare of zero cannot be matched.
@@ -1915,7 +1915,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1926,11 +1926,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Tare_Wght_NR", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Tare_Wght_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Tare_Wght_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Tare_Wght_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. Other text is compared untrimmed.
@@ -1940,7 +1940,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Weight_Status_CD_Contains(ByVal value As String)
@@ -1954,14 +1954,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Weight_Status_CD_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Weight_Status_CD_EqualsNoCase(ByVal value As String)
@@ -1969,7 +1969,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1989,22 +1989,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Weight_Status_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Weight_Status_CD", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Weight_Status_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Blank or Nothing adds nothing. Other text is compared untrimmed.
@@ -2014,7 +2014,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Custom_TX_Contains(ByVal value As String)
@@ -2028,14 +2028,14 @@ Public Class PosSaleDtlForReturnQueryHelper
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Starts_With, True)
+            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_TX_EndsWith(ByVal value As String)
         'If value is nothing return no filtering condition
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Ends_With, True)
+            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_TX_EqualsNoCase(ByVal value As String)
@@ -2043,7 +2043,7 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 ) Then
-            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equal_To, True)
+            Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2063,22 +2063,22 @@ Public Class PosSaleDtlForReturnQueryHelper
                 ' An empty or Nothing code stops here.
                 Case "E", String.Empty
                     '= equals
-                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equal_To)
+                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     'starts with
-                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Starts_With, True)
+                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Startswith, True)
                 Case "EW"
                     'ends with
-                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Ends_With, True)
+                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only with "ENC".
                 Case "ENC", String.Empty
                     '= equals with No Case
-                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equal_To, True)
+                    Me.m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
     Public Sub SetWhere_Custom_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Custom_TX", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Custom_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -2090,7 +2090,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
             ' "12" gives Dept_ID = 12 as a Decimal.
-            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2101,11 +2101,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -2116,7 +2116,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2127,11 +2127,11 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     ''' <summary>
     ''' Zero, blank and non-numeric text add nothing.
@@ -2142,7 +2142,7 @@ Public Class PosSaleDtlForReturnQueryHelper
                 OrElse String.IsNullOrEmpty(value.Trim) _
                 OrElse IsNumeric(value) = False _
                 OrElse CDbl(value) = 0) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equal_To)
+            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2153,10 +2153,10 @@ Public Class PosSaleDtlForReturnQueryHelper
         If Not (value Is Nothing _
             OrElse String.IsNullOrEmpty(value.Trim) _
             OrElse IsNumeric(value) = False) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.Greater_Than)
+            Me.m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 End Class

@@ -17,7 +17,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' IsNumeric and CDbl but is beyond the Decimal range, so CDec throws an
             ' OverflowException.
             If Microsoft.VisualBasic.IsNumeric(value) AndAlso Not CDbl(value) = Nothing Then
-                m_DataQuery.AddCriteria("Sale_Dtl_Option_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_Dtl_Option_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -52,7 +52,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' A zero category ID is skipped here, the same as in
             ' SetWhere_Sale_Dtl_Option_ID_Equals.
             If Microsoft.VisualBasic.IsNumeric(value) AndAlso Not CDbl(value) = Nothing Then
-                m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -75,7 +75,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Options_Value_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If Microsoft.VisualBasic.IsNumeric(value) AndAlso Not CDbl(value) = Nothing Then
-                m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -97,7 +97,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Value_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -124,7 +124,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Value_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -136,13 +136,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Options_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Order_BY_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If Microsoft.VisualBasic.IsNumeric(value) AndAlso Not CDbl(value) = Nothing Then
-                m_DataQuery.AddCriteria("Order_BY_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Order_BY_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -175,7 +175,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Options_Value_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -196,7 +196,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     End Sub
     Public Sub SetWhere_Options_Value_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Options_Value_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -204,13 +204,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -220,7 +220,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Options_Category_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -241,7 +241,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -249,13 +249,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -271,7 +271,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Text that is not a date adds no filter and raises no error.
             If Microsoft.VisualBasic.IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -295,13 +295,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = GalriVik.DataqueryOps.Range
+                criteria.op = GalriVik.DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf Microsoft.VisualBasic.IsDate(StartValue) Then
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = GalriVik.DataqueryOps.Equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -318,7 +318,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(value)
-                criteria.op = GalriVik.DataqueryOps.Equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -344,7 +344,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -364,7 +364,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -372,13 +372,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -393,7 +393,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If Microsoft.VisualBasic.IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -415,13 +415,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = GalriVik.DataqueryOps.Range
+                criteria.op = GalriVik.DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf Microsoft.VisualBasic.IsDate(StartValue) Then
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = GalriVik.DataqueryOps.Equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -437,7 +437,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(value)
-                criteria.op = GalriVik.DataqueryOps.Equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -459,7 +459,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -479,7 +479,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
@@ -487,13 +487,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -507,7 +507,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -528,7 +528,7 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -540,13 +540,13 @@ Public Class PosSaleDtlOptionQueryHelper : Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub

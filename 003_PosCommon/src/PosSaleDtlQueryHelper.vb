@@ -28,7 +28,7 @@ Public Class PosSaleDtlQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			' The value is converted with CDec before it is stored, unlike GreaterThan, which
 			' passes the text on.
-			m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -51,7 +51,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Unit_Price_NR"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			' The strings are handed over exactly as the caller gave them, with no trimming
 			' and no conversion to Decimal.
 			crit.StaticInValues = values
@@ -76,7 +76,7 @@ Public Class PosSaleDtlQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' Plain Equals passes no fifth argument to AddCriteria. The EqualsNoCase variant
 			' differs only by passing True there.
-			m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -105,7 +105,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_errcrct_ny_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -120,13 +120,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("errcrct_ny", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -139,7 +139,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "errcrct_ny"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -159,7 +159,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -179,7 +179,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -191,13 +191,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -205,7 +205,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Name_TX"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -221,7 +221,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_old_price_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("old_price", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("old_price", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -237,7 +237,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "old_price"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -253,7 +253,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
@@ -265,7 +265,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Parent_POS_Sale_Dtl_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -280,7 +280,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_pcnt_nr_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("pcnt_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("pcnt_nr", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_pcnt_nr_GreaterThan(ByVal value As String)
@@ -292,7 +292,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "pcnt_nr"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -308,7 +308,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_POS_Sale_Dtl_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
@@ -320,7 +320,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "POS_Sale_Dtl_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -335,7 +335,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_POS_Sale_NR_GreaterThan(ByVal value As String)
@@ -347,7 +347,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "POS_Sale_NR"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -363,7 +363,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Qty_Sold_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Qty_Sold_NR_GreaterThan(ByVal value As String)
@@ -375,7 +375,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Qty_Sold_NR"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -391,7 +391,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(ByVal value As String)
@@ -411,7 +411,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -423,13 +423,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -437,7 +437,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Ref_Sale_Dtl_CD"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -453,7 +453,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Scan_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Scan_TX_Contains(ByVal value As String)
@@ -473,7 +473,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -484,13 +484,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -498,7 +498,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Scan_TX"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -513,7 +513,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sku_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Sku_TX_Contains(ByVal value As String)
@@ -533,7 +533,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -544,13 +544,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -558,7 +558,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Sku_TX"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -573,7 +573,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_stuff_we_sell_id_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("stuff_we_sell_id", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("stuff_we_sell_id", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_stuff_we_sell_id_GreaterThan(ByVal value As String)
@@ -585,7 +585,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "stuff_we_sell_id"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -601,7 +601,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_tax_ny_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_tax_ny_Contains(ByVal value As String)
@@ -621,7 +621,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_tax_ny_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -632,13 +632,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("tax_ny", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -646,7 +646,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "tax_ny"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -662,7 +662,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_amnt_nr_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("amnt_nr", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_amnt_nr_GreaterThan(ByVal value As String)
@@ -674,7 +674,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "amnt_nr"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -690,7 +690,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_Dtl_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -705,7 +705,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Sale_Dtl_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -720,7 +720,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Account_Tx_Contains(ByVal value As String)
@@ -740,7 +740,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -751,13 +751,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -765,7 +765,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Account_Tx"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -781,7 +781,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
@@ -801,7 +801,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -812,13 +812,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -826,7 +826,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "POS_Discountable_YN"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -841,7 +841,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
@@ -861,7 +861,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -872,13 +872,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -886,7 +886,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Food_Stamps_YN"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -901,7 +901,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_reg_sell_price_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("reg_sell_price", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("reg_sell_price", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_reg_sell_price_GreaterThan(ByVal value As String)
@@ -913,7 +913,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "reg_sell_price"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -929,7 +929,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Sale_ID_GreaterThan(ByVal value As String)
@@ -941,7 +941,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Sale_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -957,7 +957,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_returned_id_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("returned_id", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("returned_id", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_returned_id_GreaterThan(ByVal value As String)
@@ -969,7 +969,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "returned_id"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -985,7 +985,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Qty_Returned_Nr_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Qty_Returned_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Qty_Returned_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Qty_Returned_Nr_GreaterThan(ByVal value As String)
@@ -997,7 +997,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Qty_Returned_Nr"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1014,7 +1014,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_change_dt_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1040,13 +1040,13 @@ Public Class PosSaleDtlQueryHelper
 				crit.colname = "change_dt"
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.InBetween
+				crit.op = DataqueryOps.Between
 				crit.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim crit = m_DataQuery.NewQueryCriteria
 				crit.colname = "change_dt"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				' TruncDate carries the caller's choice in this fallback too, so both branches
 				' treat the time part the same way.
 				crit.TruncDate = TruncDateField
@@ -1063,7 +1063,7 @@ Public Class PosSaleDtlQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "change_dt"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -1096,7 +1096,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -1116,7 +1116,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1127,13 +1127,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1141,7 +1141,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Activ_YN"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1158,7 +1158,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -1182,7 +1182,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Store_ID_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1194,13 +1194,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1212,7 +1212,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Store_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1227,7 +1227,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mix_Match_Qty_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Mix_Match_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mix_Match_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Mix_Match_Qty_NR_GreaterThan(ByVal value As String)
@@ -1239,7 +1239,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Mix_Match_Qty_NR"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1255,7 +1255,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ext_Price_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ext_Price_NR_GreaterThan(ByVal value As String)
@@ -1267,7 +1267,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Ext_Price_NR"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1283,7 +1283,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax1_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tax1_ID_GreaterThan(ByVal value As String)
@@ -1295,7 +1295,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Tax1_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1310,7 +1310,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax2_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tax2_ID_GreaterThan(ByVal value As String)
@@ -1322,7 +1322,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Tax2_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1337,7 +1337,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax3_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tax3_ID_GreaterThan(ByVal value As String)
@@ -1349,7 +1349,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Tax3_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1364,7 +1364,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax4_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tax4_ID_GreaterThan(ByVal value As String)
@@ -1376,7 +1376,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Tax4_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1391,7 +1391,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax5_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tax5_ID_GreaterThan(ByVal value As String)
@@ -1403,7 +1403,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Tax5_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1418,7 +1418,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax6_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tax6_ID_GreaterThan(ByVal value As String)
@@ -1430,7 +1430,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Tax6_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1446,7 +1446,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dol_Returned_Nr_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Dol_Returned_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Dol_Returned_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Dol_Returned_Nr_GreaterThan(ByVal value As String)
@@ -1458,7 +1458,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Dol_Returned_Nr"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1473,7 +1473,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Price_CD_Contains(ByVal value As String)
@@ -1493,7 +1493,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1504,13 +1504,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1518,7 +1518,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Ref_Price_CD"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1533,7 +1533,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Discount_Level_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Discount_Level_ID_GreaterThan(ByVal value As String)
@@ -1545,7 +1545,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Ref_Discount_Level_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1561,7 +1561,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
@@ -1573,7 +1573,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Cust_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1588,7 +1588,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Discount_Item_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Discount_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Discount_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Discount_Item_ID_GreaterThan(ByVal value As String)
@@ -1600,7 +1600,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Discount_Item_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1615,7 +1615,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Discount_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Discount_CD_Contains(ByVal value As String)
@@ -1635,7 +1635,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Ref_Discount_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1646,13 +1646,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1660,7 +1660,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Ref_Discount_CD"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1675,7 +1675,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Max_Discount_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Max_Discount_NR_GreaterThan(ByVal value As String)
@@ -1687,7 +1687,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Max_Discount_NR"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1703,7 +1703,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tare_Wght_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tare_Wght_NR_GreaterThan(ByVal value As String)
@@ -1715,7 +1715,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Tare_Wght_NR"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1730,7 +1730,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Weight_Status_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Weight_Status_CD_Contains(ByVal value As String)
@@ -1750,7 +1750,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Weight_Status_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1761,13 +1761,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1775,7 +1775,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Weight_Status_CD"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1791,7 +1791,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Custom_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Custom_TX_Contains(ByVal value As String)
@@ -1811,7 +1811,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Custom_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1822,13 +1822,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1836,7 +1836,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Custom_TX"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1851,7 +1851,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -1863,7 +1863,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Dept_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1878,7 +1878,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -1890,7 +1890,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Category_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1906,7 +1906,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -1918,7 +1918,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Sub_Category_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1934,7 +1934,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Modifiers_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_Contains(ByVal value As String)
@@ -1954,7 +1954,7 @@ Public Class PosSaleDtlQueryHelper
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1965,13 +1965,13 @@ Public Class PosSaleDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1979,7 +1979,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Modifiers_TX"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1995,7 +1995,7 @@ Public Class PosSaleDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Cust_Group_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Cust_Group_ID_GreaterThan(ByVal value As String)
@@ -2007,7 +2007,7 @@ Public Class PosSaleDtlQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Ref_Cust_Group_ID"
-			crit.op = DataqueryOps.IN_List
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub

@@ -49,7 +49,7 @@ Public Class PosSaleQueryHelper
             ' InvalidCastException on text such as "abc". Because of the zero check, an input of
             ' "0" or "0.00" adds no condition, so this method cannot filter for a zero Sale_ID. A
             ' padded " 12 " passes every check, and CDec turns it into 12D.
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -86,7 +86,7 @@ Public Class PosSaleQueryHelper
             ' what gets passed, so " AB " is searched with its spaces. No trailing True is passed,
             ' which makes this the plain Equals form that SetWhere_Cust_Card_CD also uses for
             ' option "E".
-            m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -136,7 +136,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The only difference from SetWhere_Cust_Card_CD_Equals is the trailing True. This is
             ' the form reached through option "ENC".
-            m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -166,7 +166,7 @@ Public Class PosSaleQueryHelper
                 ' In VB string comparison Nothing equals String.Empty, so both a Nothing and an
                 ' empty QueryOption land here. They get the Equals form without the trailing True.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps.StartsWith, True)
                 Case "EW"
@@ -174,7 +174,7 @@ Public Class PosSaleQueryHelper
                 ' This is reached only by the literal "ENC". An empty option has already matched
                 ' the "E" case above.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataQueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -198,7 +198,7 @@ Public Class PosSaleQueryHelper
             ' The guard is the same as for Sale_ID: "0" and non-numeric input add nothing.
             ' IsNumeric is evaluated first so that "value <> 0" never sees text it cannot convert.
             ' CDec of "42" gives 42D.
-            m_DataQuery.AddCriteria("emp_id", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("emp_id", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -232,7 +232,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' "0" is rejected by the "<> 0" check, so an Equals filter on a zero sale number
             ' cannot be built through this method. "1001" becomes 1001D through CDec.
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -265,7 +265,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' The guard order matters here as in the other numeric Equals setters. IsNumeric
             ' before "<> 0" avoids a conversion exception on non-numeric text.
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -297,7 +297,7 @@ Public Class PosSaleQueryHelper
         ' Validate input before setting condition in query.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' "0" and blank input are dropped without error. "3" becomes 3D.
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -332,7 +332,7 @@ Public Class PosSaleQueryHelper
             ' the input follows the machine's settings. A string with no time part converts to
             ' midnight of that day. This path sets no TruncDate; use SetWhere_Trans_DT_DateTrunc
             ' for that.
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Public Class PosSaleQueryHelper
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataQueryOps.Range
+                    .op = DataQueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -378,7 +378,7 @@ Public Class PosSaleQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
-                    .op = DataQueryOps.Equals
+                    .op = DataQueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -398,7 +398,7 @@ Public Class PosSaleQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Trans_DT"
                 .value = CDate(value)
-                .op = DataQueryOps.Equals
+                .op = DataQueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -444,7 +444,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A whitespace-only value is rejected, but a padded one is passed untrimmed. No
             ' trailing True is given, so this is the form option "E" maps to in SetWhere_Void_YN.
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -493,7 +493,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Void_YN_Equals only by the trailing True and is what
             ' option "ENC" maps to.
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -522,13 +522,13 @@ Public Class PosSaleQueryHelper
                 ' Both a Nothing and an empty QueryOption match here, because VB compares Nothing
                 ' equal to String.Empty.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps.Equals)
+                    m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Void_YN", value, "String", DataQueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -550,7 +550,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Parsing follows the current culture, as in SetWhere_Trans_DT_Equals. No TruncDate is
             ' set, so the time part of the converted value is kept in the condition.
-            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -582,7 +582,7 @@ Public Class PosSaleQueryHelper
                     .colname = "Trans_Complete_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataQueryOps.Range
+                    .op = DataQueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -590,7 +590,7 @@ Public Class PosSaleQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Trans_Complete_DT"
                     .value = CDate(StartValue)
-                    .op = DataQueryOps.Equals
+                    .op = DataQueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -609,7 +609,7 @@ Public Class PosSaleQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Trans_Complete_DT"
                 .value = CDate(value)
-                .op = DataQueryOps.Equals
+                .op = DataQueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -653,7 +653,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A blank value is rejected, but surrounding spaces are kept in the value passed. This
             ' is the Equals form without the trailing True.
-            m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -701,7 +701,7 @@ Public Class PosSaleQueryHelper
         ' Validate input before setting condition in query.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is the Equals form with the trailing True, the one reached by option "ENC".
-            m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -728,13 +728,13 @@ Public Class PosSaleQueryHelper
                     m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps.Contains, True)
                 ' Both a Nothing and an empty QueryOption end up here.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps.Equals)
+                    m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("ref_sale_sts_cd", value, "String", DataQueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -757,7 +757,7 @@ Public Class PosSaleQueryHelper
             ' The zero check rejects "0", so a filter for a zero total cannot be built with
             ' Equals. "19.99" passes IsNumeric and CDec turns it into 19.99D. The decimal
             ' separator follows the current culture.
-            m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -790,7 +790,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' The input is parsed with the current culture. A value without a time part becomes
             ' midnight, and no truncation is requested.
-            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -822,7 +822,7 @@ Public Class PosSaleQueryHelper
                     .colname = "change_dt"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataQueryOps.Range
+                    .op = DataQueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -831,7 +831,7 @@ Public Class PosSaleQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "change_dt"
                     .value = CDate(StartValue)
-                    .op = DataQueryOps.Equals
+                    .op = DataQueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -850,7 +850,7 @@ Public Class PosSaleQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "change_dt"
                 .value = CDate(value)
-                .op = DataQueryOps.Equals
+                .op = DataQueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -894,7 +894,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Whitespace-only input is dropped and padded input is kept as is. There is no
             ' trailing True; this is option "E" of SetWhere_Activ_YN.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -942,7 +942,7 @@ Public Class PosSaleQueryHelper
         ' Validate input before setting condition in query.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is the Equals form with the trailing True, the one reached by option "ENC".
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -969,13 +969,13 @@ Public Class PosSaleQueryHelper
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Contains, True)
                 ' A Nothing or empty option selects this Equals form.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -997,7 +997,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' IsNumeric runs before "<> 0", so text input is rejected instead of throwing. "0" is
             ' rejected by the zero check. "250" becomes 250D.
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -1030,7 +1030,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank input is dropped and padded input is passed untrimmed. This is the form option
             ' "E" maps to.
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -1078,7 +1078,7 @@ Public Class PosSaleQueryHelper
         ' Validate input before setting condition in query.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from the Equals form only by the trailing True.
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -1105,13 +1105,13 @@ Public Class PosSaleQueryHelper
                     m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps.Contains, True)
                 ' A Nothing or empty QueryOption matches this case.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps.Equals)
+                    m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataQueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1133,7 +1133,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' The same guard as the other numeric Equals setters applies: "0" and non-numeric
             ' input add nothing. "7" becomes 7D.
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -1166,7 +1166,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' Because "0" is rejected, sales that earned zero points cannot be selected through
             ' Equals. Use GreaterThan or IsNull instead. "15" becomes 15D.
-            m_DataQuery.AddCriteria("Total_Points_Earned_NR", CDec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Total_Points_Earned_NR", CDec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -1199,7 +1199,7 @@ Public Class PosSaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A padded value is passed with its spaces. This is the Equals form used by option
             ' "E".
-            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -1247,7 +1247,7 @@ Public Class PosSaleQueryHelper
         ' Validate input before setting condition in query.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is the Equals form with the trailing True, the one reached by option "ENC".
-            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -1275,13 +1275,13 @@ Public Class PosSaleQueryHelper
                     m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps.Contains, True)
                 ' Both a Nothing and an empty QueryOption select this case.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps.Equals)
+                    m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataQueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1304,7 +1304,7 @@ Public Class PosSaleQueryHelper
             ' The numeric and non-zero checks only decide whether the call happens. The
             ' unconverted string is passed with data type "String", unlike the other ID columns,
             ' which use "Decimal".
-            m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 

@@ -19,7 +19,7 @@ Public Class PosSaleSearchQueryHelper
 
 		' Reaching here means the text is non-blank, numeric and not zero. "0.00" and "-0" both
 		' stop at the zero test, just as "0" does.
-		m_dataquery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Sale_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -27,7 +27,7 @@ Public Class PosSaleSearchQueryHelper
 
 		' Unlike Equals there is no zero test, so "0" adds Sale_ID > 0. The text is handed on as
 		' given, tagged "Decimal", not run through CDec.
-		m_dataquery.AddCriteria("Sale_ID", value, "Decimal", GalriVik.DataqueryOps.gtOperator)
+		m_dataquery.AddCriteria("Sale_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	Public Sub SetWhere_Sale_ID_IN_List(ByVal values As List(Of String))
 
@@ -36,17 +36,17 @@ Public Class PosSaleSearchQueryHelper
 		' assigned to StaticInValues.
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Sale_ID" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Sale_ID" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Sale_ID_IsNull()
 		' Takes no input, so there is no guard: every call requests the condition.
-		m_dataquery.AddCriteria("Sale_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Sale_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Sale_ID_IsNotNull()
-		m_dataquery.AddCriteria("Sale_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Sale_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Sale_ID
 
@@ -57,29 +57,29 @@ Public Class PosSaleSearchQueryHelper
         If CDbl(value) = 0 Then Exit Sub   'Just exit if a zero is specified
 
 		' Same rules as Sale_ID Equals. Zero, in any form IsNumeric accepts, adds no condition.
-		m_dataquery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_POS_Sale_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) = False Then Exit Sub
 
 		' Zero passes here and the raw text is passed on, as with Sale_ID GreaterThan.
-		m_dataquery.AddCriteria("POS_Sale_NR", value, "Decimal", GalriVik.DataqueryOps.gtOperator)
+		m_dataquery.AddCriteria("POS_Sale_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	Public Sub SetWhere_POS_Sale_NR_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "POS_Sale_NR" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "POS_Sale_NR" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_POS_Sale_NR_IsNull()
-		m_dataquery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_POS_Sale_NR_IsNotNull()
-		m_dataquery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for POS_Sale_NR
 
@@ -90,28 +90,28 @@ Public Class PosSaleSearchQueryHelper
         If CDbl(value) = 0 Then Exit Sub   'Just exit if a zero is specified
 
 		' Zero is read as no register number and adds no condition.
-		m_dataquery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Reg_Num_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) = False Then Exit Sub
 
-		m_dataquery.AddCriteria("Reg_Num_NR", value, "Decimal", GalriVik.DataqueryOps.gtOperator)
+		m_dataquery.AddCriteria("Reg_Num_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	Public Sub SetWhere_Reg_Num_NR_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Reg_Num_NR" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Reg_Num_NR" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Reg_Num_NR_IsNull()
-		m_dataquery.AddCriteria("Reg_Num_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Reg_Num_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Reg_Num_NR_IsNotNull()
-		m_dataquery.AddCriteria("Reg_Num_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Reg_Num_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Reg_Num_NR
 
@@ -123,28 +123,28 @@ Public Class PosSaleSearchQueryHelper
 
 		' Zero is read as no store and adds no condition. Store_Number_TX and Store_Name_TX give
 		' text matching on the same store.
-		m_dataquery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) = False Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.gtOperator)
+		m_dataquery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	Public Sub SetWhere_Store_ID_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Store_ID" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Store_ID" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Store_ID_IsNull()
-		m_dataquery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Store_ID_IsNotNull()
-		m_dataquery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Store_ID
 
@@ -155,31 +155,31 @@ Public Class PosSaleSearchQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		' Store_Number_TX is held as text, so "007" and "7" are different values here.
-		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Store_Number_TX_Contains(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		' A value that is only blank was rejected above, so there is always at least one non-space
 		' character to search for.
-		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 	End Sub
 	Public Sub SetWhere_Store_Number_TX_StartsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 	End Sub
 	Public Sub SetWhere_Store_Number_TX_EndsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Store_Number_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		' Same column and operator as Equals. The only difference is the extra True argument,
 		' which Contains, StartsWith and EndsWith pass too.
-		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+		m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' The option is matched exactly against "C", "E", "SW", "EW" and "ENC"; any other code adds no
@@ -190,35 +190,35 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		If QueryOption = "C" Then
-			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
-			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW" Then
-			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+			m_dataquery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Store_Number_TX_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Store_Number_TX" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Store_Number_TX" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Store_Number_TX_IsNull()
-		m_dataquery.AddCriteria("Store_Number_TX", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Store_Number_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Store_Number_TX_IsNotNull()
-		m_dataquery.AddCriteria("Store_Number_TX", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Store_Number_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Store_Number_TX
 
@@ -226,61 +226,61 @@ Public Class PosSaleSearchQueryHelper
     Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Store_Name_TX_Contains(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 	End Sub
 	Public Sub SetWhere_Store_Name_TX_StartsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 	End Sub
 	Public Sub SetWhere_Store_Name_TX_EndsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+		m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	Public Sub SetWhere_Store_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		If QueryOption = "C" Then
-			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
-			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW" Then
-			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+			m_dataquery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Store_Name_TX_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Store_Name_TX" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Store_Name_TX" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Store_Name_TX_IsNull()
-		m_dataquery.AddCriteria("Store_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Store_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Store_Name_TX_IsNotNull()
-		m_dataquery.AddCriteria("Store_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Store_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Store_Name_TX
 
@@ -293,7 +293,7 @@ Public Class PosSaleSearchQueryHelper
 
 		' This overload passes no TruncDate setting. DateTrunc and the Range overloads set
 		' TruncDate on the same column.
-		m_dataquery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Trans_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
 		' Defaults TruncDateField to True, so the short overload always passes TruncDate = True.
@@ -312,7 +312,7 @@ Public Class PosSaleSearchQueryHelper
 				.colname = "Trans_DT"
 				.value = CDate(StartValue)
 				.Endvalue = CDate(EndValue)
-				.op = GalriVik.DataqueryOps.btwOperator
+				.op = GalriVik.DataqueryOps.Between
 				.TruncDate = TruncDateField
 			End With
 		Else
@@ -320,7 +320,7 @@ Public Class PosSaleSearchQueryHelper
 				With m_dataquery.NewQueryCriteria
 					.colname = "Trans_DT"
 					.value = CDate(StartValue)
-					.op = GalriVik.DataqueryOps.eqOperator
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -338,7 +338,7 @@ Public Class PosSaleSearchQueryHelper
 		With m_dataquery.NewQueryCriteria
 			.colname = "Trans_DT"
 			.value = CDate(value)
-			.op = GalriVik.DataqueryOps.eqOperator
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With
@@ -349,20 +349,20 @@ Public Class PosSaleSearchQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Trans_DT_GreaterThan(ByVal value As DateTime)
 
-		m_dataquery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.gtOperator)
+		m_dataquery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	''' <summary>
 	''' Same input rule as GreaterThan. Any DateTime, including MinValue, adds a condition.
 	''' </summary>
 	Public Sub SetWhere_Trans_DT_LessThan(ByVal value As DateTime)
 
-		m_dataquery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.ltOperator)
+		m_dataquery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 	End Sub
 	Public Sub SetWhere_Trans_DT_IsNull()
-		m_dataquery.AddCriteria("Trans_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Trans_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Trans_DT_IsNotNull()
-		m_dataquery.AddCriteria("Trans_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Trans_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Trans_DT
 
@@ -372,27 +372,27 @@ Public Class PosSaleSearchQueryHelper
 
 		' Compared as text exactly as given. "y" and "Y" are both passed through unchanged, and no
 		' check limits the value to a Y/N pair.
-		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Void_YN_Contains(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.contOperator, True)
+		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 	End Sub
 	Public Sub SetWhere_Void_YN_StartsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.swOperator, True)
+		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 	End Sub
 	Public Sub SetWhere_Void_YN_EndsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+		m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option handling as SetWhere_Store_Number_TX: an empty or Nothing option means
@@ -402,35 +402,35 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		If QueryOption = "C" Then
-			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.contOperator, True)
+			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.eqOperator)
+			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
-			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.swOperator, True)
+			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW" Then
-			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+			m_dataquery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Void_YN_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Void_YN" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Void_YN" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Void_YN_IsNull()
-		m_dataquery.AddCriteria("Void_YN", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Void_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Void_YN_IsNotNull()
-		m_dataquery.AddCriteria("Void_YN", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Void_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Void_YN
 
@@ -439,7 +439,7 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsDate(value) = False Then Exit Sub
 
-        m_dataquery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.eqOperator)
+        m_dataquery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Trans_Complete_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         ' TruncDate defaults to True, as for Trans_DT.
@@ -455,7 +455,7 @@ Public Class PosSaleSearchQueryHelper
                 .colname = "Trans_Complete_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = GalriVik.DataqueryOps.btwOperator
+                .op = GalriVik.DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         Else
@@ -463,7 +463,7 @@ Public Class PosSaleSearchQueryHelper
                 With m_dataquery.NewQueryCriteria
                     .colname = "Trans_Complete_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.eqOperator
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -481,7 +481,7 @@ Public Class PosSaleSearchQueryHelper
         With m_dataquery.NewQueryCriteria
             .colname = "Trans_Complete_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps.eqOperator
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -491,17 +491,17 @@ Public Class PosSaleSearchQueryHelper
     ''' </summary>
     Public Sub SetWhere_Trans_Complete_DT_GreaterThan(ByVal value As DateTime)
 
-        m_dataquery.AddCriteria("Trans_Complete_DT", value, "DateTime", GalriVik.DataqueryOps.gtOperator)
+        m_dataquery.AddCriteria("Trans_Complete_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Trans_Complete_DT_LessThan(ByVal value As DateTime)
 
-        m_dataquery.AddCriteria("Trans_Complete_DT", value, "DateTime", GalriVik.DataqueryOps.ltOperator)
+        m_dataquery.AddCriteria("Trans_Complete_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Trans_Complete_DT_IsNull()
-        m_dataquery.AddCriteria("Trans_Complete_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.isNullOperator)
+        m_dataquery.AddCriteria("Trans_Complete_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Trans_Complete_DT_IsNotNull()
-        m_dataquery.AddCriteria("Trans_Complete_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.isNotNullOperator)
+        m_dataquery.AddCriteria("Trans_Complete_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region ' Where Conditions for Trans_Complete_DT
 
@@ -509,61 +509,61 @@ Public Class PosSaleSearchQueryHelper
     Public Sub SetWhere_Sale_Type_CD_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.eqOperator)
+        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Sale_Type_CD_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.contOperator, True)
+        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Sale_Type_CD_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.swOperator, True)
+        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Sale_Type_CD_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Sale_Type_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+        m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Sale_Type_CD(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.contOperator, True)
+            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.eqOperator)
+            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
-            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.swOperator, True)
+            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
         ElseIf QueryOption = "EW" Then
-            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+            m_dataquery.AddCriteria("Sale_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Sale_Type_CD_IN_List(ByVal values As List(Of String))
 
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-            qc.colname = "Sale_Type_CD" : qc.op = GalriVik.DataqueryOps.inOperator
+            qc.colname = "Sale_Type_CD" : qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
     Public Sub SetWhere_Sale_Type_CD_IsNull()
-        m_dataquery.AddCriteria("Sale_Type_CD", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+        m_dataquery.AddCriteria("Sale_Type_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sale_Type_CD_IsNotNull()
-        m_dataquery.AddCriteria("Sale_Type_CD", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+        m_dataquery.AddCriteria("Sale_Type_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region ' Where Conditions for Sale_Type_CD
 
@@ -577,7 +577,7 @@ Public Class PosSaleSearchQueryHelper
 
         ' CDec keeps the fraction, so "12.50" is matched as 12.5. The decimal is passed, not the
         ' text.
-        m_dataquery.AddCriteria("Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.eqOperator)
+        m_dataquery.AddCriteria("Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Total_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -585,22 +585,22 @@ Public Class PosSaleSearchQueryHelper
 
         ' The text is passed as given, so "12.50" stays a string tagged "Decimal". Zero is
         ' accepted.
-        m_dataquery.AddCriteria("Total_NR", value, "Decimal", GalriVik.DataqueryOps.gtOperator)
+        m_dataquery.AddCriteria("Total_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Total_NR_IN_List(ByVal values As List(Of String))
 
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-            qc.colname = "Total_NR" : qc.op = GalriVik.DataqueryOps.inOperator
+            qc.colname = "Total_NR" : qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
     Public Sub SetWhere_Total_NR_IsNull()
-        m_dataquery.AddCriteria("Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.isNullOperator)
+        m_dataquery.AddCriteria("Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Total_NR_IsNotNull()
-        m_dataquery.AddCriteria("Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.isNotNullOperator)
+        m_dataquery.AddCriteria("Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region ' Where Conditions for Total_NR
 
@@ -609,7 +609,7 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsDate(value) = False Then Exit Sub
 
-		m_dataquery.AddCriteria("Change_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Change_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Change_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
 		SetWhere_Change_DT_Range(StartValue, EndValue, True)
@@ -624,7 +624,7 @@ Public Class PosSaleSearchQueryHelper
 				.colname = "Change_DT"
 				.value = CDate(StartValue)
 				.Endvalue = CDate(EndValue)
-				.op = GalriVik.DataqueryOps.btwOperator
+				.op = GalriVik.DataqueryOps.Between
 				.TruncDate = TruncDateField
 			End With
 		Else
@@ -632,7 +632,7 @@ Public Class PosSaleSearchQueryHelper
 				With m_dataquery.NewQueryCriteria
 					.colname = "Change_DT"
 					.value = CDate(StartValue)
-					.op = GalriVik.DataqueryOps.eqOperator
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -649,7 +649,7 @@ Public Class PosSaleSearchQueryHelper
 		With m_dataquery.NewQueryCriteria
 			.colname = "Change_DT"
 			.value = CDate(value)
-			.op = GalriVik.DataqueryOps.eqOperator
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With
@@ -659,17 +659,17 @@ Public Class PosSaleSearchQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Change_DT_GreaterThan(ByVal value As DateTime)
 
-		m_dataquery.AddCriteria("Change_DT", value, "DateTime", GalriVik.DataqueryOps.gtOperator)
+		m_dataquery.AddCriteria("Change_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	Public Sub SetWhere_Change_DT_LessThan(ByVal value As DateTime)
 
-		m_dataquery.AddCriteria("Change_DT", value, "DateTime", GalriVik.DataqueryOps.ltOperator)
+		m_dataquery.AddCriteria("Change_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 	End Sub
 	Public Sub SetWhere_Change_DT_IsNull()
-		m_dataquery.AddCriteria("Change_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Change_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Change_DT_IsNotNull()
-		m_dataquery.AddCriteria("Change_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Change_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Change_DT
 
@@ -679,27 +679,27 @@ Public Class PosSaleSearchQueryHelper
 
 		' Text equality with no case flag. Use the NoCase setter or the "ENC" option for the call
 		' that passes True.
-		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.contOperator, True)
+		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 	End Sub
 	Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.swOperator, True)
+		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 	End Sub
 	Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+		m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' The option codes and their defaults match the other text columns.
@@ -708,35 +708,35 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		If QueryOption = "C" Then
-			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.contOperator, True)
+			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eqOperator)
+			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
-			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.swOperator, True)
+			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW" Then
-			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+			m_dataquery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Activ_YN" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Activ_YN" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Activ_YN_IsNull()
-		m_dataquery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Activ_YN_IsNotNull()
-		m_dataquery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Activ_YN
 
@@ -747,29 +747,29 @@ Public Class PosSaleSearchQueryHelper
         ' Zero is read as no customer and adds no condition.
         If CDbl(value) = 0 Then Exit Sub   'Just exit if a zero is specified
 
-        m_dataquery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eqOperator)
+        m_dataquery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) = False Then Exit Sub
 
         ' Zero passes here and the raw text is passed on.
-        m_dataquery.AddCriteria("Cust_ID", value, "Decimal", GalriVik.DataqueryOps.gtOperator)
+        m_dataquery.AddCriteria("Cust_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Cust_ID_IN_List(ByVal values As List(Of String))
 
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-            qc.colname = "Cust_ID" : qc.op = GalriVik.DataqueryOps.inOperator
+            qc.colname = "Cust_ID" : qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
     Public Sub SetWhere_Cust_ID_IsNull()
-        m_dataquery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNullOperator)
+        m_dataquery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        m_dataquery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNotNullOperator)
+        m_dataquery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region ' Where Conditions for Cust_ID
 
@@ -779,27 +779,27 @@ Public Class PosSaleSearchQueryHelper
 
 		' Customer_Name_TX is matched as text. Only the blank test trims, so a name with
 		' surrounding spaces is searched with them.
-		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Customer_Name_TX_Contains(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 	End Sub
 	Public Sub SetWhere_Customer_Name_TX_StartsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 	End Sub
 	Public Sub SetWhere_Customer_Name_TX_EndsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Customer_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+		m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' The option codes and their defaults match the other text columns.
@@ -808,35 +808,35 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		If QueryOption = "C" Then
-			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
-			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW" Then
-			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+			m_dataquery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Customer_Name_TX_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Customer_Name_TX" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Customer_Name_TX" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Customer_Name_TX_IsNull()
-		m_dataquery.AddCriteria("Customer_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Customer_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Customer_Name_TX_IsNotNull()
-		m_dataquery.AddCriteria("Customer_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Customer_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Customer_Name_TX
 
@@ -845,27 +845,27 @@ Public Class PosSaleSearchQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		' Card numbers are matched as text, so leading zeros count and "0012" does not equal "12".
-		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Card_No_TX_Contains(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 	End Sub
 	Public Sub SetWhere_Card_No_TX_StartsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 	End Sub
 	Public Sub SetWhere_Card_No_TX_EndsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+		m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' The option codes and their defaults match the other text columns.
@@ -874,35 +874,35 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		If QueryOption = "C" Then
-			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.contOperator, True)
+			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.eqOperator)
+			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
-			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.swOperator, True)
+			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW" Then
-			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+			m_dataquery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Card_No_TX_IN_List(ByVal values As List(Of String))
 
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "Card_No_TX" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "Card_No_TX" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_Card_No_TX_IsNull()
-		m_dataquery.AddCriteria("Card_No_TX", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("Card_No_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Card_No_TX_IsNotNull()
-		m_dataquery.AddCriteria("Card_No_TX", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("Card_No_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for Card_No_TX
 
@@ -913,29 +913,29 @@ Public Class PosSaleSearchQueryHelper
         ' Zero is read as no invoice and adds no condition.
         If CDbl(value) = 0 Then Exit Sub   'Just exit if a zero is specified
 
-        m_dataquery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eqOperator)
+        m_dataquery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Invoice_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) = False Then Exit Sub
 
         ' Zero passes here and the raw text is passed on.
-        m_dataquery.AddCriteria("Invoice_ID", value, "Decimal", GalriVik.DataqueryOps.gtOperator)
+        m_dataquery.AddCriteria("Invoice_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Invoice_ID_IN_List(ByVal values As List(Of String))
 
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-            qc.colname = "Invoice_ID" : qc.op = GalriVik.DataqueryOps.inOperator
+            qc.colname = "Invoice_ID" : qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
     Public Sub SetWhere_Invoice_ID_IsNull()
-        m_dataquery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNullOperator)
+        m_dataquery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Invoice_ID_IsNotNull()
-        m_dataquery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.isNotNullOperator)
+        m_dataquery.AddCriteria("Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region ' Where Conditions for Invoice_ID
 
@@ -945,27 +945,27 @@ Public Class PosSaleSearchQueryHelper
 
 		' SuspendSale_ID is a text column, so "0" adds a condition here, unlike the numeric id
 		' setters.
-		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.eqOperator)
+		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_SuspendSale_ID_Contains(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.contOperator, True)
+		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
 	End Sub
 	Public Sub SetWhere_SuspendSale_ID_StartsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.swOperator, True)
+		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
 	End Sub
 	Public Sub SetWhere_SuspendSale_ID_EndsWith(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_SuspendSale_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+		m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' The option codes and their defaults match the other text columns.
@@ -974,19 +974,19 @@ Public Class PosSaleSearchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
 		If QueryOption = "C" Then
-			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.contOperator, True)
+			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.eqOperator)
+			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW" Then
-			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.swOperator, True)
+			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW" Then
-			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.ewOperator, True)
+			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps.eqOperator, True)
+			m_dataquery.AddCriteria("SuspendSale_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_SuspendSale_ID_IN_List(ByVal values As List(Of String))
@@ -994,16 +994,16 @@ Public Class PosSaleSearchQueryHelper
 		' An empty list adds nothing. A Nothing list throws at values.Count.
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
-			qc.colname = "SuspendSale_ID" : qc.op = GalriVik.DataqueryOps.inOperator
+			qc.colname = "SuspendSale_ID" : qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 
 	End Sub
 	Public Sub SetWhere_SuspendSale_ID_IsNull()
-		m_dataquery.AddCriteria("SuspendSale_ID", String.Empty, "String", GalriVik.DataqueryOps.isNullOperator)
+		m_dataquery.AddCriteria("SuspendSale_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_SuspendSale_ID_IsNotNull()
-		m_dataquery.AddCriteria("SuspendSale_ID", String.Empty, "String", GalriVik.DataqueryOps.isNotNullOperator)
+		m_dataquery.AddCriteria("SuspendSale_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 #End Region ' Where Conditions for SuspendSale_ID
 

@@ -25,7 +25,7 @@ Public Class PosSettingQueryHelper
                 ' Once IsNumeric passes, VB converts the string for this compare. So "0", "0.0"
                 ' and " 0" all count as zero and add no filter.
                 If value <> 0 Then
-                    m_DataQuery.AddCriteria("SETTING_ID", CDec(value), DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SETTING_ID", CDec(value), DataqueryOps._Equals)
                 End If
             End If
 
@@ -60,7 +60,7 @@ Public Class PosSettingQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("NAME", value, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("NAME", value, DataqueryOps._Equals)
 
         End If
 
@@ -100,7 +100,7 @@ Public Class PosSettingQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("NAME", value, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("NAME", value, DataqueryOps._Equals, True)
 
         End If
 
@@ -117,13 +117,13 @@ Public Class PosSettingQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("NAME", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = Nothing) Then
-                m_DataQuery.AddCriteria("NAME", value, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("NAME", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("NAME", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("NAME", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = Nothing) Then
-                m_DataQuery.AddCriteria("NAME", value, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("NAME", value, DataqueryOps._Equals, True)
             End If
 
         End If
@@ -140,7 +140,7 @@ Public Class PosSettingQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("VALUE", value, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VALUE", value, DataqueryOps._Equals)
 
         End If
 
@@ -180,7 +180,7 @@ Public Class PosSettingQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("VALUE", value, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VALUE", value, DataqueryOps._Equals, True)
 
         End If
 
@@ -194,13 +194,13 @@ Public Class PosSettingQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("VALUE", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = Nothing) Then
-                m_DataQuery.AddCriteria("VALUE", value, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VALUE", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("VALUE", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("VALUE", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = Nothing) Then
-                m_DataQuery.AddCriteria("VALUE", value, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VALUE", value, DataqueryOps._Equals, True)
             End If
 
         End If
@@ -220,7 +220,7 @@ Public Class PosSettingQueryHelper
             If IsNumeric(value) Then
                 ' Same zero rule as SETTING_ID: a numeric value equal to 0 adds no criterion.
                 If value <> 0 Then
-                    m_DataQuery.AddCriteria("STORE_ID", CDec(value), DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("STORE_ID", CDec(value), DataqueryOps._Equals)
                 End If
             End If
 
@@ -255,7 +255,7 @@ Public Class PosSettingQueryHelper
             If IsDate(value) Then
                 ' TruncDate is not set here, unlike SetWhere_CHANGE_DT_DateTrunc and the Range
                 ' overloads.
-                m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps._Equals)
             End If
 
         End If
@@ -287,7 +287,7 @@ Public Class PosSettingQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "CHANGE_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                 End With
             End If
@@ -306,7 +306,7 @@ Public Class PosSettingQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "CHANGE_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                 End With
             End If
@@ -339,7 +339,7 @@ Public Class PosSettingQueryHelper
             If IsNumeric(value) Then
                 ' Same zero rule as SETTING_ID: a numeric value equal to 0 adds no criterion.
                 If value <> 0 Then
-                    m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), DataqueryOps._Equals)
                 End If
             End If
 
@@ -369,7 +369,7 @@ Public Class PosSettingQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps._Equals)
 
         End If
 
@@ -409,7 +409,7 @@ Public Class PosSettingQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps._Equals, True)
 
         End If
 
@@ -423,13 +423,13 @@ Public Class PosSettingQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = Nothing) Then
-                m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = Nothing) Then
-                m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ENCRYPT_YN", value, DataqueryOps._Equals, True)
             End If
 
         End If

@@ -33,7 +33,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If value = 0 Then Return
         ' CDec runs only after validation, so the criteria holds a Decimal rather than the
         ' caller's text: "0042" becomes 42.
-        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -47,7 +47,7 @@ Public Class PosSubMenuHeaderQueryHelper
         ' Despite the method name, the comparison is inclusive (>=): a value of 5 keeps the row
         ' with id 5. The text is passed without CDec conversion, with "Decimal" as the declared
         ' type.
-        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", value, "Decimal", DataqueryOps.GreaterThanEqualTo)
+        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -58,7 +58,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Sub_Menu_Header_ID"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -84,7 +84,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Return
         ' Equals omits the trailing True argument that EqualsNoCase passes. That argument is the
         ' only difference between the two methods.
-        m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Sub_Menu_Name_TX_Contains(ByVal value As String)
@@ -110,7 +110,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Sub_Menu_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -126,13 +126,13 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Sub_Menu_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -143,7 +143,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Sub_Menu_Name_TX"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -162,7 +162,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Layout_FilePath_TX_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Layout_FilePath_TX_Contains(ByVal value As String)
@@ -192,7 +192,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Layout_FilePath_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -205,13 +205,13 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -221,7 +221,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Layout_FilePath_TX"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -242,7 +242,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Return
         ' The flag is passed exactly as given. Use EqualsNoCase if callers may send it in either
         ' case.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -268,7 +268,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -281,13 +281,13 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -297,7 +297,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Activ_YN"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -316,7 +316,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Mod_By_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_By_Contains(ByVal value As String)
@@ -341,7 +341,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Mod_By_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -353,20 +353,20 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_By_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Mod_By"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -392,7 +392,7 @@ Public Class PosSubMenuHeaderQueryHelper
         Dim DateValue As Date = CDate(value)
         ' A date-only string converts to midnight of that day, and this method sets no TruncDate.
         ' SetWhere_Mod_DT_DateTrunc is the variant that sets it.
-        m_DataQuery.AddCriteria("Mod_DT", DateValue, "DateTime", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Mod_DT", DateValue, "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -427,7 +427,7 @@ Public Class PosSubMenuHeaderQueryHelper
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 q.colname = "Mod_DT"
                 q.value = CDate(StartValue)
-                q.op = DataqueryOps.EqualsTo
+                q.op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -446,7 +446,7 @@ Public Class PosSubMenuHeaderQueryHelper
         Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         q.colname = "Mod_DT"
         q.value = CDate(DateValue)
-        q.op = DataqueryOps.EqualsTo
+        q.op = DataqueryOps._Equals
         q.TruncDate = True
         q.DataType = "DateTime"
     End Sub
@@ -456,7 +456,7 @@ Public Class PosSubMenuHeaderQueryHelper
     ''' default Date value adds a condition. The bound is inclusive (&gt;=).
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThanEqualTo)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -464,7 +464,7 @@ Public Class PosSubMenuHeaderQueryHelper
     ''' midnight, so the bound is the start of that day.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThanEqualTo)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -484,7 +484,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -508,7 +508,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -517,20 +517,20 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Creat_BY"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -553,7 +553,7 @@ Public Class PosSubMenuHeaderQueryHelper
         ' unparseable string adds nothing.
         If Not IsDate(value) Then Return
         Dim DateValue As Date = CDate(value)
-        m_DataQuery.AddCriteria("Creat_DT", DateValue, "DateTime", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Creat_DT", DateValue, "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -581,7 +581,7 @@ Public Class PosSubMenuHeaderQueryHelper
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 q.colname = "Creat_DT"
                 q.value = CDate(StartValue)
-                q.op = DataqueryOps.EqualsTo
+                q.op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -599,7 +599,7 @@ Public Class PosSubMenuHeaderQueryHelper
         Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         q.colname = "Creat_DT"
         q.value = CDate(DateValue)
-        q.op = DataqueryOps.EqualsTo
+        q.op = DataqueryOps._Equals
         q.TruncDate = True
         q.DataType = "DateTime"
     End Sub
@@ -609,14 +609,14 @@ Public Class PosSubMenuHeaderQueryHelper
     ''' value.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThanEqualTo)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Inclusive (&lt;=). A bare day arrives as midnight, so the bound is the start of that day.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThanEqualTo)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -633,7 +633,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Ref_Sub_Menu_Type_CD_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Sub_Menu_Type_CD_Contains(ByVal value As String)
@@ -659,7 +659,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Ref_Sub_Menu_Type_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Ref_Sub_Menu_Type_CD(ByVal value As String, ByVal QueryOption As String)
@@ -668,13 +668,13 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -685,7 +685,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Ref_Sub_Menu_Type_CD"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -705,7 +705,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
         ' The menu number is filtered as text, so "1" and "01" are different values.
-        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Sub_Menu_No_TX_Contains(ByVal value As String)
@@ -730,7 +730,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Sub_Menu_No_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Sub_Menu_No_TX(ByVal value As String, ByVal QueryOption As String)
@@ -739,20 +739,20 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Sub_Menu_No_TX_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Sub_Menu_No_TX"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -771,7 +771,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_SLAction_TX_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_SLAction_TX_Contains(ByVal value As String)
@@ -795,7 +795,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_SLAction_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -807,20 +807,20 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_SLAction_TX_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "SLAction_TX"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -839,7 +839,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Ref_Sub_Menu_Type_TX_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Sub_Menu_Type_TX_Contains(ByVal value As String)
@@ -863,7 +863,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Ref_Sub_Menu_Type_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Ref_Sub_Menu_Type_TX(ByVal value As String, ByVal QueryOption As String)
@@ -872,20 +872,20 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sub_Menu_Type_TX_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Ref_Sub_Menu_Type_TX"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -906,7 +906,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Return
         ' Store_ID is filtered as text, unlike the numeric header id, so "7" and "07" are
         ' different values and no numeric check is done.
-        m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Store_ID_Contains(ByVal value As String)
@@ -932,7 +932,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Store_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -944,13 +944,13 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Store_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -960,7 +960,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Store_ID"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -981,7 +981,7 @@ Public Class PosSubMenuHeaderQueryHelper
         If String.IsNullOrEmpty(value.Trim()) Then Return
         ' Equals compares the whole JSON text, so differences in spacing or key order stop
         ' otherwise identical layouts from matching.
-        m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EqualsTo)
+        m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Layout_Json_TX_Contains(ByVal value As String)
@@ -1006,7 +1006,7 @@ Public Class PosSubMenuHeaderQueryHelper
     Public Sub SetWhere_Layout_Json_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EqualsTo, True)
+        m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1018,20 +1018,20 @@ Public Class PosSubMenuHeaderQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Layout_Json_TX_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
             q.colname = "Layout_Json_TX"
-            q.op = DataqueryOps.StaticListIN
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub

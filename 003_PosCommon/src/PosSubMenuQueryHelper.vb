@@ -25,7 +25,7 @@ Public Class PosSubMenuQueryHelper
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())  AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
          ' The value is converted to Decimal here, so the condition carries a number rather than
          ' the raw text.
-         Me.m_DataQuery.AddCriteria("ID", CType(value, Decimal), "Decimal", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "ID"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           ' The caller's list object is assigned as it is. Changing that list afterwards affects
           ' this condition.
           qc.StaticInValues = values
@@ -71,7 +71,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Menu_ID_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())  AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("Menu_ID", CType(value, Decimal), "Decimal", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("Menu_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -91,7 +91,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "Menu_ID"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -110,7 +110,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_STUFF_WE_SELL_ID_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())  AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CType(value, Decimal), "Decimal", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -130,7 +130,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "STUFF_WE_SELL_ID"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -150,7 +150,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_NAME_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -181,7 +181,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_NAME_EqualsNoCase(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps.equals, True)
+         Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
 
@@ -194,13 +194,13 @@ Public Class PosSubMenuQueryHelper
           If QueryOption = "C" Then
              Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps.contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps.equals)
+             Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
              Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps.startswith, True)
           ElseIf QueryOption = "EW" Then
              Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps.endswith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps.equals, True)
+             Me.m_DataQuery.AddCriteria("NAME", value, "String", DataqueryOps._Equals, True)
           End If
        End If
     End Sub
@@ -212,7 +212,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "NAME"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -231,7 +231,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_ITEM_ID_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())  AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("ITEM_ID", CType(value, Decimal), "Decimal", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("ITEM_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -251,7 +251,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "ITEM_ID"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -270,7 +270,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_PIC_PATHNAME_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -294,7 +294,7 @@ Public Class PosSubMenuQueryHelper
 
     Public Sub SetWhere_PIC_PATHNAME_EqualsNoCase(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps.equals, True)
+         Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
 
@@ -306,13 +306,13 @@ Public Class PosSubMenuQueryHelper
           If QueryOption = "C" Then
              Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps.contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps.equals)
+             Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
              Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps.startswith, True)
           ElseIf QueryOption = "EW" Then
              Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps.endswith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps.equals, True)
+             Me.m_DataQuery.AddCriteria("PIC_PATHNAME", value, "String", DataqueryOps._Equals, True)
           End If
        End If
     End Sub
@@ -324,7 +324,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "PIC_PATHNAME"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -343,7 +343,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_TX_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -367,7 +367,7 @@ Public Class PosSubMenuQueryHelper
 
     Public Sub SetWhere_Color_TX_EqualsNoCase(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.equals, True)
+         Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
 
@@ -379,13 +379,13 @@ Public Class PosSubMenuQueryHelper
           If QueryOption = "C" Then
              Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.equals)
+             Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
              Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.startswith, True)
           ElseIf QueryOption = "EW" Then
              Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.endswith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.equals, True)
+             Me.m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
           End If
        End If
     End Sub
@@ -397,7 +397,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "Color_TX"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -417,7 +417,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_change_dt_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())  AndAlso IsDate(value) Then
-         Me.m_DataQuery.AddCriteria("change_dt", CType(value, Date), "DateTime", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("change_dt", CType(value, Date), "DateTime", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -447,7 +447,7 @@ Public Class PosSubMenuQueryHelper
              Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
              qc.colname = "change_dt"
              qc.value = CType(StartValue, Date)
-             qc.op = DataqueryOps.equals
+             qc.op = DataqueryOps._Equals
              qc.TruncDate = TruncDateField
              qc.DataType = "DateTime"
           End If
@@ -462,7 +462,7 @@ Public Class PosSubMenuQueryHelper
          Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
          qc.colname = "change_dt"
          qc.value = CType(value, Date)
-         qc.op = DataqueryOps.equals
+         qc.op = DataqueryOps._Equals
          qc.TruncDate = True
          qc.DataType = "DateTime"
       End If
@@ -497,7 +497,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())  AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -517,7 +517,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "Store_ID"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -537,7 +537,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -561,7 +561,7 @@ Public Class PosSubMenuQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals, True)
+         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
 
@@ -573,13 +573,13 @@ Public Class PosSubMenuQueryHelper
           If QueryOption = "C" Then
              Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals)
+             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
              Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startswith, True)
           ElseIf QueryOption = "EW" Then
              Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endswith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals, True)
+             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
           End If
        End If
     End Sub
@@ -591,7 +591,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "Activ_YN"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -610,7 +610,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Control_Name_TX_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -634,7 +634,7 @@ Public Class PosSubMenuQueryHelper
 
     Public Sub SetWhere_Control_Name_TX_EqualsNoCase(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-         Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.equals, True)
+         Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
 
@@ -646,13 +646,13 @@ Public Class PosSubMenuQueryHelper
           If QueryOption = "C" Then
              Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.contains, True)
           ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.equals)
+             Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
           ElseIf QueryOption = "SW" Then
              Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.startswith, True)
           ElseIf QueryOption = "EW" Then
              Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.endswith, True)
           ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-             Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.equals, True)
+             Me.m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
           End If
        End If
     End Sub
@@ -664,7 +664,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "Control_Name_TX"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub
@@ -683,7 +683,7 @@ Public Class PosSubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Menu_Header_ID_Equals(ByVal value As String)
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())  AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CType(value, Decimal), "Decimal", DataqueryOps.equals)
+         Me.m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -703,7 +703,7 @@ Public Class PosSubMenuQueryHelper
        If values.Count > 0 Then
           Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
           qc.colname = "Sub_Menu_Header_ID"
-          qc.op = DataqueryOps.[In]
+          qc.op = DataqueryOps.InQuery
           qc.StaticInValues = values
        End If
     End Sub

@@ -28,7 +28,7 @@ Public Class PosSwsQueryHelper
 		' The Nothing test must come first. AndAlso short-circuits, so Trim is never called on
 		' Nothing.
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -66,7 +66,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SKU_TX_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("SKU_TX", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("SKU_TX", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -83,13 +83,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("SKU_TX",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("SKU_TX",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("SKU_TX",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("SKU_TX",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("SKU_TX",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("SKU_TX",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("SKU_TX",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -106,7 +106,7 @@ Public Class PosSwsQueryHelper
 			' only the column, the operator and the list on it.
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "SKU_TX"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			' The caller's list object is assigned itself, not a copy made here.
 			criteria.StaticInValues = values
 		End If
@@ -116,7 +116,7 @@ Public Class PosSwsQueryHelper
 	''' test has no value to compare.
 	''' </summary>
 	Public Sub SetWhere_SKU_TX_IsNull()
-		m_DataQuery.AddCriteria("SKU_TX", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("SKU_TX", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	''' <summary>
@@ -124,7 +124,7 @@ Public Class PosSwsQueryHelper
 	''' IsNull method.
 	''' </summary>
 	Public Sub SetWhere_SKU_TX_IsNotNull()
-		m_DataQuery.AddCriteria("SKU_TX", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("SKU_TX", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -139,7 +139,7 @@ Public Class PosSwsQueryHelper
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
 			' The value is converted to Decimal with CDec before it is handed over, unlike the
 			' GreaterThan method, which passes the string.
-			m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -152,7 +152,7 @@ Public Class PosSwsQueryHelper
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
 			' The raw string is passed with the "Decimal" type tag rather than a CDec result.
 			' Only the IsNumeric check above stands between the input and the query.
-			m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -165,7 +165,7 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "STUFF_WE_SELL_Id"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -174,17 +174,17 @@ Public Class PosSwsQueryHelper
 	''' holds String.Empty.
 	''' </summary>
 	Public Sub SetWhere_STUFF_WE_SELL_Id_IsNull()
-		m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_STUFF_WE_SELL_Id_IsNotNull()
-		m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("STUFF_WE_SELL_Id", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_NAME_TX_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("NAME_TX", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("NAME_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -208,7 +208,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_NAME_TX_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("NAME_TX", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("NAME_TX", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -222,13 +222,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("NAME_TX",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("NAME_TX",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("NAME_TX",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("NAME_TX",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("NAME_TX",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("NAME_TX",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("NAME_TX",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -242,16 +242,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "NAME_TX"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_NAME_TX_IsNull()
-		m_DataQuery.AddCriteria("NAME_TX", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("NAME_TX", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_NAME_TX_IsNotNull()
-		m_DataQuery.AddCriteria("NAME_TX", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("NAME_TX", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -261,7 +261,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_TAX_NY_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("TAX_NY", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("TAX_NY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -285,7 +285,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_TAX_NY_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("TAX_NY", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("TAX_NY", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -298,13 +298,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("TAX_NY",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("TAX_NY",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("TAX_NY",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("TAX_NY",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("TAX_NY",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("TAX_NY",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("TAX_NY",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -318,16 +318,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "TAX_NY"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_TAX_NY_IsNull()
-		m_DataQuery.AddCriteria("TAX_NY", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("TAX_NY", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_TAX_NY_IsNotNull()
-		m_DataQuery.AddCriteria("TAX_NY", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("TAX_NY", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -337,7 +337,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_activ_yn_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("activ_yn", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -361,7 +361,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_activ_yn_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("activ_yn", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("activ_yn", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -374,13 +374,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("activ_yn",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("activ_yn",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("activ_yn",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("activ_yn",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("activ_yn",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("activ_yn",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("activ_yn",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -394,22 +394,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "activ_yn"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_activ_yn_IsNull()
-		m_DataQuery.AddCriteria("activ_yn", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("activ_yn", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_activ_yn_IsNotNull()
-		m_DataQuery.AddCriteria("activ_yn", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("activ_yn", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_prompt_for_price_yn_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("prompt_for_price_yn", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("prompt_for_price_yn", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -433,7 +433,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_prompt_for_price_yn_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("prompt_for_price_yn", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("prompt_for_price_yn", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -446,13 +446,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("prompt_for_price_yn",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("prompt_for_price_yn",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("prompt_for_price_yn",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("prompt_for_price_yn",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("prompt_for_price_yn",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("prompt_for_price_yn",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("prompt_for_price_yn",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -466,22 +466,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "prompt_for_price_yn"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_prompt_for_price_yn_IsNull()
-		m_DataQuery.AddCriteria("prompt_for_price_yn", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("prompt_for_price_yn", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_prompt_for_price_yn_IsNotNull()
-		m_DataQuery.AddCriteria("prompt_for_price_yn", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("prompt_for_price_yn", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_pos_discountable_yn_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("pos_discountable_yn", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("pos_discountable_yn", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -505,7 +505,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_pos_discountable_yn_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("pos_discountable_yn", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("pos_discountable_yn", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -518,13 +518,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("pos_discountable_yn",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("pos_discountable_yn",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("pos_discountable_yn",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("pos_discountable_yn",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("pos_discountable_yn",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("pos_discountable_yn",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("pos_discountable_yn",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -538,22 +538,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "pos_discountable_yn"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_pos_discountable_yn_IsNull()
-		m_DataQuery.AddCriteria("pos_discountable_yn", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("pos_discountable_yn", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_pos_discountable_yn_IsNotNull()
-		m_DataQuery.AddCriteria("pos_discountable_yn", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("pos_discountable_yn", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_variable_weight_yn_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("variable_weight_yn", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("variable_weight_yn", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -577,7 +577,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_variable_weight_yn_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("variable_weight_yn", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("variable_weight_yn", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -590,13 +590,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("variable_weight_yn",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("variable_weight_yn",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("variable_weight_yn",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("variable_weight_yn",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("variable_weight_yn",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("variable_weight_yn",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("variable_weight_yn",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -610,22 +610,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "variable_weight_yn"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_variable_weight_yn_IsNull()
-		m_DataQuery.AddCriteria("variable_weight_yn", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("variable_weight_yn", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_variable_weight_yn_IsNotNull()
-		m_DataQuery.AddCriteria("variable_weight_yn", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("variable_weight_yn", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_food_stamps_yn_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("food_stamps_yn", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("food_stamps_yn", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -649,7 +649,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_food_stamps_yn_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("food_stamps_yn", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("food_stamps_yn", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -662,13 +662,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("food_stamps_yn",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("food_stamps_yn",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("food_stamps_yn",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("food_stamps_yn",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("food_stamps_yn",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("food_stamps_yn",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("food_stamps_yn",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -682,16 +682,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "food_stamps_yn"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_food_stamps_yn_IsNull()
-		m_DataQuery.AddCriteria("food_stamps_yn", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("food_stamps_yn", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_food_stamps_yn_IsNotNull()
-		m_DataQuery.AddCriteria("food_stamps_yn", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("food_stamps_yn", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -705,7 +705,7 @@ Public Class PosSwsQueryHelper
 			' The time of day is kept, so an exact match on a date alone matches only rows
 			' stamped at midnight. SetWhere_change_dt_DateTrunc sets TruncDate for a whole-day
 			' match.
-			m_DataQuery.AddCriteria("change_dt", cDate(value), "DateTime", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("change_dt", cDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -733,13 +733,13 @@ Public Class PosSwsQueryHelper
 				criteria.colname = "change_dt"
 				criteria.value = cDate(StartValue)
 				criteria.Endvalue = cDate(endvalue)
-				criteria.Op = DataqueryOps.BetweenDate
+				criteria.Op = DataqueryOps.Between
 				criteria.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				criteria.colname = "change_dt"
 				criteria.value = cDate(StartValue)
-				criteria.Op = DataqueryOps.Equal
+				criteria.Op = DataqueryOps._Equals
 				criteria.TruncDate = TruncDateField
 				' DataType is set on this path and in DateTrunc, but not on the BetweenDate
 				' path above.
@@ -759,7 +759,7 @@ Public Class PosSwsQueryHelper
 			Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			criteria.colname = "change_dt"
 			criteria.value = cDate(value)
-			criteria.Op = DataqueryOps.Equal
+			criteria.Op = DataqueryOps._Equals
 			criteria.TruncDate = True
 			criteria.DataType = "DateTime"
 		End If
@@ -770,7 +770,7 @@ Public Class PosSwsQueryHelper
 	''' the bound itself matches.
 	''' </summary>
 	Public Sub SetWhere_change_dt_GreaterThan(value as Date)
-		m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.GreaterOrEqual)
+		m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -779,7 +779,7 @@ Public Class PosSwsQueryHelper
 	''' midnight excludes the rest of that day.
 	''' </summary>
 	Public Sub SetWhere_change_dt_LessThan(value as Date)
-		m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.LessOrEqual)
+		m_DataQuery.AddCriteria("change_dt", value, "DateTime", DataqueryOps.LessThan)
 	End Sub
 
 	''' <summary>
@@ -787,11 +787,11 @@ Public Class PosSwsQueryHelper
 	''' "DateTime" type tag.
 	''' </summary>
 	Public Sub SetWhere_change_dt_IsNull()
-		m_DataQuery.AddCriteria("change_dt", String.empty, "DateTime", Dataqueryops.null)
+		m_DataQuery.AddCriteria("change_dt", String.empty, "DateTime", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_change_dt_IsNotNull()
-		m_DataQuery.AddCriteria("change_dt", String.empty, "DateTime", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("change_dt", String.empty, "DateTime", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -800,7 +800,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Deposit_ID_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Deposit_ID", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Deposit_ID", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -809,7 +809,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Deposit_ID_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Deposit_ID", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Deposit_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -822,16 +822,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Deposit_ID"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Deposit_ID_IsNull()
-		m_DataQuery.AddCriteria("Deposit_ID", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Deposit_ID", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Deposit_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Deposit_ID", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Deposit_ID", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -840,7 +840,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID1_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Tax_ID1", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Tax_ID1", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -849,7 +849,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID1_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Tax_ID1", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Tax_ID1", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -858,16 +858,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Tax_ID1"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Tax_ID1_IsNull()
-		m_DataQuery.AddCriteria("Tax_ID1", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Tax_ID1", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Tax_ID1_IsNotNull()
-		m_DataQuery.AddCriteria("Tax_ID1", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Tax_ID1", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -876,7 +876,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID2_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Tax_ID2", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Tax_ID2", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -885,7 +885,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID2_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Tax_ID2", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Tax_ID2", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -894,16 +894,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Tax_ID2"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Tax_ID2_IsNull()
-		m_DataQuery.AddCriteria("Tax_ID2", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Tax_ID2", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Tax_ID2_IsNotNull()
-		m_DataQuery.AddCriteria("Tax_ID2", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Tax_ID2", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -912,7 +912,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID3_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Tax_ID3", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Tax_ID3", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -921,7 +921,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID3_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Tax_ID3", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Tax_ID3", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -930,16 +930,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Tax_ID3"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Tax_ID3_IsNull()
-		m_DataQuery.AddCriteria("Tax_ID3", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Tax_ID3", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Tax_ID3_IsNotNull()
-		m_DataQuery.AddCriteria("Tax_ID3", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Tax_ID3", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -948,7 +948,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID4_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Tax_ID4", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Tax_ID4", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -957,7 +957,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID4_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Tax_ID4", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Tax_ID4", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -966,16 +966,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Tax_ID4"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Tax_ID4_IsNull()
-		m_DataQuery.AddCriteria("Tax_ID4", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Tax_ID4", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Tax_ID4_IsNotNull()
-		m_DataQuery.AddCriteria("Tax_ID4", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Tax_ID4", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -984,7 +984,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID5_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Tax_ID5", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Tax_ID5", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -993,7 +993,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID5_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Tax_ID5", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Tax_ID5", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1002,16 +1002,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Tax_ID5"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Tax_ID5_IsNull()
-		m_DataQuery.AddCriteria("Tax_ID5", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Tax_ID5", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Tax_ID5_IsNotNull()
-		m_DataQuery.AddCriteria("Tax_ID5", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Tax_ID5", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1020,7 +1020,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID6_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Tax_ID6", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Tax_ID6", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1029,7 +1029,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_ID6_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Tax_ID6", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Tax_ID6", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1038,22 +1038,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Tax_ID6"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Tax_ID6_IsNull()
-		m_DataQuery.AddCriteria("Tax_ID6", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Tax_ID6", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Tax_ID6_IsNotNull()
-		m_DataQuery.AddCriteria("Tax_ID6", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Tax_ID6", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1077,7 +1077,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -1090,13 +1090,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -1110,22 +1110,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "CalculateQtyFromPrice_YN"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_IsNull()
-		m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_IsNotNull()
-		m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_SendSpecialPrices_YN_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1149,7 +1149,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -1162,13 +1162,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("SendSpecialPrices_YN",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("SendSpecialPrices_YN",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("SendSpecialPrices_YN",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -1182,16 +1182,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "SendSpecialPrices_YN"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_SendSpecialPrices_YN_IsNull()
-		m_DataQuery.AddCriteria("SendSpecialPrices_YN", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("SendSpecialPrices_YN", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_SendSpecialPrices_YN_IsNotNull()
-		m_DataQuery.AddCriteria("SendSpecialPrices_YN", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("SendSpecialPrices_YN", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1202,7 +1202,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Wrapped_Tare_Wght_NR_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1211,7 +1211,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Wrapped_Tare_Wght_NR_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1220,16 +1220,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Wrapped_Tare_Wght_NR"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Wrapped_Tare_Wght_NR_IsNull()
-		m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Wrapped_Tare_Wght_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1238,7 +1238,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Unwrapped_Tare_Wght_NR_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1247,7 +1247,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Unwrapped_Tare_Wght_NR_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1256,22 +1256,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Unwrapped_Tare_Wght_NR"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Unwrapped_Tare_Wght_NR_IsNull()
-		m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Unwrapped_Tare_Wght_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_Force_Tare_YN_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1295,7 +1295,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -1308,13 +1308,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("Force_Tare_YN",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Force_Tare_YN",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("Force_Tare_YN",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("Force_Tare_YN",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("Force_Tare_YN",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Force_Tare_YN",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("Force_Tare_YN",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -1328,22 +1328,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Force_Tare_YN"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Force_Tare_YN_IsNull()
-		m_DataQuery.AddCriteria("Force_Tare_YN", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Force_Tare_YN", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Force_Tare_YN_IsNotNull()
-		m_DataQuery.AddCriteria("Force_Tare_YN", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Force_Tare_YN", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_Prompt_For_Description_YN_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1367,7 +1367,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_Prompt_For_Description_YN_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -1380,13 +1380,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("Prompt_For_Description_YN",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Prompt_For_Description_YN",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("Prompt_For_Description_YN",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("Prompt_For_Description_YN",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("Prompt_For_Description_YN",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Prompt_For_Description_YN",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("Prompt_For_Description_YN",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -1400,22 +1400,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Prompt_For_Description_YN"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Prompt_For_Description_YN_IsNull()
-		m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Prompt_For_Description_YN_IsNotNull()
-		m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_Fract_YN_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1439,7 +1439,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_Fract_YN_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Fract_YN", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("Fract_YN", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -1452,13 +1452,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("Fract_YN",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Fract_YN",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("Fract_YN",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("Fract_YN",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("Fract_YN",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Fract_YN",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("Fract_YN",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -1472,22 +1472,22 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Fract_YN"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Fract_YN_IsNull()
-		m_DataQuery.AddCriteria("Fract_YN", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Fract_YN", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Fract_YN_IsNotNull()
-		m_DataQuery.AddCriteria("Fract_YN", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Fract_YN", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
 	Public Sub SetWhere_Custom_TX_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Custom_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1511,7 +1511,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_Custom_TX_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Custom_TX", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("Custom_TX", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -1524,13 +1524,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("Custom_TX",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Custom_TX",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("Custom_TX",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("Custom_TX",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("Custom_TX",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Custom_TX",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("Custom_TX",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -1544,16 +1544,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Custom_TX"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Custom_TX_IsNull()
-		m_DataQuery.AddCriteria("Custom_TX", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Custom_TX", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Custom_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Custom_TX", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Custom_TX", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1563,7 +1563,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Store_ID_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Store_ID", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Store_ID", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1572,7 +1572,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Store_ID_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1585,16 +1585,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Store_ID"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Store_ID_IsNull()
-		m_DataQuery.AddCriteria("Store_ID", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Store_ID", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Store_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Store_ID", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Store_ID", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1603,7 +1603,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_ID_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Dept_ID", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Dept_ID", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1612,7 +1612,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_ID_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1624,16 +1624,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Dept_ID"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Dept_ID_IsNull()
-		m_DataQuery.AddCriteria("Dept_ID", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Dept_ID", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Dept_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Dept_ID", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Dept_ID", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1642,7 +1642,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_ID_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Category_ID", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Category_ID", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1651,7 +1651,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_ID_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1663,16 +1663,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Category_ID"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Category_ID_IsNull()
-		m_DataQuery.AddCriteria("Category_ID", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Category_ID", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Category_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Category_ID", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Category_ID", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1682,7 +1682,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sub_Category_ID_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  AndAlso IsNumeric(Value) AndAlso Value <> 0 Then
-			m_DataQuery.AddCriteria("Sub_Category_ID", cDec(value), "Decimal", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Sub_Category_ID", cDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1691,7 +1691,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sub_Category_ID_GreaterThan(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) Then
-			m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterOrEqual)
+			m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1703,16 +1703,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Sub_Category_ID"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Sub_Category_ID_IsNull()
-		m_DataQuery.AddCriteria("Sub_Category_ID", String.empty, "Decimal", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Sub_Category_ID", String.empty, "Decimal", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Sub_Category_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Sub_Category_ID", String.empty, "Decimal", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Sub_Category_ID", String.empty, "Decimal", Dataqueryops.IsNotNull)
 	End Sub
 
 
@@ -1722,7 +1722,7 @@ Public Class PosSwsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD_Equals(value as String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1746,7 +1746,7 @@ Public Class PosSwsQueryHelper
 
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(value As String)
 		If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim())  Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", Dataqueryops.Equal, True)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", Dataqueryops._Equals, True)
 		End If
 	End Sub
 
@@ -1759,13 +1759,13 @@ Public Class PosSwsQueryHelper
 		If queryOption = "C" Then
 			m_DataQuery.AddCriteria("Ref_Item_CD",Value, "String", Dataqueryops.Contains  ,True)
 		ElseIf queryOption = "E" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Ref_Item_CD",value, "String", Dataqueryops.Equal)
+			m_DataQuery.AddCriteria("Ref_Item_CD",value, "String", Dataqueryops._Equals)
 		ElseIf queryOption = "SW" Then
 			m_DataQuery.AddCriteria("Ref_Item_CD",value, "String", Dataqueryops.STartsWith ,True)
 		ElseIf queryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_Item_CD",value, "String", Dataqueryops.EndsWith ,True)
 		ElseIf queryOption = "ENC" or queryOption = String.empty Then
-			m_DataQuery.AddCriteria("Ref_Item_CD",value, "String", Dataqueryops.Equal  ,True)
+			m_DataQuery.AddCriteria("Ref_Item_CD",value, "String", Dataqueryops._Equals  ,True)
 		End If
 		End If
 	End Sub
@@ -1779,16 +1779,16 @@ Public Class PosSwsQueryHelper
 		If values.Count > 0 Then
 			criteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Ref_Item_CD"
-			criteria.Op = Dataqueryops.In_List
+			criteria.Op = Dataqueryops.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Item_CD_IsNull()
-		m_DataQuery.AddCriteria("Ref_Item_CD", String.empty, "String", Dataqueryops.null)
+		m_DataQuery.AddCriteria("Ref_Item_CD", String.empty, "String", Dataqueryops.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Ref_Item_CD_IsNotNull()
-		m_DataQuery.AddCriteria("Ref_Item_CD", String.empty, "String", Dataqueryops.notnull)
+		m_DataQuery.AddCriteria("Ref_Item_CD", String.empty, "String", Dataqueryops.IsNotNull)
 	End Sub
 
 End Class 'PosSwsQueryHelper

@@ -25,7 +25,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("TAX_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("TAX_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Unlike Equals, zero is accepted here, so "0" filters to TAX_ID &gt; 0. The value is
@@ -51,7 +51,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TAX_CODE_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -79,7 +79,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' QueryOption selects the test: "C" contains, "E" or empty equals, "SW" starts with, "EW"
@@ -92,13 +92,13 @@ Public Class PosTaxQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("TAX_CODE", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_TAX_CODE_IsNull()
@@ -112,7 +112,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_DESCRIPTION_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -136,7 +136,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and order as SetWhere_TAX_CODE. An empty option takes the "E" branch.
@@ -149,13 +149,13 @@ Public Class PosTaxQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_DESCRIPTION_IsNull()
@@ -172,7 +172,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("TAX_RATE", CDec(value), "Decimal", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("TAX_RATE", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero passes here, so "0" keeps every rate greater than zero.
@@ -197,7 +197,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Min_Taxable_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then
@@ -219,7 +219,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then
@@ -242,7 +242,7 @@ Public Class PosTaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Two-argument form always truncates, for example treating "2/3" as the whole day.
@@ -265,14 +265,14 @@ Public Class PosTaxQueryHelper
                 .colname = "change_dt"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.BetweenValues
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "change_dt"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -289,7 +289,7 @@ Public Class PosTaxQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "change_dt"
             .value = CDate(value)
-            .op = DataqueryOps.Equal
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With

@@ -22,7 +22,7 @@ Public Class PosUpcQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UPC_ID", CDec(value), DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("UPC_ID", CDec(value), DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero passes here, giving UPC_ID &gt; 0. The raw string is passed, not a Decimal.
@@ -48,7 +48,7 @@ Public Class PosUpcQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_UPC_CD_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -75,7 +75,7 @@ Public Class PosUpcQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes: "C", "E" or empty, "SW", "EW", "ENC". Checks run in order, so an empty
@@ -88,13 +88,13 @@ Public Class PosUpcQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("UPC_CD", value, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_CD_IsNull()
@@ -111,7 +111,7 @@ Public Class PosUpcQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CDec(value), DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("STUFF_WE_SELL_ID", CDec(value), DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_STUFF_WE_SELL_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then
@@ -133,7 +133,7 @@ Public Class PosUpcQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_ACTIV_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -157,7 +157,7 @@ Public Class PosUpcQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option handling as SetWhere_UPC_CD. An empty option gives the plain Equal branch.
@@ -169,13 +169,13 @@ Public Class PosUpcQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("ACTIV_YN", value, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_ACTIV_YN_IsNull()
@@ -192,7 +192,7 @@ Public Class PosUpcQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("CHANGE_DT", CDate(value), DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_CHANGE_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_CHANGE_DT_Range(StartValue, EndValue, True)
@@ -210,14 +210,14 @@ Public Class PosUpcQueryHelper
                 .colname = "CHANGE_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.BetweenValues
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "CHANGE_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
             End With
         End If
@@ -232,7 +232,7 @@ Public Class PosUpcQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "CHANGE_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equal
+            .op = DataqueryOps._Equals
             .TruncDate = True
         End With
     End Sub

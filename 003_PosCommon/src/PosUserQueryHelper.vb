@@ -16,14 +16,14 @@ Public Class PosUserQueryHelper
         ' skipped, while "42" adds emp_id = 42 as a Decimal. Callers cannot filter on emp_id = 0
         ' through this method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("emp_id", CDec(value), "Decimal", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("emp_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_emp_id_GreaterThan(ByVal value As String)
         ' Unlike the Equals filter, zero is accepted here, so "0" adds emp_id > 0. The text is
         ' passed through unconverted, tagged as "Decimal".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("emp_id", value, "Decimal", GalriVik.DataqueryOps.eGreaterthan)
+            m_DataQuery.AddCriteria("emp_id", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_emp_id_IN_List(ByVal values As List(Of String))
@@ -31,45 +31,45 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "emp_id"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_emp_id_IsNull()
         ' An IsNull test compares against nothing, so an empty string is passed as the value.
-        m_DataQuery.AddCriteria("emp_id", String.Empty, "Decimal", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("emp_id", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_emp_id_IsNotNull()
-        m_DataQuery.AddCriteria("emp_id", String.Empty, "Decimal", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("emp_id", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Name_Equals(ByVal value As String)
         ' Whitespace-only input is skipped, but the untrimmed value is what gets matched. So "
         ' Ann" keeps its leading space.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' The trailing True is passed on every Contains, StartsWith, EndsWith and EqualsNoCase
             ' criterion in this class. It is never passed on the plain Equals criterion.
-            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Name_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This differs from SetWhere_Name_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eEqual, True)
+            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -81,15 +81,15 @@ Public Class PosUserQueryHelper
     Public Sub SetWhere_Name(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eEqual)
+                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eEqual, True)
+                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -101,39 +101,39 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Name"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Name_IsNull()
-        m_DataQuery.AddCriteria("Name", String.Empty, "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Name", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Name_IsNotNull()
-        m_DataQuery.AddCriteria("Name", String.Empty, "String", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("Name", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_security_gp_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_security_gp_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_security_gp_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_security_gp_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_security_gp_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eEqual, True)
+            m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -142,15 +142,15 @@ Public Class PosUserQueryHelper
     Public Sub SetWhere_security_gp(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eEqual)
+                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps.eEqual, True)
+                m_DataQuery.AddCriteria("security_gp", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -158,42 +158,42 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "security_gp"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_security_gp_IsNull()
-        m_DataQuery.AddCriteria("security_gp", String.Empty, "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("security_gp", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_security_gp_IsNotNull()
-        m_DataQuery.AddCriteria("security_gp", String.Empty, "String", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("security_gp", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' activ_yn is matched as free text; the value is not checked against any set of allowed codes.
     ''' </summary>
     Public Sub SetWhere_activ_yn_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_activ_yn_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_activ_yn_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_activ_yn_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_activ_yn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eEqual, True)
+            m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -202,15 +202,15 @@ Public Class PosUserQueryHelper
     Public Sub SetWhere_activ_yn(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eEqual)
+                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps.eEqual, True)
+                m_DataQuery.AddCriteria("activ_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -218,21 +218,21 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "activ_yn"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_activ_yn_IsNull()
-        m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_activ_yn_IsNotNull()
-        m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("activ_yn", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_creat_dt_Equals(ByVal value As String)
         ' IsDate and CDate parse by the current culture, so the same text can be accepted or read
         ' differently on machines with other regional settings. Unparseable text adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("creat_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -251,13 +251,13 @@ Public Class PosUserQueryHelper
                 dqc.colname = "creat_dt"
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = DataqueryOps.eBetween
+                dqc.op = DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dqc.colname = "creat_dt"
                 dqc.value = CDate(StartValue)
-                dqc.op = DataqueryOps.eEqual
+                dqc.op = DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -272,7 +272,7 @@ Public Class PosUserQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "creat_dt"
             dqc.value = CDate(value)
-            dqc.op = DataqueryOps.eEqual
+            dqc.op = DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -282,23 +282,23 @@ Public Class PosUserQueryHelper
     ''' value) is still added as a criterion.
     ''' </summary>
     Public Sub SetWhere_creat_dt_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("creat_dt", value, "DateTime", GalriVik.DataqueryOps.eGreaterthan)
+        m_DataQuery.AddCriteria("creat_dt", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_creat_dt_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("creat_dt", value, "DateTime", GalriVik.DataqueryOps.eLessthan)
+        m_DataQuery.AddCriteria("creat_dt", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_creat_dt_IsNull()
-        m_DataQuery.AddCriteria("creat_dt", String.Empty, "DateTime", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("creat_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_creat_dt_IsNotNull()
-        m_DataQuery.AddCriteria("creat_dt", String.Empty, "DateTime", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("creat_dt", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Same parse and culture rules as SetWhere_creat_dt_Equals.
     ''' </summary>
     Public Sub SetWhere_mod_dt_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("mod_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -315,13 +315,13 @@ Public Class PosUserQueryHelper
                 dqc.colname = "mod_dt"
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = DataqueryOps.eBetween
+                dqc.op = DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dqc.colname = "mod_dt"
                 dqc.value = CDate(StartValue)
-                dqc.op = DataqueryOps.eEqual
+                dqc.op = DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -335,7 +335,7 @@ Public Class PosUserQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "mod_dt"
             dqc.value = CDate(value)
-            dqc.op = DataqueryOps.eEqual
+            dqc.op = DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -344,23 +344,23 @@ Public Class PosUserQueryHelper
     ''' No parse check applies, and the default Date value is added like any other.
     ''' </summary>
     Public Sub SetWhere_mod_dt_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("mod_dt", value, "DateTime", GalriVik.DataqueryOps.eGreaterthan)
+        m_DataQuery.AddCriteria("mod_dt", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_mod_dt_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("mod_dt", value, "DateTime", GalriVik.DataqueryOps.eLessthan)
+        m_DataQuery.AddCriteria("mod_dt", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_mod_dt_IsNull()
-        m_DataQuery.AddCriteria("mod_dt", String.Empty, "DateTime", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("mod_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_mod_dt_IsNotNull()
-        m_DataQuery.AddCriteria("mod_dt", String.Empty, "DateTime", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("mod_dt", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Same parse and culture rules as SetWhere_creat_dt_Equals.
     ''' </summary>
     Public Sub SetWhere_change_dt_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -377,13 +377,13 @@ Public Class PosUserQueryHelper
                 dqc.colname = "change_dt"
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = DataqueryOps.eBetween
+                dqc.op = DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dqc.colname = "change_dt"
                 dqc.value = CDate(StartValue)
-                dqc.op = DataqueryOps.eEqual
+                dqc.op = DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -397,7 +397,7 @@ Public Class PosUserQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "change_dt"
             dqc.value = CDate(value)
-            dqc.op = DataqueryOps.eEqual
+            dqc.op = DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -406,16 +406,16 @@ Public Class PosUserQueryHelper
     ''' No parse check applies, and the default Date value is added like any other.
     ''' </summary>
     Public Sub SetWhere_change_dt_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("change_dt", value, "DateTime", GalriVik.DataqueryOps.eGreaterthan)
+        m_DataQuery.AddCriteria("change_dt", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_change_dt_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("change_dt", value, "DateTime", GalriVik.DataqueryOps.eLessthan)
+        m_DataQuery.AddCriteria("change_dt", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_change_dt_IsNull()
-        m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_change_dt_IsNotNull()
-        m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' The value is compared as given. Nothing here hashes or normalises it, so callers must pass
@@ -423,27 +423,27 @@ Public Class PosUserQueryHelper
     ''' </summary>
     Public Sub SetWhere_pin_hash_tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_pin_hash_tx_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_pin_hash_tx_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_pin_hash_tx_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_pin_hash_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eEqual, True)
+            m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -452,15 +452,15 @@ Public Class PosUserQueryHelper
     Public Sub SetWhere_pin_hash_tx(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eEqual)
+                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps.eEqual, True)
+                m_DataQuery.AddCriteria("pin_hash_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -468,42 +468,42 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "pin_hash_tx"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_pin_hash_tx_IsNull()
-        m_DataQuery.AddCriteria("pin_hash_tx", String.Empty, "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("pin_hash_tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_pin_hash_tx_IsNotNull()
-        m_DataQuery.AddCriteria("pin_hash_tx", String.Empty, "String", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("pin_hash_tx", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' The value is compared as given, with no normalisation.
     ''' </summary>
     Public Sub SetWhere_pin_salt_tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_pin_salt_tx_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_pin_salt_tx_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_pin_salt_tx_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_pin_salt_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eEqual, True)
+            m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -512,15 +512,15 @@ Public Class PosUserQueryHelper
     Public Sub SetWhere_pin_salt_tx(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eEqual)
+                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps.eEqual, True)
+                m_DataQuery.AddCriteria("pin_salt_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -528,27 +528,27 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "pin_salt_tx"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_pin_salt_tx_IsNull()
-        m_DataQuery.AddCriteria("pin_salt_tx", String.Empty, "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("pin_salt_tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_pin_salt_tx_IsNotNull()
-        m_DataQuery.AddCriteria("pin_salt_tx", String.Empty, "String", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("pin_salt_tx", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         ' Same rules as SetWhere_emp_id_Equals: blank, non-numeric and zero values are skipped. So
         ' "0" never adds Cust_ID = 0.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' Zero is accepted here, and the raw text is passed with the "Decimal" type.
-            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", GalriVik.DataqueryOps.eGreaterthan)
+            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -558,7 +558,7 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Cust_ID"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -567,37 +567,37 @@ Public Class PosUserQueryHelper
     ''' since it skips zero and blank input.
     ''' </summary>
     Public Sub SetWhere_Cust_ID_IsNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' The card number is matched as text, so leading zeros and spacing are significant.
     ''' </summary>
     Public Sub SetWhere_card_no_tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eEqual)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_card_no_tx_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_card_no_tx_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_card_no_tx_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_card_no_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eEqual, True)
+            m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -606,15 +606,15 @@ Public Class PosUserQueryHelper
     Public Sub SetWhere_card_no_tx(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eEqual)
+                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps.eEqual, True)
+                m_DataQuery.AddCriteria("card_no_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -625,15 +625,15 @@ Public Class PosUserQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "card_no_tx"
-            dqc.op = DataqueryOps.eIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_card_no_tx_IsNull()
-        m_DataQuery.AddCriteria("card_no_tx", String.Empty, "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("card_no_tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_card_no_tx_IsNotNull()
-        m_DataQuery.AddCriteria("card_no_tx", String.Empty, "String", DataqueryOps.eIsNotNull)
+        m_DataQuery.AddCriteria("card_no_tx", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 End Class

@@ -29,13 +29,13 @@ Public Class PriceQueryHelper
                         ' The string is passed unconverted. This differs from
                         ' SetWhere_Store_ID_Equals, which passes CDec(value).
                         .value = value
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         ' The three criteria form one parenthesised group. StartParen opens it on
                         ' the first, EndParen closes it on the last, members inside carry OR_, and
                         ' the closing one carries AND_, as every grouped filter in this class
                         ' does. Moving the flags or swapping the conditions changes how the group
                         ' joins the rest of the query.
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                         .StartParen = True
                     End With
                     'All Stores
@@ -44,8 +44,8 @@ Public Class PriceQueryHelper
                         ' The literal 0 is compared on every call, so all-stores rows come back
                         ' alongside the store's own rows.
                         .value = 0
-                        .op = DataqueryOps.Equals
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+                        .op = DataqueryOps._Equals
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     End With
                     'store id null
                     With Me.DataQuery.NewQueryCriteria
@@ -53,7 +53,7 @@ Public Class PriceQueryHelper
                         ' IsNull sets no value; only the column and the operator matter for this
                         ' criterion.
                         .op = DataqueryOps.IsNull
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                         .EndParen = True
                     End With
 
@@ -73,15 +73,15 @@ Public Class PriceQueryHelper
                 With Me.DataQuery.NewQueryCriteria
                     .colname = "Store_ID"
                     .value = value
-                    .op = DataqueryOps.Equals
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+                    .op = DataqueryOps._Equals
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     .StartParen = True
                 End With
                 'store id null
                 With Me.DataQuery.NewQueryCriteria
                     .colname = "Store_ID"
                     .op = DataqueryOps.IsNull
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                     .EndParen = True
                 End With
             End If
@@ -96,14 +96,14 @@ Public Class PriceQueryHelper
         With Me.DataQuery.NewQueryCriteria
 
             .colname = "Part_ID"
-            .op = DataqueryOps.IN_
+            .op = DataqueryOps.InQuery
             ' NamedSubQuery holds subquery text here. The ID list methods further down put a
             ' comma-separated list in the same property.
             .NamedSubQuery = "Select Part_ID from VendorPartNo"
             Dim vndrCrit As DataQueryCriteria 
             vndrCrit = New DataQueryCriteria
             vndrCrit.colname = "Vendor_ID"
-            vndrCrit.op = DataqueryOps.Equals
+            vndrCrit.op = DataqueryOps._Equals
             vndrCrit.value = Vendor_ID
             .NameSubQueryCriteria.Add(vndrCrit)
 
@@ -113,7 +113,7 @@ Public Class PriceQueryHelper
                 Dim vndrCrit2 As DataQueryCriteria 
                 vndrCrit2 = New DataQueryCriteria
                 vndrCrit2.colname = "Default_Vendor_YN"
-                vndrCrit2.op = DataqueryOps.Equals
+                vndrCrit2.op = DataqueryOps._Equals
                 vndrCrit2.value = "Y"
                 .NameSubQueryCriteria.Add(vndrCrit2)
             End If
@@ -123,7 +123,7 @@ Public Class PriceQueryHelper
             Dim vndrCrit3 As DataQueryCriteria
             vndrCrit3 = New DataQueryCriteria
             vndrCrit3.colname = "Activ_YN"
-            vndrCrit3.op = DataqueryOps.Equals
+            vndrCrit3.op = DataqueryOps._Equals
             vndrCrit3.value = "Y"
             .NameSubQueryCriteria.Add(vndrCrit3)
 
@@ -138,19 +138,19 @@ Public Class PriceQueryHelper
         With Me.DataQuery.NewQueryCriteria
 
             .colname = "Part_ID"
-            .op = DataqueryOps.IN_
+            .op = DataqueryOps.InQuery
             .NamedSubQuery = "Select Part_ID from VendorPartNo"
             Dim vndrCrit2 As DataQueryCriteria 
             vndrCrit2 = New DataQueryCriteria
             vndrCrit2.colname = "Default_Vendor_YN"
-            vndrCrit2.op = DataqueryOps.Equals
+            vndrCrit2.op = DataqueryOps._Equals
             vndrCrit2.value = "Y"
             .NameSubQueryCriteria.Add(vndrCrit2)
 
             Dim vndrCrit3 As DataQueryCriteria
             vndrCrit3 = New DataQueryCriteria
             vndrCrit3.colname = "Activ_YN"
-            vndrCrit3.op = DataqueryOps.Equals
+            vndrCrit3.op = DataqueryOps._Equals
             vndrCrit3.value = "Y"
             .NameSubQueryCriteria.Add(vndrCrit3)
 
@@ -167,7 +167,7 @@ Public Class PriceQueryHelper
                 If IsNumeric(value) Then
                     ' IsNumeric has already passed, so CDec will not fail on format. A value
                     ' outside the Decimal range would still overflow.
-                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -183,14 +183,14 @@ Public Class PriceQueryHelper
             .value = value
             .op = DataqueryOps.GreaterThan
             .StartParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         With Me.DataQuery.NewQueryCriteria
             .colname = "End_Time_DT"
             .op = DataqueryOps.IsNull
             ' The null branch closes the group and carries AND_ to the criteria that follow.
             .EndParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
 
     End Sub
@@ -205,13 +205,13 @@ Public Class PriceQueryHelper
             .value = value
             .op = DataqueryOps.LessThan
             .StartParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         With Me.DataQuery.NewQueryCriteria
             .colname = "End_Time_DT"
             .op = DataqueryOps.IsNull
             .EndParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
 
     End Sub
@@ -224,15 +224,15 @@ Public Class PriceQueryHelper
         With Me.DataQuery.NewQueryCriteria
             .colname = "End_Time_DT"
             .value = value
-            .op = DataqueryOps.IsNull_Or_GreaterThanOrEqualTo
+            .op = DataqueryOps.GreaterThanOrEqualTo
             .StartParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         With Me.DataQuery.NewQueryCriteria
             .colname = "End_Time_DT"
             .op = DataqueryOps.IsNull
             .EndParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
     End Sub
 
@@ -245,7 +245,7 @@ Public Class PriceQueryHelper
             .colname = "Start_Time_DT"
             .value = value
             .op = DataqueryOps.LessThanOrEqualTo
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
     End Sub
 
@@ -263,13 +263,13 @@ Public Class PriceQueryHelper
             .value = zero
             .op = DataqueryOps.LessThan
             .StartParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         With Me.DataQuery.NewQueryCriteria
             .colname = "Qualify_Qty_NR"
             .op = DataqueryOps.IsNull
             .EndParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
 
     End Sub
@@ -283,7 +283,7 @@ Public Class PriceQueryHelper
         With Me.DataQuery.NewQueryCriteria
 
             .colname = "Ref_Price_CD"
-            .op = DataqueryOps.IN_
+            .op = DataqueryOps.InQuery
             .NamedSubQuery = codes
 
         End With
@@ -297,7 +297,7 @@ Public Class PriceQueryHelper
         With Me.DataQuery.NewQueryCriteria
 
             .colname = "Ref_Price_CD"
-            .op = DataqueryOps.NOT_IN_
+            .op = DataqueryOps.NotInQuery
             .NamedSubQuery = codes
 
         End With
@@ -316,7 +316,7 @@ Public Class PriceQueryHelper
             'column to filter on
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Item_ID"
-                .op = DataqueryOps.IN_
+                .op = DataqueryOps.InQuery
                 Dim BuildString As String 
                 BuildString = String.Empty
                 For Each value As String In values
@@ -347,7 +347,7 @@ Public Class PriceQueryHelper
             'column to filter on
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Price_ID"
-                .op = DataqueryOps.IN_
+                .op = DataqueryOps.InQuery
                 Dim BuildString As String 
                 BuildString = String.Empty
                 For Each value As String In values
@@ -390,7 +390,7 @@ Public Class PriceQueryHelper
                     ' Reached only after IsNumeric, so this numeric comparison of the string
                     ' cannot fail on format.
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Price_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Price_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -421,7 +421,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -450,7 +450,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Only the Trim() result decides whether to filter. " ABC " is compared with its
                 ' spaces.
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -486,7 +486,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -502,13 +502,13 @@ Public Class PriceQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
                 Else
 
                 End If
@@ -530,7 +530,7 @@ Public Class PriceQueryHelper
                 If IsDate(value) Then
                     ' No truncation here: the stored value must equal the parsed date and time
                     ' exactly. Use the DateTrunc variant to match a whole day.
-                    m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -563,7 +563,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Start_Time_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -583,7 +583,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Start_Time_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -613,7 +613,7 @@ Public Class PriceQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -644,7 +644,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "End_Time_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -663,7 +663,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "End_Time_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -693,7 +693,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -727,7 +727,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -757,7 +757,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -787,7 +787,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -816,7 +816,7 @@ Public Class PriceQueryHelper
                 ' Creation dates follow the same parsing and exact-time rules as
                 ' SetWhere_Start_Time_DT_Equals.
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -846,7 +846,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -861,7 +861,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(value) 
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -889,7 +889,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -921,7 +921,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -935,13 +935,13 @@ Public Class PriceQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 Else
 
                 End If
@@ -959,7 +959,7 @@ Public Class PriceQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -987,7 +987,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -1002,7 +1002,7 @@ Public Class PriceQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -1026,7 +1026,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1055,7 +1055,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1066,13 +1066,13 @@ Public Class PriceQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 Else
 
                 End If
@@ -1089,7 +1089,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1118,7 +1118,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1132,13 +1132,13 @@ Public Class PriceQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 Else
 
                 End If
@@ -1153,7 +1153,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Promo_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1182,7 +1182,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Promo_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1196,13 +1196,13 @@ Public Class PriceQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
                 Else
 
                 End If
@@ -1223,7 +1223,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1247,7 +1247,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Ref_Discount_CD_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1276,7 +1276,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Ref_Discount_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1290,13 +1290,13 @@ Public Class PriceQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
                 Else
 
                 End If
@@ -1317,7 +1317,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1347,7 +1347,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1371,7 +1371,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Formula_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1400,7 +1400,7 @@ Public Class PriceQueryHelper
     Public Sub SetWhere_Formula_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1414,13 +1414,13 @@ Public Class PriceQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals, True)
                 Else
 
                 End If
@@ -1442,7 +1442,7 @@ Public Class PriceQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        m_DataQuery.AddCriteria("Qualify_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Qualify_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If

@@ -29,13 +29,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 .StartParen = True
                 ' OR is set only on this first criterion. The second keeps whatever condition
                 ' NewQueryCriteria gives it.
-                .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_Condition
+                .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             End With
 
             Q = MyBase.DataQuery.NewQueryCriteria
             With Q
                 .colname = "End_DT"
-                .op = DataqueryOps.GreaterThanOrEqual
+                .op = DataqueryOps.GreaterThanOrEqualTo
                 ' EndDate is a Date, so there is no parsing or blank check, and every call adds
                 ' both criteria.
                 .value = EndDate
@@ -58,7 +58,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     ' CDbl serves only the zero test; the criterion gets CDec. "1E30" passes
                     ' IsNumeric and CDbl but throws OverflowException here, because it is beyond
                     ' the Decimal range.
-                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -85,7 +85,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Item_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -109,7 +109,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -136,7 +136,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Promo_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -155,7 +155,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -190,7 +190,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -204,13 +204,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -224,7 +224,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Name_TX"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -242,7 +242,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -270,7 +270,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -284,13 +284,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -304,7 +304,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Style_TX"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -323,7 +323,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -351,7 +351,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -364,13 +364,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -384,7 +384,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Size_TX"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -403,7 +403,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -429,7 +429,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Color_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -449,7 +449,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -475,7 +475,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Mfg_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -493,7 +493,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -521,7 +521,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -534,13 +534,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -554,7 +554,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Ref_Item_CD"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -572,7 +572,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Promo_Name_TX_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -600,7 +600,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Promo_Name_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -613,13 +613,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -633,7 +633,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Promo_Name_TX"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -652,7 +652,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -678,7 +678,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Store_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -698,7 +698,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Start_DT_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-                    m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -735,7 +735,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                         With Q
                             .colname = "Start_DT"
                             .value = CDate(StartValue)
-                            .op = DataqueryOps.Equals
+                            .op = DataqueryOps._Equals
                             .TruncDate = TruncDateField
                             .DataType = "DateTime"
                         End With
@@ -754,7 +754,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     With Q
                         .colname = "Start_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -786,7 +786,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_End_DT_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-                    m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -817,7 +817,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                         With Q
                             .colname = "End_DT"
                             .value = CDate(StartValue)
-                            .op = DataqueryOps.Equals
+                            .op = DataqueryOps._Equals
                             .TruncDate = TruncDateField
                             .DataType = "DateTime"
                         End With
@@ -835,7 +835,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     With Q
                         .colname = "End_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -867,7 +867,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Promo_Type_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -895,7 +895,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Promo_Type_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -908,13 +908,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -928,7 +928,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Promo_Type"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -947,7 +947,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_PrimaryItemNum_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -975,7 +975,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_PrimaryItemNum_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -988,13 +988,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1008,7 +1008,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "PrimaryItemNum"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1028,7 +1028,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1054,7 +1054,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Vendor_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1072,7 +1072,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1100,7 +1100,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1113,13 +1113,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1133,7 +1133,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Vendor_Name_TX"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1152,7 +1152,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Vendor_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1180,7 +1180,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Vendor_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1193,13 +1193,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1213,7 +1213,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Vendor_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1231,7 +1231,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Mfg_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1259,7 +1259,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Mfg_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1272,13 +1272,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1292,7 +1292,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Mfg_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1310,7 +1310,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1338,7 +1338,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1351,13 +1351,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1371,7 +1371,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Rain_Check_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1390,7 +1390,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("PromoPrice_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("PromoPrice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1416,7 +1416,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "PromoPrice_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1436,7 +1436,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1462,7 +1462,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Promo_Split_Price_NR"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1480,7 +1480,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Promo_Tier_Type_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1508,7 +1508,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Promo_Tier_Type_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1521,13 +1521,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1541,7 +1541,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Promo_Tier_Type"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1561,7 +1561,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1587,7 +1587,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "RegPrice"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1606,7 +1606,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("PromoPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("PromoPrice", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1632,7 +1632,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "PromoPrice"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1651,7 +1651,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("MixMatchPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("MixMatchPrice", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1677,7 +1677,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "MixMatchPrice"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1696,7 +1696,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("MixMatchID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("MixMatchID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1722,7 +1722,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "MixMatchID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1740,7 +1740,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Ref_Mix_Match_CD_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1768,7 +1768,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Ref_Mix_Match_CD_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1781,13 +1781,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1801,7 +1801,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Ref_Mix_Match_CD"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1820,7 +1820,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1846,7 +1846,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Mix_Match_Qty"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1864,7 +1864,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_PromoActive_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1892,7 +1892,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_PromoActive_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1905,13 +1905,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -1925,7 +1925,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "PromoActive_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -1943,7 +1943,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -1971,7 +1971,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -1984,13 +1984,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2004,7 +2004,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Creat_BY"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2023,7 +2023,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2055,7 +2055,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                         With Q
                             .colname = "Creat_DT"
                             .value = CDate(StartValue)
-                            .op = DataqueryOps.Equals
+                            .op = DataqueryOps._Equals
                             .TruncDate = TruncDateField
                             .DataType = "DateTime"
                         End With
@@ -2073,7 +2073,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     With Q
                         .colname = "Creat_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -2104,7 +2104,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2132,7 +2132,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2145,13 +2145,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2165,7 +2165,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Mod_BY"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2183,7 +2183,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2214,7 +2214,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                         With Q
                             .colname = "Mod_DT"
                             .value = CDate(StartValue)
-                            .op = DataqueryOps.Equals
+                            .op = DataqueryOps._Equals
                             .TruncDate = TruncDateField
                             .DataType = "DateTime"
                         End With
@@ -2232,7 +2232,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     With Q
                         .colname = "Mod_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = True
                         .DataType = "DateTime"
                     End With
@@ -2260,7 +2260,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2288,7 +2288,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2301,13 +2301,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2321,7 +2321,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Activ_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2341,7 +2341,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -2367,7 +2367,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Ref_Unit_CD"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2385,7 +2385,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2413,7 +2413,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2426,13 +2426,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2446,7 +2446,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Unit_Name_TX"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2464,7 +2464,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Combination_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2492,7 +2492,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Combination_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2505,13 +2505,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2525,7 +2525,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Combination_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2543,7 +2543,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_SetCombinaton_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2571,7 +2571,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_SetCombinaton_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2584,13 +2584,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2604,7 +2604,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "SetCombinaton_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2622,7 +2622,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Vendor_Part_No_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2650,7 +2650,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_Vendor_Part_No_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2663,13 +2663,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2683,7 +2683,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Vendor_Part_No"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2701,7 +2701,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2729,7 +2729,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2742,13 +2742,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2762,7 +2762,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "PLU_TX"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2781,7 +2781,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -2807,7 +2807,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "Dept_Num_ID"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2825,7 +2825,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2853,7 +2853,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2866,13 +2866,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2886,7 +2886,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "TransmitToScale_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If
@@ -2904,7 +2904,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End Sub
@@ -2932,7 +2932,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
         Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing Then
                 If Not String.IsNullOrEmpty(value.Trim) Then
-                    m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End Sub
@@ -2945,13 +2945,13 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                     If QueryOption = "C" Then '  Then Contains
                         m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
                     ElseIf QueryOption = "E" Or QueryOption = "" Then ' Equals
-                        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
                     ElseIf QueryOption = "SW" Then ' Starts With
                         m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
                     ElseIf QueryOption = "EW" Then ' Ends with
                         m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
                     ElseIf QueryOption = "ENC" Or QueryOption = "" Then ' Equals ignoring case
-                        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -2965,7 +2965,7 @@ Public Class PromoItemQueryHelper : Inherits BaseQueryHelper
                 Dim Q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 With Q
                     .colname = "SendSpecialPrices_YN"
-                    .op = DataqueryOps.IN_List
+                    .op = DataqueryOps.InQuery
                     .StaticInValues = values
                 End With
             End If

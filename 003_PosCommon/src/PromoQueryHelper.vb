@@ -23,13 +23,13 @@ Public Class PromoQueryHelper
         ' subquery's filter.
         Dim PromoCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
         PromoCriteria.colname = "Promo_ID"
-        PromoCriteria.op = DataqueryOps.NOT_IN
+        PromoCriteria.op = DataqueryOps.NotInQuery
         PromoCriteria.NamedSubQuery = "Select Promo_ID from Price"
 
         Dim PromoSubCriteria As DataQueryCriteria
         PromoSubCriteria = New DataQueryCriteria
         PromoSubCriteria.colname = "Item_ID"
-        PromoSubCriteria.op = DataqueryOps.EQUAL
+        PromoSubCriteria.op = DataqueryOps._Equals
         PromoSubCriteria.value = ItemId
         PromoCriteria.NameSubQueryCriteria.Add(PromoSubCriteria)
 
@@ -38,14 +38,14 @@ Public Class PromoQueryHelper
         ' here.
         PromoSubCriteria = New DataQueryCriteria
         PromoSubCriteria.colname = "Promo_ID"
-        PromoSubCriteria.op = DataqueryOps.NOTNULL
+        PromoSubCriteria.op = DataqueryOps.IsNotNull
         PromoCriteria.NameSubQueryCriteria.Add(PromoSubCriteria)
 
         ' The active flag is tested on the Price row itself. A price link that has been
         ' switched off no longer blocks the promotion.
         PromoSubCriteria = New DataQueryCriteria
         PromoSubCriteria.colname = "Activ_YN"
-        PromoSubCriteria.op = DataqueryOps.EQUAL
+        PromoSubCriteria.op = DataqueryOps._Equals
         PromoSubCriteria.value = "Y"
         PromoCriteria.NameSubQueryCriteria.Add(PromoSubCriteria)
 
@@ -53,13 +53,13 @@ Public Class PromoQueryHelper
         ' item and Activ_YN = 'Y'). It is built the same way as the Price condition above.
         Dim PromoCriteria1 As DataQueryCriteria = DataQuery.NewQueryCriteria
         PromoCriteria1.colname = "Promo_ID"
-        PromoCriteria1.op = DataqueryOps.NOT_IN
+        PromoCriteria1.op = DataqueryOps.NotInQuery
         PromoCriteria1.NamedSubQuery = "Select Promo_ID from Promo_Dtl"
 
         Dim PromoSubCriteria1 As DataQueryCriteria
         PromoSubCriteria1 = New DataQueryCriteria
         PromoSubCriteria1.colname = "Item_ID"
-        PromoSubCriteria1.op = DataqueryOps.EQUAL
+        PromoSubCriteria1.op = DataqueryOps._Equals
         PromoSubCriteria1.value = ItemId
         PromoCriteria1.NameSubQueryCriteria.Add(PromoSubCriteria1)
 
@@ -67,7 +67,7 @@ Public Class PromoQueryHelper
         ' As with Price, only active Promo_Dtl rows are treated as existing links.
         PromoSubCriteria1 = New DataQueryCriteria
         PromoSubCriteria1.colname = "Activ_YN"
-        PromoSubCriteria1.op = DataqueryOps.EQUAL
+        PromoSubCriteria1.op = DataqueryOps._Equals
         PromoSubCriteria1.value = "Y"
         PromoCriteria1.NameSubQueryCriteria.Add(PromoSubCriteria1)
 
@@ -81,7 +81,7 @@ Public Class PromoQueryHelper
 
             Dim PromoCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             PromoCriteria.colname = "PROMO_ID"
-            PromoCriteria.op = DataqueryOps.IN
+            PromoCriteria.op = DataqueryOps.InQuery
             ' Promo_ID IN the promo_id values of price rows whose item also has a UPC row. An
             ' item with several barcodes can appear more than once in the subquery, which IN
             ' tolerates.
@@ -93,7 +93,7 @@ Public Class PromoQueryHelper
             ' input must match the stored barcode.
             PromoSubCriteria.colname = "UPC_TX"
             PromoSubCriteria.value = value
-            PromoSubCriteria.op = DataqueryOps.EQUAL
+            PromoSubCriteria.op = DataqueryOps._Equals
             PromoCriteria.NameSubQueryCriteria.Add(PromoSubCriteria)
 
             ' Both joined tables carry ACTIV_YN, so each flag is qualified by table name; an
@@ -102,13 +102,13 @@ Public Class PromoQueryHelper
             PromoSubCriteria = New DataQueryCriteria
             PromoSubCriteria.colname = "UPC.ACTIV_YN"
             PromoSubCriteria.value = "Y"
-            PromoSubCriteria.op = DataqueryOps.EQUAL
+            PromoSubCriteria.op = DataqueryOps._Equals
             PromoCriteria.NameSubQueryCriteria.Add(PromoSubCriteria)
 
             PromoSubCriteria = New DataQueryCriteria
             PromoSubCriteria.colname = "PRICE.ACTIV_YN"
             PromoSubCriteria.value = "Y"
-            PromoSubCriteria.op = DataqueryOps.EQUAL
+            PromoSubCriteria.op = DataqueryOps._Equals
             PromoCriteria.NameSubQueryCriteria.Add(PromoSubCriteria)
 
 
@@ -129,11 +129,11 @@ Public Class PromoQueryHelper
         startCriteria.op = DataqueryOps.ISNULL
         startCriteria.StartParen = True
         ' OR_CRITERIA on this criterion is what joins it to the End_DT >= Now test with OR.
-        startCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR_CRITERIA
+        startCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
         Dim endCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
         endCriteria.colname = "End_DT"
-        endCriteria.op = DataqueryOps.GTE
+        endCriteria.op = DataqueryOps.GreaterThanOrEqualTo
         endCriteria.EndParen = True
         ' Now carries the local time of day, so the test is to the second. A promotion whose
         ' End_DT is today at midnight is already excluded at 14:00 the same day.
@@ -143,7 +143,7 @@ Public Class PromoQueryHelper
         ' promotions.
         Dim promoTypeCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
         promoTypeCriteria.colname = "PROMO_TYPE"
-        promoTypeCriteria.op = DataqueryOps.NOT_EQUAL
+        promoTypeCriteria.op = DataqueryOps.NotEqual
         promoTypeCriteria.value = "REGPRICE"
 
     End Sub
@@ -155,7 +155,7 @@ Public Class PromoQueryHelper
         ' value <> 0 compares a string with a number, which VB converts at run time. AndAlso
         ' stops at IsNumeric first, so the conversion is only attempted on numeric text.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -164,7 +164,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Promo_ID", value, "Decimal", DataqueryOps.GTE)
+            m_DataQuery.AddCriteria("Promo_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -175,7 +175,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_ID"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -185,7 +185,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -213,7 +213,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -226,13 +226,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -243,7 +243,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_Name_TX"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -253,7 +253,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -261,7 +261,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GTE)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -271,7 +271,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Store_ID"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -283,7 +283,7 @@ Public Class PromoQueryHelper
         ' IsDate and CDate read the text with the current culture. A day/month string can
         ' therefore name a different day on machines with different regional settings.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -312,7 +312,7 @@ Public Class PromoQueryHelper
                 Dim dateCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dateCriteria.colname = "Start_DT"
                 dateCriteria.value = CDate(StartValue)
-                dateCriteria.op = DataqueryOps.EQUAL
+                dateCriteria.op = DataqueryOps._Equals
                 dateCriteria.TruncDate = TruncDateField
                 dateCriteria.DataType = "DateTime"
 
@@ -328,7 +328,7 @@ Public Class PromoQueryHelper
             Dim truncCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             truncCriteria.colname = "Start_DT"
             truncCriteria.value = CDate(value)
-            truncCriteria.op = DataqueryOps.EQUAL
+            truncCriteria.op = DataqueryOps._Equals
             truncCriteria.TruncDate = True
             truncCriteria.DataType = "DateTime"
         End If
@@ -338,21 +338,21 @@ Public Class PromoQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Start_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", DataqueryOps.GTE)
+        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Inclusive upper bound (LTE). With a midnight value and no truncation, a row at 09:00
     ''' that same day falls outside it.
     ''' </summary>
     Public Sub SetWhere_Start_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", DataqueryOps.LTE)
+        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Equality on End_DT, with the same parsing rules as SetWhere_Start_DT_Equals.
     ''' </summary>
     Public Sub SetWhere_End_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -379,7 +379,7 @@ Public Class PromoQueryHelper
                 Dim dateCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dateCriteria.colname = "End_DT"
                 dateCriteria.value = CDate(StartValue)
-                dateCriteria.op = DataqueryOps.EQUAL
+                dateCriteria.op = DataqueryOps._Equals
                 dateCriteria.TruncDate = TruncDateField
                 dateCriteria.DataType = "DateTime"
 
@@ -394,7 +394,7 @@ Public Class PromoQueryHelper
             Dim truncCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             truncCriteria.colname = "End_DT"
             truncCriteria.value = CDate(value)
-            truncCriteria.op = DataqueryOps.EQUAL
+            truncCriteria.op = DataqueryOps._Equals
             truncCriteria.TruncDate = True
             truncCriteria.DataType = "DateTime"
         End If
@@ -403,20 +403,20 @@ Public Class PromoQueryHelper
     ''' Inclusive lower bound on End_DT. No input check is made.
     ''' </summary>
     Public Sub SetWhere_End_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("End_DT", value, "DateTime", DataqueryOps.GTE)
+        m_DataQuery.AddCriteria("End_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Inclusive upper bound on End_DT. No input check is made.
     ''' </summary>
     Public Sub SetWhere_End_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("End_DT", value, "DateTime", DataqueryOps.LTE)
+        m_DataQuery.AddCriteria("End_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Exact match on Promo_Type. Blank input adds nothing, and the value is passed untrimmed.
     ''' </summary>
     Public Sub SetWhere_Promo_Type_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Promo_Type_Contains(ByVal value As String)
@@ -439,7 +439,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Type_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -451,13 +451,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -468,7 +468,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_Type"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -478,7 +478,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -505,7 +505,7 @@ Public Class PromoQueryHelper
                 Dim dateCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dateCriteria.colname = "Creat_DT"
                 dateCriteria.value = CDate(StartValue)
-                dateCriteria.op = DataqueryOps.EQUAL
+                dateCriteria.op = DataqueryOps._Equals
                 dateCriteria.TruncDate = TruncDateField
                 dateCriteria.DataType = "DateTime"
             End If
@@ -519,7 +519,7 @@ Public Class PromoQueryHelper
             Dim truncCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             truncCriteria.colname = "Creat_DT"
             truncCriteria.value = CDate(value)
-            truncCriteria.op = DataqueryOps.EQUAL
+            truncCriteria.op = DataqueryOps._Equals
             truncCriteria.TruncDate = True
             truncCriteria.DataType = "DateTime"
         End If
@@ -528,20 +528,20 @@ Public Class PromoQueryHelper
     ''' Inclusive lower bound on Creat_DT. No input check is made.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GTE)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Inclusive upper bound on Creat_DT. No input check is made.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LTE)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Exact match on Creat_BY. Blank input adds nothing.
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -561,7 +561,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -573,13 +573,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -590,7 +590,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Creat_BY"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -599,7 +599,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -627,7 +627,7 @@ Public Class PromoQueryHelper
                 Dim dateCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dateCriteria.colname = "Mod_DT"
                 dateCriteria.value = CDate(StartValue)
-                dateCriteria.op = DataqueryOps.EQUAL
+                dateCriteria.op = DataqueryOps._Equals
                 dateCriteria.TruncDate = TruncDateField
                 dateCriteria.DataType = "DateTime"
 
@@ -642,7 +642,7 @@ Public Class PromoQueryHelper
             Dim truncCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             truncCriteria.colname = "Mod_DT"
             truncCriteria.value = CDate(value)
-            truncCriteria.op = DataqueryOps.EQUAL
+            truncCriteria.op = DataqueryOps._Equals
             truncCriteria.TruncDate = True
             truncCriteria.DataType = "DateTime"
         End If
@@ -651,20 +651,20 @@ Public Class PromoQueryHelper
     ''' Inclusive lower bound on Mod_DT. No input check is made.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GTE)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Inclusive upper bound on Mod_DT. No input check is made.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LTE)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Exact match on Mod_BY. Blank input adds nothing.
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -684,7 +684,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -696,13 +696,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -713,7 +713,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Mod_BY"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -723,7 +723,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -743,7 +743,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -755,13 +755,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -773,7 +773,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Activ_YN"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -784,7 +784,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Price_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -792,7 +792,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Price_NR_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", DataqueryOps.GTE)
+            m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -802,7 +802,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Reg_Price_NR"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -811,7 +811,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Price_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Promo_Price_NR", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -819,7 +819,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Price_NR_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Promo_Price_NR", value, "Decimal", DataqueryOps.GTE)
+            m_DataQuery.AddCriteria("Promo_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -829,7 +829,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_Price_NR"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -838,7 +838,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_MixMatchPrice_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("MixMatchPrice_NR", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("MixMatchPrice_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -846,7 +846,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_MixMatchPrice_NR_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("MixMatchPrice_NR", value, "Decimal", DataqueryOps.GTE)
+            m_DataQuery.AddCriteria("MixMatchPrice_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -856,7 +856,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "MixMatchPrice_NR"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -866,7 +866,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Qty_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Promo_Qty_NR", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -874,7 +874,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Qty_NR_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Promo_Qty_NR", value, "Decimal", DataqueryOps.GTE)
+            m_DataQuery.AddCriteria("Promo_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -884,7 +884,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_Qty_NR"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -894,7 +894,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Split_Price_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -902,7 +902,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Split_Price_NR_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Promo_Split_Price_NR", value, "Decimal", DataqueryOps.GTE)
+            m_DataQuery.AddCriteria("Promo_Split_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -912,7 +912,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_Split_Price_NR"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -921,7 +921,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Tier_Type_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Promo_Tier_Type_Contains(ByVal value As String)
@@ -941,7 +941,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Promo_Tier_Type_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -953,13 +953,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -970,7 +970,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_Tier_Type"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -979,7 +979,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_PriceChange_Type_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Promo_PriceChange_Type_Contains(ByVal value As String)
@@ -999,7 +999,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Promo_PriceChange_Type_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1011,13 +1011,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Promo_PriceChange_Type", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1028,7 +1028,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_PriceChange_Type"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1037,7 +1037,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_Before_Add_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Prompt_Before_Add_YN_Contains(ByVal value As String)
@@ -1057,7 +1057,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_Before_Add_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1069,13 +1069,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Prompt_Before_Add_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1086,7 +1086,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Prompt_Before_Add_YN"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1095,7 +1095,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Auto_Add_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Auto_Add_YN_Contains(ByVal value As String)
@@ -1115,7 +1115,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Auto_Add_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1127,13 +1127,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Auto_Add_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1144,7 +1144,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Auto_Add_YN"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1153,7 +1153,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Combination_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Combination_YN_Contains(ByVal value As String)
@@ -1173,7 +1173,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Combination_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1185,13 +1185,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1202,7 +1202,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Combination_YN"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1212,7 +1212,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Mix_Match_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Mix_Match_CD_Contains(ByVal value As String)
@@ -1232,7 +1232,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Mix_Match_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1244,13 +1244,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1261,7 +1261,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Ref_Mix_Match_CD"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1270,7 +1270,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Auto_Remove_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Auto_Remove_YN_Contains(ByVal value As String)
@@ -1290,7 +1290,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Auto_Remove_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1302,13 +1302,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Auto_Remove_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1319,7 +1319,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Auto_Remove_YN"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1328,7 +1328,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_On_Hold_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Promo_On_Hold_YN_Contains(ByVal value As String)
@@ -1348,7 +1348,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Promo_On_Hold_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1360,13 +1360,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Promo_On_Hold_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1377,7 +1377,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Promo_On_Hold_YN"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1387,7 +1387,7 @@ Public Class PromoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Price_Groups_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Price_Groups_Contains(ByVal value As String)
@@ -1407,7 +1407,7 @@ Public Class PromoQueryHelper
     End Sub
     Public Sub SetWhere_Price_Groups_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1419,13 +1419,13 @@ Public Class PromoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1437,7 +1437,7 @@ Public Class PromoQueryHelper
         If values.Count > 0 Then
             Dim statecriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             statecriteria.colname = "Price_Groups"
-            statecriteria.op = DataqueryOps.IN
+            statecriteria.op = DataqueryOps.InQuery
             statecriteria.StaticInValues = values
         End If
     End Sub
@@ -1450,25 +1450,25 @@ Public Class PromoQueryHelper
         m_DataQuery.AddCriteria("Promo_ID", String.Empty, "Decimal", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_ID", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_Name_TX_IsNull()
         m_DataQuery.AddCriteria("Promo_Name_TX", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_Name_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
         m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Start_DT_IsNull()
         m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Start_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Open-ended promotions have a null End_DT; SetWhere_CurrentPromotion treats them as still
@@ -1478,43 +1478,43 @@ Public Class PromoQueryHelper
         m_DataQuery.AddCriteria("End_DT", String.Empty, "DateTime", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_End_DT_IsNotNull()
-        m_DataQuery.AddCriteria("End_DT", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("End_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_Type_IsNull()
         m_DataQuery.AddCriteria("Promo_Type", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_Type_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_Type", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_Type", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
         m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
         m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
         m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' A missing price is different from a price of 0, which the Equals variant cannot search
@@ -1524,85 +1524,85 @@ Public Class PromoQueryHelper
         m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Reg_Price_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_Price_NR_IsNull()
         m_DataQuery.AddCriteria("Promo_Price_NR", String.Empty, "Decimal", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_Price_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_Price_NR", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_MixMatchPrice_NR_IsNull()
         m_DataQuery.AddCriteria("MixMatchPrice_NR", String.Empty, "Decimal", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_MixMatchPrice_NR_IsNotNull()
-        m_DataQuery.AddCriteria("MixMatchPrice_NR", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("MixMatchPrice_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_Qty_NR_IsNull()
         m_DataQuery.AddCriteria("Promo_Qty_NR", String.Empty, "Decimal", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_Qty_NR", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_Split_Price_NR_IsNull()
         m_DataQuery.AddCriteria("Promo_Split_Price_NR", String.Empty, "Decimal", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_Split_Price_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_Split_Price_NR", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_Split_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_Tier_Type_IsNull()
         m_DataQuery.AddCriteria("Promo_Tier_Type", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_Tier_Type_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_Tier_Type", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_Tier_Type", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_PriceChange_Type_IsNull()
         m_DataQuery.AddCriteria("Promo_PriceChange_Type", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_PriceChange_Type_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_PriceChange_Type", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_PriceChange_Type", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Prompt_Before_Add_YN_IsNull()
         m_DataQuery.AddCriteria("Prompt_Before_Add_YN", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Prompt_Before_Add_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Prompt_Before_Add_YN", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Prompt_Before_Add_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Auto_Add_YN_IsNull()
         m_DataQuery.AddCriteria("Auto_Add_YN", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Auto_Add_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Auto_Add_YN", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Auto_Add_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Combination_YN_IsNull()
         m_DataQuery.AddCriteria("Combination_YN", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Combination_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Combination_YN", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Combination_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Ref_Mix_Match_CD_IsNull()
         m_DataQuery.AddCriteria("Ref_Mix_Match_CD", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Ref_Mix_Match_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Auto_Remove_YN_IsNull()
         m_DataQuery.AddCriteria("Auto_Remove_YN", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Auto_Remove_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Auto_Remove_YN", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Auto_Remove_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Promo_On_Hold_YN_IsNull()
         m_DataQuery.AddCriteria("Promo_On_Hold_YN", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Promo_On_Hold_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Promo_On_Hold_YN", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Promo_On_Hold_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Price_Groups_IsNull()
         m_DataQuery.AddCriteria("Price_Groups", String.Empty, "String", DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Price_Groups_IsNotNull()
-        m_DataQuery.AddCriteria("Price_Groups", String.Empty, "String", DataqueryOps.NOTNULL)
+        m_DataQuery.AddCriteria("Price_Groups", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 

@@ -23,8 +23,8 @@ Public Class PunchQueryHelper
         With cr1
             .colname = "Approved_YN"
             .value = "N"
-            .op = DataqueryOps.Equal
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.andc
+            .op = DataqueryOps._Equals
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             ' This opens the bracket that cr3 closes. Keeping the OR terms inside one group stops
             ' them from widening any AND criteria the caller has already added.
             .StartParen = True
@@ -34,10 +34,10 @@ Public Class PunchQueryHelper
         With cr2
             .colname = "Pending_Deactivate_YN"
             .value = "Y"
-            .op = DataqueryOps.Equal
+            .op = DataqueryOps._Equals
             ' This middle term is the only one marked orc. Moving StartParen or EndParen off the
             ' first or last term would leave part of the OR outside the bracket.
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.orc
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         Dim cr3 = MyBase.DataQuery.NewQueryCriteria()
         With cr3
@@ -65,7 +65,7 @@ Public Class PunchQueryHelper
             If CDbl(value) <> 0 Then
                 ' The check uses Double but the stored value is Decimal. For example, "12.0" is
                 ' added as 12D.
-                m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -86,7 +86,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Punch_ID"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -110,7 +110,7 @@ Public Class PunchQueryHelper
         ' SetWhere_Punch_DT_DateTrunc is the variant that requests truncation. CDate parses using
         ' the current culture, so day/month order depends on the machine.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -141,7 +141,7 @@ Public Class PunchQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Punch_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -156,7 +156,7 @@ Public Class PunchQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Punch_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -193,7 +193,7 @@ Public Class PunchQueryHelper
         ' Whitespace-only input adds nothing, but the untrimmed value is what gets passed. Leading
         ' or trailing spaces therefore become part of the match text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -224,7 +224,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Ref_Punch_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Identical to Equals except for the trailing True.
-            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -238,13 +238,13 @@ Public Class PunchQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
                 ' This is the only branch that omits the trailing True, so the default option
                 ' gives the plain Equals behaviour.
-                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -254,7 +254,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Ref_Punch_CD"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -280,7 +280,7 @@ Public Class PunchQueryHelper
             If CDbl(value) <> 0 Then
                 ' Decimal conversion follows the current culture, as does the IsNumeric check
                 ' above.
-                m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -298,7 +298,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "UserID"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -321,7 +321,7 @@ Public Class PunchQueryHelper
         ' Only the emptiness test trims. The value itself goes through with any surrounding
         ' spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -349,7 +349,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -360,13 +360,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -376,7 +376,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Creat_BY"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -399,7 +399,7 @@ Public Class PunchQueryHelper
         ' Exact match on the full parsed timestamp. Use the DateTrunc variant to ask for
         ' truncation instead.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -428,7 +428,7 @@ Public Class PunchQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -442,7 +442,7 @@ Public Class PunchQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -475,7 +475,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Whitespace-only input is treated as absent.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -503,7 +503,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -514,13 +514,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -530,7 +530,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Mod_BY"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -552,7 +552,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         ' CDate keeps the time part, and parsing is culture-dependent.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -580,7 +580,7 @@ Public Class PunchQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -594,7 +594,7 @@ Public Class PunchQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -627,7 +627,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Mod_Client_DT_Equals(ByVal value As String)
         ' Only text that IsDate accepts under the current culture adds a criterion.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_Client_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_Client_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -656,7 +656,7 @@ Public Class PunchQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_Client_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -670,7 +670,7 @@ Public Class PunchQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_Client_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -702,7 +702,7 @@ Public Class PunchQueryHelper
         ' The value is parsed with CDate, so culture decides how an ambiguous day and month are
         ' read.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_UTC_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_UTC_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -728,7 +728,7 @@ Public Class PunchQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_UTC_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -742,7 +742,7 @@ Public Class PunchQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_UTC_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -774,7 +774,7 @@ Public Class PunchQueryHelper
         ' Whitespace-only names add nothing. The name is passed untrimmed, so " Smith" and "Smith"
         ' are different search values.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -802,7 +802,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -813,13 +813,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -829,7 +829,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Name_TX"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -849,7 +849,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Any non-blank text is accepted. Nothing restricts it to "Y" or "N".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -877,7 +877,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -887,13 +887,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -903,7 +903,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Activ_YN"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -923,7 +923,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Client_TX_Equals(ByVal value As String)
         ' Blank input is ignored, and the value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -951,7 +951,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Client_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -962,13 +962,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -978,7 +978,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Client_TX"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -998,7 +998,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Client_Address_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. Surrounding spaces stay in the value passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1025,7 +1025,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Client_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1036,13 +1036,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1052,7 +1052,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Client_Address_TX"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -1076,7 +1076,7 @@ Public Class PunchQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
             ' A time_period_id of zero is treated as "not set" and adds no criterion.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("time_period_id", CDec(value), "Decimal", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("time_period_id", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1093,7 +1093,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "time_period_id"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -1116,7 +1116,7 @@ Public Class PunchQueryHelper
         ' Full timestamp, no truncation. Time_Period_End_DT values that carry a time part only
         ' match that exact time.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Time_Period_End_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Time_Period_End_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1144,7 +1144,7 @@ Public Class PunchQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Time_Period_End_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1158,7 +1158,7 @@ Public Class PunchQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Time_Period_End_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1192,7 +1192,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Time_Period_Start_DT_Equals(ByVal value As String)
         ' Parsed with the current culture, and the time part is kept.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Time_Period_Start_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Time_Period_Start_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1220,7 +1220,7 @@ Public Class PunchQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Time_Period_Start_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1234,7 +1234,7 @@ Public Class PunchQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Time_Period_Start_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1266,7 +1266,7 @@ Public Class PunchQueryHelper
         ' Any non-blank text is accepted as given, not just "Y" or "N".
         ' SetWhere_Approved_Is_N_Or_Pending_Deactivate uses a fixed 'N' instead.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1293,7 +1293,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Approved_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1303,13 +1303,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Approved_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1319,7 +1319,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Approved_YN"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -1344,7 +1344,7 @@ Public Class PunchQueryHelper
             ' This means a Change_From_ID of 0 cannot be matched by equality. Use IsNull or
             ' IN_List instead.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Change_From_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Change_From_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1361,7 +1361,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Change_From_ID"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -1381,7 +1381,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Pending_Deactivate_YN_Equals(ByVal value As String)
         ' Non-blank text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1408,7 +1408,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Pending_Deactivate_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1419,13 +1419,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Pending_Deactivate_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1435,7 +1435,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Pending_Deactivate_YN"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -1459,7 +1459,7 @@ Public Class PunchQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
             ' Zero is skipped, so "Change_To_ID equals 0" cannot be expressed here.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Change_To_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Change_To_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1476,7 +1476,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Change_To_ID"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -1498,7 +1498,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Ref_Punch_Type_CD_Equals(ByVal value As String)
         ' Whitespace-only codes add nothing. Spaces around a real code stay in the value.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1525,7 +1525,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Ref_Punch_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1536,13 +1536,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1552,7 +1552,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Ref_Punch_Type_CD"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub
@@ -1572,7 +1572,7 @@ Public Class PunchQueryHelper
     Public Sub SetWhere_Ref_Punch_Type_Name_TX_Equals(ByVal value As String)
         ' Blank input is ignored. The value is passed exactly as given.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1599,7 +1599,7 @@ Public Class PunchQueryHelper
 
     Public Sub SetWhere_Ref_Punch_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1610,13 +1610,13 @@ Public Class PunchQueryHelper
             If QueryOption = "C" Then  'Contains
                 m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then ' "Equals", defaut when action is not set 
-                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then  'StartsWith
                 m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then  'EndsWith
                 m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  'Equals no case
-                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1626,7 +1626,7 @@ Public Class PunchQueryHelper
         If values.Count > 0 Then
             Dim vCriteria = MyBase.DataQuery.NewQueryCriteria()
             vCriteria.colname = "Ref_Punch_Type_Name_TX"
-            vCriteria.op = DataqueryOps.InList
+            vCriteria.op = DataqueryOps.InQuery
             vCriteria.StaticInValues = values
         End If
     End Sub

@@ -40,7 +40,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "PO_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				' The text goes into NamedSubQuery, while SetWhere_PO_ID_IN_List hands the raw
 				' list to StaticInValues. The two PO_ID list setters therefore deliver their
 				' values through different members.
@@ -59,7 +59,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
 				' The criterion carries the converted Decimal, not the text, so "012" and "12"
 				' produce the same filter value.
-				m_DataQuery.AddCriteria("PO_Detail_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("PO_Detail_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -82,7 +82,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "PO_Detail_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -99,7 +99,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' A zero PO_ID adds no criterion, and non-numeric text is ignored. Text beyond Decimal
 			' range, such as "1E30", passes IsNumeric and CDbl and then throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -120,7 +120,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "PO_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -137,7 +137,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' An Item_ID of zero adds no criterion, so Equals cannot select it. Values beyond
 			' Decimal range throw in CDec after passing IsNumeric.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -159,7 +159,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Item_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -178,7 +178,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		' Whitespace-only input adds no criterion. The value is passed untrimmed, so leading and
 		' trailing spaces take part in the match.
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Vendor_PartNo_TX_Contains(ByVal value As String)
@@ -203,7 +203,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_PartNo_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -219,7 +219,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				' Reached for "E" and for an empty or Nothing option. No trailing True is passed,
 				' so this is the same call as SetWhere_Vendor_PartNo_TX_Equals.
-				m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
@@ -228,7 +228,7 @@ Public Class PurchaseOrderDtlQueryHelper
 				' This branch is reached only for "ENC". An empty option is matched first by the
 				' "E" branch above, so branch order decides that an empty option gets the plain
 				' Equals. ENC makes the same call as SetWhere_Vendor_PartNo_TX_EqualsNoCase.
-				m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Vendor_PartNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -241,7 +241,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Vendor_PartNo_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -258,7 +258,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Item_Desc_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Item_Desc_TX_Contains(ByVal value As String)
@@ -281,7 +281,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Item_Desc_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -295,7 +295,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
@@ -303,7 +303,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch, because an empty option is matched by the "E"
 				' branch first.
-				m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -315,7 +315,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Item_Desc_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -332,7 +332,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' Zero adds no criterion. Non-numeric text is ignored, and text beyond Decimal range
 			' throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -352,7 +352,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Warehouse_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -370,7 +370,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' zero. Use IsNull or the IN list for such searches. Text beyond Decimal range throws
 			' in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -390,7 +390,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Qty_NR"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -407,7 +407,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' A zero cost adds no criterion, so Equals cannot select zero-cost lines. Text beyond
 			' Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -427,7 +427,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Cost_NR"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -444,7 +444,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Comments_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Comments_TX_Contains(ByVal value As String)
@@ -467,7 +467,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Comments_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -481,14 +481,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only for "ENC". An empty option is matched by the earlier "E" branch.
-				m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -500,7 +500,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Comments_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -517,7 +517,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' CDate reads the text under the current culture. This method sets no TruncDate,
 			' unlike SetWhere_Creat_DT_DateTrunc and the Range overloads.
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -552,7 +552,7 @@ Public Class PurchaseOrderDtlQueryHelper
 				With CRIT
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					' Only this single-date branch sets DataType. The Between branch above does
 					' not assign it.
@@ -572,7 +572,7 @@ Public Class PurchaseOrderDtlQueryHelper
 				With CRIT
 					.colname = "Creat_DT"
 					.value = CDate(value)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -604,7 +604,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -627,7 +627,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -640,14 +640,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, since branch order sends an empty option to "E".
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -659,7 +659,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Creat_BY"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -676,7 +676,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' CDate parses under the current culture. No TruncDate is set here, unlike
 			' SetWhere_Mod_DT_DateTrunc.
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -709,7 +709,7 @@ Public Class PurchaseOrderDtlQueryHelper
 				With CRIT
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					' Only this branch sets DataType. The Between branch above does not.
 					.DataType = "DateTime"
@@ -728,7 +728,7 @@ Public Class PurchaseOrderDtlQueryHelper
 				With CRIT
 					.colname = "Mod_DT"
 					.value = CDate(value)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -759,7 +759,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -782,7 +782,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -795,14 +795,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, since the "E" branch takes an empty option first.
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -814,7 +814,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Mod_BY"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -831,7 +831,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -854,7 +854,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -867,14 +867,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here. An empty option was already matched above.
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -886,7 +886,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Activ_YN"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -903,7 +903,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -926,7 +926,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -939,14 +939,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -958,7 +958,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Style_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -975,7 +975,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -998,7 +998,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1011,14 +1011,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1030,7 +1030,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Size_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1048,7 +1048,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	Public Sub SetWhere_Size_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' Filters the column named Size, which is separate from Size_TX above.
-			m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Size_Contains(ByVal value As String)
@@ -1071,7 +1071,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1084,14 +1084,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Size", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1103,7 +1103,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Size"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1121,7 +1121,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -1144,7 +1144,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1157,14 +1157,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1176,7 +1176,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Unit_Name_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1193,7 +1193,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' Zero adds no criterion. Text beyond Decimal range throws in CDec after passing
 			' IsNumeric.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1213,7 +1213,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Mfg_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1229,7 +1229,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' Zero adds no criterion. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1249,7 +1249,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Color_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1266,7 +1266,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -1289,7 +1289,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1302,14 +1302,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1321,7 +1321,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Vendor_Name_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1338,7 +1338,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
@@ -1361,7 +1361,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1374,14 +1374,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1393,7 +1393,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Color_Name_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1411,7 +1411,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' Targets ItemNum. ItemNo further down is filtered by its own setters.
-			m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
@@ -1434,7 +1434,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1447,14 +1447,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1466,7 +1466,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "ItemNum"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1482,7 +1482,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' Zero adds no criterion. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1502,7 +1502,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Ref_Unit_CD"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1519,7 +1519,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As String)
@@ -1542,7 +1542,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1555,14 +1555,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1574,7 +1574,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Warehouse_Name_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1590,7 +1590,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' Zero adds no criterion. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1610,7 +1610,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Default_Warehouse_Location_ID"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1627,7 +1627,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Location_Name_TX_Contains(ByVal value As String)
@@ -1650,7 +1650,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1663,14 +1663,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1682,7 +1682,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Location_Name_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1699,7 +1699,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			' A received quantity of zero adds no criterion, so Equals cannot find lines with
 			' nothing received. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Received_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Received_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1720,7 +1720,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Received_Qty"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1736,7 +1736,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' A zero case cost adds no criterion. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1756,7 +1756,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Case_Cost_NR"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1772,7 +1772,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' A zero case quantity adds no criterion. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1792,7 +1792,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Case_Qty_NR"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1808,7 +1808,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' Zero adds no criterion. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1828,7 +1828,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Case_NR"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1845,7 +1845,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Discontinued_YN_Contains(ByVal value As String)
@@ -1868,7 +1868,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1881,14 +1881,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1900,7 +1900,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Discontinued_YN"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1917,7 +1917,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -1940,7 +1940,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1953,14 +1953,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1972,7 +1972,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Ref_Item_CD"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -1989,7 +1989,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_Name_Tx_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Category_Name_Tx_Contains(ByVal value As String)
@@ -2012,7 +2012,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_Name_Tx_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -2025,14 +2025,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2044,7 +2044,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Category_Name_Tx"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -2061,7 +2061,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_Name_Tx_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Dept_Name_Tx_Contains(ByVal value As String)
@@ -2084,7 +2084,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_Name_Tx_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -2097,14 +2097,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2116,7 +2116,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Dept_Name_Tx"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -2134,7 +2134,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	Public Sub SetWhere_ItemNo_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' Targets ItemNo, not the ItemNum column handled above.
-			m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_ItemNo_Contains(ByVal value As String)
@@ -2157,7 +2157,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ItemNo_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -2170,14 +2170,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2189,7 +2189,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "ItemNo"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -2205,7 +2205,7 @@ Public Class PurchaseOrderDtlQueryHelper
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
 			' A sort order of zero adds no criterion. Text beyond Decimal range throws in CDec.
 			If (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-				m_DataQuery.AddCriteria("Sort_Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sort_Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2225,7 +2225,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Sort_Order_NR"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If
@@ -2242,7 +2242,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Unit_TX_Equals(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Vendor_Unit_TX_Contains(ByVal value As String)
@@ -2265,7 +2265,7 @@ Public Class PurchaseOrderDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Unit_TX_EqualsNoCase(ByVal value As String)
 		If Not ((value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -2278,14 +2278,14 @@ Public Class PurchaseOrderDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" lands here, because of branch order.
-				m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2297,7 +2297,7 @@ Public Class PurchaseOrderDtlQueryHelper
 			Dim CRIT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			With CRIT
 				.colname = "Vendor_Unit_TX"
-				.op = GalriVik.DataqueryOps.In_List
+				.op = GalriVik.DataqueryOps.InQuery
 				.StaticInValues = values
 			End With
 		End If

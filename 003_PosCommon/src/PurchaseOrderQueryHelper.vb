@@ -24,7 +24,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "PO_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          ' Item carries Category_ID and Category carries Dept_ID, so reaching a department from
          ' a PO line takes both joins. The text ends on an open parenthesis that the loop's
          ' list and the closing ")" complete.
@@ -57,14 +57,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       Dim DataQueryCriteria As DataQueryCriteria
       DataQueryCriteria = DataQuery.NewQueryCriteria
       DataQueryCriteria.colname = "PO_ID"
-      DataQueryCriteria.op = DataqueryOps.IN
+      DataQueryCriteria.op = DataqueryOps.InQuery
       DataQueryCriteria.NamedSubQuery = "Select PO_ID from PO_Detail INNER JOIN Item ON Item.Item_ID = PO_Detail.Item_ID INNER JOIN Category ON Category.Category_ID = Item.Category_ID"
       Dim DataQueryCriteria2 As DataQueryCriteria
 
       DataQueryCriteria2 = New DataQueryCriteria
       ' Prefixed with the table because the subquery joins three tables.
       DataQueryCriteria2.colname = "Category.Dept_ID"
-      DataQueryCriteria2.op = DataqueryOps.EQUALS
+      DataQueryCriteria2.op = DataqueryOps._Equals
       DataQueryCriteria2.value = DeptId
       DataQueryCriteria.NameSubQueryCriteria.Add(DataQueryCriteria2)
 
@@ -79,14 +79,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       Dim DataQueryCriteria As DataQueryCriteria
       DataQueryCriteria = DataQuery.NewQueryCriteria
       DataQueryCriteria.colname = "PO_ID"
-      DataQueryCriteria.op = DataqueryOps.IN
+      DataQueryCriteria.op = DataqueryOps.InQuery
       DataQueryCriteria.NamedSubQuery = "Select PO_ID from PO_Detail INNER JOIN Item ON Item.Item_ID = PO_Detail.Item_ID"
       Dim DataQueryCriteria2 As DataQueryCriteria
 
       DataQueryCriteria2 = New DataQueryCriteria
       ' Prefixed with the table because the subquery joins PO_Detail and Item.
       DataQueryCriteria2.colname = "Item.Category_ID"
-      DataQueryCriteria2.op = DataqueryOps.EQUALS
+      DataQueryCriteria2.op = DataqueryOps._Equals
       DataQueryCriteria2.value = CategoryId
       DataQueryCriteria.NameSubQueryCriteria.Add(DataQueryCriteria2)
 
@@ -101,13 +101,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       Dim DataQueryCriteria As DataQueryCriteria
       DataQueryCriteria = DataQuery.NewQueryCriteria
       DataQueryCriteria.colname = "PO_ID"
-      DataQueryCriteria.op = DataqueryOps.IN
+      DataQueryCriteria.op = DataqueryOps.InQuery
       DataQueryCriteria.NamedSubQuery = "Select PO_ID from PO_Detail INNER JOIN Item ON Item.Item_ID = PO_Detail.Item_ID"
       Dim DataQueryCriteria2 As DataQueryCriteria
 
       DataQueryCriteria2 = New DataQueryCriteria
       DataQueryCriteria2.colname = "Item.Sub_Category_ID"
-      DataQueryCriteria2.op = DataqueryOps.EQUALS
+      DataQueryCriteria2.op = DataqueryOps._Equals
       DataQueryCriteria2.value = SubCategoryId
       DataQueryCriteria.NameSubQueryCriteria.Add(DataQueryCriteria2)
 
@@ -121,7 +121,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       Dim DataQueryCriteria As DataQueryCriteria
       DataQueryCriteria = DataQuery.NewQueryCriteria
       DataQueryCriteria.colname = "PO_ID"
-      DataQueryCriteria.op = DataqueryOps.IN
+      DataQueryCriteria.op = DataqueryOps.InQuery
       ' UPC rows hang off Item_ID, so the join goes straight from the PO line to UPC without
       ' the Item table.
       DataQueryCriteria.NamedSubQuery = "Select PO_ID from PO_Detail INNER JOIN UPC ON UPC.Item_ID = PO_Detail.Item_ID"
@@ -130,7 +130,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       DataQueryCriteria2 = New DataQueryCriteria
       ' Prefixed with the table because the subquery joins two tables.
       DataQueryCriteria2.colname = "UPC.UPC_TX"
-      DataQueryCriteria2.op = DataqueryOps.EQUALS
+      DataQueryCriteria2.op = DataqueryOps._Equals
       DataQueryCriteria2.value = UPC
       DataQueryCriteria.NameSubQueryCriteria.Add(DataQueryCriteria2)
 
@@ -139,7 +139,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       ' Tests the line's Activ_YN, so an inactive line does not make its order match even when
       ' the code matches.
       DataQueryCriteria3.colname = "PO_Detail.Activ_YN"
-      DataQueryCriteria3.op = DataqueryOps.EQUALS
+      DataQueryCriteria3.op = DataqueryOps._Equals
       DataQueryCriteria3.value = "Y"
       DataQueryCriteria.NameSubQueryCriteria.Add(DataQueryCriteria3)
 
@@ -152,13 +152,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       Dim DataQueryCriteria As DataQueryCriteria
       DataQueryCriteria = DataQuery.NewQueryCriteria
       DataQueryCriteria.colname = "PO_ID"
-      DataQueryCriteria.op = DataqueryOps.IN
+      DataQueryCriteria.op = DataqueryOps.InQuery
       DataQueryCriteria.NamedSubQuery = "Select PO_ID from PO_Detail"
       Dim DataQueryCriteria2 As DataQueryCriteria
 
       DataQueryCriteria2 = New DataQueryCriteria
       DataQueryCriteria2.colname = "Item_ID"
-      DataQueryCriteria2.op = DataqueryOps.EQUALS
+      DataQueryCriteria2.op = DataqueryOps._Equals
       DataQueryCriteria2.value = Item_ID
       DataQueryCriteria.NameSubQueryCriteria.Add(DataQueryCriteria2)
 
@@ -177,18 +177,18 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
       ' separate from the other criteria in the WHERE clause.
       c1.StartParen = True
       c1.colname = "ref_po_sts_cd"
-      c1.op = DataqueryOps.NOTIN
+      c1.op = DataqueryOps.NotInQuery
       ' NamedSubQuery holds a quoted literal list here instead of a SELECT. The codes must
       ' match the stored values exactly, including the double L in 'CANCELLED'.
       c1.NamedSubQuery = " 'COMPLETED', 'CANCELLED' "
-      c1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+      c1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
       Dim c2 As DataQueryCriteria = DataQuery.NewQueryCriteria
       c2.colname = "ref_po_sts_cd"
       ' Catches the NULL-status rows that the NOT IN test above cannot match.
       c2.op = DataqueryOps.ISNULL
       c2.EndParen = True
-      c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+      c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
    End Sub
 
    ''' <summary>
@@ -205,7 +205,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          ' can read as different numbers under different locales. Numeric text beyond Decimal's
          ' range, such as "1E30", passes both tests and makes CDec throw OverflowException.
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -216,7 +216,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_PO_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("PO_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("PO_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -230,7 +230,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "PO_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -255,7 +255,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_PO_No_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -286,7 +286,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_PO_No_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -301,13 +301,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -321,7 +321,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "PO_No_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -341,7 +341,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -351,7 +351,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -365,7 +365,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -383,7 +383,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -407,7 +407,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -420,13 +420,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -439,7 +439,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Name_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -458,7 +458,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Vendor_Address_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Address_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -468,7 +468,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Vendor_Address_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Vendor_Address_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Vendor_Address_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -481,7 +481,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Address_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -501,7 +501,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_Ref_PO_Sts_CD_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -525,7 +525,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ref_PO_Sts_CD_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -537,13 +537,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -557,7 +557,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ref_PO_Sts_CD"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -580,7 +580,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          ' IsDate must run before CDate, which throws InvalidCastException on text it cannot
          ' read as a date.
          If IsDate(value) Then
-            m_DataQuery.AddCriteria("PO_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("PO_DT", CDate(value), "DateTime", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -608,14 +608,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria.colname = "PO_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = DataqueryOps.RANGE
+            DataQueryCriteria.op = DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
          ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "PO_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -632,7 +632,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "PO_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -643,14 +643,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' a Date that was never set.
    ''' </summary>
    Sub SetWhere_PO_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("PO_DT", value, "DateTime", DataqueryOps.GTTHAN)
+      m_DataQuery.AddCriteria("PO_DT", value, "DateTime", DataqueryOps.GreaterThan)
    End Sub
 
    ''' <summary>
    ''' Like GreaterThan, this always adds a filter.
    ''' </summary>
    Sub SetWhere_PO_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("PO_DT", value, "DateTime", DataqueryOps.LSSTHAN)
+      m_DataQuery.AddCriteria("PO_DT", value, "DateTime", DataqueryOps.LessThan)
    End Sub
 
    ''' <summary>
@@ -670,7 +670,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Ship_DT_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsDate(value) Then
-            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -695,14 +695,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria.colname = "Ship_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = DataqueryOps.RANGE
+            DataQueryCriteria.op = DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
          ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Ship_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -719,7 +719,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Ship_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -729,11 +729,11 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' Always adds a filter; a Date cannot be blank.
    ''' </summary>
    Sub SetWhere_Ship_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", DataqueryOps.GTTHAN)
+      m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", DataqueryOps.GreaterThan)
    End Sub
 
    Sub SetWhere_Ship_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", DataqueryOps.LSSTHAN)
+      m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", DataqueryOps.LessThan)
    End Sub
 
    Sub SetWhere_Ship_DT_IsNull()
@@ -750,7 +750,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Cancel_DT_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsDate(value) Then
-            m_DataQuery.AddCriteria("Cancel_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Cancel_DT", CDate(value), "DateTime", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -775,14 +775,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria.colname = "Cancel_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = DataqueryOps.RANGE
+            DataQueryCriteria.op = DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
          ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Cancel_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -799,7 +799,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Cancel_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -809,11 +809,11 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' Always adds a filter; a Date cannot be blank.
    ''' </summary>
    Sub SetWhere_Cancel_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Cancel_DT", value, "DateTime", DataqueryOps.GTTHAN)
+      m_DataQuery.AddCriteria("Cancel_DT", value, "DateTime", DataqueryOps.GreaterThan)
    End Sub
 
    Sub SetWhere_Cancel_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Cancel_DT", value, "DateTime", DataqueryOps.LSSTHAN)
+      m_DataQuery.AddCriteria("Cancel_DT", value, "DateTime", DataqueryOps.LessThan)
    End Sub
 
    Sub SetWhere_Cancel_DT_IsNull()
@@ -830,7 +830,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Ship_To_Warehouse_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ship_To_Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -840,7 +840,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Ship_To_Warehouse_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ship_To_Warehouse_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Ship_To_Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -853,7 +853,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Warehouse_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -871,7 +871,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_Ship_To_Name_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -895,7 +895,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Name_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -907,13 +907,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -923,7 +923,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Name_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -942,7 +942,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Ship_To_Address_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ship_To_Address_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -952,7 +952,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Ship_To_Address_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Ship_To_Address_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -962,7 +962,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Address_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -981,7 +981,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Ref_Terms_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -991,7 +991,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Ref_Terms_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Terms_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Ref_Terms_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -1001,7 +1001,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ref_Terms_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1020,7 +1020,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Pay_To_Vendor_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Pay_To_Vendor_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -1030,7 +1030,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Pay_To_Vendor_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Pay_To_Vendor_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Pay_To_Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -1040,7 +1040,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Vendor_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1055,7 +1055,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Name_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1079,7 +1079,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Name_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1091,13 +1091,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Pay_To_Name_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1107,7 +1107,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Name_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1126,7 +1126,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Pay_To_Address_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Pay_To_Address_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -1136,7 +1136,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Pay_To_Address_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Pay_To_Address_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Pay_To_Address_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -1146,7 +1146,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Address_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1165,7 +1165,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Creat_DT_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -1190,14 +1190,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria.colname = "Creat_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = DataqueryOps.RANGE
+            DataQueryCriteria.op = DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
          ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Creat_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -1214,7 +1214,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Creat_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -1224,11 +1224,11 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' Always adds a filter; a Date cannot be blank.
    ''' </summary>
    Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GTTHAN)
+      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
    End Sub
 
    Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LSSTHAN)
+      m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
    End Sub
 
    Sub SetWhere_Creat_DT_IsNull()
@@ -1241,7 +1241,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Creat_BY_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1265,7 +1265,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1277,13 +1277,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1293,7 +1293,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Creat_BY"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1312,7 +1312,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Mod_DT_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -1337,14 +1337,14 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria.colname = "Mod_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = DataqueryOps.RANGE
+            DataQueryCriteria.op = DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
          ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Mod_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -1361,7 +1361,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Mod_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = DataqueryOps.EQUALS
+            DataQueryCriteria.op = DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
          End If
@@ -1371,11 +1371,11 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' Always adds a filter; a Date cannot be blank.
    ''' </summary>
    Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GTTHAN)
+      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
    End Sub
 
    Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LSSTHAN)
+      m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
    End Sub
 
    Sub SetWhere_Mod_DT_IsNull()
@@ -1388,7 +1388,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Mod_BY_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1412,7 +1412,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1424,13 +1424,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1440,7 +1440,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Mod_BY"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1459,7 +1459,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_Activ_YN_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1483,7 +1483,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1495,13 +1495,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1511,7 +1511,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Activ_YN"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1526,7 +1526,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1550,7 +1550,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1562,13 +1562,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Address_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1578,7 +1578,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Address_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1593,7 +1593,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_City_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1617,7 +1617,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_City_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1629,13 +1629,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Address_City_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1645,7 +1645,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Address_City_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1660,7 +1660,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_State_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1684,7 +1684,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_State_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1696,13 +1696,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Address_State_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1712,7 +1712,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Address_State_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1731,7 +1731,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_Vendor_Address_Zip_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1755,7 +1755,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_Zip_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1767,13 +1767,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Address_Zip_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1783,7 +1783,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Address_Zip_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1798,7 +1798,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_Country_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1822,7 +1822,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Address_Country_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1834,13 +1834,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Address_Country_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1850,7 +1850,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Address_Country_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1865,7 +1865,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1889,7 +1889,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1901,13 +1901,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1917,7 +1917,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Address_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1932,7 +1932,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_City_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -1956,7 +1956,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_City_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1968,13 +1968,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_City_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -1984,7 +1984,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Address_City_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -1999,7 +1999,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_State_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2023,7 +2023,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_State_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2035,13 +2035,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_State_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2051,7 +2051,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Address_State_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2066,7 +2066,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_Zip_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2090,7 +2090,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_Zip_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2102,13 +2102,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_Zip_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2118,7 +2118,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Address_Zip_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2133,7 +2133,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_Country_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2157,7 +2157,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Address_Country_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2169,13 +2169,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_Country", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2185,7 +2185,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Address_Country"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2204,7 +2204,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_Ship_To_Phone_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2228,7 +2228,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_To_Phone_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2240,13 +2240,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Phone_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2256,7 +2256,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_To_Phone_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2271,7 +2271,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2295,7 +2295,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2307,13 +2307,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2323,7 +2323,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Address_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2338,7 +2338,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_City_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2362,7 +2362,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_City_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2374,13 +2374,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_City_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2390,7 +2390,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Address_City_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2405,7 +2405,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_State_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2429,7 +2429,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_State_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2441,13 +2441,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_State_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2457,7 +2457,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Address_State_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2475,7 +2475,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    ''' </summary>
    Sub SetWhere_Pay_To_Address_Zip_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2499,7 +2499,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_Zip_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2511,13 +2511,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_Zip_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2527,7 +2527,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Address_Zip_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2542,7 +2542,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_Country_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2566,7 +2566,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Pay_To_Address_Country_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2578,13 +2578,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Pay_To_Address_Country", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2594,7 +2594,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Pay_To_Address_Country"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2615,7 +2615,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_TotalCost_NR_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("TotalCost_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("TotalCost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -2625,7 +2625,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_TotalCost_NR_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("TotalCost_NR", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("TotalCost_NR", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -2638,7 +2638,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "TotalCost_NR"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2653,7 +2653,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_Type_CD_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2677,7 +2677,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Ship_Type_CD_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2689,13 +2689,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_Type_CD", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2705,7 +2705,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Ship_Type_CD"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2720,7 +2720,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Notes_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2748,7 +2748,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2760,13 +2760,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2776,7 +2776,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Notes_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2795,7 +2795,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Own_BY_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Own_BY", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Own_BY", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -2805,7 +2805,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Own_BY_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Own_BY", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Own_BY", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -2815,7 +2815,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Own_BY"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2830,7 +2830,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Status_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2854,7 +2854,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2866,13 +2866,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2882,7 +2882,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Status"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2897,7 +2897,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Order_No_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2921,7 +2921,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Order_No_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -2933,13 +2933,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -2949,7 +2949,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Order_No_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -2964,7 +2964,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Account_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -2988,7 +2988,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Vendor_Account_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -3000,13 +3000,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -3016,7 +3016,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Vendor_Account_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -3036,7 +3036,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Created_From_Invoice_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Created_From_Invoice_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Created_From_Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -3046,7 +3046,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Created_From_Invoice_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Created_From_Invoice_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Created_From_Invoice_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -3056,7 +3056,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Created_From_Invoice_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -3071,7 +3071,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_invoiceno_tx_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -3095,7 +3095,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_invoiceno_tx_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -3107,13 +3107,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("invoiceno_tx", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -3123,7 +3123,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "invoiceno_tx"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -3142,7 +3142,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Created_From_Mfg_Order_ID_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Created_From_Mfg_Order_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Created_From_Mfg_Order_ID", CDec(value), "Decimal", DataqueryOps._Equals)
          End If
       End If
    End Sub
@@ -3152,7 +3152,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
    Sub SetWhere_Created_From_Mfg_Order_ID_GreaterThan(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
          If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Created_From_Mfg_Order_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Created_From_Mfg_Order_ID", value, "Decimal", DataqueryOps.GreaterThan)
          End If
       End If
    End Sub
@@ -3162,7 +3162,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Created_From_Mfg_Order_ID"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -3177,7 +3177,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Mfg_Order_Name_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -3201,7 +3201,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Mfg_Order_Name_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -3213,13 +3213,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -3229,7 +3229,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Mfg_Order_Name_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -3244,7 +3244,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_ShipVia_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -3268,7 +3268,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_ShipVia_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -3280,13 +3280,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("ShipVia", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -3296,7 +3296,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "ShipVia"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub
@@ -3311,7 +3311,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Terms_Name_TX_Equals(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS)
+         m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals)
       End If
    End Sub
 
@@ -3335,7 +3335,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
 
    Sub SetWhere_Terms_Name_TX_EqualsNoCase(ByVal value As String)
       If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-         m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+         m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -3347,13 +3347,13 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals, True)
          End If
       End If
    End Sub
@@ -3363,7 +3363,7 @@ Public Class PurchaseOrderQueryHelper : Inherits BaseQueryHelper
          Dim DataQueryCriteria As DataQueryCriteria
          DataQueryCriteria = DataQuery.NewQueryCriteria
          DataQueryCriteria.colname = "Terms_Name_TX"
-         DataQueryCriteria.op = DataqueryOps.IN
+         DataQueryCriteria.op = DataqueryOps.InQuery
          DataQueryCriteria.StaticInValues = values
       End If
    End Sub

@@ -25,7 +25,7 @@ Public Class PurchaseToolItemDtlQueryHelper
             ' The zero test uses CDbl but the stored value uses CDec. Text that IsNumeric accepts
             ' but Decimal cannot hold, such as "1E30" (Decimal tops out near 7.9E28), raises
             ' OverflowException here.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -37,7 +37,7 @@ Public Class PurchaseToolItemDtlQueryHelper
             AndAlso (IsNumeric(value)) Then
             ' The text is passed through unconverted, with any surrounding spaces; only IsNumeric
             ' has checked it.
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -46,7 +46,7 @@ Public Class PurchaseToolItemDtlQueryHelper
     ''' the column is Decimal.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Item_ID Query Code *****
@@ -58,35 +58,35 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' so "  abc" keeps its leading spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' No trailing flag: this is the case-sensitive counterpart of EqualsNoCase.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Op 2 with the same trailing True that turns op 0 into EqualsNoCase.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Op 1 with the trailing True flag.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Op 3 with the trailing True flag.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Same as Equals except for the trailing True.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -100,16 +100,16 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' A blank value adds nothing, whatever the option.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Name_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Name_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Name_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Name_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
                 ' The trailing True is the only difference from the Equals branch.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -117,7 +117,7 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Name_TX_IsNull()
         ' Always adds a criterion; there is no input to check.
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -128,31 +128,31 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         ' Whitespace-only text adds nothing; other text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Desc_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Desc_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -163,15 +163,15 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Desc_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -181,7 +181,7 @@ Public Class PurchaseToolItemDtlQueryHelper
     ''' Always adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Desc_TX_IsNull()
-        m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -193,7 +193,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero, blank and non-numeric input add nothing. Out-of-range text throws from CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -203,12 +203,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Category_ID_IsNull()
-        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Category_ID Query Code *****
@@ -219,7 +219,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero is treated as no filter. CDec throws for text beyond Decimal's range.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -229,12 +229,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_IsNull()
-        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Sub_Category_ID Query Code *****
@@ -243,31 +243,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -278,22 +278,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Style_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Style_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Style_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Style_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Style_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Style_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Style_TX_IsNull()
-        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -303,31 +303,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -337,22 +337,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Size_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Size_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Size_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Size_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Size_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Size_TX_IsNull()
-        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -364,7 +364,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero, blank and non-numeric input add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -374,12 +374,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Unit_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Ref_Unit_CD Query Code *****
@@ -390,7 +390,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero means no filter; out-of-range text throws from CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -400,12 +400,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Color_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Color_ID_IsNull()
-        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Color_ID Query Code *****
@@ -416,7 +416,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero, blank or non-numeric input adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -426,12 +426,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_ID_IsNull()
-        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Mfg_ID Query Code *****
@@ -440,31 +440,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 0)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Item_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Item_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -474,22 +474,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Ref_Item_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 0)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Ref_Item_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -501,7 +501,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero is treated as no filter; out-of-range text throws from CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -511,12 +511,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Custom_ID_IsNull()
-        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Ref_Custom_ID Query Code *****
@@ -525,31 +525,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -559,22 +559,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Image_Url_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Image_Url_TX_IsNull()
-        m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -584,31 +584,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -618,22 +618,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Tax_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Tax_YN_IsNull()
-        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -643,31 +643,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Fract_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Fract_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Fract_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -677,22 +677,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Fract_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Fract_YN_IsNull()
-        m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -702,31 +702,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Prompt_For_Price_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Prompt_For_Price_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Prompt_For_Price_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -736,22 +736,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Prompt_For_Price_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Prompt_For_Price_YN_IsNull()
-        m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -761,31 +761,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -795,22 +795,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_POS_Discountable_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_POS_Discountable_YN_IsNull()
-        m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -820,31 +820,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Variable_Weight_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Variable_Weight_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Variable_Weight_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -854,22 +854,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Variable_Weight_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Variable_Weight_YN_IsNull()
-        m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -879,31 +879,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -913,22 +913,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Food_Stamps_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Food_Stamps_YN_IsNull()
-        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -938,31 +938,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Rain_Check_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Rain_Check_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Rain_Check_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -972,22 +972,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Rain_Check_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Rain_Check_YN_IsNull()
-        m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1000,7 +1000,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' reaches AddCriteria, unlike the numeric GreaterThan setters, which pass raw text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", 0)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1073,7 +1073,7 @@ Public Class PurchaseToolItemDtlQueryHelper
     ''' DateTime.MinValue included.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -1081,7 +1081,7 @@ Public Class PurchaseToolItemDtlQueryHelper
     ''' DateTime column.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     '***** End Creat_DT Query Code *****
@@ -1091,31 +1091,31 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Whitespace-only text adds nothing; other text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 0)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1125,22 +1125,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 0)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1153,7 +1153,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", 0)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1215,14 +1215,14 @@ Public Class PurchaseToolItemDtlQueryHelper
     ''' No validation: every DateTime, including DateTime.MinValue, adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Always adds a criterion, with String.Empty filling the value slot.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     '***** End Mod_DT Query Code *****
@@ -1231,31 +1231,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 0)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1265,22 +1265,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", 0)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1291,31 +1291,31 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is passed as given, case included.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1325,22 +1325,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1352,7 +1352,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero, blank and non-numeric input add nothing; CDec throws past Decimal's range.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1362,12 +1362,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Deposit_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Deposit_Item_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Deposit_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Deposit_Item_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Deposit_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Deposit_Item_ID Query Code *****
@@ -1376,31 +1376,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Discontinued_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Discontinued_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Discontinued_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1410,22 +1410,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Discontinued_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Discontinued_YN_IsNull()
-        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1437,7 +1437,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero is treated as no filter for Tax1_ID.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1447,12 +1447,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Tax1_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Tax1_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Tax1_ID Query Code *****
@@ -1463,7 +1463,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero is treated as no filter for Tax2_ID.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1473,12 +1473,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Tax2_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Tax2_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Tax2_ID Query Code *****
@@ -1489,7 +1489,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero is treated as no filter for Tax3_ID.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1499,12 +1499,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Tax3_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Tax3_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Tax3_ID Query Code *****
@@ -1515,7 +1515,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero, blank or non-numeric input adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1525,12 +1525,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Part_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Part_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Part_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Part_ID_IsNull()
-        m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Part_ID Query Code *****
@@ -1539,31 +1539,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", 0)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", 2, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", 1, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", 3, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", 0, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1573,22 +1573,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_VendorPartNo(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", 2, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", 0)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", 1, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", 3, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", 0, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_VendorPartNo_IsNull()
-        m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1600,7 +1600,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero is treated as no filter; CDec throws for text beyond Decimal's range.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1610,12 +1610,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_ID_IsNull()
-        m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Vendor_ID Query Code *****
@@ -1626,7 +1626,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' A minimum quantity of 0 cannot be matched here, because zero means no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1636,12 +1636,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Min_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Min_Qty_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Min_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Min_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Min_Qty_NR Query Code *****
@@ -1652,7 +1652,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' An order quantity of 0 cannot be matched here, because zero means no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1662,12 +1662,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Order_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Order_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Order_Qty_NR Query Code *****
@@ -1676,31 +1676,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Order_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Order_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Order_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Order_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Order_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1710,22 +1710,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Order_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Order_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Order_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Order_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Order_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Order_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Order_YN_IsNull()
-        m_DataQuery.AddCriteria("Order_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Order_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1737,7 +1737,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Zero, blank or non-numeric input adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1747,12 +1747,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Order_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Order_Item_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Order_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Order_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Order_Item_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Order_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Order_Item_ID Query Code *****
@@ -1761,31 +1761,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1795,22 +1795,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1820,31 +1820,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Custom_Name_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom_Name", value, "String", 0)
+            m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Custom_Name_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom_Name", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Custom_Name_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom_Name", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Custom_Name_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom_Name", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Custom_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom_Name", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1854,22 +1854,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Custom_Name(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Custom_Name", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Custom_Name", value, "String", 0)
+                m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Custom_Name", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Custom_Name", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Custom_Name", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Custom_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Custom_Name_IsNull()
-        m_DataQuery.AddCriteria("Custom_Name", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Custom_Name", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1879,31 +1879,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", 0)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1913,22 +1913,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Dept(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Dept", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Dept", value, "String", 0)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Dept", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Dept", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Dept", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Dept_IsNull()
-        m_DataQuery.AddCriteria("Dept", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Dept", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1938,31 +1938,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Category_Name_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name", value, "String", 0)
+            m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Category_Name_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_Name_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_Name_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1972,22 +1972,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Category_Name(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Category_Name", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Category_Name", value, "String", 0)
+                m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Category_Name", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Category_Name", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Category_Name", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Category_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Category_Name_IsNull()
-        m_DataQuery.AddCriteria("Category_Name", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Category_Name", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1997,31 +1997,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_SubCategory_Name_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 0)
+            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_SubCategory_Name_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 2, True)
+            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_SubCategory_Name_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 1, True)
+            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_SubCategory_Name_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 3, True)
+            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_SubCategory_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 0, True)
+            m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2031,22 +2031,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_SubCategory_Name(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 2, True)
+                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 0)
+                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 1, True)
+                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 3, True)
+                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", 0, True)
+                m_DataQuery.AddCriteria("SubCategory_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_SubCategory_Name_IsNull()
-        m_DataQuery.AddCriteria("SubCategory_Name", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("SubCategory_Name", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -2056,31 +2056,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Item_Type_Name_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 0)
+            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Item_Type_Name_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Item_Type_Name_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Item_Type_Name_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Item_Type_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2090,22 +2090,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Item_Type_Name(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 0)
+                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Item_Type_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Item_Type_Name_IsNull()
-        m_DataQuery.AddCriteria("Item_Type_Name", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Item_Type_Name", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -2115,31 +2115,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Mfg_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2149,22 +2149,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Mfg_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Mfg_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Mfg_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -2174,31 +2174,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Color_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Color_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2208,22 +2208,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Color_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Color_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Color_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -2233,31 +2233,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2267,22 +2267,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_Unit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_Unit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -2292,31 +2292,31 @@ Public Class PurchaseToolItemDtlQueryHelper
 
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", 0)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", 2, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemNum_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", 1, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemNum_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", 3, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", 0, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2326,22 +2326,22 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Overloads Sub SetWhere_ItemNum(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then              'Contains
-                m_DataQuery.AddCriteria("ItemNum", value, "String", 2, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then           'Equals
-                m_DataQuery.AddCriteria("ItemNum", value, "String", 0)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Starts With
-                m_DataQuery.AddCriteria("ItemNum", value, "String", 1, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then             'Ends With
-                m_DataQuery.AddCriteria("ItemNum", value, "String", 3, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Equals-No Case
-                m_DataQuery.AddCriteria("ItemNum", value, "String", 0, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
 
     Public Sub SetWhere_ItemNum_IsNull()
-        m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("ItemNum", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -2354,7 +2354,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' Decimal 19.99.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2364,12 +2364,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Reg_Price_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Reg_Price_NR_IsNull()
-        m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Reg_Price_NR Query Code *****
@@ -2380,7 +2380,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' A zero amount cannot be matched here, because zero means no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2390,12 +2390,12 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Amnt_NR Query Code *****
@@ -2406,7 +2406,7 @@ Public Class PurchaseToolItemDtlQueryHelper
         ' A zero cost cannot be matched here, because zero means no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Cat_Cost_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Cat_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2416,7 +2416,7 @@ Public Class PurchaseToolItemDtlQueryHelper
     Public Sub SetWhere_Cat_Cost_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Cat_Cost_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Cat_Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2424,7 +2424,7 @@ Public Class PurchaseToolItemDtlQueryHelper
     ''' Always adds a criterion. String.Empty fills the value slot for the Decimal column.
     ''' </summary>
     Public Sub SetWhere_Cat_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Cat_Cost_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Cat_Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     '***** End Cat_Cost_NR Query Code *****

@@ -20,7 +20,7 @@ Public Sub SetWhere_Qty_Equals(ByVal value As String)
     ' to come before CDbl. AndAlso stops at the first failing check, so null or non-numeric text
     ' never reaches a call that would throw. Whitespace-only text counts as empty.
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
 End Sub
 
@@ -45,7 +45,7 @@ End Sub
 
 Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
 End Sub
 
@@ -63,7 +63,7 @@ End Sub
 
 Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
 End Sub
 
@@ -85,7 +85,7 @@ End Sub
 ''' </summary>
 Public Sub SetWhere_Store_Name_Equals(ByVal value As String)
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals)
     End If
 End Sub
 
@@ -109,7 +109,7 @@ End Sub
 
 Public Sub SetWhere_Store_Name_EqualsNoCase(ByVal value As String)
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals, True)
     End If
 End Sub
 
@@ -123,13 +123,13 @@ Public Sub SetWhere_Store_Name(ByVal value As String, ByVal QueryOption As Strin
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -145,7 +145,7 @@ End Sub
 ''' </summary>
 Public Sub SetWhere_Month_Equals(ByVal value As String)
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Month", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Month", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
 End Sub
 
@@ -163,7 +163,7 @@ End Sub
 
 Public Sub SetWhere_Month_Name_Equals(ByVal value As String)
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps._Equals)
     End If
 End Sub
 
@@ -187,7 +187,7 @@ End Sub
 
 Public Sub SetWhere_Month_Name_EqualsNoCase(ByVal value As String)
     If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps._Equals, True)
     End If
 End Sub
 
@@ -199,13 +199,13 @@ Public Sub SetWhere_Month_Name(ByVal value As String, ByVal QueryOption As Strin
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Month_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub

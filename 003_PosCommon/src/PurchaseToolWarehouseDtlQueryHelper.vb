@@ -21,7 +21,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
             ' The string was trimmed only for the emptiness test. CDec parses it in the current
             ' culture, so the decimal separator follows the machine's settings.
-            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -44,7 +44,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     ''' carries the meaning.
     ''' </summary>
     Public Sub SetWhere_Warehouse_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -58,7 +58,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' This call leaves out the trailing True argument that the EqualsNoCase variant
             ' passes. That argument is the only difference between the two methods.
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -94,7 +94,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         Else
             Return
         End If
@@ -110,13 +110,13 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         Else
             Return
@@ -124,7 +124,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Warehouse_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -135,7 +135,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         ' These are the same rules as for Warehouse_ID: Item_ID "0" adds no criterion.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -150,7 +150,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -162,7 +162,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
         ' As with every decimal Equals here, "0" adds nothing, so items with zero inventory cannot
         ' be found by this call. Use the GreaterThan or IsNull methods for those cases instead.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -177,7 +177,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Inventory_IsNull()
-        Me.m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -187,7 +187,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Order_Qty_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -202,7 +202,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Order_Qty_IsNull()
-        Me.m_DataQuery.AddCriteria("Order_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Order_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -212,7 +212,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_AvgCost_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("AvgCost", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AvgCost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -227,7 +227,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_AvgCost_IsNull()
-        Me.m_DataQuery.AddCriteria("AvgCost", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("AvgCost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -237,7 +237,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Current_Min_Qty_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Current_Min_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Current_Min_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -252,7 +252,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Current_Min_Qty_IsNull()
-        Me.m_DataQuery.AddCriteria("Current_Min_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Current_Min_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -262,7 +262,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Current_Max_Qty_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Current_Max_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Current_Max_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -277,7 +277,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Current_Max_Qty_IsNull()
-        Me.m_DataQuery.AddCriteria("Current_Max_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Current_Max_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -287,7 +287,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Last_Cost_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Last_Cost", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Last_Cost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -302,7 +302,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Last_Cost_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Last_Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -315,7 +315,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
         ' CDate take the day and month order from the current culture.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsDate(value)) Then
-                Me.m_DataQuery.AddCriteria("Last_Receive_Dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Last_Receive_Dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         Else
             Return
@@ -343,13 +343,13 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
                 datacriteria.colname = "Last_Receive_Dt"
                 datacriteria.value = CDate(StartValue)
                 datacriteria.Endvalue = CDate(EndValue)
-                datacriteria.op = GalriVik.DataqueryOps.Range
+                datacriteria.op = GalriVik.DataqueryOps.Between
                 datacriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim datacriteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                 datacriteria.colname = "Last_Receive_Dt"
                 datacriteria.value = CDate(StartValue)
-                datacriteria.op = GalriVik.DataqueryOps.Equals
+                datacriteria.op = GalriVik.DataqueryOps._Equals
                 datacriteria.TruncDate = TruncDateField
                 datacriteria.DataType = "DateTime"
             Else
@@ -370,7 +370,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
                 Dim datacriteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                 datacriteria.colname = "Last_Receive_Dt"
                 datacriteria.value = CDate(value)
-                datacriteria.op = GalriVik.DataqueryOps.Equals
+                datacriteria.op = GalriVik.DataqueryOps._Equals
                 datacriteria.TruncDate = True
                 datacriteria.DataType = "DateTime"
             Else
@@ -390,7 +390,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Last_Receive_Dt_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Receive_Dt", String.Empty, "DateTime", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Last_Receive_Dt", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -400,7 +400,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_MTD_Sold_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("MTD_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("MTD_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -415,7 +415,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_MTD_Sold_IsNull()
-        Me.m_DataQuery.AddCriteria("MTD_Sold", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("MTD_Sold", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -425,7 +425,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Cat_Cost_NR_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Cat_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cat_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -440,7 +440,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Cat_Cost_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Cat_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Cat_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -450,7 +450,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -465,7 +465,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -475,7 +475,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_Part_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value) AndAlso value <> 0) Then
-            Me.m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -490,7 +490,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_Part_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     '**************************************************************
@@ -500,7 +500,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -532,7 +532,7 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
 
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
         Else
             Return
         End If
@@ -547,13 +547,13 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
             If (QueryOption = "C") Then
                 Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         Else
             Return
@@ -561,6 +561,6 @@ Public Class PurchaseToolWarehouseDtlQueryHelper
     End Sub
 
     Public Sub SetWhere_VendorPartNo_IsNull()
-        Me.m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 End Class

@@ -22,7 +22,7 @@ Public Class PymtQueryHelper
     Public Sub SetWhere_PymtHasSaleDtlHousePymts(cust_id As Integer)
         Dim QueryCriteria = DataQuery.NewQueryCriteria()
         QueryCriteria.colname = "Sale_ID"
-        QueryCriteria.op = DataqueryOps.InList
+        QueryCriteria.op = DataqueryOps.InQuery
         ' This text ends in a bare "and" on purpose. The criterion added to NameSubQueryCriteria
         ' below supplies the condition that finishes the subquery, so the two must change
         ' together. Removing the trailing "and", or not adding a sub-criterion, leaves the
@@ -36,7 +36,7 @@ Public Class PymtQueryHelper
         ' unqualified, it could bind to the payment's customer instead of the sale line's
         ' customer.
         custQueryCriteria.colname = "sale_dtl.Cust_ID"
-        custQueryCriteria.op = DataqueryOps.EqualsTo
+        custQueryCriteria.op = DataqueryOps._Equals
         custQueryCriteria.value = cust_id
 
         ' Sub-criteria are applied in the order they are added. This is the only one, so it fills
@@ -60,7 +60,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "TransactionUID"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
 
             Dim bld As String = String.Empty
 
@@ -81,7 +81,7 @@ Public Class PymtQueryHelper
             QueryCriteria.NamedSubQuery = bld
             ' The premise condition is set only on this large-list path. The plain IN_List methods
             ' leave DataQueryCriteriaCondition at its default.
-            QueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.premise
+            QueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         End If
 
@@ -100,7 +100,7 @@ Public Class PymtQueryHelper
             ' The value is converted with CDec before it is stored, so "12.50" is stored as the
             ' Decimal 12.5. Text that IsNumeric accepts but that lies outside the Decimal range
             ' passes the test above and then throws OverflowException here.
-            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -127,7 +127,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Pymt_ID"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             ' No AddCriteria call follows here. The object returned by NewQueryCriteria is filled
             ' in place, as in every other IN_List method.
             QueryCriteria.StaticInValues = values
@@ -152,7 +152,7 @@ Public Class PymtQueryHelper
         ' converted with CDec using the current culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -176,7 +176,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Sale_ID"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -195,7 +195,7 @@ Public Class PymtQueryHelper
         ' with no customer should use SetWhere_Cust_ID_IsNull.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -216,7 +216,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Cust_ID"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -235,7 +235,7 @@ Public Class PymtQueryHelper
         ' before it is stored.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -256,7 +256,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Store_ID"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -276,7 +276,7 @@ Public Class PymtQueryHelper
         ' current culture, so "12.50" becomes 12.5.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -302,7 +302,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Amnt_NR"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class PymtQueryHelper
         ' kept and TruncDate is not set, so unlike _DateTrunc this compares the full value.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -354,7 +354,7 @@ Public Class PymtQueryHelper
                 Dim qryCriteria = m_DataQuery.NewQueryCriteria
                 qryCriteria.colname = "Pay_DT"
                 qryCriteria.value = CDate(StartValue)
-                qryCriteria.op = DataqueryOps.EqualsTo
+                qryCriteria.op = DataqueryOps._Equals
                 qryCriteria.TruncDate = TruncDateField
                 qryCriteria.DataType = "DateTime"
             End If
@@ -371,7 +371,7 @@ Public Class PymtQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Pay_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualsTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -407,7 +407,7 @@ Public Class PymtQueryHelper
         ' The test uses Trim, but the untrimmed value is what is stored. " abc " is therefore
         ' matched with its spaces, and text made only of spaces adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -439,7 +439,7 @@ Public Class PymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -459,7 +459,7 @@ Public Class PymtQueryHelper
                 ' String.Empty. With VB's = on strings, a QueryOption of Nothing also equals
                 ' String.Empty and lands here. Reordering the branches would change which form of
                 ' EqualsTo these callers get.
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -467,7 +467,7 @@ Public Class PymtQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because an empty option has already been handled
                 ' by the "E" branch above.
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -481,7 +481,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Ref_Sale_Pay_CD"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -498,7 +498,7 @@ Public Class PymtQueryHelper
     Public Sub SetWhere_Ref_Card_CO_CD_Equals(ByVal value As String)
         ' The blank test works on the trimmed text, but the stored value keeps its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -523,7 +523,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Ref_Card_CO_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -537,13 +537,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Ref_Card_CO_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -556,7 +556,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Ref_Card_CO_CD"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -575,7 +575,7 @@ Public Class PymtQueryHelper
         ' with CDec in the current culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -596,7 +596,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Reg_Num_NR"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -614,7 +614,7 @@ Public Class PymtQueryHelper
         ' Check text is matched exactly as given, including leading or trailing spaces. Only
         ' all-blank input is skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -639,7 +639,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Check_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -653,13 +653,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -669,7 +669,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Check_TX"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -685,7 +685,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Doc_Num_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -710,7 +710,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Doc_Num_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -724,13 +724,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -740,7 +740,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Doc_Num_TX"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -756,7 +756,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Ref_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -781,7 +781,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Ref_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -795,13 +795,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Ref_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -811,7 +811,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Ref_TX"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -827,7 +827,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_APROVCODE_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -852,7 +852,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_APROVCODE_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -866,13 +866,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -882,7 +882,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "APROVCODE_TX"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -898,7 +898,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_APPROVMSG_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -923,7 +923,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_APPROVMSG_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -937,13 +937,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("APPROVMSG_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -953,7 +953,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "APPROVMSG_TX"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -971,7 +971,7 @@ Public Class PymtQueryHelper
         ' For one id only. For many ids use _IN_List, or _IN_List_Large_List when the list is too
         ' long for an ordinary in list.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -996,7 +996,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_TransactionUID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1010,13 +1010,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("TransactionUID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1030,7 +1030,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "TransactionUID"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1065,7 +1065,7 @@ Public Class PymtQueryHelper
         ' OverflowException in CDec instead of being skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_On_GC", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Amnt_On_GC", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1086,7 +1086,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Amnt_On_GC"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1104,7 +1104,7 @@ Public Class PymtQueryHelper
         ' The customer name is matched on the untrimmed value. A name made only of spaces adds
         ' nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1129,7 +1129,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Cust_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1143,13 +1143,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1159,7 +1159,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Cust_Name"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1175,7 +1175,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1200,7 +1200,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1214,13 +1214,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1230,7 +1230,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Creat_BY"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1249,7 +1249,7 @@ Public Class PymtQueryHelper
         ' TruncDate.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1274,7 +1274,7 @@ Public Class PymtQueryHelper
                 Dim qryCriteria = m_DataQuery.NewQueryCriteria
                 qryCriteria.colname = "Creat_DT"
                 qryCriteria.value = CDate(StartValue)
-                qryCriteria.op = DataqueryOps.EqualsTo
+                qryCriteria.op = DataqueryOps._Equals
                 qryCriteria.TruncDate = TruncDateField
                 qryCriteria.DataType = "DateTime"
             End If
@@ -1290,7 +1290,7 @@ Public Class PymtQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualsTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1320,7 +1320,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1345,7 +1345,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1359,13 +1359,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1375,7 +1375,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Mod_BY"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1394,7 +1394,7 @@ Public Class PymtQueryHelper
         ' TruncDate is not set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1418,7 +1418,7 @@ Public Class PymtQueryHelper
                 Dim qryCriteria = m_DataQuery.NewQueryCriteria
                 qryCriteria.colname = "Mod_DT"
                 qryCriteria.value = CDate(StartValue)
-                qryCriteria.op = DataqueryOps.EqualsTo
+                qryCriteria.op = DataqueryOps._Equals
                 qryCriteria.TruncDate = TruncDateField
                 qryCriteria.DataType = "DateTime"
             End If
@@ -1434,7 +1434,7 @@ Public Class PymtQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualsTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1463,7 +1463,7 @@ Public Class PymtQueryHelper
         ' The flag value is not checked against Y or N. Any non-blank text is used as given,
         ' spaces included.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1488,7 +1488,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1502,13 +1502,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1518,7 +1518,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Activ_YN"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1534,7 +1534,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_AcqRefData_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1559,7 +1559,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_AcqRefData_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1573,13 +1573,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("AcqRefData", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1589,7 +1589,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "AcqRefData"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1605,7 +1605,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_ProcessData_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1630,7 +1630,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_ProcessData_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1644,13 +1644,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("ProcessData", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1660,7 +1660,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "ProcessData"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1676,7 +1676,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_TVR_Data_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1701,7 +1701,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_TVR_Data_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1715,13 +1715,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("TVR_Data", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1731,7 +1731,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "TVR_Data"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1747,7 +1747,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_AID_Data_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1772,7 +1772,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_AID_Data_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1785,13 +1785,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("AID_Data", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1801,7 +1801,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "AID_Data"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1817,7 +1817,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_IAD_Data_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1842,7 +1842,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_IAD_Data_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1856,13 +1856,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("IAD_Data", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1872,7 +1872,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "IAD_Data"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1888,7 +1888,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_TSI_Data_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1913,7 +1913,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_TSI_Data_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1926,13 +1926,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("TSI_Data", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1942,7 +1942,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "TSI_Data"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -1958,7 +1958,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_ARC_Data_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1983,7 +1983,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_ARC_Data_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1996,13 +1996,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("ARC_Data", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2012,7 +2012,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "ARC_Data"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -2028,7 +2028,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_CVM_Data_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2053,7 +2053,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_CVM_Data_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2066,13 +2066,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("CVM_Data", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2082,7 +2082,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "CVM_Data"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -2098,7 +2098,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Entry_Method_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2123,7 +2123,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Entry_Method_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2137,13 +2137,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Entry_Method", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2153,7 +2153,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Entry_Method"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -2169,7 +2169,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_TC_Data_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2194,7 +2194,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_TC_Data_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2207,13 +2207,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("TC_Data", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2223,7 +2223,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "TC_Data"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -2239,7 +2239,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_EMVApplicationPreferredName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2264,7 +2264,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_EMVApplicationPreferredName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2277,13 +2277,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("EMVApplicationPreferredName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2293,7 +2293,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "EMVApplicationPreferredName"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -2309,7 +2309,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2334,7 +2334,7 @@ Public Class PymtQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2347,13 +2347,13 @@ Public Class PymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2363,7 +2363,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "Name_TX"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -2382,7 +2382,7 @@ Public Class PymtQueryHelper
         ' culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2402,7 +2402,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "POS_Sale_NR"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -2420,7 +2420,7 @@ Public Class PymtQueryHelper
         ' The time part is kept. Only _DateTrunc and the _Range methods set TruncDate.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Finance_Charge_DT", CDate(value), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Finance_Charge_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2444,7 +2444,7 @@ Public Class PymtQueryHelper
                 Dim qryCriteria = m_DataQuery.NewQueryCriteria
                 qryCriteria.colname = "Finance_Charge_DT"
                 qryCriteria.value = CDate(StartValue)
-                qryCriteria.op = DataqueryOps.EqualsTo
+                qryCriteria.op = DataqueryOps._Equals
                 qryCriteria.TruncDate = TruncDateField
                 qryCriteria.DataType = "DateTime"
             End If
@@ -2460,7 +2460,7 @@ Public Class PymtQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Finance_Charge_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualsTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2493,7 +2493,7 @@ Public Class PymtQueryHelper
         ' Decimal range that IsNumeric accepts throws OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("PymtDtlsAmnt_NR", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("PymtDtlsAmnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2516,7 +2516,7 @@ Public Class PymtQueryHelper
         If values.Count > 0 Then
             QueryCriteria = DataQuery.NewQueryCriteria
             QueryCriteria.colname = "PymtDtlsAmnt_NR"
-            QueryCriteria.op = DataqueryOps.InList
+            QueryCriteria.op = DataqueryOps.InQuery
             QueryCriteria.StaticInValues = values
         End If
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "CustsGroup"
-            dqc.op = DataqueryOps.InList
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -32,7 +32,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_License_Expiration_DT_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsDate(value) = False) Then
         Else
-            m_DataQuery.AddCriteria("License_Expiration_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("License_Expiration_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -53,13 +53,13 @@ Partial Public Class V_CustomerQueryHelper
             dqc.colname = "License_Expiration_DT"
             dqc.value = CDate(StartValue)
             dqc.Endvalue = CDate(EndValue)
-            dqc.op = DataqueryOps.Range
+            dqc.op = DataqueryOps.Between
             dqc.TruncDate = TruncDateField
         ElseIf (IsDate(StartValue)) Then
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "License_Expiration_DT"
             dqc.value = CDate(StartValue)
-            dqc.op = DataqueryOps.Equals
+            dqc.op = DataqueryOps._Equals
             dqc.TruncDate = TruncDateField
             dqc.DataType = "DateTime"
         End If
@@ -75,7 +75,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "License_Expiration_DT"
             dqc.value = CDate(value)
-            dqc.op = DataqueryOps.Equals
+            dqc.op = DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -130,30 +130,30 @@ Public Class V_ItemMonthSaleQueryHelper
             ' opening paren.
             dqc.colname = "1"
             dqc.value = 1
-            dqc.op = DataqueryOps.Equals
+            dqc.op = DataqueryOps._Equals
             dqc.StartParen = True
-            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndAlso
+            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
             dqc = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Month"
             dqc.value = Month
-            dqc.op = DataqueryOps.GreaterThanOrEqual
+            dqc.op = DataqueryOps.GreaterThanOrEqualTo
             dqc.StartParen = True
-            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndAlso
+            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
             dqc = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Year"
             dqc.value = Year
-            dqc.op = DataqueryOps.GreaterThanOrEqual
+            dqc.op = DataqueryOps.GreaterThanOrEqualTo
             dqc.EndParen = True
-            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrElseIt
+            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
             dqc = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Year"
             dqc.value = Year
             dqc.op = DataqueryOps.GreaterThan
             dqc.EndParen = True
-            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndAlso
+            dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -165,16 +165,16 @@ Public Class V_ItemMonthSaleQueryHelper
         Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         dqc.colname = "Month"
         dqc.value = Month
-        dqc.op = DataqueryOps.GreaterThanOrEqual
+        dqc.op = DataqueryOps.GreaterThanOrEqualTo
         dqc.StartParen = True
-        dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndAlso
+        dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         dqc = Me.DataQuery.NewQueryCriteria
         dqc.colname = "Year"
         dqc.value = Now.Year
-        dqc.op = DataqueryOps.GreaterThanOrEqual
+        dqc.op = DataqueryOps.GreaterThanOrEqualTo
         dqc.EndParen = True
-        dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndAlso
+        dqc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End Sub
 
 
@@ -187,7 +187,7 @@ Public Class V_ItemMonthSaleQueryHelper
         ' to 0. Non-numeric text is skipped without an error.
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0) Then
         Else
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -207,7 +207,7 @@ Public Class V_ItemMonthSaleQueryHelper
     Public Sub SetWhere_Qty_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0) Then
         Else
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -225,7 +225,7 @@ Public Class V_ItemMonthSaleQueryHelper
     Public Sub SetWhere_CostTotal_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0) Then
         Else
-            m_DataQuery.AddCriteria("CostTotal", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CostTotal", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -243,7 +243,7 @@ Public Class V_ItemMonthSaleQueryHelper
     Public Sub SetWhere_Total_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0) Then
         Else
-            m_DataQuery.AddCriteria("Total", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Total", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -261,7 +261,7 @@ Public Class V_ItemMonthSaleQueryHelper
     Public Sub SetWhere_Month_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0) Then
         Else
-            m_DataQuery.AddCriteria("Month", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Month", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -279,7 +279,7 @@ Public Class V_ItemMonthSaleQueryHelper
     Public Sub SetWhere_Year_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0) Then
         Else
-            m_DataQuery.AddCriteria("Year", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Year", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -297,7 +297,7 @@ Public Class V_ItemMonthSaleQueryHelper
     Public Sub SetWhere_Store_ID_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0) Then
         Else
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -320,7 +320,7 @@ Public Class V_ItemMonthSaleQueryHelper
     Public Sub SetWhere_Sale_DT_Equals(value As String)
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsDate(value) = False) Then
         Else
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -340,13 +340,13 @@ Public Class V_ItemMonthSaleQueryHelper
             dqc.colname = "Sale_DT"
             dqc.value = CDate(StartValue)
             dqc.Endvalue = CDate(EndValue)
-            dqc.op = DataqueryOps.Range
+            dqc.op = DataqueryOps.Between
             dqc.TruncDate = TruncDateField
         ElseIf (IsDate(StartValue)) Then
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "Sale_DT"
             dqc.value = CDate(StartValue)
-            dqc.op = DataqueryOps.Equals
+            dqc.op = DataqueryOps._Equals
             dqc.TruncDate = TruncDateField
             dqc.DataType = "DateTime"
         End If
@@ -362,7 +362,7 @@ Public Class V_ItemMonthSaleQueryHelper
             Dim dqc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "Sale_DT"
             dqc.value = CDate(value)
-            dqc.op = DataqueryOps.Equals
+            dqc.op = DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If

@@ -12,7 +12,7 @@ Public Class ReceiveLocatorQueryHelper
         ' Trim is used only for the blank test. The untrimmed value is what gets matched, so "
         ' abc" stays different from "abc".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -38,7 +38,7 @@ Public Class ReceiveLocatorQueryHelper
 
     Public Sub SetWhere_Receive_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -53,13 +53,13 @@ Public Class ReceiveLocatorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Receive_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -74,7 +74,7 @@ Public Class ReceiveLocatorQueryHelper
         ' A value of zero adds no criterion. For example, "0" or "0.00" gives CDbl = 0, so this
         ' setter cannot search for ID zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Receive_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Inventory_Receive_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -92,7 +92,7 @@ Public Class ReceiveLocatorQueryHelper
 
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -108,7 +108,7 @@ Public Class ReceiveLocatorQueryHelper
 
     Public Sub SetWhere_Ref_Receive_Sts_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Public Class ReceiveLocatorQueryHelper
 
     Public Sub SetWhere_Ref_Receive_Sts_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -144,13 +144,13 @@ Public Class ReceiveLocatorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -163,7 +163,7 @@ Public Class ReceiveLocatorQueryHelper
         ' Zero is skipped here as well, so "0" cannot find receipts with nothing left to invoice.
         ' A greater-than or null filter is the only way to narrow on this quantity.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("AvailableInvoiceQty", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("AvailableInvoiceQty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 

@@ -28,7 +28,7 @@ Public Class RefAccountingPayCodesQueryHelper
                 ' so the decimal separator depends on it. For example, " 42 " becomes the Decimal
                 ' 42.
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    Me.m_DataQuery.AddCriteria("Ref_Accounting_PayCodes_ID", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("Ref_Accounting_PayCodes_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -85,11 +85,11 @@ Public Class RefAccountingPayCodesQueryHelper
             ' rather than passing them through AddCriteria.
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Ref_Sale_Pay_CD"
-            crit.op = dataqueryops.NotIn
+            crit.op = dataqueryops.NotInQuery
             ' CdList is a new list built in this method, so later changes to the caller's cds list
             ' do not reach this criterion.
             crit.StaticInValues = CdList
-            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.None
+            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -105,7 +105,7 @@ Public Class RefAccountingPayCodesQueryHelper
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
                 ' The value is passed untrimmed, so " AB" goes on with its leading space.
-                Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String")
+                Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -159,7 +159,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 ' This differs from the plain Equals call only by the trailing True argument, the
                 ' same flag the Contains, StartsWith and EndsWith calls pass.
-                Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -178,7 +178,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -188,7 +188,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     ' branch therefore runs only for "ENC". A Nothing option compares equal to
                     ' String.Empty in Visual Basic, so it also goes to "E".
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If
@@ -219,7 +219,7 @@ Public Class RefAccountingPayCodesQueryHelper
                 ' Same rules as the pay code ID: blank or zero adds nothing, and a value beyond
                 ' Decimal's range throws in CDec.
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -258,7 +258,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                     ' Blank or zero adds nothing. A value beyond Decimal's range throws in CDec.
-                    Me.m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -286,7 +286,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                     ' Blank or zero adds nothing. A value beyond Decimal's range throws in CDec.
-                    Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -321,7 +321,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     ' The full parsed date and time is passed without setting TruncDate, unlike
                     ' DateTrunc. A string with no time part parses to midnight. Parsing follows
                     ' the current culture.
-                    Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+                    Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -363,7 +363,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     Dim crit As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     crit.colname = "Creat_DT"
                     crit.value = CDate(StartValue)
-                    crit.op = GalriVik.DataqueryOps.Equals
+                    crit.op = GalriVik.DataqueryOps._Equals
                     crit.TruncDate = TruncDateField
                     crit.DataType = "DateTime"
                 End If
@@ -385,7 +385,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     Dim crit As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     crit.colname = "Creat_DT"
                     crit.value = CDate(value)
-                    crit.op = GalriVik.DataqueryOps.Equals
+                    crit.op = GalriVik.DataqueryOps._Equals
                     crit.TruncDate = True
                     crit.DataType = "DateTime"
                 End If
@@ -422,7 +422,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -474,7 +474,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -493,7 +493,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -501,7 +501,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     ' As in the pay code version, String.Empty is caught by "E" first, so only
                     ' "ENC" lands here.
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If
@@ -530,7 +530,7 @@ Public Class RefAccountingPayCodesQueryHelper
                 If IsDate(value) Then
                     ' No TruncDate is set, so the time part of the parsed value is kept in the
                     ' criterion.
-                    Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+                    Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -571,7 +571,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     Dim crit As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     crit.colname = "Mod_DT"
                     crit.value = CDate(StartValue)
-                    crit.op = GalriVik.DataqueryOps.Equals
+                    crit.op = GalriVik.DataqueryOps._Equals
                     crit.TruncDate = TruncDateField
                     crit.DataType = "DateTime"
                 End If
@@ -593,7 +593,7 @@ Public Class RefAccountingPayCodesQueryHelper
                     Dim crit As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                     crit.colname = "Mod_DT"
                     crit.value = CDate(value)
-                    crit.op = GalriVik.DataqueryOps.Equals
+                    crit.op = GalriVik.DataqueryOps._Equals
                     crit.TruncDate = True
                     crit.DataType = "DateTime"
                 End If
@@ -629,7 +629,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -681,7 +681,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -700,14 +700,14 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
                         Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     ' String.Empty is caught by "E" first, so only "ENC" lands here.
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If
@@ -735,7 +735,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 ' Any non-blank text is accepted. Nothing restricts the value to a single flag
                 ' character.
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -787,7 +787,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -806,14 +806,14 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
                         Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     ' String.Empty is caught by "E" first, so only "ENC" lands here.
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If
@@ -836,7 +836,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                     ' Blank or zero adds nothing. A value beyond Decimal's range throws in CDec.
-                    Me.m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -864,7 +864,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                     ' Blank or zero adds nothing. A value beyond Decimal's range throws in CDec.
-                    Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -892,7 +892,7 @@ Public Class RefAccountingPayCodesQueryHelper
             If value.Trim <> String.Empty Then
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                     ' Blank or zero adds nothing. A value beyond Decimal's range throws in CDec.
-                    Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal")
+                    Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -923,7 +923,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Accounting_Account_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -975,7 +975,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Accounting_Account_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -994,14 +994,14 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
                         Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     ' String.Empty is caught by "E" first, so only "ENC" lands here.
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Accounting_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If
@@ -1026,7 +1026,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Accounting_Item_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1078,7 +1078,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Accounting_Item_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1097,14 +1097,14 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
                         Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     ' String.Empty is caught by "E" first, so only "ENC" lands here.
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Accounting_Item_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If
@@ -1129,7 +1129,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Accounting_List_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1181,7 +1181,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Accounting_List_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1200,14 +1200,14 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
                         Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     ' String.Empty is caught by "E" first, so only "ENC" lands here.
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If
@@ -1235,7 +1235,7 @@ Public Class RefAccountingPayCodesQueryHelper
                 ' Accounting_Link_ID is filtered as a "String" column, unlike the other _ID
                 ' columns, which are Decimal with zero skipped. Here "0" is an ordinary filter
                 ' value.
-                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String")
+                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1287,7 +1287,7 @@ Public Class RefAccountingPayCodesQueryHelper
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If value.Trim <> String.Empty Then
-                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1306,14 +1306,14 @@ Public Class RefAccountingPayCodesQueryHelper
                     Case "C"
                         Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
                     Case "E", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
                     Case "SW"
                         Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                     Case "EW"
                         Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     ' String.Empty is caught by "E" first, so only "ENC" lands here.
                     Case "ENC", String.Empty
-                        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.Equals, True)
+                        Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End Select
             End If
         End If

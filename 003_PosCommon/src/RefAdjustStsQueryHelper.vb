@@ -19,7 +19,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             'Create Criteria for Ref_Adjust_Sts_CD = value
-            m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -54,7 +54,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ''Create Criteria for lower(Ref_Adjust_Sts_CD) = lower(value)
-            m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -73,7 +73,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Create Criteria for Ref_Adjust_Sts_CD = value
-                m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 'Create Criteria for Ref_Adjust_Sts_CD like value%
@@ -85,7 +85,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Create Criteria for lower(Ref_Adjust_Sts_CD) = lower(value)
-                m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Adjust_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -108,7 +108,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             'Create Criteria for Name_TX = value
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -140,7 +140,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ''Create Criteria for lower(Name_TX) = lower(value)
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -156,7 +156,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Create Criteria for Name_TX = value
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 'Create Criteria for Name_TX like value%
@@ -168,7 +168,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Create Criteria for lower(Name_TX) = lower(value)
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -191,7 +191,7 @@ Public Class RefAdjustStsQueryHelper
             ' IsDate and CDate both read the string using the current culture, so text that passes
             ' the check converts without error. The same text can mean a different day under
             ' another culture.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -226,7 +226,7 @@ Public Class RefAdjustStsQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     criteria.colname = "Creat_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.Equals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -244,7 +244,7 @@ Public Class RefAdjustStsQueryHelper
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "Creat_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -255,7 +255,7 @@ Public Class RefAdjustStsQueryHelper
     ''' is a Date rather than text, so there is no parse check and every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterOrEqual)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -276,7 +276,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             'Create Criteria for Creat_BY = value
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -308,7 +308,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ''Create Criteria for lower(Creat_BY) = lower(value)
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -324,7 +324,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Create Criteria for Creat_BY = value
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 'Create Criteria for Creat_BY like value%
@@ -336,7 +336,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Create Criteria for lower(Creat_BY) = lower(value)
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -356,7 +356,7 @@ Public Class RefAdjustStsQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -389,7 +389,7 @@ Public Class RefAdjustStsQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     criteria.colname = "Mod_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.Equals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -406,7 +406,7 @@ Public Class RefAdjustStsQueryHelper
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             criteria.colname = "Mod_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -417,7 +417,7 @@ Public Class RefAdjustStsQueryHelper
     ''' parse check, so every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterOrEqual)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -435,7 +435,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             'Create Criteria for Mod_BY = value
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -467,7 +467,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ''Create Criteria for lower(Mod_BY) = lower(value)
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -483,7 +483,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Create Criteria for Mod_BY = value
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 'Create Criteria for Mod_BY like value%
@@ -495,7 +495,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Create Criteria for lower(Mod_BY) = lower(value)
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -516,7 +516,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             'Create Criteria for Activ_YN = value
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -548,7 +548,7 @@ Public Class RefAdjustStsQueryHelper
         'Null check
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ''Create Criteria for lower(Activ_YN) = lower(value)
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -564,7 +564,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Create Criteria for Activ_YN = value
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 'Create Criteria for Activ_YN like value%
@@ -576,7 +576,7 @@ Public Class RefAdjustStsQueryHelper
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Create Criteria for lower(Activ_YN) = lower(value)
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -14,7 +14,7 @@ Public Sub SetWhere_Ref_Card_Co_CD_Equals(ByVal value As String)
    ' A null, empty or whitespace-only value adds no condition, so a blank search box leaves the
    ' filter unchanged. The value is passed on untrimmed, so " 01 " keeps its spaces.
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals)
    End If
 End Sub
 
@@ -43,7 +43,7 @@ End Sub
 ''' </summary>
 Public Sub SetWhere_Ref_Card_Co_CD_EqualsNoCase(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
    End If
 End Sub
 
@@ -57,13 +57,13 @@ Public Sub SetWhere_Ref_Card_Co_CD(ByVal value As String, ByVal QueryOption As S
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End If
 End Sub
@@ -76,7 +76,7 @@ End Sub
 
 Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End If
 End Sub
 
@@ -100,7 +100,7 @@ End Sub
 
 Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End If
 End Sub
 
@@ -112,13 +112,13 @@ Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End If
 End Sub
@@ -135,7 +135,7 @@ End Sub
 Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
       If IsDate(value) Then
-         m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
       End If
    End If
 End Sub
@@ -160,14 +160,14 @@ Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As
          .colname = "Creat_DT"
          .value = CDate(StartValue)
          .Endvalue = CDate(EndValue)
-         .op = GalriVik.DataqueryOps.BW
+         .op = GalriVik.DataqueryOps.Between
          .TruncDate = TruncDateField
          End With
       ElseIf IsDate(StartValue) Then
          With m_DataQuery.NewQueryCriteria
          .colname = "Creat_DT"
          .value = CDate(StartValue)
-         .op = GalriVik.DataqueryOps.Equals
+         .op = GalriVik.DataqueryOps._Equals
          .TruncDate = TruncDateField
          .DataType = "DateTime"
          End With
@@ -185,7 +185,7 @@ Public Sub SetWhere_Creat_DT_DateTrunc(ByVal value As String)
          With m_DataQuery.NewQueryCriteria
          .colname = "Creat_DT"
          .value = CDate(value)
-         .op = GalriVik.DataqueryOps.Equals
+         .op = GalriVik.DataqueryOps._Equals
          .TruncDate = True
          .DataType = "DateTime"
          End With
@@ -198,7 +198,7 @@ End Sub
 ''' added.
 ''' </summary>
 Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-   m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+   m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 End Sub
 
 ''' <summary>
@@ -210,7 +210,7 @@ End Sub
 
 Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
    End If
 End Sub
 
@@ -234,7 +234,7 @@ End Sub
 
 Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
    End If
 End Sub
 
@@ -246,13 +246,13 @@ Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End If
 End Sub
@@ -267,7 +267,7 @@ End Sub
 Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
       If IsDate(value) Then
-         m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
       End If
    End If
 End Sub
@@ -287,14 +287,14 @@ Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As S
          .colname = "Mod_DT"
          .value = CDate(StartValue)
          .Endvalue = CDate(EndValue)
-         .op = GalriVik.DataqueryOps.BW
+         .op = GalriVik.DataqueryOps.Between
          .TruncDate = TruncDateField
          End With
       ElseIf IsDate(StartValue) Then
          With m_DataQuery.NewQueryCriteria
          .colname = "Mod_DT"
          .value = CDate(StartValue)
-         .op = GalriVik.DataqueryOps.Equals
+         .op = GalriVik.DataqueryOps._Equals
          .TruncDate = TruncDateField
          .DataType = "DateTime"
          End With
@@ -311,7 +311,7 @@ Public Sub SetWhere_Mod_DT_DateTrunc(ByVal value As String)
          With m_DataQuery.NewQueryCriteria
          .colname = "Mod_DT"
          .value = CDate(value)
-         .op = GalriVik.DataqueryOps.Equals
+         .op = GalriVik.DataqueryOps._Equals
          .TruncDate = True
          .DataType = "DateTime"
          End With
@@ -323,7 +323,7 @@ End Sub
 ''' This takes a Date directly, so a condition is added on every call.
 ''' </summary>
 Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-   m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+   m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 End Sub
 
 Public Sub SetWhere_Mod_DT_IsNull()
@@ -332,7 +332,7 @@ End Sub
 
 Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
    End If
 End Sub
 
@@ -356,7 +356,7 @@ End Sub
 
 Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
    End If
 End Sub
 
@@ -368,13 +368,13 @@ Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End If
 End Sub
@@ -389,7 +389,7 @@ End Sub
 ''' </summary>
 Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
    End If
 End Sub
 
@@ -413,7 +413,7 @@ End Sub
 
 Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
    If (value IsNot Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
    End If
 End Sub
 
@@ -425,13 +425,13 @@ Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-         m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End If
 End Sub

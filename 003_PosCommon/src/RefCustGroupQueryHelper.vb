@@ -25,7 +25,7 @@ Public Class RefCustGroupQueryHelper
                     ' Numeric text outside the Decimal range passes IsNumeric and the zero test
                     ' but makes CDec throw OverflowException. For example, "1E30" is above
                     ' Decimal's maximum of about 7.9E28.
-                    m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDEC(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDEC(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
     
@@ -50,7 +50,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Ref_Cust_Group_ID for null or empty(Decimal)
     ''' </summary>
     Public Sub SetWhere_Ref_Cust_Group_ID_IsNull()
-            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", String.Empty, "Decimal", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -61,7 +61,7 @@ Public Class RefCustGroupQueryHelper
         ' spaces stay part of the match. This form passes no trailing True argument. The NoCase
         ' variant differs from it only by that argument.
         If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     
     End Sub
@@ -112,7 +112,7 @@ Public Class RefCustGroupQueryHelper
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
         ' The only difference from SetWhere_Name_TX_Equals is the trailing True argument.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals,True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals,True)
     
     End If
     End Sub
@@ -132,13 +132,13 @@ Public Class RefCustGroupQueryHelper
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
     
         ElseIf QueryOption = "E" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" then 
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" then 
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals ,True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals ,True)
         End If
     
     End If
@@ -148,7 +148,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Name_TX for null or empty(String)
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull()
-            m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -161,7 +161,7 @@ Public Class RefCustGroupQueryHelper
         ' criterion is therefore built from the full DateTime with no TruncDate setting.
         ' SetWhere_Creat_DT_DateTrunc is the truncating form. Text that IsDate rejects is dropped
         ' silently.
-        If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     
     End If
     End Sub
@@ -193,7 +193,7 @@ Public Class RefCustGroupQueryHelper
                     ' neither swapped nor rejected.
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField                                        
                 End With
             ElseIf IsDate(StartValue)
@@ -202,7 +202,7 @@ Public Class RefCustGroupQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With            
@@ -222,7 +222,7 @@ Public Class RefCustGroupQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equals                    
+                    .op = GalriVik.DataqueryOps._Equals                    
                     .TruncDate = true                    
                     .DataType = "DateTime"
                 End With
@@ -255,7 +255,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Creat_DT for null or empty(DateTime)
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-            m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -264,7 +264,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value as String)
         ' The untrimmed value is passed on, as in the Name_TX filters.
         If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     
     End Sub
@@ -312,7 +312,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value as String)
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals,True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals,True)
     
     End If
     End Sub
@@ -330,13 +330,13 @@ Public Class RefCustGroupQueryHelper
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
     
         ElseIf QueryOption = "E" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" then 
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" then 
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals ,True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals ,True)
         End If
     
     End If
@@ -346,7 +346,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Creat_BY for null or empty(String)
     ''' </summary>
     Public Sub SetWhere_Creat_BY_IsNull()
-            m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -356,7 +356,7 @@ Public Class RefCustGroupQueryHelper
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
         ' As with Creat_DT, the time part from CDate is kept and no TruncDate is set.
-        If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     
     End If
     End Sub
@@ -385,14 +385,14 @@ Public Class RefCustGroupQueryHelper
                     ' The start and end are stored as given, with no ordering check.
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField                                        
                 End With
             ElseIf IsDate(StartValue)
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With            
@@ -412,7 +412,7 @@ Public Class RefCustGroupQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equals                    
+                    .op = GalriVik.DataqueryOps._Equals                    
                     .TruncDate = true                    
                     .DataType = "DateTime"
                 End With
@@ -443,7 +443,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Mod_DT for null or empty(DateTime)
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
-            m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -451,7 +451,7 @@ Public Class RefCustGroupQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value as String)
         If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     
     End Sub
@@ -499,7 +499,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value as String)
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals,True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals,True)
     
     End If
     End Sub
@@ -517,13 +517,13 @@ Public Class RefCustGroupQueryHelper
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
     
         ElseIf QueryOption = "E" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" then 
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" then 
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals ,True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals ,True)
         End If
     
     End If
@@ -533,7 +533,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Mod_BY for null or empty(String)
     ''' </summary>
     Public Sub SetWhere_Mod_BY_IsNull()
-            m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -543,7 +543,7 @@ Public Class RefCustGroupQueryHelper
         ' Any non-blank text is accepted. The value is not checked against a fixed set of flag
         ' values before it is added.
         If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     
     End Sub
@@ -591,7 +591,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value as String)
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals,True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals,True)
     
     End If
     End Sub
@@ -608,13 +608,13 @@ Public Class RefCustGroupQueryHelper
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     
         ElseIf QueryOption = "E" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" then 
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" then 
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals ,True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals ,True)
         End If
     
     End If
@@ -624,7 +624,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Activ_YN for null or empty(String)
     ''' </summary>
     Public Sub SetWhere_Activ_YN_IsNull()
-            m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -632,7 +632,7 @@ Public Class RefCustGroupQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_TX_Equals(value as String)
         If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
-            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
         End If
     
     End Sub
@@ -680,7 +680,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Color_TX_EqualsNoCase(value as String)
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
-        m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals,True)
+        m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals,True)
     
     End If
     End Sub
@@ -698,13 +698,13 @@ Public Class RefCustGroupQueryHelper
             m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Contains, True)
     
         ElseIf QueryOption = "E" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" then 
             m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" then 
             m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals ,True)
+            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals ,True)
         End If
     
     End If
@@ -714,7 +714,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Color_TX for null or empty(String)
     ''' </summary>
     Public Sub SetWhere_Color_TX_IsNull()
-            m_DataQuery.AddCriteria("Color_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Color_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -722,7 +722,7 @@ Public Class RefCustGroupQueryHelper
     ''' </summary>
     Public Sub SetWhere_Formula_TX_Equals(value as String)
         If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
-            m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals)
         End If
     
     End Sub
@@ -770,7 +770,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Formula_TX_EqualsNoCase(value as String)
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
-        m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals,True)
+        m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals,True)
     
     End If
     End Sub
@@ -788,13 +788,13 @@ Public Class RefCustGroupQueryHelper
             m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Contains, True)
     
         ElseIf QueryOption = "E" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" then 
             m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" then 
             m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps.Equals ,True)
+            m_DataQuery.AddCriteria("Formula_TX", value, "String", DataqueryOps._Equals ,True)
         End If
     
     End If
@@ -804,7 +804,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Formula_TX for null or empty(String)
     ''' </summary>
     Public Sub SetWhere_Formula_TX_IsNull()
-            m_DataQuery.AddCriteria("Formula_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Formula_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     
     ''' <summary>
@@ -813,7 +813,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Default_WebGroup_YN_Equals(value as String)
         ' As with Activ_YN, any non-blank text is accepted and passed untrimmed.
         If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
-            m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps._Equals)
         End If
     
     End Sub
@@ -861,7 +861,7 @@ Public Class RefCustGroupQueryHelper
     Public Sub SetWhere_Default_WebGroup_YN_EqualsNoCase(value as String)
     If value IsNot Nothing AndAlso Not(String.IsNullOrEmpty(value.Trim))Then
     
-        m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps.Equals,True)
+        m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps._Equals,True)
     
     End If
     End Sub
@@ -879,13 +879,13 @@ Public Class RefCustGroupQueryHelper
             m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps.Contains, True)
     
         ElseIf QueryOption = "E" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" then 
             m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" then 
             m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" or QueryOption = string.empty then 
-            m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps.Equals ,True)
+            m_DataQuery.AddCriteria("Default_WebGroup_YN", value, "String", DataqueryOps._Equals ,True)
         End If
     
     End If
@@ -895,7 +895,7 @@ Public Class RefCustGroupQueryHelper
     ''' Set where clause for Default_WebGroup_YN for null or empty(String)
     ''' </summary>
     Public Sub SetWhere_Default_WebGroup_YN_IsNull()
-            m_DataQuery.AddCriteria("Default_WebGroup_YN", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+            m_DataQuery.AddCriteria("Default_WebGroup_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     
 #End Region

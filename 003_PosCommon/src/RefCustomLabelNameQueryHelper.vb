@@ -16,7 +16,7 @@ Public Class RefCustomLabelNameQueryHelper
     ' column unfiltered. The untrimmed value is what gets matched, so surrounding spaces stay part
     ' of the search text.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -40,7 +40,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Ref_Label_Name_CD_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -56,13 +56,13 @@ Public Class RefCustomLabelNameQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -74,7 +74,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Name_TX_Equals(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -98,7 +98,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -110,13 +110,13 @@ Public Class RefCustomLabelNameQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -131,7 +131,7 @@ Public Class RefCustomLabelNameQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_DT_Equals(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-      m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -161,7 +161,7 @@ Public Class RefCustomLabelNameQueryHelper
         Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "Creat_DT"
         crit.value = CDate(StartValue)
-        crit.op = GalriVik.DataqueryOps.Eq
+        crit.op = GalriVik.DataqueryOps._Equals
         crit.TruncDate = TruncDateField
         crit.DataType = "DateTime"
       End If
@@ -176,7 +176,7 @@ Public Class RefCustomLabelNameQueryHelper
       Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
       crit.colname = "Creat_DT"
       crit.value = CDate(value)
-      crit.op = GalriVik.DataqueryOps.Eq
+      crit.op = GalriVik.DataqueryOps._Equals
       crit.TruncDate = True
       crit.DataType = "DateTime"
     End If
@@ -186,7 +186,7 @@ Public Class RefCustomLabelNameQueryHelper
   ''' given, with no blank or parse check.
   ''' </summary>
   Public Sub SetWhere_Creat_DT_GreaterThan(value As Date)
-    m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanOrEq)
+    m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
   End Sub
 
   ''' <summary>
@@ -194,7 +194,7 @@ Public Class RefCustomLabelNameQueryHelper
   ''' day, since a midnight value excludes later times.
   ''' </summary>
   Public Sub SetWhere_Creat_DT_LessThan(value As Date)
-    m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanOrEq)
+    m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
   End Sub
 
   ''' <summary>
@@ -208,7 +208,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Creat_BY_Equals(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -232,7 +232,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -244,13 +244,13 @@ Public Class RefCustomLabelNameQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -263,7 +263,7 @@ Public Class RefCustomLabelNameQueryHelper
   ''' </summary>
   Public Sub SetWhere_Mod_DT_Equals(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-      m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -287,7 +287,7 @@ Public Class RefCustomLabelNameQueryHelper
         Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "Mod_DT"
         crit.value = CDate(StartValue)
-        crit.op = GalriVik.DataqueryOps.Eq
+        crit.op = GalriVik.DataqueryOps._Equals
         crit.TruncDate = TruncDateField
         crit.DataType = "DateTime"
       End If
@@ -298,7 +298,7 @@ Public Class RefCustomLabelNameQueryHelper
       Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
       crit.colname = "Mod_DT"
       crit.value = CDate(value)
-      crit.op = GalriVik.DataqueryOps.Eq
+      crit.op = GalriVik.DataqueryOps._Equals
       crit.TruncDate = True
       crit.DataType = "DateTime"
     End If
@@ -307,14 +307,14 @@ Public Class RefCustomLabelNameQueryHelper
   ''' Inclusive lower bound despite the name.
   ''' </summary>
   Public Sub SetWhere_Mod_DT_GreaterThan(value As Date)
-    m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanOrEq)
+    m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
   End Sub
 
   ''' <summary>
   ''' Inclusive upper bound despite the name.
   ''' </summary>
   Public Sub SetWhere_Mod_DT_LessThan(value As Date)
-    m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanOrEq)
+    m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
   End Sub
 
   Public Sub SetWhere_Mod_DT_IsNull()
@@ -324,7 +324,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Mod_BY_Equals(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -348,7 +348,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -360,13 +360,13 @@ Public Class RefCustomLabelNameQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -378,7 +378,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Activ_YN_Equals(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -406,7 +406,7 @@ Public Class RefCustomLabelNameQueryHelper
 
   Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -418,13 +418,13 @@ Public Class RefCustomLabelNameQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub

@@ -14,7 +14,7 @@ Public Class RefCustomUserDropdown3QueryHelper
     ' Null, empty and whitespace-only values add no criterion. A non-blank value is passed
     ' untrimmed, so " A1 " keeps its spaces.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops.EQUALS)
+	    m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops._Equals)
     End If
 	End Sub
 	Public Sub SetWhere_Ref_Custom_User_Dropdown_3_CD_Contains(ByVal value As String)
@@ -38,7 +38,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Custom_User_Dropdown_3_CD_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops.EQUALS, True)
+	    m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops._Equals, True)
     End If
 	End Sub
 	''' <summary>
@@ -51,13 +51,13 @@ Public Class RefCustomUserDropdown3QueryHelper
 		If QueryOption = "C" Then
 	        m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops.CONTAINS, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-	        m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops.EQUALS)
+	        m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops._Equals)
 		ElseIf QueryOption = "SW" Then
 	        m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops.STARTSWITH, True)
 		ElseIf QueryOption = "EW" Then
 	        m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops.ENDSWITH, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops.EQUALS, True)
+			m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_3_CD", value, "String", Ops._Equals, True)
 		End If
     End If
 	End Sub
@@ -69,7 +69,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Name_TX", value, "String", Ops.EQUALS)
+	    m_DataQuery.AddCriteria("Name_TX", value, "String", Ops._Equals)
     End If
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -89,7 +89,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Name_TX", value, "String", Ops.EQUALS, True)
+	    m_DataQuery.AddCriteria("Name_TX", value, "String", Ops._Equals, True)
     End If
 	End Sub
 	Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -97,13 +97,13 @@ Public Class RefCustomUserDropdown3QueryHelper
 		If QueryOption = "C" Then
 	        m_DataQuery.AddCriteria("Name_TX", value, "String", Ops.CONTAINS, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-	        m_DataQuery.AddCriteria("Name_TX", value, "String", Ops.EQUALS)
+	        m_DataQuery.AddCriteria("Name_TX", value, "String", Ops._Equals)
 		ElseIf QueryOption = "SW" Then
 	        m_DataQuery.AddCriteria("Name_TX", value, "String", Ops.STARTSWITH, True)
 		ElseIf QueryOption = "EW" Then
 	        m_DataQuery.AddCriteria("Name_TX", value, "String", Ops.ENDSWITH, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", Ops.EQUALS, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", Ops._Equals, True)
 		End If
     End If
 	End Sub
@@ -117,7 +117,7 @@ Public Class RefCustomUserDropdown3QueryHelper
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
 	    ' This sets no TruncDate, while the DateTrunc method sets it to True; that is the only
 	    ' difference between the two.
-	    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Ops.EQUALS)
+	    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Ops._Equals)
     End If
 	End Sub
 	''' <summary>
@@ -138,7 +138,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
 					.Endvalue = CDate(EndValue)
-					.op = Ops.RANGE
+					.op = Ops.Between
 					.TruncDate = TruncDateField
 					
         	    End With
@@ -147,7 +147,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
-					.op = Ops.EQUALS
+					.op = Ops._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -164,7 +164,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 			With m_DataQuery.NewQueryCriteria()
     	        .colname = "Creat_DT"
     	        .value = CDate(value)
-    	        .op = Ops.EQUALS
+    	        .op = Ops._Equals
     	        .TruncDate = True
     	        .DataType = "DateTime"
     	    End With
@@ -188,7 +188,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops.EQUALS)
+	    m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops._Equals)
     End If
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -208,7 +208,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops.EQUALS, True)
+	    m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops._Equals, True)
     End If
 	End Sub
 	Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -216,13 +216,13 @@ Public Class RefCustomUserDropdown3QueryHelper
 		If QueryOption = "C" Then
 	        m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops.CONTAINS, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-	        m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops.EQUALS)
+	        m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops._Equals)
 		ElseIf QueryOption = "SW" Then
 	        m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops.STARTSWITH, True)
 		ElseIf QueryOption = "EW" Then
 	        m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops.ENDSWITH, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops.EQUALS, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", Ops._Equals, True)
 		End If
     End If
 	End Sub
@@ -234,7 +234,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-	    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Ops.EQUALS)
+	    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Ops._Equals)
     End If
 	End Sub
 	''' <summary>
@@ -254,7 +254,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
 					.Endvalue = CDate(EndValue)
-					.op = Ops.RANGE
+					.op = Ops.Between
 					.TruncDate = TruncDateField
 					
         	    End With
@@ -263,7 +263,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
-					.op = Ops.EQUALS
+					.op = Ops._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -279,7 +279,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 			With m_DataQuery.NewQueryCriteria()
     	        .colname = "Mod_DT"
     	        .value = CDate(value)
-    	        .op = Ops.EQUALS
+    	        .op = Ops._Equals
     	        .TruncDate = True
     	        .DataType = "DateTime"
     	    End With
@@ -299,7 +299,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops.EQUALS)
+	    m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops._Equals)
     End If
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -319,7 +319,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops.EQUALS, True)
+	    m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops._Equals, True)
     End If
 	End Sub
 	Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
@@ -327,13 +327,13 @@ Public Class RefCustomUserDropdown3QueryHelper
 		If QueryOption = "C" Then
 	        m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops.CONTAINS, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-	        m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops.EQUALS)
+	        m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops._Equals)
 		ElseIf QueryOption = "SW" Then
 	        m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops.STARTSWITH, True)
 		ElseIf QueryOption = "EW" Then
 	        m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops.ENDSWITH, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops.EQUALS, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", Ops._Equals, True)
 		End If
     End If
 	End Sub
@@ -346,7 +346,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops.EQUALS)
+	    m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops._Equals)
     End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -366,7 +366,7 @@ Public Class RefCustomUserDropdown3QueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-	    m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops.EQUALS, True)
+	    m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops._Equals, True)
     End If
 	End Sub
 	Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
@@ -374,13 +374,13 @@ Public Class RefCustomUserDropdown3QueryHelper
 		If QueryOption = "C" Then
 	        m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops.CONTAINS, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-	        m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops.EQUALS)
+	        m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops._Equals)
 		ElseIf QueryOption = "SW" Then
 	        m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops.STARTSWITH, True)
 		ElseIf QueryOption = "EW" Then
 	        m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops.ENDSWITH, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops.EQUALS, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", Ops._Equals, True)
 		End If
     End If
 	End Sub

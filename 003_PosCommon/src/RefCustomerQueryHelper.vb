@@ -21,7 +21,7 @@ Inherits BaseQueryHelper
 Public Sub SetWhere_Ref_Customer_CD_Equals(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Ref_Customer_CD", value)
+m_DataQuery.AddCriteria("Ref_Customer_CD", value, DataqueryOps._Equals)
 End If
 End If
 
@@ -61,7 +61,7 @@ End Sub
 Public Sub SetWhere_Ref_Customer_CD_EqualsNoCase(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 
@@ -79,13 +79,13 @@ If Not String.IsNullOrEmpty(value.Trim()) Then
 If QueryOption = "C" Then
 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Contains , True)
 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Ref_Customer_CD", value)
+m_DataQuery.AddCriteria("Ref_Customer_CD", value, DataqueryOps._Equals)
 ElseIf QueryOption = "SW" Then
 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.StartsWith, True)
 ElseIf QueryOption = "EW" Then
 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndsWith, True)
 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 End If
@@ -103,7 +103,7 @@ End Sub
 Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Name_TX", value)
+m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
 End If
 End If
 
@@ -139,7 +139,7 @@ End Sub
 Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 
@@ -155,13 +155,13 @@ If Not String.IsNullOrEmpty(value.Trim()) Then
 If QueryOption = "C" Then
 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains , True)
 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Name_TX", value)
+m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
 ElseIf QueryOption = "SW" Then
 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 ElseIf QueryOption = "EW" Then
 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 End If
@@ -179,7 +179,7 @@ If Not String.IsNullOrEmpty(value.Trim()) Then
 ' IsDate and CType both parse using the current culture. The check keeps CType from throwing, so
 ' unparseable text is skipped silently rather than raising an error.
 If IsDate(value) Then
-m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
 End If
 End If
 End If
@@ -207,13 +207,13 @@ Dim qryCri As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 qryCri.colname = "Creat_DT"
 qryCri.value = CType(StartValue, DateTime)
 qryCri.Endvalue = CType(EndValue, DateTime)
-qryCri.op = DataqueryOps.Range
+qryCri.op = DataqueryOps.Between
 qryCri.TruncDate = TruncDateField
 ElseIf IsDate(StartValue) Then
 Dim qryCri As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 qryCri.colname = "Creat_DT"
 qryCri.value = CType(StartValue, DateTime)
-qryCri.op = DataqueryOps.Equals
+qryCri.op = DataqueryOps._Equals
 qryCri.TruncDate = TruncDateField
 qryCri.DataType = "DateTime"
 End If
@@ -233,7 +233,7 @@ If IsDate(value) Then
 Dim qryCri As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 qryCri.colname = "Creat_DT"
 qryCri.value = CType(value, DateTime)
-qryCri.op = DataqueryOps.Equals
+qryCri.op = DataqueryOps._Equals
 qryCri.TruncDate = True
 qryCri.DataType = "DateTime"
 End If
@@ -261,7 +261,7 @@ End Sub
 Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Creat_BY", value)
+m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
 End If
 End If
 
@@ -297,7 +297,7 @@ End Sub
 Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 
@@ -313,13 +313,13 @@ If Not String.IsNullOrEmpty(value.Trim()) Then
 If QueryOption = "C" Then
 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains , True)
 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Creat_BY", value)
+m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
 ElseIf QueryOption = "SW" Then
 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 ElseIf QueryOption = "EW" Then
 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 End If
@@ -335,7 +335,7 @@ Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
 If IsDate(value) Then
-m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
 End If
 End If
 End If
@@ -359,13 +359,13 @@ Dim qryCri As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 qryCri.colname = "Mod_DT"
 qryCri.value = CType(StartValue, DateTime)
 qryCri.Endvalue = CType(EndValue, DateTime)
-qryCri.op = DataqueryOps.Range
+qryCri.op = DataqueryOps.Between
 qryCri.TruncDate = TruncDateField
 ElseIf IsDate(StartValue) Then
 Dim qryCri As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 qryCri.colname = "Mod_DT"
 qryCri.value = CType(StartValue, DateTime)
-qryCri.op = DataqueryOps.Equals
+qryCri.op = DataqueryOps._Equals
 qryCri.TruncDate = TruncDateField
 qryCri.DataType = "DateTime"
 End If
@@ -381,7 +381,7 @@ If IsDate(value) Then
 Dim qryCri As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 qryCri.colname = "Mod_DT"
 qryCri.value = CType(value, DateTime)
-qryCri.op = DataqueryOps.Equals
+qryCri.op = DataqueryOps._Equals
 qryCri.TruncDate = True
 qryCri.DataType = "DateTime"
 End If
@@ -404,7 +404,7 @@ End Sub
 Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Mod_BY", value)
+m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
 End If
 End If
 
@@ -440,7 +440,7 @@ End Sub
 Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 
@@ -456,13 +456,13 @@ If Not String.IsNullOrEmpty(value.Trim()) Then
 If QueryOption = "C" Then
 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains , True)
 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Mod_BY", value)
+m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
 ElseIf QueryOption = "SW" Then
 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 ElseIf QueryOption = "EW" Then
 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 End If
@@ -481,7 +481,7 @@ End Sub
 Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Activ_YN", value)
+m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
 End If
 End If
 
@@ -517,7 +517,7 @@ End Sub
 Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 If value IsNot Nothing Then
 If Not String.IsNullOrEmpty(value.Trim()) Then
-m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 
@@ -533,13 +533,13 @@ If Not String.IsNullOrEmpty(value.Trim()) Then
 If QueryOption = "C" Then
 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains , True)
 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Activ_YN", value)
+m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
 ElseIf QueryOption = "SW" Then
 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 ElseIf QueryOption = "EW" Then
 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals , True)
+m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals , True)
 End If
 End If
 End If

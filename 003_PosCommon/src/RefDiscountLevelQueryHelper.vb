@@ -15,7 +15,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
         ' a Decimal 7 criterion.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_Level_ID_GreaterThan(ByVal value As String)
@@ -38,7 +38,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
         ' Whitespace-only text counts as empty. Otherwise the untrimmed text is passed, so leading
         ' or trailing spaces take part in the match.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -61,7 +61,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Equals variant only by the trailing True flag passed to
             ' AddCriteria.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -72,13 +72,13 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -92,7 +92,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
         ' "12.50" adds a Decimal 12.5 criterion.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Discount_Amnt_NR", CType(value, Decimal), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Discount_Amnt_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Discount_Amnt_NR_GreaterThan(ByVal value As String)
@@ -109,7 +109,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
 #Region "Ref_Discount_Type_CD"
     Public Sub SetWhere_Ref_Discount_Type_CD_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Discount_Type_CD_Contains(ByVal value As String)
@@ -129,7 +129,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Discount_Type_CD_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -141,13 +141,13 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Ref_Discount_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -161,7 +161,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
         ' in DateTrunc.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso _
          IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -190,7 +190,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.EqualsTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -207,7 +207,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.EqualsTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -227,7 +227,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
 #Region "Creat_BY"
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -247,7 +247,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -258,13 +258,13 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -277,7 +277,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
         ' Non-date text is dropped. No TruncDate is set, unlike in DateTrunc.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso _
          IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -299,7 +299,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.EqualsTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -315,7 +315,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.EqualsTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -334,7 +334,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
 #Region "Mod_BY"
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -354,7 +354,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -365,13 +365,13 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -385,7 +385,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -405,7 +405,7 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -416,13 +416,13 @@ Public Class RefDiscountLevelQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -18,7 +18,7 @@ Public Class RefInvoiceStsQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' No case flag is passed here. EqualsNoCase differs from this method only by passing
 			' True as the fifth argument.
-			m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -45,7 +45,7 @@ Public Class RefInvoiceStsQueryHelper
 
 	Public Sub SetWhere_Ref_Invoice_Sts_CD_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Idem, True)
+			m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -60,7 +60,7 @@ Public Class RefInvoiceStsQueryHelper
 				m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
 				' An empty option lands here, so the default is equality without the case flag.
-				m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Idem)
+				m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 'Starts With
 				m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
 			ElseIf QueryOption = "EW" Then 'Ends With
@@ -68,7 +68,7 @@ Public Class RefInvoiceStsQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
                 ' Reached only for "ENC", because an empty option has already matched the "E"
                 ' branch above.
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -81,7 +81,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Ref_Invoice_Sts_CD"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -101,7 +101,7 @@ Public Class RefInvoiceStsQueryHelper
 
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -125,7 +125,7 @@ Public Class RefInvoiceStsQueryHelper
 
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Idem, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -137,13 +137,13 @@ Public Class RefInvoiceStsQueryHelper
 			If QueryOption = "C" Then 'Contains
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Idem)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 'Starts With
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
 			ElseIf QueryOption = "EW" Then 'Ends With
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True) 'EndsWith does not need to be case sensitive
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -155,7 +155,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Name_TX"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -179,7 +179,7 @@ Public Class RefInvoiceStsQueryHelper
 			' IsDate and the Date conversion both parse with the current culture, so text that
 			' passed the check converts the same way. No TruncDate is set here, unlike
 			' SetWhere_Creat_DT_DateTrunc.
-			m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -201,7 +201,7 @@ Public Class RefInvoiceStsQueryHelper
 				' later than the end.
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.Range
+				crit.op = DataqueryOps.Between
 				crit.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				' With only the start usable, the range becomes equality on that one date and
@@ -210,7 +210,7 @@ Public Class RefInvoiceStsQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				crit.colname = "Creat_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Idem
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -226,7 +226,7 @@ Public Class RefInvoiceStsQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "Creat_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Idem
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -262,7 +262,7 @@ Public Class RefInvoiceStsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Idem)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -286,7 +286,7 @@ Public Class RefInvoiceStsQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Idem, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -299,13 +299,13 @@ Public Class RefInvoiceStsQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Idem)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True) 'EndsWith does not need to be case sensitive
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -317,7 +317,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Creat_BY"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -337,7 +337,7 @@ Public Class RefInvoiceStsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -356,7 +356,7 @@ Public Class RefInvoiceStsQueryHelper
 				crit.colname = "Mod_DT"
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.Range
+				crit.op = DataqueryOps.Between
 				crit.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				' Only the start parsed, so the range narrows to equality on the start date,
@@ -364,7 +364,7 @@ Public Class RefInvoiceStsQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				crit.colname = "Mod_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Idem
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -379,7 +379,7 @@ Public Class RefInvoiceStsQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "Mod_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Idem
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -412,7 +412,7 @@ Public Class RefInvoiceStsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Idem)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -436,7 +436,7 @@ Public Class RefInvoiceStsQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Idem, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -448,13 +448,13 @@ Public Class RefInvoiceStsQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Idem)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'Starts With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
             ElseIf QueryOption = "EW" Then 'Ends With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True) 'EndsWith does not need to be case sensitive
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -466,7 +466,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Mod_BY"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -487,7 +487,7 @@ Public Class RefInvoiceStsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -511,7 +511,7 @@ Public Class RefInvoiceStsQueryHelper
 
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Idem, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -524,13 +524,13 @@ Public Class RefInvoiceStsQueryHelper
 			If QueryOption = "C" Then 'Contains
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Idem)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 'Starts With
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
 			ElseIf QueryOption = "EW" Then 'Ends With
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True) 'EndsWith does not need to be case sensitive
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -542,7 +542,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Activ_YN"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -562,7 +562,7 @@ Public Class RefInvoiceStsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Web_Status_CD_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -586,7 +586,7 @@ Public Class RefInvoiceStsQueryHelper
 
 	Public Sub SetWhere_Web_Status_CD_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Idem, True)
+			m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -598,13 +598,13 @@ Public Class RefInvoiceStsQueryHelper
 			If QueryOption = "C" Then 'Contains
 				m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-				m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Idem)
+				m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 'Starts With
 				m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
 			ElseIf QueryOption = "EW" Then 'Ends With
 				m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.EndsWith, True) 'EndsWith does not need to be case sensitive
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
-                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Web_Status_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -616,7 +616,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Web_Status_CD"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -637,7 +637,7 @@ Public Class RefInvoiceStsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Invoice_Header_Message_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -661,7 +661,7 @@ Public Class RefInvoiceStsQueryHelper
 
 	Public Sub SetWhere_Invoice_Header_Message_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps.Idem, True)
+			m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -673,13 +673,13 @@ Public Class RefInvoiceStsQueryHelper
 			If QueryOption = "C" Then 'Contains
 				m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-				m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps.Idem)
+				m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 'Starts With
 				m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
 			ElseIf QueryOption = "EW" Then 'Ends With
 				m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps.EndsWith, True) 'EndsWith does not need to be case sensitive
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
-                m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Invoice_Header_Message_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -691,7 +691,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Invoice_Header_Message_TX"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -711,7 +711,7 @@ Public Class RefInvoiceStsQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Affects_Committed_Qty_YN_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps.Idem)
+			m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -735,7 +735,7 @@ Public Class RefInvoiceStsQueryHelper
 
 	Public Sub SetWhere_Affects_Committed_Qty_YN_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps.Idem, True)
+			m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -747,13 +747,13 @@ Public Class RefInvoiceStsQueryHelper
 			If QueryOption = "C" Then 'Contains
 				m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps.Contains, True) 'Contains does not need to be case sensitive
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-				m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps.Idem)
+				m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 'Starts With
 				m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps.StartsWith, True) 'StartsWith does not need to be case sensitive
 			ElseIf QueryOption = "EW" Then 'Ends With
 				m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps.EndsWith, True) 'EndsWith does not need to be case sensitive
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals, no case
-                m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps.Idem, True)
+                m_DataQuery.AddCriteria("Affects_Committed_Qty_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -765,7 +765,7 @@ Public Class RefInvoiceStsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Affects_Committed_Qty_YN"
-			crit.op = DataqueryOps.InList
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub

@@ -23,7 +23,7 @@ Public Class RefLocBinQueryHelper
                 ' A zero id means no filter, so "0", "0.00" and "-0" add nothing. Example: "12"
                 ' adds Loc_Bin_ID = 12D.
                 If lValue <> 0 Then
-                    m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal")
+                    m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -37,7 +37,7 @@ Public Class RefLocBinQueryHelper
             If IsNumeric(value) Then
                 ' Unlike Equals, a zero bound is kept and the text is passed as a string, not
                 ' converted.
-                m_DataQuery.AddCriteria("Loc_Bin_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Loc_Bin_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -60,7 +60,7 @@ Public Class RefLocBinQueryHelper
         ' Whitespace-only input adds no criterion. A non-blank value is passed with any leading or
         ' trailing spaces intact.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -93,7 +93,7 @@ Public Class RefLocBinQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Name_TX_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -119,7 +119,7 @@ Public Class RefLocBinQueryHelper
                 ' so the String.Empty on the ENC line below is never reached. Any code other than
                 ' C, E, SW, EW or ENC adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String")
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
@@ -127,7 +127,7 @@ Public Class RefLocBinQueryHelper
                 ' Only "ENC" reaches this branch; an empty option was already taken by the "E"
                 ' Case.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -151,7 +151,7 @@ Public Class RefLocBinQueryHelper
             ' Unparsable text is ignored. CDate parses with the current culture, so the same text
             ' can yield a different day under another culture setting.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -185,7 +185,7 @@ Public Class RefLocBinQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.EQUALS
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -205,7 +205,7 @@ Public Class RefLocBinQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -219,7 +219,7 @@ Public Class RefLocBinQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
         ' No validation here. Any DateTime, including the default DateTime.MinValue, adds a
         ' criterion.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 #End Region
 
@@ -238,7 +238,7 @@ Public Class RefLocBinQueryHelper
 #Region "Creat_BY  EQUALS"
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -271,7 +271,7 @@ Public Class RefLocBinQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Creat_BY_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -292,14 +292,14 @@ Public Class RefLocBinQueryHelper
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ' Empty or Nothing QueryOption matches here first; unknown codes add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only for "ENC"; String.Empty was already matched above.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class RefLocBinQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Unparsable text is ignored; CDate parses with the current culture.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -354,7 +354,7 @@ Public Class RefLocBinQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.EQUALS
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -373,7 +373,7 @@ Public Class RefLocBinQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -386,7 +386,7 @@ Public Class RefLocBinQueryHelper
 #Region "Mod_DT  GREATER THAN"
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
         ' No validation here. Any DateTime, including DateTime.MinValue, adds a criterion.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 #End Region
 
@@ -405,7 +405,7 @@ Public Class RefLocBinQueryHelper
 #Region "Mod_BY  EQUALS"
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -438,7 +438,7 @@ Public Class RefLocBinQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Mod_BY_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -459,14 +459,14 @@ Public Class RefLocBinQueryHelper
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ' Empty or Nothing QueryOption matches here first; unknown codes add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only for "ENC"; String.Empty was already matched above.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -486,7 +486,7 @@ Public Class RefLocBinQueryHelper
 #Region "Activ_YN  EQUALS"
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -519,7 +519,7 @@ Public Class RefLocBinQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Activ_YN_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -540,14 +540,14 @@ Public Class RefLocBinQueryHelper
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ' Empty or Nothing QueryOption matches here first; unknown codes add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only for "ENC"; String.Empty was already matched above.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -567,7 +567,7 @@ Public Class RefLocBinQueryHelper
 #Region "Ref_Bin_Type_CD  EQUALS"
     Public Sub SetWhere_Ref_Bin_Type_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -600,7 +600,7 @@ Public Class RefLocBinQueryHelper
     Public Sub SetWhere_Ref_Bin_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Ref_Bin_Type_CD_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -621,14 +621,14 @@ Public Class RefLocBinQueryHelper
                     m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.Contains, True)
                 ' Empty or Nothing QueryOption matches here first; unknown codes add nothing.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String")
+                    m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.EndsWith, True)
                 ' Reached only for "ENC"; String.Empty was already matched above.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub

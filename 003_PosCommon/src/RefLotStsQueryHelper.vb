@@ -14,7 +14,7 @@ Public Class RefLotStsQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This plain Equals omits the trailing True argument that the Contains, StartsWith,
             ' EndsWith and EqualsNoCase forms pass.
-            MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Public Class RefLotStsQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Same operator as Ref_Lot_Sts_CD_Equals. The only difference is the trailing True
             ' argument.
-            MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -57,7 +57,7 @@ Public Class RefLotStsQueryHelper
                 ' An empty option ends here as plain EQUALS, and so does Nothing, because VB
                 ' string = treats Nothing as "". The later String.Empty test on the ENC line is
                 ' therefore never reached.
-                MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+                MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -65,7 +65,7 @@ Public Class RefLotStsQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only an explicit "ENC" reaches this branch and gets EQUALS with the True
                 ' argument.
-                MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                MyBase.m_DataQuery.AddCriteria("Ref_Lot_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -79,7 +79,7 @@ Public Class RefLotStsQueryHelper
             ' AddCriteria is not called here.
             Dim dataqry As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dataqry.colname = "Ref_Lot_Sts_CD"
-            dataqry.op = GalriVik.DataqueryOps.isin
+            dataqry.op = GalriVik.DataqueryOps.InQuery
             dataqry.StaticInValues = values
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class RefLotStsQueryHelper
     ''' </summary>
     Sub SetWhere_Name_TX_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -126,7 +126,7 @@ Public Class RefLotStsQueryHelper
 
     Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -139,13 +139,13 @@ Public Class RefLotStsQueryHelper
             If QueryOption = "C" Then
                 MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class RefLotStsQueryHelper
         If values.Count > 0 Then
             Dim dataqry As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dataqry.colname = "Name_TX"
-            dataqry.op = GalriVik.DataqueryOps.isin
+            dataqry.op = GalriVik.DataqueryOps.InQuery
             dataqry.StaticInValues = values
         End If
     End Sub
@@ -176,7 +176,7 @@ Public Class RefLotStsQueryHelper
     ''' </summary>
     Sub SetWhere_Creat_DT_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            MyBase.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -210,7 +210,7 @@ Public Class RefLotStsQueryHelper
                     Dim dataqry As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                     dataqry.colname = "Creat_DT"
                     dataqry.value = CDate(StartValue)
-                    dataqry.op = GalriVik.DataqueryOps.EQUALS
+                    dataqry.op = GalriVik.DataqueryOps._Equals
                     dataqry.TruncDate = TruncDateField
                     dataqry.DataType = "DateTime"
                 End If
@@ -227,7 +227,7 @@ Public Class RefLotStsQueryHelper
             Dim dataqry As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
             dataqry.colname = "Creat_DT"
             dataqry.value = CDate(value)
-            dataqry.op = GalriVik.DataqueryOps.EQUALS
+            dataqry.op = GalriVik.DataqueryOps._Equals
             dataqry.TruncDate = True
             dataqry.DataType = "DateTime"
         End If
@@ -264,7 +264,7 @@ Public Class RefLotStsQueryHelper
     ''' </summary>
     Sub SetWhere_Creat_BY_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -288,7 +288,7 @@ Public Class RefLotStsQueryHelper
 
     Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -301,13 +301,13 @@ Public Class RefLotStsQueryHelper
             If QueryOption = "C" Then
                 MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -319,7 +319,7 @@ Public Class RefLotStsQueryHelper
         If values.Count > 0 Then
             Dim dataqry As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dataqry.colname = "Creat_BY"
-            dataqry.op = GalriVik.DataqueryOps.isin
+            dataqry.op = GalriVik.DataqueryOps.InQuery
             dataqry.StaticInValues = values
         End If
     End Sub
@@ -337,7 +337,7 @@ Public Class RefLotStsQueryHelper
     ''' </summary>
     Sub SetWhere_Mod_DT_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            MyBase.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Public Class RefLotStsQueryHelper
                     Dim dataqry As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
                     dataqry.colname = "Mod_DT"
                     dataqry.value = CDate(StartValue)
-                    dataqry.op = GalriVik.DataqueryOps.EQUALS
+                    dataqry.op = GalriVik.DataqueryOps._Equals
                     dataqry.TruncDate = TruncDateField
                     dataqry.DataType = "DateTime"
                 End If
@@ -384,7 +384,7 @@ Public Class RefLotStsQueryHelper
             Dim dataqry As GalriVik.DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
             dataqry.colname = "Mod_DT"
             dataqry.value = CDate(value)
-            dataqry.op = GalriVik.DataqueryOps.EQUALS
+            dataqry.op = GalriVik.DataqueryOps._Equals
             dataqry.TruncDate = True
             dataqry.DataType = "DateTime"
         End If
@@ -414,7 +414,7 @@ Public Class RefLotStsQueryHelper
     ''' </summary>
     Sub SetWhere_Mod_BY_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -438,7 +438,7 @@ Public Class RefLotStsQueryHelper
 
     Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -450,13 +450,13 @@ Public Class RefLotStsQueryHelper
             If QueryOption = "C" Then
                 MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -468,7 +468,7 @@ Public Class RefLotStsQueryHelper
         If values.Count > 0 Then
             Dim dataqry As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dataqry.colname = "Mod_BY"
-            dataqry.op = GalriVik.DataqueryOps.isin
+            dataqry.op = GalriVik.DataqueryOps.InQuery
             dataqry.StaticInValues = values
         End If
     End Sub
@@ -487,7 +487,7 @@ Public Class RefLotStsQueryHelper
     ''' </summary>
     Sub SetWhere_Activ_YN_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -511,7 +511,7 @@ Public Class RefLotStsQueryHelper
 
     Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -523,13 +523,13 @@ Public Class RefLotStsQueryHelper
             If QueryOption = "C" Then
                 MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -541,7 +541,7 @@ Public Class RefLotStsQueryHelper
         If values.Count > 0 Then
             Dim dataqry As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dataqry.colname = "Activ_YN"
-            dataqry.op = GalriVik.DataqueryOps.isin
+            dataqry.op = GalriVik.DataqueryOps.InQuery
             dataqry.StaticInValues = values
         End If
     End Sub

@@ -16,19 +16,19 @@ Public Class RefMixMatchCriteriaQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", GalriVik.DataqueryOps._LIKE, True)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", GalriVik.DataqueryOps._STARTSWITH, True)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", GalriVik.DataqueryOps._ENDSWITH, True)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -47,13 +47,13 @@ Public Class RefMixMatchCriteriaQueryHelper
     Public Sub SetWhere_Ref_Mix_Match_Criteria_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._LIKE, True)
+                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._EQUALS)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._STARTSWITH, True)
+                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._ENDSWITH, True)
+                m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", value, "String", DataqueryOps._EQUALS, True)
             End If
@@ -64,7 +64,7 @@ Public Class RefMixMatchCriteriaQueryHelper
     ''' Adds the null test unconditionally, and each call adds another criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Mix_Match_Criteria_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", String.Empty, "String", DataqueryOps._NULL)
+        m_DataQuery.AddCriteria("Ref_Mix_Match_Criteria_CD", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
@@ -74,19 +74,19 @@ Public Class RefMixMatchCriteriaQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._LIKE, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._STARTSWITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._ENDSWITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -103,13 +103,13 @@ Public Class RefMixMatchCriteriaQueryHelper
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._LIKE, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._EQUALS)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._STARTSWITH, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._ENDSWITH, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._EQUALS, True)
             End If
@@ -120,7 +120,7 @@ Public Class RefMixMatchCriteriaQueryHelper
     ''' Adds the null test unconditionally, and each call adds another criterion.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps._NULL)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
@@ -156,7 +156,7 @@ Public Class RefMixMatchCriteriaQueryHelper
                 c.colname = "Creat_DT"
                 c.value = CType(StartValue, Date)
                 c.Endvalue = CType(EndValue, Date)
-                c.op = GalriVik.DataqueryOps._BETWEEN
+                c.op = GalriVik.DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
@@ -194,14 +194,14 @@ Public Class RefMixMatchCriteriaQueryHelper
     ''' strictly greater, so the given instant itself is excluded.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps._GREATER_THAN)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Adds the null test unconditionally, without any input check.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps._NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
 
@@ -212,19 +212,19 @@ Public Class RefMixMatchCriteriaQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._LIKE, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._STARTSWITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._ENDSWITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -241,13 +241,13 @@ Public Class RefMixMatchCriteriaQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._LIKE, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._EQUALS)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._STARTSWITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._ENDSWITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._EQUALS, True)
             End If
@@ -258,7 +258,7 @@ Public Class RefMixMatchCriteriaQueryHelper
     ''' Adds the null test unconditionally, and each call adds another criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps._NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 
@@ -292,7 +292,7 @@ Public Class RefMixMatchCriteriaQueryHelper
                 c.colname = "Mod_DT"
                 c.value = CType(StartValue, Date)
                 c.Endvalue = CType(EndValue, Date)
-                c.op = GalriVik.DataqueryOps._BETWEEN
+                c.op = GalriVik.DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
@@ -328,14 +328,14 @@ Public Class RefMixMatchCriteriaQueryHelper
     ''' Takes no blank or parse check, and the comparison is strictly greater than value.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps._GREATER_THAN)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Adds the null test unconditionally, and each call adds another criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps._NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
 
@@ -346,19 +346,19 @@ Public Class RefMixMatchCriteriaQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._LIKE, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._STARTSWITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._ENDSWITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -375,13 +375,13 @@ Public Class RefMixMatchCriteriaQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._LIKE, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._EQUALS)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._STARTSWITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._ENDSWITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._EQUALS, True)
             End If
@@ -389,7 +389,7 @@ Public Class RefMixMatchCriteriaQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps._NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 
@@ -404,19 +404,19 @@ Public Class RefMixMatchCriteriaQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._LIKE, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._STARTSWITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._ENDSWITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -433,13 +433,13 @@ Public Class RefMixMatchCriteriaQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._LIKE, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._EQUALS)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._STARTSWITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._ENDSWITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._EQUALS, True)
             End If
@@ -447,7 +447,7 @@ Public Class RefMixMatchCriteriaQueryHelper
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps._NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 

@@ -26,14 +26,14 @@ Public Class RefNutritionFactsQueryHelper
             ' CDbl in the guard accepts magnitudes that Decimal cannot hold. A string such as
             ' "1E30" passes IsNumeric and the zero test, and CDec then throws
             ' OverflowException.
-            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Nutrition_Facts_ID_GreaterThan(ByVal value As String)
         ' Unlike Equals, zero and negatives are accepted here, and the text is passed
         ' unconverted while still tagged "Decimal". "0" adds GT "0", and "-5" adds GT "-5".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Ref_Nutrition_Facts_ID_IsNull()
@@ -48,7 +48,7 @@ Public Class RefNutritionFactsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Case-sensitive exact match with no trailing flag. Use EqualsNoCase or option
             ' "ENC" to ignore case.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -71,7 +71,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -89,13 +89,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -109,7 +109,7 @@ Public Class RefNutritionFactsQueryHelper
         ' Whitespace-only input is skipped, but other input is passed untrimmed. The match is
         ' case-sensitive, unlike the other text adders below.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Invatron_CD_Contains(ByVal value As String)
@@ -129,7 +129,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Invatron_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -145,13 +145,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Invatron_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -165,7 +165,7 @@ Public Class RefNutritionFactsQueryHelper
         ' The flag column is matched as text. Only the trailing True separates Equals from
         ' EqualsNoCase.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Value_YN_Contains(ByVal value As String)
@@ -185,7 +185,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Value_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -201,13 +201,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Value_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -220,7 +220,7 @@ Public Class RefNutritionFactsQueryHelper
     Public Sub SetWhere_Percentage_Value_YN_Equals(ByVal value As String)
         ' Whitespace-only input is skipped, and other input keeps its surrounding spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Percentage_Value_YN_Contains(ByVal value As String)
@@ -240,7 +240,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Percentage_Value_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -256,13 +256,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -275,7 +275,7 @@ Public Class RefNutritionFactsQueryHelper
     Public Sub SetWhere_Unit_Of_Measure_TX_Equals(ByVal value As String)
         ' Whitespace-only input is skipped, and other input keeps its surrounding spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Of_Measure_TX_Contains(ByVal value As String)
@@ -295,7 +295,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Of_Measure_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -311,13 +311,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -331,14 +331,14 @@ Public Class RefNutritionFactsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Same rules as the ID Equals: zero is skipped, and values beyond the Decimal
             ' range throw in CDec.
-            m_DataQuery.AddCriteria("Daily_NR", CDec(value), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Daily_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Daily_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' Zero and negatives are accepted, and the text is passed unconverted with the
             ' "Decimal" tag.
-            m_DataQuery.AddCriteria("Daily_NR", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Daily_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Daily_NR_IsNull()
@@ -351,13 +351,13 @@ Public Class RefNutritionFactsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Filtered as a Decimal, and zero is skipped as for the ID. This is also the
             ' column the constructor orders by.
-            m_DataQuery.AddCriteria("Sort_Order_TX", CDec(value), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sort_Order_TX", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sort_Order_TX_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' Accepts zero, so "0" keeps every row with a positive sort order.
-            m_DataQuery.AddCriteria("Sort_Order_TX", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Sort_Order_TX", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Sort_Order_TX_IsNull()
@@ -371,7 +371,7 @@ Public Class RefNutritionFactsQueryHelper
         ' overloads. IsDate and CDate parse with the current culture, so the same text can
         ' read as a different date on a differently configured machine.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -393,14 +393,14 @@ Public Class RefNutritionFactsQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.GTLT
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQ
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -416,7 +416,7 @@ Public Class RefNutritionFactsQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EQ
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -428,7 +428,7 @@ Public Class RefNutritionFactsQueryHelper
     ''' not-before-the-earliest-date test.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.isNull)
@@ -439,7 +439,7 @@ Public Class RefNutritionFactsQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Whitespace-only input is skipped, and other input keeps its surrounding spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -459,7 +459,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -475,13 +475,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -495,7 +495,7 @@ Public Class RefNutritionFactsQueryHelper
         ' Same as SetWhere_Creat_DT_Equals: no TruncDate, and parsing follows the current
         ' culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -513,14 +513,14 @@ Public Class RefNutritionFactsQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.GTLT
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQ
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -536,7 +536,7 @@ Public Class RefNutritionFactsQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EQ
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -546,7 +546,7 @@ Public Class RefNutritionFactsQueryHelper
     ''' Always adds a criterion. Nothing arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.isNull)
@@ -557,7 +557,7 @@ Public Class RefNutritionFactsQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Whitespace-only input is skipped, and other input keeps its surrounding spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -577,7 +577,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -593,13 +593,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -612,7 +612,7 @@ Public Class RefNutritionFactsQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Case-sensitive exact match on the flag text. Use EqualsNoCase to ignore case.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -632,7 +632,7 @@ Public Class RefNutritionFactsQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     'For QueryOption attribute: 
@@ -648,13 +648,13 @@ Public Class RefNutritionFactsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

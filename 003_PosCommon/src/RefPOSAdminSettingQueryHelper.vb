@@ -19,7 +19,7 @@ Public Class RefPOSAdminSettingQueryHelper
             Exit Sub
         End If
         ' No trailing flag here, unlike the contains, starts with, ends with and NoCase variants.
-        m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_POS_Setting_CD_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -47,7 +47,7 @@ Public Class RefPOSAdminSettingQueryHelper
         End If
         ' Same operator as the Equals variant. The trailing True is the only difference between
         ' the two.
-        m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Ref_POS_Setting_CD(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -60,13 +60,13 @@ Public Class RefPOSAdminSettingQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_POS_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_POS_Setting_CD_IsNull()
@@ -79,7 +79,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -103,7 +103,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -114,13 +114,13 @@ Public Class RefPOSAdminSettingQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
@@ -139,7 +139,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' The start value governs whether anything is added. The end value only chooses between a
@@ -172,7 +172,7 @@ Public Class RefPOSAdminSettingQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -189,7 +189,7 @@ Public Class RefPOSAdminSettingQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             ' Unlike the range method, truncation is always on here, whatever the caller wants.
             qc.TruncDate = True
             qc.DataType = "DateTime"
@@ -209,7 +209,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -233,7 +233,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes and blank-value guard as the other string columns.
@@ -246,13 +246,13 @@ Public Class RefPOSAdminSettingQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -269,7 +269,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         ' Defaults TruncDateField to True.
@@ -293,7 +293,7 @@ Public Class RefPOSAdminSettingQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -310,7 +310,7 @@ Public Class RefPOSAdminSettingQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             ' Truncation is always on for this method.
             qc.TruncDate = True
             qc.DataType = "DateTime"
@@ -329,7 +329,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -353,7 +353,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes and blank-value guard as the other string columns.
@@ -366,13 +366,13 @@ Public Class RefPOSAdminSettingQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -386,7 +386,7 @@ Public Class RefPOSAdminSettingQueryHelper
         End If
         ' Activ_YN gets the same full set of string operators as the text columns, and nothing
         ' restricts the value to particular letters.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -410,7 +410,7 @@ Public Class RefPOSAdminSettingQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as the other string columns. An empty code gives a case-sensitive
@@ -424,13 +424,13 @@ Public Class RefPOSAdminSettingQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()

@@ -23,7 +23,7 @@ Public Class RefPunchQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
     ' Differs from SetWhere_Ref_Punch_CD_EqualsNoCase only by the missing trailing True argument.
-    Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps.Equals)         
+    Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps._Equals)         
   
   End Sub
       
@@ -56,7 +56,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps.Equals,True)         
+    Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps._Equals,True)         
   
   End Sub
                       
@@ -70,13 +70,13 @@ Public Class RefPunchQueryHelper
     If QueryOption="C" Then
         Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps.Contains,True)         
     ElseIf QueryOption="E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps.Equals)         
+        Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps._Equals)         
     ElseIf QueryOption="SW" Then
         Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps.StartsWith,True)         
     ElseIf QueryOption="EW" Then
         Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps.EndsWith,True)         
     ElseIf QueryOption="ENC" Or QueryOption = String.Empty  Then
-        Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps.Equals,True)         
+        Me.m_DataQuery.AddCriteria("Ref_Punch_CD",value,"String",DataqueryOps._Equals,True)         
     End If
   
   End Sub
@@ -92,7 +92,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.Equals)         
+    Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals)         
   
   End Sub
       
@@ -124,7 +124,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.Equals,True)         
+    Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals,True)         
   
   End Sub
                       
@@ -137,13 +137,13 @@ Public Class RefPunchQueryHelper
     If QueryOption="C" Then
         Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.Contains,True)         
     ElseIf QueryOption="E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.Equals)         
+        Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals)         
     ElseIf QueryOption="SW" Then
         Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.StartsWith,True)         
     ElseIf QueryOption="EW" Then
         Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.EndsWith,True)         
     ElseIf QueryOption="ENC" Or QueryOption = String.Empty  Then
-        Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps.Equals,True)         
+        Me.m_DataQuery.AddCriteria("Name_TX",value,"String",DataqueryOps._Equals,True)         
     End If
   
   End Sub
@@ -164,7 +164,7 @@ Public Class RefPunchQueryHelper
     If IsDate(value)= False Then Return
     
     ' No TruncDate flag is set here, unlike SetWhere_Creat_DT_DateTrunc, which sets it to True.
-    Me.m_DataQuery.AddCriteria("Creat_DT",CType(value,Date),"DateTime",DataqueryOps.Equals)
+    Me.m_DataQuery.AddCriteria("Creat_DT",CType(value,Date),"DateTime",DataqueryOps._Equals)
      
   End Sub
       
@@ -189,7 +189,7 @@ Public Class RefPunchQueryHelper
             Dim qrycriteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qrycriteria.colname = "Creat_DT"
             qrycriteria.value = Cdate(StartValue)
-            qrycriteria.op = dataqueryOps.Equals
+            qrycriteria.op = dataqueryOps._Equals
             qrycriteria.TruncDate = TruncDateField
             qrycriteria.DataType = "DateTime"
       End If
@@ -217,7 +217,7 @@ Public Class RefPunchQueryHelper
       Dim qrycriteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
       qrycriteria.colname = "Creat_DT"
       qrycriteria.value = Cdate(value)
-      qrycriteria.op = dataqueryOps.Equals
+      qrycriteria.op = dataqueryOps._Equals
       qrycriteria.TruncDate = True
       qrycriteria.DataType = "DateTime"
      
@@ -256,7 +256,7 @@ Public Class RefPunchQueryHelper
     ' Same IsDate guard and culture-dependent parse as SetWhere_Creat_DT_Equals.
     If IsDate(value)= False Then Return
     
-    Me.m_DataQuery.AddCriteria("Mod_DT",CType(value,Date),"DateTime",DataqueryOps.Equals)
+    Me.m_DataQuery.AddCriteria("Mod_DT",CType(value,Date),"DateTime",DataqueryOps._Equals)
      
   End Sub
       
@@ -278,7 +278,7 @@ Public Class RefPunchQueryHelper
             Dim qrycriteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qrycriteria.colname = "Mod_DT"
             qrycriteria.value = Cdate(StartValue)
-            qrycriteria.op = dataqueryOps.Equals
+            qrycriteria.op = dataqueryOps._Equals
             qrycriteria.TruncDate = TruncDateField
             qrycriteria.DataType = "DateTime"
       End If
@@ -305,7 +305,7 @@ Public Class RefPunchQueryHelper
       Dim qrycriteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
       qrycriteria.colname = "Mod_DT"
       qrycriteria.value = Cdate(value)
-      qrycriteria.op = dataqueryOps.Equals
+      qrycriteria.op = dataqueryOps._Equals
       qrycriteria.TruncDate = True
       qrycriteria.DataType = "DateTime"
      
@@ -337,7 +337,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.Equals)         
+    Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals)         
   
   End Sub
       
@@ -369,7 +369,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.Equals,True)         
+    Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals,True)         
   
   End Sub
                       
@@ -382,13 +382,13 @@ Public Class RefPunchQueryHelper
     If QueryOption="C" Then
         Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.Contains,True)         
     ElseIf QueryOption="E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.Equals)         
+        Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals)         
     ElseIf QueryOption="SW" Then
         Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.StartsWith,True)         
     ElseIf QueryOption="EW" Then
         Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.EndsWith,True)         
     ElseIf QueryOption="ENC" Or QueryOption = String.Empty  Then
-        Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps.Equals,True)         
+        Me.m_DataQuery.AddCriteria("Creat_BY",value,"String",DataqueryOps._Equals,True)         
     End If
   
   End Sub
@@ -403,7 +403,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.Equals)         
+    Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals)         
   
   End Sub
       
@@ -435,7 +435,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.Equals,True)         
+    Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals,True)         
   
   End Sub
                       
@@ -448,13 +448,13 @@ Public Class RefPunchQueryHelper
     If QueryOption="C" Then
         Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.Contains,True)         
     ElseIf QueryOption="E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.Equals)         
+        Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals)         
     ElseIf QueryOption="SW" Then
         Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.StartsWith,True)         
     ElseIf QueryOption="EW" Then
         Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.EndsWith,True)         
     ElseIf QueryOption="ENC" Or QueryOption = String.Empty  Then
-        Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps.Equals,True)         
+        Me.m_DataQuery.AddCriteria("Mod_BY",value,"String",DataqueryOps._Equals,True)         
     End If
   
   End Sub
@@ -469,7 +469,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.Equals)         
+    Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals)         
   
   End Sub
       
@@ -501,7 +501,7 @@ Public Class RefPunchQueryHelper
     
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return                   
     
-    Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.Equals,True)         
+    Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals,True)         
   
   End Sub
                       
@@ -514,13 +514,13 @@ Public Class RefPunchQueryHelper
     If QueryOption="C" Then
         Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.Contains,True)         
     ElseIf QueryOption="E" Or QueryOption = String.Empty Then
-        Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.Equals)         
+        Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals)         
     ElseIf QueryOption="SW" Then
         Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.StartsWith,True)         
     ElseIf QueryOption="EW" Then
         Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.EndsWith,True)         
     ElseIf QueryOption="ENC" Or QueryOption = String.Empty  Then
-        Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps.Equals,True)         
+        Me.m_DataQuery.AddCriteria("Activ_YN",value,"String",DataqueryOps._Equals,True)         
     End If
   
   End Sub

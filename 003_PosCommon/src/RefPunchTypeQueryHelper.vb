@@ -22,7 +22,7 @@ Public Class RefPunchTypeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Plain Equals omits the trailing True argument. That argument is all that
             ' separates it from EqualsNoCase.
-            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -50,7 +50,7 @@ Public Class RefPunchTypeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This is the same op as SetWhere_Ref_Punch_Type_CD_Equals plus the trailing True
             ' argument.
-            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -65,13 +65,13 @@ Public Class RefPunchTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -92,7 +92,7 @@ Public Class RefPunchTypeQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -117,7 +117,7 @@ Public Class RefPunchTypeQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This is the same op as SetWhere_Name_TX_Equals plus the trailing True argument.
-            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -130,13 +130,13 @@ Public Class RefPunchTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -159,7 +159,7 @@ Public Class RefPunchTypeQueryHelper
             ' follows the current culture, so day and month order depend on the machine
             ' settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CObj(CDate(value)), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CObj(CDate(value)), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -192,7 +192,7 @@ Public Class RefPunchTypeQueryHelper
                 newCriteria = m_DataQuery.NewQueryCriteria()
                 newCriteria.colname = "Creat_DT"
                 newCriteria.value = CDate(StartValue)
-                newCriteria.op = DataqueryOps.Equals
+                newCriteria.op = DataqueryOps._Equals
                 newCriteria.TruncDate = TruncDateField
                 newCriteria.DataType = "DateTime"
 
@@ -212,7 +212,7 @@ Public Class RefPunchTypeQueryHelper
                 newCriteria = m_DataQuery.NewQueryCriteria()
                 newCriteria.colname = "Creat_DT"
                 newCriteria.value = CDate(value)
-                newCriteria.op = DataqueryOps.Equals
+                newCriteria.op = DataqueryOps._Equals
                 newCriteria.TruncDate = True
                 newCriteria.DataType = "DateTime"
 
@@ -251,7 +251,7 @@ Public Class RefPunchTypeQueryHelper
             ' Strings that are not dates are dropped silently. CDate follows the current
             ' culture for day and month order.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CObj(CDate(value)), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CObj(CDate(value)), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -281,7 +281,7 @@ Public Class RefPunchTypeQueryHelper
                 newCriteria = m_DataQuery.NewQueryCriteria()
                 newCriteria.colname = "Mod_DT"
                 newCriteria.value = CDate(StartValue)
-                newCriteria.op = DataqueryOps.Equals
+                newCriteria.op = DataqueryOps._Equals
                 newCriteria.TruncDate = TruncDateField
                 newCriteria.DataType = "DateTime"
 
@@ -301,7 +301,7 @@ Public Class RefPunchTypeQueryHelper
                 newCriteria = m_DataQuery.NewQueryCriteria()
                 newCriteria.colname = "Mod_DT"
                 newCriteria.value = CDate(value)
-                newCriteria.op = DataqueryOps.Equals
+                newCriteria.op = DataqueryOps._Equals
                 newCriteria.TruncDate = True
                 newCriteria.DataType = "DateTime"
 
@@ -337,7 +337,7 @@ Public Class RefPunchTypeQueryHelper
         ' Same blank-input rule as the other string columns; the user value is added
         ' unchanged.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -361,7 +361,7 @@ Public Class RefPunchTypeQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -374,13 +374,13 @@ Public Class RefPunchTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -399,7 +399,7 @@ Public Class RefPunchTypeQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Public Class RefPunchTypeQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -436,13 +436,13 @@ Public Class RefPunchTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -463,7 +463,7 @@ Public Class RefPunchTypeQueryHelper
         ' Any non-blank string is accepted. The code does not limit the value to particular
         ' flag letters.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -487,7 +487,7 @@ Public Class RefPunchTypeQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -500,13 +500,13 @@ Public Class RefPunchTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -529,7 +529,7 @@ Public Class RefPunchTypeQueryHelper
             ' value of zero, such as "0" or "0.00", is treated as no selection and adds
             ' nothing. "12" becomes the Decimal 12 for the Decimal column.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Accounting_Item_ID", CObj(CDec(value)), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Item_ID", CObj(CDec(value)), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub

@@ -14,7 +14,7 @@ Public Class RefPymtQueryHelper
         ' Blank or whitespace-only text adds no criterion. The guard trims only for the test, so
         ' the value is passed on untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -22,7 +22,7 @@ Public Class RefPymtQueryHelper
         ' IsNullOrWhiteSpace makes the same blank test that the Trim check does in the Equals
         ' guard.
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -49,7 +49,7 @@ Public Class RefPymtQueryHelper
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Identical to SetWhere_Ref_Sale_Pay_CD_Equals except for the trailing True flag.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -63,13 +63,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -80,7 +80,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Ref_Sale_Pay_CD"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -104,13 +104,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -137,7 +137,7 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -150,13 +150,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -168,7 +168,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Name_TX"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -187,13 +187,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -207,14 +207,14 @@ Public Class RefPymtQueryHelper
     ''' Fixed "Y" literal with plain Equals, so it always adds a criterion and needs no input check.
     ''' </summary>
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_Is_Y()
-        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
     ''' Fixed "N" literal. A null flag value does not match; use IsNull for that.
     ''' </summary>
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_Is_N()
-        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_StartsWith(value As String)
@@ -231,7 +231,7 @@ Public Class RefPymtQueryHelper
 
     Public Sub SetWhere_Reg_Bal_Card_Pymt_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -244,13 +244,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Reg_Bal_Card_Pymt_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -263,7 +263,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Reg_Bal_Card_Pymt_YN"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -281,7 +281,7 @@ Public Class RefPymtQueryHelper
         ' IsDate and CDate parse with the current culture, so the day/month order of the text
         ' depends on it. Unparsable text adds nothing rather than throwing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -290,7 +290,7 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -313,13 +313,13 @@ Public Class RefPymtQueryHelper
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = GalriVik.DataqueryOps.Range
+                c.op = GalriVik.DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
-                c.op = GalriVik.DataqueryOps.Equals
+                c.op = GalriVik.DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -334,7 +334,7 @@ Public Class RefPymtQueryHelper
             Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Creat_DT"
             c.value = CDate(value)
-            c.op = GalriVik.DataqueryOps.Equals
+            c.op = GalriVik.DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -372,13 +372,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -402,7 +402,7 @@ Public Class RefPymtQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -414,13 +414,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -432,7 +432,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Creat_BY"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -451,13 +451,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_DT_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -478,13 +478,13 @@ Public Class RefPymtQueryHelper
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = GalriVik.DataqueryOps.Range
+                c.op = GalriVik.DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
-                c.op = GalriVik.DataqueryOps.Equals
+                c.op = GalriVik.DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -500,7 +500,7 @@ Public Class RefPymtQueryHelper
             Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Mod_DT"
             c.value = CDate(value)
-            c.op = GalriVik.DataqueryOps.Equals
+            c.op = GalriVik.DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -531,13 +531,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -561,7 +561,7 @@ Public Class RefPymtQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -573,13 +573,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -591,7 +591,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Mod_BY"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -610,13 +610,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -630,14 +630,14 @@ Public Class RefPymtQueryHelper
     ''' Always adds Activ_YN = "Y", with no input.
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Is_Y()
-        m_DataQuery.AddCriteria("Activ_YN", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
     ''' Always adds Activ_YN = "N". Rows with a null flag are not included.
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Is_N()
-        m_DataQuery.AddCriteria("Activ_YN", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(value As String)
@@ -654,7 +654,7 @@ Public Class RefPymtQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -666,13 +666,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -684,7 +684,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Activ_YN"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -702,14 +702,14 @@ Public Class RefPymtQueryHelper
         ' Zero counts as "no filter" here, so "0" or "0.00" adds nothing. NotEquals below still
         ' accepts zero. The text must pass IsNumeric before CDbl and CDec convert it.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Item_ID_NotEquals(value As String)
         ' Unlike Equals, zero is accepted, so "0" adds a NotEquals-zero criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -756,7 +756,7 @@ Public Class RefPymtQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Accounting_Item_ID"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.DataType = "String"
             ' Emptied first so the list holds only elements taken from values.
             c.StaticInValues.Clear()
@@ -789,13 +789,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Created_By_Accounting_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Created_By_Accounting_YN_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -809,11 +809,11 @@ Public Class RefPymtQueryHelper
     ''' Always adds Created_By_Accounting_YN = "Y".
     ''' </summary>
     Public Sub SetWhere_Created_By_Accounting_YN_Is_Y()
-        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Created_By_Accounting_YN_Is_N()
-        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Created_By_Accounting_YN", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Created_By_Accounting_YN_StartsWith(value As String)
@@ -830,7 +830,7 @@ Public Class RefPymtQueryHelper
 
     Public Sub SetWhere_Created_By_Accounting_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -842,13 +842,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Created_By_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -860,7 +860,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Created_By_Accounting_YN"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -879,13 +879,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_Supported_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Invoice_Supported_YN_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -899,11 +899,11 @@ Public Class RefPymtQueryHelper
     ''' Always adds Invoice_Supported_YN = "Y".
     ''' </summary>
     Public Sub SetWhere_Invoice_Supported_YN_Is_Y()
-        m_DataQuery.AddCriteria("Invoice_Supported_YN", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Invoice_Supported_YN", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Invoice_Supported_YN_Is_N()
-        m_DataQuery.AddCriteria("Invoice_Supported_YN", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Invoice_Supported_YN", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Invoice_Supported_YN_StartsWith(value As String)
@@ -920,7 +920,7 @@ Public Class RefPymtQueryHelper
 
     Public Sub SetWhere_Invoice_Supported_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -932,13 +932,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Invoice_Supported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -950,7 +950,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Invoice_Supported_YN"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -969,13 +969,13 @@ Public Class RefPymtQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Payment_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Custom_Payment_YN_NotEquals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -989,11 +989,11 @@ Public Class RefPymtQueryHelper
     ''' Always adds Custom_Payment_YN = "Y".
     ''' </summary>
     Public Sub SetWhere_Custom_Payment_YN_Is_Y()
-        m_DataQuery.AddCriteria("Custom_Payment_YN", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Custom_Payment_YN", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Custom_Payment_YN_Is_N()
-        m_DataQuery.AddCriteria("Custom_Payment_YN", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Custom_Payment_YN", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Custom_Payment_YN_StartsWith(value As String)
@@ -1010,7 +1010,7 @@ Public Class RefPymtQueryHelper
 
     Public Sub SetWhere_Custom_Payment_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1022,13 +1022,13 @@ Public Class RefPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Custom_Payment_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1040,7 +1040,7 @@ Public Class RefPymtQueryHelper
         If values.Count > 0 Then
             Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             c.colname = "Custom_Payment_YN"
-            c.op = GalriVik.DataqueryOps.In
+            c.op = GalriVik.DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

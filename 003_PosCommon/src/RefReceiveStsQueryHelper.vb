@@ -9,7 +9,7 @@ Public Class RefReceiveStsQueryHelper
         ' Whitespace-only input is skipped, but the untrimmed value is what gets stored. For
         ' example, "  " adds nothing, while " A1" is matched with its leading space kept.
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -41,7 +41,7 @@ Public Class RefReceiveStsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Receive_Sts_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -55,13 +55,13 @@ Public Class RefReceiveStsQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -78,7 +78,7 @@ Public Class RefReceiveStsQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value)
+            m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -106,7 +106,7 @@ Public Class RefReceiveStsQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -120,13 +120,13 @@ Public Class RefReceiveStsQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -143,7 +143,7 @@ Public Class RefReceiveStsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -168,13 +168,13 @@ Public Class RefReceiveStsQueryHelper
                 dqc.colname = "Creat_DT"
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = GalriVik.DataqueryOps.BetweenInc
+                dqc.op = GalriVik.DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Creat_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Equals
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -190,7 +190,7 @@ Public Class RefReceiveStsQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "Creat_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Equals
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -213,7 +213,7 @@ Public Class RefReceiveStsQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -241,7 +241,7 @@ Public Class RefReceiveStsQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -255,13 +255,13 @@ Public Class RefReceiveStsQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -277,7 +277,7 @@ Public Class RefReceiveStsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -301,13 +301,13 @@ Public Class RefReceiveStsQueryHelper
                 dqc.colname = "Mod_DT"
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = GalriVik.DataqueryOps.BetweenInc
+                dqc.op = GalriVik.DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Mod_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Equals
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -324,7 +324,7 @@ Public Class RefReceiveStsQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "Mod_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Equals
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -346,7 +346,7 @@ Public Class RefReceiveStsQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -374,7 +374,7 @@ Public Class RefReceiveStsQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -388,13 +388,13 @@ Public Class RefReceiveStsQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -411,7 +411,7 @@ Public Class RefReceiveStsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value)
+            m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -436,7 +436,7 @@ Public Class RefReceiveStsQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -449,13 +449,13 @@ Public Class RefReceiveStsQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub

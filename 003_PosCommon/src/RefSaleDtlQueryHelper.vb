@@ -22,7 +22,7 @@ Public Class RefSaleDtlQueryHelper
         If values IsNot Nothing AndAlso values.Count > 0 Then                   ''''''  IN List
             Dim where_crit_In As DataQueryCriteria = DataQuery.NewQueryCriteria
             where_crit_In.colname = "Ref_Sale_Dtl_CD"
-            where_crit_In.op = DataqueryOps.Not_IN
+            where_crit_In.op = DataqueryOps.NotInQuery
             ' The list is assigned by reference. Later changes the caller makes to the same List
             ' object are visible through StaticInValues.
             where_crit_In.StaticInValues = values
@@ -40,7 +40,7 @@ Public Class RefSaleDtlQueryHelper
         ' and a non-blank value is passed untrimmed, so leading or trailing spaces become part of
         ' the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -96,7 +96,7 @@ Public Class RefSaleDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Ref_Sale_Dtl_CD_Equals only by the trailing True
             ' argument. The operator is still Equals_op.
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals_op, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '''<summary>
@@ -120,13 +120,13 @@ Public Class RefSaleDtlQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Both "E" and an empty option end up here. The empty option never reaches the
                 ' "ENC" branch because this branch is tested first.
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals_op)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals_op, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -139,7 +139,7 @@ Public Class RefSaleDtlQueryHelper
     '''<remarks></remarks>
     Public Sub SetWhere_Ref_Sale_Dtl_CD_IsNull()
         ' There is no input, so every call adds this criterion. Calling it twice adds it twice.
-        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -152,7 +152,7 @@ Public Class RefSaleDtlQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         ' The blank test trims, but the stored value keeps any surrounding spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -205,7 +205,7 @@ Public Class RefSaleDtlQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Only the trailing True separates this from SetWhere_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals_op, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '''<summary>
@@ -226,13 +226,13 @@ Public Class RefSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals_op)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals_op, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -245,7 +245,7 @@ Public Class RefSaleDtlQueryHelper
     '''<remarks></remarks>
     Public Sub SetWhere_Name_TX_IsNull()
         ' There is no input and no guard, so each call adds the criterion.
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -261,7 +261,7 @@ Public Class RefSaleDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' The string is converted with CDate before it is added, so the criterion carries a
             ' DateTime and not the original text.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -300,7 +300,7 @@ Public Class RefSaleDtlQueryHelper
                 dt_criteria.colname = "Creat_DT"
                 dt_criteria.value = CDate(StartValue)
                 dt_criteria.Endvalue = CDate(EndValue)
-                dt_criteria.op = DataqueryOps.Range
+                dt_criteria.op = DataqueryOps.Between
                 ' TruncDateField is passed through as given. The two-argument overload always
                 ' passes True.
                 dt_criteria.TruncDate = TruncDateField
@@ -312,7 +312,7 @@ Public Class RefSaleDtlQueryHelper
                 Dim dt_criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dt_criteria.colname = "Creat_DT"
                 dt_criteria.value = CDate(StartValue)
-                dt_criteria.op = DataqueryOps.Equals_op
+                dt_criteria.op = DataqueryOps._Equals
                 dt_criteria.TruncDate = TruncDateField
                 dt_criteria.DataType = "DateTime"
 
@@ -334,7 +334,7 @@ Public Class RefSaleDtlQueryHelper
             Dim dt_criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dt_criteria.colname = "Creat_DT"
             dt_criteria.value = CDate(value)
-            dt_criteria.op = DataqueryOps.Equals_op
+            dt_criteria.op = DataqueryOps._Equals
             ' TruncDate is fixed to True here and no caller setting can change it. That is the
             ' only difference from SetWhere_Creat_DT_Equals, which does not set TruncDate.
             dt_criteria.TruncDate = True
@@ -365,7 +365,7 @@ Public Class RefSaleDtlQueryHelper
     '''<remarks></remarks>
     Public Sub SetWhere_Creat_DT_IsNull()
         ' This is added unconditionally, with String.Empty passed in the value argument.
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     '''<summary>
@@ -378,7 +378,7 @@ Public Class RefSaleDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A blank or whitespace-only creator value adds no filter instead of matching rows
             ' with an empty creator. Use SetWhere_Creat_BY_IsNull for missing values.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -431,7 +431,7 @@ Public Class RefSaleDtlQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Only the trailing True separates this from SetWhere_Creat_BY_Equals.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_op, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '''<summary>
@@ -452,13 +452,13 @@ Public Class RefSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_op)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_op, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -471,7 +471,7 @@ Public Class RefSaleDtlQueryHelper
     '''<remarks></remarks>
     Public Sub SetWhere_Creat_BY_IsNull()
         ' There is no input and no guard, so each call adds the criterion.
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -485,7 +485,7 @@ Public Class RefSaleDtlQueryHelper
         ' IsDate and CDate parse with the current culture. A value that is not a date adds
         ' nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -522,7 +522,7 @@ Public Class RefSaleDtlQueryHelper
                 dt_criteria.colname = "Mod_DT"
                 dt_criteria.value = CDate(StartValue)
                 dt_criteria.Endvalue = CDate(EndValue)
-                dt_criteria.op = DataqueryOps.Range
+                dt_criteria.op = DataqueryOps.Between
                 dt_criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
 
@@ -530,7 +530,7 @@ Public Class RefSaleDtlQueryHelper
                 Dim dt_criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dt_criteria.colname = "Mod_DT"
                 dt_criteria.value = CDate(StartValue)
-                dt_criteria.op = DataqueryOps.Equals_op
+                dt_criteria.op = DataqueryOps._Equals
                 dt_criteria.TruncDate = TruncDateField
                 dt_criteria.DataType = "DateTime"
 
@@ -552,7 +552,7 @@ Public Class RefSaleDtlQueryHelper
             Dim dt_criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dt_criteria.colname = "Mod_DT"
             dt_criteria.value = CDate(value)
-            dt_criteria.op = DataqueryOps.Equals_op
+            dt_criteria.op = DataqueryOps._Equals
             ' TruncDate is fixed to True here, unlike SetWhere_Mod_DT_Equals.
             dt_criteria.TruncDate = True
             dt_criteria.DataType = "DateTime"
@@ -582,7 +582,7 @@ Public Class RefSaleDtlQueryHelper
     Public Sub SetWhere_Mod_DT_IsNull()
         ' This is added unconditionally, with String.Empty passed in the value argument and
         ' "DateTime" as the type.
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     '''<summary>
@@ -595,7 +595,7 @@ Public Class RefSaleDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A blank or whitespace-only editor value adds no filter. Use SetWhere_Mod_BY_IsNull
             ' to find rows with no editor.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -648,7 +648,7 @@ Public Class RefSaleDtlQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Only the trailing True separates this from SetWhere_Mod_BY_Equals.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_op, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '''<summary>
@@ -669,13 +669,13 @@ Public Class RefSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_op)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_op, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -688,7 +688,7 @@ Public Class RefSaleDtlQueryHelper
     '''<remarks></remarks>
     Public Sub SetWhere_Mod_BY_IsNull()
         ' There is no input and no guard, so each call adds the criterion.
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -702,7 +702,7 @@ Public Class RefSaleDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Activ_YN is compared as text. Whatever the caller passes is matched exactly as
             ' given, with no mapping to a flag.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -757,7 +757,7 @@ Public Class RefSaleDtlQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Only the trailing True separates this from SetWhere_Activ_YN_Equals.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_op, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '''<summary>
@@ -778,13 +778,13 @@ Public Class RefSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_op)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_op, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -797,7 +797,7 @@ Public Class RefSaleDtlQueryHelper
     '''<remarks></remarks>
     Public Sub SetWhere_Activ_YN_IsNull()
         ' There is no input and no guard, so each call adds the criterion.
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -814,7 +814,7 @@ Public Class RefSaleDtlQueryHelper
             AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec runs only after IsNumeric succeeds. For example, "12.50" is added as the
             ' Decimal 12.5.
-            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals_op)
+            m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -846,7 +846,7 @@ Public Class RefSaleDtlQueryHelper
     Public Sub SetWhere_Accounting_Item_ID_IsNull()
         ' This is added unconditionally, with String.Empty passed in the value argument and
         ' "Decimal" as the type.
-        m_DataQuery.AddCriteria("Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Accounting_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 

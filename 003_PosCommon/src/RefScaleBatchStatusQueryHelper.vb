@@ -31,7 +31,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		
 		' Unlike the Contains, StartsWith, EndsWith and EqualsNoCase variants, Equals passes no
 		' trailing True argument.
-		Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.equals)
+		Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''Specify Where clauses for test of contains for Ref_Batch_Status_CD
@@ -81,7 +81,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		End If
 		
 		' Identical to SetWhere_Ref_Batch_Status_CD_Equals except for the trailing True argument.
-		Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.equals, True)
+		Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	Public Sub SetWhere_Ref_Batch_Status_CD(ByVal value As String, QueryOption As String)
 		If value Is Nothing Then
@@ -95,13 +95,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.equals)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.startswith, True)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.endswith, True)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.equals, True)
+			Me.m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Ref_Batch_Status_CD
@@ -113,7 +113,7 @@ Public Class RefScaleBatchStatusQueryHelper
 			' through AddCriteria.
 			Dim QC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			QC.colname = "Ref_Batch_Status_CD"
-			QC.op = GalriVik.DataqueryOps.inList
+			QC.op = GalriVik.DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -140,7 +140,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		End If
 		
 		' Same guards and operator choice as the Ref_Batch_Status_CD methods, applied to Name_TX.
-		Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.equals)
+		Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''Specify Where clauses for test of contains for Name_TX
@@ -188,7 +188,7 @@ Public Class RefScaleBatchStatusQueryHelper
 			Return
 		End If
 		
-		Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.equals, True)
+		Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	Public Sub SetWhere_Name_TX(ByVal value As String, QueryOption As String)
 		If value Is Nothing Then
@@ -202,13 +202,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.equals)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.startswith, True)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.endswith, True)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.equals, True)
+			Me.m_DataQuery.AddCriteria("Name_TX", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Name_TX
@@ -217,7 +217,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		If values.Count > 0 Then
 			Dim QC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			QC.colname = "Name_TX"
-			QC.op = GalriVik.DataqueryOps.inList
+			QC.op = GalriVik.DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -249,7 +249,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		
 		' TruncDate is not set here. SetWhere_Creat_DT_DateTrunc is the equality variant that sets
 		' it to True.
-		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value) ,"DateTime", GalriVik.DataqueryOps.equals)
+		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value) ,"DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''Specify Where clauses for test within a range of values for Creat_DT
@@ -275,13 +275,13 @@ Public Class RefScaleBatchStatusQueryHelper
 			QC.colname = "Creat_DT"
 			QC.value = CDate(StartValue)
 			QC.Endvalue = CDate(EndValue)
-			QC.op = GalriVik.DataqueryOps.isbetween
+			QC.op = GalriVik.DataqueryOps.Between
 			QC.TruncDate = TruncDateField
 		Else If IsDate(StartValue) Then
 			Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			QC.colname = "Creat_DT"
 			QC.value = CDate(StartValue)
-			QC.op = GalriVik.DataqueryOps.equals
+			QC.op = GalriVik.DataqueryOps._Equals
 			QC.TruncDate = TruncDateField
 			' DataType is set here but not in the between branch above.
 			QC.DataType = "DateTime"
@@ -303,7 +303,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 		QC.colname = "Creat_DT"
 		QC.value = CDate(value)
-		QC.op = GalriVik.DataqueryOps.equals
+		QC.op = GalriVik.DataqueryOps._Equals
 		QC.TruncDate = True
 		QC.DataType = "DateTime"
 	End Sub
@@ -343,7 +343,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		End If
 		
 		' Same guards as the other text columns, applied to Creat_BY.
-		Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.equals)
+		Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''Specify Where clauses for test of contains for Creat_BY
@@ -391,7 +391,7 @@ Public Class RefScaleBatchStatusQueryHelper
 			Return
 		End If
 		
-		Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.equals, True)
+		Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	Public Sub SetWhere_Creat_BY(ByVal value As String, QueryOption As String)
 		If value Is Nothing Then
@@ -404,13 +404,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.equals)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.startswith, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.endswith, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.equals, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Creat_BY
@@ -419,7 +419,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		If values.Count > 0 Then
 			Dim QC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			QC.colname = "Creat_BY"
-			QC.op = GalriVik.DataqueryOps.inList
+			QC.op = GalriVik.DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -449,7 +449,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		End If
 		
 		' No truncation is set here. Use SetWhere_Mod_DT_DateTrunc for a truncated equality test.
-		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value) ,"DateTime", GalriVik.DataqueryOps.equals)
+		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value) ,"DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''Specify Where clauses for test within a range of values for Mod_DT
@@ -473,13 +473,13 @@ Public Class RefScaleBatchStatusQueryHelper
 			QC.colname = "Mod_DT"
 			QC.value = CDate(StartValue)
 			QC.Endvalue = CDate(EndValue)
-			QC.op = GalriVik.DataqueryOps.isbetween
+			QC.op = GalriVik.DataqueryOps.Between
 			QC.TruncDate = TruncDateField
 		Else If IsDate(StartValue) Then
 			Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			QC.colname = "Mod_DT"
 			QC.value = CDate(StartValue)
-			QC.op = GalriVik.DataqueryOps.equals
+			QC.op = GalriVik.DataqueryOps._Equals
 			QC.TruncDate = TruncDateField
 			QC.DataType = "DateTime"
 		End If
@@ -499,7 +499,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 		QC.colname = "Mod_DT"
 		QC.value = CDate(value)
-		QC.op = GalriVik.DataqueryOps.equals
+		QC.op = GalriVik.DataqueryOps._Equals
 		' Forcing truncation is the only difference from SetWhere_Mod_DT_Equals.
 		QC.TruncDate = True
 		QC.DataType = "DateTime"
@@ -537,7 +537,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		End If
 		
 		' Same guards as the other text columns, applied to Mod_BY.
-		Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.equals)
+		Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''Specify Where clauses for test of contains for Mod_BY
@@ -585,7 +585,7 @@ Public Class RefScaleBatchStatusQueryHelper
 			Return
 		End If
 		
-		Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.equals, True)
+		Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	Public Sub SetWhere_Mod_BY(ByVal value As String, QueryOption As String)
 		If value Is Nothing Then
@@ -598,13 +598,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.equals)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.startswith, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.endswith, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.equals, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Mod_BY
@@ -613,7 +613,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		If values.Count > 0 Then
 			Dim QC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			QC.colname = "Mod_BY"
-			QC.op = GalriVik.DataqueryOps.inList
+			QC.op = GalriVik.DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -640,7 +640,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		
 		' Activ_YN is compared as a String, so the value is passed as text and not converted to a
 		' Boolean.
-		Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.equals)
+		Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''Specify Where clauses for test of contains for Activ_YN
@@ -688,7 +688,7 @@ Public Class RefScaleBatchStatusQueryHelper
 			Return
 		End If
 		
-		Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.equals, True)
+		Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	Public Sub SetWhere_Activ_YN(ByVal value As String, QueryOption As String)
 		If value Is Nothing Then
@@ -701,13 +701,13 @@ Public Class RefScaleBatchStatusQueryHelper
 		If QueryOption = "C" Then
 			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.equals)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.startswith, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.endswith, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.equals, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value ,"String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''Specify Where clauses for test of In List of values for Activ_YN
@@ -716,7 +716,7 @@ Public Class RefScaleBatchStatusQueryHelper
 		If values.Count > 0 Then
 			Dim QC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			QC.colname = "Activ_YN"
-			QC.op = GalriVik.DataqueryOps.inList
+			QC.op = GalriVik.DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub

@@ -25,7 +25,7 @@ Public Class RefScaleDeptQueryHelper
 
         ' CDec turns "12" into 12D, so the criterion carries a Decimal that matches the declared
         ' "Decimal" type.
-        m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -53,7 +53,7 @@ Public Class RefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim crit2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit2.colname = "Ref_Scale_Dept_ID"
-            crit2.op = GalriVik.DataqueryOps.IN
+            crit2.op = GalriVik.DataqueryOps.InQuery
             crit2.StaticInValues = values
         End If
     End Sub
@@ -82,7 +82,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 #End Region
 
@@ -121,7 +121,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 #End Region
 
@@ -137,13 +137,13 @@ Public Class RefScaleDeptQueryHelper
         If QueryOption = "C" Then 'Value contains 
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Value equals 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Value starts with
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then 'Value ends with
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -156,7 +156,7 @@ Public Class RefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim crit2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit2.colname = "Name_TX"
-            crit2.op = GalriVik.DataqueryOps.IN
+            crit2.op = GalriVik.DataqueryOps.InQuery
             crit2.StaticInValues = values
         End If
     End Sub
@@ -185,7 +185,7 @@ Public Class RefScaleDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -217,7 +217,7 @@ Public Class RefScaleDeptQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EQUALS
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -241,7 +241,7 @@ Public Class RefScaleDeptQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQUALS
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -289,7 +289,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 #End Region
 
@@ -321,7 +321,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 #End Region
 
@@ -336,13 +336,13 @@ Public Class RefScaleDeptQueryHelper
          If QueryOption = "C" Then 'Value contains 
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Value equals 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then 'Value starts with
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then 'Value ends with
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
          ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
          End If
      End Sub
 #End Region
@@ -355,7 +355,7 @@ Public Class RefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim crit2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit2.colname = "Creat_BY"
-            crit2.op = GalriVik.DataqueryOps.IN
+            crit2.op = GalriVik.DataqueryOps.InQuery
             crit2.StaticInValues = values
         End If
     End Sub
@@ -382,7 +382,7 @@ Public Class RefScaleDeptQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -413,7 +413,7 @@ Public Class RefScaleDeptQueryHelper
              With m_DataQuery.NewQueryCriteria()
                  .colname = "Mod_DT"
                  .value = CDate(StartValue)
-                 .op = GalriVik.DataqueryOps.EQUALS
+                 .op = GalriVik.DataqueryOps._Equals
                  .TruncDate = TruncDateField
                  .DataType = "DateTime"
              End With
@@ -437,7 +437,7 @@ Public Class RefScaleDeptQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.EQUALS
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -477,7 +477,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 #End Region
 
@@ -509,7 +509,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 #End Region
 
@@ -523,13 +523,13 @@ Public Class RefScaleDeptQueryHelper
          If QueryOption = "C" Then 'Value contains 
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Value equals 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then 'Value starts with
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then 'Value ends with
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
          ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
          End If
      End Sub
 #End Region
@@ -542,7 +542,7 @@ Public Class RefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim crit2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit2.colname = "Mod_BY"
-            crit2.op = GalriVik.DataqueryOps.IN
+            crit2.op = GalriVik.DataqueryOps.InQuery
             crit2.StaticInValues = values
         End If
     End Sub
@@ -568,7 +568,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 #End Region
 
@@ -600,7 +600,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 #End Region
 
@@ -614,13 +614,13 @@ Public Class RefScaleDeptQueryHelper
          If QueryOption = "C" Then 'Value contains 
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Value equals 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then 'Value starts with
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then 'Value ends with
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
          ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
          End If
      End Sub
 #End Region
@@ -633,7 +633,7 @@ Public Class RefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim crit2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit2.colname = "Activ_YN"
-            crit2.op = GalriVik.DataqueryOps.IN
+            crit2.op = GalriVik.DataqueryOps.InQuery
             crit2.StaticInValues = values
         End If
     End Sub
@@ -658,7 +658,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Default_YN_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 #End Region
 
@@ -690,7 +690,7 @@ Public Class RefScaleDeptQueryHelper
     Public Sub SetWhere_Default_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 #End Region
 
@@ -704,13 +704,13 @@ Public Class RefScaleDeptQueryHelper
          If QueryOption = "C" Then 'Value contains 
             m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Value equals 
-            m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then 'Value starts with
             m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
          ElseIf QueryOption = "EW" Then 'Value ends with
             m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
          ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
          End If
      End Sub
 #End Region
@@ -723,7 +723,7 @@ Public Class RefScaleDeptQueryHelper
         If values.Count > 0 Then
             Dim crit2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit2.colname = "Default_YN"
-            crit2.op = GalriVik.DataqueryOps.IN
+            crit2.op = GalriVik.DataqueryOps.InQuery
             crit2.StaticInValues = values
         End If
     End Sub

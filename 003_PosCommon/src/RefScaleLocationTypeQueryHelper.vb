@@ -9,7 +9,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 		' Null, empty and whitespace-only values are skipped. The untrimmed value is what gets
 		' passed, so " A1 " is matched with its spaces.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -37,7 +37,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Scale_Location_Type_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -49,13 +49,13 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+				Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+				Me.m_DataQuery.AddCriteria("Scale_Location_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -69,7 +69,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			' AddCriteria as the other filters are.
 			Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			Criteria.colname = "Scale_Location_Type_CD"
-			Criteria.op = GalriVik.DataqueryOps.IN
+			Criteria.op = GalriVik.DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -84,7 +84,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -104,7 +104,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -116,13 +116,13 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -130,7 +130,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			Criteria.colname = "Name_TX"
-			Criteria.op = GalriVik.DataqueryOps.IN
+			Criteria.op = GalriVik.DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -148,7 +148,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 		' The string is converted with CDate before it is passed, so the criteria value is a
 		' Date, not text.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -176,7 +176,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 				Dim Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 				Criteria.colname = "Creat_DT"
 				Criteria.value = CDate(StartValue)
-				Criteria.op = GalriVik.DataqueryOps.Equals
+				Criteria.op = GalriVik.DataqueryOps._Equals
 				Criteria.TruncDate = TruncDateField
 				Criteria.DataType = "DateTime"
 			End If
@@ -191,7 +191,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			Dim Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 			Criteria.colname = "Creat_DT"
 			Criteria.value = CDate(value)
-			Criteria.op = GalriVik.DataqueryOps.Equals
+			Criteria.op = GalriVik.DataqueryOps._Equals
 			Criteria.TruncDate = True
 			Criteria.DataType = "DateTime"
 		End If
@@ -220,7 +220,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -240,7 +240,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -251,13 +251,13 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -268,7 +268,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			Criteria.colname = "Creat_BY"
-			Criteria.op = GalriVik.DataqueryOps.IN
+			Criteria.op = GalriVik.DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -283,7 +283,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -309,7 +309,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 				Dim Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 				Criteria.colname = "Mod_DT"
 				Criteria.value = CDate(StartValue)
-				Criteria.op = GalriVik.DataqueryOps.Equals
+				Criteria.op = GalriVik.DataqueryOps._Equals
 				Criteria.TruncDate = TruncDateField
 				Criteria.DataType = "DateTime"
 			End If
@@ -323,7 +323,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			Dim Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
 			Criteria.colname = "Mod_DT"
 			Criteria.value = CDate(value)
-			Criteria.op = GalriVik.DataqueryOps.Equals
+			Criteria.op = GalriVik.DataqueryOps._Equals
 			Criteria.TruncDate = True
 			Criteria.DataType = "DateTime"
 		End If
@@ -348,7 +348,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -368,7 +368,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -379,13 +379,13 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -396,7 +396,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			Criteria.colname = "Mod_BY"
-			Criteria.op = GalriVik.DataqueryOps.IN
+			Criteria.op = GalriVik.DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -412,7 +412,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -432,7 +432,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -443,13 +443,13 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -460,7 +460,7 @@ Public Class RefScaleLocationTypeQueryHelper : Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			Criteria.colname = "Activ_YN"
-			Criteria.op = GalriVik.DataqueryOps.IN
+			Criteria.op = GalriVik.DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub

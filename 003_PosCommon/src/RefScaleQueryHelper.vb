@@ -17,7 +17,7 @@ Public Class RefScaleQueryHelper
         ' narrow the result. Only this check trims; the untrimmed value is what gets stored, so "
         ' AB " is matched with its spaces.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -43,7 +43,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Ref_Scale_CD_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -58,13 +58,13 @@ Public Class RefScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -77,7 +77,7 @@ Public Class RefScaleQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             c.colname = "Ref_Scale_CD"
-            c.op = DataqueryOps.IN_List
+            c.op = DataqueryOps.InQuery
             ' The list is stored by reference. Changing the caller's list afterwards may change
             ' what the condition holds.
             c.StaticInValues = values
@@ -95,7 +95,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -119,7 +119,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -131,13 +131,13 @@ Public Class RefScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -149,7 +149,7 @@ Public Class RefScaleQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             c.colname = "Name_TX"
-            c.op = DataqueryOps.IN_List
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -165,7 +165,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Default_Port_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -189,7 +189,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Default_Port_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -201,13 +201,13 @@ Public Class RefScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Default_Port_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -219,7 +219,7 @@ Public Class RefScaleQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             c.colname = "Default_Port_TX"
-            c.op = DataqueryOps.IN_List
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -242,7 +242,7 @@ Public Class RefScaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
             ' Unlike the DateTrunc form, this sets no TruncDate, so the date and time that CDate
             ' produced are compared as they stand.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -266,13 +266,13 @@ Public Class RefScaleQueryHelper
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.Range_Closed
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equal
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -287,7 +287,7 @@ Public Class RefScaleQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Creat_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equal
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -316,7 +316,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -338,13 +338,13 @@ Public Class RefScaleQueryHelper
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.Range_Closed
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equal
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -359,7 +359,7 @@ Public Class RefScaleQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Mod_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equal
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -384,7 +384,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -408,7 +408,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -420,13 +420,13 @@ Public Class RefScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -438,7 +438,7 @@ Public Class RefScaleQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             c.colname = "Creat_BY"
-            c.op = DataqueryOps.IN_List
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -478,7 +478,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -490,13 +490,13 @@ Public Class RefScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -508,7 +508,7 @@ Public Class RefScaleQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             c.colname = "Mod_BY"
-            c.op = DataqueryOps.IN_List
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -527,7 +527,7 @@ Public Class RefScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -551,7 +551,7 @@ Public Class RefScaleQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -563,13 +563,13 @@ Public Class RefScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -581,7 +581,7 @@ Public Class RefScaleQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             c.colname = "Activ_YN"
-            c.op = DataqueryOps.IN_List
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -602,7 +602,7 @@ Public Class RefScaleQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The text is converted to Decimal before it is stored. For example, "12.0" becomes
             ' 12.
-            m_DataQuery.AddCriteria("Description_Char_Length_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Description_Char_Length_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -624,7 +624,7 @@ Public Class RefScaleQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             c.colname = "Description_Char_Length_NR"
-            c.op = DataqueryOps.IN_List
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

@@ -33,7 +33,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference between this
                 ' call and SetWhere_Ref_Setting_CD_EqualsNoCase.
-                m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -67,7 +67,7 @@ Public Class RefSettingQueryHelper
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Ref_Setting_CD_Equals apart from the trailing True, which
                 ' the pattern searches also pass.
-                m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -84,7 +84,7 @@ Public Class RefSettingQueryHelper
                     ' Blank and Nothing options reach this case, so they get the plain equals
                     ' without the trailing True argument.
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -92,7 +92,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -107,7 +107,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Ref_Setting_CD"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -117,13 +117,13 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Ref_Setting_CD_IsNull () 
                ' Takes no input and always adds the criterion. String.Empty only fills the value
                ' argument of AddCriteria.
-               m_DataQuery.AddCriteria("Ref_Setting_CD", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Ref_Setting_CD", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Ref_Setting_CD, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Ref_Setting_CD_IsNotNull () 
-               m_DataQuery.AddCriteria("Ref_Setting_CD", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Ref_Setting_CD", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub    
         ''' <summary>
         ''' For column Name_TX, search for records where column equals the supplied value
@@ -135,7 +135,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference from
                 ' SetWhere_Name_TX_EqualsNoCase.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -168,7 +168,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Name_TX_EqualsNoCase(value as string)
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Name_TX_Equals apart from the trailing True.
-                m_DataQuery.AddCriteria("Name_TX", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -182,7 +182,7 @@ Public Class RefSettingQueryHelper
                     Case "C"
                         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -190,7 +190,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -204,7 +204,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Name_TX"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -212,13 +212,13 @@ Public Class RefSettingQueryHelper
         ''' For column Name_TX, search for records where column is null
         ''' </summary>
         Public Sub SetWhere_Name_TX_IsNull () 
-               m_DataQuery.AddCriteria("Name_TX", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Name_TX", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Name_TX, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Name_TX_IsNotNull () 
-               m_DataQuery.AddCriteria("Name_TX", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Name_TX", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub    
         ''' <summary>
         ''' For column Creat_DT, search for records where column equals the supplied value
@@ -232,7 +232,7 @@ Public Class RefSettingQueryHelper
                 If IsDate(value) Then
                     ' TruncDate is left unset here, unlike SetWhere_Creat_DT_DateTrunc. A
                     ' date-only string such as 2019-06-15 parses to midnight of that day.
-                    m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End Sub   
@@ -265,7 +265,7 @@ Public Class RefSettingQueryHelper
                  coll.colname = "Creat_DT"
                  coll.value = CType(StartValue, DateTime)
                  coll.Endvalue = CType(EndValue, DateTime)
-                 coll.op = DataqueryOps.IsBetween 
+                 coll.op = DataqueryOps.Between 
                  ' The one TruncDateField flag is set on the criterion that carries both Value and
                  ' Endvalue, so the start and end of the range cannot be truncated differently.
                  coll.TruncDate = TruncDateField    
@@ -273,7 +273,7 @@ Public Class RefSettingQueryHelper
                  Dim coll as DataQueryCriteria = m_DataQuery.NewQueryCriteria
                  coll.colname = "Creat_DT"
                  coll.value = CType(StartValue, DateTime)
-                 coll.op = DataqueryOps.Equals
+                 coll.op = DataqueryOps._Equals
                  coll.TruncDate = TruncDateField    
                  coll.DataType="DateTime" 
                End If             
@@ -295,7 +295,7 @@ Public Class RefSettingQueryHelper
                     Dim coll as DataqueryCriteria = m_DataQuery.NewQueryCriteria
                     coll.colname = "Creat_DT"
                     coll.value = CType(value, DateTime) 
-                    coll.op = DataqueryOps.Equals
+                    coll.op = DataqueryOps._Equals
                     coll.TruncDate = True
                     ' DataType is set explicitly because this criterion is built field by field
                     ' instead of through AddCriteria, which takes the type as an argument.
@@ -328,7 +328,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Creat_DT_IsNull () 
                ' String.Empty fills the value argument even though the data type passed is
                ' "DateTime". This criterion is always added.
-               m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Creat_DT, search for records where column is not null
@@ -336,7 +336,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Creat_DT_IsNotNull () 
                ' String.Empty fills the value argument even though the data type passed is
                ' "DateTime". This criterion is always added.
-               m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime",   DataqueryOps.IsNotNull )
         End Sub    
         ''' <summary>
         ''' For column Creat_BY, search for records where column equals the supplied value
@@ -348,7 +348,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference from
                 ' SetWhere_Creat_BY_EqualsNoCase.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -381,7 +381,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Creat_BY_EqualsNoCase(value as string)
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Creat_BY_Equals apart from the trailing True.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -395,7 +395,7 @@ Public Class RefSettingQueryHelper
                     Case "C"
                         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -403,7 +403,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -417,7 +417,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Creat_BY"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -425,13 +425,13 @@ Public Class RefSettingQueryHelper
         ''' For column Creat_BY, search for records where column is null
         ''' </summary>
         Public Sub SetWhere_Creat_BY_IsNull () 
-               m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Creat_BY, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Creat_BY_IsNotNull () 
-               m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub      
         ''' <summary>
         ''' For column Mod_DT, search for records where column equals the supplied value
@@ -445,7 +445,7 @@ Public Class RefSettingQueryHelper
                 If IsDate(value) Then
                     ' TruncDate is left unset here, unlike SetWhere_Mod_DT_DateTrunc. A date-only
                     ' string such as 2019-06-15 parses to midnight of that day.
-                    m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End Sub   
@@ -478,7 +478,7 @@ Public Class RefSettingQueryHelper
                  coll.colname = "Mod_DT"
                  coll.value = CType(StartValue, DateTime)
                  coll.Endvalue = CType(EndValue, DateTime)
-                 coll.op = DataqueryOps.IsBetween 
+                 coll.op = DataqueryOps.Between 
                  ' The one TruncDateField flag is set on the criterion that carries both Value and
                  ' Endvalue, so the start and end of the range cannot be truncated differently.
                  coll.TruncDate = TruncDateField    
@@ -486,7 +486,7 @@ Public Class RefSettingQueryHelper
                  Dim coll as DataQueryCriteria = m_DataQuery.NewQueryCriteria
                  coll.colname = "Mod_DT"
                  coll.value = CType(StartValue, DateTime)
-                 coll.op = DataqueryOps.Equals
+                 coll.op = DataqueryOps._Equals
                  coll.TruncDate = TruncDateField    
                  coll.DataType="DateTime" 
                End If             
@@ -508,7 +508,7 @@ Public Class RefSettingQueryHelper
                     Dim coll as DataqueryCriteria = m_DataQuery.NewQueryCriteria
                     coll.colname = "Mod_DT"
                     coll.value = CType(value, DateTime) 
-                    coll.op = DataqueryOps.Equals
+                    coll.op = DataqueryOps._Equals
                     coll.TruncDate = True
                     ' DataType is set explicitly because this criterion is built field by field
                     ' instead of through AddCriteria, which takes the type as an argument.
@@ -541,7 +541,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Mod_DT_IsNull () 
                ' String.Empty fills the value argument even though the data type passed is
                ' "DateTime". This criterion is always added.
-               m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Mod_DT, search for records where column is not null
@@ -549,7 +549,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Mod_DT_IsNotNull () 
                ' String.Empty fills the value argument even though the data type passed is
                ' "DateTime". This criterion is always added.
-               m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime",   DataqueryOps.IsNotNull )
         End Sub    
         ''' <summary>
         ''' For column Mod_BY, search for records where column equals the supplied value
@@ -561,7 +561,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference from
                 ' SetWhere_Mod_BY_EqualsNoCase.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -594,7 +594,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Mod_BY_EqualsNoCase(value as string)
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Mod_BY_Equals apart from the trailing True.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -608,7 +608,7 @@ Public Class RefSettingQueryHelper
                     Case "C"
                         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -616,7 +616,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -630,7 +630,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Mod_BY"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -638,13 +638,13 @@ Public Class RefSettingQueryHelper
         ''' For column Mod_BY, search for records where column is null
         ''' </summary>
         Public Sub SetWhere_Mod_BY_IsNull () 
-               m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Mod_BY, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Mod_BY_IsNotNull () 
-               m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub      
         ''' <summary>
         ''' For column Activ_YN, search for records where column equals the supplied value
@@ -656,7 +656,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference from
                 ' SetWhere_Activ_YN_EqualsNoCase.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -689,7 +689,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Activ_YN_EqualsNoCase(value as string)
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Activ_YN_Equals apart from the trailing True.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -703,7 +703,7 @@ Public Class RefSettingQueryHelper
                     Case "C"
                         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -711,7 +711,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -725,7 +725,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Activ_YN"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -733,13 +733,13 @@ Public Class RefSettingQueryHelper
         ''' For column Activ_YN, search for records where column is null
         ''' </summary>
         Public Sub SetWhere_Activ_YN_IsNull () 
-               m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Activ_YN, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Activ_YN_IsNotNull () 
-               m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub    
         ''' <summary>
         ''' For column Explanation_TX, search for records where column equals the supplied value
@@ -751,7 +751,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference from
                 ' SetWhere_Explanation_TX_EqualsNoCase.
-                m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -784,7 +784,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Explanation_TX_EqualsNoCase(value as string)
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Explanation_TX_Equals apart from the trailing True.
-                m_DataQuery.AddCriteria("Explanation_TX", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Explanation_TX", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -798,7 +798,7 @@ Public Class RefSettingQueryHelper
                     Case "C"
                         m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Contains, True)
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -806,7 +806,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -820,7 +820,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Explanation_TX"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -828,13 +828,13 @@ Public Class RefSettingQueryHelper
         ''' For column Explanation_TX, search for records where column is null
         ''' </summary>
         Public Sub SetWhere_Explanation_TX_IsNull () 
-               m_DataQuery.AddCriteria("Explanation_TX", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Explanation_TX", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Explanation_TX, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Explanation_TX_IsNotNull () 
-               m_DataQuery.AddCriteria("Explanation_TX", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Explanation_TX", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub    
         ''' <summary>
         ''' For column Acceptable_Values_TX, search for records where column equals the supplied value
@@ -846,7 +846,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference from
                 ' SetWhere_Acceptable_Values_TX_EqualsNoCase.
-                m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -879,7 +879,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Acceptable_Values_TX_EqualsNoCase(value as string)
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Acceptable_Values_TX_Equals apart from the trailing True.
-                m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -893,7 +893,7 @@ Public Class RefSettingQueryHelper
                     Case "C"
                         m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Contains, True)
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -901,7 +901,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -915,7 +915,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Acceptable_Values_TX"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -923,13 +923,13 @@ Public Class RefSettingQueryHelper
         ''' For column Acceptable_Values_TX, search for records where column is null
         ''' </summary>
         Public Sub SetWhere_Acceptable_Values_TX_IsNull () 
-               m_DataQuery.AddCriteria("Acceptable_Values_TX", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Acceptable_Values_TX", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Acceptable_Values_TX, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Acceptable_Values_TX_IsNotNull () 
-               m_DataQuery.AddCriteria("Acceptable_Values_TX", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Acceptable_Values_TX", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub    
         ''' <summary>
         ''' For column Default_Value_TX, search for records where column equals the supplied value
@@ -941,7 +941,7 @@ Public Class RefSettingQueryHelper
             If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' No trailing True is passed. That argument is the only difference from
                 ' SetWhere_Default_Value_TX_EqualsNoCase.
-                m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals)
             End If
         End Sub   
         ''' <summary>
@@ -974,7 +974,7 @@ Public Class RefSettingQueryHelper
         Public Sub SetWhere_Default_Value_TX_EqualsNoCase(value as string)
              If Not value Is Nothing andalso Not String.IsNullOrEmpty(value.Trim) Then 
                 ' Same call as SetWhere_Default_Value_TX_Equals apart from the trailing True.
-                m_DataQuery.AddCriteria("Default_Value_TX", value, "String",   DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_Value_TX", value, "String",   DataqueryOps._Equals, True)
             End If
         End Sub      
         ''' <summary>
@@ -988,7 +988,7 @@ Public Class RefSettingQueryHelper
                     Case "C"
                         m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Contains, True)
                     Case "E", ""
-                        m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals)
                     Case "SW"
                         m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.StartsWith, True)
                     Case "EW"
@@ -996,7 +996,7 @@ Public Class RefSettingQueryHelper
                     ' Only "ENC" reaches this case, because an empty option has already been taken
                     ' by the "E" case above.
                     Case "ENC", string.Empty
-                        m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Equals, True)
+                        m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals, True)
                 End Select
             End If
         End Sub        
@@ -1010,7 +1010,7 @@ Public Class RefSettingQueryHelper
             If values.Count > 0 then
                 Dim coll as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 coll.colname = "Default_Value_TX"
-                coll.op = DataqueryOps.InList
+                coll.op = DataqueryOps.InQuery
                 coll.StaticInValues = values
             End If
         End Sub
@@ -1018,12 +1018,12 @@ Public Class RefSettingQueryHelper
         ''' For column Default_Value_TX, search for records where column is null
         ''' </summary>
         Public Sub SetWhere_Default_Value_TX_IsNull () 
-               m_DataQuery.AddCriteria("Default_Value_TX", String.Empty, "String",   DataqueryOps.IsEmpty )
+               m_DataQuery.AddCriteria("Default_Value_TX", String.Empty, "String",   DataqueryOps.IsNull )
         End Sub
         ''' <summary>
         ''' For column Default_Value_TX, search for records where column is not null
         ''' </summary>
         Public Sub SetWhere_Default_Value_TX_IsNotNull () 
-               m_DataQuery.AddCriteria("Default_Value_TX", String.Empty, "String",   DataqueryOps.IsNotEmpty )
+               m_DataQuery.AddCriteria("Default_Value_TX", String.Empty, "String",   DataqueryOps.IsNotNull )
         End Sub    
 End Class

@@ -16,7 +16,7 @@ Public Class RefSettingsTypeQueryHelper
         ' The trim is used only for the blank check. The value is passed on untrimmed, so leading
         ' and trailing spaces take part in the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -43,7 +43,7 @@ Public Class RefSettingsTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Settings_Type_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -72,7 +72,7 @@ Public Class RefSettingsTypeQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
             c.colname = "Ref_Settings_Type_CD"
-            c.op = DataqueryOps.CustomList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -90,7 +90,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -114,7 +114,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -135,7 +135,7 @@ Public Class RefSettingsTypeQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
             c.colname = "Name_TX"
-            c.op = DataqueryOps.CustomList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -155,7 +155,7 @@ Public Class RefSettingsTypeQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' No TruncDate is set here, unlike SetWhere_Creat_DT_DateTrunc.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -178,13 +178,13 @@ Public Class RefSettingsTypeQueryHelper
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.Range
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.EqualTo
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -199,7 +199,7 @@ Public Class RefSettingsTypeQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Creat_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.EqualTo
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -210,7 +210,7 @@ Public Class RefSettingsTypeQueryHelper
     ''' because Date cannot be empty, and passing Nothing filters on Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThanEqual)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -218,7 +218,7 @@ Public Class RefSettingsTypeQueryHelper
     ''' Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThanEqual)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -231,7 +231,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -255,7 +255,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -276,7 +276,7 @@ Public Class RefSettingsTypeQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
             c.colname = "Creat_BY"
-            c.op = DataqueryOps.CustomList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -310,13 +310,13 @@ Public Class RefSettingsTypeQueryHelper
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.Range
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.EqualTo
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -328,7 +328,7 @@ Public Class RefSettingsTypeQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Mod_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.EqualTo
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -338,14 +338,14 @@ Public Class RefSettingsTypeQueryHelper
     ''' Inclusive bound. Passing Nothing filters on Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThanEqual)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Inclusive bound. Passing Nothing filters on Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThanEqual)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
@@ -358,7 +358,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -382,7 +382,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -403,7 +403,7 @@ Public Class RefSettingsTypeQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
             c.colname = "Mod_BY"
-            c.op = DataqueryOps.CustomList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -418,7 +418,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -442,7 +442,7 @@ Public Class RefSettingsTypeQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -463,7 +463,7 @@ Public Class RefSettingsTypeQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
             c.colname = "Activ_YN"
-            c.op = DataqueryOps.CustomList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

@@ -20,25 +20,25 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Ship_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Ship_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Ship_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Ship_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -48,7 +48,7 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Ship_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -59,15 +59,15 @@ Public Class RefShipTypeQueryHelper
     Public Sub SetWhere_Ref_Ship_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -76,36 +76,36 @@ Public Class RefShipTypeQueryHelper
     ''' Takes no input, so unlike the value setters it always adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Ref_Ship_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(String.Empty), "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", CObj(String.Empty), "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+            m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -115,15 +115,15 @@ Public Class RefShipTypeQueryHelper
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+                m_DataQuery.AddCriteria("Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -132,7 +132,7 @@ Public Class RefShipTypeQueryHelper
     ''' Always adds a criterion, whatever other filters are already set.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", CObj(String.Empty), "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Name_TX", CObj(String.Empty), "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
@@ -140,7 +140,7 @@ Public Class RefShipTypeQueryHelper
         ' instead. Both parse with the current culture, so the same string can mean a different
         ' day on a machine with another date format.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CObj(CType(value, System.DateTime)), "DateTime", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Creat_DT", CObj(CType(value, System.DateTime)), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -162,13 +162,13 @@ Public Class RefShipTypeQueryHelper
                 datacriteria.colname = "Creat_DT"
                 datacriteria.value = CType(StartValue, System.DateTime)
                 datacriteria.Endvalue = CType(EndValue, System.DateTime)
-                datacriteria.op = DataqueryOps.eBetween
+                datacriteria.op = DataqueryOps.Between
                 datacriteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim datacriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datacriteria.colname = "Creat_DT"
                 datacriteria.value = CType(StartValue, System.DateTime)
-                datacriteria.op = DataqueryOps.eEqualCaseSensitive
+                datacriteria.op = DataqueryOps._Equals
                 datacriteria.TruncDate = TruncDateField
                 datacriteria.DataType = "DateTime"
             End If
@@ -183,7 +183,7 @@ Public Class RefShipTypeQueryHelper
             Dim datacriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             datacriteria.colname = "Creat_DT"
             datacriteria.value = CType(value, System.DateTime)
-            datacriteria.op = DataqueryOps.eEqualCaseSensitive
+            datacriteria.op = DataqueryOps._Equals
             datacriteria.TruncDate = True
             datacriteria.DataType = "DateTime"
         End If
@@ -193,18 +193,18 @@ Public Class RefShipTypeQueryHelper
     ''' Takes a DateTime, so there is no parsing or blank check, and every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As System.DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", CObj(value), "DateTime", DataqueryOps.eGreaterThan)
+        m_DataQuery.AddCriteria("Creat_DT", CObj(value), "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As System.DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", CObj(value), "DateTime", DataqueryOps.eLessThan)
+        m_DataQuery.AddCriteria("Creat_DT", CObj(value), "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' DataType here is "DateTime", unlike the text IsNull setters, which pass "String".
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", CObj(String.Empty), "DateTime", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Creat_DT", CObj(String.Empty), "DateTime", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -212,25 +212,25 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -239,7 +239,7 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+            m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -250,21 +250,21 @@ Public Class RefShipTypeQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+                m_DataQuery.AddCriteria("Creat_BY", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", CObj(String.Empty), "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Creat_BY", CObj(String.Empty), "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -272,7 +272,7 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CObj(CType(value, System.DateTime)), "DateTime", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Mod_DT", CObj(CType(value, System.DateTime)), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -294,13 +294,13 @@ Public Class RefShipTypeQueryHelper
                 datacriteria.colname = "Mod_DT"
                 datacriteria.value = CType(StartValue, System.DateTime)
                 datacriteria.Endvalue = CType(EndValue, System.DateTime)
-                datacriteria.op = DataqueryOps.eBetween
+                datacriteria.op = DataqueryOps.Between
                 datacriteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim datacriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datacriteria.colname = "Mod_DT"
                 datacriteria.value = CType(StartValue, System.DateTime)
-                datacriteria.op = DataqueryOps.eEqualCaseSensitive
+                datacriteria.op = DataqueryOps._Equals
                 datacriteria.TruncDate = TruncDateField
                 datacriteria.DataType = "DateTime"
             End If
@@ -315,7 +315,7 @@ Public Class RefShipTypeQueryHelper
             Dim datacriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             datacriteria.colname = "Mod_DT"
             datacriteria.value = CType(value, System.DateTime)
-            datacriteria.op = DataqueryOps.eEqualCaseSensitive
+            datacriteria.op = DataqueryOps._Equals
             datacriteria.TruncDate = True
             datacriteria.DataType = "DateTime"
         End If
@@ -325,18 +325,18 @@ Public Class RefShipTypeQueryHelper
     ''' No validation; every call adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As System.DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", CObj(value), "DateTime", DataqueryOps.eGreaterThan)
+        m_DataQuery.AddCriteria("Mod_DT", CObj(value), "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As System.DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", CObj(value), "DateTime", DataqueryOps.eLessThan)
+        m_DataQuery.AddCriteria("Mod_DT", CObj(value), "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' Always adds a criterion, typed "DateTime".
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", CObj(String.Empty), "DateTime", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Mod_DT", CObj(String.Empty), "DateTime", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -344,25 +344,25 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -371,7 +371,7 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+            m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -381,21 +381,21 @@ Public Class RefShipTypeQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+                m_DataQuery.AddCriteria("Mod_BY", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", CObj(String.Empty), "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Mod_BY", CObj(String.Empty), "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -403,25 +403,25 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -430,7 +430,7 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+            m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -441,15 +441,15 @@ Public Class RefShipTypeQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+                m_DataQuery.AddCriteria("Activ_YN", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -458,7 +458,7 @@ Public Class RefShipTypeQueryHelper
     ''' Always adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", CObj(String.Empty), "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Activ_YN", CObj(String.Empty), "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -466,31 +466,31 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tracking_Url_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Tracking_Url_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tracking_Url_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tracking_Url_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tracking_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+            m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -500,21 +500,21 @@ Public Class RefShipTypeQueryHelper
     Public Sub SetWhere_Tracking_Url_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+                m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Tracking_Url_TX_IsNull()
-        m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(String.Empty), "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Tracking_Url_TX", CObj(String.Empty), "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -522,25 +522,25 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Ship_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Web_Ship_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eContains, True)
+            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Web_Ship_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eStartsWith, True)
+            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Web_Ship_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eEndsWith, True)
+            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -549,7 +549,7 @@ Public Class RefShipTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Ship_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+            m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -560,15 +560,15 @@ Public Class RefShipTypeQueryHelper
     Public Sub SetWhere_Web_Ship_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eContains, True)
+                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive)
+                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eStartsWith, True)
+                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eEndsWith, True)
+                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps.eEqualCaseSensitive, True)
+                m_DataQuery.AddCriteria("Web_Ship_CD", CObj(value), "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -577,7 +577,7 @@ Public Class RefShipTypeQueryHelper
     ''' Always adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Web_Ship_CD_IsNull()
-        m_DataQuery.AddCriteria("Web_Ship_CD", CObj(String.Empty), "String", DataqueryOps.eIsNull)
+        m_DataQuery.AddCriteria("Web_Ship_CD", CObj(String.Empty), "String", DataqueryOps.IsNull)
     End Sub
 
 End Class

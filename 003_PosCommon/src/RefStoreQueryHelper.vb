@@ -22,7 +22,7 @@ Public Class RefStoreQueryHelper
         ' converts the text to a number, so "0", "0.00" and " 0" are all skipped, while "-3" still
         ' adds a criterion. CDec then stores "12.50" as 12.5D.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Store_ID_Equals 
     ''' <summary>
@@ -51,7 +51,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Store_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Store_ID_IN_List 
@@ -83,7 +83,7 @@ Public Class RefStoreQueryHelper
         ' The Nothing test comes first because Trim on Nothing would throw. Whitespace-only text
         ' is skipped. A value that passes is stored untrimmed, so " North " keeps its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -148,7 +148,7 @@ Public Class RefStoreQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
                 'Equals
-                m_DataQuery.AddCriteria("Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -173,7 +173,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Name_TX_IN_List 
@@ -207,7 +207,7 @@ Public Class RefStoreQueryHelper
         ' IsDate guards CDate, so text that will not parse adds nothing rather than throwing. Both
         ' functions read the text with the current culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Creat_DT_Equals 
     ''' <summary>
@@ -242,14 +242,14 @@ Public Class RefStoreQueryHelper
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.BetweenAnd
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -268,7 +268,7 @@ Public Class RefStoreQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             ' This method always truncates, whatever the caller wants. It is the fixed-True form
             ' of the single-date branch of SetWhere_Creat_DT_Range.
             qc.TruncDate = True
@@ -325,7 +325,7 @@ Public Class RefStoreQueryHelper
     '''  a) LIKE (1) - not flagged as a character only column and (2) is not flagged as a non character column.  In this case "like" defers to the "equals" clause</remarks>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -382,7 +382,7 @@ Public Class RefStoreQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
                 'Equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -407,7 +407,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Creat_BY_IN_List 
@@ -440,7 +440,7 @@ Public Class RefStoreQueryHelper
         ' IsDate guards CDate, so unparseable text is skipped. The reading of day and month
         ' follows the current culture.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Mod_DT_Equals 
     ''' <summary>
@@ -469,14 +469,14 @@ Public Class RefStoreQueryHelper
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.BetweenAnd
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -495,7 +495,7 @@ Public Class RefStoreQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             ' This method always truncates, matching the single-date branch of
             ' SetWhere_Mod_DT_Range with TruncDateField True.
             qc.TruncDate = True
@@ -548,7 +548,7 @@ Public Class RefStoreQueryHelper
     '''  a) LIKE (1) - not flagged as a character only column and (2) is not flagged as a non character column.  In this case "like" defers to the "equals" clause</remarks>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -605,7 +605,7 @@ Public Class RefStoreQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
                 'Equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -630,7 +630,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Mod_BY_IN_List 
@@ -658,7 +658,7 @@ Public Class RefStoreQueryHelper
     '''  a) LIKE (1) - not flagged as a character only column and (2) is not flagged as a non character column.  In this case "like" defers to the "equals" clause</remarks>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -715,7 +715,7 @@ Public Class RefStoreQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
                 'Equals
-                m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -739,7 +739,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Activ_YN_IN_List 
@@ -769,7 +769,7 @@ Public Class RefStoreQueryHelper
         ' Same checks as SetWhere_Store_ID_Equals. IsNumeric runs before the numeric comparison,
         ' and any text equal to zero, such as "0.0", adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Default_Warehouse_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Default_Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Default_Warehouse_ID_Equals 
     ''' <summary>
@@ -796,7 +796,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Default_Warehouse_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Default_Warehouse_ID_IN_List 
@@ -826,7 +826,7 @@ Public Class RefStoreQueryHelper
         ' Same checks as SetWhere_Store_ID_Equals. Zero in any numeric spelling is skipped, and
         ' the value is stored after CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Zone_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Zone_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Zone_ID_Equals 
     ''' <summary>
@@ -853,7 +853,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Zone_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Zone_ID_IN_List 
@@ -883,7 +883,7 @@ Public Class RefStoreQueryHelper
         ' Same checks as SetWhere_Store_ID_Equals. The order of the AndAlso terms keeps the zero
         ' comparison from seeing non-numeric text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Cust_ID_Equals 
     ''' <summary>
@@ -910,7 +910,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Cust_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Cust_ID_IN_List 
@@ -940,7 +940,7 @@ Public Class RefStoreQueryHelper
         ' Same checks as SetWhere_Store_ID_Equals. "0" and "0.00" add nothing, and "7" is stored
         ' as 7D.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Accounting_Dept_ID_Equals 
     ''' <summary>
@@ -967,7 +967,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Accounting_Dept_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Accounting_Dept_ID_IN_List 
@@ -995,7 +995,7 @@ Public Class RefStoreQueryHelper
     '''  a) LIKE (1) - not flagged as a character only column and (2) is not flagged as a non character column.  In this case "like" defers to the "equals" clause</remarks>
     Public Sub SetWhere_Store_Mailing_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Mailing_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Store_Mailing_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1052,7 +1052,7 @@ Public Class RefStoreQueryHelper
                 m_DataQuery.AddCriteria("Store_Mailing_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
                 'Equals
-                m_DataQuery.AddCriteria("Store_Mailing_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Store_Mailing_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Store_Mailing_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1076,7 +1076,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Store_Mailing_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Store_Mailing_Name_TX_IN_List 
@@ -1106,7 +1106,7 @@ Public Class RefStoreQueryHelper
         ' Same checks as SetWhere_Store_ID_Equals. Blank, non-numeric or zero text adds no
         ' criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Sales_Accounting_Dept_Id", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Sales_Accounting_Dept_Id", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub 'SetWhere_Sales_Accounting_Dept_Id_Equals 
     ''' <summary>
@@ -1133,7 +1133,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Sales_Accounting_Dept_Id"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Sales_Accounting_Dept_Id_IN_List 
@@ -1161,7 +1161,7 @@ Public Class RefStoreQueryHelper
     '''  a) LIKE (1) - not flagged as a character only column and (2) is not flagged as a non character column.  In this case "like" defers to the "equals" clause</remarks>
     Public Sub SetWhere_Store_Number_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String")
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1218,7 +1218,7 @@ Public Class RefStoreQueryHelper
                 m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
                 'Equals
-                m_DataQuery.AddCriteria("Store_Number_TX", value, "String")
+                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1242,7 +1242,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Store_Number_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Store_Number_TX_IN_List 
@@ -1270,7 +1270,7 @@ Public Class RefStoreQueryHelper
     '''  a) LIKE (1) - not flagged as a character only column and (2) is not flagged as a non character column.  In this case "like" defers to the "equals" clause</remarks>
     Public Sub SetWhere_Tax_Provider_Location_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_Provider_Location_ID", value, "String")
+            m_DataQuery.AddCriteria("Tax_Provider_Location_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1327,7 +1327,7 @@ Public Class RefStoreQueryHelper
                 m_DataQuery.AddCriteria("Tax_Provider_Location_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
                 'Equals
-                m_DataQuery.AddCriteria("Tax_Provider_Location_ID", value, "String")
+                m_DataQuery.AddCriteria("Tax_Provider_Location_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Tax_Provider_Location_ID", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1351,7 +1351,7 @@ Public Class RefStoreQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Tax_Provider_Location_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub 'SetWhere_Tax_Provider_Location_ID_IN_List 

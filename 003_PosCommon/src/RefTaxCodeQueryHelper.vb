@@ -16,7 +16,7 @@ Public Class RefTaxCodeQueryHelper
 			' zero. Zero is treated as no ID filter rather than a search for ID 0. For
 			' example, "12.5" is added as Decimal 12.5.
 			If value = 0 Then Return
-			m_DataQuery.AddCriteria("Tax_Code_ID", CDec(value), "Decimal")
+			m_DataQuery.AddCriteria("Tax_Code_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -36,7 +36,7 @@ Public Class RefTaxCodeQueryHelper
 		If values.Count > 0 Then
 			Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c.colname = "Tax_Code_ID"
-			c.op = GalriVik.DataqueryOps.INLIST
+			c.op = GalriVik.DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -46,7 +46,7 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Tax_Code_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Tax_Code_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Tax_Code_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Ref_Tax_CD_Equals(value As String)
@@ -54,7 +54,7 @@ Public Class RefTaxCodeQueryHelper
 		' keeps its leading space in the match.
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String")
+			m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -84,7 +84,7 @@ Public Class RefTaxCodeQueryHelper
 		Else
 			' This differs from SetWhere_Ref_Tax_CD_Equals only by the trailing True flag,
 			' which the contains, starts-with and ends-with variants also pass.
-			m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+			m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -101,13 +101,13 @@ Public Class RefTaxCodeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String")
+				m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+				m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -119,7 +119,7 @@ Public Class RefTaxCodeQueryHelper
 		If values.Count > 0 Then
 			Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c.colname = "Ref_Tax_CD"
-			c.op = GalriVik.DataqueryOps.INLIST
+			c.op = GalriVik.DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -129,13 +129,13 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Ref_Tax_CD_IsNotNull()
-		m_DataQuery.AddCriteria("Ref_Tax_CD", String.Empty, "String", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Ref_Tax_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Code_Name_TX_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Code_Name_TX", value, "String")
+			m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -163,7 +163,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Code_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Code_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+			m_DataQuery.AddCriteria("Code_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -177,13 +177,13 @@ Public Class RefTaxCodeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Code_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Code_Name_TX", value, "String")
+				m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Code_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Code_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Code_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+				m_DataQuery.AddCriteria("Code_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -192,7 +192,7 @@ Public Class RefTaxCodeQueryHelper
 		If values.Count > 0 Then
 			Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c.colname = "Code_Name_TX"
-			c.op = GalriVik.DataqueryOps.INLIST
+			c.op = GalriVik.DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -202,13 +202,13 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Code_Name_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Code_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Code_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Code_Description_TX_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Code_Description_TX", value, "String")
+			m_DataQuery.AddCriteria("Code_Description_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -236,7 +236,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Code_Description_TX_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Code_Description_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+			m_DataQuery.AddCriteria("Code_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -250,13 +250,13 @@ Public Class RefTaxCodeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Code_Description_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Code_Description_TX", value, "String")
+				m_DataQuery.AddCriteria("Code_Description_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Code_Description_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Code_Description_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Code_Description_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+				m_DataQuery.AddCriteria("Code_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -265,7 +265,7 @@ Public Class RefTaxCodeQueryHelper
 		If values.Count > 0 Then
 			Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c.colname = "Code_Description_TX"
-			c.op = GalriVik.DataqueryOps.INLIST
+			c.op = GalriVik.DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -275,7 +275,7 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Code_Description_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Code_Description_TX", String.Empty, "String", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Code_Description_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	''' <summary>
@@ -286,7 +286,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		ElseIf IsDate(value) Then
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -313,7 +313,7 @@ Public Class RefTaxCodeQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Creat_DT"
 				.value = CDate(StartValue)
-				.op = GalriVik.DataqueryOps.EQUALS
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = TruncDateField
 				.DataType = "DateTime"
 			End With
@@ -330,7 +330,7 @@ Public Class RefTaxCodeQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Creat_DT"
 				.value = CDate(value)
-				.op = GalriVik.DataqueryOps.EQUALS
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -358,13 +358,13 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Creat_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Creat_BY", value, "String")
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -392,7 +392,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -406,13 +406,13 @@ Public Class RefTaxCodeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String")
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -424,7 +424,7 @@ Public Class RefTaxCodeQueryHelper
 		If values.Count > 0 Then
 			Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c.colname = "Creat_BY"
-			c.op = GalriVik.DataqueryOps.INLIST
+			c.op = GalriVik.DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -434,7 +434,7 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_IsNotNull()
-		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	''' <summary>
@@ -444,7 +444,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Mod_DT_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		ElseIf IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -471,7 +471,7 @@ Public Class RefTaxCodeQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Mod_DT"
 				.value = CDate(StartValue)
-				.op = GalriVik.DataqueryOps.EQUALS
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = TruncDateField
 				.DataType = "DateTime"
 			End With
@@ -488,7 +488,7 @@ Public Class RefTaxCodeQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Mod_DT"
 				.value = CDate(value)
-				.op = GalriVik.DataqueryOps.EQUALS
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -512,13 +512,13 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Mod_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Mod_BY", value, "String")
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -546,7 +546,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -560,13 +560,13 @@ Public Class RefTaxCodeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String")
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -578,7 +578,7 @@ Public Class RefTaxCodeQueryHelper
 		If values.Count > 0 Then
 			Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c.colname = "Mod_BY"
-			c.op = GalriVik.DataqueryOps.INLIST
+			c.op = GalriVik.DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -588,7 +588,7 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_IsNotNull()
-		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 	''' <summary>
@@ -598,7 +598,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Activ_YN", value, "String")
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -626,7 +626,7 @@ Public Class RefTaxCodeQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 		Else
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -640,13 +640,13 @@ Public Class RefTaxCodeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String")
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -658,7 +658,7 @@ Public Class RefTaxCodeQueryHelper
 		If values.Count > 0 Then
 			Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c.colname = "Activ_YN"
-			c.op = GalriVik.DataqueryOps.INLIST
+			c.op = GalriVik.DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -668,7 +668,7 @@ Public Class RefTaxCodeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_IsNotNull()
-		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.NOTNULL)
+		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 	End Sub
 
 End Class

@@ -24,7 +24,7 @@ Public Class RefTermQueryHelper
         ' rather than matching an id of zero. Accepted text is converted with CDec before it
         ' is passed on.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Terms_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -47,7 +47,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Terms_ID"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -70,7 +70,7 @@ Public Class RefTermQueryHelper
         ' Whitespace-only text is ignored, but non-blank text is passed untrimmed. For
         ' example, " Net 30 " still carries its outer spaces into the criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -99,7 +99,7 @@ Public Class RefTermQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Identical to SetWhere_Name_TX_Equals except for the trailing True argument.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         Else
         End If
     End Sub
@@ -117,7 +117,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Exact Match
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -126,7 +126,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Exact Match no case
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -137,7 +137,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Name_TX"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class RefTermQueryHelper
         ' Unparsable text is skipped silently. TruncDate is not set here, unlike
         ' SetWhere_Creat_DT_DateTrunc, which compares on the same column.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -188,7 +188,7 @@ Public Class RefTermQueryHelper
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.DateRange
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             Else
                 If IsDate(StartValue) Then
@@ -196,7 +196,7 @@ Public Class RefTermQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     criteria.colname = "Creat_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.Equals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -214,7 +214,7 @@ Public Class RefTermQueryHelper
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         Else
@@ -247,7 +247,7 @@ Public Class RefTermQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -276,7 +276,7 @@ Public Class RefTermQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Identical to SetWhere_Creat_BY_Equals except for the trailing True argument.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         Else
         End If
     End Sub
@@ -292,7 +292,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Exact Match
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -301,7 +301,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Exact Match no case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -312,7 +312,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_BY"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -333,7 +333,7 @@ Public Class RefTermQueryHelper
         ' Unparsable text is skipped silently. TruncDate is not set here, unlike
         ' SetWhere_Mod_DT_DateTrunc.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -358,7 +358,7 @@ Public Class RefTermQueryHelper
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.DateRange
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             Else
                 If IsDate(StartValue) Then
@@ -366,7 +366,7 @@ Public Class RefTermQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     criteria.colname = "Mod_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.Equals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -384,7 +384,7 @@ Public Class RefTermQueryHelper
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         Else
@@ -417,7 +417,7 @@ Public Class RefTermQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -446,7 +446,7 @@ Public Class RefTermQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Identical to SetWhere_Mod_BY_Equals except for the trailing True argument.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         Else
         End If
     End Sub
@@ -462,7 +462,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Exact Match
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -471,7 +471,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Exact Match no case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -482,7 +482,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_BY"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -505,7 +505,7 @@ Public Class RefTermQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -533,7 +533,7 @@ Public Class RefTermQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         Else
         End If
     End Sub
@@ -549,7 +549,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Exact Match
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -558,7 +558,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Exact Match no case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -569,7 +569,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -592,7 +592,7 @@ Public Class RefTermQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Link_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -620,7 +620,7 @@ Public Class RefTermQueryHelper
 
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         Else
         End If
     End Sub
@@ -636,7 +636,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Exact Match
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
@@ -645,7 +645,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Exact Match no case
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -656,7 +656,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Accounting_Link_ID"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -678,7 +678,7 @@ Public Class RefTermQueryHelper
         ' this method. SetWhere_Term_Days_NR_IN_List does not check its values and accepts
         ' "0".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Term_Days_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Term_Days_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -698,7 +698,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Term_Days_NR"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -721,7 +721,7 @@ Public Class RefTermQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
         Else
         End If
     End Sub
@@ -749,7 +749,7 @@ Public Class RefTermQueryHelper
 
     Public Sub SetWhere_Default_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
         Else
         End If
     End Sub
@@ -765,7 +765,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Exact Match
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -774,7 +774,7 @@ Public Class RefTermQueryHelper
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Exact Match no case
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -785,7 +785,7 @@ Public Class RefTermQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Default_YN"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

@@ -18,7 +18,7 @@ Public Class RefTicketTypeQueryHelper
             ' OR_Op on this first condition is what joins it to the next one. Without it the
             ' two conditions would be combined the default way, and no row could be both NULL
             ' and "N".
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_Op
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             ' StartParen here and EndParen below bracket the pair as one group, so other
             ' conditions apply to the whole group. The two conditions must be added together,
             ' in this order, with nothing added between them.
@@ -27,7 +27,7 @@ Public Class RefTicketTypeQueryHelper
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Hidden_YN"
             .value = "N"
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .EndParen = True
         End With
     End Sub
@@ -47,7 +47,7 @@ Public Class RefTicketTypeQueryHelper
         ' Nothing, empty or whitespace-only values add no condition. Any other value is passed
         ' as given, untrimmed, so " A1" and "A1" are different filters.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Ticket_CD_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -67,7 +67,7 @@ Public Class RefTicketTypeQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Same operator as SetWhere_Ticket_CD_Equals. The trailing True is the only difference
         ' between them.
-        MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -80,13 +80,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("Ticket_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -98,7 +98,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Ticket_CD"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -118,7 +118,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Ticket_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Ticket_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -134,7 +134,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Ticket_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -146,13 +146,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("Ticket_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -162,7 +162,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Ticket_Name_TX"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -175,7 +175,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Ticket_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Ticket_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -191,7 +191,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Ticket_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -203,13 +203,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("Ticket_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -219,7 +219,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Ticket_TX"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -237,7 +237,7 @@ Public Class RefTicketTypeQueryHelper
     ''' </summary>
     Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsDate(value) = False Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Two-argument form. It always asks for date truncation.
@@ -272,7 +272,7 @@ Public Class RefTicketTypeQueryHelper
             With MyBase.m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -288,7 +288,7 @@ Public Class RefTicketTypeQueryHelper
         With MyBase.m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -317,7 +317,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -333,7 +333,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -344,13 +344,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -360,7 +360,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Creat_BY"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -377,7 +377,7 @@ Public Class RefTicketTypeQueryHelper
     ''' </summary>
     Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsDate(value) = False Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Two-argument form. It always asks for date truncation.
@@ -406,7 +406,7 @@ Public Class RefTicketTypeQueryHelper
             With MyBase.m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -421,7 +421,7 @@ Public Class RefTicketTypeQueryHelper
         With MyBase.m_DataQuery.NewQueryCriteria
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -443,7 +443,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -459,7 +459,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -470,13 +470,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -486,7 +486,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Mod_BY"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -499,7 +499,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -515,7 +515,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -526,13 +526,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -542,7 +542,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Activ_YN"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -555,7 +555,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_notes_tx_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_notes_tx_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -571,7 +571,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_notes_tx_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -582,13 +582,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("notes_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -598,7 +598,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "notes_tx"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -615,7 +615,7 @@ Public Class RefTicketTypeQueryHelper
     ''' </summary>
     Sub SetWhere_Hidden_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps.Equals)
+        MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Hidden_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -631,7 +631,7 @@ Public Class RefTicketTypeQueryHelper
     End Sub
     Sub SetWhere_Hidden_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps.Equals, True)
+        MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -643,13 +643,13 @@ Public Class RefTicketTypeQueryHelper
         If QueryOption = "C" Then 'means Contains
             MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then ' equals
-            MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps.Equals)
+            MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' startswith
             MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then ' endswith
             MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'means equals no case sens
-            MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps.Equals, True)
+            MyBase.m_DataQuery.AddCriteria("Hidden_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -660,7 +660,7 @@ Public Class RefTicketTypeQueryHelper
         If values.Count <= 0 Then Exit Sub
         With MyBase.DataQuery.NewQueryCriteria
             .colname = "Hidden_YN"
-            .op = DataqueryOps.In_List
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub

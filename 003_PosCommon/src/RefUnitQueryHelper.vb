@@ -15,7 +15,7 @@ Public Class RefUnitQueryHelper
         ' sees non-blank text. A zero id such as "0" or "0.00" fails the CDbl test and adds no
         ' condition, so zero means no filter.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Unit_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Unit_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -38,7 +38,7 @@ Public Class RefUnitQueryHelper
         ' Blank or whitespace-only text adds no condition. The Trim only feeds the test, so the
         ' value is passed on with any surrounding spaces intact; " kg " stays " kg ".
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -64,7 +64,7 @@ Public Class RefUnitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -77,13 +77,13 @@ Public Class RefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -97,7 +97,7 @@ Public Class RefUnitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -130,7 +130,7 @@ Public Class RefUnitQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(StartValue)
-                        .op = GalriVik.DataqueryOps.EqualTo
+                        .op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -147,7 +147,7 @@ Public Class RefUnitQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -169,7 +169,7 @@ Public Class RefUnitQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -189,7 +189,7 @@ Public Class RefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -200,13 +200,13 @@ Public Class RefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -219,7 +219,7 @@ Public Class RefUnitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -248,7 +248,7 @@ Public Class RefUnitQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(StartValue)
-                        .op = GalriVik.DataqueryOps.EqualTo
+                        .op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -264,7 +264,7 @@ Public Class RefUnitQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -282,7 +282,7 @@ Public Class RefUnitQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -302,7 +302,7 @@ Public Class RefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -313,13 +313,13 @@ Public Class RefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -333,7 +333,7 @@ Public Class RefUnitQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -353,7 +353,7 @@ Public Class RefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -364,13 +364,13 @@ Public Class RefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -380,7 +380,7 @@ Public Class RefUnitQueryHelper
 
     Public Sub SetWhere_Invatron_Code_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Invatron_Code_TX_Contains(ByVal value As String)
@@ -400,7 +400,7 @@ Public Class RefUnitQueryHelper
     End Sub
     Public Sub SetWhere_Invatron_Code_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -411,13 +411,13 @@ Public Class RefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -427,7 +427,7 @@ Public Class RefUnitQueryHelper
 
     Public Sub SetWhere_EDI_Code_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_EDI_Code_TX_Contains(ByVal value As String)
@@ -447,7 +447,7 @@ Public Class RefUnitQueryHelper
     End Sub
     Public Sub SetWhere_EDI_Code_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -458,13 +458,13 @@ Public Class RefUnitQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("EDI_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub

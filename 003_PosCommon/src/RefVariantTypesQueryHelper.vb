@@ -20,7 +20,7 @@ Inherits BaseQueryHelper
                 tmpCrit.colname = "Ref_Variant_Type_CD"
                 tmpCrit.op = DataqueryOps.NotEqual
                 tmpCrit.value = VariantCD
-                tmpCrit.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+                tmpCrit.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             
         End Sub
 
@@ -32,7 +32,7 @@ Inherits BaseQueryHelper
             ' A whitespace-only value is skipped, but a value that passes is sent untrimmed. For
             ' example, " AB " is matched with its spaces.
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -78,7 +78,7 @@ Inherits BaseQueryHelper
         Public Sub SetWhere_Ref_Variant_Type_CD_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
                 ' Same operator as Equals. Only the trailing True flag sets this method apart.
-                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -96,13 +96,13 @@ Inherits BaseQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -119,7 +119,7 @@ Inherits BaseQueryHelper
                 ' follows.
                 Dim tmpCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Ref_Variant_Type_CD"
-                tmpCrit.op = DataqueryOps.InList_Static
+                tmpCrit.op = DataqueryOps.InQuery
                 tmpCrit.StaticInValues = values
             End If
         End Sub
@@ -148,7 +148,7 @@ Inherits BaseQueryHelper
         ''' </summary> 
         Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -191,7 +191,7 @@ Inherits BaseQueryHelper
         ''' </summary> 
         Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -207,13 +207,13 @@ Inherits BaseQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -227,7 +227,7 @@ Inherits BaseQueryHelper
             If values.Count > 0 Then
                 Dim tmpCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Name_TX"
-                tmpCrit.op = DataqueryOps.InList_Static
+                tmpCrit.op = DataqueryOps.InQuery
                 tmpCrit.StaticInValues = values
             End If
         End Sub
@@ -259,7 +259,7 @@ Inherits BaseQueryHelper
             ' TruncDate is not set here, so the time part takes part in the match. Use
             ' SetWhere_Creat_DT_DateTrunc to match a whole day.
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
             End If
 
@@ -287,13 +287,13 @@ Inherits BaseQueryHelper
                     tmpCrit.colname = "Creat_DT"
                     tmpCrit.value = CDate(StartValue)
                     tmpCrit.Endvalue = CDate(EndValue)
-                    tmpCrit.op = DataqueryOps.Range
+                    tmpCrit.op = DataqueryOps.Between
                     tmpCrit.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim tmpCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     tmpCrit.colname = "Creat_DT"
                     tmpCrit.value = CDate(StartValue)
-                    tmpCrit.op = DataqueryOps.Equal
+                    tmpCrit.op = DataqueryOps._Equals
                     tmpCrit.TruncDate = TruncDateField
                     tmpCrit.DataType = "DateTime"
                 End If
@@ -311,7 +311,7 @@ Inherits BaseQueryHelper
                 Dim tmpCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Creat_DT"
                 tmpCrit.value = CDate(value)
-                tmpCrit.op = DataqueryOps.Equal
+                tmpCrit.op = DataqueryOps._Equals
                 ' TruncDate is forced on, so every row created on that calendar day matches,
                 ' whatever its time. A time part in value is still passed in.
                 tmpCrit.TruncDate = True
@@ -364,7 +364,7 @@ Inherits BaseQueryHelper
         ''' </summary> 
         Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -407,7 +407,7 @@ Inherits BaseQueryHelper
         ''' </summary> 
         Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -423,13 +423,13 @@ Inherits BaseQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -443,7 +443,7 @@ Inherits BaseQueryHelper
             If values.Count > 0 Then
                 Dim tmpCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Creat_BY"
-                tmpCrit.op = DataqueryOps.InList_Static
+                tmpCrit.op = DataqueryOps.InQuery
                 tmpCrit.StaticInValues = values
             End If
         End Sub
@@ -473,7 +473,7 @@ Inherits BaseQueryHelper
             ' The parse is culture-dependent and there is no truncation, so the time part takes
             ' part in the match.
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
             End If
 
@@ -498,13 +498,13 @@ Inherits BaseQueryHelper
                     tmpCrit.colname = "Mod_DT"
                     tmpCrit.value = CDate(StartValue)
                     tmpCrit.Endvalue = CDate(EndValue)
-                    tmpCrit.op = DataqueryOps.Range
+                    tmpCrit.op = DataqueryOps.Between
                     tmpCrit.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim tmpCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     tmpCrit.colname = "Mod_DT"
                     tmpCrit.value = CDate(StartValue)
-                    tmpCrit.op = DataqueryOps.Equal
+                    tmpCrit.op = DataqueryOps._Equals
                     tmpCrit.TruncDate = TruncDateField
                     tmpCrit.DataType = "DateTime"
                 End If
@@ -522,7 +522,7 @@ Inherits BaseQueryHelper
                 Dim tmpCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Mod_DT"
                 tmpCrit.value = CDate(value)
-                tmpCrit.op = DataqueryOps.Equal
+                tmpCrit.op = DataqueryOps._Equals
                 ' Forced truncation means any time on that day matches.
                 tmpCrit.TruncDate = True
                 tmpCrit.DataType = "DateTime"
@@ -571,7 +571,7 @@ Inherits BaseQueryHelper
         ''' </summary> 
         Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -614,7 +614,7 @@ Inherits BaseQueryHelper
         ''' </summary> 
         Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -630,13 +630,13 @@ Inherits BaseQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -650,7 +650,7 @@ Inherits BaseQueryHelper
             If values.Count > 0 Then
                 Dim tmpCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Mod_BY"
-                tmpCrit.op = DataqueryOps.InList_Static
+                tmpCrit.op = DataqueryOps.InQuery
                 tmpCrit.StaticInValues = values
             End If
         End Sub
@@ -680,7 +680,7 @@ Inherits BaseQueryHelper
             ' This is a plain string match. The value is not limited to any set of flag values, so
             ' any non-blank text is sent as given.
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
             End If
 
@@ -723,7 +723,7 @@ Inherits BaseQueryHelper
         ''' </summary> 
         Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
 
@@ -738,13 +738,13 @@ Inherits BaseQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -758,7 +758,7 @@ Inherits BaseQueryHelper
             If values.Count > 0 Then
                 Dim tmpCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Activ_YN"
-                tmpCrit.op = DataqueryOps.InList_Static
+                tmpCrit.op = DataqueryOps.InQuery
                 tmpCrit.StaticInValues = values
             End If
         End Sub
@@ -790,7 +790,7 @@ Inherits BaseQueryHelper
             ' AndAlso ensures IsNumeric has passed before that conversion runs. Text such as "abc"
             ' is skipped, not rejected.
             If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Option_Order_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Option_Order_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
             End If
 
@@ -819,7 +819,7 @@ Inherits BaseQueryHelper
             If values.Count > 0 Then
                 Dim tmpCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 tmpCrit.colname = "Option_Order_NR"
-                tmpCrit.op = DataqueryOps.InList_Static
+                tmpCrit.op = DataqueryOps.InQuery
                 tmpCrit.StaticInValues = values
             End If
         End Sub

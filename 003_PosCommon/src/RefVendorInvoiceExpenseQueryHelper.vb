@@ -13,7 +13,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
         ' trailing spaces become part of the criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -50,7 +50,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -67,7 +67,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                 m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps.StartsWith, True)
@@ -78,7 +78,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                             ' Only "ENC" reaches this branch, because an empty option is already
                             ' taken by the exact match above.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -101,7 +101,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -134,7 +134,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.StartsWith, True)
@@ -159,7 +159,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                             m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -183,7 +183,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Without TruncDate this compares the full date and time; a value parsed without a
             ' time has midnight as its time part.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -224,7 +224,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
                         .colname = "Creat_DT"
                         .value = CDate(StartValue)
-                        .op = Global.GalriVik.DataqueryOps.Equals
+                        .op = Global.GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -243,7 +243,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = Global.GalriVik.DataqueryOps.Equals
+                .op = Global.GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -272,7 +272,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -305,7 +305,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -321,7 +321,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.StartsWith, True)
@@ -330,7 +330,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                             m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -351,7 +351,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         ' Culture-dependent parsing as for the creation date; unparsable input adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -386,7 +386,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
                         .colname = "Mod_DT"
                         .value = CDate(StartValue)
-                        .op = Global.GalriVik.DataqueryOps.Equals
+                        .op = Global.GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -402,7 +402,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = Global.GalriVik.DataqueryOps.Equals
+                .op = Global.GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -427,7 +427,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -460,7 +460,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -476,7 +476,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.StartsWith, True)
@@ -485,7 +485,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                             m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -509,7 +509,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -542,7 +542,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -558,7 +558,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.StartsWith, True)
@@ -567,7 +567,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                             m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -594,7 +594,7 @@ Public Class RefVendorInvoiceExpenseQueryHelper
                 If CDbl(value) <> 0 Then
                     ' IsNumeric accepts strings that CDec cannot hold, such as "1E30"; CDbl passes
                     ' it, but CDec then throws OverflowException.
-                    m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If

@@ -16,7 +16,7 @@ Public Class RefVendorInvoiceStsQueryHelper
       ' Value and value are the same parameter, because VB names ignore case. Null, empty or
       ' all-blank input adds nothing. A non-blank value is passed untrimmed, so " 01" stays " 01".
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps.EqualsNum)
+        M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Ref_Vendor_Invoice_Sts_CD_Contains(ByVal value As String)
@@ -43,7 +43,7 @@ Public Class RefVendorInvoiceStsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Vendor_Invoice_Sts_CD_EqualsNoCase(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps.EqualsNum, True)
+        M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
     ''' <summary>
@@ -57,13 +57,13 @@ Public Class RefVendorInvoiceStsQueryHelper
         If QueryOption = "C" Then '"CONTAINS
           M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '"EQUAL
-          M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps.EqualsNum)
+          M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '"STARTS_WITH"
           M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then '"ENDS_WITH"
           M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then '"EQUALSNOCASE
-          M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps.EqualsNum, True)
+          M_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", Value, "String", DataqueryOps._Equals, True)
         End If
       End If
     End Sub
@@ -78,7 +78,7 @@ Public Class RefVendorInvoiceStsQueryHelper
     'Name_TX (COLUMN)
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps.EqualsNum)
+        M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -101,7 +101,7 @@ Public Class RefVendorInvoiceStsQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps.EqualsNum, True)
+        M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
     ''' <summary>
@@ -113,13 +113,13 @@ Public Class RefVendorInvoiceStsQueryHelper
         If QueryOption = "C" Then '"CONTAINS
           M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '"EQUAL
-          M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps.EqualsNum)
+          M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '"STARTS_WITH"
           M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then '"ENDS_WITH"
           M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then '"EQUALSNOCASE
-          M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps.EqualsNum, True)
+          M_DataQuery.AddCriteria("Name_TX", Value, "String", DataqueryOps._Equals, True)
         End If
       End If
     End Sub
@@ -133,7 +133,7 @@ Public Class RefVendorInvoiceStsQueryHelper
       ' Text that is not a date is skipped without raising an error, so a mistyped date silently
       ' drops this filter.
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsDate(Value) Then
-        M_DataQuery.AddCriteria("Creat_DT", CDate(Value), "DateTime", DataqueryOps.EqualsNum)
+        M_DataQuery.AddCriteria("Creat_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -166,7 +166,7 @@ Public Class RefVendorInvoiceStsQueryHelper
           With M_DataQuery.NewQueryCriteria()
             .colname = "Creat_DT"
             .value = CDate(StartValue)
-            .Op = DataqueryOps.EqualsNum
+            .Op = DataqueryOps._Equals
             .TruncDate = TruncDateField
             .DataType = "DateTime"
           End With
@@ -182,7 +182,7 @@ Public Class RefVendorInvoiceStsQueryHelper
         With M_DataQuery.NewQueryCriteria()
           .colname = "Creat_DT"
           .value = CDate(Value)
-          .Op = DataqueryOps.EqualsNum
+          .Op = DataqueryOps._Equals
           .TruncDate = True
           .DataType = "DateTime"
         End With
@@ -206,7 +206,7 @@ Public Class RefVendorInvoiceStsQueryHelper
     'Creat_BY (COLUMN)
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps.EqualsNum)
+        M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -229,7 +229,7 @@ Public Class RefVendorInvoiceStsQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps.EqualsNum, True)
+        M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
     ''' <summary>
@@ -241,13 +241,13 @@ Public Class RefVendorInvoiceStsQueryHelper
         If QueryOption = "C" Then '"CONTAINS
           M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '"EQUAL
-          M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps.EqualsNum)
+          M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '"STARTS_WITH"
           M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then '"ENDS_WITH"
           M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then '"EQUALSNOCASE
-          M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps.EqualsNum, True)
+          M_DataQuery.AddCriteria("Creat_BY", Value, "String", DataqueryOps._Equals, True)
         End If
       End If
     End Sub
@@ -260,7 +260,7 @@ Public Class RefVendorInvoiceStsQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
       ' Text that is not a date is skipped without raising an error.
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsDate(Value) Then
-        M_DataQuery.AddCriteria("Mod_DT", CDate(Value), "DateTime", DataqueryOps.EqualsNum)
+        M_DataQuery.AddCriteria("Mod_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -291,7 +291,7 @@ Public Class RefVendorInvoiceStsQueryHelper
           With M_DataQuery.NewQueryCriteria()
             .colname = "Mod_DT"
             .value = CDate(StartValue)
-            .Op = DataqueryOps.EqualsNum
+            .Op = DataqueryOps._Equals
             .TruncDate = TruncDateField
             .DataType = "DateTime"
           End With
@@ -307,7 +307,7 @@ Public Class RefVendorInvoiceStsQueryHelper
         With M_DataQuery.NewQueryCriteria()
           .colname = "Mod_DT"
           .value = CDate(Value)
-          .Op = DataqueryOps.EqualsNum
+          .Op = DataqueryOps._Equals
           .TruncDate = True
           .DataType = "DateTime"
         End With
@@ -328,7 +328,7 @@ Public Class RefVendorInvoiceStsQueryHelper
     'Mod_BY (COLUMN)
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps.EqualsNum)
+        M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -351,7 +351,7 @@ Public Class RefVendorInvoiceStsQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps.EqualsNum, True)
+        M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
     ''' <summary>
@@ -363,13 +363,13 @@ Public Class RefVendorInvoiceStsQueryHelper
         If QueryOption = "C" Then '"CONTAINS
           M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '"EQUAL
-          M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps.EqualsNum)
+          M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '"STARTS_WITH"
           M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then '"ENDS_WITH"
           M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then '"EQUALSNOCASE
-          M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps.EqualsNum, True)
+          M_DataQuery.AddCriteria("Mod_BY", Value, "String", DataqueryOps._Equals, True)
         End If
       End If
     End Sub
@@ -381,7 +381,7 @@ Public Class RefVendorInvoiceStsQueryHelper
     'Activ_YN (COLUMN)
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps.EqualsNum)
+        M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -404,7 +404,7 @@ Public Class RefVendorInvoiceStsQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
       If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-        M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps.EqualsNum, True)
+        M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps._Equals, True)
       End If
     End Sub
     ''' <summary>
@@ -416,13 +416,13 @@ Public Class RefVendorInvoiceStsQueryHelper
         If QueryOption = "C" Then '"CONTAINS
           M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '"EQUAL
-          M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps.EqualsNum)
+          M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '"STARTS_WITH"
           M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then '"ENDS_WITH"
           M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then '"EQUALSNOCASE
-          M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps.EqualsNum, True)
+          M_DataQuery.AddCriteria("Activ_YN", Value, "String", DataqueryOps._Equals, True)
         End If
       End If
     End Sub

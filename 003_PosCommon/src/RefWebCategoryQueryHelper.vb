@@ -28,7 +28,7 @@ End Sub
 			' Non-numeric input and any value that converts to zero are skipped, so "0" or "0.00"
 			' add no filter. The value is sent as Decimal, not as the raw string.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -52,7 +52,7 @@ End Sub
 			Dim qry As GalriVik.DataQueryCriteria
 			qry = MyBase.DataQuery.NewQueryCriteria
 			qry.colname = "Ref_Web_Category_ID"
-			qry.op = GalriVik.DataqueryOps.InList
+			qry.op = GalriVik.DataqueryOps.InQuery
 			' The caller's list object itself is assigned, not a copy.
 			qry.StaticInValues = values
 		End If
@@ -70,7 +70,7 @@ End Sub
 		' The blank check uses the trimmed value, but the untrimmed value is what gets matched.
 		' For example, " abc " is sent with its spaces.
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     'Where clause for column Name_TX
@@ -101,7 +101,7 @@ End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' The trailing True is the only difference from SetWhere_Name_TX_Equals.
-			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, true)
 		End If
 	End Sub
     'Where clause for column Name_TX
@@ -115,7 +115,7 @@ End Sub
 			If QueryOption = "C" Then	' Value Contains Query string
 				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then	' Exact Match
-				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then	' Starts With
 				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption = "EW" Then	' Ends With
@@ -123,7 +123,7 @@ End Sub
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact match without CSI
 				' Only "ENC" reaches this branch, because an empty option already matched the E
 				' test.
-				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -134,7 +134,7 @@ End Sub
 			Dim qry As GalriVik.DataQueryCriteria
 			qry = MyBase.DataQuery.NewQueryCriteria
 			qry.colname = "Name_TX"
-			qry.op = GalriVik.DataqueryOps.InList
+			qry.op = GalriVik.DataqueryOps.InQuery
 			qry.StaticInValues = values
 		End If
 	End Sub
@@ -150,7 +150,7 @@ End Sub
 		' Web_Category_Num_TX is text, so numbers are not parsed. For example, "007" and "7" are
 		' different values here.
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     'Where clause for column Web_Category_Num_TX
@@ -178,7 +178,7 @@ End Sub
 	'Used for the Equals Operand with the Exact Match Value is set to False
 	Public Sub SetWhere_Web_Category_Num_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, true)
 		End If
 	End Sub
     'Where clause for column Web_Category_Num_TX
@@ -189,13 +189,13 @@ End Sub
 			If QueryOption = "C" Then	' Value Contains Query string
 				m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then	' Exact Match
-				m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then	' Starts With
 				m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption = "EW" Then	' Ends With
 				m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact match without CSI
-				m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -206,7 +206,7 @@ End Sub
 			Dim qry As GalriVik.DataQueryCriteria
 			qry = MyBase.DataQuery.NewQueryCriteria
 			qry.colname = "Web_Category_Num_TX"
-			qry.op = GalriVik.DataqueryOps.InList
+			qry.op = GalriVik.DataqueryOps.InQuery
 			qry.StaticInValues = values
 		End If
 	End Sub
@@ -224,7 +224,7 @@ End Sub
 			If IsDate(value) Then
 				' The full date and time are compared with no truncation. Use
 				' SetWhere_Creat_DT_DateTrunc to match a whole day.
-				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -270,7 +270,7 @@ End Sub
 				qry = m_DataQuery.NewQueryCriteria
 				qry.colname = "Creat_DT"
 				qry.value = CDate(StartValue)
-				qry.op = GalriVik.DataqueryOps.Equals
+				qry.op = GalriVik.DataqueryOps._Equals
 				qry.TruncDate = TruncDateField
 				qry.DataType = "DateTime"
 			End If
@@ -290,7 +290,7 @@ End Sub
 				Qry = m_DataQuery.NewQueryCriteria
 				Qry.colname = "Creat_DT"
 				Qry.value = CDate(value)
-				Qry.op = GalriVik.DataqueryOps.Equals
+				Qry.op = GalriVik.DataqueryOps._Equals
 				Qry.TruncDate = True
 				Qry.DataType = "DateTime"
 			End If
@@ -320,7 +320,7 @@ End Sub
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		' The creator name is matched as given, after the same blank check as the Name_TX methods.
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     'Where clause for column Creat_BY
@@ -348,7 +348,7 @@ End Sub
 	'Used for the Equals Operand with the Exact Match Value is set to False
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, true)
 		End If
 	End Sub
     'Where clause for column Creat_BY
@@ -360,13 +360,13 @@ End Sub
 			If QueryOption = "C" Then	' Value Contains Query string
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then	' Exact Match
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then	' Starts With
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption = "EW" Then	' Ends With
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact match without CSI
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -378,7 +378,7 @@ End Sub
 			Dim qry As GalriVik.DataQueryCriteria
 			qry = MyBase.DataQuery.NewQueryCriteria
 			qry.colname = "Creat_BY"
-			qry.op = GalriVik.DataqueryOps.InList
+			qry.op = GalriVik.DataqueryOps.InQuery
 			qry.StaticInValues = values
 		End If
 	End Sub
@@ -393,7 +393,7 @@ End Sub
 			' This has the same culture-dependent parsing as SetWhere_Creat_DT_Equals. Time of day
 			' takes part in the comparison.
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -435,7 +435,7 @@ End Sub
 				qry = m_DataQuery.NewQueryCriteria
 				qry.colname = "Mod_DT"
 				qry.value = CDate(StartValue)
-				qry.op = GalriVik.DataqueryOps.Equals
+				qry.op = GalriVik.DataqueryOps._Equals
 				qry.TruncDate = TruncDateField
 				qry.DataType = "DateTime"
 			End If
@@ -454,7 +454,7 @@ End Sub
 				Qry = m_DataQuery.NewQueryCriteria
 				Qry.colname = "Mod_DT"
 				Qry.value = CDate(value)
-				Qry.op = GalriVik.DataqueryOps.Equals
+				Qry.op = GalriVik.DataqueryOps._Equals
 				Qry.TruncDate = True
 				Qry.DataType = "DateTime"
 			End If
@@ -483,7 +483,7 @@ End Sub
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		' Mod_BY takes the same blank check and untrimmed value as the other text columns.
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     'Where clause for column Mod_BY
@@ -511,7 +511,7 @@ End Sub
 	'Used for the Equals Operand with the Exact Match Value is set to False
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, true)
 		End If
 	End Sub
     'Where clause for column Mod_BY
@@ -522,13 +522,13 @@ End Sub
 			If QueryOption = "C" Then	' Value Contains Query string
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then	' Exact Match
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then	' Starts With
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption = "EW" Then	' Ends With
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact match without CSI
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -539,7 +539,7 @@ End Sub
 			Dim qry As GalriVik.DataQueryCriteria
 			qry = MyBase.DataQuery.NewQueryCriteria
 			qry.colname = "Mod_BY"
-			qry.op = GalriVik.DataqueryOps.InList
+			qry.op = GalriVik.DataqueryOps.InQuery
 			qry.StaticInValues = values
 		End If
 	End Sub
@@ -555,7 +555,7 @@ End Sub
 		' Any non-blank string is accepted. The value is not checked against Y or N, and its case
 		' is kept.
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
     'Where clause for column Activ_YN
@@ -583,7 +583,7 @@ End Sub
 	'Used for the Equals Operand with the Exact Match Value is set to False
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing  AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, true)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, true)
 		End If
 	End Sub
     'Where clause for column Activ_YN
@@ -595,13 +595,13 @@ End Sub
 			If QueryOption = "C" Then	' Value Contains Query string
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains,true)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then	' Exact Match
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then	' Starts With
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith,true)
 			ElseIf QueryOption = "EW" Then	' Ends With
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith,true)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then ' Exact match without CSI
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals,true)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals,true)
 			End If
 		End If
 	End Sub
@@ -613,7 +613,7 @@ End Sub
 			Dim qry As GalriVik.DataQueryCriteria
 			qry = MyBase.DataQuery.NewQueryCriteria
 			qry.colname = "Activ_YN"
-			qry.op = GalriVik.DataqueryOps.InList
+			qry.op = GalriVik.DataqueryOps.InQuery
 			qry.StaticInValues = values
 		End If
 	End Sub

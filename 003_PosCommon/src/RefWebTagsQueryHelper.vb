@@ -23,7 +23,7 @@ Public Class RefWebTagsQueryHelper
                     ' Ref_Web_Tags_ID = 12. The text is checked with IsNumeric before CDbl, so
                     ' CDbl never sees non-numeric text here.
                     If CDbl(value) <> 0 Then
-                        m_DataQuery.AddCriteria("Ref_Web_Tags_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Ref_Web_Tags_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -36,7 +36,7 @@ Public Class RefWebTagsQueryHelper
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
                 If IsNumeric(value) = True Then
-                    m_DataQuery.AddCriteria("Ref_Web_Tags_ID", value, "Decimal", DataqueryOps.Greater_Than)
+                    m_DataQuery.AddCriteria("Ref_Web_Tags_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -51,7 +51,7 @@ Public Class RefWebTagsQueryHelper
             ' no AddCriteria call in this method.
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Ref_Web_Tags_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -64,7 +64,7 @@ Public Class RefWebTagsQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -94,7 +94,7 @@ Public Class RefWebTagsQueryHelper
             If String.IsNullOrEmpty(value.Trim) = False Then
                 ' The trailing True is the only difference from SetWhere_Name_TX_Equals, which
                 ' makes this the case-ignoring variant.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -109,13 +109,13 @@ Public Class RefWebTagsQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -124,7 +124,7 @@ Public Class RefWebTagsQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Name_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -140,7 +140,7 @@ Public Class RefWebTagsQueryHelper
                 ' Invalid date text adds nothing instead of throwing, because IsDate is checked
                 ' before CType converts.
                 If IsDate(value) = True Then
-                    m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -166,13 +166,13 @@ Public Class RefWebTagsQueryHelper
                     qc.colname = "Creat_DT"
                     qc.value = CType(StartValue, Date)
                     qc.Endvalue = CType(EndValue, Date)
-                    qc.op = DataqueryOps.Range
+                    qc.op = DataqueryOps.Between
                     qc.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) = True Then
                     Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "Creat_DT"
                     qc.value = CType(StartValue, Date)
-                    qc.op = DataqueryOps.Equals
+                    qc.op = DataqueryOps._Equals
                     qc.TruncDate = TruncDateField
                     ' DataType is set only on this branch. The Range branch above leaves it unset.
                     qc.DataType = "DateTime"
@@ -191,7 +191,7 @@ Public Class RefWebTagsQueryHelper
                     Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "Creat_DT"
                     qc.value = CType(value, Date)
-                    qc.op = DataqueryOps.Equals
+                    qc.op = DataqueryOps._Equals
                     qc.TruncDate = True
                     qc.DataType = "DateTime"
                 End If
@@ -203,10 +203,10 @@ Public Class RefWebTagsQueryHelper
     ''' TruncDate is not set.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Less_Than)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -221,7 +221,7 @@ Public Class RefWebTagsQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -249,7 +249,7 @@ Public Class RefWebTagsQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -263,13 +263,13 @@ Public Class RefWebTagsQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -281,7 +281,7 @@ Public Class RefWebTagsQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -298,7 +298,7 @@ Public Class RefWebTagsQueryHelper
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
                 If IsDate(value) = True Then
-                    m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -321,13 +321,13 @@ Public Class RefWebTagsQueryHelper
                     qc.colname = "Mod_DT"
                     qc.value = CType(StartValue, Date)
                     qc.Endvalue = CType(EndValue, Date)
-                    qc.op = DataqueryOps.Range
+                    qc.op = DataqueryOps.Between
                     qc.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) = True Then
                     Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "Mod_DT"
                     qc.value = CType(StartValue, Date)
-                    qc.op = DataqueryOps.Equals
+                    qc.op = DataqueryOps._Equals
                     qc.TruncDate = TruncDateField
                     qc.DataType = "DateTime"
                 End If
@@ -344,7 +344,7 @@ Public Class RefWebTagsQueryHelper
                     Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "Mod_DT"
                     qc.value = CType(value, Date)
-                    qc.op = DataqueryOps.Equals
+                    qc.op = DataqueryOps._Equals
                     qc.TruncDate = True
                     qc.DataType = "DateTime"
                 End If
@@ -355,10 +355,10 @@ Public Class RefWebTagsQueryHelper
     ''' Every call adds a criterion. There is no validation, and TruncDate is not set.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Less_Than)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -372,7 +372,7 @@ Public Class RefWebTagsQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -400,7 +400,7 @@ Public Class RefWebTagsQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -413,13 +413,13 @@ Public Class RefWebTagsQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -431,7 +431,7 @@ Public Class RefWebTagsQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -448,7 +448,7 @@ Public Class RefWebTagsQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -476,7 +476,7 @@ Public Class RefWebTagsQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False Then
             If String.IsNullOrEmpty(value.Trim) = False Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -490,13 +490,13 @@ Public Class RefWebTagsQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -508,7 +508,7 @@ Public Class RefWebTagsQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -26,7 +26,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' The id is converted to Decimal here to match the "Decimal" type tag passed with it.
-        m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -57,7 +57,7 @@ Public Class RefWebTemplateQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Web_Template_ID"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             ' The caller's list object is assigned, not a copy made here. Changing the list after
             ' this call changes what the criterion refers to.
             qc.StaticInValues = values
@@ -101,7 +101,7 @@ Public Class RefWebTemplateQueryHelper
         End If
         ' Case-sensitive equals. The NoCase argument is left at its default, unlike EqualsNoCase
         ' below.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -132,7 +132,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' Case-insensitive prefix match, with NoCase set to True.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartWith, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>
@@ -164,7 +164,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' Same operator as Equals. Only the NoCase flag differs.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -194,13 +194,13 @@ Public Class RefWebTemplateQueryHelper
         If (QueryOption = "C") Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -214,7 +214,7 @@ Public Class RefWebTemplateQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Name_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             ' The caller's list object is assigned, not a copy made here.
             qc.StaticInValues = values
         End If
@@ -256,7 +256,7 @@ Public Class RefWebTemplateQueryHelper
         End If
         ' Same rules as Creat_DT: a parseable date string is required, and parsing depends on the
         ' current culture.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -292,7 +292,7 @@ Public Class RefWebTemplateQueryHelper
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.Range
+                qc.op = DataqueryOps.Between
                 ' TruncDateField is passed through unchanged. The two-argument overload always
                 ' supplies True.
                 qc.TruncDate = TruncDateField
@@ -300,7 +300,7 @@ Public Class RefWebTemplateQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -323,7 +323,7 @@ Public Class RefWebTemplateQueryHelper
         Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         qc.colname = "Creat_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         ' TruncDate is fixed to True here, unlike the Range overload where the caller chooses it.
         qc.TruncDate = True
         qc.DataType = "DateTime"
@@ -386,7 +386,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' Case-sensitive, and surrounding spaces in value are kept.
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -415,7 +415,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>
@@ -445,7 +445,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -474,13 +474,13 @@ Public Class RefWebTemplateQueryHelper
         If (QueryOption = "C") Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -494,7 +494,7 @@ Public Class RefWebTemplateQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -531,7 +531,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' Non-date strings are skipped before CDate, so no conversion exception can occur here.
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -564,13 +564,13 @@ Public Class RefWebTemplateQueryHelper
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.Range
+                qc.op = DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -591,7 +591,7 @@ Public Class RefWebTemplateQueryHelper
         Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         qc.colname = "Mod_DT"
         qc.value = CDate(value)
-        qc.op = DataqueryOps.Equals
+        qc.op = DataqueryOps._Equals
         ' TruncDate is always True here, whatever the Range overload would use.
         qc.TruncDate = True
         qc.DataType = "DateTime"
@@ -653,7 +653,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' Case-sensitive equals. Trim is used only for the blank test.
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -682,7 +682,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>
@@ -712,7 +712,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -740,13 +740,13 @@ Public Class RefWebTemplateQueryHelper
         If (QueryOption = "C") Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -760,7 +760,7 @@ Public Class RefWebTemplateQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -798,7 +798,7 @@ Public Class RefWebTemplateQueryHelper
         End If
         ' The flag is compared as the exact string given, case-sensitively. "y" does not match "Y"
         ' here; use EqualsNoCase for that.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -827,7 +827,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>
@@ -857,7 +857,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -885,13 +885,13 @@ Public Class RefWebTemplateQueryHelper
         If (QueryOption = "C") Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -905,7 +905,7 @@ Public Class RefWebTemplateQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -942,7 +942,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' Exact, case-sensitive comparison of the flag string. Surrounding spaces are kept.
-        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -971,7 +971,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.StartWith, True)
+        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>
@@ -1001,7 +1001,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1029,13 +1029,13 @@ Public Class RefWebTemplateQueryHelper
         If (QueryOption = "C") Then
             m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1049,7 +1049,7 @@ Public Class RefWebTemplateQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Default_YN"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1086,7 +1086,7 @@ Public Class RefWebTemplateQueryHelper
             Return
         End If
         ' Case-sensitive equals on the suffix. Surrounding spaces in value are kept.
-        m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1115,7 +1115,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.StartWith, True)
+        m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>
@@ -1145,7 +1145,7 @@ Public Class RefWebTemplateQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1173,13 +1173,13 @@ Public Class RefWebTemplateQueryHelper
         If (QueryOption = "C") Then
             m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
             m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Web_Template_Suffix_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1193,7 +1193,7 @@ Public Class RefWebTemplateQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Web_Template_Suffix_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -15,7 +15,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Type_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.equal)
+            m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -46,7 +46,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.equal, True)
+            m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -61,13 +61,13 @@ Public Class RefWebTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.equal)
+                m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.equal, True)
+                m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -80,7 +80,7 @@ Public Class RefWebTypeQueryHelper
         If values.Count > 0 Then
             Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Web_Type_CD"
-            QC.op = DataqueryOps.inlist
+            QC.op = DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
     End Sub
@@ -105,7 +105,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Type_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps.equal)
+            m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -129,7 +129,7 @@ Public Class RefWebTypeQueryHelper
 
     Public Sub SetWhere_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps.equal, True)
+            m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -142,13 +142,13 @@ Public Class RefWebTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps.equal)
+                m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps.equal, True)
+                m_DataQuery.AddCriteria("Type_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class RefWebTypeQueryHelper
         If values.Count > 0 Then
             Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Type_Name_TX"
-            QC.op = DataqueryOps.inlist
+            QC.op = DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
     End Sub
@@ -181,7 +181,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equal)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -205,7 +205,7 @@ Public Class RefWebTypeQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -218,13 +218,13 @@ Public Class RefWebTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equal)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -233,7 +233,7 @@ Public Class RefWebTypeQueryHelper
         If values.Count > 0 Then
             Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Activ_YN"
-            QC.op = DataqueryOps.inlist
+            QC.op = DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
     End Sub
@@ -255,7 +255,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.equal)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -290,7 +290,7 @@ Public Class RefWebTypeQueryHelper
                     Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     QC.colname = "Mod_DT"
                     QC.value = CDate(StartValue)
-                    QC.op = DataqueryOps.equal
+                    QC.op = DataqueryOps._Equals
                     QC.TruncDate = TruncDateField
                     QC.DataType = "DateTime"
                 End If
@@ -306,7 +306,7 @@ Public Class RefWebTypeQueryHelper
             Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             QC.colname = "Mod_DT"
             QC.value = CDate(value)
-            QC.op = DataqueryOps.equal
+            QC.op = DataqueryOps._Equals
             QC.TruncDate = True
             QC.DataType = "DateTime"
         End If
@@ -344,7 +344,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.equal)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -373,7 +373,7 @@ Public Class RefWebTypeQueryHelper
                     Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     QC.colname = "Creat_DT"
                     QC.value = CDate(StartValue)
-                    QC.op = DataqueryOps.equal
+                    QC.op = DataqueryOps._Equals
                     QC.TruncDate = TruncDateField
                     QC.DataType = "DateTime"
                 End If
@@ -389,7 +389,7 @@ Public Class RefWebTypeQueryHelper
             Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             QC.colname = "Creat_DT"
             QC.value = CDate(value)
-            QC.op = DataqueryOps.equal
+            QC.op = DataqueryOps._Equals
             QC.TruncDate = True
             QC.DataType = "DateTime"
         End If
@@ -422,7 +422,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equal)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -446,7 +446,7 @@ Public Class RefWebTypeQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -459,13 +459,13 @@ Public Class RefWebTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equal)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equal, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -477,7 +477,7 @@ Public Class RefWebTypeQueryHelper
         If values.Count > 0 Then
             Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Creat_BY"
-            QC.op = DataqueryOps.inlist
+            QC.op = DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
     End Sub
@@ -498,7 +498,7 @@ Public Class RefWebTypeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equal)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -522,7 +522,7 @@ Public Class RefWebTypeQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equal, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -534,13 +534,13 @@ Public Class RefWebTypeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equal)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equal, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -552,7 +552,7 @@ Public Class RefWebTypeQueryHelper
         If values.Count > 0 Then
             Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Mod_BY"
-            QC.op = DataqueryOps.inlist
+            QC.op = DataqueryOps.InQuery
             QC.StaticInValues = values
         End If
     End Sub

@@ -13,7 +13,7 @@ Public Class Ref_Button_SizesQueryHelper
         ' Trim is used only for the blank test; the untrimmed value is what gets matched, so
         ' leading or trailing spaces are part of an Equal search.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -39,7 +39,7 @@ Public Class Ref_Button_SizesQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' Differs from Equals only by the trailing True flag, which the Contains, StartsWith
             ' and EndsWith setters also pass.
-            Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps.Equal, True)
+            Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -53,13 +53,13 @@ Public Class Ref_Button_SizesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Ref_Button_Sizes_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -76,7 +76,7 @@ Public Class Ref_Button_SizesQueryHelper
             ' op and StaticInValues are all set on that one object.
             Dim tmpCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Ref_Button_Sizes_CD"
-            tmpCrit.op = DataqueryOps.InList
+            tmpCrit.op = DataqueryOps.InQuery
             tmpCrit.StaticInValues = values
         End If
 
@@ -95,7 +95,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -119,7 +119,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -133,13 +133,13 @@ Public Class Ref_Button_SizesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -153,7 +153,7 @@ Public Class Ref_Button_SizesQueryHelper
         If values.Count > 0 Then
             Dim tmpCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Name_TX"
-            tmpCrit.op = DataqueryOps.InList
+            tmpCrit.op = DataqueryOps.InQuery
             tmpCrit.StaticInValues = values
         End If
 
@@ -173,7 +173,7 @@ Public Class Ref_Button_SizesQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec is safe here because IsNumeric has already passed. Both it and IsNumeric follow
             ' the current culture's number format.
-            Me.m_DataQuery.AddCriteria("Width_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Width_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -193,7 +193,7 @@ Public Class Ref_Button_SizesQueryHelper
         If values.Count > 0 Then
             Dim tmpCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Width_NR"
-            tmpCrit.op = DataqueryOps.InList
+            tmpCrit.op = DataqueryOps.InQuery
             tmpCrit.StaticInValues = values
         End If
 
@@ -212,7 +212,7 @@ Public Class Ref_Button_SizesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Height_NR_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Height_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Height_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -233,7 +233,7 @@ Public Class Ref_Button_SizesQueryHelper
         If values.Count > 0 Then
             Dim tmpCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Height_NR"
-            tmpCrit.op = DataqueryOps.InList
+            tmpCrit.op = DataqueryOps.InQuery
             tmpCrit.StaticInValues = values
         End If
 
@@ -249,7 +249,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -273,7 +273,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -286,13 +286,13 @@ Public Class Ref_Button_SizesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -306,7 +306,7 @@ Public Class Ref_Button_SizesQueryHelper
         If values.Count > 0 Then
             Dim tmpCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Activ_YN"
-            tmpCrit.op = DataqueryOps.InList
+            tmpCrit.op = DataqueryOps.InQuery
             tmpCrit.StaticInValues = values
         End If
 
@@ -324,7 +324,7 @@ Public Class Ref_Button_SizesQueryHelper
         ' IsDate and CDate both parse with the current culture, so a text such as "03/04/2020"
         ' reads as March or April depending on the machine.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -349,13 +349,13 @@ Public Class Ref_Button_SizesQueryHelper
             tmpCrit.colname = "Creat_DT"
             tmpCrit.value = CDate(StartValue)
             tmpCrit.Endvalue = CDate(EndValue)
-            tmpCrit.op = DataqueryOps.InDateRange
+            tmpCrit.op = DataqueryOps.Between
             tmpCrit.TruncDate = TruncDateField
         ElseIf StartValue Is Nothing = False AndAlso String.IsNullOrEmpty(StartValue.Trim) = False AndAlso IsDate(StartValue) Then
             Dim tmpCrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Creat_DT"
             tmpCrit.value = CDate(StartValue)
-            tmpCrit.op = DataqueryOps.Equal
+            tmpCrit.op = DataqueryOps._Equals
             tmpCrit.TruncDate = TruncDateField
             tmpCrit.DataType = "DateTime"
         End If
@@ -370,7 +370,7 @@ Public Class Ref_Button_SizesQueryHelper
             Dim tmpCrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Creat_DT"
             tmpCrit.value = CDate(value)
-            tmpCrit.op = DataqueryOps.Equal
+            tmpCrit.op = DataqueryOps._Equals
             tmpCrit.TruncDate = True
             tmpCrit.DataType = "DateTime"
         End If
@@ -401,7 +401,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -425,7 +425,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -438,13 +438,13 @@ Public Class Ref_Button_SizesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -458,7 +458,7 @@ Public Class Ref_Button_SizesQueryHelper
         If values.Count > 0 Then
             Dim tmpCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Creat_BY"
-            tmpCrit.op = DataqueryOps.InList
+            tmpCrit.op = DataqueryOps.InQuery
             tmpCrit.StaticInValues = values
         End If
 
@@ -477,7 +477,7 @@ Public Class Ref_Button_SizesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -498,13 +498,13 @@ Public Class Ref_Button_SizesQueryHelper
             tmpCrit.colname = "Mod_DT"
             tmpCrit.value = CDate(StartValue)
             tmpCrit.Endvalue = CDate(EndValue)
-            tmpCrit.op = DataqueryOps.InDateRange
+            tmpCrit.op = DataqueryOps.Between
             tmpCrit.TruncDate = TruncDateField
         ElseIf StartValue Is Nothing = False AndAlso String.IsNullOrEmpty(StartValue.Trim) = False AndAlso IsDate(StartValue) Then
             Dim tmpCrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Mod_DT"
             tmpCrit.value = CDate(StartValue)
-            tmpCrit.op = DataqueryOps.Equal
+            tmpCrit.op = DataqueryOps._Equals
             tmpCrit.TruncDate = TruncDateField
             tmpCrit.DataType = "DateTime"
         End If
@@ -518,7 +518,7 @@ Public Class Ref_Button_SizesQueryHelper
             Dim tmpCrit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Mod_DT"
             tmpCrit.value = CDate(value)
-            tmpCrit.op = DataqueryOps.Equal
+            tmpCrit.op = DataqueryOps._Equals
             tmpCrit.TruncDate = True
             tmpCrit.DataType = "DateTime"
         End If
@@ -545,7 +545,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -569,7 +569,7 @@ Public Class Ref_Button_SizesQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -582,13 +582,13 @@ Public Class Ref_Button_SizesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -602,7 +602,7 @@ Public Class Ref_Button_SizesQueryHelper
         If values.Count > 0 Then
             Dim tmpCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             tmpCrit.colname = "Mod_BY"
-            tmpCrit.op = DataqueryOps.InList
+            tmpCrit.op = DataqueryOps.InQuery
             tmpCrit.StaticInValues = values
         End If
 

@@ -17,7 +17,7 @@ Public Class Ref_FileQueryHelper
                 ' "0", "0.00" and "-0" all parse to zero and are skipped; "12" goes in as Decimal
                 ' 12.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Ref_File_ID", CDec(value), "Decimal")
+                    m_DataQuery.AddCriteria("Ref_File_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
 
             End If
@@ -48,7 +48,7 @@ Public Class Ref_FileQueryHelper
             ' AddCriteria call is made here.
             inQuery = Me.DataQuery.NewQueryCriteria
             inQuery.colname = "Ref_File_ID"
-            inQuery.op = GalriVik.DataqueryOps.IN
+            inQuery.op = GalriVik.DataqueryOps.InQuery
             inQuery.StaticInValues = values
         End If
     End Sub
@@ -65,7 +65,7 @@ Public Class Ref_FileQueryHelper
         ' Only the emptiness test trims. The value goes in untrimmed, so " abc " is searched with
         ' its spaces.
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -92,7 +92,7 @@ Public Class Ref_FileQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -106,13 +106,13 @@ Public Class Ref_FileQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsValue)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class Ref_FileQueryHelper
             Dim inQuery As GalriVik.DataQueryCriteria
             inQuery = Me.DataQuery.NewQueryCriteria
             inQuery.colname = "Name_TX"
-            inQuery.op = GalriVik.DataqueryOps.IN
+            inQuery.op = GalriVik.DataqueryOps.InQuery
             inQuery.StaticInValues = values
         End If
     End Sub
@@ -144,7 +144,7 @@ Public Class Ref_FileQueryHelper
     ''' </summary>
     Public Sub SetWhere_Type_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Type", value, "String")
+            m_DataQuery.AddCriteria("Type", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Public Class Ref_FileQueryHelper
 
     Public Sub SetWhere_Type_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+            m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -180,13 +180,13 @@ Public Class Ref_FileQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.EqualsValue)
+                m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+                m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -199,7 +199,7 @@ Public Class Ref_FileQueryHelper
             Dim inQuery As GalriVik.DataQueryCriteria
             inQuery = Me.DataQuery.NewQueryCriteria
             inQuery.colname = "Type"
-            inQuery.op = GalriVik.DataqueryOps.IN
+            inQuery.op = GalriVik.DataqueryOps.InQuery
             inQuery.StaticInValues = values
         End If
     End Sub
@@ -236,7 +236,7 @@ Public Class Ref_FileQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsValue)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -270,7 +270,7 @@ Public Class Ref_FileQueryHelper
             c = m_DataQuery.NewQueryCriteria
             c.colname = "Creat_DT"
             c.value = CDate(StartValue)
-            c.op = GalriVik.DataqueryOps.EqualsValue
+            c.op = GalriVik.DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
 
@@ -290,7 +290,7 @@ Public Class Ref_FileQueryHelper
                 c = m_DataQuery.NewQueryCriteria
                 c.colname = "Creat_DT"
                 c.value = CDate(value)
-                c.op = GalriVik.DataqueryOps.EqualsValue
+                c.op = GalriVik.DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -326,7 +326,7 @@ Public Class Ref_FileQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -350,7 +350,7 @@ Public Class Ref_FileQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -362,13 +362,13 @@ Public Class Ref_FileQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsValue)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -381,7 +381,7 @@ Public Class Ref_FileQueryHelper
             Dim inQuery As GalriVik.DataQueryCriteria
             inQuery = Me.DataQuery.NewQueryCriteria
             inQuery.colname = "Creat_BY"
-            inQuery.op = GalriVik.DataqueryOps.IN
+            inQuery.op = GalriVik.DataqueryOps.InQuery
             inQuery.StaticInValues = values
         End If
     End Sub
@@ -401,7 +401,7 @@ Public Class Ref_FileQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsValue)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -435,7 +435,7 @@ Public Class Ref_FileQueryHelper
             c = m_DataQuery.NewQueryCriteria
             c.colname = "Mod_DT"
             c.value = CDate(StartValue)
-            c.op = GalriVik.DataqueryOps.EqualsValue
+            c.op = GalriVik.DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
 
@@ -456,7 +456,7 @@ Public Class Ref_FileQueryHelper
                 c = m_DataQuery.NewQueryCriteria
                 c.colname = "Mod_DT"
                 c.value = CDate(value)
-                c.op = GalriVik.DataqueryOps.EqualsValue
+                c.op = GalriVik.DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -488,7 +488,7 @@ Public Class Ref_FileQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -512,7 +512,7 @@ Public Class Ref_FileQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -524,13 +524,13 @@ Public Class Ref_FileQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsValue)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -543,7 +543,7 @@ Public Class Ref_FileQueryHelper
             Dim inQuery As GalriVik.DataQueryCriteria
             inQuery = Me.DataQuery.NewQueryCriteria
             inQuery.colname = "Mod_BY"
-            inQuery.op = GalriVik.DataqueryOps.IN
+            inQuery.op = GalriVik.DataqueryOps.InQuery
             inQuery.StaticInValues = values
         End If
     End Sub
@@ -562,7 +562,7 @@ Public Class Ref_FileQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -586,7 +586,7 @@ Public Class Ref_FileQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -598,13 +598,13 @@ Public Class Ref_FileQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsValue)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsValue, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -617,7 +617,7 @@ Public Class Ref_FileQueryHelper
             Dim inQuery As GalriVik.DataQueryCriteria
             inQuery = Me.DataQuery.NewQueryCriteria
             inQuery.colname = "Activ_YN"
-            inQuery.op = GalriVik.DataqueryOps.IN
+            inQuery.op = GalriVik.DataqueryOps.InQuery
             inQuery.StaticInValues = values
         End If
     End Sub

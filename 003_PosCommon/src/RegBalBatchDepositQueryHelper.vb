@@ -36,7 +36,7 @@ Public Class RegBalBatchDepositQueryHelper
             ' numeric string beyond Decimal range, such as "1E40", passes both checks and makes
             ' CDec throw OverflowException.
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -50,7 +50,7 @@ Public Class RegBalBatchDepositQueryHelper
             ' Unlike the Equals filter, zero is accepted here: "0" adds Reg_Bal_Batch_ID > 0. The
             ' value goes on as the original string, not converted with CDec.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Reg_Bal_Batch_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -76,7 +76,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Same rules as SetWhere_Reg_Bal_Batch_ID_Equals: zero and blank add nothing.
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Proc_Total_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Proc_Total_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -89,7 +89,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero is accepted here, unlike Proc_Total_NR_Equals.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Proc_Total_NR", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Proc_Total_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -111,7 +111,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero and blank add nothing, as in SetWhere_Reg_Bal_Batch_ID_Equals.
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -124,7 +124,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero is accepted here, unlike the Equals filter.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -147,7 +147,7 @@ Public Class RegBalBatchDepositQueryHelper
             ' The value is passed exactly as given, surrounding spaces included; the trimmed copy
             ' only decides whether to filter. This method leaves off the trailing True argument
             ' that the Contains, StartsWith, EndsWith and EqualsNoCase variants pass.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -184,7 +184,7 @@ Public Class RegBalBatchDepositQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
             ' Differs from SetWhere_Creat_BY_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -201,13 +201,13 @@ Public Class RegBalBatchDepositQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -230,7 +230,7 @@ Public Class RegBalBatchDepositQueryHelper
             ' the current culture, so the same input can mean a different day on a machine with
             ' other regional settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
 
         End If
@@ -259,14 +259,14 @@ Public Class RegBalBatchDepositQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenInclusive
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -286,7 +286,7 @@ Public Class RegBalBatchDepositQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.Eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = True   'used to haft be to truncate the field, not the query field
                     .DataType = "DateTime"
                 End With
@@ -300,7 +300,7 @@ Public Class RegBalBatchDepositQueryHelper
     ''' Nothing gives Date.MinValue, which adds Creat_DT &gt; the minimum date.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -322,7 +322,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Value passed untrimmed and without the trailing True argument, as in
             ' SetWhere_Creat_BY_Equals.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -358,7 +358,7 @@ Public Class RegBalBatchDepositQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -373,13 +373,13 @@ Public Class RegBalBatchDepositQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -401,7 +401,7 @@ Public Class RegBalBatchDepositQueryHelper
             ' Unparseable text is skipped silently and parsing follows the current culture, as for
             ' Creat_DT.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
 
         End If
@@ -425,14 +425,14 @@ Public Class RegBalBatchDepositQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenInclusive
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -450,7 +450,7 @@ Public Class RegBalBatchDepositQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.Eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = True   'used to haft be to truncate the field, not the query field
                     .DataType = "DateTime"
                 End With
@@ -463,7 +463,7 @@ Public Class RegBalBatchDepositQueryHelper
     ''' No validation: every call adds a condition, and Nothing arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -482,7 +482,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero and blank add nothing, as in SetWhere_Reg_Bal_Batch_ID_Equals.
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Batch_Total_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Batch_Total_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -495,7 +495,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero is accepted here, unlike the Equals filter.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Batch_Total_NR", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Batch_Total_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -516,7 +516,7 @@ Public Class RegBalBatchDepositQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
             ' Value passed untrimmed and without the trailing True argument.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -552,7 +552,7 @@ Public Class RegBalBatchDepositQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -567,13 +567,13 @@ Public Class RegBalBatchDepositQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -592,7 +592,7 @@ Public Class RegBalBatchDepositQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
             ' Value passed untrimmed and without the trailing True argument.
-            m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -628,7 +628,7 @@ Public Class RegBalBatchDepositQueryHelper
     Public Sub SetWhere_Url_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -643,13 +643,13 @@ Public Class RegBalBatchDepositQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Url_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -671,7 +671,7 @@ Public Class RegBalBatchDepositQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -684,7 +684,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero is accepted here, unlike the Equals filter.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Order_NR", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Order_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -705,7 +705,7 @@ Public Class RegBalBatchDepositQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
             ' Value passed untrimmed and without the trailing True argument.
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -741,7 +741,7 @@ Public Class RegBalBatchDepositQueryHelper
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -756,13 +756,13 @@ Public Class RegBalBatchDepositQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -782,7 +782,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Unparseable text is skipped silently and parsing follows the current culture.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Batch_Dt", CDate(value), "DateTime", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Batch_Dt", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
 
         End If
@@ -806,14 +806,14 @@ Public Class RegBalBatchDepositQueryHelper
                     .colname = "Batch_Dt"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.BetweenInclusive
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Batch_Dt"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -831,7 +831,7 @@ Public Class RegBalBatchDepositQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Batch_Dt"
                     .value = CDate(value)
-                    .op = DataqueryOps.Eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = True   'used to haft be to truncate the field, not the query field
                     .DataType = "DateTime"
                 End With
@@ -844,7 +844,7 @@ Public Class RegBalBatchDepositQueryHelper
     ''' No validation: every call adds a condition, and Nothing arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Batch_Dt_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Batch_Dt", value, "DateTime", DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Batch_Dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -863,7 +863,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Nothing here restricts the value to particular letters; any non-blank text is passed
             ' through untrimmed.
-            m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -899,7 +899,7 @@ Public Class RegBalBatchDepositQueryHelper
     Public Sub SetWhere_Completed_YN_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 
-            m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -914,13 +914,13 @@ Public Class RegBalBatchDepositQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Completed_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -940,7 +940,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero and blank add nothing, as in SetWhere_Reg_Bal_Batch_ID_Equals.
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Source_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Source_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -953,7 +953,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero is accepted here, unlike the Equals filter.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Source_Accounting_Account_ID", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Source_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -975,7 +975,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero and blank add nothing, as in SetWhere_Reg_Bal_Batch_ID_Equals.
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -988,7 +988,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero is accepted here, unlike the Equals filter.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -1011,7 +1011,7 @@ Public Class RegBalBatchDepositQueryHelper
             ' Zero and blank add nothing, so a zero vendor ID cannot be matched through this
             ' method.
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1024,7 +1024,7 @@ Public Class RegBalBatchDepositQueryHelper
 
             ' Zero is accepted here, unlike the Equals filter.
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 

@@ -22,7 +22,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 						IsNumeric(value) _
 							AndAlso CDbl(value) <> 0 Then
 
-			Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -43,7 +43,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	''' There is no input to check, so this always adds the condition.
 	''' </summary>
 	Public Sub SetWhere_Reg_Bal_Batch_Setup_Dtl_ID_IsNull()
-		Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -59,7 +59,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 						IsNumeric(value) _
 							AndAlso CDbl(value) <> 0 Then
 
-			Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -76,7 +76,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Reg_Bal_Batch_Setup_ID_IsNull()
-		Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", String.Empty, "Decimal", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -89,7 +89,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Sale_Pay_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -117,7 +117,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal, True)
+			Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -131,19 +131,19 @@ Public Class RegBalBatchSetupDtlQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal)
+				Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal, True)
+				Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ref_Sale_Pay_CD_IsNull()
-		Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", String.Empty, "String", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -152,7 +152,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 
 	Public Sub SetWhere_Ref_Card_Co_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -176,7 +176,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 
 	Public Sub SetWhere_Ref_Card_Co_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equal, True)
+			Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -188,19 +188,19 @@ Public Class RegBalBatchSetupDtlQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equal)
+				Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equal, True)
+				Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ref_Card_Co_CD_IsNull()
-		Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", String.Empty, "String", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Ref_Card_Co_CD", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -217,7 +217,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 						IsNumeric(value) _
 							AndAlso CDbl(value) <> 0 Then
 
-			Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -231,7 +231,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Store_ID_IsNull()
-		Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -247,7 +247,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 						IsNumeric(value) _
 							AndAlso CDbl(value) <> 0 Then
 
-			Me.m_DataQuery.AddCriteria("Reg_No_Nr", CDec(value), "Decimal", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Reg_No_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -261,7 +261,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Reg_No_Nr_IsNull()
-		Me.m_DataQuery.AddCriteria("Reg_No_Nr", String.Empty, "Decimal", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Reg_No_Nr", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -277,7 +277,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 						IsNumeric(value) _
 							AndAlso CDbl(value) <> 0 Then
 
-			Me.m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -291,7 +291,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Order_NR_IsNull()
-		Me.m_DataQuery.AddCriteria("Order_NR", String.Empty, "Decimal", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Order_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -305,7 +305,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-			Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -337,7 +337,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equal
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -353,7 +353,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Creat_DT"
 				.value = CDate(value)
-				.op = DataqueryOps.Equal
+				.op = DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -368,7 +368,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Creat_DT_IsNull()
-		Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -377,7 +377,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -401,7 +401,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+			Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -413,19 +413,19 @@ Public Class RegBalBatchSetupDtlQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+				Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_IsNull()
-		Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -438,7 +438,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-			Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -467,7 +467,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equal
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -480,7 +480,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Mod_DT"
 				.value = CDate(value)
-				.op = DataqueryOps.Equal
+				.op = DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -495,7 +495,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Mod_DT_IsNull()
-		Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 #End Region
@@ -504,7 +504,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -528,7 +528,7 @@ Public Class RegBalBatchSetupDtlQueryHelper
 
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+			Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -540,19 +540,19 @@ Public Class RegBalBatchSetupDtlQueryHelper
 			If QueryOption = "C" Then
 				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+				Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_IsNull()
-		Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNullOrEmpty)
+		Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 #End Region

@@ -17,14 +17,14 @@ Public Class RegBalBatchSetupQueryHelper
         ' string beyond the Decimal range (about 29 digits) passes IsNumeric and CDbl but makes
         ' CDec throw.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Batch_Setup_ID_GreaterThan(ByVal value As String)
         ' Unlike the Equals form, zero is accepted here, so "0" gives ID > 0. The text is passed
         ' on unconverted with the "Decimal" tag.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -37,7 +37,7 @@ Public Class RegBalBatchSetupQueryHelper
         ' Whitespace-only text counts as blank and is skipped, but only a trimmed copy is tested:
         ' " abc " is sent with its spaces.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -60,7 +60,7 @@ Public Class RegBalBatchSetupQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
             ' Same column and operator as Equals; only the trailing True differs.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -72,13 +72,13 @@ Public Class RegBalBatchSetupQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -87,7 +87,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)
@@ -107,7 +107,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -118,13 +118,13 @@ Public Class RegBalBatchSetupQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -133,7 +133,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Url_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Url_TX_Contains(ByVal value As String)
@@ -153,7 +153,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Url_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -164,13 +164,13 @@ Public Class RegBalBatchSetupQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -180,14 +180,14 @@ Public Class RegBalBatchSetupQueryHelper
     Public Sub SetWhere_Order_NR_Equals(ByVal value As String)
         ' Same rules as the ID Equals filter: blank, non-numeric and zero input add nothing.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Order_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here and the text is passed unconverted, as for the ID GreaterThan
         ' filter.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Order_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Order_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Order_NR_IsNull()
@@ -196,7 +196,7 @@ Public Class RegBalBatchSetupQueryHelper
     Public Sub SetWhere_Ref_Reg_Bal_Batch_Setup_CD_Equals(ByVal value As String)
         ' The code is matched as text, not as a number, so "007" and "7" are different values.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Reg_Bal_Batch_Setup_CD_Contains(ByVal value As String)
@@ -216,7 +216,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Reg_Bal_Batch_Setup_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -227,13 +227,13 @@ Public Class RegBalBatchSetupQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -244,7 +244,7 @@ Public Class RegBalBatchSetupQueryHelper
         ' IsDate guards CDate, so text that is not a date adds nothing instead of throwing. No
         ' TruncDate is set here, unlike the Range and DateTrunc forms.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -271,7 +271,7 @@ Public Class RegBalBatchSetupQueryHelper
                 Dim tdqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tdqc.colname = "Creat_DT"
                 tdqc.value = CDate(StartValue)
-                tdqc.op = GalriVik.DataqueryOps.EQUALS
+                tdqc.op = GalriVik.DataqueryOps._Equals
                 tdqc.TruncDate = TruncDateField
                 tdqc.DataType = "DateTime"
             End If
@@ -283,7 +283,7 @@ Public Class RegBalBatchSetupQueryHelper
             Dim tdqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             tdqc.colname = "Creat_DT"
             tdqc.value = CDate(value)
-            tdqc.op = GalriVik.DataqueryOps.EQUALS
+            tdqc.op = GalriVik.DataqueryOps._Equals
             tdqc.TruncDate = True
             tdqc.DataType = "DateTime"
         End If
@@ -293,14 +293,14 @@ Public Class RegBalBatchSetupQueryHelper
     ''' default Date, adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GREATER)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         m_DataQuery.AddCriteria("Creat_DT", [String].Empty, "DateTime", GalriVik.DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -320,7 +320,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -331,13 +331,13 @@ Public Class RegBalBatchSetupQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -348,7 +348,7 @@ Public Class RegBalBatchSetupQueryHelper
         ' Same rules as SetWhere_Creat_DT_Equals: text that is not a date adds nothing and no
         ' TruncDate is set.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -374,7 +374,7 @@ Public Class RegBalBatchSetupQueryHelper
                 Dim tdqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 tdqc.colname = "Mod_DT"
                 tdqc.value = CDate(StartValue)
-                tdqc.op = GalriVik.DataqueryOps.EQUALS
+                tdqc.op = GalriVik.DataqueryOps._Equals
                 tdqc.TruncDate = TruncDateField
                 tdqc.DataType = "DateTime"
             End If
@@ -386,7 +386,7 @@ Public Class RegBalBatchSetupQueryHelper
             Dim tdqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             tdqc.colname = "Mod_DT"
             tdqc.value = CDate(value)
-            tdqc.op = GalriVik.DataqueryOps.EQUALS
+            tdqc.op = GalriVik.DataqueryOps._Equals
             tdqc.TruncDate = True
             tdqc.DataType = "DateTime"
         End If
@@ -395,14 +395,14 @@ Public Class RegBalBatchSetupQueryHelper
     ''' Takes a Date, so there is no blank or parse check; the default Date also adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GREATER)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         m_DataQuery.AddCriteria("Mod_DT", [String].Empty, "DateTime", GalriVik.DataqueryOps.ISNULL)
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -422,7 +422,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -433,13 +433,13 @@ Public Class RegBalBatchSetupQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -449,7 +449,7 @@ Public Class RegBalBatchSetupQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Any nonblank text is accepted; no set of allowed values is checked here.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -469,7 +469,7 @@ Public Class RegBalBatchSetupQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -480,13 +480,13 @@ Public Class RegBalBatchSetupQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = [String].Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -497,13 +497,13 @@ Public Class RegBalBatchSetupQueryHelper
         ' Same rules as the ID Equals filter: zero is skipped, and CDec throws on digit strings
         ' beyond the Decimal range.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Source_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Source_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Source_Accounting_Account_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted and the text is passed unconverted.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Source_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Source_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Source_Accounting_Account_ID_IsNull()
@@ -513,13 +513,13 @@ Public Class RegBalBatchSetupQueryHelper
         ' Same rules as the ID Equals filter: zero is skipped, and CDec throws on digit strings
         ' beyond the Decimal range.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dest_Accounting_Account_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted and the text is passed unconverted.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Dest_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Dest_Accounting_Account_ID_IsNull()
@@ -529,13 +529,13 @@ Public Class RegBalBatchSetupQueryHelper
         ' Same rules as the ID Equals filter: zero is skipped, and CDec throws on digit strings
         ' beyond the Decimal range.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted and the text is passed unconverted.
         If Not value Is Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER)
+            m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Vendor_ID_IsNull()

@@ -23,7 +23,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
                 ' IsNumeric but is beyond Decimal range, such as a 40-digit number, makes CDec
                 ' throw OverflowException. Both conversions follow the current culture's number
                 ' format.
-                m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -48,7 +48,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Reg_Bal_ID_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_One_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("One_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("One_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -84,7 +84,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Two_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Two_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Two_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Five_Nr_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Five_Nr", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Five_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -120,7 +120,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Ten_Nr_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ten_Nr", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Ten_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Twenty_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Twenty_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Twenty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -156,7 +156,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Fifty_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Fifty_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Fifty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -174,7 +174,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Hundred_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Hundred_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Hundred_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -192,7 +192,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Loose_Coins_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Loose_Coins_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Loose_Coins_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -210,7 +210,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Rolled_Coins_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Rolled_Coins_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Rolled_Coins_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -228,7 +228,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Other_NR_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Other_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Other_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -247,31 +247,31 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Text setters never check the content of the value, only that it is not blank. The
         ' untrimmed value is passed as given.
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value)
+            m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             ' Contains, StartsWith, EndsWith and EqualsNoCase all pass True as the last argument.
             ' Plain Equals omits it.
-            m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             ' Leaving the data type and operator out keeps the defaults of AddCriteria and sets
             ' only the last flag.
-            m_DataQuery.AddCriteria("Name_TX", value, , , True)
+            m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -282,15 +282,15 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Name_TX(value As String, QueryOption As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value)
+                m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, , , True)
+                m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -308,7 +308,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
                 ' Without truncation the stored value keeps its time part. A date-only string
                 ' becomes midnight, so an equality test matches only rows at exactly 00:00:00. Use
                 ' DateTrunc to match the whole day.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -329,7 +329,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     ' TruncDateField applies to both ends of the range.
                     .TruncDate = TruncDateField
                 End With
@@ -337,7 +337,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     ' The fallback keeps the caller's TruncDateField, so with False it matches one
                     ' exact timestamp.
                     .TruncDate = TruncDateField
@@ -356,7 +356,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -376,27 +376,27 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, , , True)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -405,15 +405,15 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_BY(value As String, QueryOption As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value)
+                m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, , , True)
+                m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -427,7 +427,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -443,14 +443,14 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -466,7 +466,7 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -485,27 +485,27 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, , , True)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -514,15 +514,15 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_BY(value As String, QueryOption As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value)
+                m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, , , True)
+                m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -536,27 +536,27 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_YN_Equals(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_YN", value)
+            m_DataQuery.AddCriteria("Default_YN", value, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_YN_Contains(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_YN", value, , GalriVik.DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Default_YN", value, GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Default_YN_StartsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_YN", value, , GalriVik.DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Default_YN", value, GalriVik.DataqueryOps.StartsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Default_YN_EndsWith(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_YN", value, , GalriVik.DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Default_YN", value, GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Default_YN_EqualsNoCase(value As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_YN", value, , , True)
+            m_DataQuery.AddCriteria("Default_YN", value, DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -565,15 +565,15 @@ Public Class RegBalBillBreakDownQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Default_YN(value As String, QueryOption As String)
         If value IsNot Nothing Andalso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Default_YN", value, , GalriVik.DataqueryOps.Contains, True)
+                m_DataQuery.AddCriteria("Default_YN", value, GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", value)
+                m_DataQuery.AddCriteria("Default_YN", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Default_YN", value, , GalriVik.DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Default_YN", value, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Default_YN", value, , GalriVik.DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Default_YN", value, GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", value, , , True)
+                m_DataQuery.AddCriteria("Default_YN", value, DataqueryOps._Equals, True)
             End If
         End If
     End Sub

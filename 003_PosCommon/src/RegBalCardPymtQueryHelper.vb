@@ -21,7 +21,7 @@ Public Class RegBalCardPymtQueryHelper
         ' failed test, so CDbl and CDec only see text that IsNumeric accepted. For example, " 12 "
         ' adds Reg_Bal_Pymt_ID = 12.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Reg_Bal_Pymt_ID"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -58,7 +58,7 @@ Public Class RegBalCardPymtQueryHelper
     Public Sub SetWhere_Reg_Bal_ID_Equals(ByVal value As String)
         ' As with Reg_Bal_Pymt_ID, a zero or non-numeric value adds no condition.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -75,7 +75,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Reg_Bal_ID"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -92,7 +92,7 @@ Public Class RegBalCardPymtQueryHelper
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
             ' Exact match passes neither an operator nor the trailing flag. EqualsNoCase below
             ' passes Equals with True instead.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -120,7 +120,7 @@ Public Class RegBalCardPymtQueryHelper
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
             ' The only difference from SetWhere_Ref_Sale_Pay_CD_Equals is the explicit Equals
             ' operator and the True flag.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -133,13 +133,13 @@ Public Class RegBalCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String")
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Ref_Sale_Pay_CD"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -165,7 +165,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Ref_Card_Co_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -189,7 +189,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Ref_Card_Co_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -200,13 +200,13 @@ Public Class RegBalCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String")
+                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -217,7 +217,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Ref_Card_Co_CD"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -234,7 +234,7 @@ Public Class RegBalCardPymtQueryHelper
         ' A zero amount adds no condition here, so use IsNull, GreaterThan or the IN list to reach
         ' zero amounts.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Pos_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Pos_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Pos_Amnt_NR"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -268,7 +268,7 @@ Public Class RegBalCardPymtQueryHelper
         ' A zero amount adds no condition here, so use IsNull, GreaterThan or the IN list to reach
         ' zero amounts.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -285,7 +285,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Reg_Bal_Amnt_NR"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -300,7 +300,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -324,7 +324,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -335,13 +335,13 @@ Public Class RegBalCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -352,7 +352,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Creat_BY"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -369,7 +369,7 @@ Public Class RegBalCardPymtQueryHelper
         ' Text that IsDate rejects is dropped without an error, and CDate only runs after IsDate
         ' has accepted the string.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -391,14 +391,14 @@ Public Class RegBalCardPymtQueryHelper
                 ' StartValue.
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = GalriVik.DataqueryOps.GreaterThanEqualsTo_LesserThanEqualsTo
+                dqc.op = GalriVik.DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dqc As GalriVik.DataQueryCriteria
                 dqc = m_DataQuery.NewQueryCriteria
                 dqc.colname = "Creat_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Equals
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -415,7 +415,7 @@ Public Class RegBalCardPymtQueryHelper
             dqc = m_DataQuery.NewQueryCriteria
             dqc.colname = "Creat_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Equals
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -446,7 +446,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -481,13 +481,13 @@ Public Class RegBalCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -498,7 +498,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Mod_BY"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -514,7 +514,7 @@ Public Class RegBalCardPymtQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         ' Text that IsDate rejects is dropped without an error.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -534,14 +534,14 @@ Public Class RegBalCardPymtQueryHelper
                 dqc.colname = "Mod_DT"
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = GalriVik.DataqueryOps.GreaterThanEqualsTo_LesserThanEqualsTo
+                dqc.op = GalriVik.DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim dqc As GalriVik.DataQueryCriteria
                 dqc = m_DataQuery.NewQueryCriteria
                 dqc.colname = "Mod_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Equals
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -554,7 +554,7 @@ Public Class RegBalCardPymtQueryHelper
             dqc = m_DataQuery.NewQueryCriteria
             dqc.colname = "Mod_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.Equals
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
         End If
@@ -582,7 +582,7 @@ Public Class RegBalCardPymtQueryHelper
     Public Sub SetWhere_Reg_Bal_Batch_Settle_ID_Equals(ByVal value As String)
         ' As with Reg_Bal_Pymt_ID, a zero or non-numeric value adds no condition.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_Batch_Settle_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Batch_Settle_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -599,7 +599,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Reg_Bal_Batch_Settle_ID"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -615,7 +615,7 @@ Public Class RegBalCardPymtQueryHelper
     Public Sub SetWhere_Reg_Bal_Batch_Deposit_ID_Equals(ByVal value As String)
         ' As with Reg_Bal_Pymt_ID, a zero or non-numeric value adds no condition.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_Batch_Deposit_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Batch_Deposit_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -632,7 +632,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Reg_Bal_Batch_Deposit_ID"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -647,7 +647,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_CardCoName_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("CardCoName_TX", value, "String")
+            m_DataQuery.AddCriteria("CardCoName_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -671,7 +671,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_CardCoName_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("CardCoName_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CardCoName_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -682,13 +682,13 @@ Public Class RegBalCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CardCoName_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CardCoName_TX", value, "String")
+                m_DataQuery.AddCriteria("CardCoName_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CardCoName_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CardCoName_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CardCoName_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("CardCoName_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -699,7 +699,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "CardCoName_TX"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -714,7 +714,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -738,7 +738,7 @@ Public Class RegBalCardPymtQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -749,13 +749,13 @@ Public Class RegBalCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -766,7 +766,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Name_TX"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -783,7 +783,7 @@ Public Class RegBalCardPymtQueryHelper
         ' A zero adjustment adds no condition here, so use IsNull, GreaterThan or the IN list to
         ' reach it.
         If value IsNot Nothing AndAlso Not [String].IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Adjustment_Amount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Adjustment_Amount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -801,7 +801,7 @@ Public Class RegBalCardPymtQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria
             dqc = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Adjustment_Amount_NR"
-            dqc.op = GalriVik.DataqueryOps.IN_List
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub

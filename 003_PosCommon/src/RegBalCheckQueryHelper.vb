@@ -11,7 +11,7 @@ Public Class RegBalCheckQueryHelper
         ' Zero, blank or non-numeric input adds no criterion, so id zero cannot be matched here.
         ' Accepted text is converted with CDec before it is stored.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_Check_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Check_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -28,7 +28,7 @@ Public Class RegBalCheckQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Reg_Bal_Check_ID"
-            crit.op = DataqueryOps.IN_values
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -44,7 +44,7 @@ Public Class RegBalCheckQueryHelper
         ' Same rules as SetWhere_Reg_Bal_Check_ID_Equals. Zero, blank or non-numeric input is
         ' ignored.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -60,7 +60,7 @@ Public Class RegBalCheckQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Reg_Bal_ID"
-            crit.op = DataqueryOps.IN_values
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -75,7 +75,7 @@ Public Class RegBalCheckQueryHelper
         ' A zero amount cannot be matched through this method, since zero input is dropped along
         ' with blank and non-numeric text.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Check_Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Check_Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Public Class RegBalCheckQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Check_Amnt_NR"
-            crit.op = DataqueryOps.IN_values
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -107,7 +107,7 @@ Public Class RegBalCheckQueryHelper
         ' IsDate and CDate follow the current culture's date format, so the same text can parse
         ' differently on another machine.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -126,14 +126,14 @@ Public Class RegBalCheckQueryHelper
                 crit.colname = "Creat_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.DateRange
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
                 Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 cr.colname = "Creat_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.Equals
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 cr.DataType = "DateTime"
             End If
@@ -148,7 +148,7 @@ Public Class RegBalCheckQueryHelper
             Dim crit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             crit.colname = "Creat_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -174,7 +174,7 @@ Public Class RegBalCheckQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         ' Whitespace-only input is skipped, but accepted input is passed without trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -201,7 +201,7 @@ Public Class RegBalCheckQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Creat_BY_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -214,14 +214,14 @@ Public Class RegBalCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -232,7 +232,7 @@ Public Class RegBalCheckQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Creat_BY"
-            crit.op = DataqueryOps.IN_values
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -248,7 +248,7 @@ Public Class RegBalCheckQueryHelper
 
         ' Same culture-dependent parsing as SetWhere_Creat_DT_Equals.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -265,14 +265,14 @@ Public Class RegBalCheckQueryHelper
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.DateRange
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
                 Dim cr As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 cr.colname = "Mod_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.Equals
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 cr.DataType = "DateTime"
             End If
@@ -287,7 +287,7 @@ Public Class RegBalCheckQueryHelper
             Dim crit As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             crit.colname = "Mod_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -312,7 +312,7 @@ Public Class RegBalCheckQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         ' Whitespace-only input is skipped, but accepted input is passed without trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -336,7 +336,7 @@ Public Class RegBalCheckQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -348,14 +348,14 @@ Public Class RegBalCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -366,7 +366,7 @@ Public Class RegBalCheckQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Mod_BY"
-            crit.op = DataqueryOps.IN_values
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

@@ -20,7 +20,7 @@ Public Class RegBalNonCardPymtQueryHelper
             If CDbl(value) <> 0 Then
                 ' IsNumeric and CDbl accept strings that Decimal cannot hold, so such input throws
                 ' OverflowException here instead of being skipped.
-                m_DataQuery.AddCriteria("Reg_Bal_Pymt_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Reg_Bal_Pymt_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -40,7 +40,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Reg_Bal_Pymt_ID"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -62,7 +62,7 @@ Public Class RegBalNonCardPymtQueryHelper
             If CDbl(value) <> 0 Then
                 ' Input that is numeric but too large for Decimal throws here rather than being
                 ' skipped.
-                m_DataQuery.AddCriteria("Reg_Bal_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Reg_Bal_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -80,7 +80,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Reg_Bal_ID"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -98,7 +98,7 @@ Public Class RegBalNonCardPymtQueryHelper
                  Not String.IsNullOrEmpty(value.Trim) Then
             ' Whitespace-only input is skipped, but a value that passes is sent untrimmed, so "
             ' ABC" filters with its leading space.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -128,7 +128,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -145,13 +145,13 @@ Public Class RegBalNonCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -162,7 +162,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Ref_Sale_Pay_CD"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -178,7 +178,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Ref_Card_Co_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -205,7 +205,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Ref_Card_Co_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -216,13 +216,13 @@ Public Class RegBalNonCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -233,7 +233,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Ref_Card_Co_CD"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -253,7 +253,7 @@ Public Class RegBalNonCardPymtQueryHelper
             ' An amount of 0 is skipped, so this cannot search for zero-amount payments; use the
             ' IN list or GreaterThan forms where zero must be matched.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Pos_Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Pos_Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -273,7 +273,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Pos_Amnt_NR"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -292,7 +292,7 @@ Public Class RegBalNonCardPymtQueryHelper
                  IsNumeric(value) Then
             ' As with Pos_Amnt_NR, a zero balance amount adds no filter.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Bal_Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Reg_Bal_Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -308,7 +308,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Reg_Bal_Amnt_NR"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -324,7 +324,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -352,7 +352,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -363,13 +363,13 @@ Public Class RegBalNonCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -380,7 +380,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Creat_BY"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -401,7 +401,7 @@ Public Class RegBalNonCardPymtQueryHelper
             ' (midnight) may not match a row stamped later that day; SetWhere_Creat_DT_DateTrunc
             ' is the whole-day form. IsDate and CDate read the string with the current culture, so
             ' "03/04" is March 4 or April 3 depending on locale.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -434,7 +434,7 @@ Public Class RegBalNonCardPymtQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EQUALS
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -452,7 +452,7 @@ Public Class RegBalNonCardPymtQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQUALS
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -482,7 +482,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -509,7 +509,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -520,13 +520,13 @@ Public Class RegBalNonCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -534,7 +534,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Mod_BY"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -553,7 +553,7 @@ Public Class RegBalNonCardPymtQueryHelper
                  IsDate(value) Then
             ' Time part is kept and no truncation is set; use SetWhere_Mod_DT_DateTrunc for a
             ' whole-day match. Parsing follows the current culture.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -582,7 +582,7 @@ Public Class RegBalNonCardPymtQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EQUALS
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -600,7 +600,7 @@ Public Class RegBalNonCardPymtQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQUALS
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -634,7 +634,7 @@ Public Class RegBalNonCardPymtQueryHelper
             ' Zero settle batch id adds no filter; to find rows without a settle batch, use IsNull
             ' instead.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Bal_Batch_Settle_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Reg_Bal_Batch_Settle_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -650,7 +650,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Reg_Bal_Batch_Settle_ID"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -670,7 +670,7 @@ Public Class RegBalNonCardPymtQueryHelper
             ' Zero deposit batch id adds no filter; to find rows without a deposit batch, use
             ' IsNull instead.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Bal_Batch_Deposit_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Reg_Bal_Batch_Deposit_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -686,7 +686,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Reg_Bal_Batch_Deposit_ID"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -705,7 +705,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -732,7 +732,7 @@ Public Class RegBalNonCardPymtQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso
                  Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -743,13 +743,13 @@ Public Class RegBalNonCardPymtQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = Nothing Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -760,7 +760,7 @@ Public Class RegBalNonCardPymtQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria()
                 .colname = "Name_TX"
-                .op = GalriVik.DataqueryOps.IN1
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

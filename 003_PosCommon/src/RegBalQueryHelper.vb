@@ -22,7 +22,7 @@ Public Class RegBalQueryHelper
         Dim qc As GalriVik.DataQueryCriteria
         qc = Me.DataQuery.NewQueryCriteria()
         qc.colname = "Reg_Bal_Summary_ID"
-        qc.op = DataqueryOps.InValuesList
+        qc.op = DataqueryOps.InQuery
         ' The outer column and the subquery select the same Reg_Bal_Summary_ID, so the IN test
         ' matches on that key alone.
         qc.NamedSubQuery = "Select Reg_Bal_Summary_ID from Reg_Bal_Summary"
@@ -31,7 +31,7 @@ Public Class RegBalQueryHelper
         qc2.colname = "Trans_DT"
         ' Both ends are taken as given. Nothing here checks that StartValue comes before
         ' EndValue.
-        qc2.op = DataqueryOps.BetweenAND
+        qc2.op = DataqueryOps.Between
         qc2.value = StartValue
         qc2.Endvalue = EndValue
         qc.NameSubQueryCriteria.Add(qc2)
@@ -41,7 +41,7 @@ Public Class RegBalQueryHelper
             Dim qc3 As GalriVik.DataQueryCriteria
             qc3 = New GalriVik.DataQueryCriteria
             qc3.colname = "Store_ID"
-            qc3.op = DataqueryOps.Equals
+            qc3.op = DataqueryOps._Equals
             qc3.value = StoreID
             qc.NameSubQueryCriteria.Add(qc3)
         End If
@@ -69,7 +69,7 @@ Public Class RegBalQueryHelper
                 ' Decimal's range, such as "1E30", passes IsNumeric and CDbl but makes CDec
                 ' raise OverflowException.
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Reg_Bal_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -94,7 +94,7 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Reg_Bal_ID"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -102,10 +102,10 @@ Public Class RegBalQueryHelper
     ''' The empty value is only a placeholder. The ListIsNull op alone decides the test.
     ''' </summary>
     Public Sub SetWhere_Reg_Bal_ID_IsNull()
-        m_DataQuery.AddCriteria("Reg_Bal_ID", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Reg_Bal_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Reg_Bal_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_Bal_ID", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Reg_Bal_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -118,7 +118,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -141,15 +141,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Reg_Bal_Summary_ID"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Reg_Bal_Summary_ID_IsNull()
-        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Reg_Bal_Summary_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Reg_Bal_Summary_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -162,7 +162,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -185,15 +185,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Reg_No_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Reg_No_NR_IsNull()
-        m_DataQuery.AddCriteria("Reg_No_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Reg_No_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Reg_No_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_No_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Reg_No_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -206,7 +206,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Pos_Sales_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Pos_Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -226,15 +226,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Pos_Sales_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Pos_Sales_NR_IsNull()
-        m_DataQuery.AddCriteria("Pos_Sales_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Pos_Sales_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Pos_Sales_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Pos_Sales_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Pos_Sales_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -246,7 +246,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Start_Cash_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Start_Cash_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -263,15 +263,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Start_Cash_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Start_Cash_NR_IsNull()
-        m_DataQuery.AddCriteria("Start_Cash_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Start_Cash_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Start_Cash_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Start_Cash_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Start_Cash_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -284,7 +284,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Over_Short_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Over_Short_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -305,15 +305,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Over_Short_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Over_Short_NR_IsNull()
-        m_DataQuery.AddCriteria("Over_Short_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Over_Short_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Over_Short_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Over_Short_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Over_Short_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -325,7 +325,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Mfg_Discnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mfg_Discnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -342,15 +342,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Mfg_Discnt_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mfg_Discnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Discnt_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Mfg_Discnt_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_Discnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Discnt_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Mfg_Discnt_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -362,7 +362,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Mfg_Discnt_Adj_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mfg_Discnt_Adj_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -379,15 +379,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Mfg_Discnt_Adj_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mfg_Discnt_Adj_NR_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Discnt_Adj_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Mfg_Discnt_Adj_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_Discnt_Adj_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Discnt_Adj_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Mfg_Discnt_Adj_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -399,7 +399,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -416,15 +416,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Tax_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Tax_NR_IsNull()
-        m_DataQuery.AddCriteria("Tax_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Tax_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Tax_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Tax_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -436,7 +436,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Sales_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -453,15 +453,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Sales_NR"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Sales_NR_IsNull()
-        m_DataQuery.AddCriteria("Sales_NR", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Sales_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sales_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Sales_NR", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Sales_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -473,7 +473,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("Trans_Count_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Trans_Count_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -493,15 +493,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Trans_Count_Nr"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Trans_Count_Nr_IsNull()
-        m_DataQuery.AddCriteria("Trans_Count_Nr", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Trans_Count_Nr", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Trans_Count_Nr_IsNotNull()
-        m_DataQuery.AddCriteria("Trans_Count_Nr", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Trans_Count_Nr", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -513,7 +513,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("OverShortPerTran", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("OverShortPerTran", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -530,15 +530,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "OverShortPerTran"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_OverShortPerTran_IsNull()
-        m_DataQuery.AddCriteria("OverShortPerTran", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("OverShortPerTran", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_OverShortPerTran_IsNotNull()
-        m_DataQuery.AddCriteria("OverShortPerTran", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("OverShortPerTran", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -550,7 +550,7 @@ Public Class RegBalQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) = True Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -576,14 +576,14 @@ Public Class RegBalQueryHelper
                 NewNode.colname = "Creat_DT"
                 NewNode.value = CDate(StartValue)
                 NewNode.Endvalue = CDate(EndValue)
-                NewNode.op = DataqueryOps.BetweenAND
+                NewNode.op = DataqueryOps.Between
                 NewNode.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) = True Then
                 Dim NewNode As GalriVik.DataQueryCriteria
                 NewNode = m_DataQuery.NewQueryCriteria()
                 NewNode.colname = "Creat_DT"
                 NewNode.value = CDate(StartValue)
-                NewNode.op = DataqueryOps.Equals
+                NewNode.op = DataqueryOps._Equals
                 NewNode.TruncDate = TruncDateField
                 NewNode.DataType = "DateTime"
             End If
@@ -600,7 +600,7 @@ Public Class RegBalQueryHelper
                 NewNode = m_DataQuery.NewQueryCriteria()
                 NewNode.colname = "Creat_DT"
                 NewNode.value = CDate(value)
-                NewNode.op = DataqueryOps.Equals
+                NewNode.op = DataqueryOps._Equals
                 NewNode.TruncDate = True
                 NewNode.DataType = "DateTime"
             End If
@@ -617,10 +617,10 @@ Public Class RegBalQueryHelper
         m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -630,7 +630,7 @@ Public Class RegBalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -656,7 +656,7 @@ Public Class RegBalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -669,13 +669,13 @@ Public Class RegBalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -687,15 +687,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -703,7 +703,7 @@ Public Class RegBalQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) = True Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -726,14 +726,14 @@ Public Class RegBalQueryHelper
                 NewNode.colname = "Mod_DT"
                 NewNode.value = CDate(StartValue)
                 NewNode.Endvalue = CDate(EndValue)
-                NewNode.op = DataqueryOps.BetweenAND
+                NewNode.op = DataqueryOps.Between
                 NewNode.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) = True Then
                 Dim NewNode As GalriVik.DataQueryCriteria
                 NewNode = m_DataQuery.NewQueryCriteria()
                 NewNode.colname = "Mod_DT"
                 NewNode.value = CDate(StartValue)
-                NewNode.op = DataqueryOps.Equals
+                NewNode.op = DataqueryOps._Equals
                 NewNode.TruncDate = TruncDateField
                 NewNode.DataType = "DateTime"
             End If
@@ -749,7 +749,7 @@ Public Class RegBalQueryHelper
                 NewNode = m_DataQuery.NewQueryCriteria()
                 NewNode.colname = "Mod_DT"
                 NewNode.value = CDate(value)
-                NewNode.op = DataqueryOps.Equals
+                NewNode.op = DataqueryOps._Equals
                 NewNode.TruncDate = True
                 NewNode.DataType = "DateTime"
             End If
@@ -762,10 +762,10 @@ Public Class RegBalQueryHelper
         m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -775,7 +775,7 @@ Public Class RegBalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -798,7 +798,7 @@ Public Class RegBalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -810,13 +810,13 @@ Public Class RegBalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -825,15 +825,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -845,7 +845,7 @@ Public Class RegBalQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) = True Then
                 If CDbl(value) <> 0D Then
-                    m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -865,15 +865,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "User_ID"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_User_ID_IsNull()
-        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_User_ID_IsNotNull()
-        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -884,7 +884,7 @@ Public Class RegBalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Memo_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Memo_TX_Contains(ByVal value As String)
@@ -907,7 +907,7 @@ Public Class RegBalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Memo_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -919,13 +919,13 @@ Public Class RegBalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Memo_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -937,15 +937,15 @@ Public Class RegBalQueryHelper
             Dim qc As GalriVik.DataQueryCriteria
             qc = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Memo_TX"
-            qc.op = DataqueryOps.InValuesList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Memo_TX_IsNull()
-        m_DataQuery.AddCriteria("Memo_TX", String.Empty, "String", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Memo_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Memo_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Memo_TX", String.Empty, "String", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Memo_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -956,7 +956,7 @@ Public Class RegBalQueryHelper
     Public Sub SetWhere_Last_Calculated_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) = True Then
-                m_DataQuery.AddCriteria("Last_Calculated_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Last_Calculated_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -979,14 +979,14 @@ Public Class RegBalQueryHelper
                 NewNode.colname = "Last_Calculated_DT"
                 NewNode.value = CDate(StartValue)
                 NewNode.Endvalue = CDate(EndValue)
-                NewNode.op = DataqueryOps.BetweenAND
+                NewNode.op = DataqueryOps.Between
                 NewNode.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) = True Then
                 Dim NewNode As GalriVik.DataQueryCriteria
                 NewNode = m_DataQuery.NewQueryCriteria()
                 NewNode.colname = "Last_Calculated_DT"
                 NewNode.value = CDate(StartValue)
-                NewNode.op = DataqueryOps.Equals
+                NewNode.op = DataqueryOps._Equals
                 NewNode.TruncDate = TruncDateField
                 NewNode.DataType = "DateTime"
             End If
@@ -1002,7 +1002,7 @@ Public Class RegBalQueryHelper
                 NewNode = m_DataQuery.NewQueryCriteria()
                 NewNode.colname = "Last_Calculated_DT"
                 NewNode.value = CDate(value)
-                NewNode.op = DataqueryOps.Equals
+                NewNode.op = DataqueryOps._Equals
                 NewNode.TruncDate = True
                 NewNode.DataType = "DateTime"
             End If
@@ -1018,10 +1018,10 @@ Public Class RegBalQueryHelper
         m_DataQuery.AddCriteria("Last_Calculated_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Last_Calculated_DT_IsNull()
-        m_DataQuery.AddCriteria("Last_Calculated_DT", String.Empty, "DateTime", DataqueryOps.ListIsNull)
+        m_DataQuery.AddCriteria("Last_Calculated_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Last_Calculated_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Last_Calculated_DT", String.Empty, "DateTime", DataqueryOps.ListIsNotNull)
+        m_DataQuery.AddCriteria("Last_Calculated_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 

@@ -24,7 +24,7 @@ Sub New()
         ' register", not register zero.
         If value = 0 Then
         Else
-            m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Reg_No_NR_GreaterThan(ByVal value As String)
@@ -49,7 +49,7 @@ Sub New()
         ' As with Reg_No_NR, a store ID of zero in any numeric spelling adds no filter.
         If value = 0 Then
         Else
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -72,7 +72,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_IP_TX_Contains(ByVal value As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -98,7 +98,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     Sub SetWhere_IP_TX(ByVal value As String, ByVal QueryOption As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -107,13 +107,13 @@ Sub New()
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -127,7 +127,7 @@ Sub New()
         ' A bill breakdown ID of zero adds no filter.
         If value = 0 Then
         Else
-            m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Sub SetWhere_Bill_Breakdown_ID_GreaterThan(ByVal value As String)
@@ -152,7 +152,7 @@ Sub New()
         If Not IsDate(value) Then Exit Sub ' check if valid date
         ' This uses AddCriteria without TruncDate. The stored time part takes part in the
         ' comparison, unlike SetWhere_Creat_DT_DateTrunc.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -179,7 +179,7 @@ Sub New()
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_DT"
             criteria.value = CDate(StartValue)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = TruncDateField
             ' DataType is set explicitly because this path fills the criteria object field by
             ' field instead of going through AddCriteria.
@@ -200,7 +200,7 @@ Sub New()
         Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         criteria.colname = "Creat_DT"
         criteria.value = CDate(value)
-        criteria.op = DataqueryOps.Equals
+        criteria.op = DataqueryOps._Equals
         criteria.TruncDate = True
         criteria.DataType = "DateTime"
 
@@ -224,7 +224,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -248,7 +248,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -257,13 +257,13 @@ Sub New()
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -276,7 +276,7 @@ Sub New()
             Exit Sub
         End If
         If Not IsDate(value) Then Exit Sub ' check if valid date
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -300,7 +300,7 @@ Sub New()
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_DT"
             criteria.value = CDate(StartValue)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = TruncDateField
             criteria.DataType = "DateTime"
 
@@ -318,7 +318,7 @@ Sub New()
         Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         criteria.colname = "Mod_DT"
         criteria.value = CDate(value)
-        criteria.op = DataqueryOps.Equals
+        criteria.op = DataqueryOps._Equals
         criteria.TruncDate = True
         criteria.DataType = "DateTime"
 
@@ -340,7 +340,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -364,7 +364,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -373,13 +373,13 @@ Sub New()
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -393,7 +393,7 @@ Sub New()
         End If
         ' Flag columns are filtered as free text. A value such as "y" matches only through the
         ' NoCase or pattern variants, not through this one.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -417,7 +417,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -426,13 +426,13 @@ Sub New()
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -444,7 +444,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Use_Default_Starting_Cash_YN_Contains(ByVal value As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -468,7 +468,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Sub SetWhere_Use_Default_Starting_Cash_YN(ByVal value As String, ByVal QueryOption As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -477,13 +477,13 @@ Sub New()
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -495,7 +495,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Sub SetWhere_Sales_Invoice_Reg_YN_Contains(ByVal value As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -519,7 +519,7 @@ Sub New()
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Sub SetWhere_Sales_Invoice_Reg_YN(ByVal value As String, ByVal QueryOption As String)
         If (value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -528,13 +528,13 @@ Sub New()
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

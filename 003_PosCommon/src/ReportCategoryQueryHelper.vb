@@ -15,7 +15,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Report_Category_CD_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -40,7 +40,7 @@ Public Class ReportCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Report_Category_CD_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -55,13 +55,13 @@ Public Class ReportCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -76,7 +76,7 @@ Public Class ReportCategoryQueryHelper
             ' DataType and no value, only the column, the operator and the list.
             Dim crit5 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit5.colname = "Report_Category_CD"
-            crit5.op = GalriVik.DataqueryOps.IN_List
+            crit5.op = GalriVik.DataqueryOps.InQuery
             crit5.StaticInValues = values
         End If
     End Sub
@@ -98,7 +98,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Report_Category_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Report_Category_Name_TX_Contains(ByVal value As String)
@@ -118,7 +118,7 @@ Public Class ReportCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Report_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -131,13 +131,13 @@ Public Class ReportCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Report_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -149,7 +149,7 @@ Public Class ReportCategoryQueryHelper
         If values.Count > 0 Then
             Dim crit5 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit5.colname = "Report_Category_Name_TX"
-            crit5.op = GalriVik.DataqueryOps.IN_List
+            crit5.op = GalriVik.DataqueryOps.InQuery
             crit5.StaticInValues = values
         End If
     End Sub
@@ -169,7 +169,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -196,13 +196,13 @@ Public Class ReportCategoryQueryHelper
                 crit5.Endvalue = CDate(EndValue)
                 ' Between_Inclusive keeps rows that equal either end. The two values are not
                 ' swapped, so an end earlier than the start is passed on as given.
-                crit5.op = GalriVik.DataqueryOps.Between_Inclusive
+                crit5.op = GalriVik.DataqueryOps.Between
                 crit5.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim crit5 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 crit5.colname = "Creat_DT"
                 crit5.value = CDate(StartValue)
-                crit5.op = GalriVik.DataqueryOps.Equals
+                crit5.op = GalriVik.DataqueryOps._Equals
                 crit5.TruncDate = TruncDateField
                 crit5.DataType = "DateTime"
 
@@ -218,7 +218,7 @@ Public Class ReportCategoryQueryHelper
             Dim crit6 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit6.colname = "Creat_DT"
             crit6.value = CDate(value)
-            crit6.op = GalriVik.DataqueryOps.Equals
+            crit6.op = GalriVik.DataqueryOps._Equals
             crit6.TruncDate = True
             crit6.DataType = "DateTime"
         End If
@@ -247,7 +247,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -267,7 +267,7 @@ Public Class ReportCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -279,13 +279,13 @@ Public Class ReportCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -297,7 +297,7 @@ Public Class ReportCategoryQueryHelper
         If values.Count > 0 Then
             Dim crit5 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit5.colname = "Creat_BY"
-            crit5.op = GalriVik.DataqueryOps.IN_List
+            crit5.op = GalriVik.DataqueryOps.InQuery
             crit5.StaticInValues = values
         End If
     End Sub
@@ -315,7 +315,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -338,13 +338,13 @@ Public Class ReportCategoryQueryHelper
                 crit5.value = CDate(StartValue)
                 crit5.Endvalue = CDate(EndValue)
                 ' Inclusive at both ends. The start and end values are used in the order given.
-                crit5.op = GalriVik.DataqueryOps.Between_Inclusive
+                crit5.op = GalriVik.DataqueryOps.Between
                 crit5.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim crit5 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 crit5.colname = "Mod_DT"
                 crit5.value = CDate(StartValue)
-                crit5.op = GalriVik.DataqueryOps.Equals
+                crit5.op = GalriVik.DataqueryOps._Equals
                 crit5.TruncDate = TruncDateField
                 crit5.DataType = "DateTime"
 
@@ -359,7 +359,7 @@ Public Class ReportCategoryQueryHelper
             Dim crit6 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit6.colname = "Mod_DT"
             crit6.value = CDate(value)
-            crit6.op = GalriVik.DataqueryOps.Equals
+            crit6.op = GalriVik.DataqueryOps._Equals
             crit6.TruncDate = True
             crit6.DataType = "DateTime"
         End If
@@ -386,7 +386,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -406,7 +406,7 @@ Public Class ReportCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -418,13 +418,13 @@ Public Class ReportCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -436,7 +436,7 @@ Public Class ReportCategoryQueryHelper
         If values.Count > 0 Then
             Dim crit5 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit5.colname = "Mod_BY"
-            crit5.op = GalriVik.DataqueryOps.IN_List
+            crit5.op = GalriVik.DataqueryOps.InQuery
             crit5.StaticInValues = values
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -474,7 +474,7 @@ Public Class ReportCategoryQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -487,13 +487,13 @@ Public Class ReportCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -505,7 +505,7 @@ Public Class ReportCategoryQueryHelper
         If values.Count > 0 Then
             Dim crit5 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit5.colname = "Activ_YN"
-            crit5.op = GalriVik.DataqueryOps.IN_List
+            crit5.op = GalriVik.DataqueryOps.InQuery
             crit5.StaticInValues = values
         End If
     End Sub
@@ -522,7 +522,7 @@ Public Class ReportCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_ShowOnMenu_YN_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ShowOnMenu_YN_Contains(ByVal value As String)
@@ -542,7 +542,7 @@ Public Class ReportCategoryQueryHelper
     End Sub
     Public Sub SetWhere_ShowOnMenu_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -554,13 +554,13 @@ Public Class ReportCategoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ShowOnMenu_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -572,7 +572,7 @@ Public Class ReportCategoryQueryHelper
         If values.Count > 0 Then
             Dim crit5 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit5.colname = "ShowOnMenu_YN"
-            crit5.op = GalriVik.DataqueryOps.IN_List
+            crit5.op = GalriVik.DataqueryOps.InQuery
             crit5.StaticInValues = values
         End If
     End Sub

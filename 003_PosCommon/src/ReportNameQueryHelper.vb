@@ -15,7 +15,7 @@ Partial Public Class ReportNameQueryHelper
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The text is converted to Decimal before it is stored, so "12" and "12.0" give the
             ' same criterion value.
-            m_DataQuery.AddCriteria("Report_ID", CDec(value), "Decimal", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Report_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -28,7 +28,7 @@ Partial Public Class ReportNameQueryHelper
         ' Unlike the Equals form, zero passes this guard. The raw string is stored rather than a
         ' converted number.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Report_ID", value, "Decimal", DataqueryOps.Greater)
+            m_DataQuery.AddCriteria("Report_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
 
     End Sub
@@ -51,7 +51,7 @@ Partial Public Class ReportNameQueryHelper
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' No case flag is passed here, which is the only difference from the EqualsNoCase form
             ' below.
-            m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_Name_TX_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -99,7 +99,7 @@ Partial Public Class ReportNameQueryHelper
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This is the same call as Equals except for the trailing True flag.
-            m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -121,10 +121,10 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing QueryOption equals String.Empty in VB comparison, so it also lands
                 ' here as an exact match.
-                m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.EndsWith, True)
@@ -133,7 +133,7 @@ Partial Public Class ReportNameQueryHelper
 
                 ' Empty options are already taken by the "E" branch, so only "ENC" reaches this
                 ' call.
-                m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Report_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -155,7 +155,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_Category_CD_Equals(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_Category_CD_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -200,7 +200,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_Category_CD_EqualsNoCase(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -218,10 +218,10 @@ Partial Public Class ReportNameQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Nothing or an empty QueryOption falls into this exact match.
-                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.EndsWith, True)
@@ -229,7 +229,7 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' This is reached only for "ENC", because empty options stop at the "E" branch.
-                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Report_Category_CD", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -253,7 +253,7 @@ Partial Public Class ReportNameQueryHelper
         ' different dates on differently configured machines. Text that does not parse adds no
         ' condition.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -293,7 +293,7 @@ Partial Public Class ReportNameQueryHelper
                 Dim BetweenList As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 BetweenList.colname = "Creat_DT"
                 BetweenList.value = CDate(StartValue)
-                BetweenList.op = DataqueryOps.equals
+                BetweenList.op = DataqueryOps._Equals
                 BetweenList.TruncDate = TruncDateField
                 BetweenList.DataType = "DateTime"
             End If
@@ -313,7 +313,7 @@ Partial Public Class ReportNameQueryHelper
             Dim DateTrunc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             DateTrunc.colname = "Creat_DT"
             DateTrunc.value = CDate(value)
-            DateTrunc.op = DataqueryOps.equals
+            DateTrunc.op = DataqueryOps._Equals
             DateTrunc.TruncDate = True
             DateTrunc.DataType = "DateTime"
         End If
@@ -327,7 +327,7 @@ Partial Public Class ReportNameQueryHelper
 
         ' The Date parameter is used as given, with no empty or validity check, so every call adds
         ' a condition.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Greater)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
     ''' <summary>
@@ -336,7 +336,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
 
         ' The Date parameter is used as given, with no check, so every call adds a condition.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Less)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
     ''' <summary>
@@ -356,7 +356,7 @@ Partial Public Class ReportNameQueryHelper
         ' Null, empty and whitespace-only values add no condition, and the value is kept
         ' untrimmed.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -379,7 +379,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -401,7 +401,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -419,10 +419,10 @@ Partial Public Class ReportNameQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption is treated as an exact match.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
@@ -430,7 +430,7 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" gets here, because an empty option is taken by the "E" branch.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -452,7 +452,7 @@ Partial Public Class ReportNameQueryHelper
 
         ' Text that IsDate rejects under the current culture adds no condition.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -489,7 +489,7 @@ Partial Public Class ReportNameQueryHelper
                 Dim BetweenList As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 BetweenList.colname = "Mod_DT"
                 BetweenList.value = CDate(StartValue)
-                BetweenList.op = DataqueryOps.equals
+                BetweenList.op = DataqueryOps._Equals
                 BetweenList.TruncDate = TruncDateField
                 BetweenList.DataType = "DateTime"
             End If
@@ -508,7 +508,7 @@ Partial Public Class ReportNameQueryHelper
             Dim DateTrunc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             DateTrunc.colname = "Mod_DT"
             DateTrunc.value = CDate(value)
-            DateTrunc.op = DataqueryOps.equals
+            DateTrunc.op = DataqueryOps._Equals
             DateTrunc.TruncDate = True
             DateTrunc.DataType = "DateTime"
         End If
@@ -521,7 +521,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
 
         ' The Date argument is not validated, so the condition is always added.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Greater)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
     ''' <summary>
@@ -530,7 +530,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
 
         ' The Date argument is not validated, so the condition is always added.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Less)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
     ''' <summary>
@@ -548,7 +548,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -571,7 +571,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -593,7 +593,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -610,10 +610,10 @@ Partial Public Class ReportNameQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Nothing or empty QueryOption is handled here as an exact match.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
@@ -621,7 +621,7 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' This is reachable only with "ENC".
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -644,7 +644,7 @@ Partial Public Class ReportNameQueryHelper
         ' The flag column goes through the same string guard as the text columns. The code does
         ' not restrict the value to particular letters, so any non-blank text is stored.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -669,7 +669,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -691,7 +691,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -709,10 +709,10 @@ Partial Public Class ReportNameQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption gives this exact match.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
@@ -720,7 +720,7 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -742,7 +742,7 @@ Partial Public Class ReportNameQueryHelper
 
         ' Any non-blank text is accepted as the flag value. Blank or null input adds no condition.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -765,7 +765,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Default_YN_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -787,7 +787,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Default_YN_EqualsNoCase(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -804,10 +804,10 @@ Partial Public Class ReportNameQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption gives this exact match.
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EndsWith, True)
@@ -815,7 +815,7 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -837,7 +837,7 @@ Partial Public Class ReportNameQueryHelper
 
         ' Blank or null input adds no condition, and the stored value is not trimmed.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -860,7 +860,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_Type_CD_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -882,7 +882,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_Type_CD_EqualsNoCase(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -899,10 +899,10 @@ Partial Public Class ReportNameQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption gives this exact match.
-                m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.EndsWith, True)
@@ -910,7 +910,7 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Report_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -933,7 +933,7 @@ Partial Public Class ReportNameQueryHelper
         ' Blank or null input adds no condition. Surrounding spaces in a file name are kept in the
         ' stored value.
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -956,7 +956,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_FileName_TX_StartsWith(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -978,7 +978,7 @@ Partial Public Class ReportNameQueryHelper
     Public Sub SetWhere_Report_FileName_TX_EqualsNoCase(ByVal value As String)
 
         If value <> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -995,10 +995,10 @@ Partial Public Class ReportNameQueryHelper
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption gives this exact match.
-                m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.EndsWith, True)
@@ -1006,7 +1006,7 @@ Partial Public Class ReportNameQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria("Report_FileName_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If

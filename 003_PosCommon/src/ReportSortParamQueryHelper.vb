@@ -17,7 +17,7 @@ Public Class ReportSortParamQueryHelper
         ' AndAlso short-circuits, so Trim runs only on a non-Nothing value, and CDbl runs only
         ' after IsNumeric has passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sort_Param_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Sort_Param_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -41,7 +41,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Sort_Param_ID"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sort_Param_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -100,7 +100,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sort_Param_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -116,13 +116,13 @@ Public Class ReportSortParamQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Sort_Param_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -136,7 +136,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Sort_Param_Name_TX"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Report_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Report_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Report_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -180,7 +180,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Report_ID"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -234,7 +234,7 @@ Public Class ReportSortParamQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -250,7 +250,7 @@ Public Class ReportSortParamQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -285,7 +285,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -312,7 +312,7 @@ Public Class ReportSortParamQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -325,13 +325,13 @@ Public Class ReportSortParamQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -345,7 +345,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Creat_BY"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -367,7 +367,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -399,7 +399,7 @@ Public Class ReportSortParamQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -415,7 +415,7 @@ Public Class ReportSortParamQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -448,7 +448,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -475,7 +475,7 @@ Public Class ReportSortParamQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -488,13 +488,13 @@ Public Class ReportSortParamQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -508,7 +508,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Mod_BY"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -530,7 +530,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -557,7 +557,7 @@ Public Class ReportSortParamQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -570,13 +570,13 @@ Public Class ReportSortParamQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -590,7 +590,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Activ_YN"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -612,7 +612,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -639,7 +639,7 @@ Public Class ReportSortParamQueryHelper
 
     Public Sub SetWhere_Default_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -652,13 +652,13 @@ Public Class ReportSortParamQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Default_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -672,7 +672,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Default_YN"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub
@@ -693,7 +693,7 @@ Public Class ReportSortParamQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sort_Param_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -720,7 +720,7 @@ Public Class ReportSortParamQueryHelper
 
     Public Sub SetWhere_Sort_Param_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -733,13 +733,13 @@ Public Class ReportSortParamQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Sort_Param_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -753,7 +753,7 @@ Public Class ReportSortParamQueryHelper
             Dim dq As DataQueryCriteria
             dq = MyBase.DataQuery.NewQueryCriteria
             dq.colname = "Sort_Param_CD"
-            dq.op = DataqueryOps.INLIST
+            dq.op = DataqueryOps.InQuery
             dq.StaticInValues = values
         End If
     End Sub

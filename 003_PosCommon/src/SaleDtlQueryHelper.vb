@@ -19,20 +19,20 @@ Public Class SaleDtlQueryHelper
         ' the SQL test on a null gives unknown rather than true.
         Dim catcrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         catcrit.colname = "Category_ID"
-        catcrit.op = GalriVik.DataqueryOps.NotIn
+        catcrit.op = GalriVik.DataqueryOps.NotInQuery
         catcrit.NamedSubQuery = "SELECT Category_ID FROM Category"
         ' Built with New rather than NewQueryCriteria, so it is attached only to the subquery
         ' through NameSubQueryCriteria and does not filter the line items directly.
         Dim excludereports As GalriVik.DataQueryCriteria = New DataQueryCriteria()
         excludereports.colname = "Exclude_From_Report_YN"
-        excludereports.op = DataqueryOps.Eq
+        excludereports.op = DataqueryOps._Equals
         excludereports.value = "Y"
         catcrit.NameSubQueryCriteria.Add(excludereports)
         ' Only active categories feed the exclusion list. The lines of an inactive category that
         ' is flagged for exclusion therefore still appear.
         Dim activecrit As GalriVik.DataQueryCriteria = New DataQueryCriteria()
         activecrit.colname = "Activ_YN"
-        activecrit.op = DataqueryOps.Eq
+        activecrit.op = DataqueryOps._Equals
         activecrit.value = "Y"
         catcrit.NameSubQueryCriteria.Add(activecrit)
 
@@ -44,19 +44,19 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhereIsSale_Void_YN(ByVal value As String)
         Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         crit.colname = "Sale_ID"
-        crit.op = GalriVik.DataqueryOps.In
+        crit.op = GalriVik.DataqueryOps.InQuery
         crit.NamedSubQuery = "Select Sale_ID from Sale"
         ' Subquery criteria are created with New so they stay inside the Sale subquery and are not
         ' applied to Sale_Dtl columns.
         Dim se As GalriVik.DataQueryCriteria = New DataQueryCriteria()
         se.colname = "Void_YN"
-        se.op = DataqueryOps.Eq
+        se.op = DataqueryOps._Equals
         se.value = value
         crit.NameSubQueryCriteria.Add(se)
         Dim sa As GalriVik.DataQueryCriteria = New DataQueryCriteria()
         ' Qualified with Sale, the table the subquery reads.
         sa.colname = "Sale.Activ_YN"
-        sa.op = DataqueryOps.Eq
+        sa.op = DataqueryOps._Equals
         sa.value = "Y"
         crit.NameSubQueryCriteria.Add(sa)
 
@@ -73,12 +73,12 @@ Public Class SaleDtlQueryHelper
         ' ones, and the value is not checked for blank input.
         Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         crit.colname = "Sale_ID"
-        crit.op = GalriVik.DataqueryOps.In
+        crit.op = GalriVik.DataqueryOps.InQuery
         crit.NamedSubQuery = "Select Sale_ID from Sale"
 
         Dim se As GalriVik.DataQueryCriteria = New DataQueryCriteria()
         se.colname = "Reg_Num_NR"
-        se.op = DataqueryOps.Eq
+        se.op = DataqueryOps._Equals
         se.value = value
         crit.NameSubQueryCriteria.Add(se)
 
@@ -93,11 +93,11 @@ Public Class SaleDtlQueryHelper
 
         Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         crit.colname = "Sale_ID"
-        crit.op = GalriVik.DataqueryOps.In
+        crit.op = GalriVik.DataqueryOps.InQuery
         crit.NamedSubQuery = "Select Sale_ID from Sale"
         Dim cashier As GalriVik.DataQueryCriteria = New DataQueryCriteria()
         cashier.colname = "Users_UserID"
-        cashier.op = DataqueryOps.Eq
+        cashier.op = DataqueryOps._Equals
         cashier.value = value
         crit.NameSubQueryCriteria.Add(cashier)
        
@@ -110,18 +110,18 @@ Public Class SaleDtlQueryHelper
       
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Sale_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Sale_ID from Sale"
             Dim se As GalriVik.DataQueryCriteria = New DataQueryCriteria()
             se.colname = "Cust_ID"
-            se.op = DataqueryOps.Eq
+            se.op = DataqueryOps._Equals
             se.value = value
             crit.NameSubQueryCriteria.Add(se)
 
             ' Without this test, lines of inactive sales for the customer would be returned.
             Dim sa As GalriVik.DataQueryCriteria = New DataQueryCriteria()
             sa.colname = "Sale.Activ_YN"
-            sa.op = DataqueryOps.Eq
+            sa.op = DataqueryOps._Equals
             sa.value = "Y"
             crit.NameSubQueryCriteria.Add(sa)
 
@@ -129,7 +129,7 @@ Public Class SaleDtlQueryHelper
             ' the line's own Void_YN column.
             Dim din As GalriVik.DataQueryCriteria = New DataQueryCriteria()
             din.colname = "Sale.Void_YN"
-            din.op = DataqueryOps.Eq
+            din.op = DataqueryOps._Equals
             din.value = "N"
         crit.NameSubQueryCriteria.Add(din)
     End Sub
@@ -143,7 +143,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             Dim str As String = String.Empty
             ' Entries that fail IsNumeric are skipped without notice. Example: {"12", "abc",
             ' "3.50"} gives the text "12, 3.5".
@@ -176,7 +176,7 @@ Public Class SaleDtlQueryHelper
         ' Decimal range, such as "1E30", passes these tests and makes CDec throw
         ' OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -188,7 +188,7 @@ Public Class SaleDtlQueryHelper
         ' The text is passed unconverted. Unlike Equals, zero is accepted here, so "0" keeps IDs
         ' above 0.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -203,7 +203,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Sale_Dtl_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -232,7 +232,7 @@ Public Class SaleDtlQueryHelper
         ' Same guards as the other numeric Equals helpers: zero adds nothing, and an out-of-range
         ' number makes CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -243,7 +243,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Sale_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed without conversion, and zero is allowed here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -257,7 +257,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Sale_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -285,7 +285,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         ' Item_ID 0 adds no criterion, because CDbl(value) <> Nothing is False for zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -296,7 +296,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes the guards here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -310,7 +310,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -339,7 +339,7 @@ Public Class SaleDtlQueryHelper
         ' A Nothing, empty or whitespace-only value adds nothing. Any other value is passed
         ' untrimmed, so " ABC " keeps its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -386,7 +386,7 @@ Public Class SaleDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Differs from SetWhere_Sku_TX_Equals only in the trailing True, which gives the
             ' case-insensitive form described above.
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -410,13 +410,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -431,7 +431,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Sku_TX"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -459,7 +459,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         ' A blank or whitespace-only name adds nothing; other values are passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -505,7 +505,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' The trailing True is the only difference from SetWhere_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -528,13 +528,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -549,7 +549,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Name_TX"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -577,7 +577,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Qty_Sold_NR_Equals(ByVal value As String)
         ' A quantity of 0 adds no criterion. A negative quantity such as "-1" passes the guards.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -588,7 +588,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Qty_Sold_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero is accepted here, unlike Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Qty_Sold_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Qty_Sold_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -602,7 +602,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Qty_Sold_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -631,7 +631,7 @@ Public Class SaleDtlQueryHelper
         ' Searching for a zero unit price adds no criterion, so the search then spans all prices.
         ' "1E30" passes IsNumeric and makes CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -642,7 +642,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Unit_Price_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed, so "0" keeps prices above zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -656,7 +656,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Unit_Price_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -685,7 +685,7 @@ Public Class SaleDtlQueryHelper
         ' A blank value adds nothing; "Y" and "y" differ here because there is no case-insensitive
         ' flag.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -731,7 +731,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' The trailing True makes this the case-insensitive match, so "y" finds "Y".
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -754,13 +754,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -775,7 +775,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Tax_YN"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -803,7 +803,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Percent_NR_Equals(ByVal value As String)
         ' A percent of 0 adds no criterion, because zero equals Nothing for a Double.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Percent_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Percent_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -814,7 +814,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Percent_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Percent_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Percent_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -828,7 +828,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Percent_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -856,7 +856,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Scan_TX_Equals(ByVal value As String)
         ' A blank value adds nothing; other values are passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -902,7 +902,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Only the trailing True separates this from SetWhere_Scan_TX_Equals.
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -925,13 +925,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -946,7 +946,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Scan_TX"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -974,7 +974,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
         ' A blank value adds nothing; other values are passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1019,7 +1019,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1042,13 +1042,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1063,7 +1063,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Ref_Sale_Dtl_CD"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1091,7 +1091,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_ERRCRCT_YN_Equals(ByVal value As String)
         ' A blank value adds nothing; the comparison here is case-sensitive.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1136,7 +1136,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_ERRCRCT_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1159,13 +1159,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1180,7 +1180,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "ERRCRCT_YN"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1208,7 +1208,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Calc_Qty_Sold_Equals(ByVal value As String)
         ' A value of 0 adds no criterion; out-of-range numeric text makes CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1219,7 +1219,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Calc_Qty_Sold_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Calc_Qty_Sold", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Calc_Qty_Sold", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1233,7 +1233,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Calc_Qty_Sold"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1263,7 +1263,7 @@ Public Class SaleDtlQueryHelper
         ' dates under different regional settings. A string without a time part becomes midnight.
         ' To match a whole day, use SetWhere_Sale_Dtl_DT_DateTrunc.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1298,13 +1298,13 @@ Public Class SaleDtlQueryHelper
                 crit.colname = "Sale_Dtl_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.Btw
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf Isdate(StartValue) Then
                 Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Sale_Dtl_DT"
                 crit.value = CDate(StartValue)
-                crit.op = DataqueryOps.Eq
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -1319,7 +1319,7 @@ Public Class SaleDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Sale_Dtl_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Eq
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -1332,7 +1332,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Sale_Dtl_DT_GreaterThan(ByVal value As DateTime)
         ' A DateTime cannot be Nothing. Passing Nothing gives DateTime.MinValue, and the criterion
         ' is still added.
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.Gr)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for  Sale_Dtl_DT column.
@@ -1341,7 +1341,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Sale_Dtl_DT_LessThan(ByVal value As DateTime)
         ' There is no guard: every call adds a criterion, including one for DateTime.MinValue.
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.Le)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for Sale_Dtl_DT column.  The where clause is constructed with a null value.
@@ -1367,7 +1367,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_POS_Sale_Dtl_ID_Equals(ByVal value As String)
         ' An ID of 0 adds no criterion; out-of-range numeric text makes CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1378,7 +1378,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1392,7 +1392,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "POS_Sale_Dtl_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1420,7 +1420,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Old_Price_NR_Equals(ByVal value As String)
         ' A zero old price adds no criterion, so the search spans all old prices.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1431,7 +1431,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Old_Price_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; "0" keeps old prices above zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Old_Price_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Old_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1445,7 +1445,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Old_Price_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1473,7 +1473,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_Equals(ByVal value As String)
         ' A parent ID of 0 adds no criterion. To find lines without a parent value, use IsNull.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1484,7 +1484,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1498,7 +1498,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Parent_POS_Sale_Dtl_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1526,7 +1526,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Return_ID_Equals(ByVal value As String)
         ' A Return_ID of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1537,7 +1537,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Return_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Return_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Return_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1551,7 +1551,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Return_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1579,7 +1579,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         ' A blank value adds nothing; the comparison is case-sensitive.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1624,7 +1624,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1647,13 +1647,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1668,7 +1668,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "POS_Discountable_YN"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1696,7 +1696,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         ' A blank value adds nothing; the comparison is case-sensitive.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1741,7 +1741,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1764,13 +1764,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1785,7 +1785,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Food_Stamps_YN"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1813,7 +1813,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         ' A Dept_ID of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1824,7 +1824,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1838,7 +1838,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Dept_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1867,7 +1867,7 @@ Public Class SaleDtlQueryHelper
         ' A Category_ID of 0 adds no criterion. This tests the line's own column, whereas
         ' SetWhere_Category_ID_NOT_IN_Exclude_From_Report goes through the Category table.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1878,7 +1878,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1892,7 +1892,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Category_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1920,7 +1920,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         ' A Sub_Category_ID of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1931,7 +1931,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1945,7 +1945,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Sub_Category_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1973,7 +1973,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         ' A zero cost adds no criterion, so the search spans all costs.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1984,7 +1984,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; "0" keeps costs above zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -1998,7 +1998,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Cost_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2026,7 +2026,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Reg_Sell_Price_NR_Equals(ByVal value As String)
         ' A zero price adds no criterion; out-of-range numeric text makes CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2037,7 +2037,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Reg_Sell_Price_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -2051,7 +2051,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Reg_Sell_Price_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2079,7 +2079,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
         ' A value of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2090,7 +2090,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_POS_Sale_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("POS_Sale_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -2104,7 +2104,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "POS_Sale_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2132,7 +2132,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Dol_Sold_NR_Equals(ByVal value As String)
         ' A zero amount adds no criterion. Negative amounts such as "-2.50" pass the guards.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2143,7 +2143,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Dol_Sold_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; "0" keeps amounts above zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Dol_Sold_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -2157,7 +2157,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Dol_Sold_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2185,7 +2185,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
         ' A blank value adds nothing; other values are passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2230,7 +2230,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2253,13 +2253,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2274,7 +2274,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Account_Tx"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2302,7 +2302,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' A blank value adds nothing; the comparison is case-sensitive.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2347,7 +2347,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2370,13 +2370,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2391,7 +2391,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Creat_BY"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2420,7 +2420,7 @@ Public Class SaleDtlQueryHelper
         ' Culture-dependent parse. A date without a time becomes midnight;
         ' SetWhere_Creat_DT_DateTrunc matches the whole day.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2454,13 +2454,13 @@ Public Class SaleDtlQueryHelper
                 crit.colname = "Creat_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.Btw
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf Isdate(StartValue) Then
                 Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Creat_DT"
                 crit.value = CDate(StartValue)
-                crit.op = DataqueryOps.Eq
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -2474,7 +2474,7 @@ Public Class SaleDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Creat_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Eq
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -2486,7 +2486,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
         ' DateTime cannot be Nothing; Nothing arrives as DateTime.MinValue and is still added.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Gr)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for  Creat_DT column.
@@ -2495,7 +2495,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
         ' There is no guard: every call adds a criterion.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Le)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for Creat_DT column.  The where clause is constructed with a null value.
@@ -2521,7 +2521,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' A blank value adds nothing; the comparison is case-sensitive.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2566,7 +2566,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2589,13 +2589,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2610,7 +2610,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Mod_BY"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2639,7 +2639,7 @@ Public Class SaleDtlQueryHelper
         ' Culture-dependent parse. A date without a time becomes midnight;
         ' SetWhere_Mod_DT_DateTrunc matches the whole day.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2673,13 +2673,13 @@ Public Class SaleDtlQueryHelper
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.Btw
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf Isdate(StartValue) Then
                 Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
-                crit.op = DataqueryOps.Eq
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -2693,7 +2693,7 @@ Public Class SaleDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Mod_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Eq
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -2705,7 +2705,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
         ' DateTime cannot be Nothing; Nothing arrives as DateTime.MinValue and is still added.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Gr)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for  Mod_DT column.
@@ -2714,7 +2714,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
         ' There is no guard: every call adds a criterion.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Le)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for Mod_DT column.  The where clause is constructed with a null value.
@@ -2741,7 +2741,7 @@ Public Class SaleDtlQueryHelper
         ' This tests the line's own Activ_YN. The sale subquery helpers test Sale.Activ_YN
         ' instead.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2786,7 +2786,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2809,13 +2809,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2830,7 +2830,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Activ_YN"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2858,7 +2858,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         ' A Store_ID of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2869,7 +2869,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -2883,7 +2883,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Store_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2911,7 +2911,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Ext_Price_NR_Equals(ByVal value As String)
         ' A zero extended price adds no criterion; out-of-range numeric text makes CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2922,7 +2922,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Ext_Price_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; "0" keeps extended prices above zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -2936,7 +2936,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Ext_Price_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2964,7 +2964,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
         ' A blank value adds nothing; other values are passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3009,7 +3009,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3032,13 +3032,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3053,7 +3053,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Ref_Price_CD"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -3082,7 +3082,7 @@ Public Class SaleDtlQueryHelper
         ' Culture-dependent parse. A date without a time becomes midnight;
         ' SetWhere_Trans_DT_DateTrunc matches the whole day.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3116,13 +3116,13 @@ Public Class SaleDtlQueryHelper
                 crit.colname = "Trans_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.Btw
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf Isdate(StartValue) Then
                 Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Trans_DT"
                 crit.value = CDate(StartValue)
-                crit.op = DataqueryOps.Eq
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -3136,7 +3136,7 @@ Public Class SaleDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Trans_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Eq
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -3148,7 +3148,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Trans_DT_GreaterThan(ByVal value As DateTime)
         ' DateTime cannot be Nothing; Nothing arrives as DateTime.MinValue and is still added.
-        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.Gr)
+        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for  Trans_DT column.
@@ -3157,7 +3157,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Trans_DT_LessThan(ByVal value As DateTime)
         ' There is no guard: every call adds a criterion.
-        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.Le)
+        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Use to set criteria for Trans_DT column.  The where clause is constructed with a null value.
@@ -3184,7 +3184,7 @@ Public Class SaleDtlQueryHelper
         ' This tests the line's own Void_YN. SetWhereIsSale_Void_YN tests the sale's Void_YN
         ' through a subquery.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3229,7 +3229,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3252,13 +3252,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3273,7 +3273,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Void_YN"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -3301,7 +3301,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Modifiers_TX_Equals(ByVal value As String)
         ' A blank value adds nothing; other values are passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3346,7 +3346,7 @@ Public Class SaleDtlQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Modifiers_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3369,13 +3369,13 @@ Public Class SaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Eq)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Eq, True)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3390,7 +3390,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Modifiers_TX"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -3418,7 +3418,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Ref_Cust_Group_ID_Equals(ByVal value As String)
         ' A group ID of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3429,7 +3429,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Ref_Cust_Group_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -3443,7 +3443,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Ref_Cust_Group_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -3472,7 +3472,7 @@ Public Class SaleDtlQueryHelper
         ' This tests the line's own Cust_ID. SetWhereSaleEqualCustID goes through Sale and also
         ' requires an active, non-voided sale. A Cust_ID of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3483,7 +3483,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -3497,7 +3497,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Cust_ID"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -3525,7 +3525,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Parent_POS_SALE_NR_Equals(ByVal value As String)
         ' A value of 0 adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> Nothing Then
-            m_DataQuery.AddCriteria("Parent_POS_SALE_NR", CDec(value), "Decimal", DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Parent_POS_SALE_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3536,7 +3536,7 @@ Public Class SaleDtlQueryHelper
     Public Sub SetWhere_Parent_POS_SALE_NR_GreaterThan(ByVal value As String)
         ' Raw text is passed; zero passes here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Parent_POS_SALE_NR", value, "Decimal", DataqueryOps.Gr)
+            m_DataQuery.AddCriteria("Parent_POS_SALE_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -3550,7 +3550,7 @@ Public Class SaleDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             crit.colname = "Parent_POS_SALE_NR"
-            crit.op = GalriVik.DataqueryOps.In
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

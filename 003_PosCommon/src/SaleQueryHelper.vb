@@ -20,7 +20,7 @@ Public Class SaleQueryHelper
            ' AndAlso short-circuits, so Trim is never called on Nothing and the conversions never
            ' see non-numeric text.
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -43,7 +43,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Sale_ID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -73,7 +73,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Store_ID_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -94,7 +94,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Store_ID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -116,7 +116,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Reg_Num_NR_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -136,7 +136,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Reg_Num_NR"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -157,7 +157,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_User_ID_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -177,7 +177,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "User_ID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -199,7 +199,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_POS_Sale_NR_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -219,7 +219,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "POS_Sale_NR"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -241,7 +241,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Trans_DT_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-               m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -263,7 +263,7 @@ Public Class SaleQueryHelper
 				crit.colname = "Trans_DT"
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.InDateRange
+				crit.op = DataqueryOps.Between
 				' TruncDate comes from the caller here, while DateTrunc always sets it to
 				' True.
 				crit.TruncDate = TruncDateField
@@ -271,7 +271,7 @@ Public Class SaleQueryHelper
 				Dim crit = m_DataQuery.NewQueryCriteria
 				crit.colname = "Trans_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -287,7 +287,7 @@ Public Class SaleQueryHelper
 			Dim crit = m_DataQuery.NewQueryCriteria
 			crit.colname = "Trans_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -328,7 +328,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_DT_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-               m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -348,13 +348,13 @@ Public Class SaleQueryHelper
 				crit.colname = "Sale_DT"
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.InDateRange
+				crit.op = DataqueryOps.Between
 				crit.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim crit = m_DataQuery.NewQueryCriteria
 				crit.colname = "Sale_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -369,7 +369,7 @@ Public Class SaleQueryHelper
 			Dim crit = m_DataQuery.NewQueryCriteria
 			crit.colname = "Sale_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -406,7 +406,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Void_YN_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -433,7 +433,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Void_YN_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -453,7 +453,7 @@ Public Class SaleQueryHelper
                ' Or evaluates both sides, which is harmless here because both are plain string
                ' comparisons.
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -468,7 +468,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -482,7 +482,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Void_YN"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -507,7 +507,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Total_NR_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -527,7 +527,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Total_NR"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -548,7 +548,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Trans_Complete_DT_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-               m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -568,13 +568,13 @@ Public Class SaleQueryHelper
 				crit.colname = "Trans_Complete_DT"
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.InDateRange
+				crit.op = DataqueryOps.Between
 				crit.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim crit = m_DataQuery.NewQueryCriteria
 				crit.colname = "Trans_Complete_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -590,7 +590,7 @@ Public Class SaleQueryHelper
 			Dim crit = m_DataQuery.NewQueryCriteria
 			crit.colname = "Trans_Complete_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -626,7 +626,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Trans_UID_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -649,7 +649,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Trans_UID_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -664,7 +664,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -679,7 +679,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -692,7 +692,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Trans_UID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -713,7 +713,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cust_Card_CD_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -736,7 +736,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Cust_Card_CD_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -750,7 +750,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -765,7 +765,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Cust_Card_CD", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -778,7 +778,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Cust_Card_CD"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -799,7 +799,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-               m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -819,13 +819,13 @@ Public Class SaleQueryHelper
 				crit.colname = "Creat_DT"
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.InDateRange
+				crit.op = DataqueryOps.Between
 				crit.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim crit = m_DataQuery.NewQueryCriteria
 				crit.colname = "Creat_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -840,7 +840,7 @@ Public Class SaleQueryHelper
 			Dim crit = m_DataQuery.NewQueryCriteria
 			crit.colname = "Creat_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -873,7 +873,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -893,7 +893,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -908,7 +908,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -923,7 +923,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -936,7 +936,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Creat_BY"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -957,7 +957,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-               m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -977,13 +977,13 @@ Public Class SaleQueryHelper
 				crit.colname = "Mod_DT"
 				crit.value = CDate(StartValue)
 				crit.Endvalue = CDate(EndValue)
-				crit.op = DataqueryOps.InDateRange
+				crit.op = DataqueryOps.Between
 				crit.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim crit = m_DataQuery.NewQueryCriteria
 				crit.colname = "Mod_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -998,7 +998,7 @@ Public Class SaleQueryHelper
 			Dim crit = m_DataQuery.NewQueryCriteria
 			crit.colname = "Mod_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -1031,7 +1031,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -1051,7 +1051,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -1065,7 +1065,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -1080,7 +1080,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -1093,7 +1093,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Mod_BY"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1114,7 +1114,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -1134,7 +1134,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -1149,7 +1149,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -1164,7 +1164,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -1177,7 +1177,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Activ_YN"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1198,7 +1198,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Users_UserID_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1218,7 +1218,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Users_UserID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1239,7 +1239,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cust_ID_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1259,7 +1259,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Cust_ID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1280,7 +1280,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Card_No_TX_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	''' <summary>
@@ -1303,7 +1303,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Card_No_TX_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -1317,7 +1317,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -1332,7 +1332,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -1345,7 +1345,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Card_No_TX"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1366,7 +1366,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Invoice_ID_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1386,7 +1386,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Invoice_ID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1408,7 +1408,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Total_Points_Earned_NR_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Total_Points_Earned_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Total_Points_Earned_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1428,7 +1428,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Total_Points_Earned_NR"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1449,7 +1449,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_Sts_CD_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	Public Sub SetWhere_Sale_Sts_CD_Contains(value As String)
@@ -1469,7 +1469,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Sale_Sts_CD_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -1484,7 +1484,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -1499,7 +1499,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -1512,7 +1512,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Sale_Sts_CD"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1533,7 +1533,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SuspendSale_ID_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	Public Sub SetWhere_SuspendSale_ID_Contains(value As String)
@@ -1553,7 +1553,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_SuspendSale_ID_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -1567,7 +1567,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -1582,7 +1582,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("SuspendSale_ID", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -1595,7 +1595,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "SuspendSale_ID"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -1616,7 +1616,7 @@ Public Class SaleQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cust_Info_TX_Equals(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+               m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 	Public Sub SetWhere_Cust_Info_TX_Contains(value As String)
@@ -1636,7 +1636,7 @@ Public Class SaleQueryHelper
        End  SuB
 	Public Sub SetWhere_Cust_Info_TX_EqualsNoCase(value As String)
            If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-               m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+               m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End  SuB
 	''' <summary>
@@ -1650,7 +1650,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "E" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+                   m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
                    Return
                End If
 
@@ -1665,7 +1665,7 @@ Public Class SaleQueryHelper
                End If
 
                If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                   m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+                   m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
                    Return
                End If
            End If
@@ -1678,7 +1678,7 @@ Public Class SaleQueryHelper
 		If values.Count > 0 Then
 			Dim crit = DataQuery.NewQueryCriteria
 			crit.colname = "Cust_Info_TX"
-			crit.op = DataqueryOps.In_list
+			crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub

@@ -20,7 +20,7 @@ Public Class SalesSumByDateQueryHelper
                         ' Any other numeric text such as " 42 " becomes the decimal 42. Numeric
                         ' text beyond Decimal range throws when converted.
                         If CDbl(value) <> 0 Then
-                            .AddCriteria("sale_id", CDec(value), "Decimal")
+                            .AddCriteria("sale_id", CDec(value), "Decimal", DataqueryOps._Equals)
                         End If
                     End If
                 End If
@@ -35,7 +35,7 @@ Public Class SalesSumByDateQueryHelper
                         ' Unlike the Equals filter, zero is not skipped here. The text is passed
                         ' on unconverted, including any surrounding spaces that IsNumeric
                         ' accepted.
-                        .AddCriteria("sale_id", value, "Decimal", GalriVik.DataqueryOps.GT)
+                        .AddCriteria("sale_id", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                     End If
                 End If
             End If
@@ -47,7 +47,7 @@ Public Class SalesSumByDateQueryHelper
         If (values.Count > 0) Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "sale_id"
-            dqc.op = GalriVik.DataqueryOps.IN
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -65,7 +65,7 @@ Public Class SalesSumByDateQueryHelper
                 If (Not String.IsNullOrEmpty(value.Trim)) Then
                     If IsNumeric(value) Then
                         If CDbl(value) <> 0 Then
-                            .AddCriteria("Sales_NR", CDec(value), "Decimal")
+                            .AddCriteria("Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                         End If
                     End If
                 End If
@@ -77,7 +77,7 @@ Public Class SalesSumByDateQueryHelper
             If (value IsNot Nothing) Then
                 If (Not String.IsNullOrEmpty(value.Trim)) Then
                     If IsNumeric(value) Then
-                        .AddCriteria("Sales_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+                        .AddCriteria("Sales_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                     End If
                 End If
             End If
@@ -87,7 +87,7 @@ Public Class SalesSumByDateQueryHelper
         If (values.Count > 0) Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Sales_NR"
-            dqc.op = GalriVik.DataqueryOps.IN
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -104,7 +104,7 @@ Public Class SalesSumByDateQueryHelper
             If (value IsNot Nothing) Then
                 If (Not String.IsNullOrEmpty(value.Trim)) Then
                     If IsDate(value) Then
-                        .AddCriteria("sale_dt", CDate(value), "DateTime")
+                        .AddCriteria("sale_dt", CDate(value), "DateTime", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -128,7 +128,7 @@ Public Class SalesSumByDateQueryHelper
                         dqc.colname = "sale_dt"
                         dqc.value = CDate(StartValue)
                         dqc.Endvalue = CDate(EndValue)
-                        dqc.op = GalriVik.DataqueryOps.BT
+                        dqc.op = GalriVik.DataqueryOps.Between
                         dqc.TruncDate = TruncDateField
                     Else
                         ' Only the start date is used, as an equality match truncated as the
@@ -137,7 +137,7 @@ Public Class SalesSumByDateQueryHelper
                             Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                             dqc.colname = "sale_dt"
                             dqc.value = CDate(StartValue)
-                            dqc.op = GalriVik.DataqueryOps.EQ
+                            dqc.op = GalriVik.DataqueryOps._Equals
                             dqc.TruncDate = TruncDateField
                             dqc.DataType = "DateTime"
                         End If
@@ -154,7 +154,7 @@ Public Class SalesSumByDateQueryHelper
                         Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                         dqc.colname = "sale_dt"
                         dqc.value = CDate(value)
-                        dqc.op = GalriVik.DataqueryOps.EQ
+                        dqc.op = GalriVik.DataqueryOps._Equals
                         ' Truncation is always on, so this matches any time on the given day.
                         dqc.TruncDate = True
                         dqc.DataType = "DateTime"
@@ -168,10 +168,10 @@ Public Class SalesSumByDateQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_sale_dt_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("sale_dt", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("sale_dt", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_sale_dt_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("sale_dt", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("sale_dt", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_sale_dt_IsNull()
 
@@ -188,7 +188,7 @@ Public Class SalesSumByDateQueryHelper
                     If IsNumeric(value) Then
                         ' Store 0 is treated as "no store filter" and adds nothing.
                         If CDbl(value) <> 0 Then
-                            .AddCriteria("store_id", CDec(value), "Decimal")
+                            .AddCriteria("store_id", CDec(value), "Decimal", DataqueryOps._Equals)
                         End If
                     End If
                 End If
@@ -200,7 +200,7 @@ Public Class SalesSumByDateQueryHelper
             If (value IsNot Nothing) Then
                 If (Not String.IsNullOrEmpty(value.Trim)) Then
                     If IsNumeric(value) Then
-                        .AddCriteria("store_id", value, "Decimal", GalriVik.DataqueryOps.GT)
+                        .AddCriteria("store_id", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
                     End If
                 End If
             End If
@@ -210,7 +210,7 @@ Public Class SalesSumByDateQueryHelper
         If (values.Count > 0) Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "store_id"
-            dqc.op = GalriVik.DataqueryOps.IN
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -228,7 +228,7 @@ Public Class SalesSumByDateQueryHelper
                 ' Whitespace-only text is ignored. Other text is passed as given, without
                 ' trimming.
                 If (Not String.IsNullOrEmpty(value.Trim)) Then
-                    .AddCriteria("Exclude_From_Report_YN", value, "String")
+                    .AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
                 End If
             End If
         End With
@@ -264,7 +264,7 @@ Public Class SalesSumByDateQueryHelper
         With m_DataQuery
             If (value IsNot Nothing) Then
                 If (Not String.IsNullOrEmpty(value.Trim)) Then
-                    .AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                    .AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End With
@@ -290,13 +290,13 @@ Public Class SalesSumByDateQueryHelper
                     If (QueryOption = "C") Then
                         .AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
                     ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                        .AddCriteria("Exclude_From_Report_YN", value, "String")
+                        .AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
                     ElseIf (QueryOption = "SW") Then
                         .AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
                     ElseIf (QueryOption = "EW") Then
                         .AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
                     ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                        .AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                        .AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                     End If
                 End If
             End If
@@ -308,7 +308,7 @@ Public Class SalesSumByDateQueryHelper
         If (values.Count > 0) Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Exclude_From_Report_YN"
-            dqc.op = GalriVik.DataqueryOps.IN
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub

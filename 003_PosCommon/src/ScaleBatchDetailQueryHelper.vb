@@ -25,7 +25,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' in others. "0.00" and "-0" both give CDbl 0 and are skipped like "0". A numeric string
         ' beyond the Decimal range passes IsNumeric and CDbl but throws an OverflowException in
         ' CDec.
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Scale_Batch_Dtl_ID", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Scale_Batch_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -53,7 +53,7 @@ Public Class ScaleBatchDetailQueryHelper
             ' set, unlike the date criteria below.
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Scale_Batch_Dtl_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         ' CDec throws for numeric strings outside the Decimal range, even though IsNumeric
         ' accepted them.
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Scale_Batch_ID", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Scale_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -104,7 +104,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Scale_Batch_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -129,7 +129,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         ' The zero test uses CDbl while the stored value uses CDec, so a string within Double
         ' range but outside Decimal range throws here.
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -151,7 +151,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -174,7 +174,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         ' IsDate and CDate parse with the current culture, so the same text can give a different
         ' day on a machine with another regional setting.
-        If IsDate(value) = True Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+        If IsDate(value) = True Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -215,7 +215,7 @@ Public Class ScaleBatchDetailQueryHelper
             ' equality match.
             qc.colname = "Creat_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.EqualTo
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             ' The data type is set explicitly on this branch so the value is compared as a
             ' DateTime.
@@ -237,7 +237,7 @@ Public Class ScaleBatchDetailQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.EqualTo
+            qc.op = DataqueryOps._Equals
             ' Always True here. Callers who need the time part compared should use
             ' SetWhere_Creat_DT_Equals or the three-argument range overload.
             qc.TruncDate = True
@@ -280,7 +280,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String")
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -324,7 +324,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Picks the match type from a short option code: C, E, SW, EW or ENC. Each branch exits after
@@ -348,7 +348,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' True flag.
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -371,7 +371,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' branch would change what an empty option does.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -382,7 +382,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -406,7 +406,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        If IsDate(value) = True Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+        If IsDate(value) = True Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -441,7 +441,7 @@ Public Class ScaleBatchDetailQueryHelper
             ' Fallback when only the start value is usable.
             qc.colname = "Mod_DT"
             qc.value = CDate(StartValue)
-            qc.op = DataqueryOps.EqualTo
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -460,7 +460,7 @@ Public Class ScaleBatchDetailQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.EqualTo
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -493,7 +493,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String")
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -528,7 +528,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and order as SetWhere_Creat_BY: an empty or Nothing option is taken by the
@@ -549,7 +549,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' case-sensitive equality here.
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -568,7 +568,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' Only "ENC" reaches this call, because an empty option already exited at the E branch.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -578,7 +578,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -599,7 +599,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String")
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -628,7 +628,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. An unrecognised code leaves the query unchanged rather than
@@ -648,7 +648,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' An empty or Nothing option gives the case-sensitive EqualTo.
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -666,7 +666,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -676,7 +676,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -700,7 +700,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Log_TX", value, "String")
+        m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -732,7 +732,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. Only the C, SW, EW and ENC branches pass the trailing True
@@ -752,7 +752,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' An empty or Nothing option ends here, so it never reaches the ENC branch.
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -770,7 +770,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -780,7 +780,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Log_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -800,7 +800,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String")
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Ref_Batch_Status_CD_Contains(value As String)
@@ -829,7 +829,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. A code outside C, E, SW, EW and ENC adds no criterion.
@@ -848,7 +848,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' An empty or Nothing option selects case-sensitive equality.
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -866,7 +866,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -876,7 +876,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Ref_Batch_Status_CD"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -900,7 +900,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", value, "String")
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -935,7 +935,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. Unknown codes add nothing.
@@ -954,7 +954,7 @@ Public Class ScaleBatchDetailQueryHelper
         ' An empty or Nothing option ends here with case-sensitive equality.
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -972,7 +972,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -983,7 +983,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "PLU_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1003,7 +1003,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String")
+        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Unit_Of_Measure_TX_Contains(value As String)
@@ -1032,7 +1032,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. An empty or Nothing option gives case-sensitive equality.
@@ -1050,7 +1050,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1068,7 +1068,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1078,7 +1078,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Unit_Of_Measure_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1098,7 +1098,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Item_Action_TX", value, "String")
+        m_DataQuery.AddCriteria("Item_Action_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Item_Action_TX_Contains(value As String)
@@ -1127,7 +1127,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Item_Action_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Item_Action_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. Only the exact upper-case codes are recognised.
@@ -1145,7 +1145,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Item_Action_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_Action_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1163,7 +1163,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Item_Action_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Item_Action_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1173,7 +1173,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Item_Action_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1195,7 +1195,7 @@ Public Class ScaleBatchDetailQueryHelper
         End If
 
         ' A string outside the Decimal range passes IsNumeric and CDbl, then throws in CDec.
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -1217,7 +1217,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Price_NR"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1241,7 +1241,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Department_Number_TX", value, "String")
+        m_DataQuery.AddCriteria("Department_Number_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Department_Number_TX_Contains(value As String)
@@ -1270,7 +1270,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Department_Number_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Department_Number_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -1288,7 +1288,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Department_Number_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Department_Number_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1306,7 +1306,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Department_Number_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Department_Number_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1316,7 +1316,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Department_Number_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1337,7 +1337,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Wrapped_Tare_NR", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Wrapped_Tare_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -1358,7 +1358,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Wrapped_Tare_NR"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1382,7 +1382,7 @@ Public Class ScaleBatchDetailQueryHelper
         End If
 
         ' CDec throws for numeric strings beyond the Decimal range.
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Unwrapped_Tare_NR", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Unwrapped_Tare_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -1403,7 +1403,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Unwrapped_Tare_NR"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1424,7 +1424,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String")
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_Contains(value As String)
@@ -1453,7 +1453,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. An empty or Nothing option gives case-sensitive equality.
@@ -1471,7 +1471,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1489,7 +1489,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1499,7 +1499,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Shelf_Life_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1519,7 +1519,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String")
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Product_Life_TX_Contains(value As String)
@@ -1548,7 +1548,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. Unknown codes add nothing.
@@ -1566,7 +1566,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1584,7 +1584,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1594,7 +1594,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Product_Life_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1614,7 +1614,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Label_Format_TX", value, "String")
+        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Label_Format_TX_Contains(value As String)
@@ -1643,7 +1643,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -1661,7 +1661,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1679,7 +1679,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1689,7 +1689,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Label_Format_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1709,7 +1709,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("UPC_TX", value, "String")
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_UPC_TX_Contains(value As String)
@@ -1741,7 +1741,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. An empty or Nothing option gives case-sensitive equality.
@@ -1759,7 +1759,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1777,7 +1777,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1787,7 +1787,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "UPC_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1807,7 +1807,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Serving_Size_TX", value, "String")
+        m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Serving_Size_TX_Contains(value As String)
@@ -1836,7 +1836,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -1854,7 +1854,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1872,7 +1872,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1882,7 +1882,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Serving_Size_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1903,7 +1903,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String")
+        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Servings_Per_Container_TX_Contains(value As String)
@@ -1932,7 +1932,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -1950,7 +1950,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -1968,7 +1968,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1978,7 +1978,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Servings_Per_Container_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1999,7 +1999,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String")
+        m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Ingredient_ID_TX_Contains(value As String)
@@ -2028,7 +2028,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2046,7 +2046,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2064,7 +2064,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2074,7 +2074,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Ingredient_ID_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2094,7 +2094,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String")
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -2126,7 +2126,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2144,7 +2144,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2162,7 +2162,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2172,7 +2172,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Ingredients_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2192,7 +2192,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String")
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Label_Format2_TX_Contains(value As String)
@@ -2221,7 +2221,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2239,7 +2239,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2257,7 +2257,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2267,7 +2267,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Label_Format2_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2288,7 +2288,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Item_Name_TX", value, "String")
+        m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -2320,7 +2320,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. Unknown codes add nothing.
@@ -2338,7 +2338,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2356,7 +2356,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2366,7 +2366,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Item_Name_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2387,7 +2387,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String")
+        m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Scale_Unit_Of_Measure_TX_Contains(value As String)
@@ -2416,7 +2416,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2434,7 +2434,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2452,7 +2452,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2462,7 +2462,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Scale_Unit_Of_Measure_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2483,7 +2483,7 @@ Public Class ScaleBatchDetailQueryHelper
         End If
 
         ' A numeric string outside the Decimal range throws in CDec after passing IsNumeric.
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Regular_Price_NR", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Regular_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -2504,7 +2504,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Regular_Price_NR"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2527,7 +2527,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Price_Type_TX", value, "String")
+        m_DataQuery.AddCriteria("Price_Type_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Price_Type_TX_Contains(value As String)
@@ -2556,7 +2556,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Price_Type_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Price_Type_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2574,7 +2574,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Price_Type_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Price_Type_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2592,7 +2592,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Price_Type_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Price_Type_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2602,7 +2602,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Price_Type_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2622,7 +2622,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Item_Size_TX", value, "String")
+        m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Item_Size_TX_Contains(value As String)
@@ -2651,7 +2651,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2669,7 +2669,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2687,7 +2687,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Item_Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2697,7 +2697,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Item_Size_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2717,7 +2717,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Product_Group_TX", value, "String")
+        m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Product_Group_TX_Contains(value As String)
@@ -2746,7 +2746,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2764,7 +2764,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2782,7 +2782,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2792,7 +2792,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Product_Group_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2812,7 +2812,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String")
+        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Force_Tare_YN_Contains(value As String)
@@ -2841,7 +2841,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. An empty or Nothing option gives case-sensitive equality.
@@ -2859,7 +2859,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2877,7 +2877,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2887,7 +2887,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Force_Tare_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2911,7 +2911,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String")
+        m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Nutrifact_ID_TX_Contains(value As String)
@@ -2940,7 +2940,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -2958,7 +2958,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -2976,7 +2976,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2986,7 +2986,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Nutrifact_ID_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -3007,7 +3007,7 @@ Public Class ScaleBatchDetailQueryHelper
         End If
 
         ' A string outside the Decimal range throws in CDec after passing IsNumeric.
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -3028,7 +3028,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Desc_Font_Size_NR"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -3048,7 +3048,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal")
+        If IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -3069,7 +3069,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Ingredient_Font_Size_NR"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -3089,7 +3089,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String")
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Force_Shelf_Life_YN_Contains(value As String)
@@ -3118,7 +3118,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -3136,7 +3136,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -3154,7 +3154,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3164,7 +3164,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Force_Shelf_Life_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -3184,7 +3184,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String")
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Force_Product_Life_YN_Contains(value As String)
@@ -3213,7 +3213,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -3231,7 +3231,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -3249,7 +3249,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3259,7 +3259,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Force_Product_Life_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -3279,7 +3279,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String")
+        m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Store_Item_Name_TX_Contains(value As String)
@@ -3308,7 +3308,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -3326,7 +3326,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -3344,7 +3344,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3354,7 +3354,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Store_Item_Name_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -3375,7 +3375,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String")
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_Contains(value As String)
@@ -3404,7 +3404,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY.
@@ -3422,7 +3422,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -3440,7 +3440,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3450,7 +3450,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Store_Ingredients_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -3471,7 +3471,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String")
+        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Successfully_Transmitted_YN_Contains(value As String)
@@ -3500,7 +3500,7 @@ Public Class ScaleBatchDetailQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes as for Creat_BY. An empty or Nothing option gives case-sensitive equality, and
@@ -3519,7 +3519,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "E" Or QueryOption = String.Empty Then
             'EqualTo 
-            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -3537,7 +3537,7 @@ Public Class ScaleBatchDetailQueryHelper
 
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
             'Equals and no case 
-            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3547,7 +3547,7 @@ Public Class ScaleBatchDetailQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Successfully_Transmitted_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

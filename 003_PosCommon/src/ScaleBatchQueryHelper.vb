@@ -27,14 +27,14 @@ Public Class ScaleBatchQueryHelper
         ' The store is not compared on the batch itself; it is compared inside the Scale_Location
         ' subquery.
         criteria.colname = "Scale_Location_ID"
-        criteria.op = DataqueryOps.InList
+        criteria.op = DataqueryOps.InQuery
 
         'Set Named SubQuery
         criteria.NamedSubQuery = "Select Scale_Location_ID from Scale_Location "
         'Set Criteria in the Named SubQuery
         Dim subQueryCriteria As New GalriVik.DataQueryCriteria
         subQueryCriteria.colname = "Store_ID"
-        subQueryCriteria.op = GalriVik.DataqueryOps.Equals
+        subQueryCriteria.op = GalriVik.DataqueryOps._Equals
         ' Unlike the other setters, storeId is not checked for Nothing or blank before it is used.
         subQueryCriteria.value = storeId
         ' The subquery text has no Where of its own. This criteria supplies the Store_ID = storeId
@@ -51,15 +51,15 @@ Public Class ScaleBatchQueryHelper
         ' the parentheses it would bind with whatever other conditions the query holds.
         criteriaOpen.StartParen = True
         criteriaOpen.colname = "Ref_Batch_Status_CD"
-        criteriaOpen.op = DataqueryOps.Equals
+        criteriaOpen.op = DataqueryOps._Equals
         criteriaOpen.value = "OPEN"
         ' Or joins this test to the next criteria created, criteriaError. Keep criteriaOpen
         ' created first, or the parentheses and the Or fall on the wrong rows.
-        criteriaOpen.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.Or
+        criteriaOpen.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
         Dim criteriaError As DataQueryCriteria = DataQuery.NewQueryCriteria
         criteriaError.colname = "Ref_Batch_Status_CD"
-        criteriaError.op = DataqueryOps.Equals
+        criteriaError.op = DataqueryOps._Equals
         criteriaError.value = "ERROR"
         ' Closes the parenthesis opened on criteriaOpen.
         criteriaError.EndParen = True
@@ -75,7 +75,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Scale_Batch_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             ' Builds a comma-separated list of ids. For {3, 7, 12} the text is "3, 7, 12". Only
             ' integers reach here, so the text holds digits, minus signs and separators.
@@ -92,7 +92,7 @@ Public Class ScaleBatchQueryHelper
             'Set criteria's Values to the List
             criteria.NamedSubQuery = strListValues
             ' None means no And/Or joins this criteria to the next one.
-            criteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.None
+            criteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         End If
 
     End Sub
@@ -111,7 +111,7 @@ Public Class ScaleBatchQueryHelper
         If CDbl(value) = 0 Then Return
         ' A numeric string outside the Decimal range passes IsNumeric but makes CDec throw an
         ' OverflowException.
-        m_DataQuery.AddCriteria("Scale_Batch_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scale_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Scale_Batch_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -133,7 +133,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Scale_Batch_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -160,7 +160,7 @@ Public Class ScaleBatchQueryHelper
         ' Same rules as SetWhere_Scale_Batch_ID_Equals: blank, non-numeric and zero values add
         ' nothing.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Scale_Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scale_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Scale_Location_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -180,7 +180,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Scale_Location_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -202,7 +202,7 @@ Public Class ScaleBatchQueryHelper
         End If
         ' Plain Equals passes no trailing flag. The Contains, StartsWith, EndsWith and
         ' EqualsNoCase setters pass True.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -232,7 +232,7 @@ Public Class ScaleBatchQueryHelper
             Return
         End If
         ' Same operator as SetWhere_Name_TX_Equals; only the trailing True argument differs.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -244,13 +244,13 @@ Public Class ScaleBatchQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -265,7 +265,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Name_TX"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -290,7 +290,7 @@ Public Class ScaleBatchQueryHelper
             Return
         End If
         ' TruncDate is not set here, unlike SetWhere_Creat_DT_DateTrunc.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         ' The two-argument overload always passes True for TruncDateField.
@@ -317,7 +317,7 @@ Public Class ScaleBatchQueryHelper
             Dim criteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria1.colname = "Creat_DT"
             criteria1.value = CDate(StartValue)
-            criteria1.op = DataqueryOps.Equals
+            criteria1.op = DataqueryOps._Equals
             criteria1.TruncDate = TruncDateField
             criteria1.DataType = "DateTime"
         End If
@@ -335,7 +335,7 @@ Public Class ScaleBatchQueryHelper
         Dim criteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         criteria1.colname = "Creat_DT"
         criteria1.value = CDate(value)
-        criteria1.op = DataqueryOps.Equals
+        criteria1.op = DataqueryOps._Equals
         criteria1.TruncDate = True
         criteria1.DataType = "DateTime"
     End Sub
@@ -362,7 +362,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -391,7 +391,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -405,13 +405,13 @@ Public Class ScaleBatchQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -426,7 +426,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Creat_BY"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -452,7 +452,7 @@ Public Class ScaleBatchQueryHelper
         If Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         ' The two-argument overload always passes True for TruncDateField.
@@ -477,7 +477,7 @@ Public Class ScaleBatchQueryHelper
             Dim criteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria1.colname = "Mod_DT"
             criteria1.value = CDate(StartValue)
-            criteria1.op = DataqueryOps.Equals
+            criteria1.op = DataqueryOps._Equals
             criteria1.TruncDate = TruncDateField
             criteria1.DataType = "DateTime"
         End If
@@ -494,7 +494,7 @@ Public Class ScaleBatchQueryHelper
         Dim criteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         criteria1.colname = "Mod_DT"
         criteria1.value = CDate(value)
-        criteria1.op = DataqueryOps.Equals
+        criteria1.op = DataqueryOps._Equals
         criteria1.TruncDate = True
         criteria1.DataType = "DateTime"
     End Sub
@@ -519,7 +519,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -548,7 +548,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -561,13 +561,13 @@ Public Class ScaleBatchQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -579,7 +579,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Mod_BY"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -601,7 +601,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -630,7 +630,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -643,13 +643,13 @@ Public Class ScaleBatchQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -661,7 +661,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Activ_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -680,7 +680,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Log_TX_Contains(ByVal value As String)
@@ -709,7 +709,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -722,13 +722,13 @@ Public Class ScaleBatchQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -740,7 +740,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Log_TX"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -762,7 +762,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Batch_Status_CD_Contains(ByVal value As String)
@@ -791,7 +791,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -804,13 +804,13 @@ Public Class ScaleBatchQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -822,7 +822,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Ref_Batch_Status_CD"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -848,7 +848,7 @@ Public Class ScaleBatchQueryHelper
         If Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Scale_Batch_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scale_Batch_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Scale_Batch_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         ' The two-argument overload always passes True for TruncDateField.
@@ -872,7 +872,7 @@ Public Class ScaleBatchQueryHelper
             Dim criteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria1.colname = "Scale_Batch_DT"
             criteria1.value = CDate(StartValue)
-            criteria1.op = DataqueryOps.Equals
+            criteria1.op = DataqueryOps._Equals
             criteria1.TruncDate = TruncDateField
             criteria1.DataType = "DateTime"
         End If
@@ -890,7 +890,7 @@ Public Class ScaleBatchQueryHelper
         Dim criteria1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         criteria1.colname = "Scale_Batch_DT"
         criteria1.value = CDate(value)
-        criteria1.op = DataqueryOps.Equals
+        criteria1.op = DataqueryOps._Equals
         criteria1.TruncDate = True
         criteria1.DataType = "DateTime"
     End Sub
@@ -912,7 +912,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Price_Change_CD_Contains(ByVal value As String)
@@ -941,7 +941,7 @@ Public Class ScaleBatchQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -954,13 +954,13 @@ Public Class ScaleBatchQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Price_Change_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -975,7 +975,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Price_Change_CD"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values
@@ -997,7 +997,7 @@ Public Class ScaleBatchQueryHelper
         If Not IsNumeric(value) Then Return
         ' Zero is treated as "no filter", as for the other id Equals setters.
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Scale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Scale_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -1019,7 +1019,7 @@ Public Class ScaleBatchQueryHelper
             criteria = DataQuery.NewQueryCriteria
 
             criteria.colname = "Scale_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
 
             'Set criteria's Values to the List
             criteria.StaticInValues = values

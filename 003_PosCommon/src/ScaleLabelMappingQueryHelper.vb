@@ -15,7 +15,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Scale_Label_Mapping_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Scale_Label_Mapping_ID", CDec(value), "Decimal", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -36,7 +36,7 @@ Public Class ScaleLabelMappingQueryHelper
     If values.Count > 0 Then
       Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       criteria.colname = "Scale_Label_Mapping_ID"
-      criteria.op = DataqueryOps.INLIST
+      criteria.op = DataqueryOps.InQuery
       criteria.StaticInValues = values
     End If
   End Sub
@@ -52,7 +52,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -60,7 +60,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.Contains, True)
       Return
     End If
   End Sub
@@ -86,7 +86,7 @@ Public Class ScaleLabelMappingQueryHelper
     Else
       ' The only difference from SetWhere_Item_Label_Format_TX_Equals is the trailing True passed
       ' to AddCriteria.
-      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -99,10 +99,10 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     ElseIf QueryOption = "C" Then
-      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.Contains, True)
       Return
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps._Equals)
       Return
     ElseIf QueryOption = "SW" Then
       Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.STARTSWITH, True)
@@ -111,7 +111,7 @@ Public Class ScaleLabelMappingQueryHelper
       Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.ENDSWITH, True)
       Return
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Item_Label_Format_TX", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -122,7 +122,7 @@ Public Class ScaleLabelMappingQueryHelper
     If values.Count > 0 Then
       Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       criteria.colname = "Item_Label_Format_TX"
-      criteria.op = DataqueryOps.INLIST
+      criteria.op = DataqueryOps.InQuery
       criteria.StaticInValues = values
     End If
   End Sub
@@ -136,7 +136,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -144,7 +144,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Contains, True)
       Return
     End If
   End Sub
@@ -168,7 +168,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -180,10 +180,10 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     ElseIf QueryOption = "C" Then
-      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Contains, True)
       Return
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals)
       Return
     ElseIf QueryOption = "SW" Then
       Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.STARTSWITH, True)
@@ -192,7 +192,7 @@ Public Class ScaleLabelMappingQueryHelper
       Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.ENDSWITH, True)
       Return
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -203,7 +203,7 @@ Public Class ScaleLabelMappingQueryHelper
     If values.Count > 0 Then
       Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       criteria.colname = "Ref_Scale_CD"
-      criteria.op = DataqueryOps.INLIST
+      criteria.op = DataqueryOps.InQuery
       criteria.StaticInValues = values
     End If
   End Sub
@@ -217,7 +217,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -225,7 +225,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
       Return
     End If
   End Sub
@@ -249,7 +249,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -261,10 +261,10 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     ElseIf QueryOption = "C" Then
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
       Return
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
       Return
     ElseIf QueryOption = "SW" Then
       Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
@@ -273,7 +273,7 @@ Public Class ScaleLabelMappingQueryHelper
       Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
       Return
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -284,7 +284,7 @@ Public Class ScaleLabelMappingQueryHelper
     If values.Count > 0 Then
       Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       criteria.colname = "Creat_BY"
-      criteria.op = DataqueryOps.INLIST
+      criteria.op = DataqueryOps.InQuery
       criteria.StaticInValues = values
     End If
   End Sub
@@ -301,7 +301,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -325,13 +325,13 @@ Public Class ScaleLabelMappingQueryHelper
       criteria.value = CDate(StartValue)
       criteria.Endvalue = CDate(EndValue)
       ' Start and end are not reordered. A start later than the end is passed as given.
-      criteria.op = DataqueryOps.NOTLESSTHAN_AND_NOTGREATERTHAN
+      criteria.op = DataqueryOps.Between
       criteria.TruncDate = TruncDateField
     ElseIf IsDate(StartValue) Then
       Dim criteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
       criteria.colname = "Creat_DT"
       criteria.value = CDate(StartValue)
-      criteria.op = DataqueryOps.EQUALS
+      criteria.op = DataqueryOps._Equals
       criteria.TruncDate = TruncDateField
       criteria.DataType = "DateTime"
     End If
@@ -346,7 +346,7 @@ Public Class ScaleLabelMappingQueryHelper
       Dim criteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
       criteria.colname = "Creat_DT"
       criteria.value = CDate(value)
-      criteria.op = DataqueryOps.EQUALS
+      criteria.op = DataqueryOps._Equals
       criteria.TruncDate = True
       criteria.DataType = "DateTime"
     End If
@@ -375,7 +375,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -383,7 +383,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
       Return
     End If
   End Sub
@@ -407,7 +407,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -419,10 +419,10 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     ElseIf QueryOption = "C" Then
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
       Return
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
       Return
     ElseIf QueryOption = "SW" Then
       Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
@@ -431,7 +431,7 @@ Public Class ScaleLabelMappingQueryHelper
       Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
       Return
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -442,7 +442,7 @@ Public Class ScaleLabelMappingQueryHelper
     If values.Count > 0 Then
       Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       criteria.colname = "Mod_BY"
-      criteria.op = DataqueryOps.INLIST
+      criteria.op = DataqueryOps.InQuery
       criteria.StaticInValues = values
     End If
   End Sub
@@ -457,7 +457,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -479,13 +479,13 @@ Public Class ScaleLabelMappingQueryHelper
       criteria.colname = "Mod_DT"
       criteria.value = CDate(StartValue)
       criteria.Endvalue = CDate(EndValue)
-      criteria.op = DataqueryOps.NOTLESSTHAN_AND_NOTGREATERTHAN
+      criteria.op = DataqueryOps.Between
       criteria.TruncDate = TruncDateField
     ElseIf IsDate(StartValue) Then
       Dim criteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
       criteria.colname = "Mod_DT"
       criteria.value = CDate(StartValue)
-      criteria.op = DataqueryOps.EQUALS
+      criteria.op = DataqueryOps._Equals
       criteria.TruncDate = TruncDateField
       criteria.DataType = "DateTime"
     End If
@@ -500,7 +500,7 @@ Public Class ScaleLabelMappingQueryHelper
       Dim criteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
       criteria.colname = "Mod_DT"
       criteria.value = CDate(value)
-      criteria.op = DataqueryOps.EQUALS
+      criteria.op = DataqueryOps._Equals
       criteria.TruncDate = True
       criteria.DataType = "DateTime"
     End If
@@ -527,7 +527,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -535,7 +535,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
       Return
     End If
   End Sub
@@ -559,7 +559,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -571,10 +571,10 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     ElseIf QueryOption = "C" Then
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
       Return
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
       Return
     ElseIf QueryOption = "SW" Then
       Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
@@ -583,7 +583,7 @@ Public Class ScaleLabelMappingQueryHelper
       Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
       Return
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -594,7 +594,7 @@ Public Class ScaleLabelMappingQueryHelper
     If values.Count > 0 Then
       Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       criteria.colname = "Activ_YN"
-      criteria.op = DataqueryOps.INLIST
+      criteria.op = DataqueryOps.InQuery
       criteria.StaticInValues = values
     End If
   End Sub
@@ -608,7 +608,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps._Equals)
       Return
     End If
   End Sub
@@ -616,7 +616,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.Contains, True)
       Return
     End If
   End Sub
@@ -640,7 +640,7 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     Else
-      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -652,10 +652,10 @@ Public Class ScaleLabelMappingQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
       Return
     ElseIf QueryOption = "C" Then
-      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.STRINGLIKE, True)
+      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.Contains, True)
       Return
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.EQUALS)
+      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps._Equals)
       Return
     ElseIf QueryOption = "SW" Then
       Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.STARTSWITH, True)
@@ -664,7 +664,7 @@ Public Class ScaleLabelMappingQueryHelper
       Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.ENDSWITH, True)
       Return
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps.EQUALS, True)
+      Me.m_DataQuery.AddCriteria("Scale_Label_Format_TX", value, "String", DataqueryOps._Equals, True)
       Return
     End If
   End Sub
@@ -675,7 +675,7 @@ Public Class ScaleLabelMappingQueryHelper
     If values.Count > 0 Then
       Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       criteria.colname = "Scale_Label_Format_TX"
-      criteria.op = DataqueryOps.INLIST
+      criteria.op = DataqueryOps.InQuery
       criteria.StaticInValues = values
     End If
   End Sub

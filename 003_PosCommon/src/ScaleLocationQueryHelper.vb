@@ -23,7 +23,7 @@ Public Class ScaleLocationQueryHelper
         ' value beyond Decimal range, such as "1E300", passes IsNumeric and CDbl and then
         ' throws OverflowException from CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Scale_Location_ID", CDec(value), "Decimal", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Scale_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -33,7 +33,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scale_Location_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Scale_Location_ID", value, "Decimal", DataqueryOps.const_gt)
+            m_DataQuery.AddCriteria("Scale_Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Scale_Location_ID"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 ' The list holds strings even though the column is Decimal. No DataType is set
                 ' on this criteria, unlike the AddCriteria paths.
                 qc.StaticInValues = values
@@ -59,11 +59,11 @@ Public Class ScaleLocationQueryHelper
     ''' Takes no input. String.Empty only fills the value argument of AddCriteria.
     ''' </summary>
     Public Sub SetWhere_Scale_Location_ID_IsNull()
-        m_DataQuery.AddCriteria("Scale_Location_ID", String.Empty, "Decimal", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Scale_Location_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Scale_Location_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Scale_Location_ID", String.Empty, "Decimal", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Scale_Location_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -72,7 +72,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Value_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -82,19 +82,19 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Value_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_Contains, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Value_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_StartsWith, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Value_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_EndsWith, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -104,7 +104,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Value_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_eq, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -116,15 +116,15 @@ Public Class ScaleLocationQueryHelper
     Public Sub SetWhere_Value_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_Contains, True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_eq)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_StartsWith, True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_EndsWith, True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.const_eq, True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -134,18 +134,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Value_TX"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Value_TX_IsNull()
-        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Value_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -153,31 +153,31 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Type_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Type_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_Contains, True)
+            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Type_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_StartsWith, True)
+            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Type_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_EndsWith, True)
+            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_eq, True)
+            m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -188,15 +188,15 @@ Public Class ScaleLocationQueryHelper
     Public Sub SetWhere_Type_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_Contains, True)
+                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_eq)
+                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_StartsWith, True)
+                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_EndsWith, True)
+                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps.const_eq, True)
+                m_DataQuery.AddCriteria("Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -206,18 +206,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Type_CD"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Type_CD_IsNull()
-        m_DataQuery.AddCriteria("Type_CD", String.Empty, "String", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Type_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Type_CD", String.Empty, "String", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -226,7 +226,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -253,14 +253,14 @@ Public Class ScaleLocationQueryHelper
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
                     ' This branch sets no DataType, unlike the single-date branch.
-                    .op = DataqueryOps.const_Between
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.const_eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -276,7 +276,7 @@ Public Class ScaleLocationQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.const_eq
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -288,7 +288,7 @@ Public Class ScaleLocationQueryHelper
     ''' is. The comparison is strictly greater, so the given instant is excluded.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.const_gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -296,15 +296,15 @@ Public Class ScaleLocationQueryHelper
     ''' set.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.const_lt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -312,31 +312,31 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_Contains, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_StartsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_EndsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -346,15 +346,15 @@ Public Class ScaleLocationQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_Contains, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_eq)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_StartsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_EndsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.const_eq, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -364,18 +364,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Creat_BY"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -383,7 +383,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -402,14 +402,14 @@ Public Class ScaleLocationQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.const_Between
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.const_eq
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -425,7 +425,7 @@ Public Class ScaleLocationQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.const_eq
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -436,22 +436,22 @@ Public Class ScaleLocationQueryHelper
     ''' No validation, and strictly greater.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.const_gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' No validation, and strictly less.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.const_lt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -459,31 +459,31 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_Contains, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_StartsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_EndsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -493,15 +493,15 @@ Public Class ScaleLocationQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_Contains, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_eq)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_StartsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_EndsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.const_eq, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -511,18 +511,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Mod_BY"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -531,31 +531,31 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_Contains, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_StartsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_EndsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -565,15 +565,15 @@ Public Class ScaleLocationQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_Contains, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_eq)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_StartsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_EndsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.const_eq, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -583,18 +583,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Activ_YN"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -603,7 +603,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -612,7 +612,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.const_gt)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -625,18 +625,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Store_ID"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -645,31 +645,31 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Path_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Path_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_Contains, True)
+            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Path_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_StartsWith, True)
+            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Path_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_EndsWith, True)
+            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Path_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_eq, True)
+            m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -679,15 +679,15 @@ Public Class ScaleLocationQueryHelper
     Public Sub SetWhere_Path_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_Contains, True)
+                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_eq)
+                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_StartsWith, True)
+                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_EndsWith, True)
+                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps.const_eq, True)
+                m_DataQuery.AddCriteria("Path_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -697,18 +697,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Path_TX"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Path_TX_IsNull()
-        m_DataQuery.AddCriteria("Path_TX", String.Empty, "String", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Path_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Path_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Path_TX", String.Empty, "String", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Path_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -716,31 +716,31 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_Contains, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_StartsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_EndsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_eq, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -750,15 +750,15 @@ Public Class ScaleLocationQueryHelper
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_Contains, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_eq)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_StartsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_EndsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.const_eq, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -768,18 +768,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Name_TX"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -788,7 +788,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Scale_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", CDec(value), "Decimal", DataqueryOps.const_eq)
+            m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -797,7 +797,7 @@ Public Class ScaleLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Scale_Dept_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", value, "Decimal", DataqueryOps.const_gt)
+            m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -809,18 +809,18 @@ Public Class ScaleLocationQueryHelper
             With MyBase.DataQuery
                 Dim qc As DataQueryCriteria = .NewQueryCriteria
                 qc.colname = "Ref_Scale_Dept_ID"
-                qc.op = DataqueryOps.const_InList
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Scale_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", String.Empty, "Decimal", DataqueryOps.const_IsNull)
+        m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ref_Scale_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", String.Empty, "Decimal", DataqueryOps.const_IsNotNull)
+        m_DataQuery.AddCriteria("Ref_Scale_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 End Class

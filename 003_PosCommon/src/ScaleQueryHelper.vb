@@ -15,7 +15,7 @@ Public Class ScaleQueryHelper
             ' be matched through this method. A value such as "42" is converted with CDec and
             ' sent as the Decimal 42.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Scale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -36,7 +36,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Scale_ID"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -57,7 +57,7 @@ Public Class ScaleQueryHelper
         ' Whitespace-only input counts as blank, but a non-blank value is passed on untrimmed,
         ' so " Deli" keeps its leading space in the comparison.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -82,7 +82,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -94,13 +94,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -112,7 +112,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Name_TX"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -128,7 +128,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Scale_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Scale_CD_Contains(ByVal value As String)
@@ -151,7 +151,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Scale_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -163,13 +163,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Scale_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -180,7 +180,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Ref_Scale_CD"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -195,7 +195,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scale_Dept_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Scale_Dept_TX_Contains(ByVal value As String)
@@ -215,7 +215,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_Scale_Dept_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -226,13 +226,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scale_Dept_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -243,7 +243,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Scale_Dept_TX"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -259,7 +259,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Port_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Port_TX_Contains(ByVal value As String)
@@ -279,7 +279,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_Port_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -290,13 +290,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Port_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -307,7 +307,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Port_TX"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_IP_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_IP_TX_Contains(ByVal value As String)
@@ -342,7 +342,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_IP_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -353,13 +353,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -370,7 +370,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "IP_TX"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -386,7 +386,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scale_Comm_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Scale_Comm_Activ_YN_Contains(ByVal value As String)
@@ -406,7 +406,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_Scale_Comm_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -417,13 +417,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scale_Comm_Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -434,7 +434,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Scale_Comm_Activ_YN"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -449,7 +449,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -469,7 +469,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -480,13 +480,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -497,7 +497,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Creat_BY"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -513,7 +513,7 @@ Public Class ScaleQueryHelper
             ' Text that IsDate rejects is dropped silently. CDate reads accepted text in the
             ' current culture, so day and month order follows the machine's settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -544,7 +544,7 @@ Public Class ScaleQueryHelper
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 q.ColName = "Creat_DT"
                 q.Value = CDate(StartValue)
-                q.Op = DataqueryOps.Equals
+                q.Op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -560,7 +560,7 @@ Public Class ScaleQueryHelper
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 q.ColName = "Creat_DT"
                 q.Value = CDate(value)
-                q.Op = DataqueryOps.Equals
+                q.Op = DataqueryOps._Equals
                 q.TruncDate = True
                 q.DataType = "DateTime"
             End If
@@ -593,7 +593,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -613,7 +613,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -624,13 +624,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -641,7 +641,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Mod_BY"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -659,7 +659,7 @@ Public Class ScaleQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -686,7 +686,7 @@ Public Class ScaleQueryHelper
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 q.ColName = "Mod_DT"
                 q.Value = CDate(StartValue)
-                q.Op = DataqueryOps.Equals
+                q.Op = DataqueryOps._Equals
                 q.TruncDate = TruncDateField
                 q.DataType = "DateTime"
             End If
@@ -701,7 +701,7 @@ Public Class ScaleQueryHelper
                 Dim q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 q.ColName = "Mod_DT"
                 q.Value = CDate(value)
-                q.Op = DataqueryOps.Equals
+                q.Op = DataqueryOps._Equals
                 q.TruncDate = True
                 q.DataType = "DateTime"
             End If
@@ -731,7 +731,7 @@ Public Class ScaleQueryHelper
             ' Zero means no filter, so "0" adds nothing. A value such as "7" is converted with
             ' CDec and sent as the Decimal 7.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Scale_Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -751,7 +751,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Scale_Location_ID"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -767,7 +767,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -787,7 +787,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -798,13 +798,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -815,7 +815,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Activ_YN"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -830,7 +830,7 @@ Public Class ScaleQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_Replace_Params_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ingredients_Replace_Params_TX_Contains(ByVal value As String)
@@ -850,7 +850,7 @@ Public Class ScaleQueryHelper
     End Sub
     Public Sub SetWhere_Ingredients_Replace_Params_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -861,13 +861,13 @@ Public Class ScaleQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ingredients_Replace_Params_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -878,7 +878,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Ingredients_Replace_Params_TX"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -893,7 +893,7 @@ Public Class ScaleQueryHelper
             ' Zero means no filter, so "0" adds nothing. A value such as "40" is sent as the
             ' Decimal 40.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ingredients_Line_Length", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ingredients_Line_Length", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -913,7 +913,7 @@ Public Class ScaleQueryHelper
         If values.Count > 0 Then
             Dim q As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             q.ColName = "Ingredients_Line_Length"
-            q.Op = DataqueryOps.InList
+            q.Op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub

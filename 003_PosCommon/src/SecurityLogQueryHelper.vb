@@ -23,7 +23,7 @@ Public Class SecurityLogQueryHelper
         If (CDbl(value)) <> 0 Then
             ' IsNumeric accepts values outside the Decimal range, such as "1E30"; those pass
             ' the zero test as a Double and then CDec throws an OverflowException.
-            m_DataQuery.AddCriteria("Security_Log_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Security_Log_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Security_Log_ID_GreaterThan(value As String)
@@ -33,7 +33,7 @@ Public Class SecurityLogQueryHelper
 
         ' Unlike the Equals setter, the string is passed as given, without CDec and without
         ' trimming, and zero is not skipped, so "0" adds a "greater than 0" criterion.
-        m_DataQuery.AddCriteria("Security_Log_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Security_Log_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     ''' <summary>
@@ -50,7 +50,7 @@ Public Class SecurityLogQueryHelper
         ' Same rule as the other Equals setters: zero adds nothing, and values beyond the
         ' Decimal range throw in CDec.
         If (CDbl(value)) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(value As String)
@@ -59,7 +59,7 @@ Public Class SecurityLogQueryHelper
         End If
 
         ' The raw string is passed with no zero check; "0" filters for stores above zero.
-        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
@@ -72,7 +72,7 @@ Public Class SecurityLogQueryHelper
         End If
         ' A User_ID of 0 cannot be searched for; it is read as "no filter".
         If (CDbl(value)) <> 0 Then
-            m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_User_ID_GreaterThan(value As String)
@@ -81,7 +81,7 @@ Public Class SecurityLogQueryHelper
         End If
 
         ' Passed as the original string; it is not converted or trimmed first.
-        m_DataQuery.AddCriteria("User_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("User_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_User_ID_IsNull()
@@ -94,7 +94,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' The trailing True is the only difference from the Equals call apart from the operator;
@@ -126,7 +126,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -144,13 +144,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_UserName_TX_IsNull()
@@ -166,7 +166,7 @@ Public Class SecurityLogQueryHelper
         ' No truncation here, so CDate's full date and time must equal the stored value. A
         ' date typed without a time means midnight and will not match rows logged later that
         ' day; use the DateTrunc setter for a whole-day match.
-        m_DataQuery.AddCriteria("Log_Date_Time_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Log_Date_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -203,7 +203,7 @@ Public Class SecurityLogQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Log_Date_Time_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -221,7 +221,7 @@ Public Class SecurityLogQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Log_Date_Time_DT"
             .value = CDate(value)
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -231,7 +231,7 @@ Public Class SecurityLogQueryHelper
     ''' Nothing, and an unset argument arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Log_Date_Time_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Log_Date_Time_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Log_Date_Time_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Log_Date_Time_DT_IsNull()
         m_DataQuery.AddCriteria("Log_Date_Time_DT", String.Empty, "DateTime", DataqueryOps.isnull)
@@ -241,7 +241,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Event_TX_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
@@ -265,7 +265,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -280,13 +280,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Event_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Event_TX_IsNull()
@@ -297,7 +297,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Description_TX_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
@@ -321,7 +321,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -336,13 +336,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Description_TX_IsNull()
@@ -353,7 +353,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Result_TX_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
@@ -377,7 +377,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -391,13 +391,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Result_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Result_TX_IsNull()
@@ -410,7 +410,7 @@ Public Class SecurityLogQueryHelper
         End If
         ' Register number 0 is treated as no filter, so it adds no criterion.
         If (CDbl(value)) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_NR", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Reg_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_NR_GreaterThan(value As String)
@@ -419,7 +419,7 @@ Public Class SecurityLogQueryHelper
         End If
 
         ' No zero check and no conversion, unlike the Equals setter above.
-        m_DataQuery.AddCriteria("Reg_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Reg_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Reg_NR_IsNull()
@@ -434,7 +434,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_IP_Address_TX_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
@@ -458,7 +458,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -473,13 +473,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_IP_Address_TX_IsNull()
@@ -493,7 +493,7 @@ Public Class SecurityLogQueryHelper
         ' A Cashier_Time_ID of 0 adds nothing; only non-zero numeric input becomes a
         ' criterion.
         If (CDbl(value)) <> 0 Then
-            m_DataQuery.AddCriteria("Cashier_Time_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Cashier_Time_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cashier_Time_ID_GreaterThan(value As String)
@@ -502,7 +502,7 @@ Public Class SecurityLogQueryHelper
         End If
 
         ' The original string is passed through, and "0" is kept as a real lower bound.
-        m_DataQuery.AddCriteria("Cashier_Time_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Cashier_Time_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Cashier_Time_ID_IsNull()
@@ -515,7 +515,7 @@ Public Class SecurityLogQueryHelper
         End If
         ' Log_ID of 0 is read as "no filter", the same as blank input.
         If (CDbl(value)) <> 0 Then
-            m_DataQuery.AddCriteria("Log_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Log_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Log_ID_GreaterThan(value As String)
@@ -524,7 +524,7 @@ Public Class SecurityLogQueryHelper
         End If
 
         ' Passed without CDec, so the query layer receives the text exactly as typed.
-        m_DataQuery.AddCriteria("Log_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Log_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
     Public Sub SetWhere_Log_ID_IsNull()
@@ -537,7 +537,7 @@ Public Class SecurityLogQueryHelper
         End If
         ' Exact date-time equality on Creat_DT; a date without a time only matches values
         ' stored at midnight.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_DT_Range(StartValue As String, EndValue As String)
@@ -563,7 +563,7 @@ Public Class SecurityLogQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -580,7 +580,7 @@ Public Class SecurityLogQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -589,7 +589,7 @@ Public Class SecurityLogQueryHelper
     ''' No validation; an unset Date argument is Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.isnull)
@@ -599,7 +599,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
@@ -623,7 +623,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -637,13 +637,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -655,7 +655,7 @@ Public Class SecurityLogQueryHelper
             Exit Sub
         End If
         ' Exact date-time equality on Mod_DT, without truncation.
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
@@ -681,7 +681,7 @@ Public Class SecurityLogQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -698,7 +698,7 @@ Public Class SecurityLogQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -707,7 +707,7 @@ Public Class SecurityLogQueryHelper
     ''' No blank or parse check is possible here, because the argument is already a Date.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.isnull)
@@ -717,7 +717,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
@@ -741,7 +741,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -755,13 +755,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -776,7 +776,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
@@ -800,7 +800,7 @@ Public Class SecurityLogQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim())) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -815,13 +815,13 @@ Public Class SecurityLogQueryHelper
         If QueryOption = "C" Then ' Contains
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then ' Starts With
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()

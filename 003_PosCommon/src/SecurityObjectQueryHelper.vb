@@ -34,7 +34,7 @@ Public Class SecurityObjectQueryHelper
         If CDbl(value) = 0 Then Exit Sub
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_Perms_ID", CDec(value), "Decimal", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("User_Perms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 
@@ -53,7 +53,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_Perms_ID", CStr(value), "Decimal", DataqueryOps.GreaterThanOp)
+        m_DataQuery.AddCriteria("User_Perms_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -69,7 +69,7 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "User_Perms_ID"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
@@ -79,12 +79,12 @@ Public Class SecurityObjectQueryHelper
     ''' the other filters on this column.
     ''' </summary>
     Public Sub SetWhere_User_Perms_ID_IsNull()
-        m_DataQuery.AddCriteria("User_Perms_ID", String.Empty, "Decimal", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("User_Perms_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_User_Perms_ID_IsNotNull()
-        m_DataQuery.AddCriteria("User_Perms_ID", String.Empty, "Decimal", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("User_Perms_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -111,7 +111,7 @@ Public Class SecurityObjectQueryHelper
         If CDbl(value) = 0 Then Exit Sub
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 
@@ -129,7 +129,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_ID", CStr(value), "Decimal", DataqueryOps.GreaterThanOp)
+        m_DataQuery.AddCriteria("User_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -144,18 +144,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "User_ID"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_User_ID_IsNull()
-        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_User_ID_IsNotNull()
-        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -175,7 +175,7 @@ Public Class SecurityObjectQueryHelper
 
         ' Trim is used only to spot blank input. The value passed on keeps its spaces, so " A" and
         ' "A" are different filters.
-        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
 
@@ -188,7 +188,7 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         ' Partial matches pass True as the fifth argument, and plain Equals does not.
-        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.ContainsOp, True)
+        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.Contains, True)
     End Sub
 
 
@@ -197,7 +197,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.StartsWithOp, True)
+        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
@@ -206,7 +206,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EndsWithOp, True)
+        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
 
@@ -219,7 +219,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EqualsOp, True)
+        m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -240,17 +240,17 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.ContainsOp, True)
+            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             ' "E" is the only option that leaves off the trailing True. All partial matches and
             ' "ENC" pass it.
-            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EqualsOp)
+            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.StartsWithOp, True)
+            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EndsWithOp, True)
+            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EqualsOp, True)
+            m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -265,7 +265,7 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "Ref_User_Action_CD"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
@@ -275,12 +275,12 @@ Public Class SecurityObjectQueryHelper
     ''' filters.
     ''' </summary>
     Public Sub SetWhere_Ref_User_Action_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_User_Action_CD", String.Empty, "String", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Ref_User_Action_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_Ref_User_Action_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_User_Action_CD", String.Empty, "String", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Ref_User_Action_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -307,7 +307,7 @@ Public Class SecurityObjectQueryHelper
         If CDbl(value) = 0 Then Exit Sub
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_Object_ID", CDec(value), "Decimal", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("User_Object_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 
@@ -325,7 +325,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("User_Object_ID", CStr(value), "Decimal", DataqueryOps.GreaterThanOp)
+        m_DataQuery.AddCriteria("User_Object_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -339,18 +339,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "User_Object_ID"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_User_Object_ID_IsNull()
-        m_DataQuery.AddCriteria("User_Object_ID", String.Empty, "Decimal", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("User_Object_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_User_Object_ID_IsNotNull()
-        m_DataQuery.AddCriteria("User_Object_ID", String.Empty, "Decimal", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("User_Object_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -368,7 +368,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps._Equals)
     End Sub
 
 
@@ -377,7 +377,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.ContainsOp, True)
+        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.Contains, True)
     End Sub
 
 
@@ -386,7 +386,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.StartsWithOp, True)
+        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
@@ -395,7 +395,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EndsWithOp, True)
+        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
 
@@ -407,7 +407,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EqualsOp, True)
+        m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -427,15 +427,15 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.ContainsOp, True)
+            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EqualsOp)
+            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.StartsWithOp, True)
+            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EndsWithOp, True)
+            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps.EqualsOp, True)
+            m_DataQuery.AddCriteria("Creat_By", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -446,18 +446,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "Creat_By"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_Creat_By_IsNull()
-        m_DataQuery.AddCriteria("Creat_By", String.Empty, "String", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Creat_By", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_Creat_By_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_By", String.Empty, "String", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Creat_By", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -484,9 +484,9 @@ Public Class SecurityObjectQueryHelper
 #If ORACLEDB Then
         ' Oracle builds pass False as the fifth argument, and other builds use the overload
         ' without it. Change both branches together.
-        m_DataQuery.AddCriteria("Creat_Dt", CDate(value), "DateTime", DataqueryOps.EqualsOp, False)
+        m_DataQuery.AddCriteria("Creat_Dt", CDate(value), "DateTime", DataqueryOps._Equals, False)
 #Else
-        m_DataQuery.AddCriteria("Creat_Dt", CDate(value), "DateTime", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("Creat_Dt", CDate(value), "DateTime", DataqueryOps._Equals)
 #End If
     End Sub
 
@@ -520,7 +520,7 @@ Public Class SecurityObjectQueryHelper
             qcrit.colname = "Creat_Dt"
             qcrit.value = CDate(StartValue)
             qcrit.Endvalue = CDate(EndValue)
-            qcrit.op = DataqueryOps.BetweenOp
+            qcrit.op = DataqueryOps.Between
             ' Between carries both bounds on one criterion. TruncDate follows the caller's flag
             ' and is not fixed.
             qcrit.TruncDate = TruncDateField
@@ -529,7 +529,7 @@ Public Class SecurityObjectQueryHelper
             Dim qcrit2 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qcrit2.colname = "Creat_Dt"
             qcrit2.value = CDate(StartValue)
-            qcrit2.op = DataqueryOps.EqualsOp
+            qcrit2.op = DataqueryOps._Equals
             qcrit2.TruncDate = TruncDateField
             ' The start-only fallback sets DataType to "DateTime" itself, the same type the
             ' AddCriteria date filters pass.
@@ -554,7 +554,7 @@ Public Class SecurityObjectQueryHelper
         Dim qcrit2 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit2.colname = "Creat_Dt"
         qcrit2.value = CDate(value)
-        qcrit2.op = DataqueryOps.EqualsOp
+        qcrit2.op = DataqueryOps._Equals
         qcrit2.TruncDate = True
         qcrit2.DataType = "DateTime"
 
@@ -566,7 +566,7 @@ Public Class SecurityObjectQueryHelper
     ''' added as a real lower bound.
     ''' </summary>
     Public Sub SetWhere_Creat_Dt_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_Dt", value, "DateTime", DataqueryOps.GreaterThanOp)
+        m_DataQuery.AddCriteria("Creat_Dt", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -575,7 +575,7 @@ Public Class SecurityObjectQueryHelper
     ''' An unset Date is still added as a real upper bound, because no check is possible.
     ''' </summary>
     Public Sub SetWhere_Creat_Dt_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_Dt", value, "DateTime", DataqueryOps.LessThanOp)
+        m_DataQuery.AddCriteria("Creat_Dt", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
@@ -584,12 +584,12 @@ Public Class SecurityObjectQueryHelper
     ''' The type string must stay "DateTime" to match the other Creat_Dt filters.
     ''' </summary>
     Public Sub SetWhere_Creat_Dt_IsNull()
-        m_DataQuery.AddCriteria("Creat_Dt", String.Empty, "DateTime", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Creat_Dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_Creat_Dt_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_Dt", String.Empty, "DateTime", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Creat_Dt", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -607,7 +607,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
     End Sub
 
 
@@ -616,7 +616,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.ContainsOp, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Contains, True)
     End Sub
 
 
@@ -625,7 +625,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.StartsWithOp, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
@@ -634,7 +634,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWithOp, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
 
@@ -646,7 +646,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsOp, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -665,15 +665,15 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.ContainsOp, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsOp)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.StartsWithOp, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWithOp, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EqualsOp, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -684,18 +684,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "Mod_By"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_Mod_By_IsNull()
-        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_Mod_By_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -720,9 +720,9 @@ Public Class SecurityObjectQueryHelper
 
 #If ORACLEDB Then
         ' Oracle builds pass False explicitly here. Keep this branch in step with the one below.
-        m_DataQuery.AddCriteria("Mod_Dt", CDate(value), "DateTime", DataqueryOps.EqualsOp, False)
+        m_DataQuery.AddCriteria("Mod_Dt", CDate(value), "DateTime", DataqueryOps._Equals, False)
 #Else
-        m_DataQuery.AddCriteria("Mod_Dt", CDate(value), "DateTime", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("Mod_Dt", CDate(value), "DateTime", DataqueryOps._Equals)
 #End If
     End Sub
 
@@ -754,14 +754,14 @@ Public Class SecurityObjectQueryHelper
             qcrit.colname = "Mod_Dt"
             qcrit.value = CDate(StartValue)
             qcrit.Endvalue = CDate(EndValue)
-            qcrit.op = DataqueryOps.BetweenOp
+            qcrit.op = DataqueryOps.Between
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             ' Only have start value, treat as equals query
             Dim qcrit2 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qcrit2.colname = "Mod_Dt"
             qcrit2.value = CDate(StartValue)
-            qcrit2.op = DataqueryOps.EqualsOp
+            qcrit2.op = DataqueryOps._Equals
             qcrit2.TruncDate = TruncDateField
             qcrit2.DataType = "DateTime"
         End If
@@ -783,7 +783,7 @@ Public Class SecurityObjectQueryHelper
         Dim qcrit2 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit2.colname = "Mod_Dt"
         qcrit2.value = CDate(value)
-        qcrit2.op = DataqueryOps.EqualsOp
+        qcrit2.op = DataqueryOps._Equals
         qcrit2.TruncDate = True
         qcrit2.DataType = "DateTime"
 
@@ -794,7 +794,7 @@ Public Class SecurityObjectQueryHelper
     ''' Takes a Date, so there is no empty or parse check. An unset Date is still added.
     ''' </summary>
     Public Sub SetWhere_Mod_Dt_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.GreaterThanOp)
+        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -803,18 +803,18 @@ Public Class SecurityObjectQueryHelper
     ''' Takes a Date, so there is no empty or parse check. An unset Date is still added.
     ''' </summary>
     Public Sub SetWhere_Mod_Dt_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.LessThanOp)
+        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
 
     Public Sub SetWhere_Mod_Dt_IsNull()
-        m_DataQuery.AddCriteria("Mod_Dt", String.Empty, "DateTime", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Mod_Dt", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_Mod_Dt_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_Dt", String.Empty, "DateTime", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Mod_Dt", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -832,7 +832,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
 
@@ -841,7 +841,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ContainsOp, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
 
 
@@ -850,7 +850,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWithOp, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
@@ -859,7 +859,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWithOp, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
 
@@ -871,7 +871,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsOp, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -890,15 +890,15 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ContainsOp, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsOp)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWithOp, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWithOp, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsOp, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -909,18 +909,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "Activ_YN"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -938,7 +938,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps._Equals)
     End Sub
 
 
@@ -947,7 +947,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.ContainsOp, True)
+        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.Contains, True)
     End Sub
 
 
@@ -956,7 +956,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.StartsWithOp, True)
+        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
@@ -965,7 +965,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EndsWithOp, True)
+        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
 
@@ -977,7 +977,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EqualsOp, True)
+        m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -996,15 +996,15 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.ContainsOp, True)
+            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EqualsOp)
+            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.StartsWithOp, True)
+            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EndsWithOp, True)
+            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps.EqualsOp, True)
+            m_DataQuery.AddCriteria("ObjectName", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1015,18 +1015,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "ObjectName"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_ObjectName_IsNull()
-        m_DataQuery.AddCriteria("ObjectName", String.Empty, "String", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("ObjectName", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_ObjectName_IsNotNull()
-        m_DataQuery.AddCriteria("ObjectName", String.Empty, "String", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("ObjectName", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1053,7 +1053,7 @@ Public Class SecurityObjectQueryHelper
         If CDbl(value) = 0 Then Exit Sub
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 
@@ -1071,7 +1071,7 @@ Public Class SecurityObjectQueryHelper
         End If
 
         ' add the criterion to the query object
-        m_DataQuery.AddCriteria("Dept_ID", CStr(value), "Decimal", DataqueryOps.GreaterThanOp)
+        m_DataQuery.AddCriteria("Dept_ID", CStr(value), "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -1085,18 +1085,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "Dept_ID"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1114,7 +1114,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps._Equals)
     End Sub
 
 
@@ -1123,7 +1123,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.ContainsOp, True)
+        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.Contains, True)
     End Sub
 
 
@@ -1132,7 +1132,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.StartsWithOp, True)
+        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
@@ -1141,7 +1141,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EndsWithOp, True)
+        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
 
@@ -1153,7 +1153,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EqualsOp, True)
+        m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1172,15 +1172,15 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.ContainsOp, True)
+            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EqualsOp)
+            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.StartsWithOp, True)
+            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EndsWithOp, True)
+            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps.EqualsOp, True)
+            m_DataQuery.AddCriteria("ActionName", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1191,18 +1191,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "ActionName"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_ActionName_IsNull()
-        m_DataQuery.AddCriteria("ActionName", String.Empty, "String", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("ActionName", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_ActionName_IsNotNull()
-        m_DataQuery.AddCriteria("ActionName", String.Empty, "String", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("ActionName", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1220,7 +1220,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EqualsOp)
+        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals)
     End Sub
 
 
@@ -1229,7 +1229,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.ContainsOp, True)
+        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Contains, True)
     End Sub
 
 
@@ -1238,7 +1238,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.StartsWithOp, True)
+        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
@@ -1247,7 +1247,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EndsWithOp, True)
+        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
 
@@ -1259,7 +1259,7 @@ Public Class SecurityObjectQueryHelper
         ' is this an empty query?, empty or null
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EqualsOp, True)
+        m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1278,15 +1278,15 @@ Public Class SecurityObjectQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.ContainsOp, True)
+            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EqualsOp)
+            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.StartsWithOp, True)
+            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EndsWithOp, True)
+            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EqualsOp, True)
+            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1297,18 +1297,18 @@ Public Class SecurityObjectQueryHelper
 
         Dim qcrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qcrit.colname = "UserFullName"
-        qcrit.op = DataqueryOps.inListOp
+        qcrit.op = DataqueryOps.InQuery
         qcrit.StaticInValues = values
     End Sub
 
 
     Public Sub SetWhere_UserFullName_IsNull()
-        m_DataQuery.AddCriteria("UserFullName", String.Empty, "String", DataqueryOps.IsNullOp)
+        m_DataQuery.AddCriteria("UserFullName", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
     Public Sub SetWhere_UserFullName_IsNotNull()
-        m_DataQuery.AddCriteria("UserFullName", String.Empty, "String", DataqueryOps.IsNotNullOp)
+        m_DataQuery.AddCriteria("UserFullName", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 

@@ -35,7 +35,7 @@ Public Class SettingQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		' The zero test uses CDbl, but the criteria gets CDec. An integer string of 40 digits
 		' passes IsNumeric and CDbl, but CDec throws an OverflowException on it.
-		m_DataQuery.AddCriteria("Setting_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Setting_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -64,7 +64,7 @@ Public Class SettingQueryHelper
 		' Setting_ID methods.
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Setting_ID"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -94,7 +94,7 @@ Public Class SettingQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' Plain Equals without the trailing True argument. The untrimmed value is used, so "
 		' AB " is matched with its spaces.
-		m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -133,7 +133,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Ref_Setting_CD_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' This differs from SetWhere_Ref_Setting_CD_Equals only by the trailing True argument.
-		m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -153,14 +153,14 @@ Public Class SettingQueryHelper
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 			' E, an empty option or Nothing all end here, because VB treats Nothing = "" as
 			' True. This gives a plain Equals without the trailing True argument.
-			m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' ENC makes the same call as SetWhere_Ref_Setting_CD_EqualsNoCase.
-			m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -175,7 +175,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Ref_Setting_CD"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -202,7 +202,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Value_TX_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' Blank input adds nothing, and the untrimmed text is matched as written.
-		m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -238,7 +238,7 @@ Public Class SettingQueryHelper
 	''' <remarks></remarks>
 	Public Sub SetWhere_Value_TX_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-		m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -254,13 +254,13 @@ Public Class SettingQueryHelper
 		If QueryOption = "C" Then 'This is another way of defining Contain same as EndsWith, StartsWith
 			m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -275,7 +275,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Value_TX"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -306,7 +306,7 @@ Public Class SettingQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		' A 40-digit integer string passes IsNumeric and CDbl, but CDec throws an
 		' OverflowException on it.
-		m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -331,7 +331,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Store_ID"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -361,7 +361,7 @@ Public Class SettingQueryHelper
 		' Zero is treated as no filter, so User_ID = 0 cannot be selected this way.
 		If CDbl(value) = 0 Then Exit Sub
 		' CDec can overflow on numeric text that CDbl accepts, such as a 40-digit integer.
-		m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -386,7 +386,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "User_ID"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -416,7 +416,7 @@ Public Class SettingQueryHelper
 		If Not IsDate(value) Then Exit Sub
 		' No TruncDate is set here, unlike SetWhere_Creat_DT_DateTrunc. CDate of a text with
 		' no time part gives midnight.
-		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -456,7 +456,7 @@ Public Class SettingQueryHelper
 			' TruncDateField is passed through here too, and this branch also sets DataType.
 			criteria.colname = "Creat_DT"
 			criteria.value = CDate(StartValue)
-			criteria.op = GalriVik.DataqueryOps.Equals
+			criteria.op = GalriVik.DataqueryOps._Equals
 			criteria.TruncDate = TruncDateField
 			criteria.DataType = "DateTime"
 		End If
@@ -474,7 +474,7 @@ Public Class SettingQueryHelper
 			Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			criteria.colname = "Creat_DT"
 			criteria.value = CDate(value)
-			criteria.op = GalriVik.DataqueryOps.Equals
+			criteria.op = GalriVik.DataqueryOps._Equals
 			' This is the same as the start-only branch of SetWhere_Creat_DT_Range, but with
 			' TruncDate always True.
 			criteria.TruncDate = True
@@ -526,7 +526,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' The untrimmed value is used for the match. Blank input adds nothing.
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -562,7 +562,7 @@ Public Class SettingQueryHelper
 	''' <remarks></remarks>
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -577,14 +577,14 @@ Public Class SettingQueryHelper
 		If QueryOption = "C" Then 'This is another way of defining Contain same as EndsWith, StartsWith
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' ENC matches SetWhere_Creat_BY_EqualsNoCase.
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -599,7 +599,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Creat_BY"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -628,7 +628,7 @@ Public Class SettingQueryHelper
 		' An unparsable date adds nothing. The date-only text becomes midnight, with no
 		' truncation.
 		If Not IsDate(value) Then Exit Sub
-		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -664,7 +664,7 @@ Public Class SettingQueryHelper
 			' lower bound.
 			criteria.colname = "Mod_DT"
 			criteria.value = CDate(StartValue)
-			criteria.op = GalriVik.DataqueryOps.Equals
+			criteria.op = GalriVik.DataqueryOps._Equals
 			criteria.TruncDate = TruncDateField
 			criteria.DataType = "DateTime"
 		End If
@@ -681,7 +681,7 @@ Public Class SettingQueryHelper
 			Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			criteria.colname = "Mod_DT"
 			criteria.value = CDate(value)
-			criteria.op = GalriVik.DataqueryOps.Equals
+			criteria.op = GalriVik.DataqueryOps._Equals
 			' Always truncated, the same as the start-only range branch with TruncDate set to
 			' True.
 			criteria.TruncDate = True
@@ -731,7 +731,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' The value keeps any surrounding spaces. Blank input adds nothing.
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -767,7 +767,7 @@ Public Class SettingQueryHelper
 	''' <remarks></remarks>
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -782,14 +782,14 @@ Public Class SettingQueryHelper
 		If QueryOption = "C" Then 'This is another way of defining Contain same as EndsWith, StartsWith
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' ENC makes the same call as SetWhere_Mod_BY_EqualsNoCase.
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -804,7 +804,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Mod_BY"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -831,7 +831,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' The flag text is passed as given, with no trimming or case change.
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -867,7 +867,7 @@ Public Class SettingQueryHelper
 	''' <remarks></remarks>
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -882,14 +882,14 @@ Public Class SettingQueryHelper
 		If QueryOption = "C" Then 'This is another way of defining Contain same as EndsWith, StartsWith
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' ENC matches SetWhere_Activ_YN_EqualsNoCase.
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -904,7 +904,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Activ_YN"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -931,7 +931,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Encrypt_YN_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' The flag text is passed as given, with no trimming or case change.
-		m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -967,7 +967,7 @@ Public Class SettingQueryHelper
 	''' <remarks></remarks>
 	Public Sub SetWhere_Encrypt_YN_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-		m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -982,14 +982,14 @@ Public Class SettingQueryHelper
 		If QueryOption = "C" Then 'This is another way of defining Contain same as EndsWith, StartsWith
 			m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' ENC matches SetWhere_Encrypt_YN_EqualsNoCase.
-			m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Encrypt_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1004,7 +1004,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Encrypt_YN"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -1057,7 +1057,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Setting_Group_CD_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' Blank input adds nothing, and the untrimmed value is matched.
-		m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1093,7 +1093,7 @@ Public Class SettingQueryHelper
 	''' <remarks></remarks>
 	Public Sub SetWhere_Setting_Group_CD_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-		m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1108,14 +1108,14 @@ Public Class SettingQueryHelper
 		If QueryOption = "C" Then 'This is another way of defining Contain same as EndsWith, StartsWith
 			m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' ENC matches SetWhere_Setting_Group_CD_EqualsNoCase.
-			m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1130,7 +1130,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Setting_Group_CD"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -1157,7 +1157,7 @@ Public Class SettingQueryHelper
 	Public Sub SetWhere_Ref_Settings_Type_CD_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 		' Blank input adds nothing, and the untrimmed value is matched.
-		m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1193,7 +1193,7 @@ Public Class SettingQueryHelper
 	''' <remarks></remarks>
 	Public Sub SetWhere_Ref_Settings_Type_CD_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-		m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1208,14 +1208,14 @@ Public Class SettingQueryHelper
 		If QueryOption = "C" Then 'This is another way of defining Contain same as EndsWith, StartsWith
 			m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' ENC matches SetWhere_Ref_Settings_Type_CD_EqualsNoCase.
-			m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1230,7 +1230,7 @@ Public Class SettingQueryHelper
 
 		Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		criteria.colname = "Ref_Settings_Type_CD"
-		criteria.op = GalriVik.DataqueryOps.IN_List
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 

@@ -20,7 +20,7 @@ Public Class ShipmentsQueryHelper
                 ' CDec can overflow where CDbl does not. "1E30" passes IsNumeric and the zero
                 ' test, but it exceeds the Decimal limit of about 7.9E28, so CDec throws
                 ' OverflowException here.
-                m_DataQuery.AddCriteria("Shipment_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Shipment_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -56,7 +56,7 @@ Public Class ShipmentsQueryHelper
             ' Same zero rule as Shipment_ID: a zero value adds no criterion.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Same overflow limit: a numeric string beyond the Decimal range throws in CDec.
-                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -88,7 +88,7 @@ Public Class ShipmentsQueryHelper
             ' A zero charge adds no criterion, so Equals cannot search for zero charges.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Amounts beyond the Decimal range throw OverflowException in CDec.
-                m_DataQuery.AddCriteria("Total_Charge_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Total_Charge_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -120,7 +120,7 @@ Public Class ShipmentsQueryHelper
         ' other value is passed with its leading and trailing spaces intact.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This call omits the trailing True that the pattern forms and EqualsNoCase pass.
-            m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Track_TX_Contains(ByVal value As String)
@@ -148,7 +148,7 @@ Public Class ShipmentsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Track_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -167,13 +167,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Track_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -194,7 +194,7 @@ Public Class ShipmentsQueryHelper
             ' A zero weight adds no criterion.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Weights beyond the Decimal range throw OverflowException in CDec.
-                m_DataQuery.AddCriteria("Total_Weight_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Total_Weight_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -224,7 +224,7 @@ Public Class ShipmentsQueryHelper
     Public Sub SetWhere_Ship_ID_TX_Equals(ByVal value As String)
         ' A whitespace-only value adds nothing. Otherwise the value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ship_ID_TX_Contains(ByVal value As String)
@@ -250,7 +250,7 @@ Public Class ShipmentsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_ID_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -268,13 +268,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ship_ID_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -292,7 +292,7 @@ Public Class ShipmentsQueryHelper
     Public Sub SetWhere_Void_Ind_TX_Equals(ByVal value As String)
         ' A whitespace-only value adds nothing, and the value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Void_Ind_TX_Contains(ByVal value As String)
@@ -315,7 +315,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Void_Ind_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -333,13 +333,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Void_Ind_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -357,7 +357,7 @@ Public Class ShipmentsQueryHelper
     Public Sub SetWhere_Ref_No_TX_Equals(ByVal value As String)
         ' A whitespace-only value adds nothing, and the value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_No_TX_Contains(ByVal value As String)
@@ -380,7 +380,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Ref_No_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -398,13 +398,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -425,7 +425,7 @@ Public Class ShipmentsQueryHelper
             ' accepted and compared as a Decimal.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Counts beyond the Decimal range throw OverflowException in CDec.
-                m_DataQuery.AddCriteria("Packages_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Packages_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class ShipmentsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Master_Ship_ID_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Master_Ship_ID_TX_Contains(ByVal value As String)
@@ -477,7 +477,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Master_Ship_ID_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -495,13 +495,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Master_Ship_ID_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -521,7 +521,7 @@ Public Class ShipmentsQueryHelper
             ' A zero package charge adds no criterion.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Values beyond the Decimal range throw OverflowException in CDec.
-                m_DataQuery.AddCriteria("Package_Charge_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Package_Charge_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -553,7 +553,7 @@ Public Class ShipmentsQueryHelper
             ' A zero package weight adds no criterion.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Values beyond the Decimal range throw OverflowException in CDec.
-                m_DataQuery.AddCriteria("Package_Weight_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Package_Weight_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -582,7 +582,7 @@ Public Class ShipmentsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Ship_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Ship_CD_Contains(ByVal value As String)
@@ -605,7 +605,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Ref_Ship_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -623,13 +623,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -648,7 +648,7 @@ Public Class ShipmentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A zero Web_Link_ID adds no criterion.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -682,7 +682,7 @@ Public Class ShipmentsQueryHelper
             If IsDate(value) Then
                 ' This path goes through AddCriteria and sets no TruncDate. CDate keeps any time
                 ' of day, and a date-only string gives midnight.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -719,7 +719,7 @@ Public Class ShipmentsQueryHelper
                 Dim qCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qCrit.colname = "Creat_DT"
                 qCrit.value = CDate(StartValue)
-                qCrit.op = DataqueryOps.EQUALS
+                qCrit.op = DataqueryOps._Equals
                 qCrit.TruncDate = TruncDateField
                 qCrit.DataType = "DateTime"
             End If
@@ -738,7 +738,7 @@ Public Class ShipmentsQueryHelper
                 Dim qCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qCrit.colname = "Creat_DT"
                 qCrit.value = CDate(value)
-                qCrit.op = DataqueryOps.EQUALS
+                qCrit.op = DataqueryOps._Equals
                 qCrit.TruncDate = True
                 qCrit.DataType = "DateTime"
             End If
@@ -767,7 +767,7 @@ Public Class ShipmentsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -790,7 +790,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -808,13 +808,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -836,7 +836,7 @@ Public Class ShipmentsQueryHelper
             If IsDate(value) Then
                 ' No TruncDate is set here. Use SetWhere_Mod_DT_DateTrunc to compare on the date
                 ' alone.
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -868,7 +868,7 @@ Public Class ShipmentsQueryHelper
                 Dim qCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qCrit.colname = "Mod_DT"
                 qCrit.value = CDate(StartValue)
-                qCrit.op = DataqueryOps.EQUALS
+                qCrit.op = DataqueryOps._Equals
                 qCrit.TruncDate = TruncDateField
                 qCrit.DataType = "DateTime"
             End If
@@ -886,7 +886,7 @@ Public Class ShipmentsQueryHelper
                 Dim qCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qCrit.colname = "Mod_DT"
                 qCrit.value = CDate(value)
-                qCrit.op = DataqueryOps.EQUALS
+                qCrit.op = DataqueryOps._Equals
                 qCrit.TruncDate = True
                 qCrit.DataType = "DateTime"
             End If
@@ -914,7 +914,7 @@ Public Class ShipmentsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -937,7 +937,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -955,13 +955,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -980,7 +980,7 @@ Public Class ShipmentsQueryHelper
         ' A whitespace-only value adds nothing. A padded value such as " Y" is passed with its
         ' space.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -1003,7 +1003,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1021,13 +1021,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1046,7 +1046,7 @@ Public Class ShipmentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A zero Invoice_Web_Link_ID adds no criterion.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Invoice_Web_Link_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Invoice_Web_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1075,7 +1075,7 @@ Public Class ShipmentsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Ship_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Ship_CD_Contains(ByVal value As String)
@@ -1098,7 +1098,7 @@ Public Class ShipmentsQueryHelper
 
     Public Sub SetWhere_Web_Ship_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1116,13 +1116,13 @@ Public Class ShipmentsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Ship_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -22,14 +22,14 @@ Public Class StoreCatalogQueryHelper
         grp.DataType = "Integer"
         ' OrCondition on the opening criterion joins it to the second one. With And instead, a row
         ' would need the column to be both null and zero, which no row can satisfy.
-        grp.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCondition
+        grp.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         Dim grp2 As DataQueryCriteria = DataQuery.NewQueryCriteria
         ' This closes the bracket opened above. The pair only reads as one condition while both
         ' halves are present.
         grp2.EndParen = True
         grp2.colname = "Parent_Store_Catalog_ID"
-        grp2.op = DataqueryOps.Equals
+        grp2.op = DataqueryOps._Equals
         ' Zero is matched here because SetWhere_Parent_Store_Catalog_ID_Equals ignores zero. This
         ' method is the way to reach rows whose parent is stored as 0.
         grp2.value = 0
@@ -56,7 +56,7 @@ Public Class StoreCatalogQueryHelper
             If CDbl(value) <> 0 Then
                 ' The value is converted to Decimal before it is added, so "12" and "12.0" give
                 ' the same criterion.
-                m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -84,7 +84,7 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Store_Catalog_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -111,7 +111,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value)
+        m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -160,7 +160,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -176,13 +176,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Name_TX", value)
+            m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -195,7 +195,7 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Name_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -204,12 +204,12 @@ Public Class StoreCatalogQueryHelper
 
         ' The DataType argument is left out here, unlike the numeric and date null tests, so the
         ' overload's default type applies.
-        m_DataQuery.AddCriteria("Name_TX", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Name_TX", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Name_TX_IsNotNull()
 
-        m_DataQuery.AddCriteria("Name_TX", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Name_TX", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -227,7 +227,7 @@ Public Class StoreCatalogQueryHelper
             ' A numeric string beyond Decimal range, such as "1E30", passes both tests but makes
             ' CDec throw OverflowException.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Parent_Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Parent_Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -254,7 +254,7 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Parent_Store_Catalog_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -282,7 +282,7 @@ Public Class StoreCatalogQueryHelper
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
 
         If IsDate(value) = True Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -324,7 +324,7 @@ Public Class StoreCatalogQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -345,7 +345,7 @@ Public Class StoreCatalogQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -391,7 +391,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value)
+        m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -433,7 +433,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -449,13 +449,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -467,7 +467,7 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -475,12 +475,12 @@ Public Class StoreCatalogQueryHelper
     Public Sub SetWhere_Creat_BY_IsNull()
 
         ' No DataType is passed, so the overload's default applies.
-        m_DataQuery.AddCriteria("Creat_BY", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Creat_BY", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
 
-        m_DataQuery.AddCriteria("Creat_BY", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Creat_BY", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -494,7 +494,7 @@ Public Class StoreCatalogQueryHelper
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
 
         If IsDate(value) = True Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -532,7 +532,7 @@ Public Class StoreCatalogQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -552,7 +552,7 @@ Public Class StoreCatalogQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -597,7 +597,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value)
+        m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -632,7 +632,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -648,13 +648,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -666,19 +666,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
 
-        m_DataQuery.AddCriteria("Mod_BY", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Mod_BY", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
 
-        m_DataQuery.AddCriteria("Mod_BY", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Mod_BY", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -693,7 +693,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value)
+        m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -728,7 +728,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -743,13 +743,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value)
+            m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -761,19 +761,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
 
-        m_DataQuery.AddCriteria("Activ_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Activ_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("Activ_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Activ_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -788,7 +788,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("URL_TX", value)
+        m_DataQuery.AddCriteria("URL_TX", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -823,7 +823,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -838,13 +838,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("URL_TX", value)
+            m_DataQuery.AddCriteria("URL_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -856,19 +856,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "URL_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_URL_TX_IsNull()
 
-        m_DataQuery.AddCriteria("URL_TX", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("URL_TX", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_URL_TX_IsNotNull()
 
-        m_DataQuery.AddCriteria("URL_TX", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("URL_TX", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -882,7 +882,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("UserName_TX", value)
+        m_DataQuery.AddCriteria("UserName_TX", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -917,7 +917,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -932,13 +932,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("UserName_TX", value)
+            m_DataQuery.AddCriteria("UserName_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -950,19 +950,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "UserName_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_UserName_TX_IsNull()
 
-        m_DataQuery.AddCriteria("UserName_TX", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("UserName_TX", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_UserName_TX_IsNotNull()
 
-        m_DataQuery.AddCriteria("UserName_TX", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("UserName_TX", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -977,7 +977,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Password_TX", value)
+        m_DataQuery.AddCriteria("Password_TX", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1012,7 +1012,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1027,13 +1027,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Password_TX", value)
+            m_DataQuery.AddCriteria("Password_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1045,19 +1045,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Password_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Password_TX_IsNull()
 
-        m_DataQuery.AddCriteria("Password_TX", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Password_TX", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Password_TX_IsNotNull()
 
-        m_DataQuery.AddCriteria("Password_TX", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Password_TX", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1072,7 +1072,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", value)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1107,7 +1107,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1122,13 +1122,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1140,19 +1140,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "ItemName_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_ItemName_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_ItemName_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1163,7 +1163,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Prices_Editable_YN", value)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1198,7 +1198,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1213,13 +1213,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1231,19 +1231,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Prices_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Prices_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("Prices_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Prices_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("Prices_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1254,7 +1254,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Costs_Editable_YN", value)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1289,7 +1289,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1304,13 +1304,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1322,19 +1322,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Costs_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Costs_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("Costs_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Costs_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("Costs_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1345,7 +1345,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1380,7 +1380,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1395,13 +1395,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1413,19 +1413,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "TargetMargin_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_TargetMargin_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_TargetMargin_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1436,7 +1436,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1471,7 +1471,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1486,13 +1486,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1504,19 +1504,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Ingredients_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Ingredients_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Ingredients_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1531,7 +1531,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", value)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1566,7 +1566,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1581,13 +1581,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1599,19 +1599,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "AllFields_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_AllFields_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_AllFields_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1622,7 +1622,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1657,7 +1657,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1672,13 +1672,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1690,19 +1690,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "ItemNumbers_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_ItemNumbers_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_ItemNumbers_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1713,7 +1713,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1748,7 +1748,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1763,13 +1763,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1781,19 +1781,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "ScaleOptions_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_ScaleOptions_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_ScaleOptions_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1804,7 +1804,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Units_Editable_YN", value)
+        m_DataQuery.AddCriteria("Units_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1839,7 +1839,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1854,13 +1854,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1872,19 +1872,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Units_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Units_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("Units_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Units_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_Units_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("Units_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Units_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1895,7 +1895,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, DataqueryOps._Equals)
 
     End Sub
 #End Region
@@ -1930,7 +1930,7 @@ Public Class StoreCatalogQueryHelper
 
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 #End Region
@@ -1945,13 +1945,13 @@ Public Class StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1963,19 +1963,19 @@ Public Class StoreCatalogQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "VendorPartNo_Editable_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_Editable_YN_IsNull()
 
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", "", , DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", "", DataqueryOps.IsNull)
 
     End Sub
     Public Sub SetWhere_VendorPartNo_Editable_YN_IsNotNull()
 
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", "", , DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", "", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region

@@ -21,7 +21,7 @@ Public Class StoreLiveTimerQueryHelper
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Timer_ID"
             SQLFrag.value = TimerID
-            SQLFrag.op = DataqueryOps.NotEqualTo
+            SQLFrag.op = DataqueryOps.NotEqual
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Time_NR",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -71,7 +71,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Time_NR"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -111,7 +111,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Prev_Time_NR",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -139,7 +139,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Prev_Time_NR"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -175,7 +175,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Timer_Index_NR",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -202,7 +202,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Timer_Index_NR"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -231,7 +231,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Name_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -280,7 +280,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Name_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -307,7 +307,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Name_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX",
                                         value,
@@ -326,7 +326,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Name_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -342,7 +342,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Name_TX"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -374,7 +374,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Is_Running_YN",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -423,7 +423,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Is_Running_YN",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -447,7 +447,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Is_Running_YN",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Is_Running_YN",
                                         value,
@@ -464,7 +464,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Is_Running_YN",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -480,7 +480,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Is_Running_YN"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -517,7 +517,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Start_Time_DT",
                                      CDate(value),
                                      "DateTime",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -560,7 +560,7 @@ Public Class StoreLiveTimerQueryHelper
                 SQLFrag = m_DataQuery.NewQueryCriteria
                 SQLFrag.colname = "Start_Time_DT"
                 SQLFrag.value = CDate(StartValue)
-                SQLFrag.op = DataqueryOps.EqualTo
+                SQLFrag.op = DataqueryOps._Equals
                 SQLFrag.TruncDate = TruncDateField
                 SQLFrag.DataType = "DateTime"
             End If
@@ -581,7 +581,7 @@ Public Class StoreLiveTimerQueryHelper
 
             SQLFrag.colname = "Start_Time_DT"
             SQLFrag.value = CDate(value)
-            SQLFrag.op = DataqueryOps.EqualTo
+            SQLFrag.op = DataqueryOps._Equals
             SQLFrag.TruncDate = True
             SQLFrag.DataType = "DateTime"
         End If
@@ -641,7 +641,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Account_NR",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -668,7 +668,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Account_NR"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -704,7 +704,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Issue_ID",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -731,7 +731,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Issue_ID"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -763,7 +763,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Issue_Key_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -812,7 +812,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Issue_Key_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -834,7 +834,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Issue_Key_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Issue_Key_TX",
                                         value,
@@ -851,7 +851,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Issue_Key_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -867,7 +867,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Issue_Key_TX"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -899,7 +899,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Work_Log_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -948,7 +948,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Work_Log_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -970,7 +970,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Work_Log_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Work_Log_TX",
                                         value,
@@ -987,7 +987,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Work_Log_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -1003,7 +1003,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Work_Log_TX"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1039,7 +1039,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("UserID",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1066,7 +1066,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "UserID"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1102,7 +1102,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Timer_ID",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1129,7 +1129,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Timer_ID"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1160,7 +1160,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Activ_YN",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1206,7 +1206,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Activ_YN",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -1228,7 +1228,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN",
                                         value,
@@ -1245,7 +1245,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -1261,7 +1261,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Activ_YN"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1295,7 +1295,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Mod_DT",
                                      CDate(value),
                                      "DateTime",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1333,7 +1333,7 @@ Public Class StoreLiveTimerQueryHelper
                 SQLFrag = m_DataQuery.NewQueryCriteria
                 SQLFrag.colname = "Mod_DT"
                 SQLFrag.value = CDate(StartValue)
-                SQLFrag.op = DataqueryOps.EqualTo
+                SQLFrag.op = DataqueryOps._Equals
                 SQLFrag.TruncDate = TruncDateField
                 SQLFrag.DataType = "DateTime"
             End If
@@ -1352,7 +1352,7 @@ Public Class StoreLiveTimerQueryHelper
 
             SQLFrag.colname = "Mod_DT"
             SQLFrag.value = CDate(value)
-            SQLFrag.op = DataqueryOps.EqualTo
+            SQLFrag.op = DataqueryOps._Equals
             SQLFrag.TruncDate = True
             SQLFrag.DataType = "DateTime"
         End If
@@ -1406,7 +1406,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Creat_DT",
                                      CDate(value),
                                      "DateTime",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1444,7 +1444,7 @@ Public Class StoreLiveTimerQueryHelper
                 SQLFrag = m_DataQuery.NewQueryCriteria
                 SQLFrag.colname = "Creat_DT"
                 SQLFrag.value = CDate(StartValue)
-                SQLFrag.op = DataqueryOps.EqualTo
+                SQLFrag.op = DataqueryOps._Equals
                 SQLFrag.TruncDate = TruncDateField
                 SQLFrag.DataType = "DateTime"
             End If
@@ -1463,7 +1463,7 @@ Public Class StoreLiveTimerQueryHelper
 
             SQLFrag.colname = "Creat_DT"
             SQLFrag.value = CDate(value)
-            SQLFrag.op = DataqueryOps.EqualTo
+            SQLFrag.op = DataqueryOps._Equals
             SQLFrag.TruncDate = True
             SQLFrag.DataType = "DateTime"
         End If
@@ -1515,7 +1515,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Creat_BY",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1561,7 +1561,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Creat_BY",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -1582,7 +1582,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY",
                                         value,
@@ -1599,7 +1599,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -1615,7 +1615,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Creat_BY"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1646,7 +1646,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Mod_BY",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1692,7 +1692,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Mod_BY",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -1714,7 +1714,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY",
                                         value,
@@ -1731,7 +1731,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -1747,7 +1747,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Mod_BY"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1782,7 +1782,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Cust_ID",
                                      CDec(value),
                                      "Decimal",
-                                     DataqueryOps.EqualTo)
+                                     DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1809,7 +1809,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Cust_ID"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1841,7 +1841,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Phone_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1894,7 +1894,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Phone_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -1915,7 +1915,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Phone_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Phone_TX",
                                         value,
@@ -1932,7 +1932,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Phone_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -1948,7 +1948,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Phone_TX"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If
@@ -1980,7 +1980,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Contact_Name_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo)
+                                    DataqueryOps._Equals)
 
         End If
     End Sub
@@ -2026,7 +2026,7 @@ Public Class StoreLiveTimerQueryHelper
             m_DataQuery.AddCriteria("Contact_Name_TX",
                                     value,
                                     "String",
-                                    DataqueryOps.EqualTo,
+                                    DataqueryOps._Equals,
                                     True)
 
         End If
@@ -2048,7 +2048,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Contact_Name_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo)
+                                        DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Contact_Name_TX",
                                         value,
@@ -2065,7 +2065,7 @@ Public Class StoreLiveTimerQueryHelper
                 m_DataQuery.AddCriteria("Contact_Name_TX",
                                         value,
                                         "String",
-                                        DataqueryOps.EqualTo,
+                                        DataqueryOps._Equals,
                                         True)
 
             End If
@@ -2081,7 +2081,7 @@ Public Class StoreLiveTimerQueryHelper
             Dim SQLFrag As DataQueryCriteria
             SQLFrag = DataQuery.NewQueryCriteria
             SQLFrag.colname = "Contact_Name_TX"
-            SQLFrag.op = DataqueryOps.InList
+            SQLFrag.op = DataqueryOps.InQuery
             SQLFrag.StaticInValues = values
 
         End If

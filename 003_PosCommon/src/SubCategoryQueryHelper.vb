@@ -22,7 +22,7 @@ Public Class SubCategoryQueryHelper
         ' test before IsNumeric is reached.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -32,7 +32,7 @@ Public Class SubCategoryQueryHelper
         ' formatting in the input travels with it.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -44,7 +44,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Sub_Category_ID"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -60,14 +60,14 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -75,7 +75,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Category_ID"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -90,7 +90,7 @@ Public Class SubCategoryQueryHelper
         ' A whitespace-only value is ignored, but the value that does go through is not trimmed.
         ' Leading and trailing spaces therefore take part in the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -105,18 +105,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -133,18 +133,18 @@ Public Class SubCategoryQueryHelper
                 ' VB's = operator treats a Nothing string as equal to String.Empty. So a Nothing
                 ' option lands here and behaves exactly like "E".
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' An empty option was already taken by the "E" branch above, so only
                             ' "ENC" reaches this call.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -157,7 +157,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Name_TX"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -173,7 +173,7 @@ Public Class SubCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -185,18 +185,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Item_CD_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -209,17 +209,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Empty options stop at the "E" branch, so only "ENC" gets here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -236,7 +236,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Ref_Item_CD"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -254,7 +254,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Ref_Custom_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -264,7 +264,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -275,7 +275,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Ref_Custom_ID"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -292,7 +292,7 @@ Public Class SubCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -304,18 +304,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Fract_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Fract_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -328,17 +328,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here, because empty is taken by the "E" branch.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -354,7 +354,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Fract_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -370,7 +370,7 @@ Public Class SubCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -382,18 +382,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Tax_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -406,17 +406,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -432,7 +432,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Tax_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -445,7 +445,7 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -457,18 +457,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Prompt_For_Price_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Prompt_For_Price_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -481,17 +481,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -507,7 +507,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Prompt_For_Price_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -520,7 +520,7 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -532,18 +532,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_POS_Discountable_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -556,17 +556,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -582,7 +582,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "POS_Discountable_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -595,7 +595,7 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -607,18 +607,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Variable_Weight_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Variable_Weight_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -631,17 +631,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -657,7 +657,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Variable_Weight_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -670,7 +670,7 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -682,18 +682,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -706,17 +706,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -732,7 +732,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Food_Stamps_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -745,7 +745,7 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -757,18 +757,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Rain_Check_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -781,17 +781,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -807,7 +807,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Rain_Check_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -822,7 +822,7 @@ Public Class SubCategoryQueryHelper
         ' The string is converted with CDate under the current culture, and its time part is kept.
         ' No TruncDate flag is set here, unlike SetWhere_Creat_DT_DateTrunc.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -845,7 +845,7 @@ Public Class SubCategoryQueryHelper
                 SrchCrit.colname = "Creat_DT"
                 SrchCrit.value = CDate(StartValue)
                 SrchCrit.Endvalue = CDate(EndValue)
-                SrchCrit.op = GalriVik.DataqueryOps.Btwn
+                SrchCrit.op = GalriVik.DataqueryOps.Between
                 SrchCrit.TruncDate = TruncDateField
             Else
                 ' Reached when either side failed the test above. The start is checked again
@@ -854,7 +854,7 @@ Public Class SubCategoryQueryHelper
                     Dim SrchCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     SrchCrit.colname = "Creat_DT"
                     SrchCrit.value = CDate(StartValue)
-                    SrchCrit.op = GalriVik.DataqueryOps.Eq
+                    SrchCrit.op = GalriVik.DataqueryOps._Equals
                     SrchCrit.TruncDate = TruncDateField
                     ' The single-date branch sets DataType to "DateTime" itself. This is the same
                     ' criterion that SetWhere_Creat_DT_DateTrunc builds, except that truncation
@@ -873,7 +873,7 @@ Public Class SubCategoryQueryHelper
             Dim SrchCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             SrchCrit.colname = "Creat_DT"
             SrchCrit.value = CDate(value)
-            SrchCrit.op = GalriVik.DataqueryOps.Eq
+            SrchCrit.op = GalriVik.DataqueryOps._Equals
             SrchCrit.TruncDate = True
             SrchCrit.DataType = "DateTime"
         End If
@@ -883,13 +883,13 @@ Public Class SubCategoryQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Same as GreaterThan with Lt; there is no guard on the value.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.Lt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNull()
         m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
@@ -903,7 +903,7 @@ Public Class SubCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -915,18 +915,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -939,17 +939,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -965,7 +965,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Creat_BY"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -982,7 +982,7 @@ Public Class SubCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -1000,7 +1000,7 @@ Public Class SubCategoryQueryHelper
                 SrchCrit.colname = "Mod_DT"
                 SrchCrit.value = CDate(StartValue)
                 SrchCrit.Endvalue = CDate(EndValue)
-                SrchCrit.op = GalriVik.DataqueryOps.Btwn
+                SrchCrit.op = GalriVik.DataqueryOps.Between
                 SrchCrit.TruncDate = TruncDateField
             Else
                 ' Reached when either side failed. The start is checked again so that a bad start
@@ -1009,7 +1009,7 @@ Public Class SubCategoryQueryHelper
                     Dim SrchCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     SrchCrit.colname = "Mod_DT"
                     SrchCrit.value = CDate(StartValue)
-                    SrchCrit.op = GalriVik.DataqueryOps.Eq
+                    SrchCrit.op = GalriVik.DataqueryOps._Equals
                     SrchCrit.TruncDate = TruncDateField
                     SrchCrit.DataType = "DateTime"
                 End If
@@ -1025,7 +1025,7 @@ Public Class SubCategoryQueryHelper
             Dim SrchCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             SrchCrit.colname = "Mod_DT"
             SrchCrit.value = CDate(value)
-            SrchCrit.op = GalriVik.DataqueryOps.Eq
+            SrchCrit.op = GalriVik.DataqueryOps._Equals
             SrchCrit.TruncDate = True
             SrchCrit.DataType = "DateTime"
         End If
@@ -1034,10 +1034,10 @@ Public Class SubCategoryQueryHelper
     ''' No validation. A default DateTime value still adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.Lt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
@@ -1048,7 +1048,7 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1060,18 +1060,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1084,17 +1084,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1110,7 +1110,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Mod_BY"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1127,7 +1127,7 @@ Public Class SubCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1139,18 +1139,18 @@ Public Class SubCategoryQueryHelper
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1163,17 +1163,17 @@ Public Class SubCategoryQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartWith, True)
+                        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndWith, True)
+                            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                         Else
                             ' Only "ENC" reaches here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Eq, True)
+                                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1189,7 +1189,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Activ_YN"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1207,7 +1207,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID1_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID1", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Default_Tax_ID1", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1217,7 +1217,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID1_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Default_Tax_ID1", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Default_Tax_ID1", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1228,7 +1228,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Default_Tax_ID1"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1245,7 +1245,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID2_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID2", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Default_Tax_ID2", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1255,7 +1255,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID2_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Default_Tax_ID2", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Default_Tax_ID2", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1266,7 +1266,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Default_Tax_ID2"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1283,7 +1283,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID3_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID3", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Default_Tax_ID3", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1293,7 +1293,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID3_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Default_Tax_ID3", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Default_Tax_ID3", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1304,7 +1304,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Default_Tax_ID3"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1321,7 +1321,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID4_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID4", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Default_Tax_ID4", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1331,7 +1331,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID4_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Default_Tax_ID4", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Default_Tax_ID4", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1342,7 +1342,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Default_Tax_ID4"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1359,7 +1359,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID5_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID5", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Default_Tax_ID5", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1369,7 +1369,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID5_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Default_Tax_ID5", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Default_Tax_ID5", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1380,7 +1380,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Default_Tax_ID5"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1397,7 +1397,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID6_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Default_Tax_ID6", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("Default_Tax_ID6", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1407,7 +1407,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_Default_Tax_ID6_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Default_Tax_ID6", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Default_Tax_ID6", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1418,7 +1418,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "Default_Tax_ID6"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1436,7 +1436,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_StoreLiveCloud_Sub_Category_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("StoreLiveCloud_Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1446,7 +1446,7 @@ Public Class SubCategoryQueryHelper
     Public Sub SetWhere_StoreLiveCloud_Sub_Category_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
          IsNumeric(value) Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("StoreLiveCloud_Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1457,7 +1457,7 @@ Public Class SubCategoryQueryHelper
         If values.Count > 0 Then
             Dim SrchCrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             SrchCrit.colname = "StoreLiveCloud_Sub_Category_ID"
-            SrchCrit.op = GalriVik.DataqueryOps.ListIN
+            SrchCrit.op = GalriVik.DataqueryOps.InQuery
             SrchCrit.StaticInValues = values
         End If
     End Sub
@@ -1473,7 +1473,7 @@ Public Class SubCategoryQueryHelper
     ''' </summary>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Eq)
+            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -1491,7 +1491,7 @@ Public Class SubCategoryQueryHelper
                 SrchCrit.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                 SrchCrit.value = CDate(StartValue)
                 SrchCrit.Endvalue = CDate(EndValue)
-                SrchCrit.op = GalriVik.DataqueryOps.Btwn
+                SrchCrit.op = GalriVik.DataqueryOps.Between
                 SrchCrit.TruncDate = TruncDateField
             Else
                 ' Reached when either side failed. The start is checked again so that a bad start
@@ -1500,7 +1500,7 @@ Public Class SubCategoryQueryHelper
                     Dim SrchCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     SrchCrit.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     SrchCrit.value = CDate(StartValue)
-                    SrchCrit.op = GalriVik.DataqueryOps.Eq
+                    SrchCrit.op = GalriVik.DataqueryOps._Equals
                     SrchCrit.TruncDate = TruncDateField
                     SrchCrit.DataType = "DateTime"
                 End If
@@ -1516,7 +1516,7 @@ Public Class SubCategoryQueryHelper
             Dim SrchCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             SrchCrit.colname = "StoreLiveCloud_LastLocalUpdate_DT"
             SrchCrit.value = CDate(value)
-            SrchCrit.op = GalriVik.DataqueryOps.Eq
+            SrchCrit.op = GalriVik.DataqueryOps._Equals
             SrchCrit.TruncDate = True
             SrchCrit.DataType = "DateTime"
         End If
@@ -1525,13 +1525,13 @@ Public Class SubCategoryQueryHelper
     ''' No validation. A default DateTime value still adds a criterion.
     ''' </summary>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", GalriVik.DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' No validation on the value; a strict less-than criterion is added.
     ''' </summary>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", GalriVik.DataqueryOps.Lt)
+        m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_IsNull()
         m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)

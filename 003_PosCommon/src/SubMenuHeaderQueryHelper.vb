@@ -18,7 +18,7 @@ Public Class SubMenuHeaderQueryHelper
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Sub_Menu_Header_ID"
             c.value = SubMenuID
-            c.op = DataqueryOps.NotEquals
+            c.op = DataqueryOps.NotEqual
         End If
     End Sub
 
@@ -29,7 +29,7 @@ Public Class SubMenuHeaderQueryHelper
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
         ' CDec turns the text into the number stored in the criterion. For example, "42" becomes
         ' 42D.
-        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
 
@@ -48,7 +48,7 @@ Public Class SubMenuHeaderQueryHelper
       If (values.Count > 0) Then
         Dim c = DataQuery.NewQueryCriteria()
         c.colname = "Sub_Menu_Header_ID"
-        c.op = DataqueryOps.INList
+        c.op = DataqueryOps.InQuery
         c.StaticInValues = values
 	    End If
     End Sub
@@ -74,7 +74,7 @@ Public Class SubMenuHeaderQueryHelper
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
         ' No trailing True argument here. That flag is the only difference from
         ' SetWhere_Name_TX_EqualsNoCase.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -100,7 +100,7 @@ Public Class SubMenuHeaderQueryHelper
   	Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
     		    ' Same operator as SetWhere_Name_TX_Equals, with the extra True argument.
-    		    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -115,13 +115,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -132,7 +132,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "Name_TX"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -151,7 +151,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Layout_FilePath_TX_Equals(value As String)
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Layout_FilePath_TX_Contains(value As String)
@@ -174,7 +174,7 @@ Public Class SubMenuHeaderQueryHelper
 
   	Public Sub SetWhere_Layout_FilePath_TX_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-    		    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -187,13 +187,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -201,7 +201,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "Layout_FilePath_TX"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -220,7 +220,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -243,7 +243,7 @@ Public Class SubMenuHeaderQueryHelper
 
   	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-    		    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -255,13 +255,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -269,7 +269,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "Activ_YN"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -290,7 +290,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
     		    ' A date-only string parses to midnight. The criterion then holds that full
     		    ' DateTime, with no TruncDate set.
-    		    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+    		    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
   	    End If
   	End Sub
   	  ''' <summary>
@@ -319,7 +319,7 @@ Public Class SubMenuHeaderQueryHelper
               Dim c = m_DataQuery.NewQueryCriteria()
               c.colname = "Mod_DT"
               c.value = CDate(StartValue)
-              c.op = DataqueryOps.Equals
+              c.op = DataqueryOps._Equals
               c.TruncDate = TruncDateField
               c.DataType = "DateTime"
             End If
@@ -333,7 +333,7 @@ Public Class SubMenuHeaderQueryHelper
     		Dim c = m_DataQuery.NewQueryCriteria()
 			c.colname = "Mod_DT"
 			c.value = CDate(value)
-    		c.op = DataqueryOps.Equals
+    		c.op = DataqueryOps._Equals
     		c.TruncDate = True
     		c.DataType = "DateTime"
   	    End If
@@ -369,7 +369,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -392,7 +392,7 @@ Public Class SubMenuHeaderQueryHelper
 
   	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-    		    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -404,13 +404,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -421,7 +421,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "Mod_BY"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -441,7 +441,7 @@ Public Class SubMenuHeaderQueryHelper
   	Public Sub SetWhere_Creat_DT_Equals(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
     		    ' A date-only input becomes midnight of that day. No TruncDate is set here.
-    		    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+    		    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
   	    End If
   	End Sub
   	   ''' <summary>
@@ -469,7 +469,7 @@ Public Class SubMenuHeaderQueryHelper
               Dim c = m_DataQuery.NewQueryCriteria()
               c.colname = "Creat_DT"
               c.value = CDate(StartValue)
-              c.op = DataqueryOps.Equals
+              c.op = DataqueryOps._Equals
               c.TruncDate = TruncDateField
               c.DataType = "DateTime"
             End If
@@ -483,7 +483,7 @@ Public Class SubMenuHeaderQueryHelper
     		Dim c = m_DataQuery.NewQueryCriteria()
 			c.colname = "Creat_DT"
 			c.value = CDate(value)
-    		c.op = DataqueryOps.Equals
+    		c.op = DataqueryOps._Equals
     		c.TruncDate = True
     		c.DataType = "DateTime"
   	    End If
@@ -516,7 +516,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -539,7 +539,7 @@ Public Class SubMenuHeaderQueryHelper
 
   	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-    		    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -551,13 +551,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -568,7 +568,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "Creat_BY"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -587,7 +587,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sub_Menu_Type_CD_Equals(value As String)
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Ref_Sub_Menu_Type_CD_Contains(value As String)
@@ -610,7 +610,7 @@ Public Class SubMenuHeaderQueryHelper
 
   	Public Sub SetWhere_Ref_Sub_Menu_Type_CD_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-    		    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -622,13 +622,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -639,7 +639,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "Ref_Sub_Menu_Type_CD"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -659,7 +659,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Menu_No_TX_Equals(value As String)
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Sub_Menu_No_TX_Contains(value As String)
@@ -682,7 +682,7 @@ Public Class SubMenuHeaderQueryHelper
 
   	Public Sub SetWhere_Sub_Menu_No_TX_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-    		    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -694,13 +694,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -711,7 +711,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "Sub_Menu_No_TX"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -730,7 +730,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_SLAction_TX_Equals(value As String)
       If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_SLAction_TX_Contains(value As String)
@@ -753,7 +753,7 @@ Public Class SubMenuHeaderQueryHelper
 
   	Public Sub SetWhere_SLAction_TX_EqualsNoCase(value As String)
   		  If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-    		    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals, True)
+    		    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals, True)
   	    End If
   	End Sub
 
@@ -766,13 +766,13 @@ Public Class SubMenuHeaderQueryHelper
     				If (QueryOption = "C") Then
 						    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
 					    Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains)
 				    Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
               Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
 				    Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-				        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals, True)
+				        m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
 					  End If
 		  End If
   	End Sub
@@ -783,7 +783,7 @@ Public Class SubMenuHeaderQueryHelper
   		  If (values.Count > 0) Then
   			    Dim c = DataQuery.NewQueryCriteria()
   			    c.colname = "SLAction_TX"
-    		    c.op = DataqueryOps.INList
+    		    c.op = DataqueryOps.InQuery
     		    c.StaticInValues = values
   	    End If
   	End Sub
@@ -803,7 +803,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -823,7 +823,7 @@ Public Class SubMenuHeaderQueryHelper
         If (values.Count > 0) Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Store_ID"
-            c.op = DataqueryOps.INList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -848,7 +848,7 @@ Public Class SubMenuHeaderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Layout_Json_TX_Equals(value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Layout_Json_TX_Contains(value As String)
@@ -871,7 +871,7 @@ Public Class SubMenuHeaderQueryHelper
 
     Public Sub SetWhere_Layout_Json_TX_EqualsNoCase(value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -883,13 +883,13 @@ Public Class SubMenuHeaderQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
             Else If ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains)
             Else If (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.StartsWith, True)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
             Else If (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EndsWith, True)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
             Else If ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
             End If
         End If
     End Sub
@@ -901,7 +901,7 @@ Public Class SubMenuHeaderQueryHelper
         If (values.Count > 0) Then
             Dim c = DataQuery.NewQueryCriteria()
             c.colname = "Layout_Json_TX"
-            c.op = DataqueryOps.INList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

@@ -30,7 +30,7 @@ Public Class SubMenuQueryHelper
                     ' IsNumeric and the CDbl zero test, and then CDec throws
                     ' OverflowException. Fractions are kept: "12.5" filters on 12.5, not 12 or
                     ' 13.
-                    m_DataQuery.AddCriteria("SubMenu_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SubMenu_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -65,7 +65,7 @@ Public Class SubMenuQueryHelper
             ' AddCriteria. No AddCriteria call follows the field assignments.
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "SubMenu_ID"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             ' Entries are not checked for blank, non-numeric or duplicate text and go through
             ' as given.
             qc.StaticInValues = values
@@ -104,7 +104,7 @@ Public Class SubMenuQueryHelper
                 ' Same rules as SubMenu_ID: Nothing, blank, non-numeric and zero input add
                 ' nothing, and an out-of-range number makes CDec throw OverflowException.
                 If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -135,7 +135,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Store_ID"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class SubMenuQueryHelper
                 ' Zero, blank, Nothing and non-numeric text add nothing. A number beyond the
                 ' Decimal range throws in CDec.
                 If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -199,7 +199,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Menu_ID"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -233,7 +233,7 @@ Public Class SubMenuQueryHelper
                 ' Zero is taken as "no filter", so MenuItem_ID 0 cannot be selected through
                 ' this method.
                 If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("MenuItem_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("MenuItem_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -263,7 +263,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "MenuItem_ID"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -297,7 +297,7 @@ Public Class SubMenuQueryHelper
                 ' Zero, blank, Nothing and non-numeric text add nothing. A number beyond the
                 ' Decimal range throws in CDec.
                 If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -326,7 +326,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -360,7 +360,7 @@ Public Class SubMenuQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' The untrimmed value is sent, so " Drinks " is matched with its spaces. Trim
                 ' is used only for the blank test.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -413,7 +413,7 @@ Public Class SubMenuQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' The only difference from SetWhere_Name_TX_Equals is the trailing True
                 ' argument.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -428,13 +428,13 @@ Public Class SubMenuQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -450,7 +450,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Name_TX"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             ' The list goes through as given, including blank or duplicate entries.
             qc.StaticInValues = values
         End If
@@ -486,7 +486,7 @@ Public Class SubMenuQueryHelper
         ' untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -535,7 +535,7 @@ Public Class SubMenuQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_ImageUrl_TX_Equals only by the trailing True.
-                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -550,13 +550,13 @@ Public Class SubMenuQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -571,7 +571,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "ImageUrl_TX"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -609,7 +609,7 @@ Public Class SubMenuQueryHelper
                 If IsDate(value) Then
                     ' No TruncDate is set here. SetWhere_Creat_DT_DateTrunc is the variant
                     ' that sets it.
-                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -651,7 +651,7 @@ Public Class SubMenuQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         ' DataType is set explicitly because the object from NewQueryCriteria
                         ' does not pass through AddCriteria, which takes the type name as an
@@ -675,7 +675,7 @@ Public Class SubMenuQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         ' TruncDate is always True here, whatever the caller wants. That is
                         ' the only difference from the Equals-by-date branch of Range with
                         ' TruncDateField False.
@@ -736,7 +736,7 @@ Public Class SubMenuQueryHelper
         ' is sent untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -784,7 +784,7 @@ Public Class SubMenuQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_Creat_BY_Equals only by the trailing True.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -798,13 +798,13 @@ Public Class SubMenuQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -819,7 +819,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -853,7 +853,7 @@ Public Class SubMenuQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -894,7 +894,7 @@ Public Class SubMenuQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -914,7 +914,7 @@ Public Class SubMenuQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CDate(value)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         ' TruncDate is always True here, whatever the caller wants.
                         .TruncDate = True
                         .DataType = "DateTime"
@@ -972,7 +972,7 @@ Public Class SubMenuQueryHelper
         ' untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1020,7 +1020,7 @@ Public Class SubMenuQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_Mod_BY_Equals only by the trailing True.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1035,13 +1035,13 @@ Public Class SubMenuQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1056,7 +1056,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1090,7 +1090,7 @@ Public Class SubMenuQueryHelper
         ' and nothing restricts it to particular letters.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1140,7 +1140,7 @@ Public Class SubMenuQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_Activ_YN_Equals only by the trailing True.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1155,13 +1155,13 @@ Public Class SubMenuQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1176,7 +1176,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1211,7 +1211,7 @@ Public Class SubMenuQueryHelper
         ' untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1259,7 +1259,7 @@ Public Class SubMenuQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_Color_TX_Equals only by the trailing True.
-                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1274,13 +1274,13 @@ Public Class SubMenuQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1295,7 +1295,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Color_TX"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1329,7 +1329,7 @@ Public Class SubMenuQueryHelper
         ' untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1377,7 +1377,7 @@ Public Class SubMenuQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 ' This differs from SetWhere_Control_Name_TX_Equals only by the trailing True.
-                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1392,13 +1392,13 @@ Public Class SubMenuQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1413,7 +1413,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Control_Name_TX"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1448,7 +1448,7 @@ Public Class SubMenuQueryHelper
                 ' Zero is treated as "no filter", so a header ID of 0 cannot be selected here.
                 ' A number beyond the Decimal range makes CDec throw OverflowException.
                 If IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1478,7 +1478,7 @@ Public Class SubMenuQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Sub_Menu_Header_ID"
-            qc.op = DataqueryOps.IN_Clause
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -30,7 +30,7 @@ Public Class TabletPriceQueryHelper
         ' CDec keeps the value exact for the Decimal column. A numeric string beyond Decimal's
         ' range, such as "1E30", passes both checks above, and CDec then throws OverflowException
         ' instead of returning quietly.
-        m_DataQuery.AddCriteria("Price_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Price_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Price_ID ] >   @Price_ID"  </summary>
@@ -41,12 +41,12 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) Then Return
 
         ' The string is handed over unconverted. Equals turns its value into a Decimal first.
-        m_DataQuery.AddCriteria("Price_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Price_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Price_ID] IS NULL"  </summary>
     Public Sub SetWhere_Price_ID_IsNull()
-        m_DataQuery.AddCriteria("Price_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Price_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -58,7 +58,7 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) _
         OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Amnt_NR ] >   @Amnt_NR"  </summary>
@@ -67,12 +67,12 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsNumeric(value) Then Return
 
-        m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Amnt_NR] IS NULL"  </summary>
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -82,7 +82,7 @@ Public Class TabletPriceQueryHelper
         ' surrounding spaces kept.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String")
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Ref_Price_CD] Contains  @Ref_Price_CD"  </summary>
@@ -98,21 +98,21 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Ref_Price_CD_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Ref_Price_CD] Ends with  @Ref_Price_CD"  </summary>
     Public Sub SetWhere_Ref_Price_CD_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Ref_Price_CD] =  @Ref_Price_CD"  Ignores the case of the string data.</summary>
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>Set Ref_Price_CD ] where the string query option  is one of the following: 'ENC', 'SW', 'EW', 'C', 'E' or '' </summary>
@@ -127,19 +127,19 @@ Public Class TabletPriceQueryHelper
         If QueryOption = "C" Then          'Contains
             m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then       'String equals
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then    'Starts with
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then    'End with
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then       'String equals, No Case
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
     ''' <summary>Set Where condition [Ref_Price_CD] IS NULL"  </summary>
     Public Sub SetWhere_Ref_Price_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -151,7 +151,7 @@ Public Class TabletPriceQueryHelper
         ' IsDate and CDate read the text with the current culture, so the same string can mean
         ' different days on tablets set to different regions. No TruncDate is set here, unlike the
         ' DateTrunc and Range methods.
-        m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Start_Time_DT] BETWEEN theStartValue And theEndValue"  </summary>
@@ -173,13 +173,13 @@ Public Class TabletPriceQueryHelper
             qcrit.colname = "Start_Time_DT"
             qcrit.value = CDate(StartValue)
             qcrit.Endvalue = CDate(EndValue)
-            qcrit.op = DataqueryOps.BETWEEN_VALUES
+            qcrit.op = DataqueryOps.Between
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qcrit.colname = "Start_Time_DT"
             qcrit.value = CDate(StartValue)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = TruncDateField
             qcrit.DataType = "DateTime"
         End If
@@ -196,7 +196,7 @@ Public Class TabletPriceQueryHelper
         Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit.colname = "Start_Time_DT"
         qcrit.value = CDate(value)
-        qcrit.op = DataqueryOps.EQUALS
+        qcrit.op = DataqueryOps._Equals
         qcrit.TruncDate = True
         qcrit.DataType = "DateTime"
     End Sub
@@ -205,13 +205,13 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Start_Time_DT_GreaterThan(ByVal value As Date)
         ' Date is a value type, so there is no blank check. Passing Nothing gives #1/1/0001#, and
         ' every later date satisfies the condition.
-        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Start_Time_DT] IS NULL"  </summary>
     Public Sub SetWhere_Start_Time_DT_IsNull()
         ' Every IsNull method adds its condition unconditionally, with no input to check.
-        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -221,7 +221,7 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsDate(value) Then Return
 
-        m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[End_Time_DT] BETWEEN theStartValue And theEndValue"  </summary>
@@ -241,13 +241,13 @@ Public Class TabletPriceQueryHelper
             qcrit.colname = "End_Time_DT"
             qcrit.value = CDate(StartValue)
             qcrit.Endvalue = CDate(EndValue)
-            qcrit.op = DataqueryOps.BETWEEN_VALUES
+            qcrit.op = DataqueryOps.Between
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qcrit.colname = "End_Time_DT"
             qcrit.value = CDate(StartValue)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = TruncDateField
             qcrit.DataType = "DateTime"
         End If
@@ -263,7 +263,7 @@ Public Class TabletPriceQueryHelper
         Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit.colname = "End_Time_DT"
         qcrit.value = CDate(value)
-        qcrit.op = DataqueryOps.EQUALS
+        qcrit.op = DataqueryOps._Equals
         qcrit.TruncDate = True
         qcrit.DataType = "DateTime"
     End Sub
@@ -271,12 +271,12 @@ Public Class TabletPriceQueryHelper
     ''' <summary>Set Where condition  "[End_Time_DT ] >   @End_Time_DT"  </summary>
     Public Sub SetWhere_End_Time_DT_GreaterThan(ByVal value As Date)
         ' Passing Nothing gives #1/1/0001#, which every later End_Time_DT exceeds.
-        m_DataQuery.AddCriteria("End_Time_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("End_Time_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[End_Time_DT] IS NULL"  </summary>
     Public Sub SetWhere_End_Time_DT_IsNull()
-        m_DataQuery.AddCriteria("End_Time_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("End_Time_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -287,7 +287,7 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) _
         OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Item_ID ] >   @Item_ID"  </summary>
@@ -296,12 +296,12 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsNumeric(value) Then Return
 
-        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Item_ID] IS NULL"  </summary>
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -312,7 +312,7 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) _
         OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Store_ID ] >   @Store_ID"  </summary>
@@ -320,12 +320,12 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsNumeric(value) Then Return
 
-        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Store_ID] IS NULL"  </summary>
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -336,7 +336,7 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) _
         OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Mix_Match_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Mix_Match_ID ] >   @Mix_Match_ID"  </summary>
@@ -344,12 +344,12 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsNumeric(value) Then Return
 
-        m_DataQuery.AddCriteria("Mix_Match_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Mix_Match_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Mix_Match_ID] IS NULL"  </summary>
     Public Sub SetWhere_Mix_Match_ID_IsNull()
-        m_DataQuery.AddCriteria("Mix_Match_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mix_Match_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -360,7 +360,7 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) _
         OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Promo_ID ] >   @Promo_ID"  </summary>
@@ -368,12 +368,12 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsNumeric(value) Then Return
 
-        m_DataQuery.AddCriteria("Promo_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Promo_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Promo_ID] IS NULL"  </summary>
     Public Sub SetWhere_Promo_ID_IsNull()
-        m_DataQuery.AddCriteria("Promo_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Promo_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -384,7 +384,7 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsDate(value) Then Return
 
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Creat_DT] BETWEEN theStartValue And theEndValue"  </summary>
@@ -402,13 +402,13 @@ Public Class TabletPriceQueryHelper
             qcrit.colname = "Creat_DT"
             qcrit.value = CDate(StartValue)
             qcrit.Endvalue = CDate(EndValue)
-            qcrit.op = DataqueryOps.BETWEEN_VALUES
+            qcrit.op = DataqueryOps.Between
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qcrit.colname = "Creat_DT"
             qcrit.value = CDate(StartValue)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = TruncDateField
             qcrit.DataType = "DateTime"
         End If
@@ -423,7 +423,7 @@ Public Class TabletPriceQueryHelper
         Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit.colname = "Creat_DT"
         qcrit.value = CDate(value)
-        qcrit.op = DataqueryOps.EQUALS
+        qcrit.op = DataqueryOps._Equals
         qcrit.TruncDate = True
         qcrit.DataType = "DateTime"
     End Sub
@@ -431,12 +431,12 @@ Public Class TabletPriceQueryHelper
     ''' <summary>Set Where condition  "[Creat_DT ] >   @Creat_DT"  </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
         ' Passing Nothing gives #1/1/0001#, which every later Creat_DT exceeds.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Creat_DT] IS NULL"  </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -446,7 +446,7 @@ Public Class TabletPriceQueryHelper
         ' different filters.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String")
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Creat_BY] Contains  @Creat_BY"  </summary>
@@ -460,21 +460,21 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Creat_BY] Ends with  @Creat_BY"  </summary>
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Creat_BY] =  @Creat_BY"  Ignores the case of the string data.</summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>Set Creat_BY ] where the string query option  is one of the following: 'ENC', 'SW', 'EW', 'C', 'E' or '' </summary>
@@ -486,19 +486,19 @@ Public Class TabletPriceQueryHelper
         If QueryOption = "C" Then          'Contains
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then       'String equals
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then    'Starts with
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then    'End with
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then       'String equals, No Case
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
     ''' <summary>Set Where condition [Creat_BY] IS NULL"  </summary>
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -508,7 +508,7 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsDate(value) Then Return
 
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Mod_DT] BETWEEN theStartValue And theEndValue"  </summary>
@@ -526,13 +526,13 @@ Public Class TabletPriceQueryHelper
             qcrit.colname = "Mod_DT"
             qcrit.value = CDate(StartValue)
             qcrit.Endvalue = CDate(EndValue)
-            qcrit.op = DataqueryOps.BETWEEN_VALUES
+            qcrit.op = DataqueryOps.Between
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qcrit.colname = "Mod_DT"
             qcrit.value = CDate(StartValue)
-            qcrit.op = DataqueryOps.EQUALS
+            qcrit.op = DataqueryOps._Equals
             qcrit.TruncDate = TruncDateField
             qcrit.DataType = "DateTime"
         End If
@@ -547,7 +547,7 @@ Public Class TabletPriceQueryHelper
         Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit.colname = "Mod_DT"
         qcrit.value = CDate(value)
-        qcrit.op = DataqueryOps.EQUALS
+        qcrit.op = DataqueryOps._Equals
         qcrit.TruncDate = True
         qcrit.DataType = "DateTime"
     End Sub
@@ -555,12 +555,12 @@ Public Class TabletPriceQueryHelper
     ''' <summary>Set Where condition  "[Mod_DT ] >   @Mod_DT"  </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
         ' Passing Nothing gives #1/1/0001#, which every later Mod_DT exceeds.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Mod_DT] IS NULL"  </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -568,7 +568,7 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String")
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Mod_BY] Contains  @Mod_BY"  </summary>
@@ -582,21 +582,21 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Mod_BY] Ends with  @Mod_BY"  </summary>
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Mod_BY] =  @Mod_BY"  Ignores the case of the string data.</summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>Set Mod_BY ] where the string query option  is one of the following: 'ENC', 'SW', 'EW', 'C', 'E' or '' </summary>
@@ -608,19 +608,19 @@ Public Class TabletPriceQueryHelper
         If QueryOption = "C" Then          'Contains
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then       'String equals
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then    'Starts with
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then    'End with
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then       'String equals, No Case
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
     ''' <summary>Set Where condition [Mod_BY] IS NULL"  </summary>
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -629,7 +629,7 @@ Public Class TabletPriceQueryHelper
         ' Any non-blank text is accepted. The flag's allowed values are not checked here.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String")
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Activ_YN] Contains  @Activ_YN"  </summary>
@@ -643,21 +643,21 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Activ_YN] Ends with  @Activ_YN"  </summary>
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Activ_YN] =  @Activ_YN"  Ignores the case of the string data.</summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>Set Activ_YN ] where the string query option  is one of the following: 'ENC', 'SW', 'EW', 'C', 'E' or '' </summary>
@@ -669,19 +669,19 @@ Public Class TabletPriceQueryHelper
         If QueryOption = "C" Then          'Contains
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then       'String equals
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then    'Starts with
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then    'End with
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then       'String equals, No Case
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
     ''' <summary>Set Where condition [Activ_YN] IS NULL"  </summary>
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -692,7 +692,7 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) _
         OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Part_ID ] >   @Part_ID"  </summary>
@@ -700,12 +700,12 @@ Public Class TabletPriceQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) _
         OrElse Not IsNumeric(value) Then Return
 
-        m_DataQuery.AddCriteria("Part_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Part_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Part_ID] IS NULL"  </summary>
     Public Sub SetWhere_Part_ID_IsNull()
-        m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -713,7 +713,7 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Ref_Discount_CD_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String")
+        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Ref_Discount_CD] Contains  @Ref_Discount_CD"  </summary>
@@ -727,21 +727,21 @@ Public Class TabletPriceQueryHelper
     Public Sub SetWhere_Ref_Discount_CD_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Ref_Discount_CD] Ends with  @Ref_Discount_CD"  </summary>
     Public Sub SetWhere_Ref_Discount_CD_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>Set Where condition  "[Ref_Discount_CD] =  @Ref_Discount_CD"  Ignores the case of the string data.</summary>
     Public Sub SetWhere_Ref_Discount_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>Set Ref_Discount_CD ] where the string query option  is one of the following: 'ENC', 'SW', 'EW', 'C', 'E' or '' </summary>
@@ -753,19 +753,19 @@ Public Class TabletPriceQueryHelper
         If QueryOption = "C" Then          'Contains
             m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then       'String equals
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then    'Starts with
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then    'End with
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then       'String equals, No Case
-            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Discount_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
     ''' <summary>Set Where condition [Ref_Discount_CD] IS NULL"  </summary>
     Public Sub SetWhere_Ref_Discount_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Discount_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Discount_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -777,7 +777,7 @@ Public Class TabletPriceQueryHelper
         OrElse Not IsNumeric(value) _
         OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Max_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>Set Where condition  "[Max_Discount_NR ] >   @Max_Discount_NR"  </summary>
@@ -787,12 +787,12 @@ Public Class TabletPriceQueryHelper
 
         ' Zero is accepted, so "0" selects every positive Max_Discount_NR. The string is passed
         ' unconverted.
-        m_DataQuery.AddCriteria("Max_Discount_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Max_Discount_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>Set Where condition  "[Max_Discount_NR] IS NULL"  </summary>
     Public Sub SetWhere_Max_Discount_NR_IsNull()
-        m_DataQuery.AddCriteria("Max_Discount_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Max_Discount_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 

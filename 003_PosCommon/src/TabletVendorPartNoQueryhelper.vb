@@ -18,7 +18,7 @@ Public Class TabletVendorPartNoQueryHelper
         ' and " 0 " all give CDbl = 0 and add nothing. Use the IsNull or GreaterThan setters to
         ' reach zero or empty rows.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -28,7 +28,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Part_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Part_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Part_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -37,7 +37,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' Is_Null does not compare against a value.
     ''' </summary>
     Public Sub SetWhere_Part_ID_IsNull()
-        m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -47,7 +47,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -62,13 +62,13 @@ Public Class TabletVendorPartNoQueryHelper
 
     Public Sub SetWhere_VendorPartNo_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_VendorPartNo_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -76,7 +76,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -89,18 +89,18 @@ Public Class TabletVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_IsNull()
-        m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -110,7 +110,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -119,12 +119,12 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -134,18 +134,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Vendor_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Vendor_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Vendor_ID_IsNull()
-        m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -156,18 +156,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Min_Qty_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Min_Qty_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Min_Qty_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Min_Qty_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Min_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -177,18 +177,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Order_Qty_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Order_Qty_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Order_Qty_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Order_Qty_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Order_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -200,7 +200,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -226,14 +226,14 @@ Public Class TabletVendorPartNoQueryHelper
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = GalriVik.DataqueryOps.Betweem
+                .op = GalriVik.DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equals_To
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
 
@@ -251,7 +251,7 @@ Public Class TabletVendorPartNoQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals_To
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -264,7 +264,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' and that value is still added as the lower bound.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -272,7 +272,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' Always adds a criterion. The empty string only fills the value slot.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -282,7 +282,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -293,18 +293,18 @@ Public Class TabletVendorPartNoQueryHelper
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -316,19 +316,19 @@ Public Class TabletVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -338,7 +338,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -359,14 +359,14 @@ Public Class TabletVendorPartNoQueryHelper
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = GalriVik.DataqueryOps.Betweem
+                .op = GalriVik.DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equals_To
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
 
@@ -384,7 +384,7 @@ Public Class TabletVendorPartNoQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals_To
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -396,12 +396,12 @@ Public Class TabletVendorPartNoQueryHelper
     ''' No validation runs on the Date argument. Date.MinValue is passed through unchanged.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -410,7 +410,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -421,18 +421,18 @@ Public Class TabletVendorPartNoQueryHelper
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -443,19 +443,19 @@ Public Class TabletVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -465,7 +465,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -476,18 +476,18 @@ Public Class TabletVendorPartNoQueryHelper
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -499,18 +499,18 @@ Public Class TabletVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -519,7 +519,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -530,18 +530,18 @@ Public Class TabletVendorPartNoQueryHelper
 
     Public Sub SetWhere_Order_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_Order_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Order_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -552,18 +552,18 @@ Public Class TabletVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Order_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_Order_YN_IsNull()
-        m_DataQuery.AddCriteria("Order_YN", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Order_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -573,7 +573,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -584,18 +584,18 @@ Public Class TabletVendorPartNoQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -606,18 +606,18 @@ Public Class TabletVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -628,7 +628,7 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -637,12 +637,12 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -652,18 +652,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Order_Item_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Order_Item_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Order_Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Order_Item_ID", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Order_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Order_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Order_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -673,18 +673,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Extra_Cost_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Extra_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Extra_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Extra_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Extra_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Extra_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Extra_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -694,18 +694,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Freight_Cost_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Freight_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Freight_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Freight_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Freight_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Freight_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Freight_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -716,18 +716,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Cost_Discount_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Cost_Discount_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Cost_Discount_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Cost_Discount_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Cost_Discount_NR_IsNull()
-        m_DataQuery.AddCriteria("Cost_Discount_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Cost_Discount_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -737,18 +737,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Sugg_Price_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Sugg_Price_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Sugg_Price_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Sugg_Price_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Sugg_Price_NR_IsNull()
-        m_DataQuery.AddCriteria("Sugg_Price_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Sugg_Price_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -758,18 +758,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Sugg_Margin_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Sugg_Margin_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Sugg_Margin_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Sugg_Margin_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Sugg_Margin_NR_IsNull()
-        m_DataQuery.AddCriteria("Sugg_Margin_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Sugg_Margin_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -778,7 +778,7 @@ Public Class TabletVendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Vendor_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -789,18 +789,18 @@ Public Class TabletVendorPartNoQueryHelper
 
     Public Sub SetWhere_Default_Vendor_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_Default_Vendor_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -811,19 +811,19 @@ Public Class TabletVendorPartNoQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Starts_with, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Ends_with, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Default_Vendor_YN_IsNull()
-        m_DataQuery.AddCriteria("Default_Vendor_YN", String.Empty, "String", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Default_Vendor_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 
@@ -833,18 +833,18 @@ Public Class TabletVendorPartNoQueryHelper
     Public Sub SetWhere_Case_Cost_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Case_Cost_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Case_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("Case_Cost_NR", CStr(value), "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Case_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Case_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Is_Null)
+        m_DataQuery.AddCriteria("Case_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
 

@@ -18,7 +18,7 @@ Public Class TaxQueryHelper
         If (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then Exit Sub
         ' IsNumeric has already accepted the text, so CDec here parses a value known to be
         ' numeric.
-        Me.m_DataQuery.AddCriteria("Tax_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Tax_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Tax_ID_GreaterThan(value As String)
@@ -36,7 +36,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Tax_CD_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Tax_CD_Contains(value As String)
@@ -60,7 +60,7 @@ Public Class TaxQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_CD_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -73,13 +73,13 @@ Public Class TaxQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -109,7 +109,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Name_TX(value As String, QueryOption As String)
@@ -117,13 +117,13 @@ Public Class TaxQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -136,7 +136,7 @@ Public Class TaxQueryHelper
         ' Same zero rule as Tax_ID: Equals cannot match a zero rate. Use GreaterThan or IsNull for
         ' rates that are zero or empty.
         If (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Tax_Rate_NR_GreaterThan(value As String)
@@ -156,7 +156,7 @@ Public Class TaxQueryHelper
         If (Not IsDate(value)) Then Exit Sub
         ' IsDate and CDate both follow the current culture settings. The same text can therefore
         ' parse differently, or be skipped, on machines set to other cultures.
-        Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_DT_Range(StartValue As String, EndValue As String)
@@ -187,7 +187,7 @@ Public Class TaxQueryHelper
             With Me.m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -203,7 +203,7 @@ Public Class TaxQueryHelper
         With Me.m_DataQuery.NewQueryCriteria()
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -223,7 +223,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -243,7 +243,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY(value As String, QueryOption As String)
@@ -251,13 +251,13 @@ Public Class TaxQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -268,7 +268,7 @@ Public Class TaxQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         If (Not IsDate(value)) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
@@ -294,7 +294,7 @@ Public Class TaxQueryHelper
             With Me.m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -310,7 +310,7 @@ Public Class TaxQueryHelper
         With Me.m_DataQuery.NewQueryCriteria()
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -329,7 +329,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -349,7 +349,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY(value As String, QueryOption As String)
@@ -357,13 +357,13 @@ Public Class TaxQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -375,7 +375,7 @@ Public Class TaxQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
         ' The flag is matched as free text. Whatever the caller passes is compared, with no check
         ' that it is one of a fixed set of values.
-        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -395,7 +395,7 @@ Public Class TaxQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -407,13 +407,13 @@ Public Class TaxQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -426,7 +426,7 @@ Public Class TaxQueryHelper
         ' Zero is skipped here as well, so an accounting item id of zero cannot be filtered with
         ' Equals.
         If (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Accounting_Item_ID_GreaterThan(value As String)
@@ -444,7 +444,7 @@ Public Class TaxQueryHelper
         ' Zero is skipped, so a minimum taxable amount of zero is not searchable through Equals.
         ' GreaterThan with "0" finds every amount above zero instead.
         If (Not IsNumeric(value)) OrElse CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Min_Taxable_NR_GreaterThan(value As String)

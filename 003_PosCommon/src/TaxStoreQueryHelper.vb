@@ -14,7 +14,7 @@ Public Class TaxStoreQueryHelper
         ' value <> 0 compares the string to zero as a number, so "0", "0.00" or " 0 " count as no
         ' filter at all. Blank, whitespace-only and non-numeric input are skipped the same way.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("TAX_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("TAX_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -23,7 +23,7 @@ Public Class TaxStoreQueryHelper
     ''' </summary>
     Public Sub SetWhere_TAX_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("TAX_ID", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("TAX_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -36,7 +36,7 @@ Public Class TaxStoreQueryHelper
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With Criteria
                 .colname = "TAX_ID"
-                .op = GalriVik.DataqueryOps.IN
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -54,7 +54,7 @@ Public Class TaxStoreQueryHelper
     ''' </summary>
     Public Sub SetWhere_TAX_CODE_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_TAX_CODE_Contains(ByVal value As String)
@@ -79,7 +79,7 @@ Public Class TaxStoreQueryHelper
     ''' </summary>
     Public Sub SetWhere_TAX_CODE_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -91,13 +91,13 @@ Public Class TaxStoreQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("TAX_CODE", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -107,7 +107,7 @@ Public Class TaxStoreQueryHelper
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With Criteria
                 .colname = "TAX_CODE"
-                .op = GalriVik.DataqueryOps.IN
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -121,7 +121,7 @@ Public Class TaxStoreQueryHelper
 
     Public Sub SetWhere_DESCRIPTION_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_DESCRIPTION_Contains(ByVal value As String)
@@ -141,7 +141,7 @@ Public Class TaxStoreQueryHelper
     End Sub
     Public Sub SetWhere_DESCRIPTION_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -152,13 +152,13 @@ Public Class TaxStoreQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("DESCRIPTION", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -168,7 +168,7 @@ Public Class TaxStoreQueryHelper
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With Criteria
                 .colname = "DESCRIPTION"
-                .op = GalriVik.DataqueryOps.IN
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -186,12 +186,12 @@ Public Class TaxStoreQueryHelper
     ''' </summary>
     Public Sub SetWhere_TAX_RATE_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("TAX_RATE", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("TAX_RATE", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_TAX_RATE_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("TAX_RATE", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("TAX_RATE", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -200,7 +200,7 @@ Public Class TaxStoreQueryHelper
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With Criteria
                 .colname = "TAX_RATE"
-                .op = GalriVik.DataqueryOps.IN
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -217,12 +217,12 @@ Public Class TaxStoreQueryHelper
     ''' </summary>
     Public Sub SetWhere_Min_Taxable_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Min_Taxable_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Min_Taxable_NR", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Min_Taxable_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -231,7 +231,7 @@ Public Class TaxStoreQueryHelper
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With Criteria
                 .colname = "Min_Taxable_NR"
-                .op = GalriVik.DataqueryOps.IN
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -248,12 +248,12 @@ Public Class TaxStoreQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.Gt)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -262,7 +262,7 @@ Public Class TaxStoreQueryHelper
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With Criteria
                 .colname = "Store_ID"
-                .op = GalriVik.DataqueryOps.IN
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -278,7 +278,7 @@ Public Class TaxStoreQueryHelper
         ' IsDate and CDate use the current culture. "03/04/2020" means March 4 or 3 April
         ' depending on locale.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -305,7 +305,7 @@ Public Class TaxStoreQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "change_dt"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EQ
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -320,7 +320,7 @@ Public Class TaxStoreQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "change_dt"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQ
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -332,10 +332,10 @@ Public Class TaxStoreQueryHelper
     ''' criterion, including one with the default Date value.
     ''' </summary>
     Public Sub SetWhere_change_dt_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_change_dt_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Lt)
+        m_DataQuery.AddCriteria("change_dt", CDate(value), "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_change_dt_IsNull()
         m_DataQuery.AddCriteria("change_dt", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)

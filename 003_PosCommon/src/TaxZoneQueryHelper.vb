@@ -13,7 +13,7 @@ Public Class TaxZoneQueryHelper
         ' (about 7.9E+28), so "1E30" passes every test here and then CDec throws
         ' OverflowException. Parsing follows the current culture.
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Tax_Zone_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Tax_Zone_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -33,7 +33,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Tax_ID_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Tax_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Tax_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -49,7 +49,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Zone_ID_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Zone_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Zone_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -67,7 +67,7 @@ Public Class TaxZoneQueryHelper
         ' Trim is only used to reject blank input. The value is passed untrimmed, so " AB" is
         ' matched with its leading space.
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -94,7 +94,7 @@ Public Class TaxZoneQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_CD_EqualsNoCase(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -105,13 +105,13 @@ Public Class TaxZoneQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Tax_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -122,7 +122,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -146,7 +146,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -159,13 +159,13 @@ Public Class TaxZoneQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -176,7 +176,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Tax_Rate_NR_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -192,7 +192,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Min_Taxable_NR_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Min_Taxable_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -208,7 +208,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Accounting_Item_ID_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso CDbl(value) <> 0.0 Then
-            Me.m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -230,7 +230,7 @@ Public Class TaxZoneQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
             ' IsDate and CDate parse by the current culture, so a text such as "01/02/2020" can
             ' fall on different days under different settings.
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -260,7 +260,7 @@ Public Class TaxZoneQueryHelper
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EqualTo
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -277,7 +277,7 @@ Public Class TaxZoneQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -298,7 +298,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -322,7 +322,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -331,13 +331,13 @@ Public Class TaxZoneQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -348,7 +348,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -374,7 +374,7 @@ Public Class TaxZoneQueryHelper
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EqualTo
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -387,7 +387,7 @@ Public Class TaxZoneQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -404,7 +404,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -428,7 +428,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -437,13 +437,13 @@ Public Class TaxZoneQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -478,7 +478,7 @@ Public Class TaxZoneQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -487,13 +487,13 @@ Public Class TaxZoneQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

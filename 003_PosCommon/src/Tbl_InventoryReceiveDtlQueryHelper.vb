@@ -17,7 +17,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec is applied only after the zero test has passed, so the criterion carries a
             ' Decimal rather than the raw text.
-            m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Receive_Dtl_ID_GreaterThan(ByVal value As String)
@@ -35,7 +35,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             ' Decimal column.
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Inventory_Receive_Dtl_ID"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -49,7 +49,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     Public Sub SetWhere_PO_Dtl_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Same zero-skips rule as SetWhere_Inventory_Receive_Dtl_ID_Equals.
-            m_DataQuery.AddCriteria("PO_Dtl_ID", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("PO_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PO_Dtl_ID_GreaterThan(ByVal value As String)
@@ -62,7 +62,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "PO_Dtl_ID"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -76,7 +76,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         ' Because of the zero rule, this method cannot filter for a quantity of exactly 0. A "0"
         ' input is dropped silently.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Qty_NR_GreaterThan(ByVal value As String)
@@ -88,7 +88,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Qty_NR"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         ' Because of the zero rule, this method cannot filter for a cost of exactly 0. A "0" input
         ' is dropped silently.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
@@ -114,7 +114,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Cost_NR"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -127,7 +127,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     Public Sub SetWhere_Location_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Same zero-skips rule as SetWhere_Inventory_Receive_Dtl_ID_Equals.
-            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Location_ID_GreaterThan(ByVal value As String)
@@ -139,7 +139,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Location_ID"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -153,7 +153,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' The parsed date is added without the TruncDate flag. For that flag, use
             ' SetWhere_Creat_DT_DateTrunc or the Range overloads.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -183,7 +183,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EqualTO
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -197,7 +197,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTO
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -227,7 +227,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         ' Whitespace-only input adds no filter. The value itself is passed untrimmed, so any
         ' leading or trailing spaces stay in the comparison value.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -250,7 +250,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Creat_BY_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTO, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -263,13 +263,13 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTO)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTO, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -277,7 +277,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Creat_BY"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -292,7 +292,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' The parsed date is added without the TruncDate flag. For that flag, use
             ' SetWhere_Mod_DT_DateTrunc.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -315,7 +315,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EqualTO
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -327,7 +327,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTO
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -351,7 +351,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -371,7 +371,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTO, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
@@ -381,13 +381,13 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTO)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTO, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -396,7 +396,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Mod_BY"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -410,7 +410,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         ' The flag column is treated as free text. Any non-blank string is accepted, not only a
         ' single letter, and the text-match variants below apply to it as well.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -430,7 +430,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTO, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
@@ -440,13 +440,13 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTO)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTO, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Activ_YN"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -467,7 +467,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     Public Sub SetWhere_Inventory_Receive_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Same zero-skips rule as SetWhere_Inventory_Receive_Dtl_ID_Equals.
-            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Inventory_Receive_ID_GreaterThan(ByVal value As String)
@@ -479,7 +479,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Inventory_Receive_ID"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -492,7 +492,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Same zero-skips rule as SetWhere_Inventory_Receive_Dtl_ID_Equals.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
@@ -504,7 +504,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Item_ID"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -517,7 +517,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     Public Sub SetWhere_Case_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Same zero-skips rule as SetWhere_Inventory_Receive_Dtl_ID_Equals.
-            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Case_Qty_NR_GreaterThan(ByVal value As String)
@@ -529,7 +529,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Case_Qty_NR"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub
@@ -541,7 +541,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Product_Exp_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -566,7 +566,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Product_Exp_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EqualTO
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -578,7 +578,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Product_Exp_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTO
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -602,7 +602,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Discount_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -627,7 +627,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Discount_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EqualTO
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -639,7 +639,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Discount_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTO
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -663,7 +663,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Last_Sellable_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -688,7 +688,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Last_Sellable_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EqualTO
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -700,7 +700,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Last_Sellable_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTO
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -725,7 +725,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     Public Sub SetWhere_Serial_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter, but surrounding spaces in a real value are kept.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTO)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Serial_TX_Contains(ByVal value As String)
@@ -745,7 +745,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
     End Sub
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTO, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Serial_TX(ByVal value As String, ByVal QueryOption As String)
@@ -755,13 +755,13 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTO)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps.EqualTO, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -770,7 +770,7 @@ Public Class Tbl_InventoryReceiveDtlQueryHelper
         If values.Count > 0 Then
             Dim q = MyBase.DataQuery.NewQueryCriteria
             q.colname = "Serial_TX"
-            q.op = DataqueryOps.IN_List
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
     End Sub

@@ -20,7 +20,7 @@ Public Class TimePeriodQueryHelper
             dqc.colname = "Start_DT"
             dqc.value = startDate
             dqc.op = GalriVik.DataqueryOps.LessThanOrEqualTo
-            dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.eNone
+            dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         End If
     End Sub
     ''' <summary>
@@ -34,7 +34,7 @@ Public Class TimePeriodQueryHelper
             dqc.colname = "End_DT"
             dqc.value = endDate
             dqc.op = GalriVik.DataqueryOps.GreaterThanOrEqualTo
-            dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.eNone
+            dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -52,10 +52,10 @@ Public Class TimePeriodQueryHelper
         dqc.StartParen = True
         dqc.colname = "Closed_YN"
         dqc.value = "Y"
-        dqc.op = GalriVik.DataqueryOps.NotEquals
+        dqc.op = GalriVik.DataqueryOps.NotEqual
         ' The OR set on this criterion joins it to the next criterion created. Both criteria must
         ' therefore be created in this order, with no other criterion between them.
-        dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.eOr
+        dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
         ' The second half of the OR picks up null flags. No value is assigned because the test is
         ' for null.
         dqc = MyBase.DataQuery.NewQueryCriteria
@@ -76,7 +76,7 @@ Public Class TimePeriodQueryHelper
         ' A value that parses to zero adds no criterion, so "0" and "0.00" behave like a blank
         ' entry. Non-numeric text is also ignored rather than raising an error.
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Time_Period_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Time_Period_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -115,7 +115,7 @@ Public Class TimePeriodQueryHelper
         ' TruncDate is not set here, unlike the DateTrunc variant, so the full value from CDate,
         ' including any time part, is compared.
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -155,7 +155,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Start_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -175,7 +175,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Start_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -207,7 +207,7 @@ Public Class TimePeriodQueryHelper
             Return
         End If
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -243,7 +243,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "End_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -261,7 +261,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "End_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -294,7 +294,7 @@ Public Class TimePeriodQueryHelper
         End If
         ' A zero UserID adds no criterion, the same rule as for Time_Period_ID equality.
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -324,7 +324,7 @@ Public Class TimePeriodQueryHelper
             Return
         End If
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -360,7 +360,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -378,7 +378,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -410,7 +410,7 @@ Public Class TimePeriodQueryHelper
             Return
         End If
         ' The value is stored untrimmed, so surrounding spaces become part of the match.
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -437,7 +437,7 @@ Public Class TimePeriodQueryHelper
             Return
         End If
         ' The argument list is identical to the Equals method apart from the trailing True.
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -449,13 +449,13 @@ Public Class TimePeriodQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -474,7 +474,7 @@ Public Class TimePeriodQueryHelper
             Return
         End If
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -510,7 +510,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -528,7 +528,7 @@ Public Class TimePeriodQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualTo
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -559,7 +559,7 @@ Public Class TimePeriodQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -583,7 +583,7 @@ Public Class TimePeriodQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -594,13 +594,13 @@ Public Class TimePeriodQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -620,7 +620,7 @@ Public Class TimePeriodQueryHelper
         End If
         ' The flag is compared as the caller passed it. No case folding or Y/N check is done here,
         ' so "y" and "Y" are different unless the NoCase variant is used.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -644,7 +644,7 @@ Public Class TimePeriodQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -655,13 +655,13 @@ Public Class TimePeriodQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
@@ -681,7 +681,7 @@ Public Class TimePeriodQueryHelper
         End If
         ' Equality to "N" does not return rows whose flag is null. SetWhere_Closed_YN_IsNotY
         ' covers both cases.
-        m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Closed_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -705,7 +705,7 @@ Public Class TimePeriodQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Closed_YN(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -716,13 +716,13 @@ Public Class TimePeriodQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Closed_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Closed_YN_IsNull()
@@ -743,7 +743,7 @@ Public Class TimePeriodQueryHelper
         ' Zero is skipped, so equality can never select periods with zero hours. IsNull or the
         ' GreaterThan variant are the only numeric options that take zero.
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Hours_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Hours_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -777,7 +777,7 @@ Public Class TimePeriodQueryHelper
         End If
         ' This is compared exactly as passed, with the same rule as the other _YN flags. A null
         ' flag does not match "N".
-        m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Sent_To_Accounting_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -801,7 +801,7 @@ Public Class TimePeriodQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Sent_To_Accounting_YN(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -812,13 +812,13 @@ Public Class TimePeriodQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Sent_To_Accounting_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Sent_To_Accounting_YN_IsNull()

@@ -23,7 +23,7 @@ Public Class TransferDtlQueryHelper
 		If ids.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Transfer_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = ids
 		End If
 	End Sub
@@ -40,7 +40,7 @@ Public Class TransferDtlQueryHelper
 			' criterion, and a zero ID can never be searched for through Equals. "12" passes and
 			' is stored as 12D.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -67,7 +67,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Transfer_Dtl_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -88,7 +88,7 @@ Public Class TransferDtlQueryHelper
 		' Same zero rule as Transfer_Dtl_ID: "0" adds nothing, while "7" becomes 7D.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -112,7 +112,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Transfer_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -132,7 +132,7 @@ Public Class TransferDtlQueryHelper
 		' "0" or "0.0" adds no Item_ID criterion, because the numeric test skips zero.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -156,7 +156,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Item_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -177,7 +177,7 @@ Public Class TransferDtlQueryHelper
 		' GreaterThan or IN_List for such rows.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -201,7 +201,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Qty_NR"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -221,7 +221,7 @@ Public Class TransferDtlQueryHelper
 		' A zero location ID adds no criterion.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Source_Location_ID", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Source_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -245,7 +245,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Source_Location_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -265,7 +265,7 @@ Public Class TransferDtlQueryHelper
 		' A zero location ID adds no criterion.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Destination_Location_ID", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Destination_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -289,7 +289,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Destination_Location_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -312,7 +312,7 @@ Public Class TransferDtlQueryHelper
 			If IsDate(value) Then
 				' The time part is kept, so "2024-03-05 14:30" matches only that instant.
 				' SetWhere_Creat_DT_DateTrunc matches the whole day.
-				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+				m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -347,7 +347,7 @@ Public Class TransferDtlQueryHelper
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
 					.Endvalue = CDate(EndValue)
-					.op = DataqueryOps.GreaterEqualAndLessEqual
+					.op = DataqueryOps.Between
 					.TruncDate = TruncDateField
 				End With
 			ElseIf IsDate(StartValue) Then
@@ -356,7 +356,7 @@ Public Class TransferDtlQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -375,7 +375,7 @@ Public Class TransferDtlQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Creat_DT"
 					.value = CDate(value)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					' Compares whole days, so "2024-03-05 14:30" matches any time on 5 March.
 					.TruncDate = True
 					.DataType = "DateTime"
@@ -415,7 +415,7 @@ Public Class TransferDtlQueryHelper
 		' Case-sensitive equality, because no case flag is passed. Use EqualsNoCase or option
 		' "ENC" to ignore case.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String")
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -456,7 +456,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -474,13 +474,13 @@ Public Class TransferDtlQueryHelper
 				' uses, while plain "E" omits it.
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -489,7 +489,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Creat_BY"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -511,7 +511,7 @@ Public Class TransferDtlQueryHelper
 		' match a whole day.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+				m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -541,7 +541,7 @@ Public Class TransferDtlQueryHelper
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
 					.Endvalue = CDate(EndValue)
-					.op = DataqueryOps.GreaterEqualAndLessEqual
+					.op = DataqueryOps.Between
 					.TruncDate = TruncDateField
 				End With
 			ElseIf IsDate(StartValue) Then
@@ -549,7 +549,7 @@ Public Class TransferDtlQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -568,7 +568,7 @@ Public Class TransferDtlQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Mod_DT"
 					.value = CDate(value)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -605,7 +605,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		' Case-sensitive, since no case flag is passed.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String")
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -645,7 +645,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -661,13 +661,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -677,7 +677,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Mod_BY"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -697,7 +697,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		' Case-sensitive: "y" won't match "Y". Use EqualsNoCase to ignore case.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String")
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -737,7 +737,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -752,13 +752,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -768,7 +768,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Activ_YN"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -788,7 +788,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		' Case-sensitive, and the value is passed untrimmed.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String")
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -828,7 +828,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -843,13 +843,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -859,7 +859,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Style_TX"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -879,7 +879,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		' Case-sensitive, and the value is passed untrimmed.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String")
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -919,7 +919,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -934,13 +934,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -950,7 +950,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Size_TX"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -971,7 +971,7 @@ Public Class TransferDtlQueryHelper
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			' A zero Mfg_ID adds no criterion.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -996,7 +996,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Mfg_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1016,7 +1016,7 @@ Public Class TransferDtlQueryHelper
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			' A zero Color_ID adds no criterion.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -1041,7 +1041,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Color_ID"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1060,7 +1060,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		' Case-sensitive, and the value is passed untrimmed.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1100,7 +1100,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1115,13 +1115,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1131,7 +1131,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Vendor_Name_TX"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1151,7 +1151,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
 		' Case-sensitive, and the value is passed untrimmed.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String")
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1191,7 +1191,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1206,13 +1206,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1222,7 +1222,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Color_Name_TX"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1242,7 +1242,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
 		' ItemNum is text, so "0012" and "12" are different values here.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("ItemNum", value, "String")
+			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1282,7 +1282,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1297,13 +1297,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1313,7 +1313,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "ItemNum"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1334,7 +1334,7 @@ Public Class TransferDtlQueryHelper
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			' A zero Ref_Unit_CD adds no criterion.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -1359,7 +1359,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Ref_Unit_CD"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1378,7 +1378,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		' Case-sensitive, and the value is passed untrimmed.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String")
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1418,7 +1418,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1433,13 +1433,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1449,7 +1449,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Name_TX"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1470,7 +1470,7 @@ Public Class TransferDtlQueryHelper
 		' Text column, separate from the numeric Source_Location_ID. Matching here is
 		' case-sensitive.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("SourceLocation", value, "String")
+			m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1510,7 +1510,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_SourceLocation_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1525,13 +1525,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1541,7 +1541,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "SourceLocation"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1562,7 +1562,7 @@ Public Class TransferDtlQueryHelper
 		' Text column, separate from the numeric Destination_Location_ID. Matching here is
 		' case-sensitive.
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("DestinationLocation", value, "String")
+			m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1602,7 +1602,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_DestinationLocation_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1617,13 +1617,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1633,7 +1633,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "DestinationLocation"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1654,7 +1654,7 @@ Public Class TransferDtlQueryHelper
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			' A zero ordered amount can't be matched through Equals, because "0" adds nothing.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Ordered_NR", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Ordered_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -1679,7 +1679,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Ordered_NR"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1698,7 +1698,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Wholesale_YN_Equals(ByVal value As String)
 		' Case-sensitive: "y" won't match "Y".
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Wholesale_YN", value, "String")
+			m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1738,7 +1738,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Wholesale_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1753,13 +1753,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1769,7 +1769,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Wholesale_YN"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1789,7 +1789,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_Finished_YN_Equals(ByVal value As String)
 		' Case-sensitive: "y" won't match "Y".
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Finished_YN", value, "String")
+			m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1829,7 +1829,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_Finished_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1844,13 +1844,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1860,7 +1860,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Finished_YN"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1882,7 +1882,7 @@ Public Class TransferDtlQueryHelper
 			' A zero cost adds no criterion, so zero-cost rows need IsNull, GreaterThan or
 			' IN_List. "4.50" becomes 4.50D.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -1907,7 +1907,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Cost_NR"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1927,7 +1927,7 @@ Public Class TransferDtlQueryHelper
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			' A zero inventory value adds no criterion.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Current_Invetory_NR", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Current_Invetory_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -1952,7 +1952,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Current_Invetory_NR"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -1972,7 +1972,7 @@ Public Class TransferDtlQueryHelper
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
 			' A zero case quantity adds no criterion.
 			If IsNumeric(value) AndAlso value <> 0 Then
-				m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal")
+				m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		   End If
 		End If
 
@@ -1997,7 +1997,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "Case_Qty_NR"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub
@@ -2016,7 +2016,7 @@ Public Class TransferDtlQueryHelper
 	Public Sub SetWhere_InventoryTransfered_YN_Equals(ByVal value As String)
 		' Case-sensitive: "y" won't match "Y".
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String")
+			m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2056,7 +2056,7 @@ Public Class TransferDtlQueryHelper
 	''' <param name="value">The value to be used on the Where.</param>
 	Public Sub SetWhere_InventoryTransfered_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-			m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2071,13 +2071,13 @@ Public Class TransferDtlQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("InventoryTransfered_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2087,7 +2087,7 @@ Public Class TransferDtlQueryHelper
 		If values.Count > 0 Then
 			Dim QC As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			QC.colname = "InventoryTransfered_YN"
-			QC.op = DataqueryOps.StaticInValues
+			QC.op = DataqueryOps.InQuery
 			QC.StaticInValues = values
 		End If
 	End Sub

@@ -18,7 +18,7 @@ Public Class TransferQueryHelper
     Public Sub SetWhere_Transfer_ID_IN_SKUorUPC(UPC As String)
         Dim dqMaster As DataQueryCriteria = DataQuery.NewQueryCriteria()
         dqMaster.colname = "Transfer_ID"
-        dqMaster.op = DataqueryOps.InSubQuery
+        dqMaster.op = DataqueryOps.InQuery
         ' The join is what links a barcode to a transfer. UPC rows are reached through
         ' Transfer_Dtl.Item_ID, so a barcode on an item that was never transferred yields no
         ' Transfer_ID.
@@ -26,7 +26,7 @@ Public Class TransferQueryHelper
 
         Dim dqUPC As New DataQueryCriteria
         dqUPC.colname = "UPC.UPC_TX"
-        dqUPC.op = DataqueryOps.Equals
+        dqUPC.op = DataqueryOps._Equals
         dqUPC.value = UPC
 
         ' The barcode equality goes into the subquery's own criteria, not the outer query. It
@@ -43,7 +43,7 @@ Public Class TransferQueryHelper
         If ids.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Transfer_ID"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = ids
         End If
 
@@ -56,7 +56,7 @@ Public Class TransferQueryHelper
     Public Sub SetWhere_Ref_Transfer_Sts_Cd_IN(statuses As String)
         Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
         dc.colname = "Ref_Transfer_Sts_Cd"
-        dc.op = DataqueryOps.InSubQuery
+        dc.op = DataqueryOps.InQuery
         dc.NamedSubQuery = statuses
     End Sub
 
@@ -67,7 +67,7 @@ Public Class TransferQueryHelper
     Public Sub SetWhere_Transfer_ID_Not_Equals(id As Integer)
         Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
         dc.colname = "Transfer_ID"
-        dc.op = DataqueryOps.NotEquals
+        dc.op = DataqueryOps.NotEqual
         dc.value = id
     End Sub
 #Region "Transfer_ID"
@@ -92,7 +92,7 @@ Public Class TransferQueryHelper
         ' Transfer_ID = 12D. Text that IsNumeric rejects, such as "12a", is ignored silently.
         If IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Transfer_ID"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -154,7 +154,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' The trailing True is passed with Contains, StartsWith, EndsWith and EqualsNoCase. It is the
@@ -197,7 +197,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' One entry point for all text match kinds. The codes are "C" for contains, "E" for exact,
@@ -213,13 +213,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -234,7 +234,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Name_TX"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -259,7 +259,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_Transfer_Sts_CD_Contains(value As String)
         If value Is Nothing Then
@@ -295,7 +295,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and fall-through rules as SetWhere_Name_TX, applied to
@@ -311,13 +311,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -329,7 +329,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Ref_Transfer_Sts_CD"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -359,7 +359,7 @@ Public Class TransferQueryHelper
 
         If IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -389,7 +389,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Source_Warehouse_ID"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -418,7 +418,7 @@ Public Class TransferQueryHelper
 
         If IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Destination_Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Destination_Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -448,7 +448,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Destination_Warehouse_ID"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -478,7 +478,7 @@ Public Class TransferQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Transfer_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Transfer_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
 
     End Sub
@@ -520,7 +520,7 @@ Public Class TransferQueryHelper
                 Dim Dc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Dc.colname = "Transfer_DT"
                 Dc.value = CDate(StartValue)
-                Dc.op = DataqueryOps.Equals
+                Dc.op = DataqueryOps._Equals
                 Dc.TruncDate = TruncDateField
                 Dc.DataType = "DateTime"
             End If
@@ -543,7 +543,7 @@ Public Class TransferQueryHelper
             Dim Dc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Dc.colname = "Transfer_DT"
             Dc.value = CDate(value)
-            Dc.op = DataqueryOps.Equals
+            Dc.op = DataqueryOps._Equals
             Dc.TruncDate = True
             Dc.DataType = "DateTime"
         End If
@@ -588,7 +588,7 @@ Public Class TransferQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
 
     End Sub
@@ -627,7 +627,7 @@ Public Class TransferQueryHelper
                 Dim Dc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Dc.colname = "Creat_DT"
                 Dc.value = CDate(StartValue)
-                Dc.op = DataqueryOps.Equals
+                Dc.op = DataqueryOps._Equals
                 Dc.TruncDate = TruncDateField
                 Dc.DataType = "DateTime"
             End If
@@ -650,7 +650,7 @@ Public Class TransferQueryHelper
             Dim Dc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Dc.colname = "Creat_DT"
             Dc.value = CDate(value)
-            Dc.op = DataqueryOps.Equals
+            Dc.op = DataqueryOps._Equals
             Dc.TruncDate = True
             Dc.DataType = "DateTime"
         End If
@@ -687,7 +687,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If value Is Nothing Then
@@ -723,7 +723,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Name_TX. An empty or Nothing code means exact match, and an
@@ -739,13 +739,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -760,7 +760,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Creat_BY"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -788,7 +788,7 @@ Public Class TransferQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
 
     End Sub
@@ -827,7 +827,7 @@ Public Class TransferQueryHelper
                 Dim Dc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Dc.colname = "Mod_DT"
                 Dc.value = CDate(StartValue)
-                Dc.op = DataqueryOps.Equals
+                Dc.op = DataqueryOps._Equals
                 Dc.TruncDate = TruncDateField
                 Dc.DataType = "DateTime"
             End If
@@ -850,7 +850,7 @@ Public Class TransferQueryHelper
             Dim Dc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Dc.colname = "Mod_DT"
             Dc.value = CDate(value)
-            Dc.op = DataqueryOps.Equals
+            Dc.op = DataqueryOps._Equals
             Dc.TruncDate = True
             Dc.DataType = "DateTime"
         End If
@@ -887,7 +887,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If value Is Nothing Then
@@ -923,7 +923,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Name_TX. An empty or Nothing code means exact match, and an
@@ -939,13 +939,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -960,7 +960,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Mod_BY"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -985,7 +985,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If value Is Nothing Then
@@ -1021,7 +1021,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Name_TX. An empty or Nothing code means exact match.
@@ -1036,13 +1036,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -1057,7 +1057,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Activ_YN"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -1082,7 +1082,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Status_Contains(value As String)
         If value Is Nothing Then
@@ -1118,7 +1118,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Name_TX.
@@ -1133,13 +1133,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -1154,7 +1154,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "Status"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -1179,7 +1179,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_SourceWarehouseName_Contains(value As String)
         If value Is Nothing Then
@@ -1215,7 +1215,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Name_TX.
@@ -1230,13 +1230,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SourceWarehouseName", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -1251,7 +1251,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "SourceWarehouseName"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 
@@ -1275,7 +1275,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_DestinationWarehouseName_Contains(value As String)
         If value Is Nothing Then
@@ -1311,7 +1311,7 @@ Public Class TransferQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Name_TX.
@@ -1326,13 +1326,13 @@ Public Class TransferQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("DestinationWarehouseName", value, "String", DataqueryOps._Equals, True)
 
         Else
             Exit Sub
@@ -1347,7 +1347,7 @@ Public Class TransferQueryHelper
         If values.Count > 0 Then
             Dim dc As DataQueryCriteria = DataQuery.NewQueryCriteria
             dc.colname = "DestinationWarehouseName"
-            dc.op = DataqueryOps.InStaticList
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
 

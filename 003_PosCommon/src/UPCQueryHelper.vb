@@ -19,19 +19,19 @@ Public Class UPCQueryHelper
             ' directly.
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Item_ID"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.NamedSubQuery = "Select Item_ID from VendorPartNo"
 
             Dim c As New DataQueryCriteria
             c.colname = "Vendor_ID"
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.value = Vendor_ID
             criteri.NameSubQueryCriteria.Add(c)
 
             If Default_YN Then
                 Dim d As New DataQueryCriteria
                 d.colname = "Default_Vendor_YN"
-                d.op = DataqueryOps.Equals
+                d.op = DataqueryOps._Equals
                 d.value = "Y"
                 criteri.NameSubQueryCriteria.Add(d)
             End If
@@ -40,7 +40,7 @@ Public Class UPCQueryHelper
             ' whose Activ_YN is "Y".
             Dim av As New DataQueryCriteria
             av.colname = "Activ_YN"
-            av.op = DataqueryOps.Equals
+            av.op = DataqueryOps._Equals
             av.value = "Y"
             criteri.NameSubQueryCriteria.Add(av)
 
@@ -55,12 +55,12 @@ Public Class UPCQueryHelper
         If Warehouse_ID > 0 Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Item_ID"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.NamedSubQuery = "Select Item_ID from V_Warehouse_Inventory"
 
             Dim c As New DataQueryCriteria
             c.colname = "Warehouse_ID"
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.value = Warehouse_ID
             criteri.NameSubQueryCriteria.Add(c)
 
@@ -84,7 +84,7 @@ Public Class UPCQueryHelper
         If values.Count > 0 Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Item_ID"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             Dim sin As String = String.Empty
             For Each value As String In values
                 ' The separator is added only once the text is non-empty, so leading empty strings
@@ -108,7 +108,7 @@ Public Class UPCQueryHelper
             If Not (String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
                 ' Zero in any spelling, such as "0" or "0.00", adds no filter at all.
                 If CDbl(value) <> 0 Then  ' A value can never be 0
-                    m_DataQuery.AddCriteria("UPC_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("UPC_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -132,7 +132,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "UPC_ID"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -159,7 +159,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -198,7 +198,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -215,13 +215,13 @@ Public Class UPCQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -234,7 +234,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "UPC_TX"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -259,7 +259,7 @@ Public Class UPCQueryHelper
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
                 If CDbl(value) <> 0 Then  ' A value can never be 0
-                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -281,7 +281,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Item_ID"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Primary_YN_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -333,7 +333,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Primary_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -348,13 +348,13 @@ Public Class UPCQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -367,7 +367,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Primary_YN"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -387,7 +387,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Ref_UPC_CD_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -419,7 +419,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Ref_UPC_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -434,13 +434,13 @@ Public Class UPCQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_UPC_CD", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -450,7 +450,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Ref_UPC_CD"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -475,7 +475,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -501,13 +501,13 @@ Public Class UPCQueryHelper
                     Crit.colname = "Creat_DT"
                     Crit.value = CDate(StartValue)
                     Crit.Endvalue = CDate(EndValue)
-                    Crit.op = DataqueryOps.Range
+                    Crit.op = DataqueryOps.Between
                     Crit.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     Crit.colname = "Creat_DT"
                     Crit.value = CDate(StartValue)
-                    Crit.op = DataqueryOps.Equals
+                    Crit.op = DataqueryOps._Equals
                     Crit.TruncDate = TruncDateField
                     Crit.DataType = "DateTime"
                 End If
@@ -525,7 +525,7 @@ Public Class UPCQueryHelper
                 Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 Crit.colname = "Creat_DT"
                 Crit.value = CDate(value)
-                Crit.op = DataqueryOps.Equals
+                Crit.op = DataqueryOps._Equals
                 Crit.TruncDate = True
                 Crit.DataType = "DateTime"
             End If
@@ -558,7 +558,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -590,7 +590,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -605,13 +605,13 @@ Public Class UPCQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -624,7 +624,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Creat_BY"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -648,7 +648,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -673,13 +673,13 @@ Public Class UPCQueryHelper
                     Crit.colname = "Mod_DT"
                     Crit.value = CDate(StartValue)
                     Crit.Endvalue = CDate(EndValue)
-                    Crit.op = DataqueryOps.Range
+                    Crit.op = DataqueryOps.Between
                     Crit.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     Crit.colname = "Mod_DT"
                     Crit.value = CDate(StartValue)
-                    Crit.op = DataqueryOps.Equals
+                    Crit.op = DataqueryOps._Equals
                     Crit.TruncDate = TruncDateField
                     Crit.DataType = "DateTime"
                 End If
@@ -697,7 +697,7 @@ Public Class UPCQueryHelper
                 Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 Crit.colname = "Mod_DT"
                 Crit.value = CDate(value)
-                Crit.op = DataqueryOps.Equals
+                Crit.op = DataqueryOps._Equals
                 Crit.TruncDate = True
                 Crit.DataType = "DateTime"
             End If
@@ -730,7 +730,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -762,7 +762,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -777,13 +777,13 @@ Public Class UPCQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -796,7 +796,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Mod_BY"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -816,7 +816,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -848,7 +848,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -863,13 +863,13 @@ Public Class UPCQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -882,7 +882,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "Activ_YN"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -907,7 +907,7 @@ Public Class UPCQueryHelper
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) Then
                 If CDbl(value) <> 0 Then  ' A value can never be 0
-                    m_DataQuery.AddCriteria("StoreLiveCloud_UPC_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("StoreLiveCloud_UPC_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -929,7 +929,7 @@ Public Class UPCQueryHelper
         If (values.Count > 0) Then
             Dim criteri As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteri.colname = "StoreLiveCloud_UPC_ID"
-            criteri.op = DataqueryOps.In
+            criteri.op = DataqueryOps.InQuery
             criteri.StaticInValues = values
         End If
     End Sub
@@ -953,7 +953,7 @@ Public Class UPCQueryHelper
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim())) AndAlso (IsDate(value)) Then
-                m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -978,13 +978,13 @@ Public Class UPCQueryHelper
                     Crit.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     Crit.value = CDate(StartValue)
                     Crit.Endvalue = CDate(EndValue)
-                    Crit.op = DataqueryOps.Range
+                    Crit.op = DataqueryOps.Between
                     Crit.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     Crit.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     Crit.value = CDate(StartValue)
-                    Crit.op = DataqueryOps.Equals
+                    Crit.op = DataqueryOps._Equals
                     Crit.TruncDate = TruncDateField
                     Crit.DataType = "DateTime"
                 End If
@@ -1002,7 +1002,7 @@ Public Class UPCQueryHelper
                 Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 Crit.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                 Crit.value = CDate(value)
-                Crit.op = DataqueryOps.Equals
+                Crit.op = DataqueryOps._Equals
                 Crit.TruncDate = True
                 Crit.DataType = "DateTime"
             End If

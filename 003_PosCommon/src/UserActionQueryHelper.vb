@@ -16,7 +16,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals)
 
 	End Sub
 
@@ -53,7 +53,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
     ''' <param name="value">Ref_User_Action_CD</param>
@@ -74,13 +74,13 @@ Inherits BaseQueryHelper
 			If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty then
-			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Ref_User_Action_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 	End Sub
 
@@ -95,7 +95,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
 	End Sub
 
@@ -128,7 +128,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
     ''' <param name="value">Name_TX</param>
@@ -149,13 +149,13 @@ Inherits BaseQueryHelper
 			If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 	End Sub
 
@@ -172,7 +172,7 @@ Inherits BaseQueryHelper
 		' current culture, so day and month order follow the machine's settings. TruncDate is not
 		' set here, and CDate of a date-only string yields midnight of that day.
 		If IsDate(value) Then
-	       m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.equals)
+	       m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub	
 
@@ -204,7 +204,7 @@ Inherits BaseQueryHelper
             Dim objCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             objCriteria.colname = "Creat_DT"
             objCriteria.value = CDate(StartValue)
-            objCriteria.op = DataqueryOps.equals
+            objCriteria.op = DataqueryOps._Equals
             objCriteria.TruncDate = TruncDateField
             objCriteria.DataType = "DateTime"
 		End IF
@@ -227,7 +227,7 @@ Inherits BaseQueryHelper
             Dim objCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             objCriteria.colname = "Creat_DT"
             objCriteria.value = CDate(value)
-            objCriteria.op = DataqueryOps.equals
+            objCriteria.op = DataqueryOps._Equals
             objCriteria.TruncDate = True
             objCriteria.DataType = "DateTime"
         End If
@@ -246,7 +246,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
 	End Sub
 
@@ -279,7 +279,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
     ''' <param name="value">Creat_BY</param>
@@ -300,13 +300,13 @@ Inherits BaseQueryHelper
 			If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 	End Sub
 
@@ -322,7 +322,7 @@ Inherits BaseQueryHelper
 		' An unparseable string is ignored, parsing follows the current culture, and no truncation
 		' is applied, as in SetWhere_Creat_DT_Equals.
 		If IsDate(value) Then
-	       m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.equals)
+	       m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub	
 
@@ -350,7 +350,7 @@ Inherits BaseQueryHelper
             Dim objCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             objCriteria.colname = "Mod_DT"
             objCriteria.value = CDate(StartValue)
-            objCriteria.op = DataqueryOps.equals
+            objCriteria.op = DataqueryOps._Equals
             objCriteria.TruncDate = TruncDateField
             objCriteria.DataType = "DateTime"
 		End IF
@@ -373,7 +373,7 @@ Inherits BaseQueryHelper
             Dim objCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             objCriteria.colname = "Mod_DT"
             objCriteria.value = CDate(value)
-            objCriteria.op = DataqueryOps.equals
+            objCriteria.op = DataqueryOps._Equals
             objCriteria.TruncDate = True
             objCriteria.DataType = "DateTime"
         End If
@@ -391,7 +391,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
 	End Sub
 
@@ -424,7 +424,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
     ''' <param name="value">Mod_BY</param>
@@ -445,13 +445,13 @@ Inherits BaseQueryHelper
 			If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 	End Sub
 
@@ -466,7 +466,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
 	End Sub
 
@@ -499,7 +499,7 @@ Inherits BaseQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Return
 		End If
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
     ''' <param name="value">Activ_YN</param>
@@ -520,13 +520,13 @@ Inherits BaseQueryHelper
 			If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 	End Sub
 

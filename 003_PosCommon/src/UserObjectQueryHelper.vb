@@ -14,7 +14,7 @@ Public Class UserObjectQueryHelper
         ' add no criterion and zero means no filter here. AndAlso runs IsNumeric first, so the
         ' comparison and CDec only ever see text that converts. For example, " 42 " becomes 42D.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("User_Object_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("User_Object_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -31,7 +31,7 @@ Public Class UserObjectQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             DC.colname = "User_Object_ID"
-            DC.op = DataQueryOps.InList
+            DC.op = DataQueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -50,7 +50,7 @@ Public Class UserObjectQueryHelper
         ' Whitespace-only text is skipped, but accepted text is passed untrimmed, so " abc " keeps
         ' its spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -78,7 +78,7 @@ Public Class UserObjectQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -92,13 +92,13 @@ Public Class UserObjectQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -108,7 +108,7 @@ Public Class UserObjectQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             DC.colname = "Name_TX"
-            DC.op = DataQueryOps.InList
+            DC.op = DataQueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -126,7 +126,7 @@ Public Class UserObjectQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' IsDate is checked before CDate, so unparsable text is skipped instead of throwing.
             ' Both read the text using the current culture.
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -146,13 +146,13 @@ Public Class UserObjectQueryHelper
                 DC.Endvalue = CDate(EndValue)
                 ' This branch sets no DataType, while the single-date branch below sets
                 ' "DateTime".
-                DC.op = DataQueryOps.DateRange
+                DC.op = DataQueryOps.Between
                 DC.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim DC As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 DC.colname = "Creat_DT"
                 DC.value = CDate(StartValue)
-                DC.op = DataQueryOps.Equals
+                DC.op = DataQueryOps._Equals
                 DC.TruncDate = TruncDateField
                 DC.DataType = "DateTime"
             End If
@@ -168,7 +168,7 @@ Public Class UserObjectQueryHelper
             Dim DC As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             DC.colname = "Creat_DT"
             DC.value = CDate(value)
-            DC.op = DataQueryOps.Equals
+            DC.op = DataQueryOps._Equals
             DC.TruncDate = True
             DC.DataType = "DateTime"
         End If
@@ -197,7 +197,7 @@ Public Class UserObjectQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -221,7 +221,7 @@ Public Class UserObjectQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -234,13 +234,13 @@ Public Class UserObjectQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -250,7 +250,7 @@ Public Class UserObjectQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             DC.colname = "Creat_BY"
-            DC.op = DataQueryOps.InList
+            DC.op = DataQueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -266,7 +266,7 @@ Public Class UserObjectQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -283,13 +283,13 @@ Public Class UserObjectQueryHelper
                 DC.colname = "Mod_DT"
                 DC.value = CDate(StartValue)
                 DC.Endvalue = CDate(EndValue)
-                DC.op = DataQueryOps.DateRange
+                DC.op = DataQueryOps.Between
                 DC.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim DC As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 DC.colname = "Mod_DT"
                 DC.value = CDate(StartValue)
-                DC.op = DataQueryOps.Equals
+                DC.op = DataQueryOps._Equals
                 DC.TruncDate = TruncDateField
                 DC.DataType = "DateTime"
             End If
@@ -301,7 +301,7 @@ Public Class UserObjectQueryHelper
             Dim DC As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             DC.colname = "Mod_DT"
             DC.value = CDate(value)
-            DC.op = DataQueryOps.Equals
+            DC.op = DataQueryOps._Equals
             DC.TruncDate = True
             DC.DataType = "DateTime"
         End If
@@ -330,7 +330,7 @@ Public Class UserObjectQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -354,7 +354,7 @@ Public Class UserObjectQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -366,13 +366,13 @@ Public Class UserObjectQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -382,7 +382,7 @@ Public Class UserObjectQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             DC.colname = "Mod_BY"
-            DC.op = DataQueryOps.InList
+            DC.op = DataQueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -402,7 +402,7 @@ Public Class UserObjectQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -426,7 +426,7 @@ Public Class UserObjectQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -438,13 +438,13 @@ Public Class UserObjectQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class UserObjectQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             DC.colname = "Activ_YN"
-            DC.op = DataQueryOps.InList
+            DC.op = DataQueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub
@@ -472,7 +472,7 @@ Public Class UserObjectQueryHelper
         ' The same zero rule applies as for User_Object_ID, so a numeric "0" adds no department
         ' criterion.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -488,7 +488,7 @@ Public Class UserObjectQueryHelper
         If values.Count > 0 Then
             Dim DC As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             DC.colname = "Dept_ID"
-            DC.op = DataQueryOps.InList
+            DC.op = DataQueryOps.InQuery
             DC.StaticInValues = values
         End If
     End Sub

@@ -24,19 +24,19 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "UserName"
             qc.value = value
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             ' The first criterion joins with Or and the second with AND. The method name asks for
             ' a match on either column, so changing either join changes which rows the pair
             ' accepts.
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             ' StartParen here and EndParen on qc2 are set as a pair and must be changed or removed
             ' together.
             qc.StartParen = True
             Dim qc2 As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc2.colname = "UserNum"
             qc2.value = value
-            qc2.op = DataqueryOps.Equals
-            qc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+            qc2.op = DataqueryOps._Equals
+            qc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             qc2.EndParen = True
         End If
     End Sub
@@ -50,17 +50,17 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "UserNum"
             qc.value = value
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             ' Or on the first criterion and AND on the second, with StartParen and EndParen
             ' bracketing both, exactly as in the UserName pair above. Keep the four flags
             ' consistent when editing.
-            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+            qc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             qc.StartParen = True
             Dim qc2 As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc2.colname = "Card_No_TX"
             qc2.value = value
-            qc2.op = DataqueryOps.Equals
-            qc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+            qc2.op = DataqueryOps._Equals
+            qc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             qc2.EndParen = True
         End If
     End Sub
@@ -74,7 +74,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec turns the text into a Decimal before it reaches AddCriteria, so "007" and "7.0"
             ' both become the value 7.
-            m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UserId_GreaterThan(ByVal value As String)
@@ -92,7 +92,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "UserId"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -111,7 +111,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Name_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -134,7 +134,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -149,13 +149,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -168,7 +168,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Name"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -187,7 +187,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         ' guards CDbl and CDec against text, but a number too large for Decimal still makes CDec
         ' throw.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("POS_Security_GP", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Security_GP", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_POS_Security_GP_GreaterThan(ByVal value As String)
@@ -204,7 +204,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "POS_Security_GP"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -221,7 +221,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_UserName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UserName_Contains(ByVal value As String)
@@ -241,7 +241,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_UserName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -254,13 +254,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -272,7 +272,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "UserName"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -289,7 +289,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Email_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Email_TX_Contains(ByVal value As String)
@@ -309,7 +309,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Email_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -321,13 +321,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -339,7 +339,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Email_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -356,7 +356,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_UserNum_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UserNum_Contains(ByVal value As String)
@@ -376,7 +376,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_UserNum_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -388,13 +388,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -406,7 +406,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "UserNum"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -423,7 +423,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -442,7 +442,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Store_ID"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -459,7 +459,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Locked_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -484,7 +484,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Locked_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -496,13 +496,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -514,7 +514,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Locked_YN"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -531,7 +531,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         ' under the current culture, so the same string can mean different days under different
         ' regional settings.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Locked_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Locked_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -566,7 +566,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
                 qc.colname = "Locked_DT"
                 qc.value = CDate(StartValue)
                 ' A single valid date becomes an Equals condition, not a from-this-day-on range.
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -581,7 +581,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Locked_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -613,7 +613,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Change_Dt_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Change_Dt", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Change_Dt", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -639,7 +639,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Change_Dt"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -653,7 +653,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Change_Dt"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -680,7 +680,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -706,7 +706,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -720,7 +720,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -746,7 +746,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -766,7 +766,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -778,13 +778,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -795,7 +795,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -811,7 +811,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -831,7 +831,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -843,13 +843,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -860,7 +860,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -877,7 +877,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -897,7 +897,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -909,13 +909,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -927,7 +927,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -943,7 +943,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -961,7 +961,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Warehouse_ID"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -978,7 +978,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Bill_Breakdown_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -996,7 +996,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Bill_Breakdown_ID"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1012,7 +1012,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Use_Default_Starting_Cash_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Use_Default_Starting_Cash_YN_Contains(ByVal value As String)
@@ -1032,7 +1032,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Use_Default_Starting_Cash_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1043,13 +1043,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1060,7 +1060,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Use_Default_Starting_Cash_YN"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1076,7 +1076,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_StoreLiveCloud_User_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("StoreLiveCloud_User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1094,7 +1094,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "StoreLiveCloud_User_ID"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1111,7 +1111,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown1_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown1_Contains(ByVal value As String)
@@ -1131,7 +1131,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown1_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1142,13 +1142,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1160,7 +1160,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown1"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1176,7 +1176,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown2_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown2_Contains(ByVal value As String)
@@ -1196,7 +1196,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown2_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1207,13 +1207,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1224,7 +1224,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown2"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1240,7 +1240,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown3_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown3_Contains(ByVal value As String)
@@ -1260,7 +1260,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown3_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1271,13 +1271,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1288,7 +1288,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown3"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1304,7 +1304,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown4_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown4_Contains(ByVal value As String)
@@ -1324,7 +1324,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown4_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1335,13 +1335,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1352,7 +1352,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown4"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1368,7 +1368,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown5_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown5_Contains(ByVal value As String)
@@ -1388,7 +1388,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown5_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1399,13 +1399,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1416,7 +1416,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown5"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1432,7 +1432,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown6_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown6_Contains(ByVal value As String)
@@ -1452,7 +1452,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown6_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1463,13 +1463,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1480,7 +1480,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown6"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1496,7 +1496,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown7_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown7_Contains(ByVal value As String)
@@ -1516,7 +1516,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown7_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1527,13 +1527,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1544,7 +1544,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown7"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1560,7 +1560,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown8_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomDropdown8_Contains(ByVal value As String)
@@ -1580,7 +1580,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomDropdown8_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1591,13 +1591,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1608,7 +1608,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDropdown8"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1625,7 +1625,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomText9_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomText9_Contains(ByVal value As String)
@@ -1645,7 +1645,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomText9_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1656,13 +1656,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1673,7 +1673,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomText9"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1689,7 +1689,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomText10_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomText10_Contains(ByVal value As String)
@@ -1709,7 +1709,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomText10_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1720,13 +1720,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1737,7 +1737,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomText10"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1754,7 +1754,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomDate11_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("lblCustomDate11", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDate11", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1780,7 +1780,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "lblCustomDate11"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -1794,7 +1794,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomDate11"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -1823,7 +1823,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_lblCustomText12_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_lblCustomText12_Contains(ByVal value As String)
@@ -1843,7 +1843,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_lblCustomText12_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1854,13 +1854,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1871,7 +1871,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "lblCustomText12"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1888,7 +1888,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Card_No_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Card_No_TX_Contains(ByVal value As String)
@@ -1908,7 +1908,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1920,13 +1920,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1937,7 +1937,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Card_No_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1953,7 +1953,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Accounting_Link_ID_Contains(ByVal value As String)
@@ -1973,7 +1973,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1984,13 +1984,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2001,7 +2001,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Accounting_Link_ID"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2017,7 +2017,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Last_Sync_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2043,7 +2043,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Last_Sync_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2057,7 +2057,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Last_Sync_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -2086,7 +2086,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2112,7 +2112,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2126,7 +2126,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "StoreLiveCloud_LastLocalUpdate_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -2152,7 +2152,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Email_Username_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Email_Username_TX_Contains(ByVal value As String)
@@ -2172,7 +2172,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Email_Username_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2183,13 +2183,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Email_Username_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2200,7 +2200,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Email_Username_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2216,7 +2216,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Server_Port_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Server_Port_TX_Contains(ByVal value As String)
@@ -2236,7 +2236,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Server_Port_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2247,13 +2247,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Server_Port_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2264,7 +2264,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Server_Port_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2280,7 +2280,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Server_URL_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Server_URL_TX_Contains(ByVal value As String)
@@ -2300,7 +2300,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Server_URL_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2311,13 +2311,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Server_URL_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2328,7 +2328,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Server_URL_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2344,7 +2344,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Use_SSL_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Use_SSL_YN_Contains(ByVal value As String)
@@ -2364,7 +2364,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Use_SSL_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2375,13 +2375,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2392,7 +2392,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Use_SSL_YN"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2408,7 +2408,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Email_Password_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Email_Password_TX_Contains(ByVal value As String)
@@ -2428,7 +2428,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Email_Password_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2439,13 +2439,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2456,7 +2456,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Email_Password_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2472,7 +2472,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Web_User_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Web_User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2490,7 +2490,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Web_User_ID"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2506,7 +2506,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Email_From_Display_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Email_From_Display_TX_Contains(ByVal value As String)
@@ -2526,7 +2526,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Email_From_Display_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2537,13 +2537,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2554,7 +2554,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Email_From_Display_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2570,7 +2570,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Email_From_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Email_From_Name_TX_Contains(ByVal value As String)
@@ -2590,7 +2590,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_Email_From_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2601,13 +2601,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2618,7 +2618,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Email_From_Name_TX"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2634,7 +2634,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_RemoteMobileOrCloudUser_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_RemoteMobileOrCloudUser_YN_Contains(ByVal value As String)
@@ -2654,7 +2654,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_RemoteMobileOrCloudUser_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2665,13 +2665,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2682,7 +2682,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "RemoteMobileOrCloudUser_YN"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2698,7 +2698,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_ChangePasswordOnLogin_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ChangePasswordOnLogin_YN_Contains(ByVal value As String)
@@ -2718,7 +2718,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_ChangePasswordOnLogin_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2729,13 +2729,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ChangePasswordOnLogin_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2746,7 +2746,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "ChangePasswordOnLogin_YN"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2762,7 +2762,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_RequireLotTracking_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_RequireLotTracking_YN_Contains(ByVal value As String)
@@ -2782,7 +2782,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     End Sub
     Public Sub SetWhere_RequireLotTracking_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2793,13 +2793,13 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2810,7 +2810,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "RequireLotTracking_YN"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2826,7 +2826,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Lot_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Lot_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Lot_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2852,7 +2852,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Lot_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2866,7 +2866,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Lot_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -2896,7 +2896,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
     ''' </summary>
     Public Sub SetWhere_Daily_Lot_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Daily_Lot_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Daily_Lot_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2915,7 +2915,7 @@ Public Overloads Sub SetWhere_UserName_Or_Num_Equals(ByVal value As String)
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Daily_Lot_NR"
-            qc.op = GalriVik.DataqueryOps.In
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

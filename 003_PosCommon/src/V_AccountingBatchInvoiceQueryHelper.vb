@@ -18,7 +18,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
                                             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDbl accepts numbers that Decimal cannot hold, so "1E30" passes the check above
             ' but CDec throws an OverflowException here.
-            Me.m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -42,7 +42,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Invoice_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -71,7 +71,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         ' Only blank input is rejected. The value is passed untrimmed, so " ab " is matched
         ' with its spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value)
+            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, DataqueryOps._Equals)
 
         End If
     End Sub
@@ -118,7 +118,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This differs from Equals only by the trailing True argument.
-            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, , , True)
+            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -141,17 +141,17 @@ Public Class V_AccountingBatchInvoiceQueryHelper
 
         ' The branches are tested in order, and the codes must match exactly.
         If QueryOption = "C" Then
-            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, , GalriVik.DataqueryOps.Contains, True)
+            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value)
+            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, , GalriVik.DataqueryOps.StartsWith, True)
+            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, , GalriVik.DataqueryOps.EndsWith, True)
+            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' An empty QueryOption is already taken by the Equals branch above, so only the
             ' literal "ENC" reaches this call.
-            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, , , True)
+            Me.m_DataQuery.AddCriteria("Accounting_Link_ID", value, DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -165,7 +165,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Accounting_Link_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -192,7 +192,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         ' add nothing, and CDec can overflow on large values that CDbl accepts.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
              IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -213,7 +213,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Cust_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -240,7 +240,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         ' throws in CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
              IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("House_Charge_Pymt_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("House_Charge_Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -261,7 +261,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "House_Charge_Pymt_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -288,7 +288,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         ' throws in CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("House_Pymt_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -309,7 +309,7 @@ Public Class V_AccountingBatchInvoiceQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "House_Pymt_Sale_Dtl_ID"
-            crit.op = GalriVik.DataqueryOps.InList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If

@@ -33,7 +33,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' The string is converted to Decimal before it is handed over. For example, " 42 "
             ' becomes 42.
-            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -81,7 +81,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Debit_Accounting_Item_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' Zero entries are kept. This is the route for matching an ID of 0, which the Equals
             ' form refuses.
             DQ.StaticInValues = values
@@ -137,7 +137,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' Example: "12.50" is converted to 12.5 as a Decimal. Equality is therefore numeric,
             ' and "12.5" and "12.50" select the same rows.
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -185,7 +185,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Amnt_NR"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' A "0" entry is kept, which lets a caller find zero amounts that the Equals form
             ' skips.
             DQ.StaticInValues = values
@@ -240,7 +240,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' Converted with CDec before being added. A value such as "7.0" is therefore treated
             ' as the number 7.
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -287,7 +287,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Accounting_Batch_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' Duplicates and blank entries in the list are not filtered out here.
             DQ.StaticInValues = values
 
@@ -340,7 +340,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' No trailing True is passed, which is what separates this from
             ' SetWhere_Imported_YN_EqualsNoCase.
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -412,7 +412,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Identical to SetWhere_Imported_YN_Equals apart from the trailing True.
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -442,7 +442,7 @@ Public Class V_AccountingHouseChargeQueryHelper
                 ' Reached for "E", for an empty option, and for Nothing, since VB's = treats
                 ' Nothing as equal to an empty string. This is the Equals without the trailing
                 ' True.
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -451,7 +451,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         QueryOption = String.Empty Then
                 ' The case-insensitive equality, the same call SetWhere_Imported_YN_EqualsNoCase
                 ' makes.
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -477,7 +477,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Imported_YN"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -526,7 +526,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' Whitespace-only input is treated as blank. Otherwise the value is passed with its
         ' surrounding spaces intact.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -597,7 +597,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Debit_Item_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_Debit_Item_TX_Equals.
-            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -625,14 +625,14 @@ Public Class V_AccountingHouseChargeQueryHelper
         QueryOption = String.Empty Then
                 ' An empty or Nothing option also lands here and gives the Equals without the
                 ' trailing True.
-                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -657,7 +657,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Debit_Item_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -706,7 +706,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' A blank value adds nothing. A non-blank value is used untrimmed, so trailing spaces take
         ' part in the comparison.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -778,7 +778,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Debit_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This is SetWhere_Debit_Item_Name_TX_Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -807,14 +807,14 @@ Public Class V_AccountingHouseChargeQueryHelper
         QueryOption = String.Empty Then
                 ' Empty and Nothing options fall here, giving the Equals without the trailing
                 ' True.
-                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -839,7 +839,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Debit_Item_Name_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -889,7 +889,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' A department ID of zero, a blank or a non-number adds nothing.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' Converted to Decimal before it is handed over.
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -934,7 +934,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Debit_Accounting_Dept_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' Zero entries are kept.
             DQ.StaticInValues = values
 
@@ -984,7 +984,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Accounting_List_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. Other input is passed untrimmed.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1055,7 +1055,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Accounting_List_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' The trailing True is the only difference from SetWhere_Accounting_List_TX_Equals.
-            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1081,14 +1081,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option is handled as "E".
-                m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1113,7 +1113,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Accounting_List_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -1161,7 +1161,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Bill_To_Name_TX_Equals(ByVal value As String)
         ' A blank bill-to name adds nothing. A padded value keeps its padding in the comparison.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1232,7 +1232,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Bill_To_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same call as SetWhere_Bill_To_Name_TX_Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1259,14 +1259,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option also takes this Equals branch.
-                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1292,7 +1292,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Bill_To_Name_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -1340,7 +1340,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         ' Whitespace-only input is skipped. Otherwise the address string is used untrimmed.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1412,7 +1412,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from SetWhere_Address_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1438,14 +1438,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Reached for "E", an empty option, or Nothing.
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1470,7 +1470,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Address_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -1518,7 +1518,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         ' Blank input adds nothing. Non-blank input keeps any surrounding spaces.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1590,7 +1590,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' The case-insensitive counterpart of SetWhere_City_TX_Equals, differing only by the
             ' trailing True.
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1616,14 +1616,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option ends up in this Equals branch.
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1648,7 +1648,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "City_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -1697,7 +1697,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' State is a text column. A blank value adds nothing, and a padded one is compared with
         ' its padding.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1769,7 +1769,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same as SetWhere_State_TX_Equals except for the trailing True.
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1795,14 +1795,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option is handled as "E" here.
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1828,7 +1828,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "State_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -1877,7 +1877,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' The postal code is handled as a string, so leading zeros are significant and "02134"
         ' differs from "2134". A blank value adds nothing.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1949,7 +1949,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Adds the trailing True to what SetWhere_Zip_TX_Equals does.
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1975,14 +1975,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Empty and Nothing options take this branch.
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2008,7 +2008,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Zip_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -2056,7 +2056,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
         ' A blank country adds nothing. Other values are passed untrimmed.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2127,7 +2127,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' The trailing True is the only difference from SetWhere_Country_TX_Equals.
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -2153,14 +2153,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Covers "E", an empty option and Nothing.
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2185,7 +2185,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Country_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -2234,7 +2234,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' Whitespace-only input is skipped. Otherwise Name_TX is compared against the untrimmed
         ' value.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2305,7 +2305,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same as SetWhere_Name_TX_Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -2331,14 +2331,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Empty or Nothing options give this Equals without the trailing True.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2363,7 +2363,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Name_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -2411,7 +2411,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Ship_To_Name_TX_Equals(ByVal value As String)
         ' A blank ship-to name adds nothing. Surrounding spaces in a non-blank value are kept.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2483,7 +2483,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' The case-insensitive form, which adds the trailing True to
             ' SetWhere_Ship_To_Name_TX_Equals.
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -2509,14 +2509,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Reached for "E", an empty option, or Nothing.
-                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2541,7 +2541,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Ship_To_Name_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -2589,7 +2589,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipAddress_Equals(ByVal value As String)
         ' Blank input adds nothing. Other input is used untrimmed against ShipAddress.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2660,7 +2660,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipAddress_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same as SetWhere_ShipAddress_Equals with the trailing True added.
-            m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -2686,14 +2686,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option also arrives here.
-                m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2718,7 +2718,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "ShipAddress"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -2766,7 +2766,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipCity_Equals(ByVal value As String)
         ' Whitespace-only input is ignored. A non-blank city is compared untrimmed.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2837,7 +2837,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipCity_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Adds the trailing True to the SetWhere_ShipCity_Equals call.
-            m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -2863,14 +2863,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Handles "E", an empty option and Nothing.
-                m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2895,7 +2895,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "ShipCity"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -2943,7 +2943,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipState_Equals(ByVal value As String)
         ' A blank value adds nothing. Otherwise ShipState is compared with the untrimmed text.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3015,7 +3015,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipState_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same as SetWhere_ShipState_Equals except for the trailing True.
-            m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -3041,14 +3041,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option takes this branch.
-                m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3074,7 +3074,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "ShipState"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -3123,7 +3123,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' ShipZipCode is text, so leading zeros and any hyphen count in the match. A blank value
         ' adds nothing.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3194,7 +3194,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipZipCode_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' The trailing True is the only difference from SetWhere_ShipZipCode_Equals.
-            m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -3220,14 +3220,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Reached for "E", an empty option, or Nothing.
-                m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ShipZipCode", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3252,7 +3252,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "ShipZipCode"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -3300,7 +3300,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipCountry_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. Other input is used untrimmed.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3371,7 +3371,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_ShipCountry_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same as SetWhere_ShipCountry_Equals plus the trailing True.
-            m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -3397,14 +3397,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option ends up here.
-                m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3429,7 +3429,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "ShipCountry"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -3480,7 +3480,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' matched through the IN list form.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' The value is converted with CDec, so "0042" becomes 42 and matches numerically.
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -3526,7 +3526,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Cust_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' A "0" entry is kept, unlike with SetWhere_Cust_ID_Equals.
             DQ.StaticInValues = values
 
@@ -3579,7 +3579,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Passed as a string. No CDec conversion happens here as it does for the Decimal ID
             ' columns.
-            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3651,7 +3651,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' The trailing True is the only difference from
             ' SetWhere_Cust_Accounting_Link_ID_Equals.
-            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -3677,14 +3677,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option is handled as "E".
-                m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3710,7 +3710,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Cust_Accounting_Link_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -3760,7 +3760,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' nothing.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' No numeric check or conversion, unlike the Decimal ID columns in this class.
-            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3831,7 +3831,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Terms_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same call as SetWhere_Terms_Accounting_Link_ID_Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -3857,14 +3857,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Also reached for an empty or Nothing option.
-                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3889,7 +3889,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Terms_Accounting_Link_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -3938,7 +3938,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' A blank purchase order value adds nothing. A padded one keeps its padding in the
         ' comparison.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4009,7 +4009,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Cust_PO_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from SetWhere_Cust_PO_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -4035,14 +4035,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option takes this branch.
-                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4068,7 +4068,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Cust_PO_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -4120,7 +4120,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsDate(value) Then
             ' No TruncDate flag is set on this path. SetWhere_Ship_DT_DateTrunc is the form that
             ' sets it to True.
-            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4185,7 +4185,7 @@ Public Class V_AccountingHouseChargeQueryHelper
                 Dim DQ As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 DQ.colname = "Ship_DT"
                 DQ.value = CDate(StartValue)
-                DQ.op = DataqueryOps.Equals
+                DQ.op = DataqueryOps._Equals
                 ' This uses the same truncation flag the range would have used. With the default
                 ' True, it behaves like SetWhere_Ship_DT_DateTrunc for the start date.
                 DQ.TruncDate = TruncDateField
@@ -4213,7 +4213,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             DQ.colname = "Ship_DT"
             DQ.value = CDate(value)
-            DQ.op = DataqueryOps.Equals
+            DQ.op = DataqueryOps._Equals
             ' This flag is the only thing that sets this form apart from SetWhere_Ship_DT_Equals.
             DQ.TruncDate = True
             DQ.DataType = "DateTime"
@@ -4303,7 +4303,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' SetWhere_Invoice_ID_IN_List to match zero.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' Converted to Decimal first, so "100.0" and "100" select the same invoice.
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -4348,7 +4348,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Invoice_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' Zero entries stay in the list.
             DQ.StaticInValues = values
 
@@ -4398,7 +4398,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Note_TX_Equals(ByVal value As String)
         ' Whitespace-only notes are skipped. Otherwise the note text is compared untrimmed.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4469,7 +4469,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_Note_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Adds the trailing True to the SetWhere_Note_TX_Equals call.
-            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -4495,14 +4495,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' Reached for "E", an empty option, or Nothing.
-                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Note_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4527,7 +4527,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Note_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -4578,7 +4578,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsDate(value) Then
             ' No TruncDate flag is set here. SetWhere_Invoice_DT_DateTrunc is the variant that
             ' sets it.
-            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4637,7 +4637,7 @@ Public Class V_AccountingHouseChargeQueryHelper
                 Dim DQ As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 DQ.colname = "Invoice_DT"
                 DQ.value = CDate(StartValue)
-                DQ.op = DataqueryOps.Equals
+                DQ.op = DataqueryOps._Equals
                 ' Carries the caller's truncation flag, which is True through the two-argument
                 ' overload.
                 DQ.TruncDate = TruncDateField
@@ -4665,7 +4665,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             DQ.colname = "Invoice_DT"
             DQ.value = CDate(value)
-            DQ.op = DataqueryOps.Equals
+            DQ.op = DataqueryOps._Equals
             ' This is the only difference from SetWhere_Invoice_DT_Equals.
             DQ.TruncDate = True
             DQ.DataType = "DateTime"
@@ -4752,7 +4752,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' InvoiceNo_TX is text, separate from the Decimal Invoice_ID, so leading zeros and letters
         ' count. A blank value adds nothing.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -4823,7 +4823,7 @@ Public Class V_AccountingHouseChargeQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same as SetWhere_InvoiceNo_TX_Equals plus the trailing True.
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -4849,14 +4849,14 @@ Public Class V_AccountingHouseChargeQueryHelper
             ElseIf QueryOption = "E" Or
         QueryOption = String.Empty Then
                 ' An empty or Nothing option is handled as "E".
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or
         QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -4881,7 +4881,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "InvoiceNo_TX"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             DQ.StaticInValues = values
 
         End If
@@ -4932,7 +4932,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' matched through the IN list form.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' Converted with CDec before being added.
-            m_DataQuery.AddCriteria("LinkTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("LinkTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -4977,7 +4977,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "LinkTo_Vendor_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' A "0" entry is kept.
             DQ.StaticInValues = values
 
@@ -5030,7 +5030,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' through this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' Converted to Decimal, so "03" matches store 3.
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -5075,7 +5075,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "Store_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' Zero entries are kept, unlike with the Equals form.
             DQ.StaticInValues = values
 
@@ -5128,7 +5128,7 @@ Public Class V_AccountingHouseChargeQueryHelper
         ' untrimmed string using the current culture.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso Microsoft.VisualBasic.IsNumeric(value) AndAlso (CDbl(value) <> 0.0) Then
             ' Converted with CDec before it is handed over.
-            m_DataQuery.AddCriteria("House_Charge_Pymt_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("House_Charge_Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -5173,7 +5173,7 @@ Public Class V_AccountingHouseChargeQueryHelper
             Dim DQ As DataQueryCriteria
             DQ = MyBase.DataQuery.NewQueryCriteria()
             DQ.colname = "House_Charge_Pymt_ID"
-            DQ.op = DataqueryOps.IN
+            DQ.op = DataqueryOps.InQuery
             ' A "0" entry is kept, which the Equals form would not allow.
             DQ.StaticInValues = values
 

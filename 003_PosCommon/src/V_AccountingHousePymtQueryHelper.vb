@@ -29,7 +29,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' Only a parsed, nonzero value gets here. For example, " 42 " passes IsNumeric and CDec
         ' gives 42D, while "0" or "0.00" returned above. Because of that, Equals can never filter
         ' on a zero ID.
-        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -54,7 +54,7 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Credit_Accounting_Item_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -65,7 +65,7 @@ Public Class V_AccountingHousePymtQueryHelper
     ''' kept so that it matches the column type used by the other methods.
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -73,7 +73,7 @@ Public Class V_AccountingHousePymtQueryHelper
     ''' still matches the column.
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -95,7 +95,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' An amount of zero returned above, so Equals with "0" leaves the query unnarrowed rather
         ' than matching zero amounts. Negative input is accepted: "-15.50" passes IsNumeric and
         ' CDec gives -15.5D.
-        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -119,7 +119,7 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Amnt_NR"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -129,11 +129,11 @@ Public Class V_AccountingHousePymtQueryHelper
     ''' String.Empty fills the value slot because the blank test needs no operand.
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -152,7 +152,7 @@ Public Class V_AccountingHousePymtQueryHelper
         'If it's Zero, exit
         If CDbl(value) = 0 Then Return
         ' For example, "12" becomes 12D here, while "abc" or "0" returned above.
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -173,18 +173,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Debit_Accounting_Dept_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -200,7 +200,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' below call case-sensitive equals.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -233,7 +233,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_Accounting_List_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -253,7 +253,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -262,7 +262,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Accounting_List_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -273,7 +273,7 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Accounting_List_TX"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -283,11 +283,11 @@ Public Class V_AccountingHousePymtQueryHelper
     ''' ISBLANK needs no operand, so String.Empty only fills the value slot.
     ''' </summary>
     Public Sub SetWhere_Accounting_List_TX_IsNull()
-        m_DataQuery.AddCriteria("Accounting_List_TX", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Accounting_List_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Accounting_List_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_List_TX", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Accounting_List_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -304,7 +304,7 @@ Public Class V_AccountingHousePymtQueryHelper
         If IsNumeric(value) = False Then Exit Sub
         'If it's Zero, exit
         If CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Accounting_Batch_ID_GreaterThan(ByVal value As String)
@@ -319,18 +319,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Accounting_Batch_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Accounting_Batch_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Accounting_Batch_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -345,7 +345,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' is passed through unchanged.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -373,7 +373,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -389,7 +389,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -398,7 +398,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -409,18 +409,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Imported_YN"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Imported_YN_IsNull()
-        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Imported_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -434,7 +434,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' The value is untrimmed and compared case-sensitively, since there is no True flag.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -459,7 +459,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_Credit_Item_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -474,7 +474,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -483,7 +483,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -491,18 +491,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Credit_Item_TX"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Credit_Item_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Item_TX", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Credit_Item_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Credit_Item_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Item_TX", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Credit_Item_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -516,7 +516,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' Case-sensitive equals. Use EqualsNoCase or option "ENC" to ignore case.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -541,7 +541,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_Credit_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -556,7 +556,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -565,7 +565,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -573,18 +573,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Credit_Item_Name_TX"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Credit_Item_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Credit_Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Credit_Item_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Credit_Item_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -604,7 +604,7 @@ Public Class V_AccountingHousePymtQueryHelper
         'If it's Zero, exit
         If CDbl(value) = 0 Then Return
         ' For example, "1005" becomes 1005D.
-        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -625,7 +625,7 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Cust_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -635,11 +635,11 @@ Public Class V_AccountingHousePymtQueryHelper
     ''' The "Decimal" tag matches the numeric column, and the value slot is empty.
     ''' </summary>
     Public Sub SetWhere_Cust_ID_IsNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -654,7 +654,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' columns. "0" adds a condition here.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -679,7 +679,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_Cust_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -694,7 +694,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -703,7 +703,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -711,18 +711,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Cust_Accounting_Link_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Cust_Accounting_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Cust_Accounting_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Cust_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -736,7 +736,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' A text ID, compared as given. Only whitespace-only input is skipped.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -761,7 +761,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -776,7 +776,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -785,7 +785,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -793,18 +793,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Accounting_Link_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Accounting_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Accounting_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -818,7 +818,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' A text ID, compared as given. Only whitespace-only input is skipped.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -843,7 +843,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_Terms_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -858,7 +858,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -867,7 +867,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -875,18 +875,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Terms_Accounting_Link_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Terms_Accounting_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Terms_Accounting_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -905,7 +905,7 @@ Public Class V_AccountingHousePymtQueryHelper
         'If it's Zero, exit
         If CDbl(value) = 0 Then Return
         ' For example, "7" becomes 7D.
-        m_DataQuery.AddCriteria("LinkTo_Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("LinkTo_Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -926,18 +926,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "LinkTo_Vendor_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_LinkTo_Vendor_ID_IsNull()
-        m_DataQuery.AddCriteria("LinkTo_Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("LinkTo_Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_LinkTo_Vendor_ID_IsNotNull()
-        m_DataQuery.AddCriteria("LinkTo_Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("LinkTo_Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -957,7 +957,7 @@ Public Class V_AccountingHousePymtQueryHelper
         'If it's Zero, exit
         If CDbl(value) = 0 Then Return
         ' For example, "3.0" passes IsNumeric and CDec gives 3D.
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -978,18 +978,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Store_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1004,7 +1004,7 @@ Public Class V_AccountingHousePymtQueryHelper
         ' skipping.
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 
@@ -1032,7 +1032,7 @@ Public Class V_AccountingHousePymtQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1047,7 +1047,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             'EQUALS - CaseSENSITIVE
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             '"Starts With" - CaseINSensitive
             m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
@@ -1056,7 +1056,7 @@ Public Class V_AccountingHousePymtQueryHelper
             m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             '"Equals No Case" - CaseINSensitive
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1067,18 +1067,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "InvoiceNo_TX"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_InvoiceNo_TX_IsNull()
-        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_IsNotNull()
-        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1097,7 +1097,7 @@ Public Class V_AccountingHousePymtQueryHelper
         'If it's Zero, exit
         If CDbl(value) = 0 Then Return
         ' For example, "250" becomes 250D.
-        m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1118,18 +1118,18 @@ Public Class V_AccountingHousePymtQueryHelper
         If values.Count > 0 Then
             Dim qc = DataQuery.NewQueryCriteria
             qc.colname = "Sale_Dtl_ID"
-            qc.op = GalriVik.DataqueryOps.INLIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
 
     Public Sub SetWhere_Sale_Dtl_ID_IsNull()
-        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISBLANK)
+        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Sale_Dtl_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.ISNOTBLANK)
+        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region

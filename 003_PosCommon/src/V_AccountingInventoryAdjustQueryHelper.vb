@@ -20,7 +20,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
         ' alike.
         If value = 0 Then Exit Sub 'ignore 0
         ' The value is converted to Decimal here, so " 12 " is sent as 12.
-        MyBase.m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Unlike the Equals form, zero is accepted, so "0" filters for IDs above zero. The value is
@@ -46,7 +46,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If value = 0 Then Exit Sub 'ignore 0
-        MyBase.m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here and the value goes through as the original string.
@@ -69,7 +69,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If value = 0 Then Exit Sub 'ignore 0
-        MyBase.m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted, so "0" selects positive amounts.
@@ -92,7 +92,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If value = 0 Then Exit Sub 'ignore 0
-        MyBase.m_DataQuery.AddCriteria("Accounting_Batch_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Accounting_Batch_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_GreaterThan(value As String)
         If value Is Nothing Then Exit Sub
@@ -112,7 +112,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' This call has no trailing True argument. That is the only difference from EqualsNoCase,
         ' which otherwise adds the same criterion.
-        MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Imported_YN_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -134,7 +134,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Imported_YN_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches on QueryOption: "C" is contains, "E" or "" is exact, "SW" is starts with, "EW" is
@@ -150,13 +150,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             ' An empty option lands here, because Select Case takes the first matching Case. It
             ' therefore gets the match without the trailing True.
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     ''' <summary>
@@ -172,7 +172,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Credit_Account_TX_Equals(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Credit_Account_TX_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -192,7 +192,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Credit_Account_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as SetWhere_Imported_YN. Empty or Nothing gives the exact match,
@@ -205,13 +205,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             Case "C"
                 MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Credit_Account_TX_IsNull()
@@ -223,7 +223,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Credit_Name_TX_Equals(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Credit_Name_TX_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -243,7 +243,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Credit_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as SetWhere_Imported_YN. Empty or Nothing gives the exact match,
@@ -256,13 +256,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             Case "C"
                 MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Credit_Name_TX_IsNull()
@@ -274,7 +274,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Debit_Account_TX_Equals(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Debit_Account_TX_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -294,7 +294,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as SetWhere_Imported_YN. Empty or Nothing gives the exact match,
@@ -307,13 +307,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             Case "C"
                 MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Debit_Account_TX_IsNull()
@@ -325,7 +325,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Debit_Name_TX_Equals(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Debit_Name_TX_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -345,7 +345,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Debit_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as SetWhere_Imported_YN. Empty or Nothing gives the exact match,
@@ -358,13 +358,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             Case "C"
                 MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Debit_Name_TX_IsNull()
@@ -379,7 +379,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If value = 0 Then Exit Sub 'ignore 0
-        MyBase.m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here and the value goes through as the original string.
@@ -401,7 +401,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If value = 0 Then Exit Sub 'ignore 0
-        MyBase.m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here and the value goes through as the original string.
@@ -421,7 +421,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Debit_Dept_TX_Equals(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -441,7 +441,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Debit_Dept_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as SetWhere_Imported_YN. Empty or Nothing gives the exact match,
@@ -454,13 +454,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             Case "C"
                 MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_IsNull()
@@ -472,7 +472,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Credit_Dept_TX_Equals(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -492,7 +492,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Credit_Dept_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as SetWhere_Imported_YN. Empty or Nothing gives the exact match,
@@ -505,13 +505,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             Case "C"
                 MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_IsNull()
@@ -524,7 +524,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Accounting_Desc_TX_Equals(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EqualTo)
+        MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Accounting_Desc_TX_Contains(value As String)
         If value Is Nothing Then Exit Sub
@@ -544,7 +544,7 @@ Public Class V_AccountingInventoryAdjustQueryHelper
     Public Sub SetWhere_Accounting_Desc_TX_EqualsNoCase(value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+        MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option codes as SetWhere_Imported_YN. Empty or Nothing gives the exact match,
@@ -557,13 +557,13 @@ Public Class V_AccountingInventoryAdjustQueryHelper
             Case "C"
                 MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", ""
-                MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EqualTo)
+                MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+                MyBase.m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Accounting_Desc_TX_IsNull()

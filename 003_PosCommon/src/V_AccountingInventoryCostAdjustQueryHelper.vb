@@ -17,7 +17,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         ' AndAlso stops at the first False. A numeric string with more than 29 integer digits
         ' passes every check here, and then CDec throws OverflowException.
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value) = True) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -38,7 +38,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Debit_Accounting_Account_ID"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -63,7 +63,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         ' Nothing is tested first so that Trim is not called on it, and IsNumeric is tested before
         ' CDbl.
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value) = True) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -83,7 +83,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Credit_Accounting_Account_ID"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value) = True) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Amnt_NR"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -140,7 +140,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Batch_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value) = True) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -160,7 +160,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Accounting_Batch_ID"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -179,7 +179,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -210,7 +210,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -224,13 +224,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -242,7 +242,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Imported_YN"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -260,7 +260,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Account_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -287,7 +287,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Account_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -300,13 +300,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -318,7 +318,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Credit_Account_TX"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -336,7 +336,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -363,7 +363,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -375,13 +375,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -393,7 +393,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Credit_Name_TX"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -411,7 +411,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Account_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -438,7 +438,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -450,13 +450,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -468,7 +468,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Debit_Account_TX"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -486,7 +486,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -513,7 +513,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -525,13 +525,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -543,7 +543,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Debit_Name_TX"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -562,7 +562,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Dept_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value) = True) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -582,7 +582,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Debit_Accounting_Dept_ID"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -601,7 +601,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Dept_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value) = True) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -621,7 +621,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Credit_Accounting_Dept_ID"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -639,7 +639,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Dept_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -666,7 +666,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Dept_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -678,13 +678,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -696,7 +696,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Debit_Dept_TX"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -714,7 +714,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Dept_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -741,7 +741,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Dept_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -753,13 +753,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -771,7 +771,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Credit_Dept_TX"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub
@@ -789,7 +789,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Desc_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -816,7 +816,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Desc_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
-            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -828,13 +828,13 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -846,7 +846,7 @@ Public Class V_AccountingInventoryCostAdjustQueryHelper
         If values.Count > 0 Then
             Dim new_criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             new_criteria.colname = "Accounting_Desc_TX"
-            new_criteria.op = GalriVik.DataqueryOps.InList
+            new_criteria.op = GalriVik.DataqueryOps.InQuery
             new_criteria.StaticInValues = values
         End If
     End Sub

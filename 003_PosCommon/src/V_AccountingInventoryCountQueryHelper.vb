@@ -16,7 +16,7 @@ Public Class V_AccountingInventoryCountQueryHelper
             End If
             ' Text like "1E30" passes IsNumeric and CDbl but is beyond the Decimal range, so CDec
             ' throws OverflowException here.
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -25,7 +25,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Account_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Account_ID_IN_List(ByVal values As List(Of String))
@@ -37,7 +37,7 @@ Public Class V_AccountingInventoryCountQueryHelper
             ' items one by one.
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Debit_Accounting_Account_ID"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -46,10 +46,10 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' this column's "Decimal" type.
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Accounting_Account_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Same rules as the debit account: "0" or "0.00" adds nothing, and non-numeric or blank text
@@ -60,7 +60,7 @@ Public Class V_AccountingInventoryCountQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -68,7 +68,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Account_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -78,15 +78,15 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Credit_Accounting_Account_ID"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' A zero amount is treated as no filter, so rows with an amount of exactly zero cannot be
@@ -98,7 +98,7 @@ Public Class V_AccountingInventoryCountQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -107,7 +107,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -117,15 +117,15 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Amnt_NR"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' A batch ID of "0" is skipped like a blank value. Use IsNull to find rows without a batch.
@@ -135,7 +135,7 @@ Public Class V_AccountingInventoryCountQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -143,7 +143,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Batch_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", GalriVik.DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -153,15 +153,15 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Accounting_Batch_ID"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Only Nothing, empty or whitespace-only text is rejected. A non-blank value is passed
@@ -170,7 +170,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -179,17 +179,17 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.cont, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Imported_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.stw, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Imported_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.endw, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -198,7 +198,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -212,15 +212,15 @@ Public Class V_AccountingInventoryCountQueryHelper
     Public Sub SetWhere_Imported_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.cont, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.stw, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.endw, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -232,7 +232,7 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Imported_YN"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -240,37 +240,37 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' Adds its criterion on every call, with String.Empty in the value slot and the "String" type.
     ''' </summary>
     Public Sub SetWhere_Imported_YN_IsNull()
-        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Imported_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Blank input adds nothing. Other input is sent untrimmed.
     ''' </summary>
     Public Sub SetWhere_Credit_Account_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -280,15 +280,15 @@ Public Class V_AccountingInventoryCountQueryHelper
     Public Sub SetWhere_Credit_Account_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -299,42 +299,42 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Credit_Account_TX"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Account_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Blank input adds nothing. " Smith" keeps its leading space.
     ''' </summary>
     Public Sub SetWhere_Credit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -344,15 +344,15 @@ Public Class V_AccountingInventoryCountQueryHelper
     Public Sub SetWhere_Credit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -360,42 +360,42 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Credit_Name_TX"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Blank input adds nothing. Other input is sent untrimmed.
     ''' </summary>
     Public Sub SetWhere_Debit_Account_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -404,15 +404,15 @@ Public Class V_AccountingInventoryCountQueryHelper
     Public Sub SetWhere_Debit_Account_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -420,42 +420,42 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Debit_Account_TX"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Account_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Blank input adds nothing. Other input is sent untrimmed.
     ''' </summary>
     Public Sub SetWhere_Debit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -464,15 +464,15 @@ Public Class V_AccountingInventoryCountQueryHelper
     Public Sub SetWhere_Debit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -480,15 +480,15 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Debit_Name_TX"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' A department ID of "0" is treated as no filter, like blank or non-numeric text. Text beyond
@@ -499,7 +499,7 @@ Public Class V_AccountingInventoryCountQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -507,7 +507,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -517,15 +517,15 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Debit_Accounting_Dept_ID"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' A department ID of "0" adds nothing. Use IsNull for rows with no credit department.
@@ -535,7 +535,7 @@ Public Class V_AccountingInventoryCountQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -543,7 +543,7 @@ Public Class V_AccountingInventoryCountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -553,42 +553,42 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Credit_Accounting_Dept_ID"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Blank input adds nothing. Other input is sent untrimmed.
     ''' </summary>
     Public Sub SetWhere_Debit_Dept_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -597,15 +597,15 @@ Public Class V_AccountingInventoryCountQueryHelper
     Public Sub SetWhere_Debit_Dept_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -613,42 +613,42 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Debit_Dept_TX"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Blank input adds nothing. Other input is sent untrimmed.
     ''' </summary>
     Public Sub SetWhere_Credit_Dept_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -657,15 +657,15 @@ Public Class V_AccountingInventoryCountQueryHelper
     Public Sub SetWhere_Credit_Dept_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.cont, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.stw, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.endw, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -676,15 +676,15 @@ Public Class V_AccountingInventoryCountQueryHelper
         If values.Count > 0 Then  ' we are assuming that if zero, we do not need it in the query
             Dim dc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dc.colname = "Credit_Dept_TX"
-            dc.op = GalriVik.DataqueryOps.inlist
+            dc.op = GalriVik.DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.null)
+        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 End Class

@@ -37,7 +37,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             ' The text is converted here, so "12" is passed as 12D. A numeric string beyond the
             ' Decimal range, such as "1e30", passes IsNumeric and the zero test but makes CDec
             ' throw an OverflowException.
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -58,7 +58,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' operation.
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -72,7 +72,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     Public Sub SetWhere_Credit_Accounting_Account_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -83,7 +83,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
 
     Public Sub SetWhere_Credit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -98,7 +98,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
             ' Example: "19.50" becomes 19.5D, while "-0" parses to zero and is skipped above.
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -110,7 +110,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -124,7 +124,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     Public Sub SetWhere_Accounting_Batch_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -135,7 +135,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
 
     Public Sub SetWhere_Accounting_Batch_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -151,7 +151,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Unlike every other string test in this class, this call omits the trailing True
             ' argument, so AddCriteria keeps its default for that parameter.
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -180,7 +180,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -195,13 +195,13 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             If QueryOption = "C"                            'Contains
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then        ' Equals (Default)
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW"                       ' Starts With
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW"                       ' Ends With
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then            'Equals No Case (Default)
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -210,7 +210,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' Needs no value. The empty string only fills the value slot for the IsNullorEmpty operation.
     ''' </summary>
     Public Sub SetWhere_Imported_YN_IsNull()
-        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -223,7 +223,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Account_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -245,7 +245,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
     Public Sub SetWhere_Credit_Account_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -257,19 +257,19 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             If QueryOption = "C"                            'Contains
                 m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then        ' Equals (Default)
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW"                       ' Starts With
                 m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW"                       ' Ends With
                 m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then            'Equals No Case (Default)
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -282,7 +282,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -304,7 +304,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
     Public Sub SetWhere_Credit_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -316,19 +316,19 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             If QueryOption = "C"                            'Contains
                 m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then        ' Equals (Default)
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW"                       ' Starts With
                 m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW"                       ' Ends With
                 m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then            'Equals No Case (Default)
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -340,7 +340,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Account_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -362,7 +362,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -374,19 +374,19 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             If QueryOption = "C"                            'Contains
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then        ' Equals (Default)
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW"                       ' Starts With
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW"                       ' Ends With
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then            'Equals No Case (Default)
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -398,7 +398,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -420,7 +420,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -432,19 +432,19 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             If QueryOption = "C"                            'Contains
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then        ' Equals (Default)
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW"                       ' Starts With
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW"                       ' Ends With
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then            'Equals No Case (Default)
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -459,7 +459,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     Public Sub SetWhere_Debit_Accounting_Dept_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
 
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -483,7 +483,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     Public Sub SetWhere_Credit_Accounting_Dept_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) _
                    AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -494,7 +494,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
 
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -506,7 +506,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Dept_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -528,7 +528,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -540,19 +540,19 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             If QueryOption = "C"                            'Contains
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then        ' Equals (Default)
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW"                       ' Starts With
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW"                       ' Ends With
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then            'Equals No Case (Default)
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region
@@ -564,7 +564,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Dept_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -586,7 +586,7 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -598,19 +598,19 @@ Public Class V_AccountingMfgWorkOrderQueryHelper
             If QueryOption = "C"                            'Contains
                 m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then        ' Equals (Default)
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW"                       ' Starts With
                 m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW"                       ' Ends With
                 m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then            'Equals No Case (Default)
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", DataqueryOps.IsNullorEmpty)
+        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 #End Region

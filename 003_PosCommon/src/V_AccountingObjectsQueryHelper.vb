@@ -13,7 +13,7 @@ Public Class V_AccountingObjectsQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse value = 0 Then Return
         ' The column is typed "Decimal", so the text is converted first. For example, "12.0" is
         ' passed as 12D.
-        m_DataQuery.AddCriteria("Account_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Account_ID_GreaterThan(ByVal value As String)
@@ -32,7 +32,7 @@ Public Class V_AccountingObjectsQueryHelper
             ' column, operator and values must all be set on it.
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Account_ID"
-            criteria.Op = DataqueryOps.IN
+            criteria.Op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -50,7 +50,7 @@ Public Class V_AccountingObjectsQueryHelper
     Public Sub SetWhere_Accounting_Dept_ID_Equals(ByVal value As String)
         ' Same guard as Account_ID: blank, non-numeric or zero input adds no condition.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse value = 0 Then Return
-        m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Accounting_Dept_ID_GreaterThan(ByVal value As String)
@@ -63,7 +63,7 @@ Public Class V_AccountingObjectsQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Accounting_Dept_ID"
-            criteria.Op = DataqueryOps.IN
+            criteria.Op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -80,7 +80,7 @@ Public Class V_AccountingObjectsQueryHelper
         ' The trim applies only to the check. A value with surrounding spaces is passed untrimmed,
         ' so " Sales" is matched with its leading space.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Accounting_Dept_Name_TX_Contains(ByVal value As String)
@@ -102,7 +102,7 @@ Public Class V_AccountingObjectsQueryHelper
     Public Sub SetWhere_Accounting_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         ' This differs from the Equals method only in the trailing True argument.
-        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Accounting_Dept_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -115,13 +115,13 @@ Public Class V_AccountingObjectsQueryHelper
             ' Select Case takes the first matching branch, so an empty option always selects this
             ' plain Equals. The empty string listed with "ENC" below is never reached.
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -133,7 +133,7 @@ Public Class V_AccountingObjectsQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Accounting_Dept_Name_TX"
-            criteria.Op = DataqueryOps.IN
+            criteria.Op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -149,7 +149,7 @@ Public Class V_AccountingObjectsQueryHelper
     Public Sub SetWhere_Link_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, but other values are passed untrimmed.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Link_TX_Contains(ByVal value As String)
@@ -169,7 +169,7 @@ Public Class V_AccountingObjectsQueryHelper
 
     Public Sub SetWhere_Link_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -182,13 +182,13 @@ Public Class V_AccountingObjectsQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Link_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -196,7 +196,7 @@ Public Class V_AccountingObjectsQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Link_TX"
-            criteria.Op = DataqueryOps.IN
+            criteria.Op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -212,7 +212,7 @@ Public Class V_AccountingObjectsQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, but other values are passed untrimmed.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -232,7 +232,7 @@ Public Class V_AccountingObjectsQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -245,13 +245,13 @@ Public Class V_AccountingObjectsQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -259,7 +259,7 @@ Public Class V_AccountingObjectsQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Name_TX"
-            criteria.Op = DataqueryOps.IN
+            criteria.Op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -275,7 +275,7 @@ Public Class V_AccountingObjectsQueryHelper
     Public Sub SetWhere_Ref_CD_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing, but other values are passed untrimmed.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_CD_Contains(ByVal value As String)
@@ -295,7 +295,7 @@ Public Class V_AccountingObjectsQueryHelper
 
     Public Sub SetWhere_Ref_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -308,13 +308,13 @@ Public Class V_AccountingObjectsQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_CD", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -322,7 +322,7 @@ Public Class V_AccountingObjectsQueryHelper
         If (values.Count > 0) Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_CD"
-            criteria.Op = DataqueryOps.IN
+            criteria.Op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

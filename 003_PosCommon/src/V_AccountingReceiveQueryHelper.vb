@@ -22,7 +22,7 @@ Public Class V_AccountingReceiveQueryHelper
             ' CDec turns the text into a typed Decimal. A 30-digit string such as
             ' "123456789012345678901234567890" passes IsNumeric and the CDbl test but exceeds the
             ' Decimal range, so CDec throws OverflowException.
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", Cdec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", Cdec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -44,7 +44,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Debit_Accounting_Account_ID" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -62,7 +62,7 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Credit_Accounting_Account_ID_Equals(byval value as String)
         ' Zero is treated as no filter, and an out-of-range number throws in CDec below.
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", Cdec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", Cdec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Accounting_Account_ID_GreaterThan(byval value as String)
@@ -78,7 +78,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Credit_Accounting_Account_ID" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -92,7 +92,7 @@ Public Class V_AccountingReceiveQueryHelper
     'Amnt_NR
     Public  Sub SetWhere_Amnt_NR_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", Cdec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", Cdec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -112,7 +112,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Amnt_NR" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -126,7 +126,7 @@ Public Class V_AccountingReceiveQueryHelper
     'Accounting_Batch_ID
     Public  Sub SetWhere_Accounting_Batch_ID_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", Cdec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", Cdec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Accounting_Batch_ID_GreaterThan(byval value as String)
@@ -142,7 +142,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Accounting_Batch_ID" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -157,23 +157,23 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Imported_YN_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Plain Equals is the only text test that passes no trailing True to AddCriteria.
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Imported_YN_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Contains, StartsWith, EndsWith and EqualsNoCase all pass True as the last argument.
-            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Imported_YN_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Imported_YN_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     ''' <summary>
@@ -181,7 +181,7 @@ Public Class V_AccountingReceiveQueryHelper
     ''' </summary>
     Public  Sub SetWhere_Imported_YN_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -193,15 +193,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Imported_YN(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Imported_YN",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -213,7 +213,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Imported_YN" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -231,27 +231,27 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Accounting_Link_ID_Equals(byval value as String)
         ' "0" here is a real search value, because only Nothing and whitespace are skipped.
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Accounting_Link_ID_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Accounting_Link_ID_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Accounting_Link_ID_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     Public  Sub SetWhere_Accounting_Link_ID_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -262,15 +262,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Accounting_Link_ID(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Accounting_Link_ID",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -282,7 +282,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Accounting_Link_ID" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -296,27 +296,27 @@ Public Class V_AccountingReceiveQueryHelper
     'Credit_Account_TX
     Public  Sub SetWhere_Credit_Account_TX_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Account_TX_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Account_TX_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Account_TX_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Account_TX_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -327,15 +327,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Credit_Account_TX(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Credit_Account_TX",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -347,7 +347,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Credit_Account_TX" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -361,27 +361,27 @@ Public Class V_AccountingReceiveQueryHelper
     'Credit_Name_TX
     Public  Sub SetWhere_Credit_Name_TX_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Name_TX_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Name_TX_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Name_TX_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Name_TX_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -392,15 +392,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Credit_Name_TX(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Credit_Name_TX",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -412,7 +412,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Credit_Name_TX" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -426,27 +426,27 @@ Public Class V_AccountingReceiveQueryHelper
     'Debit_Account_TX
     Public  Sub SetWhere_Debit_Account_TX_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Account_TX_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Account_TX_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Account_TX_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Account_TX_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -457,15 +457,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Debit_Account_TX(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Debit_Account_TX",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -477,7 +477,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Debit_Account_TX" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -491,27 +491,27 @@ Public Class V_AccountingReceiveQueryHelper
     'Debit_Name_TX
     Public  Sub SetWhere_Debit_Name_TX_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Name_TX_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Name_TX_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Name_TX_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Name_TX_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -522,15 +522,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Debit_Name_TX(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Debit_Name_TX",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -542,7 +542,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Debit_Name_TX" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -557,7 +557,7 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Debit_Accounting_Dept_ID_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A numeric string beyond the Decimal range throws OverflowException here.
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", Cdec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", Cdec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -576,7 +576,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Debit_Accounting_Dept_ID" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -591,7 +591,7 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Credit_Accounting_Dept_ID_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A numeric string beyond the Decimal range throws OverflowException here.
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", Cdec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", Cdec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -610,7 +610,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Credit_Accounting_Dept_ID" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -624,27 +624,27 @@ Public Class V_AccountingReceiveQueryHelper
     'Debit_Dept_TX
     Public  Sub SetWhere_Debit_Dept_TX_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Dept_TX_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Dept_TX_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Dept_TX_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     Public  Sub SetWhere_Debit_Dept_TX_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -655,15 +655,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Debit_Dept_TX(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Debit_Dept_TX",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -675,7 +675,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Debit_Dept_TX" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -689,27 +689,27 @@ Public Class V_AccountingReceiveQueryHelper
     'Credit_Dept_TX
     Public  Sub SetWhere_Credit_Dept_TX_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Dept_TX_Contains(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.StringContains,true)
+            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.Contains,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Dept_TX_StartsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.StringStartsWith,true)
+            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.Startswith,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Dept_TX_EndsWith(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.StringEndsWith,true)
+            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.EndsWith,true)
         End If
     End Sub
     Public  Sub SetWhere_Credit_Dept_TX_EqualsNoCase(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.Equals, true)
+            m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps._Equals, true)
         End If
     End Sub
         
@@ -720,15 +720,15 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Credit_Dept_TX(byval value as String, byval QueryOption as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             if QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.StringContains,true)
+                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.Contains,true)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.StringStartsWith,true)
+                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.Startswith,true)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.StringEndsWith,true)
+                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.EndsWith,true)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps.Equals,true)
+                m_DataQuery.AddCriteria("Credit_Dept_TX",value, "String", DataQueryOps._Equals,true)
             End If
         End If
     End Sub
@@ -740,7 +740,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Credit_Dept_TX" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If
@@ -755,7 +755,7 @@ Public Class V_AccountingReceiveQueryHelper
     Public  Sub SetWhere_Inventory_Receive_ID_Equals(byval value as String)
         If Not value is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A numeric string beyond the Decimal range throws OverflowException here.
-            m_DataQuery.AddCriteria("Inventory_Receive_ID", Cdec(value), "Decimal", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Receive_ID", Cdec(value), "Decimal", DataQueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -774,7 +774,7 @@ Public Class V_AccountingReceiveQueryHelper
             Dim crit as DataQueryCriteria = DataQuery.NewQueryCriteria
             With crit
                     .colname = "Inventory_Receive_ID" 
-                    .op = DataQueryOps.InList
+                    .op = DataQueryOps.InQuery
                     .StaticInValues = values
             End With
         End If

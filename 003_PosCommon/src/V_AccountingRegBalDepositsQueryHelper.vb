@@ -24,7 +24,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		' zero test but is beyond the Decimal range, so CDec throws OverflowException.
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Debit_Accounting_Account_ID" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -48,7 +48,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Debit_Accounting_Account_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -82,7 +82,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		' OverflowException.
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Credit_Accounting_Account_ID" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -104,7 +104,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Credit_Accounting_Account_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -132,7 +132,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		' OverflowException.
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Amnt_NR" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -154,7 +154,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Amnt_NR"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -180,7 +180,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Accounting_Batch_ID_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Accounting_Batch_ID" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -201,7 +201,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Accounting_Batch_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -229,7 +229,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Imported_YN_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Imported_YN" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -272,7 +272,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Imported_YN" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -305,7 +305,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Imported_YN" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Imported_YN" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -314,7 +314,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Imported_YN" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -328,7 +328,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Imported_YN"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -358,7 +358,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Credit_Account_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Credit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -397,7 +397,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Credit_Account_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Credit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -428,7 +428,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Credit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Credit_Account_TX" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -437,7 +437,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Credit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -450,7 +450,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Credit_Account_TX"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -477,7 +477,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Credit_Name_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Credit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -516,7 +516,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Credit_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Credit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -547,7 +547,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Credit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Credit_Name_TX" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -556,7 +556,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Credit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -569,7 +569,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Credit_Name_TX"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -596,7 +596,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Debit_Account_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Debit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -635,7 +635,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Debit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -666,7 +666,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Debit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Debit_Account_TX" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -675,7 +675,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Debit_Account_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -688,7 +688,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Debit_Account_TX"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -715,7 +715,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Debit_Name_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Debit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -754,7 +754,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Debit_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Debit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -784,7 +784,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Debit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Debit_Name_TX" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -793,7 +793,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Debit_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -806,7 +806,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Debit_Name_TX"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -832,7 +832,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Debit_Accounting_Dept_ID_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -854,7 +854,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Debit_Accounting_Dept_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -879,7 +879,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Credit_Accounting_Dept_ID_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -900,7 +900,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Credit_Accounting_Dept_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -927,7 +927,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Accounting_Desc_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Accounting_Desc_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -966,7 +966,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Accounting_Desc_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Accounting_Desc_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -996,7 +996,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Accounting_Desc_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Accounting_Desc_TX" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1005,7 +1005,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Accounting_Desc_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1018,7 +1018,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Accounting_Desc_TX"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1044,7 +1044,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Vendor_ID" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1066,7 +1066,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Vendor_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1093,7 +1093,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Vendor_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -1132,7 +1132,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Vendor_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -1162,7 +1162,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1171,7 +1171,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1184,7 +1184,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Vendor_Name_TX"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1212,7 +1212,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Accounting_Link_ID" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -1251,7 +1251,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Accounting_Link_ID" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -1281,7 +1281,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Accounting_Link_ID" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Accounting_Link_ID" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1290,7 +1290,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Accounting_Link_ID" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1303,7 +1303,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Accounting_Link_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1330,7 +1330,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -1369,7 +1369,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			m_DataQuery.AddCriteria("Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -1399,7 +1399,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals)
+								, value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX" _
 								, value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1408,7 +1408,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 								, value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				m_DataQuery.AddCriteria("Name_TX" _
-								, value, "String", GalriVik.DataqueryOps.Equals, True)
+								, value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1421,7 +1421,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Name_TX"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -1447,7 +1447,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 	Public Sub SetWhere_Reg_Bal_Batch_ID_Equals(ByVal value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			m_DataQuery.AddCriteria("Reg_Bal_Batch_ID" _
-								, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+								, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1469,7 +1469,7 @@ Public Class V_AccountingRegBalDepositsQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			crit.colname = "Reg_Bal_Batch_ID"
-			crit.op = GalriVik.DataqueryOps.ValueList_IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub

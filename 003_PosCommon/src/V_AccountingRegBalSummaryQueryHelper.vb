@@ -22,7 +22,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
             ' The criterion gets a converted Decimal, not the string. A value beyond Decimal's
             ' range of about 7.9E28, such as "1E30", passes IsNumeric and CDbl, but CDec then
             ' throws OverflowException.
-            Me.m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -35,7 +35,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
             ' The string is passed as given, with "Decimal" as the type name, whereas Equals
             ' passes a value already converted by CDec. So the two methods do not hand AddCriteria
             ' the same kind of value.
-            Me.m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -53,7 +53,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -63,7 +63,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -80,7 +80,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Account_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Account_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -105,7 +105,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -114,7 +114,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Credit_Accounting_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -131,7 +131,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -141,7 +141,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -158,7 +158,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Batch_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -167,7 +167,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Batch_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -186,7 +186,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
         ' Trim is used only for the blank check; the untrimmed value is what gets added. " Y" goes
         ' in with its leading space, and "   " adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -195,19 +195,19 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Imported_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Imported_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -216,7 +216,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -231,28 +231,28 @@ Public Class V_AccountingRegBalSummaryQueryHelper
             ' The value is checked before the option, so a blank value adds nothing whatever
             ' option is given.
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Reached for "E", for an empty option, and for a Nothing option, because VB's =
                 ' on strings treats Nothing as equal to an empty string. This branch passes no
                 ' trailing True.
-                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' An empty option never gets this far, because the "E" branch matched it first.
                 ' Only "ENC" takes this path.
-                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -270,31 +270,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Account_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -305,25 +305,25 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Debit_Account_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Also taken for an empty or Nothing option.
-                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", since the empty case was taken above.
-                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -341,31 +341,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Account_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Account_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -376,24 +376,24 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Debit_Account_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC"; an empty option went to the exact branch.
-                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Debit_Account_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -408,31 +408,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Debit_Item_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -443,23 +443,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Debit_Item_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -474,31 +474,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Debit_Item_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -508,23 +508,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Debit_Item_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -539,31 +539,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Credit_Account_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -574,23 +574,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Credit_Account_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -605,31 +605,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Credit_Account_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Account_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -640,23 +640,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Credit_Account_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Credit_Account_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -671,31 +671,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Credit_Item_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -705,23 +705,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Credit_Item_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -736,31 +736,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Credit_Item_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -771,23 +771,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Credit_Item_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Credit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -806,7 +806,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -815,7 +815,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -828,31 +828,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Debit_Dept_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -862,23 +862,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Debit_Dept_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -893,31 +893,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Debit_Dept_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Debit_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -928,23 +928,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Debit_Dept_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Debit_Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -962,7 +962,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -971,7 +971,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -984,31 +984,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Credit_Dept_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1018,23 +1018,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Credit_Dept_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1049,31 +1049,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
 
     Public Sub SetWhere_Credit_Dept_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Credit_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1084,23 +1084,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Credit_Dept_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Credit_Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1119,31 +1119,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Taxable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Taxable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1153,23 +1153,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_Taxable_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Taxable_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1188,7 +1188,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1197,7 +1197,7 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GT)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1213,31 +1213,31 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_FullName_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.CT, True)
+            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_FullName_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.SW, True)
+            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_FullName_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EW, True)
+            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1248,23 +1248,23 @@ Public Class V_AccountingRegBalSummaryQueryHelper
     Public Sub SetWhere_FullName(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.CT, True)
+                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
 
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
 
 
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.SW, True)
+                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
 
 
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EW, True)
+                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
 
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If

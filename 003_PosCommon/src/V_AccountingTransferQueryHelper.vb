@@ -20,7 +20,7 @@ Public Class V_AccountingTransferQueryHelper
         Dim transferIDsStr = String.Join(",", transferIDs)
         With DataQuery.NewQueryCriteria()
             .colname = "Accounting_Batch_ID"
-            .op = GalriVik.DataqueryOps.IN_LIST
+            .op = GalriVik.DataqueryOps.InQuery
             ' This is SQL text, not StaticInValues, so the database works out the set of batch IDs
             ' when the query runs.
             .NamedSubQuery = $"SELECT Accounting_Batch_ID FROM Accounting_Entries WHERE Transfer_ID IN ({transferIDsStr})"
@@ -38,7 +38,7 @@ Public Class V_AccountingTransferQueryHelper
                 ' CDbl is used only for the zero test. The criterion itself gets CDec(value), so
                 ' the query receives a Decimal rather than the caller's text.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -49,7 +49,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Account_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -59,7 +59,7 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Debit_Accounting_Account_ID"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -68,10 +68,10 @@ Public Class V_AccountingTransferQueryHelper
     ''' IS NULL needs no comparison value, so String.Empty only fills the value argument.
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Accounting_Account_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Same rule as the debit account: a value that parses to zero adds no criterion, so a zero
@@ -81,7 +81,7 @@ Public Class V_AccountingTransferQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -91,7 +91,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Account_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -101,16 +101,16 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Credit_Accounting_Account_ID"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Accounting_Account_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Account_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' An amount of zero adds no criterion, so Equals cannot find zero-amount rows. Use IsNull or
@@ -121,7 +121,7 @@ Public Class V_AccountingTransferQueryHelper
             If IsNumeric(value) Then
                 ' "0.00", "-0" and "0e5" all parse to zero and are skipped in the same way.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -132,7 +132,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -143,16 +143,16 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Amnt_NR"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Batch ID 0 is treated as "no filter" and adds nothing.
@@ -161,7 +161,7 @@ Public Class V_AccountingTransferQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -171,7 +171,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Batch_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -182,16 +182,16 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Accounting_Batch_ID"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Accounting_Batch_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Imported_YN is matched as text. Whitespace-only input is skipped, but otherwise the value is
@@ -199,7 +199,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -208,17 +208,17 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Imported_YN_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Imported_YN_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -226,7 +226,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -237,15 +237,15 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhere_Imported_YN(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -256,43 +256,43 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Imported_YN"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Imported_YN_IsNull()
-        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Imported_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Imported_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' An exact, untrimmed text match on the credit account text.
     ''' </summary>
     Public Sub SetWhere_Credit_Account_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -302,15 +302,15 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhere_Credit_Account_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Credit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -321,43 +321,43 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Credit_Account_TX"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Credit_Account_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Account_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' An exact, untrimmed text match. Whitespace-only input is ignored.
     ''' </summary>
     Public Sub SetWhere_Credit_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -367,15 +367,15 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhere_Credit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Credit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -386,43 +386,43 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Credit_Name_TX"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Credit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' An exact, untrimmed text match on the debit account text.
     ''' </summary>
     Public Sub SetWhere_Debit_Account_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -432,15 +432,15 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhere_Debit_Account_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -451,43 +451,43 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Debit_Account_TX"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Debit_Account_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Account_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Account_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' An exact, untrimmed text match. Whitespace-only input is ignored.
     ''' </summary>
     Public Sub SetWhere_Debit_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -497,15 +497,15 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhere_Debit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -516,16 +516,16 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Debit_Name_TX"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Debit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Department ID 0 adds no criterion, so zero means "any department" here.
@@ -534,7 +534,7 @@ Public Class V_AccountingTransferQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -544,7 +544,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -554,16 +554,16 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Debit_Accounting_Dept_ID"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Accounting_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Department ID 0 adds no criterion, so zero means "any department" here.
@@ -572,7 +572,7 @@ Public Class V_AccountingTransferQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -582,7 +582,7 @@ Public Class V_AccountingTransferQueryHelper
     ''' </summary>
     Public Sub SetWhere_Credit_Accounting_Dept_ID_GreaterThan(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -592,43 +592,43 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Credit_Accounting_Dept_ID"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Accounting_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Accounting_Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' An exact, untrimmed text match on the debit department text.
     ''' </summary>
     Public Sub SetWhere_Debit_Dept_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -638,15 +638,15 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhere_Debit_Dept_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -657,43 +657,43 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Debit_Dept_TX"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_IsNull()
-        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Debit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' An exact, untrimmed text match on the credit department text.
     ''' </summary>
     Public Sub SetWhere_Credit_Dept_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_Contains(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_EndsWith(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -703,15 +703,15 @@ Public Class V_AccountingTransferQueryHelper
     Public Sub SetWhere_Credit_Dept_TX(ByVal value As String, ByVal QueryOption As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_ANYWHERE, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_START, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.LIKE_END, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Credit_Dept_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -722,15 +722,15 @@ Public Class V_AccountingTransferQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Credit_Dept_TX"
-                .op = GalriVik.DataqueryOps.IN_LIST
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_IsNull()
-        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Credit_Dept_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Credit_Dept_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 End Class

@@ -30,7 +30,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             ' The value is converted to Decimal so it matches the "Decimal" type named with it. A
             ' numeric string beyond Decimal range, such as "1E30", passes IsNumeric and the CDbl
             ' test but makes CDec throw OverflowException.
-            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Debit_Accounting_Account_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -53,7 +53,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Accounting_Item_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Debit_Accounting_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -71,7 +71,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Accounting_Batch_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Accounting_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -108,7 +108,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Imported_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String")
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -134,7 +134,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Imported_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -150,13 +150,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String")
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -173,7 +173,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Account_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String")
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -195,7 +195,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Account_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -207,13 +207,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String")
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Account_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -222,7 +222,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -244,7 +244,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -256,13 +256,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -271,7 +271,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Item_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String")
+            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -293,7 +293,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Item_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -304,13 +304,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String")
+                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Item_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -319,7 +319,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Item_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -341,7 +341,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -352,13 +352,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -371,7 +371,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Debit_Accounting_Dept_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Debit_Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -385,7 +385,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String")
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -407,7 +407,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Debit_Dept_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -418,13 +418,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String")
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Debit_Dept_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -437,7 +437,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Invoice_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -457,7 +457,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Terms_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -474,7 +474,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Remit_To_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -496,7 +496,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Remit_To_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -507,13 +507,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -525,7 +525,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Remit_To_Address_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Remit_To_Address_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Remit_To_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -539,7 +539,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Comments_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Comments_TX", value, "String")
+            m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -561,7 +561,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Comments_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -573,13 +573,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Comments_TX", value, "String")
+                m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -594,7 +594,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Due_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -627,7 +627,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Due_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -644,7 +644,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Due_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -668,7 +668,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_PO_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -690,7 +690,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_PO_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -701,13 +701,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String")
+                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -720,7 +720,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -748,7 +748,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Invoice_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -764,7 +764,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Invoice_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -784,7 +784,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -805,7 +805,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String")
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -827,7 +827,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -838,13 +838,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String")
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -856,7 +856,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String")
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -878,7 +878,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -890,13 +890,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String")
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -905,7 +905,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String")
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -927,7 +927,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -938,13 +938,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String")
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -953,7 +953,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_State_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String")
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -975,7 +975,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -986,13 +986,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("State_TX", value, "String")
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1005,7 +1005,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String")
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1027,7 +1027,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1038,13 +1038,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String")
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1053,7 +1053,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String")
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1075,7 +1075,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1086,13 +1086,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String")
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1101,7 +1101,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1123,7 +1123,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1134,13 +1134,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1153,7 +1153,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Terms_Accounting_Link_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String")
+            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1175,7 +1175,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Terms_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1186,13 +1186,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String")
+                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1205,7 +1205,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Invoice_No_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1227,7 +1227,7 @@ Public Class V_AccountingVendorInvoiceQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Invoice_No_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1238,13 +1238,13 @@ Public Class V_AccountingVendorInvoiceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String")
+                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

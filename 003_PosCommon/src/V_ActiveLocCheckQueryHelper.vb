@@ -24,7 +24,7 @@ Public Class V_ActiveLocCheckQueryHelper
 		' example "0", "0.0" and " 0 " all skip, while "007" is sent as the Decimal 7. CDbl and
 		' CDec parse using the current culture.
 		If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			MyBase.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -52,7 +52,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "Item_ID"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -78,7 +78,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -109,7 +109,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -124,7 +124,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -133,7 +133,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -147,7 +147,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "Activ_YN"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -172,7 +172,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -199,7 +199,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -213,7 +213,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -222,7 +222,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -236,7 +236,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "Name_TX"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -259,7 +259,7 @@ Public Class V_ActiveLocCheckQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
 		If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			MyBase.m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -285,7 +285,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "Promo_ID"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -304,7 +304,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_PriceActiv_YN_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_PriceActiv_YN_Contains(ByVal value As String)
@@ -328,7 +328,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_PriceActiv_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -342,7 +342,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -351,7 +351,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("PriceActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -365,7 +365,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "PriceActiv_YN"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -384,7 +384,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_POActiv_YN_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_POActiv_YN_Contains(ByVal value As String)
@@ -408,7 +408,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_POActiv_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -422,7 +422,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -431,7 +431,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("POActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -445,7 +445,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "POActiv_YN"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -469,7 +469,7 @@ Public Class V_ActiveLocCheckQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
 		If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			MyBase.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -495,7 +495,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "PO_ID"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -518,7 +518,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_PO_No_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_PO_No_TX_Contains(ByVal value As String)
@@ -542,7 +542,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_PO_No_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -556,7 +556,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -565,7 +565,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -579,7 +579,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "PO_No_TX"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -602,7 +602,7 @@ Public Class V_ActiveLocCheckQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
 		If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			MyBase.m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -628,7 +628,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "Inventory_Receive_ID"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -647,7 +647,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_ReceiveActiv_YN_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_ReceiveActiv_YN_Contains(ByVal value As String)
@@ -671,7 +671,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_ReceiveActiv_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -685,7 +685,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -694,7 +694,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("ReceiveActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -708,7 +708,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "ReceiveActiv_YN"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -727,7 +727,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_SubMenuActiv_YN_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_SubMenuActiv_YN_Contains(ByVal value As String)
@@ -751,7 +751,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_SubMenuActiv_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -765,7 +765,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -774,7 +774,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("SubMenuActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -788,7 +788,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "SubMenuActiv_YN"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -811,7 +811,7 @@ Public Class V_ActiveLocCheckQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
 		If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			MyBase.m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -837,7 +837,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "Menu_ID"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 
@@ -856,7 +856,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_Ref_Receive_Sts_CD_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+		MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Ref_Receive_Sts_CD_Contains(ByVal value As String)
@@ -880,7 +880,7 @@ Public Class V_ActiveLocCheckQueryHelper
 	Public Sub SetWhere_Ref_Receive_Sts_CD_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-		MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+		MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -894,7 +894,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 			Return
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
 			Return
 		ElseIf QueryOption = "SW" Then
 			MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -903,7 +903,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			Return
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			MyBase.m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -918,7 +918,7 @@ Public Class V_ActiveLocCheckQueryHelper
 			MyBase.DataQuery.NewQueryCriteria
 
 		qc.colname = "Ref_Receive_Sts_CD"
-		qc.op = GalriVik.DataqueryOps.InList
+		qc.op = GalriVik.DataqueryOps.InQuery
 		qc.StaticInValues = values
 	End Sub
 

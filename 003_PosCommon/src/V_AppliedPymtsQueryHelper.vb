@@ -19,7 +19,7 @@ Public Class V_AppliedPymtsQueryHelper
 				If CDbl(value) = 0 Then
 					Exit Sub
 			    End If
-			    m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps.Eql)
+			    m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
     End Sub
@@ -28,7 +28,7 @@ Public Class V_AppliedPymtsQueryHelper
 		    If IsNumeric(value )  Then 
 			' Unlike Equals, zero is not skipped here, so "0" yields Sale_ID > 0. The string is
 			' passed as given, with no conversion to Decimal.
-			m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.Gt )
+			m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.GreaterThan )
 		    End If
 		End If
     End Sub
@@ -39,7 +39,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Sale_ID"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -62,7 +62,7 @@ Public Class V_AppliedPymtsQueryHelper
                 If CDbl(value) = 0 Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Unit_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Unit_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -72,7 +72,7 @@ Public Class V_AppliedPymtsQueryHelper
             If IsNumeric(value) Then
                 ' Zero is not skipped, and the string is passed unconverted, as in the other
                 ' GreaterThan methods.
-                m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Unit_Price_NR"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -100,7 +100,7 @@ Public Class V_AppliedPymtsQueryHelper
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' Whitespace-only input is skipped, but the untrimmed value is what gets stored, so
 			' leading and trailing spaces take part in the match.
-			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eql)
+			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -108,26 +108,26 @@ Public Class V_AppliedPymtsQueryHelper
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Contains, StartsWith and EndsWith all pass the same trailing True flag as
             ' EqualsNoCase.
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Cont, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_StartsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Startswith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EndsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The trailing True is the only difference from the Equals overload above.
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eql, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
 		End If
     End Sub
 
@@ -138,15 +138,15 @@ Public Class V_AppliedPymtsQueryHelper
     Public Sub SetWhere_Ref_Sale_Dtl_CD(ByVal value As String, ByVal QueryOption As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Cont, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Eql, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
             End If
 		End If
     End Sub
@@ -157,7 +157,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Ref_Sale_Dtl_CD"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -174,46 +174,46 @@ Public Class V_AppliedPymtsQueryHelper
     Public Sub SetWhere_Creat_BY_Equals (ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' The value is stored untrimmed; whitespace-only input adds nothing.
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eql)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Cont, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eql, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Cont, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Eql, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 		End If
     End Sub
@@ -222,7 +222,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Creat_BY"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -242,7 +242,7 @@ Public Class V_AppliedPymtsQueryHelper
     Public Sub SetWhere_Creat_DT_Equals (ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
 		End If
     End Sub
@@ -267,7 +267,7 @@ Public Class V_AppliedPymtsQueryHelper
                     ' date under other regional settings.
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = DataqueryOps.bt
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             Else
@@ -275,7 +275,7 @@ Public Class V_AppliedPymtsQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CType(StartValue, Date)
-                        .op = DataqueryOps.Eql
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -293,7 +293,7 @@ Public Class V_AppliedPymtsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CType(value, Date)
-                    .op = DataqueryOps.Eql
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -306,14 +306,14 @@ Public Class V_AppliedPymtsQueryHelper
     ''' matches every later Creat_DT.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan (ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Passing Nothing sends Date.MinValue, so the Lt test then matches almost no rows.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan (ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Lt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -329,46 +329,46 @@ Public Class V_AppliedPymtsQueryHelper
     Public Sub SetWhere_Mod_By_Equals (ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' The value is stored untrimmed; whitespace-only input adds nothing.
-			m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Eql)
+			m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
 		End If
     End Sub
 
     Public Sub SetWhere_Mod_By_Contains(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Cont, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Contains, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Mod_By_StartsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Startswith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Mod_By_EndsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Mod_By_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Eql, True)
+            m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Mod_By(ByVal value As String, ByVal QueryOption As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Cont, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Eql, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
             End If
 		End If
     End Sub
@@ -377,7 +377,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Mod_By"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -393,7 +393,7 @@ Public Class V_AppliedPymtsQueryHelper
     Public Sub SetWhere_Mod_Dt_Equals (ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_Dt", CType(value, Date), "DateTime", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Mod_Dt", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
 		End If
     End Sub
@@ -412,7 +412,7 @@ Public Class V_AppliedPymtsQueryHelper
                     .colname = "Mod_Dt"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = DataqueryOps.bt
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             Else
@@ -420,7 +420,7 @@ Public Class V_AppliedPymtsQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Mod_Dt"
                         .value = CType(StartValue, Date)
-                        .op = DataqueryOps.Eql
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -435,7 +435,7 @@ Public Class V_AppliedPymtsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_Dt"
                     .value = CType(value, Date)
-                    .op = DataqueryOps.Eql
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -447,11 +447,11 @@ Public Class V_AppliedPymtsQueryHelper
     ''' The Date parameter has no blank check; Nothing arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Mod_Dt_GreaterThan (ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_Dt_LessThan (ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.Lt)
+        m_DataQuery.AddCriteria("Mod_Dt", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_Dt_IsNull()
@@ -466,46 +466,46 @@ Public Class V_AppliedPymtsQueryHelper
     Public Sub SetWhere_Activ_YN_Equals (ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' The value is stored untrimmed, so " Y" and "Y" give different criteria.
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eql)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Cont, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eql, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
     End Sub
 
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Cont, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Eql, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 		End If
     End Sub
@@ -514,7 +514,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Activ_YN"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -535,7 +535,7 @@ Public Class V_AppliedPymtsQueryHelper
 				If CDbl(value) = 0 Then
 					Exit Sub
 			    End If
-			    m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.Eql)
+			    m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
     End Sub
@@ -543,7 +543,7 @@ Public Class V_AppliedPymtsQueryHelper
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 		    If IsNumeric(value )  Then 
 			' Zero is not skipped; "0" yields Store_ID > 0.
-			m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.Gt )
+			m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan )
 		    End If
 		End If
     End Sub
@@ -552,7 +552,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Store_ID"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -572,7 +572,7 @@ Public Class V_AppliedPymtsQueryHelper
                 If CDbl(value) = 0 Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Ext_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Ext_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -581,7 +581,7 @@ Public Class V_AppliedPymtsQueryHelper
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
                 ' Zero is not skipped; "0" yields Ext_Price_NR > 0.
-                m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", DataqueryOps.Gt)
+                m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -590,7 +590,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Ext_Price_NR"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub
@@ -606,7 +606,7 @@ Public Class V_AppliedPymtsQueryHelper
     Public Sub SetWhere_Trans_DT_Equals (ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Trans_DT", CType(value, Date), "DateTime", DataqueryOps.Eql)
+                m_DataQuery.AddCriteria("Trans_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
 		End If
     End Sub
@@ -624,7 +624,7 @@ Public Class V_AppliedPymtsQueryHelper
                     .colname = "Trans_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = DataqueryOps.bt
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             Else
@@ -632,7 +632,7 @@ Public Class V_AppliedPymtsQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Trans_DT"
                         .value = CType(StartValue, Date)
-                        .op = DataqueryOps.Eql
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -647,7 +647,7 @@ Public Class V_AppliedPymtsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Trans_DT"
                     .value = CType(value, Date)
-                    .op = DataqueryOps.Eql
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -659,11 +659,11 @@ Public Class V_AppliedPymtsQueryHelper
     ''' The Date parameter has no blank check; Nothing arrives as Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Trans_DT_GreaterThan (ByVal value As Date)
-        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.Gt)
+        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Trans_DT_LessThan (ByVal value As Date)
-        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.Lt)
+        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Trans_DT_IsNull()
@@ -682,7 +682,7 @@ Public Class V_AppliedPymtsQueryHelper
 				If CDbl(value) = 0 Then
 					Exit Sub
 			    End If
-			    m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), "Decimal", DataqueryOps.Eql)
+			    m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
     End Sub
@@ -690,7 +690,7 @@ Public Class V_AppliedPymtsQueryHelper
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 		    If IsNumeric(value )  Then 
 			' Zero is not skipped; "0" yields Cust_ID > 0.
-			m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.Gt )
+			m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan )
 		    End If
 		End If
     End Sub
@@ -699,7 +699,7 @@ Public Class V_AppliedPymtsQueryHelper
         If values.Count > 0 Then
             Dim query As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             query.colname = "Cust_ID"
-            query.op = DataqueryOps.IN
+            query.op = DataqueryOps.InQuery
             query.StaticInValues = values
         End If
     End Sub

@@ -28,7 +28,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
       ' The criterion gets a converted Decimal here, while GreaterThan hands on the string as
       ' typed.
-      m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -57,7 +57,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Sale_ID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -88,7 +88,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
     ' Zero adds no filter here, as in Sale_ID. Non-numeric text is stopped by IsNumeric before the
     ' zero comparison could throw.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -110,7 +110,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Store_ID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -137,7 +137,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -159,7 +159,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Reg_Num_NR"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -186,7 +186,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -207,7 +207,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "POS_Sale_NR"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -238,7 +238,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
 
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-      m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -265,13 +265,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
         queryCriteria.value = CDate(StartValue)
         queryCriteria.Endvalue = CDate(EndValue)
         ' This Range branch sets no DataType; the Equals branch below sets "DateTime".
-        queryCriteria.op = GalriVik.DataqueryOps.Range
+        queryCriteria.op = GalriVik.DataqueryOps.Between
         queryCriteria.TruncDate = TruncDateField
       ElseIf IsDate(StartValue) Then
         Dim queryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         queryCriteria.colname = "Sale_DT"
         queryCriteria.value = CDate(StartValue)
-        queryCriteria.op = GalriVik.DataqueryOps.Equals
+        queryCriteria.op = GalriVik.DataqueryOps._Equals
         queryCriteria.TruncDate = TruncDateField
         queryCriteria.DataType = "DateTime"
       End If
@@ -293,7 +293,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       queryCriteria.value = CDate(value)
 
-      queryCriteria.op = GalriVik.DataqueryOps.Equals
+      queryCriteria.op = GalriVik.DataqueryOps._Equals
 
       queryCriteria.TruncDate = True
 
@@ -339,7 +339,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Trans_Complete_DT_Equals(ByVal value As String)
 
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-      m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End If
 
   End Sub
@@ -361,13 +361,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
         queryCriteria.colname = "Trans_Complete_DT"
         queryCriteria.value = CDate(StartValue)
         queryCriteria.Endvalue = CDate(EndValue)
-        queryCriteria.op = GalriVik.DataqueryOps.Range
+        queryCriteria.op = GalriVik.DataqueryOps.Between
         queryCriteria.TruncDate = TruncDateField
       ElseIf IsDate(StartValue) Then
         Dim queryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         queryCriteria.colname = "Trans_Complete_DT"
         queryCriteria.value = CDate(StartValue)
-        queryCriteria.op = GalriVik.DataqueryOps.Equals
+        queryCriteria.op = GalriVik.DataqueryOps._Equals
         queryCriteria.TruncDate = TruncDateField
         queryCriteria.DataType = "DateTime"
       End If
@@ -389,7 +389,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       queryCriteria.value = CDate(value)
 
-      queryCriteria.op = GalriVik.DataqueryOps.Equals
+      queryCriteria.op = GalriVik.DataqueryOps._Equals
 
       queryCriteria.TruncDate = True
 
@@ -432,7 +432,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
     ' Zero adds no filter, so a sale totalling exactly zero cannot be selected here; negative
     ' totals still pass.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -454,7 +454,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Total_NR"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -481,7 +481,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Sale_Dtl_ID_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -502,7 +502,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Sale_Dtl_ID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -529,7 +529,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -550,7 +550,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Item_ID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -578,7 +578,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
     ' Blank means Nothing or only whitespace, and adds nothing. Only the test trims; the value
     ' itself goes on with any leading or trailing spaces.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -617,7 +617,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -632,13 +632,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -657,7 +657,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Sku_TX"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -683,7 +683,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -720,7 +720,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -735,13 +735,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -759,7 +759,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Name_TX"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -787,7 +787,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
     ' Zero adds no filter, so a zero quantity cannot be selected here; negative quantities still
     ' pass.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -808,7 +808,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Qty_Sold_NR"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -837,7 +837,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -871,7 +871,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -886,13 +886,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -910,7 +910,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Ref_Sale_Dtl_CD"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -937,7 +937,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -958,7 +958,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Dept_ID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -985,7 +985,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1006,7 +1006,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Category_ID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1033,7 +1033,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Dol_Sold_NR_Equals(ByVal value As String)
     ' Zero adds no filter, so a zero amount cannot be selected here; negative amounts still pass.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1054,7 +1054,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Dol_Sold_NR"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1080,7 +1080,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_UserName_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1114,7 +1114,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_UserName_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1129,13 +1129,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -1153,7 +1153,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "UserName"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1183,7 +1183,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_UserNum_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1217,7 +1217,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_UserNum_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1232,13 +1232,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("UserNum", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -1256,7 +1256,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "UserNum"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1283,7 +1283,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1304,7 +1304,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Cust_ID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1330,7 +1330,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_CustName_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1364,7 +1364,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_CustName_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1379,13 +1379,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -1403,7 +1403,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "CustName"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1433,7 +1433,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_Card_No_TX_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1467,7 +1467,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1482,13 +1482,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -1506,7 +1506,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Card_No_TX"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1532,7 +1532,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1566,7 +1566,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1581,13 +1581,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -1605,7 +1605,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Dept_Name_TX"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1631,7 +1631,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1665,7 +1665,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1680,13 +1680,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -1704,7 +1704,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Category_Name_TX"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1731,7 +1731,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
   Public Sub SetWhere_Users_UserID_Equals(ByVal value As String)
     ' Zero adds no filter. IsNumeric must stay ahead of the zero comparison.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1752,7 +1752,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Users_UserID"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1780,7 +1780,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
     ' Zero adds no filter, so Equals cannot select a zero percent. "12.5" is converted to the
     ' Decimal 12.5 before it is added.
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0) Then
-      m_DataQuery.AddCriteria("Sale_Percent_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sale_Percent_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1803,7 +1803,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Sale_Percent_NR"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1829,7 +1829,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1863,7 +1863,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1878,13 +1878,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -1902,7 +1902,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "Store_Name_TX"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 
@@ -1928,7 +1928,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_AuditType_Equals(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1962,7 +1962,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
   Public Sub SetWhere_AuditType_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-      m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1977,13 +1977,13 @@ Public Class V_AuditLargeDiscountReportQueryHelper
       If (QueryOption = "C") Then
         m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf (QueryOption = "SW") Then
         m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-        m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
 
@@ -2001,7 +2001,7 @@ Public Class V_AuditLargeDiscountReportQueryHelper
 
       QueryCriteria.colname = "AuditType"
 
-      QueryCriteria.op = GalriVik.DataqueryOps.InList
+      QueryCriteria.op = GalriVik.DataqueryOps.InQuery
 
       QueryCriteria.StaticInValues = values
 

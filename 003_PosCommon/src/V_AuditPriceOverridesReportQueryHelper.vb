@@ -22,7 +22,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         ' CType to Decimal throws OverflowException for numeric text beyond Decimal's range, such
         ' as "1E30", even though IsNumeric and CDbl accept it.
         m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -50,7 +50,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Item_ID"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -77,7 +77,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Name_TX", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   ''' <summary>
@@ -87,7 +87,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Name_TX", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
@@ -113,7 +113,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Name_TX", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -132,9 +132,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       ' Branch order decides the result. An empty option is taken by the "E" test first, so a
       ' case-insensitive match needs the explicit "ENC" code.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Name_TX", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -142,7 +142,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("Name_TX", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -153,7 +153,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Name_TX"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -175,14 +175,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Sku_TX", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Sku_TX_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Sku_TX", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_Sku_TX_StartsWith(ByVal value As String)
@@ -208,7 +208,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Sku_TX", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -226,9 +226,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       ' The empty option is caught by the "E" test below before the "ENC" test, so
       ' case-insensitive equality needs "ENC" spelled out.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Sku_TX", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -236,7 +236,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("Sku_TX", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -247,7 +247,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Sku_TX"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -275,7 +275,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         ' Numeric text outside Decimal's range, such as "1E30", passes IsNumeric and CDbl, then
         ' throws here.
         m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -302,7 +302,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Sale_ID"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -330,7 +330,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         ' Throws OverflowException for numeric text too large for Decimal, even after IsNumeric
         ' accepted it.
         m_DataQuery.AddCriteria("POS_Sale_NR", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -356,7 +356,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "POS_Sale_NR"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -382,7 +382,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Else
         ' Numeric text beyond Decimal's range passes the earlier checks and throws here.
         m_DataQuery.AddCriteria("Reg_Num_NR", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -408,7 +408,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Reg_Num_NR"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -430,14 +430,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Desc_TX", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Desc_TX", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_Desc_TX_StartsWith(ByVal value As String)
@@ -463,7 +463,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Desc_TX", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -480,9 +480,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Not String.IsNullOrEmpty(value.Trim) Then
       ' "E" is tested before "ENC", so an empty option never reaches the case-insensitive branch.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Desc_TX", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -490,7 +490,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("Desc_TX", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -501,7 +501,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Desc_TX"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -522,14 +522,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Unit_Name_TX", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Unit_Name_TX", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
@@ -555,7 +555,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Unit_Name_TX", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -572,9 +572,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Not String.IsNullOrEmpty(value.Trim) Then
       ' An empty option is resolved by the "E" branch, ahead of the "ENC" branch.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Unit_Name_TX", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -582,7 +582,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("Unit_Name_TX", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -593,7 +593,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Unit_Name_TX"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -614,14 +614,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Size_TX", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Size_TX", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
@@ -647,7 +647,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Size_TX", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -665,9 +665,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       ' The "E" branch takes an empty option first, so "ENC" must be passed for case-insensitive
       ' equality.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Size_TX", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -675,7 +675,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("Size_TX", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -686,7 +686,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Size_TX"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -714,7 +714,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         ' Numeric text beyond Decimal's range passes IsNumeric and CDbl, then throws
         ' OverflowException here.
         m_DataQuery.AddCriteria("Unit_Price_NR", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -741,7 +741,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Unit_Price_NR"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -767,7 +767,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Else
         ' Throws for numeric text too large for Decimal.
         m_DataQuery.AddCriteria("Old_Price_NR", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -793,7 +793,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Old_Price_NR"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -819,7 +819,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Else
         ' Throws OverflowException for numeric text beyond Decimal's range.
         m_DataQuery.AddCriteria("User_ID", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -845,7 +845,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "User_ID"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -872,7 +872,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Else
         ' Throws for numeric text beyond Decimal's range.
         m_DataQuery.AddCriteria("Users_UserID", CType(value, Decimal), _
-           "Decimal", DataqueryOps.EQUALS)
+           "Decimal", DataqueryOps._Equals)
       End If
 
     End If
@@ -898,7 +898,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Users_UserID"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -920,14 +920,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("username", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_username_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("username", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_username_StartsWith(ByVal value As String)
@@ -953,7 +953,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("username", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -970,9 +970,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Not String.IsNullOrEmpty(value.Trim) Then
       ' "E" is checked before "ENC", so an empty option always means exact match.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("username", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("username", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("username", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("username", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("username", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -980,7 +980,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("username", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("username", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("username", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -991,7 +991,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "username"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -1015,7 +1015,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     Not String.IsNullOrEmpty(value.Trim) _
       AndAlso IsDate(value) Then
       m_DataQuery.AddCriteria("Sale_DT", CType(value, DateTime), _
-                              "DateTime", DataqueryOps.EQUALS)
+                              "DateTime", DataqueryOps._Equals)
     End If
 
   End Sub
@@ -1049,7 +1049,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Sale_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = Global.GalriVik.DataqueryOps.EQUALS
+                    .op = Global.GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1067,7 +1067,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Sale_DT"
                 .value = CType(value, DateTime)
-                .op = Global.GalriVik.DataqueryOps.EQUALS
+                .op = Global.GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1106,14 +1106,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Dept_Name_TX", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Dept_Name_TX_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Dept_Name_TX", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_Dept_Name_TX_StartsWith(ByVal value As String)
@@ -1139,7 +1139,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Dept_Name_TX", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1156,9 +1156,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Not String.IsNullOrEmpty(value.Trim) Then
       ' An empty option is caught by the "E" branch before "ENC".
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Dept_Name_TX", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -1166,7 +1166,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("Dept_Name_TX", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1177,7 +1177,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Dept_Name_TX"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -1198,14 +1198,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Category_Name_TX", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Category_Name_TX_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Category_Name_TX", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_Category_Name_TX_StartsWith(ByVal value As String)
@@ -1231,7 +1231,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("Category_Name_TX", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1248,9 +1248,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Not String.IsNullOrEmpty(value.Trim) Then
       ' "E" is tested first, so an empty option never selects the case-insensitive "ENC" branch.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Category_Name_TX", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -1258,7 +1258,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("Category_Name_TX", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1269,7 +1269,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "Category_Name_TX"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -1290,14 +1290,14 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("AuditType", value, _
-                              "String", DataqueryOps.EQUALS)
+                              "String", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_AuditType_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("AuditType", value, _
-                                "String", DataqueryOps.LIKE, True)
+                                "String", DataqueryOps.Contains, True)
     End If
   End Sub
   Public Sub SetWhere_AuditType_StartsWith(ByVal value As String)
@@ -1323,7 +1323,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If value IsNot Nothing AndAlso _
     Not String.IsNullOrEmpty(value.Trim) Then
       m_DataQuery.AddCriteria("AuditType", value, _
-                              "String", DataqueryOps.EQUALS, True)
+                              "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1340,9 +1340,9 @@ Public Class V_AuditPriceOverridesReportQueryHelper
       Not String.IsNullOrEmpty(value.Trim) Then
       ' The "E" branch claims an empty option before the "ENC" branch is tested.
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.LIKE, True)
+        m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("AuditType", value, _
                                         "String", DataqueryOps.STARTSWITH, True)
@@ -1350,7 +1350,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
         m_DataQuery.AddCriteria("AuditType", value, _
                                   "String", DataqueryOps.ENDSWITH, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1361,7 +1361,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     If values.Count > 0 Then
       Dim DqC As DataQueryCriteria = DataQuery.NewQueryCriteria
       DqC.colname = "AuditType"
-      DqC.op = DataqueryOps.INLIST
+      DqC.op = DataqueryOps.InQuery
       DqC.StaticInValues = values
     End If
   End Sub
@@ -1385,7 +1385,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
     Not String.IsNullOrEmpty(value.Trim) _
       AndAlso IsDate(value) Then
       m_DataQuery.AddCriteria("Trans_Complete_DT", CType(value, DateTime), _
-                              "DateTime", DataqueryOps.EQUALS)
+                              "DateTime", DataqueryOps._Equals)
     End If
 
   End Sub
@@ -1418,7 +1418,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Trans_Complete_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = Global.GalriVik.DataqueryOps.EQUALS
+                    .op = Global.GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1435,7 +1435,7 @@ Public Class V_AuditPriceOverridesReportQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Trans_Complete_DT"
                 .value = CType(value, DateTime)
-                .op = Global.GalriVik.DataqueryOps.EQUALS
+                .op = Global.GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With

@@ -21,7 +21,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -43,7 +43,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Item_ID"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -68,7 +68,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Sale_ID"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -110,7 +110,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         ' matched with its spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -140,7 +140,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -155,13 +155,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -173,7 +173,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Sku_TX"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -194,7 +194,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -217,7 +217,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Reg_Num_NR"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -238,7 +238,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -261,7 +261,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "POS_Sale_NR"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -278,7 +278,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -304,7 +304,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -317,13 +317,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -335,7 +335,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Name_TX"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -352,7 +352,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -378,7 +378,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -391,13 +391,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -409,7 +409,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Desc_TX"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -431,7 +431,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -454,7 +454,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Unit_Price_NR"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -474,7 +474,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsDate(value) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -510,7 +510,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
                                     Me.m_DataQuery.NewQueryCriteria
                 newCriteria2.colname = "Trans_DT"
                 newCriteria2.value = (CDate(StartValue))
-                newCriteria2.op = GalriVik.DataqueryOps.Equals
+                newCriteria2.op = GalriVik.DataqueryOps._Equals
                 newCriteria2.TruncDate = TruncDateField
                 newCriteria2.DataType = "DateTime"
             End If
@@ -533,7 +533,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
             newCriteria.colname = "Trans_DT"
             newCriteria.value = CDate(value)
-            newCriteria.op = GalriVik.DataqueryOps.Equals
+            newCriteria.op = GalriVik.DataqueryOps._Equals
             newCriteria.TruncDate = True
             newCriteria.DataType = "DateTime"
         End If
@@ -572,7 +572,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -595,7 +595,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "User_ID"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -616,7 +616,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -639,7 +639,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Users_UserID"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -656,7 +656,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     Public Sub SetWhere_username_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -682,7 +682,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
     Public Sub SetWhere_username_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -695,13 +695,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("username", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -713,7 +713,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "username"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -734,7 +734,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -757,7 +757,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Cust_ID"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -774,7 +774,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     Public Sub SetWhere_Customer_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -800,7 +800,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
     Public Sub SetWhere_Customer_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -813,13 +813,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -831,7 +831,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Customer_Name_TX"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -853,7 +853,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -876,7 +876,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Qty_Sold_NR"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -893,7 +893,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     Public Sub SetWhere_AuditType_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -919,7 +919,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
     Public Sub SetWhere_AuditType_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -932,13 +932,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -950,7 +950,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "AuditType"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -967,7 +967,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -993,7 +993,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1006,13 +1006,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1024,7 +1024,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Category_Name_TX"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1041,7 +1041,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1067,7 +1067,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1080,13 +1080,13 @@ Public Class V_AuditRemovedItemsReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1098,7 +1098,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCriteria.colname = "Dept_Name_TX"
-            newCriteria.op = GalriVik.DataqueryOps.IN_LIST
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1120,7 +1120,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
                     AndAlso IsDate(value) Then
             'add the query criteria 
-            Me.m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1153,7 +1153,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
                                     Me.m_DataQuery.NewQueryCriteria
                 newCriteria2.colname = "Trans_Complete_DT"
                 newCriteria2.value = (CDate(StartValue))
-                newCriteria2.op = GalriVik.DataqueryOps.Equals
+                newCriteria2.op = GalriVik.DataqueryOps._Equals
                 newCriteria2.TruncDate = TruncDateField
                 newCriteria2.DataType = "DateTime"
             End If
@@ -1176,7 +1176,7 @@ Public Class V_AuditRemovedItemsReportQueryHelper
 
             newCriteria.colname = "Trans_Complete_DT"
             newCriteria.value = CDate(value)
-            newCriteria.op = GalriVik.DataqueryOps.Equals
+            newCriteria.op = GalriVik.DataqueryOps._Equals
             newCriteria.TruncDate = True
             newCriteria.DataType = "DateTime"
         End If

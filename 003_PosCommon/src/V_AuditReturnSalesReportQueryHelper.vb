@@ -23,7 +23,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         ' non-numeric text. AndAlso stops at the first False. Input like " 42 " passes IsNumeric
         ' and reaches AddCriteria as 42D.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Sale_Dtl_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -82,7 +82,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Sale_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -97,7 +97,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -113,7 +113,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Item_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -132,7 +132,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sku_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -165,7 +165,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -182,13 +182,13 @@ Public Class V_AuditReturnSalesReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -201,7 +201,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Sku_TX"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -220,7 +220,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -248,7 +248,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -262,13 +262,13 @@ Public Class V_AuditReturnSalesReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -277,7 +277,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Name_TX"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -296,7 +296,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Sold_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -315,7 +315,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Qty_Sold_NR"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -334,7 +334,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Calc_Qty_Sold_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -350,7 +350,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Calc_Qty_Sold"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -369,7 +369,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Sale_Dtl_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -385,7 +385,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "POS_Sale_Dtl_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -403,7 +403,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Return_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -419,7 +419,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Return_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -437,7 +437,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -453,7 +453,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Dept_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -471,7 +471,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -487,7 +487,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Category_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -505,7 +505,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -533,7 +533,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_CustName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -547,13 +547,13 @@ Public Class V_AuditReturnSalesReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("CustName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -562,7 +562,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "CustName"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -580,7 +580,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -596,7 +596,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Store_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -614,7 +614,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -630,7 +630,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Reg_Num_NR"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -649,7 +649,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -665,7 +665,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "POS_Sale_NR"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -682,7 +682,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         ' IsDate must pass before CDate runs, because CDate throws on text it cannot read. This
         ' path goes through AddCriteria and sets no TruncDate flag, unlike the DateTrunc method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -713,7 +713,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                     .colname = "Sale_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
                 ' Returning here stops the single-date branch below from adding a second criterion
@@ -730,7 +730,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                 With MinDataQueryCriteria
                     .colname = "Sale_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -752,7 +752,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
             With newCriteria
                 .colname = "Sale_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -784,7 +784,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Trans_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -809,7 +809,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
                 ' Returning here keeps the single-date branch below from also running.
@@ -822,7 +822,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                 With MinDataQueryCriteria
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -843,7 +843,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
             With newCriteria
                 .colname = "Trans_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -874,7 +874,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Trans_Complete_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -899,7 +899,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                     .colname = "Trans_Complete_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
                 ' Returning here keeps the single-date branch below from also running.
@@ -912,7 +912,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                 With MinDataQueryCriteria
                     .colname = "Trans_Complete_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -933,7 +933,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
             With newCriteria
                 .colname = "Trans_Complete_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -967,7 +967,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Users_UserID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -983,7 +983,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Users_UserID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1002,7 +1002,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_User_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1018,7 +1018,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "User_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1033,7 +1033,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_UserName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1061,7 +1061,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_UserName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1074,13 +1074,13 @@ Public Class V_AuditReturnSalesReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1089,7 +1089,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "UserName"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1107,7 +1107,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Return_POS_Sale_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Return_POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Return_POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1123,7 +1123,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Return_POS_Sale_NR"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1141,7 +1141,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_returnsaleid_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("returnsaleid", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("returnsaleid", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1157,7 +1157,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "returnsaleid"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1172,7 +1172,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Return_POS_Sale_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Return_POS_Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Return_POS_Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1197,7 +1197,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                     .colname = "Return_POS_Sale_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
                 ' Returning here keeps the single-date branch below from also running.
@@ -1210,7 +1210,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
                 With MinDataQueryCriteria
                     .colname = "Return_POS_Sale_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1231,7 +1231,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
             With newCriteria
                 .colname = "Return_POS_Sale_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1265,7 +1265,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Return_Reg_No_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Return_Reg_No", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Return_Reg_No", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1281,7 +1281,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Return_Reg_No"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1299,7 +1299,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Return_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Return_Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Return_Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1315,7 +1315,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Return_Store_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1333,7 +1333,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Return_User_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Return_User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Return_User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1349,7 +1349,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Return_User_ID"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1364,7 +1364,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1392,7 +1392,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1405,13 +1405,13 @@ Public Class V_AuditReturnSalesReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1420,7 +1420,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Category_Name_TX"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1435,7 +1435,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1463,7 +1463,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1476,13 +1476,13 @@ Public Class V_AuditReturnSalesReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1491,7 +1491,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Dept_Name_TX"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1510,7 +1510,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dol_Sold_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1530,7 +1530,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "Dol_Sold_NR"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub
@@ -1548,7 +1548,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_AuditType_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1576,7 +1576,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
 
     Public Sub SetWhere_AuditType_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1590,13 +1590,13 @@ Public Class V_AuditReturnSalesReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("AuditType", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1605,7 +1605,7 @@ Public Class V_AuditReturnSalesReportQueryHelper
         If values.Count > 0 Then
             Dim newCriteria = DataQuery.NewQueryCriteria
             newCriteria.colname = "AuditType"
-            newCriteria.op = GalriVik.DataqueryOps.InList
+            newCriteria.op = GalriVik.DataqueryOps.InQuery
             newCriteria.StaticInValues = values
         End If
     End Sub

@@ -21,7 +21,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
             ' CDbl passed the zero test, but CDec can still fail. Text such as "1E300" passes
             ' IsNumeric and CDbl but is out of Decimal range, and CDec throws
             ' OverflowException.
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -41,7 +41,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Sale_ID"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -60,7 +60,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
         ' Same rules as the Sale_ID Equals: blank, non-numeric and zero values add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -75,7 +75,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Reg_Num_NR"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -90,7 +90,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
         ' Blank, non-numeric and zero values add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_POS_Sale_NR_GreaterThan(ByVal value As String)
@@ -102,7 +102,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "POS_Sale_NR"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -118,7 +118,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         ' IsDate and CDate both follow the current culture, so the same text can parse to
         ' different days on machines with different regional settings.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -144,14 +144,14 @@ Public Class V_AuditVoidedSalesReportQueryHelper
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Between_Inc
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -167,7 +167,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Trans_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -200,7 +200,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserNum_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("UserNum", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserNum", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UserNum_GreaterThan(ByVal value As String)
@@ -212,7 +212,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "UserNum"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -229,7 +229,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Users_UserID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Users_UserID_GreaterThan(ByVal value As String)
@@ -241,7 +241,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Users_UserID"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -258,7 +258,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -270,7 +270,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Store_ID"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -286,7 +286,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         ' Only the blank check applies, but the value itself is passed untrimmed, so leading
         ' and trailing spaces take part in the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -310,7 +310,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Store_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Store_Name(ByVal value As String, QueryOption As String)
@@ -321,13 +321,13 @@ Public Class V_AuditVoidedSalesReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -338,7 +338,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Store_Name"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -352,7 +352,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
 
     Public Sub SetWhere_UserFullName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UserFullName_Contains(ByVal value As String)
@@ -372,7 +372,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_UserFullName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_UserFullName(ByVal value As String, QueryOption As String)
@@ -382,13 +382,13 @@ Public Class V_AuditVoidedSalesReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UserFullName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -396,7 +396,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "UserFullName"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -410,7 +410,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
 
     Public Sub SetWhere_UserName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UserName_Contains(ByVal value As String)
@@ -430,7 +430,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_UserName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_UserName(ByVal value As String, QueryOption As String)
@@ -440,13 +440,13 @@ Public Class V_AuditVoidedSalesReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "UserName"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -468,7 +468,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
 
     Public Sub SetWhere_AuditType_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_AuditType_Contains(ByVal value As String)
@@ -488,7 +488,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_AuditType_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_AuditType(ByVal value As String, QueryOption As String)
@@ -498,13 +498,13 @@ Public Class V_AuditVoidedSalesReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("AuditType", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -512,7 +512,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "AuditType"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -529,7 +529,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Trans_Complete_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -550,14 +550,14 @@ Public Class V_AuditVoidedSalesReportQueryHelper
                     .colname = "Trans_Complete_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Between_Inc
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Trans_Complete_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -572,7 +572,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Trans_Complete_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -603,7 +603,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Total_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -619,7 +619,7 @@ Public Class V_AuditVoidedSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Total_NR"
-            criteria.op = DataqueryOps.In_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

@@ -24,7 +24,7 @@ Public Class V_BatchTotalQueryHelper
             ' The text is converted to Decimal before it is stored, so "12.50" is stored as 12.5D.
             ' Text beyond the Decimal range, such as "1E30", passes IsNumeric and the zero test,
             ' but CDec then raises OverflowException.
-            m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
    
@@ -52,7 +52,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Amount_NR"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -75,7 +75,7 @@ Public Class V_BatchTotalQueryHelper
         ' its spaces. This call passes no trailing True, unlike the EqualsNoCase, Contains,
         ' StartsWith and EndsWith setters.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -128,7 +128,7 @@ Public Class V_BatchTotalQueryHelper
     '''  </remarks>
     Public Sub SetWhere_Ref_Card_Co_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -151,13 +151,13 @@ Public Class V_BatchTotalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Card_Co_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -176,7 +176,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Card_Co_CD"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -193,7 +193,7 @@ Public Class V_BatchTotalQueryHelper
     Public Sub SetWhere_Ref_Sale_Pay_cd_Equals(ByVal value As String)
         ' Trim only rejects blank text. The value is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -244,7 +244,7 @@ Public Class V_BatchTotalQueryHelper
     '''  </remarks>
     Public Sub SetWhere_Ref_Sale_Pay_cd_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -267,13 +267,13 @@ Public Class V_BatchTotalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_cd", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Sale_Pay_cd"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -315,7 +315,7 @@ Public Class V_BatchTotalQueryHelper
         ' The rules are the same as for Amount_NR: zero adds no condition, and text beyond the
         ' Decimal range makes CDec raise OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -341,7 +341,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Reg_Num_NR"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -359,7 +359,7 @@ Public Class V_BatchTotalQueryHelper
         ' IsDate and CDate read the text using the current culture's date format. The same text
         ' can therefore give a different date on a machine with other regional settings.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -387,7 +387,7 @@ Public Class V_BatchTotalQueryHelper
                 criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Pay_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.Equals
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -403,7 +403,7 @@ Public Class V_BatchTotalQueryHelper
             criteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Pay_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
 
@@ -447,7 +447,7 @@ Public Class V_BatchTotalQueryHelper
         ' Zero adds no condition. Text beyond the Decimal range makes CDec raise OverflowException
         ' instead of being skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -472,7 +472,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Store_ID"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -496,7 +496,7 @@ Public Class V_BatchTotalQueryHelper
         ' Zero adds no condition, so a setup id of zero cannot be selected through this setter.
         ' Text beyond the Decimal range makes CDec raise OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Bal_Batch_Setup_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     
@@ -521,7 +521,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Reg_Bal_Batch_Setup_ID"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -538,7 +538,7 @@ Public Class V_BatchTotalQueryHelper
     Public Sub SetWhere_Ref_Reg_Bal_Batch_Setup_CD_Equals(ByVal value As String)
         ' Trim only rejects blank text. The value itself is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -589,7 +589,7 @@ Public Class V_BatchTotalQueryHelper
     '''  </remarks>
     Public Sub SetWhere_Ref_Reg_Bal_Batch_Setup_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -612,13 +612,13 @@ Public Class V_BatchTotalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Reg_Bal_Batch_Setup_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -636,7 +636,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Reg_Bal_Batch_Setup_CD"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -654,7 +654,7 @@ Public Class V_BatchTotalQueryHelper
         ' Trim only rejects blank text, so a name with leading or trailing spaces is matched with
         ' those spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -705,7 +705,7 @@ Public Class V_BatchTotalQueryHelper
     '''  </remarks>
     Public Sub SetWhere_Batch_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -728,13 +728,13 @@ Public Class V_BatchTotalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Batch_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -752,7 +752,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Batch_Name"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -770,7 +770,7 @@ Public Class V_BatchTotalQueryHelper
         ' The flag value is stored as given. Nothing here checks that it is a single letter or
         ' limits it to particular values.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -821,7 +821,7 @@ Public Class V_BatchTotalQueryHelper
     '''  </remarks>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -844,13 +844,13 @@ Public Class V_BatchTotalQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -868,7 +868,7 @@ Public Class V_BatchTotalQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.InSet
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

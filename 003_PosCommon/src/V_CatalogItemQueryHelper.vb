@@ -20,7 +20,7 @@ Public Class V_CatalogItemQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Item_ID"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Dim InList As String = String.Empty
 			For Each value As String In values
 				' IsNumeric comes first so that CDec below never sees text it cannot convert.
@@ -52,7 +52,7 @@ Public Class V_CatalogItemQueryHelper
 		If IsNumeric(value) = False Then Return
 		' CDbl is used only for the zero test. The condition itself carries the Decimal from CDec.
 		If CDbl(value) = 0 Then Return
-		m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Unlike _Equals, zero is not skipped here. The raw string, not a converted Decimal, is what
@@ -72,7 +72,7 @@ Public Class V_CatalogItemQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Item_ID"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -87,7 +87,7 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		' Case-sensitive exact match. _EqualsNoCase differs from this only by the trailing True it
 		' passes to AddCriteria. Contains, StartsWith and EndsWith always pass that True.
-		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -107,7 +107,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Option codes: "C" contains, "E" exact, "SW" starts with, "EW" ends with, "ENC" equals
@@ -122,10 +122,10 @@ Public Class V_CatalogItemQueryHelper
 			' Select Case takes the first Case that matches. An empty QueryOption therefore lands
 			' here and never reaches the String.Empty on the "ENC" line. Nothing lands here too,
 			' because VB compares Nothing as equal to "". Any code not listed adds no condition.
-			Case "E", String.Empty : m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	''' <summary>
@@ -135,7 +135,7 @@ Public Class V_CatalogItemQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Name_TX"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -148,7 +148,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Ingredients_TX_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -168,7 +168,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX: an empty or Nothing option
@@ -179,17 +179,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_Ingredients_TX_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Ingredients_TX"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -202,7 +202,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_No_Name_Overwrite_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_No_Name_Overwrite_YN_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -222,7 +222,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_No_Name_Overwrite_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX.
@@ -232,17 +232,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_No_Name_Overwrite_YN_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "No_Name_Overwrite_YN"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -260,7 +260,7 @@ Public Class V_CatalogItemQueryHelper
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		If IsDate(value) = False Then Return
-		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' This two-argument form always truncates, passing TruncDateField = True.
@@ -283,13 +283,13 @@ Public Class V_CatalogItemQueryHelper
 			loQuery.colname = "Mod_DT"
 			loQuery.value = CDate(StartValue)
 			loQuery.Endvalue = CDate(EndValue)
-			loQuery.op = DataqueryOps.Range
+			loQuery.op = DataqueryOps.Between
 			loQuery.TruncDate = TruncDateField
 		ElseIf IsDate(StartValue) Then
 			Dim loQuery = m_DataQuery.NewQueryCriteria
 			loQuery.colname = "Mod_DT"
 			loQuery.value = CDate(StartValue)
-			loQuery.op = DataqueryOps.Equals
+			loQuery.op = DataqueryOps._Equals
 			loQuery.TruncDate = TruncDateField
 			loQuery.DataType = "DateTime"
 		End If
@@ -305,7 +305,7 @@ Public Class V_CatalogItemQueryHelper
 		Dim loQuery = m_DataQuery.NewQueryCriteria
 		loQuery.colname = "Mod_DT"
 		loQuery.value = CDate(value)
-		loQuery.op = DataqueryOps.Equals
+		loQuery.op = DataqueryOps._Equals
 		loQuery.TruncDate = True
 		loQuery.DataType = "DateTime"
 	End Sub
@@ -327,7 +327,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -347,7 +347,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX.
@@ -357,17 +357,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Mod_BY"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -380,7 +380,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -400,7 +400,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX. The value is not limited to any
@@ -411,17 +411,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Activ_YN"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -434,7 +434,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -454,7 +454,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX.
@@ -464,17 +464,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Creat_BY"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -491,7 +491,7 @@ Public Class V_CatalogItemQueryHelper
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		If IsDate(value) = False Then Return
-		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' This two-argument form always truncates, passing TruncDateField = True.
@@ -512,13 +512,13 @@ Public Class V_CatalogItemQueryHelper
 			loQuery.colname = "Creat_DT"
 			loQuery.value = CDate(StartValue)
 			loQuery.Endvalue = CDate(EndValue)
-			loQuery.op = DataqueryOps.Range
+			loQuery.op = DataqueryOps.Between
 			loQuery.TruncDate = TruncDateField
 		ElseIf IsDate(StartValue) Then
 			Dim loQuery = m_DataQuery.NewQueryCriteria
 			loQuery.colname = "Creat_DT"
 			loQuery.value = CDate(StartValue)
-			loQuery.op = DataqueryOps.Equals
+			loQuery.op = DataqueryOps._Equals
 			loQuery.TruncDate = TruncDateField
 			loQuery.DataType = "DateTime"
 		End If
@@ -534,7 +534,7 @@ Public Class V_CatalogItemQueryHelper
 		Dim loQuery = m_DataQuery.NewQueryCriteria
 		loQuery.colname = "Creat_DT"
 		loQuery.value = CDate(value)
-		loQuery.op = DataqueryOps.Equals
+		loQuery.op = DataqueryOps._Equals
 		loQuery.TruncDate = True
 		loQuery.DataType = "DateTime"
 	End Sub
@@ -556,7 +556,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_No_Ingredients_Overwrite_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_No_Ingredients_Overwrite_YN_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -576,7 +576,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_No_Ingredients_Overwrite_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX.
@@ -586,17 +586,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_No_Ingredients_Overwrite_YN_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "No_Ingredients_Overwrite_YN"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -615,7 +615,7 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		If IsNumeric(value) = False Then Return
 		If CDbl(value) = 0 Then Return
-		m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Zero is not skipped here, and the raw string goes to AddCriteria.
@@ -630,7 +630,7 @@ Public Class V_CatalogItemQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Store_Catalog_ID"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -649,7 +649,7 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		If IsNumeric(value) = False Then Return
 		If CDbl(value) = 0 Then Return
-		m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Zero is not skipped here, and the raw string goes to AddCriteria.
@@ -664,7 +664,7 @@ Public Class V_CatalogItemQueryHelper
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Parent_Item_ID"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -677,7 +677,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Serving_Size_Name_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Serving_Size_Name_TX_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -697,7 +697,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Serving_Size_Name_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX.
@@ -707,17 +707,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_Serving_Size_Name_TX_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Serving_Size_Name_TX"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub
@@ -734,7 +734,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Serving_Size_Per_Container_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Serving_Size_Per_Container_TX_Contains(ByVal value As String)
 		If value Is Nothing Then Return
@@ -754,7 +754,7 @@ Public Class V_CatalogItemQueryHelper
 	Public Sub SetWhere_Serving_Size_Per_Container_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same option codes and empty-option rule as SetWhere_Name_TX. Any comparison is on the text,
@@ -765,17 +765,17 @@ Public Class V_CatalogItemQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		Select Case QueryOption
 			Case "C" : m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Contains, True)
-			Case "E", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals)
+			Case "E", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
 			Case "SW" : m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" : m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.EndsWith, True)
-			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals, True)
+			Case "ENC", String.Empty : m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
 		End Select
 	End Sub
 	Public Sub SetWhere_Serving_Size_Per_Container_TX_IN_List(ByVal values As List(Of String))
 		If values.Count > 0 Then
 			Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			Criteria.colname = "Serving_Size_Per_Container_TX"
-			Criteria.op = DataqueryOps.InSet
+			Criteria.op = DataqueryOps.InQuery
 			Criteria.StaticInValues = values
 		End If
 	End Sub

@@ -34,7 +34,7 @@ Public Class V_CategoryQueryHelper
             ' This is the InStr op the IN_List methods use for their value lists, with a
             ' NamedSubQuery in place of StaticInValues. Distinct keeps a category with many items
             ' to one entry.
-            qCriteriaIn.op = DataqueryOps.InStr
+            qCriteriaIn.op = DataqueryOps.InQuery
             qCriteriaIn.NamedSubQuery = String.Format("select distinct Category_ID from Item where Store_Catalog_ID = {0} and Activ_YN = 'Y'", storeCatalogID)
         End If
     End Sub
@@ -58,7 +58,7 @@ Public Class V_CategoryQueryHelper
                     ' not rounded.
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -104,7 +104,7 @@ Public Class V_CategoryQueryHelper
             qCriteriaIn.colname = "Category_ID"
             ' Items are not checked here. Unlike Equals, blank, zero or non-numeric strings go
             ' into the list for this decimal column as they are.
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -146,7 +146,7 @@ Public Class V_CategoryQueryHelper
             ' Trim only detects a blank entry. The value passed on keeps its spaces, so " abc " is
             ' searched with both spaces.
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -176,7 +176,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -202,7 +202,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -225,13 +225,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -251,7 +251,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Name_TX"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -291,7 +291,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -334,7 +334,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Dept_ID"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -370,7 +370,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -396,7 +396,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -422,7 +422,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -442,13 +442,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -467,7 +467,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Dept_Name_TX"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -503,7 +503,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -529,7 +529,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -555,7 +555,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -575,13 +575,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -600,7 +600,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Ref_Item_CD"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -639,7 +639,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -681,7 +681,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Ref_Custom_ID"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -717,7 +717,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -743,7 +743,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -769,7 +769,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -788,13 +788,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -813,7 +813,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Fract_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -849,7 +849,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -875,7 +875,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -901,7 +901,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -920,13 +920,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -945,7 +945,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Tax_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -981,7 +981,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -1007,7 +1007,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -1033,7 +1033,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1052,13 +1052,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -1077,7 +1077,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Prompt_For_Price_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -1113,7 +1113,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -1139,7 +1139,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -1165,7 +1165,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1184,13 +1184,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -1209,7 +1209,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "POS_Discountable_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -1245,7 +1245,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -1271,7 +1271,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -1297,7 +1297,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1316,13 +1316,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -1341,7 +1341,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Variable_Weight_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -1377,7 +1377,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -1403,7 +1403,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -1429,7 +1429,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1448,13 +1448,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -1473,7 +1473,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Food_Stamps_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -1509,7 +1509,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -1535,7 +1535,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -1561,7 +1561,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1580,13 +1580,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -1605,7 +1605,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Rain_Check_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -1641,7 +1641,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -1667,7 +1667,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -1693,7 +1693,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1712,13 +1712,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("SubCategoryOverride_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -1737,7 +1737,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "SubCategoryOverride_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -1777,7 +1777,7 @@ Public Class V_CategoryQueryHelper
                 ' IsDate and the Date conversion parse by the current culture, so day and month
                 ' order follows the machine's settings. An unparsable string adds nothing.
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                 End If
 
             End If
@@ -1827,7 +1827,7 @@ Public Class V_CategoryQueryHelper
                     qCriteria.value = CDate(StartValue)
                     ' With TruncDateField True this is a match on the start day. With False only
                     ' the exact start timestamp matches.
-                    qCriteria.op = DataqueryOps.EqualTo
+                    qCriteria.op = DataqueryOps._Equals
                     qCriteria.TruncDate = TruncDateField
                     qCriteria.DataType = "DateTime"
                 End If
@@ -1850,7 +1850,7 @@ Public Class V_CategoryQueryHelper
                     Dim qCriteria = m_DataQuery.NewQueryCriteria
                     qCriteria.colname = "Creat_DT"
                     qCriteria.value = CDate(value)
-                    qCriteria.op = DataqueryOps.EqualTo
+                    qCriteria.op = DataqueryOps._Equals
                     qCriteria.TruncDate = True
                     qCriteria.DataType = "DateTime"
                 End If
@@ -1913,7 +1913,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -1939,7 +1939,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -1965,7 +1965,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1984,13 +1984,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -2009,7 +2009,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Creat_BY"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2047,7 +2047,7 @@ Public Class V_CategoryQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                 End If
 
             End If
@@ -2089,7 +2089,7 @@ Public Class V_CategoryQueryHelper
                     qCriteria.colname = "Mod_DT"
                     qCriteria.value = CDate(StartValue)
                     ' The start-only case is a single-day match only when TruncDateField is True.
-                    qCriteria.op = DataqueryOps.EqualTo
+                    qCriteria.op = DataqueryOps._Equals
                     qCriteria.TruncDate = TruncDateField
                     qCriteria.DataType = "DateTime"
                 End If
@@ -2112,7 +2112,7 @@ Public Class V_CategoryQueryHelper
                     Dim qCriteria = m_DataQuery.NewQueryCriteria
                     qCriteria.colname = "Mod_DT"
                     qCriteria.value = CDate(value)
-                    qCriteria.op = DataqueryOps.EqualTo
+                    qCriteria.op = DataqueryOps._Equals
                     qCriteria.TruncDate = True
                     qCriteria.DataType = "DateTime"
                 End If
@@ -2173,7 +2173,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -2199,7 +2199,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -2225,7 +2225,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -2244,13 +2244,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -2269,7 +2269,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Mod_BY"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2306,7 +2306,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -2332,7 +2332,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -2358,7 +2358,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -2377,13 +2377,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -2402,7 +2402,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Activ_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2441,7 +2441,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Account_Set_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Account_Set_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -2482,7 +2482,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Account_Set_ID"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2518,7 +2518,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -2544,7 +2544,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -2570,7 +2570,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -2589,13 +2589,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -2614,7 +2614,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Product_Group_TX"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2653,7 +2653,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Default_Tax_ID1", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Default_Tax_ID1", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -2694,7 +2694,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Default_Tax_ID1"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2733,7 +2733,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Default_Tax_ID2", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Default_Tax_ID2", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -2774,7 +2774,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Default_Tax_ID2"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2813,7 +2813,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Default_Tax_ID3", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Default_Tax_ID3", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -2854,7 +2854,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Default_Tax_ID3"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2893,7 +2893,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Default_Tax_ID4", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Default_Tax_ID4", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -2934,7 +2934,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Default_Tax_ID4"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -2973,7 +2973,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Default_Tax_ID5", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Default_Tax_ID5", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -3014,7 +3014,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Default_Tax_ID5"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -3053,7 +3053,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Default_Tax_ID6", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Default_Tax_ID6", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -3094,7 +3094,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Default_Tax_ID6"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -3130,7 +3130,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -3156,7 +3156,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.BeginWith, True)
+                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Startswith, True)
             End If
         End If
 
@@ -3182,7 +3182,7 @@ Public Class V_CategoryQueryHelper
 
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -3201,13 +3201,13 @@ Public Class V_CategoryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
-                    m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.BeginWith, True)
+                    m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Startswith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EqualTo, True)
+                    m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -3226,7 +3226,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Exclude_From_Report_YN"
-            qCriteriaIn.op = DataqueryOps.InStr 'ok only for strings
+            qCriteriaIn.op = DataqueryOps.InQuery 'ok only for strings
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -3265,7 +3265,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("StoreLiveCloud_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -3306,7 +3306,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "StoreLiveCloud_Category_ID"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 
@@ -3343,7 +3343,7 @@ Public Class V_CategoryQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+                    m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                 End If
 
             End If
@@ -3386,7 +3386,7 @@ Public Class V_CategoryQueryHelper
                     qCriteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     qCriteria.value = CDate(StartValue)
                     ' This is a single-day match only when TruncDateField is True.
-                    qCriteria.op = DataqueryOps.EqualTo
+                    qCriteria.op = DataqueryOps._Equals
                     qCriteria.TruncDate = TruncDateField
                     qCriteria.DataType = "DateTime"
                 End If
@@ -3409,7 +3409,7 @@ Public Class V_CategoryQueryHelper
                     Dim qCriteria = m_DataQuery.NewQueryCriteria
                     qCriteria.colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     qCriteria.value = CDate(value)
-                    qCriteria.op = DataqueryOps.EqualTo
+                    qCriteria.op = DataqueryOps._Equals
                     qCriteria.TruncDate = True
                     qCriteria.DataType = "DateTime"
                 End If
@@ -3473,7 +3473,7 @@ Public Class V_CategoryQueryHelper
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
                         ' assume this is what we want
-                        m_DataQuery.AddCriteria("Tax_Code_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                        m_DataQuery.AddCriteria("Tax_Code_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
 
@@ -3514,7 +3514,7 @@ Public Class V_CategoryQueryHelper
         If values.Count > 0 Then
             Dim qCriteriaIn = MyBase.DataQuery.NewQueryCriteria
             qCriteriaIn.colname = "Tax_Code_ID"
-            qCriteriaIn.op = DataqueryOps.InStr ' ok for decimal .. list of values for read as formatted
+            qCriteriaIn.op = DataqueryOps.InQuery ' ok for decimal .. list of values for read as formatted
             qCriteriaIn.StaticInValues = values
         End If
 

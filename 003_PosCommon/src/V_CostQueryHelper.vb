@@ -42,16 +42,16 @@ Public Class V_CostQueryHelper
             ' The value is kept as the caller's text. There is no CDec here, unlike the other
             ' Store_ID setters.
             StoreSearchCriteria.value = value
-            StoreSearchCriteria.op = DataqueryOps.Equals
-            StoreSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+            StoreSearchCriteria.op = DataqueryOps._Equals
+            StoreSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             StoreSearchCriteria.StartParen = True
 
         'Search Criteria for ALL Stores 
         Dim AllStoresSearchCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             AllStoresSearchCriteria.colname = "Store_ID"
             AllStoresSearchCriteria.value = 0    'ALL Stores are denoted by '0' store #
-            AllStoresSearchCriteria.op = DataqueryOps.Equals
-            AllStoresSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+            AllStoresSearchCriteria.op = DataqueryOps._Equals
+            AllStoresSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
             'outer criteria close paren 
         Dim scEndParen As DataQueryCriteria = DataQuery.NewQueryCriteria()
@@ -59,7 +59,7 @@ Public Class V_CostQueryHelper
             ' A row with no Store_ID at all is accepted too, not only store 0. The AND on this
             ' closing criterion is what joins the whole group to the conditions that follow it.
             scEndParen.op = DataqueryOps.IsNull
-            scEndParen.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+            scEndParen.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             scEndParen.EndParen = True
             '--------------------------------------------------------------------
 
@@ -76,7 +76,7 @@ Public Class V_CostQueryHelper
         ' IsNumeric runs first, so non-numeric text is skipped instead of failing in CDec.
         If Not IsNumeric(value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -95,7 +95,7 @@ Public Class V_CostQueryHelper
             ' this comparison to that test, and the AND on the null test joins the group to
             ' whatever follows.
             scStartParen.StartParen = True
-            scStartParen.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+            scStartParen.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         '-----------------------------------------
         'CMASTER-14759
@@ -104,7 +104,7 @@ Public Class V_CostQueryHelper
             IsNullSearchCriteria.colname = "End_Time_DT"
             IsNullSearchCriteria.op = DataqueryOps.IsNull
             IsNullSearchCriteria.EndParen = True
-            IsNullSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+            IsNullSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
 
         '-----------------------------------------
@@ -123,7 +123,7 @@ Public Class V_CostQueryHelper
         scStartParen.value = value
         scStartParen.op = DataqueryOps.LessThan
         scStartParen.StartParen = True
-        scStartParen.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+        scStartParen.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         '-----------------------------------------
         'CMASTER-14759
@@ -132,7 +132,7 @@ Public Class V_CostQueryHelper
         IsNullSearchCriteria.colname = "End_Time_DT"
         IsNullSearchCriteria.op = DataqueryOps.IsNull
         IsNullSearchCriteria.EndParen = True
-        IsNullSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+        IsNullSearchCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
 
         '-----------------------------------------
@@ -154,7 +154,7 @@ Public Class V_CostQueryHelper
         ' runs first, so non-numeric text is skipped instead of failing in CDbl or CDec.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Price_id", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Price_id", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -176,7 +176,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Price_id"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -209,7 +209,7 @@ Public Class V_CostQueryHelper
         ' GreaterThan does accept "0".
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -228,7 +228,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Amnt_NR"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -256,7 +256,7 @@ Public Class V_CostQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -290,7 +290,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         'Casee Insensitive 
 
-        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -319,7 +319,7 @@ Public Class V_CostQueryHelper
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '  we have an empty tab page maybe - not sure. 
             ' Only this branch omits the True flag, so plain Equals is the one case-sensitive
             ' option. Contains, SW and EW pass True just as ENC does.
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -328,7 +328,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   '' CASE INSENSITIVE 
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
 
         Else
 
@@ -342,7 +342,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Ref_Price_CD"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -371,7 +371,7 @@ Public Class V_CostQueryHelper
         If Not IsDate(Value) Then Exit Sub
 
         ' No TruncDate is set here. Use the DateTrunc setter to match a whole day.
-        m_DataQuery.AddCriteria("Start_Time_DT", CDate(Value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Start_Time_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
 
     End Sub
 
@@ -404,7 +404,7 @@ Public Class V_CostQueryHelper
             Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             newdate.colname = "Start_Time_DT"
             newdate.value = CDate(StartValue)
-            newdate.op = DataqueryOps.Equals
+            newdate.op = DataqueryOps._Equals
             newdate.TruncDate = TruncDateField
             newdate.DataType = "DateTime"
         Else
@@ -426,7 +426,7 @@ Public Class V_CostQueryHelper
         Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         newdate.colname = "Start_Time_DT"
         newdate.value = CDate(value)
-        newdate.op = DataqueryOps.Equals
+        newdate.op = DataqueryOps._Equals
         newdate.TruncDate = True
         newdate.DataType = "DateTime"
 
@@ -470,7 +470,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(Value.Trim) Then Exit Sub
         If Not IsDate(Value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("End_Time_DT", CDate(Value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("End_Time_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
 
     End Sub
 
@@ -505,7 +505,7 @@ Public Class V_CostQueryHelper
             Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             newdate.colname = "End_Time_DT"
             newdate.value = CDate(StartValue)
-            newdate.op = DataqueryOps.Equals
+            newdate.op = DataqueryOps._Equals
             newdate.TruncDate = TruncDateField
             newdate.DataType = "DateTime"
         Else
@@ -529,7 +529,7 @@ Public Class V_CostQueryHelper
         Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         newdate.colname = "End_Time_DT"
         newdate.value = CDate(value)
-        newdate.op = DataqueryOps.Equals
+        newdate.op = DataqueryOps._Equals
         newdate.TruncDate = True
         newdate.DataType = "DateTime"
 
@@ -572,7 +572,7 @@ Public Class V_CostQueryHelper
         ' Zero counts as no filter here, the same as the other ID Equals setters.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -591,7 +591,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Item_ID"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -623,7 +623,7 @@ Public Class V_CostQueryHelper
         ' SetWhere_Store_ID_EqualsExact can.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -641,7 +641,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Store_ID"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -669,7 +669,7 @@ Public Class V_CostQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -703,7 +703,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         'Casee Insensitive 
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -729,7 +729,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '  we have an empty tab page maybe - not sure. 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -738,7 +738,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   '' CASE INSENSITIVE 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
         Else
 
@@ -752,7 +752,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Creat_BY"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -779,7 +779,7 @@ Public Class V_CostQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -813,7 +813,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         'Casee Insensitive 
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -838,7 +838,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '  we have an empty tab page maybe - not sure. 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -847,7 +847,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   '' CASE INSENSITIVE 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
         Else
 
@@ -861,7 +861,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Mod_BY"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -889,7 +889,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(Value.Trim) Then Exit Sub
         If Not IsDate(Value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Creat_DT", CDate(Value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
 
     End Sub
 
@@ -924,7 +924,7 @@ Public Class V_CostQueryHelper
             Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             newdate.colname = "Creat_DT"
             newdate.value = CDate(StartValue)
-            newdate.op = DataqueryOps.Equals
+            newdate.op = DataqueryOps._Equals
             newdate.TruncDate = TruncDateField
             newdate.DataType = "DateTime"
         Else
@@ -948,7 +948,7 @@ Public Class V_CostQueryHelper
         Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         newdate.colname = "Creat_DT"
         newdate.value = CDate(value)
-        newdate.op = DataqueryOps.Equals
+        newdate.op = DataqueryOps._Equals
         newdate.TruncDate = True
         newdate.DataType = "DateTime"
 
@@ -989,7 +989,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(Value.Trim) Then Exit Sub
         If Not IsDate(Value) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Mod_DT", CDate(Value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
 
     End Sub
 
@@ -1024,7 +1024,7 @@ Public Class V_CostQueryHelper
             Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             newdate.colname = "Mod_DT"
             newdate.value = CDate(StartValue)
-            newdate.op = DataqueryOps.Equals
+            newdate.op = DataqueryOps._Equals
             newdate.TruncDate = TruncDateField
             newdate.DataType = "DateTime"
         Else
@@ -1048,7 +1048,7 @@ Public Class V_CostQueryHelper
         Dim newdate As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         newdate.colname = "Mod_DT"
         newdate.value = CDate(value)
-        newdate.op = DataqueryOps.Equals
+        newdate.op = DataqueryOps._Equals
         newdate.TruncDate = True
         newdate.DataType = "DateTime"
 
@@ -1090,7 +1090,7 @@ Public Class V_CostQueryHelper
 
         ' No True flag is passed, so this is the case-sensitive match.
         ' SetWhere_Activ_YN_EqualsNoCase passes True.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -1124,7 +1124,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         'Casee Insensitive 
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1149,7 +1149,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '  we have an empty tab page maybe - not sure. 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -1158,7 +1158,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   '' CASE INSENSITIVE 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
         Else
 
@@ -1172,7 +1172,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Activ_YN"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -1202,7 +1202,7 @@ Public Class V_CostQueryHelper
         ' Zero counts as no filter, so Part_ID 0 cannot be searched with Equals.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -1220,7 +1220,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Part_ID"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -1251,7 +1251,7 @@ Public Class V_CostQueryHelper
         ' Zero counts as no filter, so Vendor_ID 0 cannot be searched with Equals.
         If CDbl(value) = 0 Then Exit Sub
 
-        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -1269,7 +1269,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Vendor_ID"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub
@@ -1294,7 +1294,7 @@ Public Class V_CostQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
 
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -1328,7 +1328,7 @@ Public Class V_CostQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         'Casee Insensitive 
 
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1353,7 +1353,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then '  we have an empty tab page maybe - not sure. 
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1362,7 +1362,7 @@ Public Class V_CostQueryHelper
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   '' CASE INSENSITIVE 
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         Else
 
@@ -1377,7 +1377,7 @@ Public Class V_CostQueryHelper
         If values.Count > 0 Then
             Dim temp As DataQueryCriteria = DataQuery.NewQueryCriteria()
             temp.colname = "Vendor_Name_TX"
-            temp.op = DataqueryOps.In
+            temp.op = DataqueryOps.InQuery
             temp.StaticInValues = values
         End If
     End Sub

@@ -28,7 +28,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                         ' The text is converted with CDec. A numeric string outside the Decimal
                         ' range, such as "1E30", passes IsNumeric and CDbl but throws
                         ' OverflowException here.
-                        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+                        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -58,7 +58,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
             ' mind.
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "Item_ID"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -80,7 +80,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If IsNumeric(value) = True Then
                     If CDbl(value) <> 0 Then
                         ' CDec throws OverflowException for numeric text beyond the Decimal range.
-                        Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+                        Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -105,7 +105,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "Dept_ID"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -126,7 +126,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
             If String.IsNullOrEmpty(value.Trim()) = False Then
                 ' This is passed without the trailing True argument. That argument is the only
                 ' difference from the EqualsNoCase form.
-                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_DeptnameTx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -175,13 +175,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("DeptnameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -194,7 +194,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "DeptnameTx"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -216,7 +216,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
             If String.IsNullOrEmpty(value.Trim()) = False Then
                 If IsNumeric(value) = True Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+                        Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -241,7 +241,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "Category_ID"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -259,7 +259,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_CatNameTx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -304,13 +304,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("CatNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -322,7 +322,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "CatNameTx"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -341,7 +341,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' untrimmed.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -373,7 +373,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -386,13 +386,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("UPC_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -404,7 +404,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "UPC_TX"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -422,7 +422,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_ItemNameTx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -467,13 +467,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("ItemNameTx", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -485,7 +485,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "ItemNameTx"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -503,7 +503,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' Size is filtered as text, not as a number, so "10" and "10.0" are different values.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -535,7 +535,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -548,13 +548,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("Size_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -566,7 +566,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "Size_TX"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -584,7 +584,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -616,7 +616,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -629,13 +629,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("Unit_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -647,7 +647,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "Unit_Name_TX"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -669,7 +669,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If IsNumeric(value) = True Then
                     If CDbl(value) <> 0 Then
                         ' CDec throws OverflowException for numeric text beyond the Decimal range.
-                        Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+                        Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -695,7 +695,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "Amnt_NR"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -717,7 +717,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 ' same day-month string can mean different dates on machines with different
                 ' settings.
                 If IsDate(value) = True Then
-                    Me.m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -749,7 +749,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                     Dim v_Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     v_Criteria.colname = "Start_Time_DT"
                     v_Criteria.value = CDate(StartValue)
-                    v_Criteria.op = GalriVik.DataqueryOps.EqualTo
+                    v_Criteria.op = GalriVik.DataqueryOps._Equals
                     v_Criteria.TruncDate = TruncDateField
                     v_Criteria.DataType = "DateTime"
                 End If
@@ -765,7 +765,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                     Dim v_Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     v_Criteria.colname = "Start_Time_DT"
                     v_Criteria.value = CDate(value)
-                    v_Criteria.op = GalriVik.DataqueryOps.EqualTo
+                    v_Criteria.op = GalriVik.DataqueryOps._Equals
                     ' TruncDate is always True here. In the range overload the caller chooses it.
                     v_Criteria.TruncDate = True
                     v_Criteria.DataType = "DateTime"
@@ -800,7 +800,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
                 If IsDate(value) = True Then
-                    Me.m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -829,7 +829,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                     Dim v_Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     v_Criteria.colname = "End_Time_DT"
                     v_Criteria.value = CDate(StartValue)
-                    v_Criteria.op = GalriVik.DataqueryOps.EqualTo
+                    v_Criteria.op = GalriVik.DataqueryOps._Equals
                     v_Criteria.TruncDate = TruncDateField
                     v_Criteria.DataType = "DateTime"
                 End If
@@ -844,7 +844,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                     Dim v_Criteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     v_Criteria.colname = "End_Time_DT"
                     v_Criteria.value = CDate(value)
-                    v_Criteria.op = GalriVik.DataqueryOps.EqualTo
+                    v_Criteria.op = GalriVik.DataqueryOps._Equals
                     ' TruncDate is always True in this form.
                     v_Criteria.TruncDate = True
                     v_Criteria.DataType = "DateTime"
@@ -881,7 +881,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If IsNumeric(value) = True Then
                     If CDbl(value) <> 0 Then
                         ' CDec throws OverflowException for numeric text beyond the Decimal range.
-                        Me.m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+                        Me.m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -907,7 +907,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "RegPrice"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -925,7 +925,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -957,7 +957,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_promoname_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -970,13 +970,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("promoname", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -988,7 +988,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "promoname"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub
@@ -1006,7 +1006,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         ' The value is passed untrimmed, and only the blank test trims.
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1038,7 +1038,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If String.IsNullOrEmpty(value.Trim()) = False Then
-                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1051,13 +1051,13 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo)
+                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EqualTo, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1069,7 +1069,7 @@ Public Class V_CurrentSpecialPricesReportQueryHelper
         If values.Count > 0 Then
             Dim v_Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             v_Criteria.colname = "Name_TX"
-            v_Criteria.op = GalriVik.DataqueryOps.INLIST
+            v_Criteria.op = GalriVik.DataqueryOps.InQuery
             v_Criteria.StaticInValues = values
         End If
     End Sub

@@ -21,7 +21,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             If CDbl(value) <> 0 Then
                 ' CDec can overflow where CDbl does not. A numeric string beyond Decimal range,
                 ' such as "1E30", passes both checks above and then throws OverflowException here.
-                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -31,7 +31,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Unlike the Equals form, the raw string is passed without conversion and zero is not
             ' skipped. "0" therefore filters to IDs above zero, and no overflow can occur here.
-            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
         End If
     End Sub
@@ -42,7 +42,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Cust_ID"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -63,7 +63,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same rules as SetWhere_Cust_ID_Equals. Zero and non-numeric input add nothing, and a
             ' value beyond Decimal range throws in CDec.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -73,7 +73,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' The raw string is passed and zero is not skipped, as in
             ' SetWhere_Cust_ID_GreaterThan.
-            m_DataQuery.AddCriteria("Address_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Address_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Address_ID"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -101,27 +101,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         ' Whitespace-only input is skipped, but the untrimmed value is what gets matched, so " ab"
         ' keeps its leading space.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Address_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Address_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Address_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -132,7 +132,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -144,25 +144,25 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             If QueryOption = "C" Then
                 ' C, SW, EW and ENC pass True as the last argument. Only E and the empty option
                 ' leave it off.
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             ' A QueryOption of Nothing also selects this exact match, because VB compares Nothing
             ' as equal to an empty string.
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -174,7 +174,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Address_TX"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -192,7 +192,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same rules as SetWhere_Cust_ID_Equals. Zero and non-numeric input add nothing, and a
             ' value beyond Decimal range throws in CDec.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Cust_Card_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' The raw string is passed and zero is not skipped, as in
             ' SetWhere_Cust_ID_GreaterThan.
-            m_DataQuery.AddCriteria("Cust_Card_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Cust_Card_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
         End If
     End Sub
@@ -212,7 +212,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Cust_Card_ID"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -228,27 +228,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Card_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Card_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Card_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Card_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -256,7 +256,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Card_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -266,23 +266,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Card_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -294,7 +294,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Card_TX"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -309,27 +309,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Card_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Card_Name_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Card_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Card_Name_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -337,7 +337,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Card_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -347,23 +347,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -375,7 +375,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Card_Name_TX"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -392,27 +392,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         ' Whitespace-only input is skipped, but the phone text is matched untrimmed, spaces
         ' included.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Home_Phone_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Home_Phone_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Home_Phone_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -420,7 +420,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Home_Phone_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -430,23 +430,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Home_Phone_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -458,7 +458,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Home_Phone_TX"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -473,27 +473,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Fax_Phone_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Fax_Phone_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Fax_Phone_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Fax_Phone_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -501,7 +501,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Fax_Phone_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -511,23 +511,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Fax_Phone_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -539,7 +539,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Fax_Phone_TX"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -554,27 +554,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Cell_Phone_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Cell_Phone_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Cell_Phone_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Cell_Phone_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -582,7 +582,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Cell_Phone_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -592,23 +592,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Cell_Phone_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -620,7 +620,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Cell_Phone_TX"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -635,27 +635,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Notes_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Notes_TX_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Notes_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Notes_TX_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -663,7 +663,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -673,23 +673,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -701,7 +701,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Notes_TX"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -718,27 +718,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         ' The flag is matched as text, exactly as given and untrimmed. Whitespace-only input adds
         ' no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Tax_Exempt_YN_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_Exempt_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Tax_Exempt_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -746,7 +746,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Tax_Exempt_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -756,23 +756,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -784,7 +784,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Tax_Exempt_YN"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If
@@ -801,27 +801,27 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         ' The flag is matched as text, exactly as given and untrimmed. Whitespace-only input adds
         ' no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Display_Note_YN_Contains(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.CO, True)
+            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Display_Note_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.SW, True)
+            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Startswith, True)
 
         End If
     End Sub
 
     Public Sub SetWhere_Display_Note_YN_EndsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.EW, True)
+            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -829,7 +829,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
 
     Public Sub SetWhere_Display_Note_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -839,23 +839,23 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
             ' Same option rules as SetWhere_Address_TX. Nothing or empty selects the exact match,
             ' and an unknown option adds nothing.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.CO, True)
+                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Contains, True)
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.SW, True)
+                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Startswith, True)
                 Return
             End If
             If QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.EW, True)
+                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.EndsWith, True)
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -867,7 +867,7 @@ Public Class V_CustInfoForInvoiceQueryHelper : Inherits BaseQueryHelper
         If values.Count > 0 Then
             Dim CustomCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             CustomCriteria.colname = "Display_Note_YN"
-            CustomCriteria.op = DataqueryOps.IN
+            CustomCriteria.op = DataqueryOps.InQuery
             CustomCriteria.StaticInValues = values
 
         End If

@@ -23,7 +23,7 @@ Public Class V_CustomLabelNameQueryHelper
                 ' The zero test uses CDbl but the stored value uses CDec. A numeric text beyond
                 ' the Decimal range, such as "1E30", passes IsNumeric and CDbl and then throws
                 ' OverflowException in CDec.
-                If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Label_Name_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Label_Name_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -43,7 +43,7 @@ Public Class V_CustomLabelNameQueryHelper
     ''' slot, since IsNullValue compares nothing.
     ''' </summary>
     Public Sub SetWhere_Label_Name_ID_IsNull()
-        m_DataQuery.AddCriteria("Label_Name_ID", String.Empty, "Decimal", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Label_Name_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -52,7 +52,7 @@ Public Class V_CustomLabelNameQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Label_Name_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -79,7 +79,7 @@ Public Class V_CustomLabelNameQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Label_Name_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -92,23 +92,23 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Label_Name_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Ref_Label_Name_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Label_Name_CD", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Ref_Label_Name_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Value_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Value_TX_Contains(ByVal value As String)
@@ -128,7 +128,7 @@ Public Class V_CustomLabelNameQueryHelper
     End Sub
     Public Sub SetWhere_Value_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -140,18 +140,18 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Value_TX_IsNull()
-        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -161,7 +161,7 @@ Public Class V_CustomLabelNameQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) Then
-                If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                If CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -173,7 +173,7 @@ Public Class V_CustomLabelNameQueryHelper
         End If
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -183,7 +183,7 @@ Public Class V_CustomLabelNameQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -215,7 +215,7 @@ Public Class V_CustomLabelNameQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -232,7 +232,7 @@ Public Class V_CustomLabelNameQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -253,12 +253,12 @@ Public Class V_CustomLabelNameQueryHelper
     ''' Always adds the condition. The value slot is unused for IsNullValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -278,7 +278,7 @@ Public Class V_CustomLabelNameQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -289,18 +289,18 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -309,7 +309,7 @@ Public Class V_CustomLabelNameQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -337,7 +337,7 @@ Public Class V_CustomLabelNameQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -350,7 +350,7 @@ Public Class V_CustomLabelNameQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -367,7 +367,7 @@ Public Class V_CustomLabelNameQueryHelper
         m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -376,7 +376,7 @@ Public Class V_CustomLabelNameQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -396,7 +396,7 @@ Public Class V_CustomLabelNameQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -407,23 +407,23 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Table_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Table_Name_TX_Contains(ByVal value As String)
@@ -443,7 +443,7 @@ Public Class V_CustomLabelNameQueryHelper
     End Sub
     Public Sub SetWhere_Table_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -454,18 +454,18 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Table_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Table_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Table_Name_TX", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Table_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -473,7 +473,7 @@ Public Class V_CustomLabelNameQueryHelper
     ''' </summary>
     Public Sub SetWhere_Visible_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Visible_YN_Contains(ByVal value As String)
@@ -493,7 +493,7 @@ Public Class V_CustomLabelNameQueryHelper
     End Sub
     Public Sub SetWhere_Visible_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -504,23 +504,23 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Visible_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Visible_YN_IsNull()
-        m_DataQuery.AddCriteria("Visible_YN", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Visible_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ref_Label_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Label_Name_TX_Contains(ByVal value As String)
@@ -540,7 +540,7 @@ Public Class V_CustomLabelNameQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Label_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -551,23 +551,23 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Label_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Ref_Label_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Ref_Label_Name_TX", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Ref_Label_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -587,7 +587,7 @@ Public Class V_CustomLabelNameQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -598,18 +598,18 @@ Public Class V_CustomLabelNameQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNullValue)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 

@@ -15,7 +15,7 @@ Public Class V_CustomerAgingReportQueryHelper
     ' criterion is added. IsNumeric must come before CDbl in this AndAlso chain, because CDbl
     ' throws on text such as "abc".
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then
-      m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
@@ -32,7 +32,7 @@ Public Class V_CustomerAgingReportQueryHelper
     If values.Count > 0 Then
       Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
       crit1.colname = "Cust_ID"
-      crit1.op = GalriVik.DataqueryOps.IN_List
+      crit1.op = GalriVik.DataqueryOps.InQuery
       crit1.StaticInValues = values
     End If
   End Sub
@@ -47,7 +47,7 @@ Public Class V_CustomerAgingReportQueryHelper
   End Sub
   Public Sub SetWhere_FullName_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-      m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
   ''' <summary>
@@ -74,7 +74,7 @@ Public Class V_CustomerAgingReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -87,13 +87,13 @@ Public Class V_CustomerAgingReportQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -101,7 +101,7 @@ Public Class V_CustomerAgingReportQueryHelper
     If values.Count > 0 Then
       Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
       crit1.colname = "FullName"
-      crit1.op = GalriVik.DataqueryOps.IN_List
+      crit1.op = GalriVik.DataqueryOps.InQuery
       crit1.StaticInValues = values
     End If
   End Sub
@@ -116,7 +116,7 @@ Public Class V_CustomerAgingReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_ZeroToThirtyDays_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then
-      m_DataQuery.AddCriteria("ZeroToThirtyDays", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("ZeroToThirtyDays", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_ZeroToThirtyDays_GreaterThan(ByVal value As String)
@@ -128,7 +128,7 @@ Public Class V_CustomerAgingReportQueryHelper
     If values.Count > 0 Then
       Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
       crit1.colname = "ZeroToThirtyDays"
-      crit1.op = GalriVik.DataqueryOps.IN_List
+      crit1.op = GalriVik.DataqueryOps.InQuery
       crit1.StaticInValues = values
     End If
   End Sub
@@ -143,7 +143,7 @@ Public Class V_CustomerAgingReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_ThirtyToSixtyDays_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then
-      m_DataQuery.AddCriteria("ThirtyToSixtyDays", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("ThirtyToSixtyDays", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_ThirtyToSixtyDays_GreaterThan(ByVal value As String)
@@ -155,7 +155,7 @@ Public Class V_CustomerAgingReportQueryHelper
     If values.Count > 0 Then
       Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
       crit1.colname = "ThirtyToSixtyDays"
-      crit1.op = GalriVik.DataqueryOps.IN_List
+      crit1.op = GalriVik.DataqueryOps.InQuery
       crit1.StaticInValues = values
     End If
   End Sub
@@ -170,7 +170,7 @@ Public Class V_CustomerAgingReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_SixtyToNinetyDays_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then
-      m_DataQuery.AddCriteria("SixtyToNinetyDays", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("SixtyToNinetyDays", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_SixtyToNinetyDays_GreaterThan(ByVal value As String)
@@ -182,7 +182,7 @@ Public Class V_CustomerAgingReportQueryHelper
     If values.Count > 0 Then
       Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
       crit1.colname = "SixtyToNinetyDays"
-      crit1.op = GalriVik.DataqueryOps.IN_List
+      crit1.op = GalriVik.DataqueryOps.InQuery
       crit1.StaticInValues = values
     End If
   End Sub
@@ -197,7 +197,7 @@ Public Class V_CustomerAgingReportQueryHelper
   ''' </summary>
   Public Sub SetWhere_NinetyPlusDays_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) = True AndAlso CDbl(value) <> 0 Then
-      m_DataQuery.AddCriteria("NinetyPlusDays", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("NinetyPlusDays", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_NinetyPlusDays_GreaterThan(ByVal value As String)
@@ -209,7 +209,7 @@ Public Class V_CustomerAgingReportQueryHelper
     If values.Count > 0 Then
       Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
       crit1.colname = "NinetyPlusDays"
-      crit1.op = GalriVik.DataqueryOps.IN_List
+      crit1.op = GalriVik.DataqueryOps.InQuery
       crit1.StaticInValues = values
     End If
   End Sub

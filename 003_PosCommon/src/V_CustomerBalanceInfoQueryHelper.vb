@@ -20,7 +20,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
               AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' IsNumeric has already accepted the text before CDec reads it. For example, " 42 "
             ' passes the guard and becomes 42D.
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -46,7 +46,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Sale_ID"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -75,7 +75,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
               AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' For example, "7" becomes 7D. CDec runs only after IsNumeric and the zero test have
             ' both passed.
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -100,7 +100,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Cust_ID"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -128,7 +128,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
               AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' For example, "12.50" becomes 12.5D before it is added.
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -153,7 +153,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Amnt_NR"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -179,7 +179,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         ' Whitespace-only text adds nothing. Any other value goes on untrimmed, so leading and
         ' trailing spaces become part of the match.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -221,7 +221,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_PymtType_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This is the same call as Equals apart from the trailing True.
-            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -239,7 +239,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' "SW" maps to StartsWith with the trailing True, the same as
                 ' SetWhere_PymtType_StartsWith.
@@ -247,7 +247,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -260,7 +260,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "PymtType"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -288,7 +288,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
               AndAlso (IsDate(value)) Then
             ' No TruncDate flag is set on this path, unlike DateTrunc and Range.
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -327,7 +327,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Pay_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     ' The caller's TruncDateField is honoured here as well, so the single-date
                     ' fallback follows the same truncation choice as the range.
                     .TruncDate = TruncDateField
@@ -348,7 +348,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Pay_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' TruncDate is always True here, whatever the caller of Range would choose.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -395,7 +395,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
               AndAlso (IsDate(value)) Then
             ' This equality carries no TruncDate flag, unlike Creat_DT_DateTrunc.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -433,7 +433,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -451,7 +451,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' This always truncates, independent of any TruncDateField setting.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -498,7 +498,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
               AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' For example, "3" becomes 3D.
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -522,7 +522,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Reg_Num_NR"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -550,7 +550,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
               AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' For example, "1001" becomes 1001D. Only text that IsNumeric accepted reaches CDec.
-            m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -574,7 +574,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "pos_sale_nr"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -600,7 +600,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         ' Whitespace-only text adds nothing. The value is not trimmed before it is added, so a
         ' card number typed with a trailing space keeps that space.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -639,7 +639,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This differs from Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -655,13 +655,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -674,7 +674,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Card_No_TX"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -699,7 +699,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Ref_Sale_Pay_CD_Equals(ByVal value As String)
         ' Blank text is ignored. Any other text goes on untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -737,7 +737,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This is the same call as Equals with the trailing True added.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -754,13 +754,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -773,7 +773,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Ref_Sale_Pay_CD"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -800,7 +800,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
               AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' For example, "250" becomes 250D.
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -824,7 +824,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Invoice_ID"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -852,7 +852,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) _
               AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' For example, "88" becomes 88D before it is added.
-            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -876,7 +876,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Pymt_ID"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -901,7 +901,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_Equals(ByVal value As String)
         ' Whitespace-only text adds nothing. Surrounding spaces in other text stay in the value.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -939,7 +939,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This differs from Equals only by the trailing True.
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -954,13 +954,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -973,7 +973,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "InvoiceNo_TX"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -998,7 +998,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Pay_CD_Equals(ByVal value As String)
         ' Blank text is ignored. Other text is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1036,7 +1036,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Pay_CD_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This is the same as Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1052,13 +1052,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1071,7 +1071,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Pay_CD"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1097,7 +1097,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         ' Whitespace-only text adds nothing. Otherwise the value is passed as typed, spaces
         ' included.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1135,7 +1135,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Doc_Num_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This differs from Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1150,13 +1150,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1169,7 +1169,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Doc_Num_TX"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1194,7 +1194,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Ref_Customer_CD_Equals(ByVal value As String)
         ' Blank text adds nothing. Any other text is kept untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1232,7 +1232,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Ref_Customer_CD_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This is the Equals call with the trailing True added.
-            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1248,13 +1248,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1267,7 +1267,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Ref_Customer_CD"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1293,7 +1293,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         ' Whitespace-only text adds nothing. A name with surrounding spaces is matched with those
         ' spaces.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1331,7 +1331,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This differs from Equals only by the trailing True.
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1346,13 +1346,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1365,7 +1365,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "FullName"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1390,7 +1390,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Blank text adds nothing. The value is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1428,7 +1428,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This is the same call as Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1443,13 +1443,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1462,7 +1462,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Activ_YN"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1487,7 +1487,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Check_TX_Equals(ByVal value As String)
         ' Whitespace-only text adds nothing. Other text keeps its surrounding spaces.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1525,7 +1525,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
     Public Sub SetWhere_Check_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This differs from Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1541,13 +1541,13 @@ Public Class V_CustomerBalanceInfoQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1560,7 +1560,7 @@ Public Class V_CustomerBalanceInfoQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dqc.colname = "Check_TX"
-            dqc.op = DataqueryOps.IN_List
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub

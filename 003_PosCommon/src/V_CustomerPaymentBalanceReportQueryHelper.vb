@@ -22,7 +22,7 @@ Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
             ' A value that parses as zero adds no filter, so "0" or "0.00" means "any customer"
             ' rather than customer zero. The string is converted to a number for this comparison.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End If
@@ -52,7 +52,7 @@ Public Sub SetWhere_Cust_ID_IN_List(ByVal values As List(Of String))
         criteria.colname = "Cust_ID"
         ' The list is assigned as given, with no trimming, parsing or removal of duplicates. Each
         ' value is used exactly as the caller supplied it.
-        criteria.op = DataqueryOps.IN
+        criteria.op = DataqueryOps.InQuery
         criteria.StaticInValues = values
     End If
 
@@ -82,7 +82,7 @@ Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
             ' As with Cust_ID, an amount that parses as zero adds no filter, so an exact match on
             ' a zero amount cannot be requested here.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End If
@@ -109,7 +109,7 @@ Public Sub SetWhere_Amnt_NR_IN_List(ByVal values As List(Of String))
     If values.Count > 0 Then
         criteria = MyBase.DataQuery.NewQueryCriteria()
         criteria.colname = "Amnt_NR"
-        criteria.op = DataqueryOps.IN
+        criteria.op = DataqueryOps.InQuery
         criteria.StaticInValues = values
     End If
 
@@ -136,7 +136,7 @@ Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         ' The plain Equals call omits the trailing True that EqualsNoCase passes. Those two
         ' methods differ only in that flag.
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
 End Sub
@@ -146,7 +146,7 @@ Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         ' Contains, StartsWith and EndsWith all pass the trailing True flag, the same as
         ' EqualsNoCase.
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.[Like], True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
     End If
 
 End Sub
@@ -170,7 +170,7 @@ End Sub
 Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
 End Sub
@@ -181,15 +181,15 @@ Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         ' The option codes are C contains, E or empty exact, SW starts with, EW ends with, and ENC
         ' equals with the trailing True flag. Any other code adds no filter and raises no error.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.[Like], True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End If
 
@@ -202,7 +202,7 @@ Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
     If values.Count > 0 Then
         criteria = MyBase.DataQuery.NewQueryCriteria()
         criteria.colname = "Mod_BY"
-        criteria.op = DataqueryOps.IN
+        criteria.op = DataqueryOps.InQuery
         criteria.StaticInValues = values
     End If
 
@@ -230,7 +230,7 @@ Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
     ' sets TruncDate to True.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End If
 
@@ -265,7 +265,7 @@ Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As S
             With criteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -285,7 +285,7 @@ Public Sub SetWhere_Mod_DT_DateTrunc(ByVal value As String)
             With criteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -327,7 +327,7 @@ End Sub
 Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
 End Sub
@@ -335,7 +335,7 @@ End Sub
 Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.[Like], True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
     End If
 
 End Sub
@@ -359,7 +359,7 @@ End Sub
 Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
 End Sub
@@ -368,15 +368,15 @@ Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.[Like], True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End If
 
@@ -389,7 +389,7 @@ Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
     If values.Count > 0 Then
         criteria = MyBase.DataQuery.NewQueryCriteria()
         criteria.colname = "Creat_BY"
-        criteria.op = DataqueryOps.IN
+        criteria.op = DataqueryOps.InQuery
         criteria.StaticInValues = values
     End If
 
@@ -417,7 +417,7 @@ Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
     ' sets TruncDate to True.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End If
 
@@ -450,7 +450,7 @@ Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As
             With criteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -469,7 +469,7 @@ Public Sub SetWhere_Creat_DT_DateTrunc(ByVal value As String)
             With criteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -511,7 +511,7 @@ Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         ' Activ_YN is filtered as a plain string. The text is compared as given and is not mapped
         ' to a Boolean.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
 
 End Sub
@@ -519,7 +519,7 @@ End Sub
 Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.[Like], True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
     End If
 
 End Sub
@@ -543,7 +543,7 @@ End Sub
 Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
 
 End Sub
@@ -552,15 +552,15 @@ Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.[Like], True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End If
 
@@ -573,7 +573,7 @@ Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
     If values.Count > 0 Then
         criteria = MyBase.DataQuery.NewQueryCriteria()
         criteria.colname = "Activ_YN"
-        criteria.op = DataqueryOps.IN
+        criteria.op = DataqueryOps.InQuery
         criteria.StaticInValues = values
     End If
 
@@ -601,7 +601,7 @@ Public Sub SetWhere_Pay_DT_Equals(ByVal value As String)
     ' sets TruncDate to True.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End If
 
@@ -634,7 +634,7 @@ Public Sub SetWhere_Pay_DT_Range(ByVal StartValue As String, ByVal EndValue As S
             With criteria
                 .colname = "Pay_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -653,7 +653,7 @@ Public Sub SetWhere_Pay_DT_DateTrunc(ByVal value As String)
             With criteria
                 .colname = "Pay_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With

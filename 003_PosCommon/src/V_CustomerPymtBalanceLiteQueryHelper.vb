@@ -25,7 +25,7 @@ Public Class V_CustomerPymtBalanceLiteQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "Cust_ID"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             Dim strValues As String = String.Empty
             For Each dValue As String In values
                 If strValues <> String.Empty Then
@@ -43,7 +43,7 @@ Public Class V_CustomerPymtBalanceLiteQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) OrElse Not (IsNumeric(value)) OrElse value = 0 Then Return
-        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -62,7 +62,7 @@ Public Class V_CustomerPymtBalanceLiteQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "Cust_ID"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             dQC.StaticInValues = values
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class V_CustomerPymtBalanceLiteQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim)) OrElse Not (IsNumeric(value)) OrElse value = 0 Then Return
-        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -98,7 +98,7 @@ Public Class V_CustomerPymtBalanceLiteQueryHelper
         If (values.Count > 0) Then
             Dim dQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             dQC.colname = "Amnt_NR"
-            dQC.op = DataqueryOps.IN_List
+            dQC.op = DataqueryOps.InQuery
             dQC.StaticInValues = values
         End If
     End Sub

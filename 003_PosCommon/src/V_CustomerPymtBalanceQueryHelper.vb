@@ -16,7 +16,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec runs only after IsNumeric has passed. The Decimal it produces matches the
             ' "Decimal" type tag.
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -36,7 +36,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Sale_ID"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -53,7 +53,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         ' Same rules as Sale_ID Equals: blank, non-numeric and zero input add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
@@ -69,7 +69,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Cust_ID"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -84,7 +84,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         ' Zero adds no condition, so a zero amount cannot be matched through Equals. Example:
         ' "19.95" is stored as 19.95D.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
@@ -100,7 +100,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Amnt_NR"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -115,7 +115,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         ' The Trim is only used for the blank test. The untrimmed value is what gets matched, so "
         ' VISA" keeps its leading space. With no fifth argument, this differs from EqualsNoCase.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PymtType_Contains(ByVal value As String)
@@ -127,18 +127,18 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_PymtType_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_PymtType_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_PymtType_EqualsNoCase(ByVal value As String)
         ' Differs from Equals only in the trailing True argument.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -151,13 +151,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("PymtType", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -168,7 +168,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "PymtType"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -184,7 +184,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         ' IsDate converts the same way. The full CDate value is compared, and TruncDate is not
         ' set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -207,13 +207,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
                 criteria.colname = "Pay_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Pay_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.Equal
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -227,7 +227,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
             Dim criteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Pay_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equal
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -256,7 +256,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         ' The full CDate value is compared, and TruncDate is not set. Use DateTrunc when TruncDate
         ' is needed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -277,13 +277,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.Equal
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -297,7 +297,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
             Dim criteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equal
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -324,7 +324,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
         ' Zero adds no condition, so register number 0 cannot be matched through Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_Num_NR_GreaterThan(ByVal value As String)
@@ -340,7 +340,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Reg_Num_NR"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -354,7 +354,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_pos_sale_nr_Equals(ByVal value As String)
         ' Zero adds no condition, and a non-zero value is stored as Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("pos_sale_nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_pos_sale_nr_GreaterThan(ByVal value As String)
@@ -370,7 +370,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "pos_sale_nr"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -384,7 +384,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Card_No_TX_Equals(ByVal value As String)
         ' The value is matched untrimmed, so surrounding spaces take part in the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Card_No_TX_Contains(ByVal value As String)
@@ -394,17 +394,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_Card_No_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Card_No_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -416,13 +416,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -433,7 +433,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Card_No_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -447,7 +447,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Ref_Sale_Pay_CD_Equals(ByVal value As String)
         ' The value is matched untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Pay_CD_Contains(ByVal value As String)
@@ -457,17 +457,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Sale_Pay_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Pay_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -478,13 +478,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -495,7 +495,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Sale_Pay_CD"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -509,7 +509,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Invoice_ID_Equals(ByVal value As String)
         ' Zero adds no condition, so an Invoice_ID of 0 cannot be matched through Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Invoice_ID_GreaterThan(ByVal value As String)
@@ -525,7 +525,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Invoice_ID"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -539,7 +539,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Pymt_ID_Equals(ByVal value As String)
         ' Zero adds no condition, and a non-zero value is stored as Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Pymt_ID_GreaterThan(ByVal value As String)
@@ -555,7 +555,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Pymt_ID"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -570,7 +570,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         ' InvoiceNo_TX is a text column, separate from the numeric Invoice_ID. The value is
         ' matched untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_Contains(ByVal value As String)
@@ -580,17 +580,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -601,13 +601,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -618,7 +618,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "InvoiceNo_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -632,7 +632,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Pay_CD_Equals(ByVal value As String)
         ' The value is matched untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Pay_CD_Contains(ByVal value As String)
@@ -642,17 +642,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_Pay_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Pay_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Pay_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -663,13 +663,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Pay_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -680,7 +680,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Pay_CD"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -694,7 +694,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Doc_Num_TX_Equals(ByVal value As String)
         ' The value is matched untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Doc_Num_TX_Contains(ByVal value As String)
@@ -704,17 +704,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_Doc_Num_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Doc_Num_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Doc_Num_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -725,13 +725,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -742,7 +742,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Doc_Num_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -756,7 +756,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Ref_Customer_CD_Equals(ByVal value As String)
         ' The value is matched untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Customer_CD_Contains(ByVal value As String)
@@ -766,17 +766,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Customer_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Customer_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Customer_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -787,13 +787,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -804,7 +804,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Customer_CD"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -818,7 +818,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         ' The value is matched untrimmed, so a name typed with trailing spaces keeps them.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_FullName_Contains(ByVal value As String)
@@ -828,17 +828,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_FullName_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_FullName_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -849,13 +849,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -866,7 +866,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "FullName"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -881,7 +881,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         ' Activ_YN is tagged "String", and any non-blank text is passed without checking it
         ' against a set of allowed values.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -891,17 +891,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -912,13 +912,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -929,7 +929,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -943,7 +943,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
     Public Sub SetWhere_Check_TX_Equals(ByVal value As String)
         ' The value is matched untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Check_TX_Contains(ByVal value As String)
@@ -953,17 +953,17 @@ Public Class V_CustomerPymtBalanceQueryHelper
     End Sub
     Public Sub SetWhere_Check_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Check_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Check_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -974,13 +974,13 @@ Public Class V_CustomerPymtBalanceQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Check_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -991,7 +991,7 @@ Public Class V_CustomerPymtBalanceQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria()
             criteria.colname = "Check_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

@@ -28,7 +28,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Pymt_ID",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -61,7 +61,7 @@ Public Class V_CustomerPymtQueryHelper
         ' filter.
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Pymt_ID"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -92,7 +92,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Sale_ID",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Sale_ID"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -145,7 +145,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Cust_ID",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -171,7 +171,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Cust_ID"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -197,7 +197,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Store_ID",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -223,7 +223,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Store_ID"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -251,7 +251,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Amnt_NR",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -278,7 +278,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Amnt_NR"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -306,7 +306,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Pay_DT",
                                     CDate(value),
                                     "DateTime",
-                                    GalriVik.DataqueryOps.EQUALS)
+                                    GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -343,7 +343,7 @@ Public Class V_CustomerPymtQueryHelper
             With qce1
                 .colname = "Pay_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EQUALS
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -361,7 +361,7 @@ Public Class V_CustomerPymtQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Pay_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.EQUALS
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -416,7 +416,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Passes True as the fifth argument, like StartsWith, EndsWith and EqualsNoCase. Only plain
@@ -444,7 +444,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -454,7 +454,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -468,7 +468,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -492,18 +492,18 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch, because an empty option is taken by the "E" branch
@@ -511,7 +511,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Ref_Sale_Pay_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -524,7 +524,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Ref_Sale_Pay_CD"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -550,7 +550,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith, EndsWith and EqualsNoCase all pass True as the fifth argument.
@@ -573,7 +573,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -583,7 +583,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -594,7 +594,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -616,25 +616,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch, because an empty option matches the "E" test first.
             m_DataQuery.AddCriteria("Ref_Card_CO_CD",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -646,7 +646,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Ref_Card_CO_CD"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -674,7 +674,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Reg_Num_NR",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -700,7 +700,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Reg_Num_NR"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -726,7 +726,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Check_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Check_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -746,7 +746,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Check_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -756,7 +756,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Check_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -767,7 +767,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Check_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -789,25 +789,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Check_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Check_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Check_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Check_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -819,7 +819,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Check_TX"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -846,7 +846,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Doc_Num_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Doc_Num_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -866,7 +866,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Doc_Num_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -876,7 +876,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Doc_Num_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -887,7 +887,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Doc_Num_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -909,25 +909,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Doc_Num_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Doc_Num_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Doc_Num_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Doc_Num_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -939,7 +939,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Doc_Num_TX"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -966,7 +966,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -986,7 +986,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -996,7 +996,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -1007,7 +1007,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Ref_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -1029,25 +1029,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Ref_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Ref_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -1059,7 +1059,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Ref_TX"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1086,7 +1086,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APROVCODE_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_APROVCODE_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -1106,7 +1106,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APROVCODE_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -1116,7 +1116,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APROVCODE_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -1127,7 +1127,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APROVCODE_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -1149,25 +1149,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("APROVCODE_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("APROVCODE_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("APROVCODE_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("APROVCODE_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -1179,7 +1179,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "APROVCODE_TX"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1206,7 +1206,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APPROVMSG_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_APPROVMSG_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -1226,7 +1226,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APPROVMSG_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -1236,7 +1236,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APPROVMSG_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -1247,7 +1247,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("APPROVMSG_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -1269,25 +1269,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("APPROVMSG_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("APPROVMSG_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("APPROVMSG_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("APPROVMSG_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -1299,7 +1299,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "APPROVMSG_TX"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1326,7 +1326,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("TransactionUID",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TransactionUID_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -1346,7 +1346,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("TransactionUID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -1356,7 +1356,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("TransactionUID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -1367,7 +1367,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("TransactionUID",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -1389,25 +1389,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("TransactionUID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TransactionUID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("TransactionUID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("TransactionUID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -1419,7 +1419,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "TransactionUID"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1463,7 +1463,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Amnt_On_GC",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1489,7 +1489,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Amnt_On_GC"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1515,7 +1515,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Cust_Name",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cust_Name_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -1535,7 +1535,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Cust_Name",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -1545,7 +1545,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Cust_Name",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -1556,7 +1556,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Cust_Name",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -1578,25 +1578,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Cust_Name",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Cust_Name",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Cust_Name",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Cust_Name",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -1608,7 +1608,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Cust_Name"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1635,7 +1635,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Creat_BY",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -1655,7 +1655,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Creat_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -1665,7 +1665,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Creat_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -1676,7 +1676,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Creat_BY",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -1698,25 +1698,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Creat_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Creat_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -1728,7 +1728,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Creat_BY"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1756,7 +1756,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Creat_DT",
                                     CDate(value),
                                     "DateTime",
-                                    GalriVik.DataqueryOps.EQUALS)
+                                    GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1791,7 +1791,7 @@ Public Class V_CustomerPymtQueryHelper
             With qce1
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EQUALS
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -1809,7 +1809,7 @@ Public Class V_CustomerPymtQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.EQUALS
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -1859,7 +1859,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Mod_BY",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -1879,7 +1879,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Mod_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -1889,7 +1889,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Mod_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -1900,7 +1900,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Mod_BY",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -1922,25 +1922,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Mod_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Mod_BY",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -1952,7 +1952,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Mod_BY"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -1980,7 +1980,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Mod_DT",
                                     CDate(value),
                                     "DateTime",
-                                    GalriVik.DataqueryOps.EQUALS)
+                                    GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2015,7 +2015,7 @@ Public Class V_CustomerPymtQueryHelper
             With qce1
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.EQUALS
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -2033,7 +2033,7 @@ Public Class V_CustomerPymtQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.EQUALS
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -2083,7 +2083,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Activ_YN",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -2103,7 +2103,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Activ_YN",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -2113,7 +2113,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Activ_YN",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -2124,7 +2124,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Activ_YN",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -2146,25 +2146,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Activ_YN",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Activ_YN",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -2176,7 +2176,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Activ_YN"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -2203,7 +2203,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("AcqRefData",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_AcqRefData_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -2223,7 +2223,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("AcqRefData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -2233,7 +2233,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("AcqRefData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -2244,7 +2244,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("AcqRefData",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -2266,25 +2266,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("AcqRefData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("AcqRefData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("AcqRefData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("AcqRefData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -2296,7 +2296,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "AcqRefData"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -2323,7 +2323,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("ProcessData",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_ProcessData_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -2343,7 +2343,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("ProcessData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -2353,7 +2353,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("ProcessData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -2364,7 +2364,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("ProcessData",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -2386,25 +2386,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("ProcessData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ProcessData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ProcessData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("ProcessData",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -2416,7 +2416,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "ProcessData"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -2443,7 +2443,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Name_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -2463,7 +2463,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Name_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -2473,7 +2473,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Name_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -2484,7 +2484,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Name_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -2506,25 +2506,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Name_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Name_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -2536,7 +2536,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Name_TX"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -2563,7 +2563,7 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("POS_Sale_NR",
                                   CDec(value),
                                   "Decimal",
-                                  GalriVik.DataqueryOps.EQUALS)
+                                  GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2589,7 +2589,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "POS_Sale_NR"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -2615,7 +2615,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Invoice_ID",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Invoice_ID_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -2635,7 +2635,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Invoice_ID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -2645,7 +2645,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Invoice_ID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -2656,7 +2656,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("Invoice_ID",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -2678,25 +2678,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("Invoice_ID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Invoice_ID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Invoice_ID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("Invoice_ID",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -2708,7 +2708,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Invoice_ID"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 
@@ -2735,7 +2735,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("InvoiceNo_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS)
+                                   GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
@@ -2755,7 +2755,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("InvoiceNo_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
     End Sub
 
@@ -2765,7 +2765,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("InvoiceNo_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
 
     End Sub
@@ -2776,7 +2776,7 @@ Public Class V_CustomerPymtQueryHelper
         m_DataQuery.AddCriteria("InvoiceNo_TX",
                                    value,
                                    "String",
-                                   GalriVik.DataqueryOps.EQUALS,
+                                   GalriVik.DataqueryOps._Equals,
                                    True)
     End Sub
 
@@ -2798,25 +2798,25 @@ Public Class V_CustomerPymtQueryHelper
             m_DataQuery.AddCriteria("InvoiceNo_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS)
+                                GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("InvoiceNo_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.SWITH,
+                                GalriVik.DataqueryOps.Startswith,
                                 True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("InvoiceNo_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EWITH,
+                                GalriVik.DataqueryOps.EndsWith,
                                 True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" arrives here, because empty has already matched "E".
             m_DataQuery.AddCriteria("InvoiceNo_TX",
                                 value,
                                 "String",
-                                GalriVik.DataqueryOps.EQUALS,
+                                GalriVik.DataqueryOps._Equals,
                                 True)
         End If
     End Sub
@@ -2828,7 +2828,7 @@ Public Class V_CustomerPymtQueryHelper
 
         Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "InvoiceNo_TX"
-        qc.op = GalriVik.DataqueryOps.INLIST
+        qc.op = GalriVik.DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
 

@@ -14,7 +14,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "DOB_DT"
             qc.value = CType(value, Date)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -49,7 +49,7 @@ Partial Public Class V_CustomerQueryHelper
         ' Whitespace-only input is skipped, but the value itself goes through untrimmed. Leading
         ' or trailing spaces become part of the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_DL_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Identical to SetWhere_DL_TX_Equals except for the trailing True argument.
-            Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Partial Public Class V_CustomerQueryHelper
                 ' give a case-sensitive exact match, not the "ENC" form. Any option other than C,
                 ' E, SW, EW or ENC adds no condition at all.
                 Case "E", String.Empty
-                    Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps._Equals)
                     Exit Select
                 Case "SW"
                     Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -102,7 +102,7 @@ Partial Public Class V_CustomerQueryHelper
                 ' Only "ENC" reaches this arm, because the "E" arm above already takes
                 ' String.Empty. It differs from the "E" arm only by the trailing True argument.
                 Case "ENC", String.Empty
-                    Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("DL_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "DL_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -133,7 +133,7 @@ Partial Public Class V_CustomerQueryHelper
         ' Any non-blank text is accepted. Nothing here restricts Accept_Checks_YN input to
         ' particular letters.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -157,7 +157,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Accept_Checks_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -170,7 +170,7 @@ Partial Public Class V_CustomerQueryHelper
                 ' As in SetWhere_DL_TX, an empty or Nothing option stops at this arm, so "ENC"
                 ' must be passed explicitly to get the form with the trailing True.
                 Case "E", String.Empty
-                    Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps._Equals)
                     Exit Select
                 Case "SW"
                     Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -179,7 +179,7 @@ Partial Public Class V_CustomerQueryHelper
                     Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     Exit Select
                 Case "ENC", String.Empty
-                    Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -189,7 +189,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Accept_Checks_YN"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -206,7 +206,7 @@ Partial Public Class V_CustomerQueryHelper
         ' Notes_TX follows the same guard as DL_TX: blank input is skipped, and untrimmed text is
         ' matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -230,7 +230,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -243,7 +243,7 @@ Partial Public Class V_CustomerQueryHelper
                 ' As in SetWhere_DL_TX, an empty or Nothing option stops at this arm rather than
                 ' at "ENC".
                 Case "E", String.Empty
-                    Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps._Equals)
                     Exit Select
                 Case "SW"
                     Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -252,7 +252,7 @@ Partial Public Class V_CustomerQueryHelper
                     Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     Exit Select
                 Case "ENC", String.Empty
-                    Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -262,7 +262,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Notes_TX"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -279,7 +279,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' This goes through AddCriteria and sets no TruncDate, unlike
             ' SetWhere_Last_Sale_DT_DateTrunc, which sets TruncDate = True.
-            Me.m_DataQuery.AddCriteria("Last_Sale_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Last_Sale_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -306,13 +306,13 @@ Partial Public Class V_CustomerQueryHelper
                 qc.colname = "Last_Sale_DT"
                 qc.value = CType(StartValue, Date)
                 qc.Endvalue = CType(EndValue, Date)
-                qc.op = DataqueryOps.DateRange
+                qc.op = DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Last_Sale_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -327,7 +327,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Last_Sale_DT"
             qc.value = CType(value, Date)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -356,7 +356,7 @@ Partial Public Class V_CustomerQueryHelper
         ' Zero adds no condition. "0", "0.00" and "-0" all give CDbl 0, so this method never
         ' filters on a balance of exactly zero. "12.50" passes and is stored as 12.5D.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Balance_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Balance_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -374,7 +374,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Balance_NR"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -393,7 +393,7 @@ Partial Public Class V_CustomerQueryHelper
         ' Same zero rule as SetWhere_Balance_NR_Equals: "0" or "0.00" adds nothing, while "250" is
         ' stored as 250D.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Credit_Limit_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Credit_Limit_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -410,7 +410,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Credit_Limit_NR"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -453,7 +453,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -466,7 +466,7 @@ Partial Public Class V_CustomerQueryHelper
                 ' As in SetWhere_DL_TX, an empty or Nothing option stops at this arm rather than
                 ' at "ENC".
                 Case "E", String.Empty
-                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                     Exit Select
                 Case "SW"
                     Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -475,7 +475,7 @@ Partial Public Class V_CustomerQueryHelper
                     Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     Exit Select
                 Case "ENC", String.Empty
-                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -485,7 +485,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -501,7 +501,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' No TruncDate is set here. SetWhere_Creat_DT_DateTrunc is the form that sets it.
-            Me.m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -525,13 +525,13 @@ Partial Public Class V_CustomerQueryHelper
                 qc.colname = "Creat_DT"
                 qc.value = CType(StartValue, Date)
                 qc.Endvalue = CType(EndValue, Date)
-                qc.op = DataqueryOps.DateRange
+                qc.op = DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Creat_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -543,7 +543,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Creat_DT"
             qc.value = CType(value, Date)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -574,7 +574,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -598,7 +598,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -611,7 +611,7 @@ Partial Public Class V_CustomerQueryHelper
                 ' As in SetWhere_DL_TX, an empty or Nothing option stops at this arm rather than
                 ' at "ENC".
                 Case "E", String.Empty
-                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                     Exit Select
                 Case "SW"
                     Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -620,7 +620,7 @@ Partial Public Class V_CustomerQueryHelper
                     Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                     Exit Select
                 Case "ENC", String.Empty
-                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -630,7 +630,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -646,7 +646,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' No TruncDate is set here, unlike the range overloads, which default it to True.
-            Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 

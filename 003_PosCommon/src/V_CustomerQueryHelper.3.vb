@@ -33,7 +33,7 @@ Partial Public Class V_CustomerQueryHelper
         With m_DataQuery.NewQueryCriteria()
           .colname = "Mod_DT"
           .value = CType(StartValue, Date)
-          .op = DataqueryOps.Equals
+          .op = DataqueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = "DateTime"
         End With
@@ -49,7 +49,7 @@ Partial Public Class V_CustomerQueryHelper
       With m_DataQuery.NewQueryCriteria()
         .colname = "Mod_DT"
         .value = CType(value, Date)
-        .op = DataqueryOps.Equals
+        .op = DataqueryOps._Equals
         ' TruncDate is fixed to True here, while SetWhere_Mod_DT_Range leaves that choice to the
         ' caller.
         .TruncDate = True
@@ -78,7 +78,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -109,7 +109,7 @@ Partial Public Class V_CustomerQueryHelper
       Return
     End If
     ' This differs from SetWhere_Activ_YN_Equals only by the trailing True.
-    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
@@ -122,13 +122,13 @@ Partial Public Class V_CustomerQueryHelper
       m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
       ' Plain Equals is the only call in the string filters that omits the trailing True.
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -138,7 +138,7 @@ Partial Public Class V_CustomerQueryHelper
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria
       .colname = "Activ_YN"
-      .op = DataqueryOps.InList
+      .op = DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub
@@ -156,7 +156,7 @@ Partial Public Class V_CustomerQueryHelper
     If IsDate(value) Then
       ' This exact match does not set TruncDate, unlike the DateTrunc variant. A value that
       ' fails IsDate is dropped without error.
-      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class V_CustomerQueryHelper
         With m_DataQuery.NewQueryCriteria()
           .colname = "StoreLiveCloud_LastLocalUpdate_DT"
           .value = CType(StartValue, Date)
-          .op = DataqueryOps.Equals
+          .op = DataqueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = "DateTime"
         End With
@@ -204,7 +204,7 @@ Partial Public Class V_CustomerQueryHelper
       With m_DataQuery.NewQueryCriteria()
         .colname = "StoreLiveCloud_LastLocalUpdate_DT"
         .value = CType(value, Date)
-        .op = DataqueryOps.Equals
+        .op = DataqueryOps._Equals
         ' TruncDate is fixed to True here, unlike
         ' SetWhere_StoreLiveCloud_LastLocalUpdate_DT_Equals, which does not set it.
         .TruncDate = True
@@ -232,7 +232,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Email_TX_Contains(ByVal value As String)
@@ -261,7 +261,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -275,13 +275,13 @@ Partial Public Class V_CustomerQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -290,7 +290,7 @@ Partial Public Class V_CustomerQueryHelper
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria
       .colname = "Email_TX"
-      .op = DataqueryOps.InList
+      .op = DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub
@@ -305,7 +305,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Web_TX_Contains(ByVal value As String)
@@ -334,7 +334,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -348,13 +348,13 @@ Partial Public Class V_CustomerQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -363,7 +363,7 @@ Partial Public Class V_CustomerQueryHelper
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria
       .colname = "Web_TX"
-      .op = DataqueryOps.InList
+      .op = DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub
@@ -378,7 +378,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_CreateName_Contains(ByVal value As String)
@@ -407,7 +407,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals, True)
+    m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -421,13 +421,13 @@ Partial Public Class V_CustomerQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -436,7 +436,7 @@ Partial Public Class V_CustomerQueryHelper
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria
       .colname = "CreateName"
-      .op = DataqueryOps.InList
+      .op = DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub
@@ -451,7 +451,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_ModName_Contains(ByVal value As String)
@@ -480,7 +480,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals, True)
+    m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -494,13 +494,13 @@ Partial Public Class V_CustomerQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -509,7 +509,7 @@ Partial Public Class V_CustomerQueryHelper
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria
       .colname = "ModName"
-      .op = DataqueryOps.InList
+      .op = DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub
@@ -524,7 +524,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_Address_TX_Contains(ByVal value As String)
@@ -553,7 +553,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
   ''' <summary>
@@ -567,13 +567,13 @@ Partial Public Class V_CustomerQueryHelper
     If QueryOption = "C" Then
       m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -582,7 +582,7 @@ Partial Public Class V_CustomerQueryHelper
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria
       .colname = "Address_TX"
-      .op = DataqueryOps.InList
+      .op = DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub
@@ -601,7 +601,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
   End Sub
 
   Public Sub SetWhere_City_TX_Contains(ByVal value As String)
@@ -630,7 +630,7 @@ Partial Public Class V_CustomerQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
       Return
     End If
-    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
 
 End Class

@@ -23,13 +23,13 @@ Partial Public Class V_CustomerQueryHelper
                 ' Only the plain exact match leaves it off.
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -46,7 +46,7 @@ Partial Public Class V_CustomerQueryHelper
             ' calling AddCriteria, so no type string such as "String" is given here.
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "City_TX"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -75,7 +75,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_State_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -94,7 +94,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_State_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -102,7 +102,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_State_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -130,13 +130,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -150,7 +150,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "State_TX"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -175,7 +175,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -191,7 +191,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Zip_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -199,7 +199,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Zip_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -210,7 +210,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -225,13 +225,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -244,7 +244,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Zip_TX"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -268,7 +268,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -284,7 +284,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Country_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -292,7 +292,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Country_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -303,7 +303,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -318,13 +318,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -338,7 +338,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Country_TX"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -362,7 +362,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Ref_Address_CD_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -378,7 +378,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Ref_Address_CD_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -386,7 +386,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Ref_Address_CD_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -397,7 +397,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Ref_Address_CD_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -411,13 +411,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -430,7 +430,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Ref_Address_CD"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -455,7 +455,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Phone_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -474,7 +474,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Phone_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -482,7 +482,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Phone_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -493,7 +493,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Phone_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -507,13 +507,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -526,7 +526,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Home_Phone"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -551,7 +551,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Extension_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -567,7 +567,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Extension_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -575,7 +575,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Extension_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -586,7 +586,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Home_Extension_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -600,13 +600,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -619,7 +619,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Home_Extension_TX"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -644,7 +644,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Phone_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -660,7 +660,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Phone_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -668,7 +668,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Phone_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -679,7 +679,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Phone_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -693,13 +693,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.starts_with, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.ends_with, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -712,7 +712,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Cell_Phone"
-            Criteria.op = DataqueryOps.inlist
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -736,7 +736,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Extension_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -752,7 +752,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Extension_TX_StartsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.starts_with, True)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -760,7 +760,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Extension_TX_EndsWith(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.ends_with, True)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -771,7 +771,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Cell_Extension_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub

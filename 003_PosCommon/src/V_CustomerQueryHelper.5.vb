@@ -20,7 +20,7 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
@@ -28,7 +28,7 @@ Partial Public Class V_CustomerQueryHelper
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' This call differs from the "E" branch only by the trailing True, matching the
             ' EqualsNoCase methods.
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -44,7 +44,7 @@ Partial Public Class V_CustomerQueryHelper
             ' calling AddCriteria.
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "Cell_Extension_TX"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 
@@ -73,7 +73,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals)
 
 
     End Sub
@@ -121,7 +121,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 
     End Sub
@@ -142,13 +142,13 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -161,7 +161,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "Fax_Phone"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 
@@ -191,7 +191,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 
     End Sub
@@ -235,7 +235,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 
     End Sub
@@ -254,13 +254,13 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -273,7 +273,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "Fax_Extension_TX"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 
@@ -299,7 +299,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps._Equals)
 
 
     End Sub
@@ -343,7 +343,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 
     End Sub
@@ -362,13 +362,13 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Default_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -381,7 +381,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "Default_Phone"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 
@@ -408,7 +408,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 
     End Sub
@@ -452,7 +452,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 
     End Sub
@@ -471,13 +471,13 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Default_Terms_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -489,7 +489,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "Default_Terms_Name_TX"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 
@@ -516,7 +516,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 
     End Sub
@@ -560,7 +560,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 
     End Sub
@@ -579,13 +579,13 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Ship_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -597,7 +597,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "Ref_Ship_Name_TX"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 
@@ -624,7 +624,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 
     End Sub
@@ -668,7 +668,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 
     End Sub
@@ -687,13 +687,13 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("SalesPerson_User_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -705,7 +705,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "SalesPerson_User_Name_TX"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 
@@ -732,7 +732,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 
     End Sub
@@ -776,7 +776,7 @@ Partial Public Class V_CustomerQueryHelper
             Exit Sub
         End If
 
-        m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 
     End Sub
@@ -795,13 +795,13 @@ Partial Public Class V_CustomerQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Primary_Customer_Card_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -814,7 +814,7 @@ Partial Public Class V_CustomerQueryHelper
         If values.Count > 0 Then
             Dim oDefaultCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             oDefaultCriteria.colname = "Primary_Customer_Card_TX"
-            oDefaultCriteria.op = DataqueryOps.IN
+            oDefaultCriteria.op = DataqueryOps.InQuery
             oDefaultCriteria.StaticInValues = values
         End If
 

@@ -14,7 +14,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Discount_Level_Name_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -26,7 +26,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Ref_Discount_Level_Name_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.STARTWITH, True)
+            m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -41,7 +41,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Discount_Level_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -53,13 +53,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.STARTWITH, True)
+                m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Discount_Level_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -74,7 +74,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "Ref_Discount_Level_Name"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -99,7 +99,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -111,7 +111,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_FullName_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STARTWITH, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -123,7 +123,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -136,13 +136,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STARTWITH, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -155,7 +155,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "FullName"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -177,7 +177,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -189,7 +189,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Accounting_Link_ID_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.STARTWITH, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -201,7 +201,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -213,13 +213,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.STARTWITH, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -232,7 +232,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "Accounting_Link_ID"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Last_Sync_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -288,7 +288,7 @@ Partial Public Class V_CustomerQueryHelper
                 tmpqc = m_DataQuery.NewQueryCriteria()
                 tmpqc.colname = "Last_Sync_DT"
                 tmpqc.value = CDate(StartValue)
-                tmpqc.op = DataqueryOps.EQUALS
+                tmpqc.op = DataqueryOps._Equals
                 tmpqc.TruncDate = TruncDateField
                 tmpqc.DataType = "DateTime"
             End If
@@ -305,7 +305,7 @@ Partial Public Class V_CustomerQueryHelper
                 tmpqc = m_DataQuery.NewQueryCriteria()
                 tmpqc.colname = "Last_Sync_DT"
                 tmpqc.value = CDate(value)
-                tmpqc.op = DataqueryOps.EQUALS
+                tmpqc.op = DataqueryOps._Equals
                 tmpqc.TruncDate = True
                 tmpqc.DataType = "DateTime"
             End If
@@ -351,7 +351,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Default_Terms_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -377,7 +377,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "Default_Terms_ID"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -401,7 +401,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Address_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -425,7 +425,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "Address_ID"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -449,7 +449,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_Ref_Discount_Level_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -473,7 +473,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "Ref_Discount_Level_ID"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -496,7 +496,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_Exempt_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -508,7 +508,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Tax_Exempt_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.STARTWITH, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -520,7 +520,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Tax_Exempt_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -532,13 +532,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.STARTWITH, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -551,7 +551,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "Tax_Exempt_YN"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -574,7 +574,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_Exempt_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -586,7 +586,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Tax_Exempt_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.STARTWITH, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -598,7 +598,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Tax_Exempt_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -610,13 +610,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.STARTWITH, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Tax_Exempt_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -629,7 +629,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "Tax_Exempt_TX"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -653,7 +653,7 @@ Partial Public Class V_CustomerQueryHelper
     Public Sub SetWhere_LinkTo_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("LinkTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("LinkTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -677,7 +677,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim tmpqc As DataQueryCriteria
             tmpqc = Me.DataQuery.NewQueryCriteria()
             tmpqc.colname = "LinkTo_Vendor_ID"
-            tmpqc.op = DataqueryOps.INSTATICLIST
+            tmpqc.op = DataqueryOps.InQuery
             tmpqc.StaticInValues = values
         End If
     End Sub
@@ -699,7 +699,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_PrintReceipt_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 

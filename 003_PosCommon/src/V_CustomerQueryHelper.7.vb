@@ -14,12 +14,12 @@ Partial Public Class V_CustomerQueryHelper
         ' text, but the untrimmed value is what gets passed on, so " ab " keeps its spaces in the
         ' criterion.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_PrintReceipt_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -28,7 +28,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_PrintReceipt_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -44,13 +44,13 @@ Partial Public Class V_CustomerQueryHelper
                 m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' The exact branch omits the trailing True that the other string matches pass.
-                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Starts_with, True)
+                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Ends_with, True)
+                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("PrintReceipt_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -68,7 +68,7 @@ Partial Public Class V_CustomerQueryHelper
         ' object itself is assigned, not a copy of its items.
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "PrintReceipt_YN"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -77,16 +77,16 @@ Partial Public Class V_CustomerQueryHelper
     ''' because AddCriteria takes a value even when the operator does not compare one.
     ''' </summary>
     Public Sub SetWhere_PrintReceipt_YN_IsNull()
-        m_DataQuery.AddCriteria("PrintReceipt_YN", String.Empty, "String", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("PrintReceipt_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_PrintReceipt_YN_IsNotNull()
-        m_DataQuery.AddCriteria("PrintReceipt_YN", String.Empty, "String", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("PrintReceipt_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_Contains(ByVal value As String)
@@ -96,17 +96,17 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Web_Link_ID_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -119,13 +119,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Starts_with, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Ends_with, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -136,16 +136,16 @@ Partial Public Class V_CustomerQueryHelper
         If Not values.Count > 0 Then Exit Sub
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "Web_Link_ID"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -154,7 +154,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_No_Tx_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Card_No_Tx_Contains(ByVal value As String)
@@ -164,17 +164,17 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Card_No_Tx_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Card_No_Tx_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Card_No_Tx_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -186,13 +186,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Starts_with, True)
+                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Ends_with, True)
+                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Card_No_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -203,21 +203,21 @@ Partial Public Class V_CustomerQueryHelper
         If Not values.Count > 0 Then Exit Sub
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "Card_No_Tx"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
     Public Sub SetWhere_Card_No_Tx_IsNull()
-        m_DataQuery.AddCriteria("Card_No_Tx", String.Empty, "String", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Card_No_Tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Card_No_Tx_IsNotNull()
-        m_DataQuery.AddCriteria("Card_No_Tx", String.Empty, "String", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("Card_No_Tx", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Card_Key_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Card_Key_TX_Contains(ByVal value As String)
@@ -227,17 +227,17 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Card_Key_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Card_Key_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Card_Key_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -249,13 +249,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Starts_with, True)
+                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Ends_with, True)
+                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Card_Key_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -266,21 +266,21 @@ Partial Public Class V_CustomerQueryHelper
         If Not values.Count > 0 Then Exit Sub
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "Card_Key_TX"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
     Public Sub SetWhere_Card_Key_TX_IsNull()
-        m_DataQuery.AddCriteria("Card_Key_TX", String.Empty, "String", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Card_Key_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Card_Key_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Card_Key_TX", String.Empty, "String", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("Card_Key_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Card_Token_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Card_Token_TX_Contains(ByVal value As String)
@@ -290,17 +290,17 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Card_Token_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Card_Token_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Card_Token_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -312,13 +312,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Starts_with, True)
+                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Ends_with, True)
+                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Card_Token_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -329,16 +329,16 @@ Partial Public Class V_CustomerQueryHelper
         If Not values.Count > 0 Then Exit Sub
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "Card_Token_TX"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
     Public Sub SetWhere_Card_Token_TX_IsNull()
-        m_DataQuery.AddCriteria("Card_Token_TX", String.Empty, "String", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Card_Token_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Card_Token_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Card_Token_TX", String.Empty, "String", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("Card_Token_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -346,7 +346,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_Exp_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Card_Exp_TX_Contains(ByVal value As String)
@@ -356,17 +356,17 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Card_Exp_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Card_Exp_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Card_Exp_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -379,13 +379,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Starts_with, True)
+                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Ends_with, True)
+                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Card_Exp_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -396,16 +396,16 @@ Partial Public Class V_CustomerQueryHelper
         If Not values.Count > 0 Then Exit Sub
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "Card_Exp_TX"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
     Public Sub SetWhere_Card_Exp_TX_IsNull()
-        m_DataQuery.AddCriteria("Card_Exp_TX", String.Empty, "String", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Card_Exp_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Card_Exp_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Card_Exp_TX", String.Empty, "String", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("Card_Exp_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -425,7 +425,7 @@ Partial Public Class V_CustomerQueryHelper
         ' The text is converted with CDec so the criterion carries a Decimal, matching the
         ' "Decimal" type name; for example "12" becomes 12D. The earlier IsNumeric check guards
         ' this conversion against non-numeric text.
-        m_DataQuery.AddCriteria("SalesPerson_User_ID", CDec(value), "Decimal", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("SalesPerson_User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_SalesPerson_User_ID_GreaterThan(ByVal value As String)
@@ -436,7 +436,7 @@ Partial Public Class V_CustomerQueryHelper
 
         ' Unlike Equals, the raw string is passed here, not a converted Decimal, and zero is
         ' allowed. For example, "0" adds a condition of greater than zero.
-        m_DataQuery.AddCriteria("SalesPerson_User_ID", value, "Decimal", DataqueryOps.Greater_Than)
+        m_DataQuery.AddCriteria("SalesPerson_User_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -448,7 +448,7 @@ Partial Public Class V_CustomerQueryHelper
         If Not values.Count > 0 Then Exit Sub
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "SalesPerson_User_ID"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
@@ -457,16 +457,16 @@ Partial Public Class V_CustomerQueryHelper
     ''' other criteria.
     ''' </summary>
     Public Sub SetWhere_SalesPerson_User_ID_IsNull()
-        m_DataQuery.AddCriteria("SalesPerson_User_ID", String.Empty, "Decimal", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("SalesPerson_User_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_SalesPerson_User_ID_IsNotNull()
-        m_DataQuery.AddCriteria("SalesPerson_User_ID", String.Empty, "Decimal", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("SalesPerson_User_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Allow_BackOrders_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Allow_BackOrders_YN_Contains(ByVal value As String)
@@ -476,17 +476,17 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Allow_BackOrders_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Allow_BackOrders_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Allow_BackOrders_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -498,13 +498,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Equals_To)
+                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Starts_with, True)
+                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Ends_with, True)
+                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps.Equals_To, True)
+                m_DataQuery.AddCriteria("Allow_BackOrders_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -515,16 +515,16 @@ Partial Public Class V_CustomerQueryHelper
         If Not values.Count > 0 Then Exit Sub
         Dim Criteria = MyBase.DataQuery.NewQueryCriteria
         Criteria.colname = "Allow_BackOrders_YN"
-        Criteria.op = DataqueryOps.inlist
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
 
     Public Sub SetWhere_Allow_BackOrders_YN_IsNull()
-        m_DataQuery.AddCriteria("Allow_BackOrders_YN", String.Empty, "String", DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Allow_BackOrders_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Allow_BackOrders_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Allow_BackOrders_YN", String.Empty, "String", DataqueryOps.is_Not_null)
+        m_DataQuery.AddCriteria("Allow_BackOrders_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -533,7 +533,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Ship_CD_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Ship_CD_Contains(ByVal value As String)
@@ -543,17 +543,17 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Ref_Ship_CD_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Starts_with, True)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Ref_Ship_CD_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Ends_with, True)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Ref_Ship_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 

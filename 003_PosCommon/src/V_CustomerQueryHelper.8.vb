@@ -23,13 +23,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -43,7 +43,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Ref_Ship_CD"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -73,7 +73,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Customer_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -112,7 +112,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Customer_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -125,13 +125,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -144,7 +144,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Ref_Customer_CD"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -167,7 +167,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Customer_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Customer_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -210,13 +210,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Customer_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -228,7 +228,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Ref_Customer_Name_TX"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -251,7 +251,7 @@ Partial Public Class V_CustomerQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The string is converted to Decimal before it is stored, so "007" and "7" give
             ' the same criterion.
-            Me.m_DataQuery.AddCriteria("TT_Employee_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("TT_Employee_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -271,7 +271,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "TT_Employee_ID"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -296,7 +296,7 @@ Partial Public Class V_CustomerQueryHelper
         ' condition.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The value is converted to Decimal; "42.0" and "42" give the same criterion.
-            Me.m_DataQuery.AddCriteria("StoreLiveCloud_Cust_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("StoreLiveCloud_Cust_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -315,7 +315,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "StoreLiveCloud_Cust_ID"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -337,7 +337,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomText29_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -364,7 +364,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomText29_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -377,13 +377,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("lblCustomText29", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -395,7 +395,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "lblCustomText29"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -418,7 +418,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Jira_Account_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -442,7 +442,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Jira_Account_ID_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -455,13 +455,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Jira_Account_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -474,7 +474,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Jira_Account_ID"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -497,7 +497,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_Display_Note_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -525,7 +525,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_Display_Note_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -537,13 +537,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Display_Note_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -555,7 +555,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Display_Note_YN"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -576,7 +576,7 @@ Partial Public Class V_CustomerQueryHelper
         ' Same rule as the other Decimal Equals methods: numeric and nonzero, or no condition
         ' is added. Store ID zero cannot be searched this way.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Admin_Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Admin_Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -594,7 +594,7 @@ Partial Public Class V_CustomerQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Admin_Store_ID"
-            Criteria.op = DataqueryOps.In
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -619,7 +619,7 @@ Partial Public Class V_CustomerQueryHelper
     ''' </summary>
     Public Sub SetWhere_CustsGroup_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -643,7 +643,7 @@ Partial Public Class V_CustomerQueryHelper
 
     Public Sub SetWhere_CustsGroup_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -656,13 +656,13 @@ Partial Public Class V_CustomerQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("CustsGroup", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

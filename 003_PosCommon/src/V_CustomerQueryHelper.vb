@@ -18,7 +18,7 @@ Partial Public Class V_CustomerQueryHelper
                 ' match.
                 With CrnExistsCri
                     .colname = "Cust_ID"
-                    .op = DataqueryOps.IN
+                    .op = DataqueryOps.InQuery
                     'This condition is required to exclude InstnameTX column on customer_card table with table name.
                     .NamedSubQuery = "Select Cust_ID from dbo.Customer_Card"
 
@@ -46,14 +46,14 @@ Partial Public Class V_CustomerQueryHelper
                 Dim CrnExistsCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 With CrnExistsCri
                     .colname = "Cust_ID"
-                    .op = DataqueryOps.IN
+                    .op = DataqueryOps.InQuery
                     'This condition is required to exclude InstnameTX column on customer_card table with table name.
                     .NamedSubQuery = "Select Cust_ID from dbo.Customer_Card"
 
                     Dim nameCri As New DataQueryCriteria
                     nameCri.colname = "Card_TX"
                     nameCri.value = value
-                    nameCri.op = DataqueryOps.Equals
+                    nameCri.op = DataqueryOps._Equals
                     .NameSubQueryCriteria.Add(nameCri)
 
 
@@ -87,7 +87,7 @@ Partial Public Class V_CustomerQueryHelper
                         ' the Or condition, and the last criterion keeps EndParen and condition
                         ' None.
                         .StartParen = True
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     End With
 
                     Dim MiddleNameCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
@@ -95,7 +95,7 @@ Partial Public Class V_CustomerQueryHelper
                         .colname = "MI_TX"
                         .value = searchWords(i)
                         .op = DataqueryOps.Contains
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     End With
 
                     Dim LastNameCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
@@ -103,7 +103,7 @@ Partial Public Class V_CustomerQueryHelper
                         .colname = "Last_Name_TX"
                         .value = searchWords(i)
                         .op = DataqueryOps.Contains
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     End With
                     Dim FullNameCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                     With FullNameCriteria
@@ -115,7 +115,7 @@ Partial Public Class V_CustomerQueryHelper
                         .colname = "replace(isnull(First_Name_TX, '') + ' ' + isnull(mi_tx,'') + ' ' + isnull(last_name_tx, ''),'  ',' ')"
                         .value = searchWords(i)
                         .op = DataqueryOps.Contains
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     End With
                     Dim FullNameNoMiCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                     With FullNameNoMiCriteria
@@ -124,7 +124,7 @@ Partial Public Class V_CustomerQueryHelper
                         .colname = "replace(isnull(First_Name_TX, '') + ' ' + isnull(last_name_tx, ''),'  ',' ')"
                         .value = searchWords(i)
                         .op = DataqueryOps.Contains
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                     End With
                     Dim CompanyCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                     With CompanyCriteria
@@ -134,7 +134,7 @@ Partial Public Class V_CustomerQueryHelper
                         .EndParen = True
                         ' Condition None here, not OrCriteria, closes the Or chain, so the Or
                         ' links stay inside this word's parentheses.
-                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+                        .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                     End With
 
                 Next
@@ -151,14 +151,14 @@ Partial Public Class V_CustomerQueryHelper
                 Dim GroupExistsCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 With GroupExistsCri
                     .colname = "Cust_ID"
-                    .op = DataqueryOps.IN
+                    .op = DataqueryOps.InQuery
                     'This condition is required to exclude InstnameTX column on Customer table with table name.
                     .NamedSubQuery = "Select Cust_ID from Cust_Group "
                     Dim nameCri As New DataQueryCriteria
                     nameCri.colname = "Ref_Cust_Group_ID"
 
                     nameCri.value = value
-                    nameCri.op = DataqueryOps.Equals
+                    nameCri.op = DataqueryOps._Equals
                     .NameSubQueryCriteria.Add(nameCri)
 
 
@@ -168,8 +168,8 @@ Partial Public Class V_CustomerQueryHelper
                     Dim Activateresultcri As New DataQueryCriteria
                     Activateresultcri.colname = "Activ_YN"
                     Activateresultcri.value = "Y"
-                    Activateresultcri.op = DataqueryOps.Equals
-                    Activateresultcri.DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+                    Activateresultcri.op = DataqueryOps._Equals
+                    Activateresultcri.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                     .NameSubQueryCriteria.Add(Activateresultcri)
 
                 End With
@@ -200,14 +200,14 @@ Partial Public Class V_CustomerQueryHelper
                     ' fax criterion closes the group with condition None.
                     .StartParen = True
                     .value = value
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                 End With
                 Dim Phone2Cri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 With Phone2Cri
                     .colname = "REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(Cell_Phone, '(', ''), ')', ''), '-', ''), ' ', ''), '.', '')"
                     .value = value
                     .op = DataqueryOps.Contains
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrCriteria
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                 End With
                 Dim Phone3Cri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 With Phone3Cri
@@ -215,7 +215,7 @@ Partial Public Class V_CustomerQueryHelper
                     .op = DataqueryOps.Contains
                     .value = value
                     .EndParen = True
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                 End With
 
             End If
@@ -232,7 +232,7 @@ Partial Public Class V_CustomerQueryHelper
                     ' A zero ID, including "0.0", adds no filter. IsNumeric runs first so CDbl and
                     ' CDec only see numeric text; non-numeric values are skipped without error.
                     If CDbl(value) <> 0 Then
-                        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 Else
                     'skip param as it is not a valid decimal value
@@ -272,7 +272,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim InCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With InCri
                 .colname = "Cust_ID"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
 
@@ -304,7 +304,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -348,7 +348,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -368,13 +368,13 @@ Partial Public Class V_CustomerQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -391,7 +391,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim InCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With InCri
                 .colname = "First_Name_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
 
@@ -416,7 +416,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -460,7 +460,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -475,13 +475,13 @@ Partial Public Class V_CustomerQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -497,7 +497,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim InCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With InCri
                 .colname = "MI_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
 
@@ -522,7 +522,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -566,7 +566,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -581,13 +581,13 @@ Partial Public Class V_CustomerQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -603,7 +603,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim InCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With InCri
                 .colname = "Last_Name_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
 
@@ -629,7 +629,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -673,7 +673,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -688,13 +688,13 @@ Partial Public Class V_CustomerQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -710,7 +710,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim InCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With InCri
                 .colname = "Company_Name_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
 
@@ -735,7 +735,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
 
@@ -779,7 +779,7 @@ Partial Public Class V_CustomerQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'id passed so we should build the where cond
-                m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -794,13 +794,13 @@ Partial Public Class V_CustomerQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                    m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals, True)
                 End If
 
             End If
@@ -816,7 +816,7 @@ Partial Public Class V_CustomerQueryHelper
             Dim InCri As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With InCri
                 .colname = "SalesTax_FEIN_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
 
@@ -842,7 +842,7 @@ Partial Public Class V_CustomerQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 'date passed so we should build the where cond
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("DOB_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("DOB_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
 
             End If
@@ -868,13 +868,13 @@ Partial Public Class V_CustomerQueryHelper
                     dtCrit.colname = "DOB_DT"
                     dtCrit.value = CDate(StartValue)
                     dtCrit.Endvalue = CDate(EndValue)
-                    dtCrit.op = DataqueryOps.BetweenRange
+                    dtCrit.op = DataqueryOps.Between
                     dtCrit.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim dtCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     dtCrit.colname = "DOB_DT"
                     dtCrit.value = CDate(StartValue)
-                    dtCrit.op = DataqueryOps.Equals
+                    dtCrit.op = DataqueryOps._Equals
                     dtCrit.TruncDate = TruncDateField
                     ' Only this single-date branch sets DataType; the range branch leaves it as
                     ' created.

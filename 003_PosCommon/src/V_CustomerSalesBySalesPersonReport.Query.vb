@@ -16,14 +16,14 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
 			' The value is converted to Decimal before it is passed, unlike the GreaterThan form,
 			' which passes the text as typed.
-			m_DataQuery.AddCriteria("Cust_ID", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("Cust_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Cust_ID_GreaterThan(value As String)
 		' Zero is accepted here, unlike in Equals. The string goes to the engine untrimmed and
 		' unconverted, with "Decimal" as its type and op code 7.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_Cust_ID_IN_List(values As Generic.List(Of String))
@@ -42,42 +42,42 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	Public Sub SetWhere_Cust_ID_IsNull()
 		' This takes no input, so every call adds a null test. String.Empty only fills the value
 		' argument, and the column, type and op code 4 carry the filter.
-		m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Cust_ID_IsNotNull()
 		' This is the counterpart of IsNull with op code 5. Calling both on the same column adds
 		' two opposing criteria.
-		m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_CustName_Equals(value As String)
 		' The trim is only used for the blank test. The original value, including any leading or
 		' trailing spaces, is what gets matched.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("CustName", value, "String")
+			m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_CustName_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			' Op code 2 with the trailing True is shared by every Contains method and by the C
 			' option of the dispatching method below.
-			m_DataQuery.AddCriteria("CustName", value, "String", 2, True)
+			m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_CustName_StartsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("CustName", value, "String", 1, True)
+			m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_CustName_EndsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("CustName", value, "String", 3, True)
+			m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_CustName_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			' This differs from the plain Equals only by the explicit op code 0 and the trailing
 			' True argument.
-			m_DataQuery.AddCriteria("CustName", value, "String", 0, True)
+			m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -89,17 +89,17 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	Public Sub SetWhere_CustName(value As String, QueryOption As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("CustName", value, "String", 2, True)
+				m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				' This is the only branch that omits the fifth argument. That omission is what
 				' separates E from ENC.
-				m_DataQuery.AddCriteria("CustName", value, "String", 0)
+				m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("CustName", value, "String", 1, True)
+				m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("CustName", value, "String", 3, True)
+				m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("CustName", value, "String", 0, True)
+				m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -113,21 +113,21 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_CustName_IsNull()
-		m_DataQuery.AddCriteria("CustName", String.Empty, "String", 4)
+		m_DataQuery.AddCriteria("CustName", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_CustName_IsNotNull()
-		m_DataQuery.AddCriteria("CustName", String.Empty, "String", 5)
+		m_DataQuery.AddCriteria("CustName", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Sale_Dtl_ID_Equals(value As String)
 		' This follows the same rules as SetWhere_Cust_ID_Equals: blank, non-numeric or zero input
 		' adds nothing.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("Sale_Dtl_ID", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("Sale_Dtl_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Sale_Dtl_ID_GreaterThan(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_Sale_Dtl_ID_IN_List(values As Generic.List(Of String))
@@ -140,34 +140,34 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Sale_Dtl_ID_IsNull()
-		m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Sale_Dtl_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Sku_TX_Equals(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Sku_TX", value, "String")
+			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Sku_TX_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Sku_TX", value, "String", 2, True)
+			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Sku_TX_StartsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Sku_TX", value, "String", 1, True)
+			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Sku_TX_EndsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Sku_TX", value, "String", 3, True)
+			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Sku_TX_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Sku_TX", value, "String", 0, True)
+			m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -176,15 +176,15 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	Public Sub SetWhere_Sku_TX(value As String, QueryOption As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Sku_TX", value, "String", 2, True)
+				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Sku_TX", value, "String", 0)
+				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Sku_TX", value, "String", 1, True)
+				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Sku_TX", value, "String", 3, True)
+				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Sku_TX", value, "String", 0, True)
+				m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -198,48 +198,48 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Sku_TX_IsNull()
-		m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", 4)
+		m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Sku_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", 5)
+		m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Name_TX_Equals(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String")
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", 2, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_StartsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", 1, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_EndsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", 3, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", 0, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX(value As String, QueryOption As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", 2, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", 0)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", 1, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", 3, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", 0, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -253,21 +253,21 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", 4)
+		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Name_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", 5)
+		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_ExtPrice_Equals(value As String)
 		' This follows the Cust_ID Equals rules, so a filter for an exact price of zero cannot be
 		' built through this method.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("ExtPrice", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("ExtPrice", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_ExtPrice_GreaterThan(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_ExtPrice_IN_List(values As Generic.List(Of String))
@@ -280,21 +280,21 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_ExtPrice_IsNull()
-		m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_ExtPrice_IsNotNull()
-		m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Qty_Equals(value As String)
 		' A quantity of zero is treated as "no filter", not as a request for zero-quantity rows.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("Qty", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("Qty", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Qty_GreaterThan(value As String)
 		' Negative quantities pass IsNumeric, so a negative threshold is accepted here.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Qty", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("Qty", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_Qty_IN_List(values As Generic.List(Of String))
@@ -307,20 +307,20 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Qty_IsNull()
-		m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Qty_IsNotNull()
-		m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Cost_Nr_Equals(value As String)
 		' This follows the same zero-means-no-filter rule as the other numeric Equals methods.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("Cost_Nr", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("Cost_Nr", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Cost_Nr_GreaterThan(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Cost_Nr", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("Cost_Nr", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_Cost_Nr_IN_List(values As Generic.List(Of String))
@@ -333,48 +333,48 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Cost_Nr_IsNull()
-		m_DataQuery.AddCriteria("Cost_Nr", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("Cost_Nr", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Cost_Nr_IsNotNull()
-		m_DataQuery.AddCriteria("Cost_Nr", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("Cost_Nr", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_InvoiceNo_TX_Equals(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String")
+			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_InvoiceNo_TX_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 2, True)
+			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_InvoiceNo_TX_StartsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 1, True)
+			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_InvoiceNo_TX_EndsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 3, True)
+			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 0, True)
+			m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	Public Sub SetWhere_InvoiceNo_TX(value As String, QueryOption As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 2, True)
+				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 0)
+				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 1, True)
+				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 3, True)
+				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 0, True)
+				m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -388,17 +388,17 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_InvoiceNo_TX_IsNull()
-		m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", 4)
+		m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_InvoiceNo_TX_IsNotNull()
-		m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", 5)
+		m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Invoice_DT_Equals(value As String)
 		' IsDate and CDate parse with the current culture, so the same text can be rejected, or
 		' read as another day, under a different culture setting. Text that does not parse adds
 		' nothing. No truncation flag is set here, unlike in the DateTrunc form.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime")
+			m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
     ''' <summary>
@@ -454,30 +454,30 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	''' criterion, including one for a default DateTime value.
 	''' </summary>
 	Public Sub SetWhere_Invoice_DT_GreaterThan(value As DateTime)
-		m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", 7)
+		m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 	''' <summary>
 	''' This is the op code 8 counterpart of GreaterThan. Combining the two gives an open range
 	''' without the op code 6 criterion.
 	''' </summary>
 	Public Sub SetWhere_Invoice_DT_LessThan(value As DateTime)
-		m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", 8)
+		m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", DataqueryOps.LessThan)
 	End Sub
 	Public Sub SetWhere_Invoice_DT_IsNull()
-		m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", 4)
+		m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Invoice_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", 5)
+		m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Invoice_ID_Equals(value As String)
 		' This follows the same rules as SetWhere_Cust_ID_Equals.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("Invoice_ID", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("Invoice_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Invoice_ID_GreaterThan(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Invoice_ID", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("Invoice_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_Invoice_ID_IN_List(values As Generic.List(Of String))
@@ -490,20 +490,20 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Invoice_ID_IsNull()
-		m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Invoice_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_EnteredBy_User_ID_Equals(value As String)
 		' A user id of zero adds no filter here.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("EnteredBy_User_ID", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("EnteredBy_User_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_EnteredBy_User_ID_GreaterThan(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("EnteredBy_User_ID", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("EnteredBy_User_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_EnteredBy_User_ID_IN_List(values As Generic.List(Of String))
@@ -516,34 +516,34 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_EnteredBy_User_ID_IsNull()
-		m_DataQuery.AddCriteria("EnteredBy_User_ID", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("EnteredBy_User_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_EnteredBy_User_ID_IsNotNull()
-		m_DataQuery.AddCriteria("EnteredBy_User_ID", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("EnteredBy_User_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Name_Equals(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name", value, "String")
+			m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name", value, "String", 2, True)
+			m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_StartsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name", value, "String", 1, True)
+			m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_EndsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name", value, "String", 3, True)
+			m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Name", value, "String", 0, True)
+			m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -552,15 +552,15 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	Public Sub SetWhere_Name(value As String, QueryOption As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Name", value, "String", 2, True)
+				m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name", value, "String", 0)
+				m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Name", value, "String", 1, True)
+				m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Name", value, "String", 3, True)
+				m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name", value, "String", 0, True)
+				m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -574,15 +574,15 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Name_IsNull()
-		m_DataQuery.AddCriteria("Name", String.Empty, "String", 4)
+		m_DataQuery.AddCriteria("Name", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Name_IsNotNull()
-		m_DataQuery.AddCriteria("Name", String.Empty, "String", 5)
+		m_DataQuery.AddCriteria("Name", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Sale_DT_Equals(value As String)
 		' Parsing follows the current culture, as for Invoice_DT.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime")
+			m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
     ''' <summary>
@@ -631,41 +631,41 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	''' There is no input check, so every call adds a criterion.
 	''' </summary>
 	Public Sub SetWhere_Sale_DT_GreaterThan(value As DateTime)
-		m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", 7)
+		m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 	Public Sub SetWhere_Sale_DT_LessThan(value As DateTime)
-		m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", 8)
+		m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.LessThan)
 	End Sub
 	Public Sub SetWhere_Sale_DT_IsNull()
-		m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", 4)
+		m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Sale_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", 5)
+		m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_Equals(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			' The value is passed as typed, so surrounding spaces take part in the match.
-			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String")
+			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 2, True)
+			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_StartsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 1, True)
+			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_EndsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 3, True)
+			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 0, True)
+			m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -674,15 +674,15 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	Public Sub SetWhere_Exclude_From_Report_YN(value As String, QueryOption As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 2, True)
+				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 0)
+				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 1, True)
+				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 3, True)
+				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", 0, True)
+				m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -696,20 +696,20 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Exclude_From_Report_YN_IsNull()
-		m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", 4)
+		m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Exclude_From_Report_YN_IsNotNull()
-		m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", 5)
+		m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Dept_ID_Equals(value As String)
 		' A department id of zero adds no filter.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("Dept_ID", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("Dept_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Dept_ID_GreaterThan(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_Dept_ID_IN_List(values As Generic.List(Of String))
@@ -722,20 +722,20 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Dept_ID_IsNull()
-		m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Dept_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Category_ID_Equals(value As String)
 		' A category id of zero adds no filter.
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, [Double]) <> 0 Then
-			m_DataQuery.AddCriteria("Category_ID", CType(value, [Decimal]), "Decimal")
+			m_DataQuery.AddCriteria("Category_ID", CType(value, [Decimal]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Category_ID_GreaterThan(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Category_ID", value, "Decimal", 7)
+			m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 	Public Sub SetWhere_Category_ID_IN_List(values As Generic.List(Of String))
@@ -748,34 +748,34 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Category_ID_IsNull()
-		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", 4)
+		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Category_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", 5)
+		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_Equals(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Modifiers_TX", value, "String")
+			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_Contains(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 2, True)
+			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_StartsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 1, True)
+			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_EndsWith(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 3, True)
+			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_EqualsNoCase(value As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 0, True)
+			m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -784,15 +784,15 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	Public Sub SetWhere_Modifiers_TX(value As String, QueryOption As String)
 		If (value <> vbNullString AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 2, True)
+				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 0)
+				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 1, True)
+				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 3, True)
+				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", 0, True)
+				m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -809,9 +809,9 @@ Public Class V_CustomerSalesBySalesPersonReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Modifiers_TX_IsNull()
-		m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", 4)
+		m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Modifiers_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", 5)
+		m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 End Class

@@ -18,7 +18,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			' Text that IsNumeric accepts but that lies outside the Decimal range, such as 1E30,
 			' passes the zero test. CDec then throws an OverflowException. Parsing follows the
 			' current culture.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -28,7 +28,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_Cust_ID_NotEquals(ByVal value As String)
 		' IsNullOrWhiteSpace rejects the same blank input as the Trim test in Equals.
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Cust_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Cust_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -65,7 +65,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Cust_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			' The values stay strings, and no numeric check is made on them here.
 			qcrit.StaticInValues = values
 		End If
@@ -92,13 +92,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_CustName_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_CustName_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("CustName", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("CustName", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -129,7 +129,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_CustName_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -143,7 +143,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
@@ -152,7 +152,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				 ' ENC differs from E only by the trailing True argument, which is the same call
 				 ' SetWhere_CustName_EqualsNoCase makes.
-				 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("CustName", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -165,7 +165,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "CustName"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -191,7 +191,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' An out-of-range number passes IsNumeric and the zero test, then makes CDec throw.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -200,7 +200,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Item_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Item_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Item_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -232,7 +232,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Item_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -254,13 +254,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SKU_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_SKU_TX_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("SKU_TX", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("SKU_TX", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -284,7 +284,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -297,7 +297,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
@@ -305,7 +305,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				 ' Reached for ENC. It adds Equals with the trailing True flag.
-				 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -318,7 +318,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "SKU_TX"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -342,7 +342,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_ExtPrice_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' CDec throws OverflowException for numeric text beyond the Decimal range.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -351,7 +351,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ExtPrice_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("ExtPrice", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("ExtPrice", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -386,7 +386,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "ExtPrice"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -408,7 +408,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -417,7 +417,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Dept_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Dept_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -446,7 +446,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Dept_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -468,7 +468,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -477,7 +477,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Category_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Category_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -506,7 +506,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Category_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -528,13 +528,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Sub_Category_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -563,7 +563,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Sub_Category_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -585,13 +585,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Dept_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Dept", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Dept", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -615,7 +615,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -628,14 +628,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -648,7 +648,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Dept"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -670,13 +670,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Category_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Category", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Category", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -700,7 +700,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -712,14 +712,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -732,7 +732,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Category"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -754,13 +754,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_SubCategory_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("SubCategory", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("SubCategory", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -784,7 +784,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -796,14 +796,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -816,7 +816,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "SubCategory"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -839,7 +839,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' CDec can throw OverflowException for numeric text beyond the Decimal range.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -848,7 +848,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Store_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Store_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Store_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -878,7 +878,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Store_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -900,13 +900,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Vendor_Name_TX_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Vendor_Name_TX", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Vendor_Name_TX", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -930,7 +930,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -942,14 +942,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -962,7 +962,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Vendor_Name_TX"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -984,13 +984,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Style_TX_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Style_TX", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Style_TX", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1014,7 +1014,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1026,14 +1026,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1046,7 +1046,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Style_TX"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1068,13 +1068,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Size_TX_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Size_TX", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Size_TX", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1098,7 +1098,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1110,14 +1110,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1130,7 +1130,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Size_TX"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1152,13 +1152,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Name_TX_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Name_TX", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Name_TX", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1182,7 +1182,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1194,14 +1194,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1214,7 +1214,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Name_TX"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1236,7 +1236,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -1245,7 +1245,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Color_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Color_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1274,7 +1274,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Color_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1296,7 +1296,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -1305,7 +1305,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mfg_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Mfg_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Mfg_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1334,7 +1334,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Mfg_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1356,13 +1356,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ColorName_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_ColorName_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("ColorName", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("ColorName", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1386,7 +1386,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_ColorName_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1398,14 +1398,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1418,7 +1418,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "ColorName"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1442,7 +1442,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_Qty_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' A fractional quantity such as 2.5 is kept as Decimal and compared as given.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -1451,7 +1451,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Qty_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Qty", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Qty", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1486,7 +1486,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Qty"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1508,13 +1508,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Custom_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Custom_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Custom", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Custom", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1538,7 +1538,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1550,14 +1550,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1570,7 +1570,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Custom"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1593,7 +1593,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_Cost_Nr_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' Numeric text beyond the Decimal range makes CDec throw.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -1602,7 +1602,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cost_Nr_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Cost_Nr", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Cost_Nr", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1634,7 +1634,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Cost_Nr"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1656,13 +1656,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ref_Item_CD_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Ref_Item_CD", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Ref_Item_CD", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1686,7 +1686,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1698,14 +1698,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1718,7 +1718,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Ref_Item_CD"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1740,13 +1740,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Exclude_From_Report_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Exclude_From_Report_YN_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1760,14 +1760,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' Fixed value with no input, so every call adds Equals Y.
 	''' </summary>
 	Public Sub SetWhere_Exclude_From_Report_YN_Is_Y()
-		 m_DataQuery.AddCriteria("Exclude_From_Report_YN", "Y" , "String", DataqueryOps.Equals )
+		 m_DataQuery.AddCriteria("Exclude_From_Report_YN", "Y" , "String", DataqueryOps._Equals )
 	End Sub
 
 	''' <summary>
 	''' Fixed value with no input, so every call adds Equals N.
 	''' </summary>
 	Public Sub SetWhere_Exclude_From_Report_YN_Is_N()
-		 m_DataQuery.AddCriteria("Exclude_From_Report_YN", "N" , "String", DataqueryOps.Equals )
+		 m_DataQuery.AddCriteria("Exclude_From_Report_YN", "N" , "String", DataqueryOps._Equals )
 	End Sub
 
 	Public Sub SetWhere_Exclude_From_Report_YN_StartsWith(ByVal value As String)
@@ -1784,7 +1784,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1796,14 +1796,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1816,7 +1816,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Exclude_From_Report_YN"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1838,13 +1838,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Unit_Name_TX_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Unit_Name_TX", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Unit_Name_TX", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1868,7 +1868,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -1880,14 +1880,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -1900,7 +1900,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Unit_Name_TX"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1923,7 +1923,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_Expr1_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' CDec throws OverflowException for numeric text beyond the Decimal range.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Expr1", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Expr1", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -1932,7 +1932,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Expr1_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Expr1", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Expr1", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -1961,7 +1961,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Expr1"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -1983,13 +1983,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_storename_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_storename_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("storename", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("storename", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -2013,7 +2013,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_storename_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -2025,14 +2025,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("storename", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -2045,7 +2045,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "storename"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -2068,7 +2068,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			If IsDate(value)  Then  m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals )
+			If IsDate(value)  Then  m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -2077,7 +2077,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_DT_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsDate(value)  Then  m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.NotEquals )
+			If IsDate(value)  Then  m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -2104,7 +2104,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 				' that passed IsDate converts here.
 				qcrit.value = CDate(StartValue)
 				qcrit.Endvalue = CDate(EndValue)
-				qcrit.op = DataqueryOps.Range
+				qcrit.op = DataqueryOps.Between
 				' TruncDateField is passed through unchanged. The two-argument overload always
 				' passes True.
 				qcrit.TruncDate = TruncDateField
@@ -2115,7 +2115,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 				Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qcrit.colname = "Sale_DT"
 				qcrit.value = CDate(StartValue)
-				qcrit.op = DataqueryOps.Equals 
+				qcrit.op = DataqueryOps._Equals 
 				qcrit.TruncDate = TruncDateField
 				' This branch sets the datatype to DateTime explicitly, as
 				' SetWhere_Sale_DT_DateTrunc does.
@@ -2134,7 +2134,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 				Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				qcrit.colname = "Sale_DT"
 				qcrit.value = CDate(value)
-				qcrit.op = DataqueryOps.Equals 
+				qcrit.op = DataqueryOps._Equals 
 				qcrit.TruncDate = True
 				qcrit.datatype = "DateTime"
 			End If
@@ -2176,13 +2176,13 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Customer_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals )
+			 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals )
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ref_Customer_CD_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			 m_DataQuery.AddCriteria("Ref_Customer_CD", value,"String", DataqueryOps.NotEquals )
+			 m_DataQuery.AddCriteria("Ref_Customer_CD", value,"String", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -2206,7 +2206,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 
 	Public Sub SetWhere_Ref_Customer_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals , True)
+			 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 
@@ -2218,14 +2218,14 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 			If QueryOption = "C" Then 
 				 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Contains, True )
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals )
+				 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals )
 			ElseIf QueryOption =  "SW"  Then 
 				 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.StartsWith, True )
 			ElseIf QueryOption = "EW"   Then 
 				 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.EndsWith, True )
 				
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps.Equals , True)
+				 m_DataQuery.AddCriteria("Ref_Customer_CD", value, "String", DataqueryOps._Equals , True)
 			End If
 		End If
 	End Sub
@@ -2238,7 +2238,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Ref_Customer_CD"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -2260,7 +2260,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -2269,7 +2269,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_ID_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Sale_ID", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("Sale_ID", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -2298,7 +2298,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "Sale_ID"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub
@@ -2321,7 +2321,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	Public Sub SetWhere_POS_SALE_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
 			' Numeric text beyond the Decimal range makes CDec throw.
-			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("POS_SALE_NR", CDec(value), "Decimal", DataqueryOps.Equals )
+			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then  m_DataQuery.AddCriteria("POS_SALE_NR", CDec(value), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 
@@ -2330,7 +2330,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_POS_SALE_NR_NotEquals(ByVal value As String)
 		If value IsNot Nothing AndAlso String.IsNullOrWhiteSpace(value) = False Then
-			If IsNumeric(value) Then  m_DataQuery.AddCriteria("POS_SALE_NR", CDec(value),"Decimal", DataqueryOps.NotEquals )
+			If IsNumeric(value) Then  m_DataQuery.AddCriteria("POS_SALE_NR", CDec(value),"Decimal", DataqueryOps.NotEqual )
 		End If
 	End Sub
 
@@ -2359,7 +2359,7 @@ Public Class V_CustomerSalesDetailReportQueryHelper
 		If values.Count > 0 Then
 			Dim qcrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qcrit.colname = "POS_SALE_NR"
-			qcrit.op = DataqueryOps.InList
+			qcrit.op = DataqueryOps.InQuery
 			qcrit.StaticInValues = values
 		End If
 	End Sub

@@ -22,7 +22,7 @@ Public Class V_CustomerSalesReportQueryHelper
         ' never filters on Cust_ID. A blank or non-numeric string is also ignored. A passing
         ' value goes to AddCriteria as a Decimal.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -57,7 +57,7 @@ Public Class V_CustomerSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Cust_ID"
-            criteria.op = GalriVik.DataqueryOps.INList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -82,7 +82,7 @@ Public Class V_CustomerSalesReportQueryHelper
     ''' <para>Table:V_CustomerSalesReport  ColumnName:Cust_ID</para>
     ''' </remarks>
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NotIsNull)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -100,7 +100,7 @@ Public Class V_CustomerSalesReportQueryHelper
         ' The trimmed string only decides whether to filter. The original value, including any
         ' outer spaces, is what gets compared, so " Smith " differs from "Smith".
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("FullName", value, "String")
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -160,7 +160,7 @@ Public Class V_CustomerSalesReportQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_FullName_Equals by the explicit Equals op and the
             ' trailing True argument.
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -180,13 +180,13 @@ Public Class V_CustomerSalesReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("FullName", value, "String")
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -204,7 +204,7 @@ Public Class V_CustomerSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "FullName"
-            criteria.op = GalriVik.DataqueryOps.INList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -228,7 +228,7 @@ Public Class V_CustomerSalesReportQueryHelper
     ''' <para>Table:V_CustomerSalesReport  ColumnName:FullName</para>
     ''' </remarks>
     Public Sub SetWhere_FullName_IsNotNull()
-        m_DataQuery.AddCriteria("FullName", String.Empty, "String", GalriVik.DataqueryOps.NotIsNull)
+        m_DataQuery.AddCriteria("FullName", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -246,7 +246,7 @@ Public Class V_CustomerSalesReportQueryHelper
         ' Zero is treated as no filter, so a Dol_Sold_NR of exactly 0 cannot be searched
         ' through this method. The GreaterThan method accepts 0.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -279,7 +279,7 @@ Public Class V_CustomerSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Dol_Sold_NR"
-            criteria.op = GalriVik.DataqueryOps.INList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -303,7 +303,7 @@ Public Class V_CustomerSalesReportQueryHelper
     ''' <para>Table:V_CustomerSalesReport  ColumnName:Dol_Sold_NR</para>
     ''' </remarks>
     Public Sub SetWhere_Dol_Sold_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Dol_Sold_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.NotIsNull)
+        m_DataQuery.AddCriteria("Dol_Sold_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -321,7 +321,7 @@ Public Class V_CustomerSalesReportQueryHelper
         ' IsDate and CDate read the string with the current culture, so "03/04/2024" can mean
         ' different days on different machines.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -361,7 +361,7 @@ Public Class V_CustomerSalesReportQueryHelper
                 criteria.colname = "Sale_Dtl_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = GalriVik.DataqueryOps.BetweenAnd
+                criteria.op = GalriVik.DataqueryOps.Between
                 ' With TruncDateField False, an end value of midnight such as "2024-01-31"
                 ' stops at the start of that day.
                 criteria.TruncDate = TruncDateField
@@ -369,7 +369,7 @@ Public Class V_CustomerSalesReportQueryHelper
                 Dim criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Sale_Dtl_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = GalriVik.DataqueryOps.Equals
+                criteria.op = GalriVik.DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -391,7 +391,7 @@ Public Class V_CustomerSalesReportQueryHelper
             Dim criteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "Sale_Dtl_DT"
             criteria.value = CDate(value)
-            criteria.op = GalriVik.DataqueryOps.Equals
+            criteria.op = GalriVik.DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -445,7 +445,7 @@ Public Class V_CustomerSalesReportQueryHelper
     ''' <para>Table:V_CustomerSalesReport  ColumnName:Sale_Dtl_DT</para>
     ''' </remarks>
     Public Sub SetWhere_Sale_Dtl_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NotIsNull)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -462,7 +462,7 @@ Public Class V_CustomerSalesReportQueryHelper
     Public Sub SetWhere_Store_ID_Equals(value As String)
         ' Zero is treated as no filter, so "0" never restricts Store_ID.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -495,7 +495,7 @@ Public Class V_CustomerSalesReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Store_ID"
-            criteria.op = GalriVik.DataqueryOps.INList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -519,7 +519,7 @@ Public Class V_CustomerSalesReportQueryHelper
     ''' <para>Table:V_CustomerSalesReport  ColumnName:Store_ID</para>
     ''' </remarks>
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NotIsNull)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 #End Region

@@ -44,7 +44,7 @@ Public Class V_Customer_ContactQueryHelper
             criteria1.value = value
             ' OR_ on Home_Phone and Cell_Phone chains each to the next phone test, so a match in
             ' any one column is enough.
-            criteria1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            criteria1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             Dim criteria2 As DataQueryCriteria
             criteria2 = DataQuery.NewQueryCriteria
             ' Same normalising expression as for Home_Phone, applied to Cell_Phone. All three
@@ -52,7 +52,7 @@ Public Class V_Customer_ContactQueryHelper
             criteria2.colname = "REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(Cell_Phone, '(', ''), ')', ''), '-', ''), ' ', ''), '.', '')"
             criteria2.value = value
             criteria2.op = DataqueryOps.CONTAINS
-            criteria2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+            criteria2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             Dim criteria3 As DataQueryCriteria
             criteria3 = DataQuery.NewQueryCriteria
             ' Same normalising expression, applied to Fax_Phone.
@@ -64,7 +64,7 @@ Public Class V_Customer_ContactQueryHelper
             criteria3.EndParen = True
             ' NONE because Fax_Phone is the last member of the OR chain. The other two carry OR_
             ' to link forward.
-            criteria3.DataQueryCriteriaCondition = DataQueryCriteriaCondition.NONE
+            criteria3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -81,7 +81,7 @@ Public Class V_Customer_ContactQueryHelper
                 ' CDec turns the text into a Decimal before it is passed. IsNumeric also accepts
                 ' text such as exponent forms that lie outside the Decimal range, and for those
                 ' CDec throws an OverflowException instead of skipping the filter.
-                Me.m_DataQuery.AddCriteria("Contact_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Contact_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -94,7 +94,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_Contact_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Contact_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                Me.m_DataQuery.AddCriteria("Contact_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -111,7 +111,7 @@ Public Class V_Customer_ContactQueryHelper
             criteria.colname = "Contact_ID"
             ' The values go into StaticInValues rather than value, so the whole list is carried by
             ' one criterion.
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -128,7 +128,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' Matches rows with any Contact_ID. It is always added when called.
     ''' </summary>
     Public Sub SetWhere_Contact_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Contact_ID", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Contact_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -140,7 +140,7 @@ Public Class V_Customer_ContactQueryHelper
             ' As for Contact_ID, the late-bound comparison treats any numeric spelling of zero as
             ' zero.
             If IsNumeric(value) AndAlso value <> 0 Then
-                Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -151,7 +151,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                Me.m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -164,7 +164,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_ID"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -174,7 +174,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Vendor_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -184,7 +184,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -195,7 +195,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                Me.m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -208,7 +208,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Cust_ID"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -218,7 +218,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -227,7 +227,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_User_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -238,7 +238,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_User_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("User_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                Me.m_DataQuery.AddCriteria("User_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -251,7 +251,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "User_ID"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -261,7 +261,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_User_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -270,7 +270,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Contact_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -308,7 +308,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Contact_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -326,13 +326,13 @@ Public Class V_Customer_ContactQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' No trailing True here. This is the one branch whose call matches
                 ' SetWhere_Contact_Name_TX_Equals.
-                Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -347,7 +347,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Contact_Name_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -360,7 +360,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Contact_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Contact_Name_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Contact_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -369,7 +369,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Notes_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -401,7 +401,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -415,13 +415,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -435,7 +435,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Notes_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -445,7 +445,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Notes_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Notes_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Notes_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -453,7 +453,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Email_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -483,7 +483,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Email_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -497,13 +497,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -517,7 +517,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Email_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -527,7 +527,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Email_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Email_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Email_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -535,7 +535,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -559,7 +559,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Web_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -572,13 +572,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -592,7 +592,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Web_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -602,7 +602,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Web_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Web_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Web_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -613,7 +613,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -654,7 +654,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 ' The DataType is set explicitly on this branch, as in the DateTrunc filter. The
                 ' BETWEEN branch above does not set it.
@@ -674,7 +674,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -686,14 +686,14 @@ Public Class V_Customer_ContactQueryHelper
     ''' the Date default value and the filter is still added.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Strict less-than on Creat_DT. Like the greater-than filter, it is always added when called.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -701,7 +701,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -709,7 +709,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -733,7 +733,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -746,13 +746,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -766,7 +766,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Creat_BY"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -776,7 +776,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -786,7 +786,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -819,7 +819,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -836,7 +836,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -847,11 +847,11 @@ Public Class V_Customer_ContactQueryHelper
     ''' Takes a Date directly, so no culture-dependent parsing happens.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
@@ -859,7 +859,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -867,7 +867,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -891,7 +891,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -904,13 +904,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -924,7 +924,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Mod_BY"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -934,7 +934,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -943,7 +943,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -967,7 +967,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -980,13 +980,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1000,7 +1000,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1010,7 +1010,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1018,7 +1018,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown13_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1042,7 +1042,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown13_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1055,13 +1055,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1075,7 +1075,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomDropdown13"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1085,7 +1085,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown13_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDropdown13", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDropdown13", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1093,7 +1093,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown14_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1117,7 +1117,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown14_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1130,13 +1130,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1147,7 +1147,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomDropdown14"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1157,7 +1157,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown14_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDropdown14", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDropdown14", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1167,7 +1167,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_lblCustomDate15_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("lblCustomDate15", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDate15", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1198,7 +1198,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate15"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -1215,7 +1215,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate15"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -1226,11 +1226,11 @@ Public Class V_Customer_ContactQueryHelper
     ''' Takes a Date, so a Nothing argument becomes the Date default and is still added as a filter.
     ''' </summary>
     Public Sub SetWhere_lblCustomDate15_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate15", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate15", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate15_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate15", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate15", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate15_IsNull()
@@ -1238,7 +1238,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate15_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDate15", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDate15", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1247,7 +1247,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_lblCustomDate16_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("lblCustomDate16", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDate16", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1275,7 +1275,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate16"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -1292,7 +1292,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate16"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -1300,11 +1300,11 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate16_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate16", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate16", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate16_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate16", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate16", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate16_IsNull()
@@ -1312,7 +1312,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate16_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDate16", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDate16", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1320,7 +1320,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown17_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1344,7 +1344,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown17_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1357,13 +1357,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1374,7 +1374,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomDropdown17"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1384,7 +1384,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown17_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDropdown17", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDropdown17", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1393,7 +1393,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_lblCustomDate18_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("lblCustomDate18", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDate18", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1420,7 +1420,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate18"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -1437,7 +1437,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate18"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -1445,11 +1445,11 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate18_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate18", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate18", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate18_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate18", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate18", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate18_IsNull()
@@ -1457,7 +1457,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate18_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDate18", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDate18", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1466,7 +1466,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_lblCustomDate19_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("lblCustomDate19", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDate19", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1493,7 +1493,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate19"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -1510,7 +1510,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate19"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -1518,11 +1518,11 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate19_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate19", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate19", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate19_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate19", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate19", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate19_IsNull()
@@ -1530,7 +1530,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate19_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDate19", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDate19", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1539,7 +1539,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_lblCustomDate20_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("lblCustomDate20", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDate20", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1567,7 +1567,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate20"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -1584,7 +1584,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate20"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -1592,11 +1592,11 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate20_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate20", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate20", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate20_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate20", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate20", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate20_IsNull()
@@ -1604,7 +1604,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate20_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDate20", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDate20", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1612,7 +1612,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomText21_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1636,7 +1636,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomText21_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1649,13 +1649,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1666,7 +1666,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomText21"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1676,7 +1676,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomText21_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomText21", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomText21", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1685,7 +1685,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_lblCustomDate22_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                Me.m_DataQuery.AddCriteria("lblCustomDate22", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDate22", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1712,7 +1712,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate22"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -1729,7 +1729,7 @@ Public Class V_Customer_ContactQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "lblCustomDate22"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -1737,11 +1737,11 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate22_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate22", value, "DateTime", DataqueryOps.GREATER_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate22", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate22_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("lblCustomDate22", value, "DateTime", DataqueryOps.LESS_THAN)
+        Me.m_DataQuery.AddCriteria("lblCustomDate22", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_lblCustomDate22_IsNull()
@@ -1749,7 +1749,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDate22_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDate22", String.Empty, "DateTime", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDate22", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1757,7 +1757,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomText23_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1781,7 +1781,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomText23_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1794,13 +1794,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1811,7 +1811,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomText23"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1821,7 +1821,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomText23_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomText23", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomText23", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1830,7 +1830,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomBool24_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1854,7 +1854,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomBool24_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1868,13 +1868,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1888,7 +1888,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomBool24"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1898,7 +1898,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomBool24_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomBool24", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomBool24", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1906,7 +1906,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomBool25_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1930,7 +1930,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomBool25_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1940,13 +1940,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1957,7 +1957,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomBool25"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1967,7 +1967,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomBool25_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomBool25", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomBool25", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1975,7 +1975,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomBool26_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1999,7 +1999,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomBool26_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2009,13 +2009,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2026,7 +2026,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomBool26"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2036,7 +2036,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomBool26_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomBool26", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomBool26", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2044,7 +2044,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown27_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2068,7 +2068,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown27_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2081,13 +2081,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2098,7 +2098,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomDropdown27"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2108,7 +2108,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown27_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDropdown27", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDropdown27", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2116,7 +2116,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown28_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2140,7 +2140,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown28_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2153,13 +2153,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2170,7 +2170,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "lblCustomDropdown28"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2180,7 +2180,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown28_IsNotNull()
-        Me.m_DataQuery.AddCriteria("lblCustomDropdown28", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("lblCustomDropdown28", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2188,7 +2188,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2212,7 +2212,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2225,13 +2225,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2242,7 +2242,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Address_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2252,7 +2252,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Address_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Address_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Address_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2260,7 +2260,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2284,7 +2284,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2294,13 +2294,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2311,7 +2311,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "City_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2321,7 +2321,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_City_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("City_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("City_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2329,7 +2329,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_State_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2353,7 +2353,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2363,13 +2363,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2380,7 +2380,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "State_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2390,7 +2390,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_State_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("State_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("State_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2398,7 +2398,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2425,7 +2425,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2435,13 +2435,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2452,7 +2452,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Zip_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2462,7 +2462,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Zip_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Zip_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Zip_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2470,7 +2470,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2494,7 +2494,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2504,13 +2504,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2521,7 +2521,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Country_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2531,7 +2531,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Country_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Country_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Country_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2539,7 +2539,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Address_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2563,7 +2563,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Ref_Address_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2573,13 +2573,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2590,7 +2590,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Address_CD"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2600,7 +2600,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Ref_Address_CD_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ref_Address_CD", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Ref_Address_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2611,7 +2611,7 @@ Public Class V_Customer_ContactQueryHelper
             ' A zero or non-numeric value skips the filter. Out-of-range numeric text throws in
             ' CDec.
             If IsNumeric(value) AndAlso value <> 0 Then
-                Me.m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2622,7 +2622,7 @@ Public Class V_Customer_ContactQueryHelper
     Public Sub SetWhere_Address_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                Me.m_DataQuery.AddCriteria("Address_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                Me.m_DataQuery.AddCriteria("Address_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2635,7 +2635,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Address_ID"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2645,7 +2645,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Address_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Address_ID", String.Empty, "Decimal", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Address_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2655,7 +2655,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Home_Phone_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2683,7 +2683,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Home_Phone_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2696,13 +2696,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2716,7 +2716,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Home_Phone"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2726,7 +2726,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Home_Phone_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Home_Phone", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Home_Phone", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2734,7 +2734,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Home_Extension_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2758,7 +2758,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Home_Extension_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2768,13 +2768,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2785,7 +2785,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Home_Extension_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2795,7 +2795,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Home_Extension_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Home_Extension_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Home_Extension_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2803,7 +2803,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cell_Phone_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2827,7 +2827,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Cell_Phone_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2840,13 +2840,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2857,7 +2857,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Cell_Phone"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2867,7 +2867,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Cell_Phone_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Cell_Phone", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Cell_Phone", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2875,7 +2875,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cell_Extension_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2899,7 +2899,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Cell_Extension_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2909,13 +2909,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2926,7 +2926,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Cell_Extension_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2936,7 +2936,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Cell_Extension_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Cell_Extension_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Cell_Extension_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2944,7 +2944,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fax_Phone_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2968,7 +2968,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Fax_Phone_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2981,13 +2981,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2998,7 +2998,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Fax_Phone"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -3008,7 +3008,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Fax_Phone_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Fax_Phone", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Fax_Phone", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3016,7 +3016,7 @@ Public Class V_Customer_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fax_Extension_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3040,7 +3040,7 @@ Public Class V_Customer_ContactQueryHelper
 
     Public Sub SetWhere_Fax_Extension_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3050,13 +3050,13 @@ Public Class V_Customer_ContactQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -3067,7 +3067,7 @@ Public Class V_Customer_ContactQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Fax_Extension_TX"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -3077,7 +3077,7 @@ Public Class V_Customer_ContactQueryHelper
     End Sub
 
     Public Sub SetWhere_Fax_Extension_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Fax_Extension_TX", String.Empty, "String", DataqueryOps.NOTNULL)
+        Me.m_DataQuery.AddCriteria("Fax_Extension_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 

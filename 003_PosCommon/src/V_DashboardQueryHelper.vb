@@ -43,7 +43,7 @@ Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
                 ' zero acts as "no filter" here. For example, "12.50" becomes 12.5D. Parsing
                 ' follows the current culture's decimal separator.
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -77,7 +77,7 @@ Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Dept_ID"
-            Criteria.op = DataqueryOps.in
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -114,7 +114,7 @@ Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' This call omits the trailing True flag, which keeps it apart from
                 ' EqualsNoCase below.
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' This uses the same operator as SetWhere_Dept_Name_TX_Equals; only the
                 ' trailing True makes it the ignore-case form.
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -190,13 +190,13 @@ Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -211,7 +211,7 @@ Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Dept_Name_TX"
-            Criteria.op = DataqueryOps.in
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -244,7 +244,7 @@ Public Sub SetWhere_Dol_Sold_NR_Equals(ByVal value As String)
                 ' A zero amount cannot be filtered through Equals, because "0" and "0.00" both
                 ' add nothing.
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -275,7 +275,7 @@ Public Sub SetWhere_Dol_Sold_NR_GreaterThan(ByVal value As String)
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Dol_Sold_NR"
-            Criteria.op = DataqueryOps.in
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -308,7 +308,7 @@ Public Sub SetWhere_Sale_Dtl_DT_Equals(ByVal value As String)
                 ' IsDate and CDate both follow the current culture, so the day and month order
                 ' of text input depends on it.
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -347,13 +347,13 @@ Public Sub SetWhere_Sale_Dtl_DT_Range(ByVal StartValue As String, ByVal EndValue
                     RngCriteria.Endvalue = CDate(EndValue)
                     ' Both ends are inclusive. With TruncDate set, the parameter note says
                     ' only the date part is used, so the whole end day counts.
-                    RngCriteria.op = DataqueryOps.BetweenInclusive
+                    RngCriteria.op = DataqueryOps.Between
                     RngCriteria.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim RngCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     RngCriteria.colname = "Sale_Dtl_DT"
                     RngCriteria.value = CDate(StartValue)
-                    RngCriteria.op = DataqueryOps.Equals
+                    RngCriteria.op = DataqueryOps._Equals
                     RngCriteria.TruncDate = TruncDateField
                     ' When the end value is empty, this branch sets the same fields as
                     ' SetWhere_Sale_Dtl_DT_DateTrunc, with the caller's TruncDateField in
@@ -378,7 +378,7 @@ Public Sub SetWhere_Sale_Dtl_DT_DateTrunc(ByVal value As String)
                     Dim RngCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     RngCriteria.colname = "Sale_Dtl_DT"
                     RngCriteria.value = CDate(value)
-                    RngCriteria.op = DataqueryOps.Equals
+                    RngCriteria.op = DataqueryOps._Equals
                     RngCriteria.TruncDate = True
                     RngCriteria.DataType = "DateTime"
                 End If
@@ -438,7 +438,7 @@ Public Sub SetWhere_Transaction_Count_Equals(ByVal value As String)
                 ' because a zero value is read as no filter. IsNull or GreaterThan are the
                 ' other routes.
                 If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Transaction_Count", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Transaction_Count", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -471,7 +471,7 @@ Public Sub SetWhere_Transaction_Count_GreaterThan(ByVal value As String)
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Transaction_Count"
-            Criteria.op = DataqueryOps.in
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub

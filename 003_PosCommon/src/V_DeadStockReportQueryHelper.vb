@@ -32,7 +32,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 				' The value is converted to Decimal here, while _GreaterThan passes the text. A
 				' numeric string beyond the Decimal range, such as "1E30", passes IsNumeric and
 				' CDbl but throws OverflowException on this conversion.
-				m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -56,7 +56,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Item_ID"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -76,7 +76,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'ItemNo
 	Sub SetWhere_ItemNo_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -105,7 +105,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	''' </summary>
 	Sub SetWhere_ItemNo_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -121,7 +121,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 				' A Nothing QueryOption compares equal to String.Empty in Visual Basic, so it
 				' lands here as an equals without the trailing True.
-				m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
@@ -129,7 +129,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC", because an empty option was already taken
 				' by the "E" branch.
-				m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -141,7 +141,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "ItemNo"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -161,7 +161,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Mfg_Name_TX
 	Sub SetWhere_Mfg_Name_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Mfg_Name_TX_Contains(Value As String)
@@ -184,7 +184,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Mfg_Name_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -197,14 +197,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -213,7 +213,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Mfg_Name_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -230,7 +230,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Item_Name_TX
 	Sub SetWhere_Item_Name_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Item_Name_TX_Contains(Value As String)
@@ -253,7 +253,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Item_Name_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -265,14 +265,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -281,7 +281,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Item_Name_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -298,7 +298,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Style_TX
 	Sub SetWhere_Style_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Style_TX_Contains(Value As String)
@@ -321,7 +321,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Style_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -333,14 +333,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -349,7 +349,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Style_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -366,7 +366,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Size_Unit_TX
 	Sub SetWhere_Size_Unit_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Size_Unit_TX_Contains(Value As String)
@@ -389,7 +389,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Size_Unit_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -401,14 +401,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Size_Unit_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -417,7 +417,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Size_Unit_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -434,7 +434,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Color_Name_TX
 	Sub SetWhere_Color_Name_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Color_Name_TX_Contains(Value As String)
@@ -457,7 +457,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Color_Name_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -469,14 +469,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -485,7 +485,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Color_Name_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -506,7 +506,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			' _GreaterThan still accepts "0".
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 				' Numeric text beyond the Decimal range throws OverflowException here.
-				m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -526,7 +526,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Category_ID"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -543,7 +543,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Category_Name_TX
 	Sub SetWhere_Category_Name_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Category_Name_TX_Contains(Value As String)
@@ -566,7 +566,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Category_Name_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -578,14 +578,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -594,7 +594,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Category_Name_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -614,7 +614,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			' Zero is dropped as no filter, so Dept_ID 0 cannot be requested here.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 				' Numeric text beyond the Decimal range throws OverflowException here.
-				m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -631,7 +631,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Dept_ID"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -648,7 +648,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Dept_Name_TX
 	Sub SetWhere_Dept_Name_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Dept_Name_TX_Contains(Value As String)
@@ -671,7 +671,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Dept_Name_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -683,14 +683,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -699,7 +699,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Dept_Name_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -719,7 +719,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			' Zero is dropped as no filter, so Sub_Category_ID 0 cannot be requested here.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 				' Numeric text beyond the Decimal range throws OverflowException here.
-				m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -736,7 +736,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Sub_Category_ID"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -753,7 +753,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Sub_Category_Name_TX
 	Sub SetWhere_Sub_Category_Name_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Sub_Category_Name_TX_Contains(Value As String)
@@ -776,7 +776,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Sub_Category_Name_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -788,14 +788,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -804,7 +804,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Sub_Category_Name_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -824,7 +824,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			' Zero is dropped as no filter, so Store_ID 0 cannot be requested here.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 				' Numeric text beyond the Decimal range throws OverflowException here.
-				m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -841,7 +841,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Store_ID"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -858,7 +858,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	'Store_Name_TX
 	Sub SetWhere_Store_Name_TX_Equals(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Sub SetWhere_Store_Name_TX_Contains(Value As String)
@@ -881,7 +881,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 	
 	Sub SetWhere_Store_Name_TX_EqualsNoCase(Value As String)
 		If value<> Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -893,14 +893,14 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 				' This branch is reached only for "ENC".
-				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -909,7 +909,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Store_Name_TX"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -931,7 +931,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			' quantities.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 				' Numeric text beyond the Decimal range throws OverflowException here.
-				m_DataQuery.AddCriteria("Qty_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Qty_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -954,7 +954,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 		If values.Count > 0 Then
 			Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			c.colname = "Qty_Sold_NR"
-			c.op = DataqueryOps.InList
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -976,7 +976,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 			If IsDate(value) Then
 				' No TruncDate is set here. SetWhere_Sale_DT_DateTrunc builds the same comparison
 				' with TruncDate True.
-				m_DataQuery.AddCriteria("Sale_DT", CType(value, System.DateTime), "DateTime", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sale_DT", CType(value, System.DateTime), "DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1005,7 +1005,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 				' Both ends are parsed with the current culture.
 				c.value = CType(StartValue, System.DateTime)
 				c.Endvalue = CType(EndValue, System.DateTime)
-				c.op = DataqueryOps.Range
+				c.op = DataqueryOps.Between
 				c.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				' Start-only input becomes a match on that one date, not an open-ended range from
@@ -1013,7 +1013,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 				Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				c.colname = "Sale_DT"
 				c.value = CType(StartValue, DateTime)
-				c.op = DataqueryOps.Equals
+				c.op = DataqueryOps._Equals
 				c.TruncDate = TruncDateField
 				c.DataType = "DateTime"
 			End If
@@ -1029,7 +1029,7 @@ Public Class V_DeadStockReportQueryHelper : Inherits BaseQueryHelper
 				Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				c.colname = "Sale_DT"
 				c.value = CType(value, DateTime)
-				c.op = DataqueryOps.Equals
+				c.op = DataqueryOps._Equals
 				c.TruncDate = True
 				c.DataType = "DateTime"
 			End If

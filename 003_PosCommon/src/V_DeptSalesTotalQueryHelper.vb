@@ -16,7 +16,7 @@ Public Class V_DeptSalesTotalQueryHelper
         ' column stays unfiltered. Null, blank and non-numeric text are ignored too. An accepted
         ' value goes through CDec before it is passed as a Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dol_Sold_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dol_Sold_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "Dol_Sold_Nr"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -64,7 +64,7 @@ Public Class V_DeptSalesTotalQueryHelper
     Public Sub SetWhere_NonTaxableSales_Equals(ByVal value As String)
         ' Zero, blank and non-numeric values are ignored, as in Dol_Sold_Nr_Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("NonTaxableSales", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("NonTaxableSales", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -82,7 +82,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "NonTaxableSales"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -103,7 +103,7 @@ Public Class V_DeptSalesTotalQueryHelper
     Public Sub SetWhere_TaxableSales_Equals(ByVal value As String)
         ' Zero, blank and non-numeric values are ignored, as in Dol_Sold_Nr_Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("TaxableSales", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("TaxableSales", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -121,7 +121,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "TaxableSales"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -142,7 +142,7 @@ Public Class V_DeptSalesTotalQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         ' A Dept_ID of zero cannot be filtered for here, because zero is ignored.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -160,7 +160,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "Dept_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -184,7 +184,7 @@ Public Class V_DeptSalesTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -211,7 +211,7 @@ Public Class V_DeptSalesTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -228,7 +228,7 @@ Public Class V_DeptSalesTotalQueryHelper
                 Exit Sub
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If QueryOption = "SW" Then
@@ -240,7 +240,7 @@ Public Class V_DeptSalesTotalQueryHelper
                 Exit Sub
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
                 Exit Sub
             End If
         End If
@@ -254,7 +254,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "Dept"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -278,7 +278,7 @@ Public Class V_DeptSalesTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -301,14 +301,14 @@ Public Class V_DeptSalesTotalQueryHelper
                     .colname = "Sale_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -324,7 +324,7 @@ Public Class V_DeptSalesTotalQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -361,7 +361,7 @@ Public Class V_DeptSalesTotalQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         ' A Store_ID of zero cannot be filtered for here, because zero is ignored.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -379,7 +379,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "Store_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -400,7 +400,7 @@ Public Class V_DeptSalesTotalQueryHelper
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
         ' A Reg_Num_NR of zero cannot be filtered for here, because zero is ignored.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -418,7 +418,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "Reg_Num_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -439,7 +439,7 @@ Public Class V_DeptSalesTotalQueryHelper
     Public Sub SetWhere_Users_UserID_Equals(ByVal value As String)
         ' A Users_UserID of zero cannot be filtered for here, because zero is ignored.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -457,7 +457,7 @@ Public Class V_DeptSalesTotalQueryHelper
             Dim o_criteria = Me.DataQuery.NewQueryCriteria
             With o_criteria
                 .colname = "Users_UserID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

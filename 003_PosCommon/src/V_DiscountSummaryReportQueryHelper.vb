@@ -17,7 +17,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
                 ' AndAlso stops CDbl from running unless IsNumeric has passed, because CDbl on
                 ' text such as "abc" throws InvalidCastException.
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -45,7 +45,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Store_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -68,7 +68,7 @@ Public Class V_DiscountSummaryReportQueryHelper
     Public Sub SetWhere_StoreName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'Add field by calling parameterized method
-            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -99,7 +99,7 @@ Public Class V_DiscountSummaryReportQueryHelper
     Public Sub SetWhere_StoreName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'Add field by calling parameterized method
-            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -111,13 +111,13 @@ Public Class V_DiscountSummaryReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -131,7 +131,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "StoreName"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -153,7 +153,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
-                m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Discount_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -179,7 +179,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Ref_Discount_Level_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -198,7 +198,7 @@ Public Class V_DiscountSummaryReportQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'Add field by calling parameterized method
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -222,7 +222,7 @@ Public Class V_DiscountSummaryReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'Add field by calling parameterized method
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -234,13 +234,13 @@ Public Class V_DiscountSummaryReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -253,7 +253,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Name_TX"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -269,7 +269,7 @@ Public Class V_DiscountSummaryReportQueryHelper
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'Add field by calling parameterized method
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(ByVal value As String)
@@ -293,7 +293,7 @@ Public Class V_DiscountSummaryReportQueryHelper
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             'Add field by calling parameterized method
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -305,13 +305,13 @@ Public Class V_DiscountSummaryReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -324,7 +324,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Ref_Sale_Dtl_CD"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -346,7 +346,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsDate(value) Then
 
-                m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -373,7 +373,7 @@ Public Class V_DiscountSummaryReportQueryHelper
                 dqc.colname = "Trans_DT"
                 dqc.value = CDate(StartValue)
                 dqc.Endvalue = CDate(EndValue)
-                dqc.op = GalriVik.DataqueryOps.Range
+                dqc.op = GalriVik.DataqueryOps.Between
                 dqc.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -383,7 +383,7 @@ Public Class V_DiscountSummaryReportQueryHelper
                 Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Trans_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.Equals
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
 
@@ -407,7 +407,7 @@ Public Class V_DiscountSummaryReportQueryHelper
                 Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dqc.colname = "Trans_DT"
                 dqc.value = CDate(value)
-                dqc.op = GalriVik.DataqueryOps.Equals
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = True
                 dqc.DataType = "DateTime"
 
@@ -444,7 +444,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
-                m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -470,7 +470,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Amnt_Nr"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -492,7 +492,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
-                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -518,7 +518,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Qty"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -539,7 +539,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
-                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -565,7 +565,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Reg_Num_NR"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -586,7 +586,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
-                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -612,7 +612,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "Users_UserID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -633,7 +633,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
-                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -659,7 +659,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "User_ID"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If
@@ -680,7 +680,7 @@ Public Class V_DiscountSummaryReportQueryHelper
             'Add field by calling parameterized method
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
-                m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             Else
             End If
         End If
@@ -706,7 +706,7 @@ Public Class V_DiscountSummaryReportQueryHelper
 
             Dim dqc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqc.colname = "POS_Sale_NR"
-            dqc.op = GalriVik.DataqueryOps.In
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
 
         End If

@@ -19,7 +19,7 @@ Public Class V_GiftCardActivityReportQueryHelper
     Public Sub SetWhere_Card_No_TX_Equals(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
             ' The plain equality call omits the extra flag that the other string operators pass.
-            m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class V_GiftCardActivityReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
-            m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -61,13 +61,13 @@ Public Class V_GiftCardActivityReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Card_No_TX", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -82,7 +82,7 @@ Public Class V_GiftCardActivityReportQueryHelper
             ' values themselves is left to the query.
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c.colname = "Card_No_TX"
-            c.op = DataqueryOps.IN
+            c.op = DataqueryOps.InQuery
             ' Keeps a reference to the caller's list as given, not a copy.
             c.StaticInValues = values
         End If
@@ -99,7 +99,7 @@ Public Class V_GiftCardActivityReportQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -123,7 +123,7 @@ Public Class V_GiftCardActivityReportQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -135,13 +135,13 @@ Public Class V_GiftCardActivityReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c.colname = "Activ_YN"
-            c.op = DataqueryOps.IN
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class V_GiftCardActivityReportQueryHelper
     Public Sub SetWhere_Trans_DT_Equals(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
             If (IsDate([value])) Then
-                m_DataQuery.AddCriteria("Trans_DT", CDate([value]), "DateTime", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Trans_DT", CDate([value]), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -203,7 +203,7 @@ Public Class V_GiftCardActivityReportQueryHelper
                 Dim c As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                 c.colname = "Trans_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.EQ
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -220,7 +220,7 @@ Public Class V_GiftCardActivityReportQueryHelper
                 Dim c As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                 c.colname = "Trans_DT"
                 c.value = CDate([value])
-                c.op = DataqueryOps.EQ
+                c.op = DataqueryOps._Equals
                 c.TruncDate = True
                 c.DataType = "DateTime"
             End If
@@ -231,11 +231,11 @@ Public Class V_GiftCardActivityReportQueryHelper
     ''' Takes a DateTime, so no parsing or blank check is done. DateTime.MinValue is added as given.
     ''' </summary>
     Public Sub SetWhere_Trans_DT_GreaterThan(ByVal [value] As System.DateTime)
-        m_DataQuery.AddCriteria("Trans_DT", [value], "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Trans_DT", [value], "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Trans_DT_LessThan(ByVal [value] As System.DateTime)
-        m_DataQuery.AddCriteria("Trans_DT", [value], "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Trans_DT", [value], "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Trans_DT_IsNull()
@@ -256,7 +256,7 @@ Public Class V_GiftCardActivityReportQueryHelper
             ' regional settings.
             If (IsNumeric([value])) Then
                 If (CDbl([value]) <> 0) Then
-                    m_DataQuery.AddCriteria("Amnt_NR", CDec([value]), "Decimal", DataqueryOps.EQ)
+                    m_DataQuery.AddCriteria("Amnt_NR", CDec([value]), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -269,7 +269,7 @@ Public Class V_GiftCardActivityReportQueryHelper
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
             If (IsNumeric([value])) Then
-                m_DataQuery.AddCriteria("Amnt_NR", [value], "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Amnt_NR", [value], "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -281,7 +281,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c.colname = "Amnt_NR"
-            c.op = DataqueryOps.IN
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
             If (IsNumeric([value])) Then
                 If (CDbl([value]) <> 0) Then
-                    m_DataQuery.AddCriteria("Reg_No_NR", CDec([value]), "Decimal", DataqueryOps.EQ)
+                    m_DataQuery.AddCriteria("Reg_No_NR", CDec([value]), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -313,7 +313,7 @@ Public Class V_GiftCardActivityReportQueryHelper
     Public Sub SetWhere_Reg_No_NR_GreaterThan(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
             If (IsNumeric([value])) Then
-                m_DataQuery.AddCriteria("Reg_No_NR", [value], "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Reg_No_NR", [value], "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c.colname = "Reg_No_NR"
-            c.op = DataqueryOps.IN
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -337,7 +337,7 @@ Public Class V_GiftCardActivityReportQueryHelper
 
     Public Sub SetWhere_Auth_YN_Equals(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
-            m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -361,7 +361,7 @@ Public Class V_GiftCardActivityReportQueryHelper
 
     Public Sub SetWhere_Auth_YN_EqualsNoCase(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
-            m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -373,13 +373,13 @@ Public Class V_GiftCardActivityReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Auth_YN", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -388,7 +388,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c.colname = "Auth_YN"
-            c.op = DataqueryOps.IN
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -403,7 +403,7 @@ Public Class V_GiftCardActivityReportQueryHelper
 
     Public Sub SetWhere_Desc_Tx_Equals(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
-            m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -427,7 +427,7 @@ Public Class V_GiftCardActivityReportQueryHelper
 
     Public Sub SetWhere_Desc_Tx_EqualsNoCase(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
-            m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -439,13 +439,13 @@ Public Class V_GiftCardActivityReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = System.String.Empty)) Then
-                m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Desc_Tx", [value], "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c.colname = "Desc_Tx"
-            c.op = DataqueryOps.IN
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -474,7 +474,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
             If (IsNumeric([value])) Then
                 If (CDbl([value]) <> 0) Then
-                    m_DataQuery.AddCriteria("Sale_ID", CDec([value]), "Decimal", DataqueryOps.EQ)
+                    m_DataQuery.AddCriteria("Sale_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -486,7 +486,7 @@ Public Class V_GiftCardActivityReportQueryHelper
     Public Sub SetWhere_Sale_ID_GreaterThan(ByVal [value] As String)
         If (Not [value] Is Nothing AndAlso Not System.String.IsNullOrEmpty([value].Trim())) Then
             If (IsNumeric([value])) Then
-                m_DataQuery.AddCriteria("Sale_ID", [value], "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Sale_ID", [value], "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -498,7 +498,7 @@ Public Class V_GiftCardActivityReportQueryHelper
         If (values.Count > 0) Then
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             c.colname = "Sale_ID"
-            c.op = DataqueryOps.IN
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub

@@ -22,7 +22,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
         ' box leaves Card_No_TX unfiltered. The trim is only for this check; the untrimmed value
         ' is what gets passed on.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -58,7 +58,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' "Starts with" is expressed with the Like operator; there is no separate StartsWith
             ' operator in this call.
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Like, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
     Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from SetWhere_Card_No_TX_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -114,13 +114,13 @@ Public Class V_GiftCardBalancesReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Like, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -133,7 +133,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
         If (values.Count > 0) Then
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Card_No_TX"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub
@@ -151,7 +151,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
         ' a Decimal. IsNumeric is checked before CDbl and CDec, so non-numeric text never reaches
         ' a conversion.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -170,7 +170,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
         If (values.Count > 0) Then
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Amnt_NR"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub
@@ -187,7 +187,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
         ' IsDate is checked before CDate, so text that cannot be parsed adds nothing instead of
         ' throwing. Both use the current culture, and the time part must match exactly.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -218,7 +218,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
                 Dim dtq As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dtq.colname = "Trans_DT"
                 dtq.value = CDate(StartValue)
-                dtq.op = GalriVik.DataqueryOps.Equal
+                dtq.op = GalriVik.DataqueryOps._Equals
                 dtq.TruncDate = TruncDateField
                 ' DataType is set in this branch and in DateTrunc, but not in the BETWEEN branch
                 ' above.
@@ -234,7 +234,7 @@ Public Class V_GiftCardBalancesReportQueryHelper
             Dim dtq As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dtq.colname = "Trans_DT"
             dtq.value = CDate(value)
-            dtq.op = GalriVik.DataqueryOps.Equal
+            dtq.op = GalriVik.DataqueryOps._Equals
             ' TruncDate is always True here, whatever the caller wants, unlike the three-argument
             ' Range overload.
             dtq.TruncDate = True

@@ -21,7 +21,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         ' A Payment_Name_TX value that is Nothing, empty or only whitespace is ignored. The check
         ' trims, but the value passed on keeps any surrounding spaces.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -56,7 +56,7 @@ Public Class V_GiftCardDailyReportQueryHelper
     Public Sub SetWhere_Payment_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Starts-with matching goes through the Like operator.
-            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Like, True)
+            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class V_GiftCardDailyReportQueryHelper
     Public Sub SetWhere_Payment_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same call as SetWhere_Payment_Name_TX_Equals except for the trailing True argument.
-            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -112,13 +112,13 @@ Public Class V_GiftCardDailyReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Like, True)
+                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -132,7 +132,7 @@ Public Class V_GiftCardDailyReportQueryHelper
             ' of calling AddCriteria.
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Payment_Name_TX"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         ' as a Decimal. The numeric check comes before CDbl, so text like "abc" cannot make the
         ' conversion throw.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -171,7 +171,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         If (values.Count > 0) Then
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Amount_NR"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub
@@ -188,7 +188,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         ' IsDate guards CDate, so unparsable text is skipped rather than thrown on. Parsing
         ' follows the current culture, and a stored time must match exactly.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -218,7 +218,7 @@ Public Class V_GiftCardDailyReportQueryHelper
                 Dim dtq As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 dtq.colname = "Pay_DT"
                 dtq.value = CDate(StartValue)
-                dtq.op = GalriVik.DataqueryOps.Equal
+                dtq.op = GalriVik.DataqueryOps._Equals
                 dtq.TruncDate = TruncDateField
                 ' Only this branch and DateTrunc set DataType to "DateTime"; the BETWEEN branch
                 ' does not set it.
@@ -234,7 +234,7 @@ Public Class V_GiftCardDailyReportQueryHelper
             Dim dtq As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             dtq.colname = "Pay_DT"
             dtq.value = CDate(value)
-            dtq.op = GalriVik.DataqueryOps.Equal
+            dtq.op = GalriVik.DataqueryOps._Equals
             ' Truncation cannot be turned off here, unlike the Range overload that takes
             ' TruncDateField.
             dtq.TruncDate = True
@@ -271,7 +271,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         ' A Ref_Sale_Pay_CD that is Nothing or only whitespace adds nothing. The value is compared
         ' exactly and is not trimmed.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -305,7 +305,7 @@ Public Class V_GiftCardDailyReportQueryHelper
     Public Sub SetWhere_Ref_Sale_Pay_CD_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' StartsWith is carried by the Like operator.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Like, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -339,7 +339,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True argument sets this apart from
             ' SetWhere_Ref_Sale_Pay_CD_Equals.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -360,13 +360,13 @@ Public Class V_GiftCardDailyReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Like, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -378,7 +378,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         If (values.Count > 0) Then
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Ref_Sale_Pay_CD"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub
@@ -395,7 +395,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         ' Store_ID is filtered as a Decimal, and zero is treated as no filter. For example, "0"
         ' adds nothing, while "3" adds Store_ID = 3.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -415,7 +415,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         If (values.Count > 0) Then
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Store_ID"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub
@@ -432,7 +432,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         ' The value must be numeric and non-zero. "0" adds nothing, while "2" adds Reg_Num_NR = 2
         ' as a Decimal.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -452,7 +452,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         If (values.Count > 0) Then
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Reg_Num_NR"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub
@@ -469,7 +469,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         ' Users_UserID is compared as a Decimal, and a zero id is ignored. "0" adds nothing, while
         ' "7" adds Users_UserID = 7.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -490,7 +490,7 @@ Public Class V_GiftCardDailyReportQueryHelper
         If (values.Count > 0) Then
             Dim dtq As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dtq.colname = "Users_UserID"
-            dtq.op = GalriVik.DataqueryOps.StaticIn
+            dtq.op = GalriVik.DataqueryOps.InQuery
             dtq.StaticInValues = values
         End If
     End Sub

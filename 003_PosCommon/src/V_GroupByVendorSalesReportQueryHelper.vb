@@ -20,7 +20,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         ' current culture. A string such as "1E30" passes IsNumeric and the zero test but is
         ' beyond Decimal range, so CDec throws OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -40,7 +40,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -65,7 +65,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         ' True flag that SetWhere_SKU_TX_EqualsNoCase passes, and that flag is the only difference
         ' between the two.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_SKU_TX_Contains(ByVal value As String)
@@ -87,7 +87,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -116,7 +116,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
             ' without the no-case flag. Or evaluates both comparisons, which has no side effect
             ' here.
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -131,7 +131,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
             ' only for "ENC". Moving it above the E branch would change the default for an empty
             ' option to the no-case form.
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -144,7 +144,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SKU_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -163,7 +163,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         ' Same guard as SetWhere_Item_ID_Equals. Because zero counts as no filter, a filter of Qty
         ' = 0 cannot be made through this setter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -179,7 +179,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Qty"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -198,7 +198,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         ' Same guard as SetWhere_Item_ID_Equals. "0" or "0.00" adds nothing, so rows with a zero
         ' ExtPrice cannot be singled out through this setter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -213,7 +213,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "ExtPrice"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -231,7 +231,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         ' Same guard as SetWhere_Item_ID_Equals: blank, non-numeric and zero input add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -243,7 +243,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Dept_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -261,7 +261,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         ' Same guard as SetWhere_Item_ID_Equals: blank, non-numeric and zero input add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -273,7 +273,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Category_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         ' Same guard as SetWhere_Item_ID_Equals: blank, non-numeric and zero input add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -303,7 +303,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Sub_Category_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -320,7 +320,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Account_TX</param>
     Public Sub SetWhere_Account_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Account_TX_Contains(ByVal value As String)
@@ -340,7 +340,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -363,7 +363,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -375,7 +375,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -384,7 +384,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Account_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -401,7 +401,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Dept</param>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
@@ -421,7 +421,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -444,7 +444,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -456,7 +456,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -465,7 +465,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Dept"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -482,7 +482,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Category</param>
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(ByVal value As String)
@@ -502,7 +502,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -525,7 +525,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -537,7 +537,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -546,7 +546,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Category"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -563,7 +563,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for SubCategory</param>
     Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_SubCategory_Contains(ByVal value As String)
@@ -583,7 +583,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -606,7 +606,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -618,7 +618,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -627,7 +627,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SubCategory"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -645,7 +645,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         ' Same guard as SetWhere_Item_ID_Equals. A Store_ID of zero is treated as no store filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -657,7 +657,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Store_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -674,7 +674,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for mfgname</param>
     Public Sub SetWhere_mfgname_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_mfgname_Contains(ByVal value As String)
@@ -694,7 +694,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_mfgname_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -717,7 +717,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -729,7 +729,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("mfgname", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -738,7 +738,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "mfgname"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -755,7 +755,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Style_TX</param>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -775,7 +775,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -798,7 +798,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -810,7 +810,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -819,7 +819,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Style_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -836,7 +836,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Size_TX</param>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -856,7 +856,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -879,7 +879,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -891,7 +891,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -900,7 +900,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Size_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -917,7 +917,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Name_TX</param>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -937,7 +937,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -960,7 +960,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -972,7 +972,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -981,7 +981,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -999,7 +999,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         ' Same guard as SetWhere_Item_ID_Equals: blank, non-numeric and zero input add nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -1011,7 +1011,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Mfg_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1031,7 +1031,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         ' the string using the current culture. Any time part in the input is kept in the
         ' criterion. SetWhere_Sale_DT_DateTrunc is the form that forces TruncDate on.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1059,7 +1059,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 crit.colname = "Sale_DT"
                 crit.value = CDate(StartValue)
-                crit.op = DataqueryOps.Equals
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -1073,7 +1073,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             crit.colname = "Sale_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -1104,7 +1104,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for vendorname</param>
     Public Sub SetWhere_vendorname_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_vendorname_Contains(ByVal value As String)
@@ -1124,7 +1124,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_vendorname_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1147,7 +1147,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1159,7 +1159,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1168,7 +1168,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "vendorname"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1185,7 +1185,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for VendorPartNo</param>
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
@@ -1205,7 +1205,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1228,7 +1228,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1240,7 +1240,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1249,7 +1249,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "VendorPartNo"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1268,7 +1268,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         ' Same guard as SetWhere_Item_ID_Equals. A vendorid of zero is treated as no vendor
         ' filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("vendorid", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("vendorid", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_vendorid_GreaterThan(ByVal value As String)
@@ -1280,7 +1280,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "vendorid"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1297,7 +1297,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for defaultyn</param>
     Public Sub SetWhere_defaultyn_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_defaultyn_Contains(ByVal value As String)
@@ -1317,7 +1317,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_defaultyn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1340,7 +1340,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1352,7 +1352,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("defaultyn", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1361,7 +1361,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "defaultyn"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1378,7 +1378,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for exclude_from_report_yn</param>
     Public Sub SetWhere_exclude_from_report_yn_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_exclude_from_report_yn_Contains(ByVal value As String)
@@ -1398,7 +1398,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_exclude_from_report_yn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1421,7 +1421,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1433,7 +1433,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1442,7 +1442,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "exclude_from_report_yn"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1462,7 +1462,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         ' 0 cannot be filtered through this setter; SetWhere_Item_Count_NR_GreaterThan accepts
         ' zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_Count_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Count_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Count_NR_GreaterThan(ByVal value As String)
@@ -1474,7 +1474,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_Count_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1491,7 +1491,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Store_Number_TX</param>
     Public Sub SetWhere_Store_Number_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_Number_TX_Contains(ByVal value As String)
@@ -1511,7 +1511,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Store_Number_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1534,7 +1534,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1546,7 +1546,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1555,7 +1555,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Store_Number_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1572,7 +1572,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     ''' <param name="value">Value to be checked and set for Modifiers_TX</param>
     Public Sub SetWhere_Modifiers_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Modifiers_TX_Contains(ByVal value As String)
@@ -1592,7 +1592,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
     End Sub
     Public Sub SetWhere_Modifiers_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1615,7 +1615,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
                 Return
             End If
             If QueryOption = "SW" Then
@@ -1627,7 +1627,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
                 Return
             End If
             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
                 Return
             End If
         End If
@@ -1636,7 +1636,7 @@ Public Class V_GroupByVendorSalesReportQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Modifiers_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

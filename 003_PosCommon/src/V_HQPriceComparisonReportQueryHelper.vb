@@ -16,7 +16,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         ' Zero adds no filter, so "0" acts like a blank box. The value must pass IsNumeric and the
         ' CDbl test before CDec converts it, and only the converted Decimal is handed on.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -36,7 +36,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Item_ID"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -65,7 +65,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         ' Whitespace-only input adds no filter. Input that passes is handed on as given,
         ' untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -97,7 +97,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -115,13 +115,13 @@ Public Class V_HQPriceComparisonReportQueryHelper
                 ' An empty code is matched here first, so it always gets the Equals filter without
                 ' the True flag.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -133,7 +133,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Name_TX"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -155,7 +155,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String")
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -183,7 +183,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -198,13 +198,13 @@ Public Class V_HQPriceComparisonReportQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -216,7 +216,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "PLU_TX"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -237,7 +237,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String")
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -265,7 +265,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -280,13 +280,13 @@ Public Class V_HQPriceComparisonReportQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -298,7 +298,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "UPC_TX"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         ' Blank, non-numeric or zero input adds no filter, so a cost of exactly 0 cannot be
         ' searched for here.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -342,7 +342,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Cost_NR"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -366,7 +366,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         ' Blank, non-numeric or zero input adds no filter, so a selling price of exactly 0 cannot
         ' be searched for here.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Selling_Price_NR", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Selling_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -386,7 +386,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Selling_Price_NR"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -408,7 +408,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String")
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -436,7 +436,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -451,13 +451,13 @@ Public Class V_HQPriceComparisonReportQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -469,7 +469,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "VendorPartNo"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -493,7 +493,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         ' Blank, non-numeric or zero input adds no filter, so a case quantity of 0 cannot be
         ' searched for here.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -512,7 +512,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Case_Qty_NR"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -536,7 +536,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         ' Blank, non-numeric or zero input adds no filter, and only the converted Decimal is
         ' handed on.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -555,7 +555,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Vendor_ID"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -579,7 +579,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         ' Blank, non-numeric or zero input adds no filter, and only the converted Decimal is
         ' handed on.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -598,7 +598,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Store_Catalog_ID"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -619,7 +619,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_Store_Catalog_Name_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String")
+            m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -647,7 +647,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
     Public Sub SetWhere_Store_Catalog_Name_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -662,13 +662,13 @@ Public Class V_HQPriceComparisonReportQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Store_Catalog_Name", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -680,7 +680,7 @@ Public Class V_HQPriceComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Store_Catalog_Name"
-            dqc.op = DataqueryOps.OpIn
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub

@@ -20,7 +20,7 @@ Public Class V_HQVendorCatalogQueryHelper
         ' for zero. A numeric string beyond Decimal's range, such as "1E30", passes IsNumeric and
         ' CDbl but makes CDec throw OverflowException.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -33,7 +33,7 @@ Public Class V_HQVendorCatalogQueryHelper
         ' Unlike _Equals, this guard lets zero and negative values through. Passing "0" adds a
         ' condition that the column be greater than zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -51,7 +51,7 @@ Public Class V_HQVendorCatalogQueryHelper
             ' and StaticInValues are set on it.
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Vendor_Catalog_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -61,14 +61,14 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' Takes no input and has no guard, so every call adds a condition.
     ''' </summary>
     Public Sub SetWhere_Vendor_Catalog_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Takes no input and has no guard, so every call adds a condition.
     ''' </summary>
     Public Sub SetWhere_Vendor_Catalog_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -80,7 +80,7 @@ Public Class V_HQVendorCatalogQueryHelper
         ' text such as "   " adds no condition. Text that passes is stored untrimmed, so " Apple"
         ' keeps its leading space in the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -90,7 +90,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -99,7 +99,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -108,7 +108,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -132,15 +132,15 @@ Public Class V_HQVendorCatalogQueryHelper
             ' QueryOption is compared with VB string equality, where Nothing equals String.Empty.
             ' A Nothing option therefore takes the exact-match branch below.
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -154,7 +154,7 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -164,11 +164,11 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' Always adds a condition; there is no input to check.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Name_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Name_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Name_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Name_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -176,7 +176,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -186,7 +186,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -199,18 +199,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Dept_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Dept_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Dept_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Dept_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Dept_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Dept_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Dept_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -218,7 +218,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -228,7 +228,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -241,18 +241,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Category_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Category_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Category_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Category_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Category_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Category_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Category_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -261,25 +261,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Category_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Category_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Category_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Category_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -288,7 +288,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -299,15 +299,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Vendor_Category_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -321,18 +321,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Vendor_Category_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Vendor_Category_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Vendor_Category_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Category_Name_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -340,7 +340,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -350,7 +350,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -363,18 +363,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Sub_Category_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Sub_Category_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Sub_Category_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Sub_Category_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Sub_Category_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -382,25 +382,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -409,7 +409,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -420,15 +420,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -441,18 +441,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Size_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Size_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Size_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Size_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Size_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Size_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Size_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -461,7 +461,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -482,18 +482,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ref_Unit_CD"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Ref_Unit_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ref_Unit_CD_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -501,25 +501,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -528,7 +528,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -539,15 +539,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Mfg_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -560,18 +560,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Mfg_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Mfg_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Mfg_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Mfg_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mfg_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mfg_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Mfg_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -579,25 +579,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -606,7 +606,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -617,15 +617,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Image_Url_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -638,18 +638,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Image_Url_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Image_Url_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Image_Url_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Image_Url_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Image_Url_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Image_Url_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -657,25 +657,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -684,7 +684,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -695,15 +695,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -716,18 +716,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Creat_BY"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Creat_BY", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Creat_BY", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -737,7 +737,7 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         ' IsDate runs before CDate, which would throw InvalidCastException on text it cannot read.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -766,13 +766,13 @@ Public Class V_HQVendorCatalogQueryHelper
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.BETWEEN_CI
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -789,7 +789,7 @@ Public Class V_HQVendorCatalogQueryHelper
             qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
 
@@ -801,7 +801,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' including one for Nothing, which VB turns into DateTime.MinValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GREATER_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -809,18 +809,18 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' gives DateTime.MinValue.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LESS_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
     ''' Always adds a condition; there is no input to check.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", "", "DateTime", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Creat_DT", "", "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", "", "DateTime", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Creat_DT", "", "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -828,25 +828,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -855,7 +855,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -865,15 +865,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -886,18 +886,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Mod_BY"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Mod_BY", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Mod_BY", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -906,7 +906,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -933,13 +933,13 @@ Public Class V_HQVendorCatalogQueryHelper
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.BETWEEN_CI
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -955,7 +955,7 @@ Public Class V_HQVendorCatalogQueryHelper
             qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
 
@@ -966,22 +966,22 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' No guard, so every call adds a condition. Nothing arrives as DateTime.MinValue.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GREATER_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' No guard, so every call adds a less-than condition on Mod_DT.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LESS_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", "", "DateTime", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Mod_DT", "", "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", "", "DateTime", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Mod_DT", "", "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -989,25 +989,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1016,7 +1016,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1026,15 +1026,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1047,18 +1047,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Activ_YN"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Activ_YN", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Activ_YN", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1066,25 +1066,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1093,7 +1093,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1104,15 +1104,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Dept(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1125,18 +1125,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Dept"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Dept_IsNull()
-        Me.m_DataQuery.AddCriteria("Dept", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Dept", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Dept_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Dept", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Dept", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1145,25 +1145,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Category_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1172,7 +1172,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1183,15 +1183,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Category(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1204,18 +1204,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Category"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Category_IsNull()
-        Me.m_DataQuery.AddCriteria("Category", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Category", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Category_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Category", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Category", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1224,25 +1224,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1251,7 +1251,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1261,15 +1261,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Sub_Category(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1282,18 +1282,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Sub_Category"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Sub_Category_IsNull()
-        Me.m_DataQuery.AddCriteria("Sub_Category", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Sub_Category", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Sub_Category_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Sub_Category", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Sub_Category", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1301,25 +1301,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1328,7 +1328,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1339,15 +1339,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Unit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1360,18 +1360,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Unit_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Unit_Name_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unit_Name_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Unit_Name_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unit_Name_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1379,25 +1379,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1406,7 +1406,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1416,15 +1416,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_TransmitToScale_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1437,18 +1437,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "TransmitToScale_YN"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1457,25 +1457,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_PLU_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_PLU_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1484,7 +1484,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1494,15 +1494,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_PLU_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1515,18 +1515,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "PLU_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_PLU_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("PLU_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("PLU_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_PLU_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("PLU_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("PLU_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1535,7 +1535,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1545,7 +1545,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1557,18 +1557,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Wrapped_Tare_Wght_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1576,7 +1576,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1585,7 +1585,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1597,18 +1597,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Unwrapped_Tare_Wght_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1617,25 +1617,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ingredients_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ingredients_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ingredients_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1644,7 +1644,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1654,15 +1654,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Ingredients_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1675,18 +1675,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ingredients_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Ingredients_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Ingredients_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Ingredients_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ingredients_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ingredients_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Ingredients_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1694,7 +1694,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1703,7 +1703,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1715,18 +1715,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Ingredients_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Ingredients_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Ingredients_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Ingredients_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ingredients_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ingredients_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Ingredients_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1734,25 +1734,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Shelf_Life_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Shelf_Life_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Shelf_Life_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1761,7 +1761,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1771,15 +1771,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Shelf_Life_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1792,18 +1792,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Shelf_Life_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Shelf_Life_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Shelf_Life_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Shelf_Life_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Shelf_Life_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Shelf_Life_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Shelf_Life_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1811,25 +1811,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Product_Life_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Product_Life_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Product_Life_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1838,7 +1838,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1848,15 +1848,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Product_Life_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1869,18 +1869,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Product_Life_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Product_Life_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Product_Life_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Product_Life_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Product_Life_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Product_Life_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Product_Life_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1888,25 +1888,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1915,7 +1915,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1926,15 +1926,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_UPC_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1947,18 +1947,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "UPC_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("UPC_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("UPC_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("UPC_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("UPC_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1966,25 +1966,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Origin_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Origin_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Origin_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Origin_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1993,7 +1993,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Origin_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2003,15 +2003,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Origin_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2024,18 +2024,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Origin_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Origin_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Origin_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Origin_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Origin_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Origin_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Origin_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2043,7 +2043,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Min_Order_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2052,7 +2052,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Min_Order_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2064,18 +2064,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Min_Order_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Min_Order_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Min_Order_Qty_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Min_Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2083,7 +2083,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2092,7 +2092,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2104,18 +2104,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Order_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Order_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Order_Qty_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Order_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2123,7 +2123,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Case_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2132,7 +2132,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Case_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2144,18 +2144,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Case_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Case_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Case_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Case_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Case_Qty_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Case_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Case_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2163,7 +2163,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2172,7 +2172,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Price_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Price_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2184,18 +2184,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Price_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Price_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Price_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2204,7 +2204,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2213,7 +2213,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2225,18 +2225,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Cost_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Cost_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Cost_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Cost_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Cost_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Cost_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Cost_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2244,7 +2244,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_SuggestedMarkup_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2253,7 +2253,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_SuggestedMarkup_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2265,18 +2265,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "SuggestedMarkup_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_SuggestedMarkup_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_SuggestedMarkup_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("SuggestedMarkup_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2285,25 +2285,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_CaseUPC_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_CaseUPC_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_CaseUPC_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_CaseUPC_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2312,7 +2312,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_CaseUPC_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2322,15 +2322,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_CaseUPC(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2343,18 +2343,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "CaseUPC"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_CaseUPC_IsNull()
-        Me.m_DataQuery.AddCriteria("CaseUPC", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("CaseUPC", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_CaseUPC_IsNotNull()
-        Me.m_DataQuery.AddCriteria("CaseUPC", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("CaseUPC", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2362,7 +2362,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2371,7 +2371,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Price_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2383,18 +2383,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Unit_Price_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Unit_Price_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Unit_Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unit_Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Unit_Price_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Unit_Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unit_Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2402,7 +2402,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Cost_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Unit_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Unit_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2411,7 +2411,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Cost_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Unit_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Unit_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2423,18 +2423,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Unit_Cost_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Unit_Cost_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Unit_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unit_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Unit_Cost_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Unit_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Unit_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2443,25 +2443,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Num_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Num_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Num_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Num_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2470,7 +2470,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Num_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2480,15 +2480,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Vendor_Num_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2501,18 +2501,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Vendor_Num_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Vendor_Num_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Num_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Num_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Vendor_Num_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Num_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Num_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2520,7 +2520,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2529,7 +2529,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2541,18 +2541,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Vendor_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Vendor_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Vendor_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Vendor_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2561,7 +2561,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Puchase_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Last_Puchase_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Last_Puchase_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2587,13 +2587,13 @@ Public Class V_HQVendorCatalogQueryHelper
                 qc.colname = "Last_Puchase_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.BETWEEN_CI
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Last_Puchase_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2609,7 +2609,7 @@ Public Class V_HQVendorCatalogQueryHelper
             qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Last_Puchase_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
 
@@ -2620,22 +2620,22 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' No guard, so every call adds a condition. Nothing arrives as DateTime.MinValue.
     ''' </summary>
     Public Sub SetWhere_Last_Puchase_DT_GreaterThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.GREATER_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' No guard, so every call adds a less-than condition on Last_Puchase_DT.
     ''' </summary>
     Public Sub SetWhere_Last_Puchase_DT_LessThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.LESS_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Last_Puchase_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", "", "DateTime", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", "", "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Last_Puchase_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", "", "DateTime", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_DT", "", "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2643,7 +2643,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Puchase_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2652,7 +2652,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Puchase_Qty_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2664,18 +2664,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Last_Puchase_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Last_Puchase_Qty_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Last_Puchase_Qty_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2683,7 +2683,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Puchase_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2692,7 +2692,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Puchase_Price_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2704,18 +2704,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Last_Puchase_Price_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Last_Puchase_Price_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Last_Puchase_Price_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2723,7 +2723,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prev_Puchase_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2732,7 +2732,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prev_Puchase_Price_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2744,18 +2744,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Prev_Puchase_Price_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Prev_Puchase_Price_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Prev_Puchase_Price_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2763,7 +2763,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Puchase_Price_Start_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2789,13 +2789,13 @@ Public Class V_HQVendorCatalogQueryHelper
                 qc.colname = "Puchase_Price_Start_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.BETWEEN_CI
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Puchase_Price_Start_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2811,7 +2811,7 @@ Public Class V_HQVendorCatalogQueryHelper
             qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Puchase_Price_Start_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.EQUAL_TO_CI
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
 
@@ -2822,22 +2822,22 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' No guard, so every call adds a condition. Nothing arrives as DateTime.MinValue.
     ''' </summary>
     Public Sub SetWhere_Puchase_Price_Start_DT_GreaterThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.GREATER_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' No guard, so every call adds a less-than condition on Puchase_Price_Start_DT.
     ''' </summary>
     Public Sub SetWhere_Puchase_Price_Start_DT_LessThan(ByVal value As DateTime)
-        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.LESS_THAN_CI)
+        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Puchase_Price_Start_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", "", "DateTime", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", "", "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Puchase_Price_Start_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", "", "DateTime", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Puchase_Price_Start_DT", "", "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2845,7 +2845,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Freight_Cost_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2854,7 +2854,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Freight_Cost_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2867,18 +2867,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Last_Freight_Cost_NR"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Last_Freight_Cost_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Last_Freight_Cost_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Freight_Cost_NR", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2887,25 +2887,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Price_Origin_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Last_Price_Origin_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Last_Price_Origin_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Last_Price_Origin_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2914,7 +2914,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Price_Origin_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2924,15 +2924,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Last_Price_Origin_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2945,18 +2945,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Last_Price_Origin_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Last_Price_Origin_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Last_Price_Origin_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Last_Price_Origin_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -2964,25 +2964,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Servings_Per_Container_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Servings_Per_Container_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Servings_Per_Container_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Servings_Per_Container_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -2992,7 +2992,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Servings_Per_Container_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3002,15 +3002,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Servings_Per_Container_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3023,18 +3023,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Servings_Per_Container_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Servings_Per_Container_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Servings_Per_Container_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Servings_Per_Container_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3042,25 +3042,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serving_Size_Description_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Serving_Size_Description_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Serving_Size_Description_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Serving_Size_Description_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -3069,7 +3069,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Serving_Size_Description_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3079,15 +3079,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Serving_Size_Description_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3101,18 +3101,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Serving_Size_Description_TX"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Serving_Size_Description_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Serving_Size_Description_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Serving_Size_Description_TX", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3120,7 +3120,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3129,7 +3129,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3141,18 +3141,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Item_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Item_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Item_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Item_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3161,7 +3161,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3170,7 +3170,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3182,18 +3182,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Parent_Item_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Parent_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Parent_Item_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Parent_Item_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Parent_Item_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Parent_Item_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Parent_Item_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3201,25 +3201,25 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Category_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Category_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Category_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Category_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -3228,7 +3228,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Category_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3238,15 +3238,15 @@ Public Class V_HQVendorCatalogQueryHelper
     Public Sub SetWhere_Vendor_Category_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.CONTAINS_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.ENDSWITH_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EQUAL_TO_CI, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3259,18 +3259,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Vendor_Category_CD"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Vendor_Category_CD_IsNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Category_CD", "", "String", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Category_CD", "", "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Vendor_Category_CD_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Category_CD", "", "String", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Category_CD", "", "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3278,7 +3278,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Catalog_Header_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3287,7 +3287,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Catalog_Header_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3299,18 +3299,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Vendor_Catalog_Header_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Vendor_Catalog_Header_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Vendor_Catalog_Header_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -3318,7 +3318,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Catalog_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL_TO_CI)
+            Me.m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3327,7 +3327,7 @@ Public Class V_HQVendorCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Catalog_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GREATER_THAN_CI)
+            Me.m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -3339,18 +3339,18 @@ Public Class V_HQVendorCatalogQueryHelper
         If values.Count > 0 Then
             qc = Me.DataQuery.NewQueryCriteria
             qc.colname = "Store_Catalog_ID"
-            qc.op = GalriVik.DataqueryOps.IN
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
     End Sub
 
     Public Sub SetWhere_Store_Catalog_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Store_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.ISNULL_CI)
+        Me.m_DataQuery.AddCriteria("Store_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_Catalog_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Store_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.ISNOTNULL_CI)
+        Me.m_DataQuery.AddCriteria("Store_Catalog_ID", "", "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 #End Region
 

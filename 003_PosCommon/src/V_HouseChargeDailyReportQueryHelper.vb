@@ -28,7 +28,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' No trailing True here. That flag is the only difference from
             ' SetWhere_Payment_Name_TX_EqualsNoCase.
-            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -74,7 +74,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' The trailing True is what separates this from SetWhere_Payment_Name_TX_Equals. Both
             ' use the EQUALS operator.
-            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -91,14 +91,14 @@ Public Class V_HouseChargeDailyReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
                 ' Passes True, the same as SetWhere_Payment_Name_TX_EqualsNoCase.
-                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Payment_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -116,7 +116,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
             ' call follows.
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Payment_Name_TX"
-            qc.op = GalriVik.DataqueryOps.STATIC_IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
                 If CDbl(value) <> 0 Then
                     ' CDec is used so the value is compared as a Decimal, matching the "Decimal"
                     ' type name.
-                    m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -188,7 +188,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Amount_NR"
-            qc.op = GalriVik.DataqueryOps.STATIC_IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -222,7 +222,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
             If (IsDate(value)) Then
                 ' CDate keeps any time part of the input. TruncDate is not set here, unlike
                 ' SetWhere_Pay_DT_DateTrunc and the Range overloads.
-                m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -265,7 +265,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Pay_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -283,7 +283,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Pay_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     ' This is always truncated, so any time part of value is ignored in the
                     ' comparison.
                     .TruncDate = True
@@ -341,7 +341,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         ' Same rules as the Payment_Name_TX filters: blank input is skipped and the value is sent
         ' untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -385,7 +385,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -402,13 +402,13 @@ Public Class V_HouseChargeDailyReportQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -423,7 +423,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Sale_Pay_CD"
-            qc.op = GalriVik.DataqueryOps.STATIC_IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -458,7 +458,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
             If (IsNumeric(value)) Then
                 ' Zero means "no filter", so store 0 can't be selected through this method.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -488,7 +488,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Store_ID"
-            qc.op = GalriVik.DataqueryOps.STATIC_IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -523,7 +523,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
             If (IsNumeric(value)) Then
                 ' Zero means "no filter", so register 0 can't be selected through this method.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -552,7 +552,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Reg_Num_NR"
-            qc.op = GalriVik.DataqueryOps.STATIC_IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -587,7 +587,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
             If (IsNumeric(value)) Then
                 ' Zero means "no filter", so user ID 0 can't be selected through this method.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -616,7 +616,7 @@ Public Class V_HouseChargeDailyReportQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Users_UserID"
-            qc.op = GalriVik.DataqueryOps.STATIC_IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

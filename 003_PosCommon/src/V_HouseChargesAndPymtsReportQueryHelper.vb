@@ -17,7 +17,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
             If IsDate(value) Then
                 ' The value is trimmed only for the emptiness check. The untrimmed text is what
                 ' CDate converts here.
-                m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -42,7 +42,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
                     .colname = "Sale_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     ' TruncDateField is passed straight through. The three-argument overload lets
                     ' a caller turn it off, while the two-argument form always sends True.
                     .TruncDate = TruncDateField
@@ -51,7 +51,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -69,7 +69,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -108,7 +108,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) Then
-                    m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -134,7 +134,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
                 .colname = "Amnt_NR"
                 ' Only the column, operator and list are set on this criterion. The list object is
                 ' handed over as is, so the caller should not reuse or change it afterwards.
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -150,7 +150,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
 
     Public Sub SetWhere_Trans_Type_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -177,7 +177,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
 
     Public Sub SetWhere_Trans_Type_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -191,13 +191,13 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Trans_Type", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -210,7 +210,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Trans_Type"
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -228,7 +228,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) Then
-                    m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -250,7 +250,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Reg_Num_NR"
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -272,7 +272,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) Then
-                    m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -290,7 +290,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "POS_Sale_NR"
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -312,7 +312,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) Then
-                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -330,7 +330,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Store_ID"
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -346,7 +346,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
 
     Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -370,7 +370,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
 
     Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -383,13 +383,13 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -398,7 +398,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Store_Name_TX"
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -419,7 +419,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             If IsNumeric(value) Then
                 If CDbl(value) Then
-                    m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -437,7 +437,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Cust_ID"
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -453,7 +453,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
 
     Public Sub SetWhere_Customer_Name_TX_Equals(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -477,7 +477,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
 
     Public Sub SetWhere_Customer_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -490,13 +490,13 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Customer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -505,7 +505,7 @@ Public Class V_HouseChargesAndPymtsReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Customer_Name_TX"
-                .op = DataqueryOps.IN_List
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -29,7 +29,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
         ' negatives such as "-4", are converted with CDec and passed as a Decimal; "12.50" becomes
         ' 12.5.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -50,7 +50,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Sale_Dtl_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -69,7 +69,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -85,7 +85,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Sale_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -102,7 +102,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Item_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -137,7 +137,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
         ' A Nothing, empty or all-space value adds nothing. A value with content is passed on
         ' untrimmed, so " A1 " is searched with its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -186,13 +186,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
                 ' Reached for "E" and also for an empty QueryOption. Nothing reaches it too, since
                 ' VB's = treats Nothing as equal to an empty string. This form omits the True
                 ' argument that the other four forms pass.
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -206,7 +206,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Sku_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -229,7 +229,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -259,7 +259,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -272,13 +272,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -292,7 +292,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Name_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -313,7 +313,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Sold_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -336,7 +336,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Qty_Sold_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -360,7 +360,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -383,7 +383,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Unit_Price_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -404,7 +404,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -434,7 +434,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -447,13 +447,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -467,7 +467,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Tax_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -488,7 +488,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Percent_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Percent_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Percent_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -510,7 +510,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Percent_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -531,7 +531,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scan_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -555,7 +555,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -568,13 +568,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -588,7 +588,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Scan_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -608,7 +608,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -632,7 +632,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -645,13 +645,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -665,7 +665,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Ref_Sale_Dtl_CD"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -685,7 +685,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ERRCRCT_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -709,7 +709,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_ERRCRCT_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -722,13 +722,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -742,7 +742,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "ERRCRCT_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -762,7 +762,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Calc_Qty_Sold_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -784,7 +784,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Calc_Qty_Sold"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -806,7 +806,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -844,7 +844,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_Dtl_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -861,7 +861,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_Dtl_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -900,7 +900,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Sale_Dtl_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -922,7 +922,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "POS_Sale_Dtl_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -942,7 +942,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Old_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -961,7 +961,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Old_Price_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -982,7 +982,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1004,7 +1004,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Parent_POS_Sale_Dtl_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1028,7 +1028,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Return_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1047,7 +1047,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Return_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1067,7 +1067,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1091,7 +1091,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1104,13 +1104,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1124,7 +1124,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "POS_Discountable_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1144,7 +1144,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1168,7 +1168,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1180,13 +1180,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1200,7 +1200,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Food_Stamps_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1220,7 +1220,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1242,7 +1242,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Dept_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1262,7 +1262,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1281,7 +1281,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Category_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1301,7 +1301,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1320,7 +1320,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Sub_Category_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1341,7 +1341,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1363,7 +1363,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Cost_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1383,7 +1383,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Sell_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1402,7 +1402,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Reg_Sell_Price_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1422,7 +1422,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1441,7 +1441,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "POS_Sale_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1462,7 +1462,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dol_Sold_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1484,7 +1484,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Dol_Sold_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1504,7 +1504,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1528,7 +1528,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1541,13 +1541,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1561,7 +1561,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Account_Tx"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1581,7 +1581,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1605,7 +1605,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1617,13 +1617,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1637,7 +1637,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Creat_BY"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1658,7 +1658,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1687,7 +1687,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1704,7 +1704,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1742,7 +1742,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1766,7 +1766,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1779,13 +1779,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1799,7 +1799,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Mod_BY"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1819,7 +1819,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1848,7 +1848,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1864,7 +1864,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1901,7 +1901,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1925,7 +1925,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1937,13 +1937,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1957,7 +1957,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Activ_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1978,7 +1978,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2001,7 +2001,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Store_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2021,7 +2021,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ext_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2040,7 +2040,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Ext_Price_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2060,7 +2060,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2084,7 +2084,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2097,13 +2097,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2117,7 +2117,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Ref_Price_CD"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2137,7 +2137,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Trans_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2166,7 +2166,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -2182,7 +2182,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Trans_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2219,7 +2219,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2243,7 +2243,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
 
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2255,13 +2255,13 @@ Public Class V_HousePymtSaleDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2275,7 +2275,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Void_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2296,7 +2296,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2319,7 +2319,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Cust_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2339,7 +2339,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Payment_Dtls_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Payment_Dtls_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Payment_Dtls_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2361,7 +2361,7 @@ Public Class V_HousePymtSaleDtlQueryHelper
             Dim va As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With va
                 .colname = "Payment_Dtls_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -21,7 +21,7 @@ Public Class V_InventoryActivityReportQueryHelper
         ' Decimal's range, such as "1E30", passes both guards and then makes CDec throw
         ' OverflowException. Both conversions follow the current culture, so "1,5" reads
         ' differently per locale.
-        Me.m_DataQuery.AddCriteria("Qty_IN_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Qty_IN_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Qty_IN_NR_GreaterThan(value As String)
@@ -43,7 +43,7 @@ Public Class V_InventoryActivityReportQueryHelper
             ' call follows, and no DataType is set for the list.
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Qty_IN_NR"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class V_InventoryActivityReportQueryHelper
         ' Same zero rule as Qty_IN_NR. Zero is skipped, and an input that passes IsNumeric but
         ' exceeds Decimal's range throws at CDec.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Qty_Out_Nr", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Qty_Out_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Qty_Out_Nr_GreaterThan(value As String)
@@ -82,7 +82,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Qty_Out_Nr"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -100,7 +100,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If IsNumeric(value) = False Then Exit Sub
         ' A cost of zero is skipped, so free items cannot be selected with Equals.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Cost_NR_GreaterThan(value As String)
@@ -117,7 +117,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Cost_NR"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -140,7 +140,7 @@ Public Class V_InventoryActivityReportQueryHelper
         ' No truncation is requested, so the column must equal the parsed value including its time
         ' part. "2/1" parses to midnight. For whole-day matching use SetWhere_dt_DateTrunc or
         ' SetWhere_dt_Range.
-        Me.m_DataQuery.AddCriteria("dt", CDate(value), "DateTime", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("dt", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_dt_Range(StartValue As String, EndValue As String)
@@ -162,14 +162,14 @@ Public Class V_InventoryActivityReportQueryHelper
                 .colname = "dt"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.Rangeof
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "dt"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -186,7 +186,7 @@ Public Class V_InventoryActivityReportQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "dt"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -217,7 +217,7 @@ Public Class V_InventoryActivityReportQueryHelper
         ' The blank test trims, but the untrimmed value is what reaches the criterion, so " abc"
         ' with Equals looks for the leading space too.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_descrip_Contains(value As String)
@@ -239,7 +239,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_descrip_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -259,13 +259,13 @@ Public Class V_InventoryActivityReportQueryHelper
             ' This is the only branch without the trailing True argument. That argument is the
             ' sole difference between the "E" and "ENC" outcomes, matching SetWhere_descrip_Equals
             ' and SetWhere_descrip_EqualsNoCase.
-            Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("descrip", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -275,7 +275,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "descrip"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -290,7 +290,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_action_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_action_Contains(value As String)
@@ -310,7 +310,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_action_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -323,13 +323,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("action", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -339,7 +339,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "action"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -354,7 +354,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Warehouse_Name_TX_Contains(value As String)
@@ -374,7 +374,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -387,13 +387,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -403,7 +403,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Warehouse_Name_TX"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -418,7 +418,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Location_Name_TX_Contains(value As String)
@@ -438,7 +438,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -450,13 +450,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -466,7 +466,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Location_Name_TX"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -485,7 +485,7 @@ Public Class V_InventoryActivityReportQueryHelper
         ' An Item_ID of zero is skipped. This also drops inputs like "0.0", while negative ids
         ' pass.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Item_ID_GreaterThan(value As String)
@@ -501,7 +501,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Item_ID"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -519,7 +519,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If IsNumeric(value) = False Then Exit Sub
         ' A Warehouse_ID of zero is skipped, so Equals cannot select warehouse zero.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Warehouse_ID_GreaterThan(value As String)
@@ -535,7 +535,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Warehouse_ID"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -550,7 +550,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -570,7 +570,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -582,13 +582,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -598,7 +598,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Name_TX"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -613,7 +613,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Size_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Size_TX_Contains(value As String)
@@ -633,7 +633,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -645,13 +645,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -661,7 +661,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Size_TX"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -676,7 +676,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_Contains(value As String)
@@ -696,7 +696,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -708,13 +708,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -724,7 +724,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Vendor_Name_TX"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -739,7 +739,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Style_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Style_TX_Contains(value As String)
@@ -759,7 +759,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -771,13 +771,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -787,7 +787,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "Style_TX"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub
@@ -804,7 +804,7 @@ Public Class V_InventoryActivityReportQueryHelper
         ' UPC_TX is matched as text, not as a number, so leading zeros and embedded spaces in
         ' value are significant.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+        Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UPC_TX_Contains(value As String)
@@ -824,7 +824,7 @@ Public Class V_InventoryActivityReportQueryHelper
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+        Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -837,13 +837,13 @@ Public Class V_InventoryActivityReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -853,7 +853,7 @@ Public Class V_InventoryActivityReportQueryHelper
         If values.Count > 0 Then
             Dim col As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             col.colname = "UPC_TX"
-            col.op = DataqueryOps.InList
+            col.op = DataqueryOps.InQuery
             col.StaticInValues = values
         End If
     End Sub

@@ -32,7 +32,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             ' A value that parses to zero is skipped, so "0" or "0.00" means no warehouse filter
             ' rather than warehouse 0. CDbl is used only for that test and CDec for the stored
             ' value.
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -64,7 +64,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Warehouse_ID"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             ' Entries are kept as strings and are not checked for being numeric, unlike the
             ' single-value Warehouse_ID methods.
             wherec.StaticInValues = values
@@ -99,7 +99,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Whitespace-only text is skipped, but a non-blank value is stored untrimmed, so "
             ' North" and "North" give different filters.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -151,7 +151,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Warehouse_Name_TX_Equals only by the trailing True
             ' argument.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -172,7 +172,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
                 ' Both an empty option and Nothing land here, since Visual Basic treats Nothing as
                 ' equal to String.Empty in a string comparison. The default is therefore equality
                 ' without the trailing True.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -181,7 +181,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
                 ' "ENC" is not listed in the QueryOption remarks. It makes the same call as
                 ' SetWhere_Warehouse_Name_TX_EqualsNoCase. An empty option is taken by the "E"
                 ' branch before this test is reached.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -198,7 +198,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Warehouse_Name_TX"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             ' Names are stored as given, without trimming or blank checks on individual entries.
             wherec.StaticInValues = values
         End If
@@ -232,7 +232,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' The parsed Date keeps any time part of the text. This method does not set TruncDate,
             ' unlike SetWhere_Inventory_Adjust_DT_DateTrunc.
-            m_DataQuery.AddCriteria("Inventory_Adjust_DT", CDate(value), GetType(Date).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Inventory_Adjust_DT", CDate(value), GetType(Date).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -268,7 +268,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
                     .colname = "Inventory_Adjust_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.IsBetween
+                    .op = GalriVik.DataqueryOps.Between
                     ' TruncateDateField is applied the same way to both bounds.
                     .TruncDate = TruncDateField
                 End With
@@ -278,7 +278,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Inventory_Adjust_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equal
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     ' This branch sets DataType to the Date type name, which the IsBetween branch
                     ' above does not set.
@@ -300,7 +300,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Inventory_Adjust_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equal
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = GetType(Date).Name
             End With
@@ -356,7 +356,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A value that parses to zero is skipped, so "0" leaves Account_Set_ID unfiltered
             ' instead of matching account set 0.
-            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -386,7 +386,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Account_Set_ID"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             ' IDs are stored as strings, with no numeric check on each entry.
             wherec.StaticInValues = values
         End If
@@ -420,7 +420,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' A non-blank value is stored untrimmed, so leading or trailing spaces become part of
             ' the match.
-            m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -471,7 +471,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Account_Name_TX_Equals only by the trailing True
             ' argument.
-            m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -490,7 +490,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Both an empty option and Nothing take this branch, because Nothing compares
                 ' equal to String.Empty.
-                m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -498,7 +498,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' "ENC" is not listed in the QueryOption remarks. It gives the same call as
                 ' EqualsNoCase, and an empty option never reaches this branch.
-                m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Account_Name_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -516,7 +516,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Account_Name_TX"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             wherec.StaticInValues = values
         End If
     End Sub
@@ -549,7 +549,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero is skipped, as for the other ID fields, so "0" adds no filter on
             ' Accounting_Account_ID.
-            m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -580,7 +580,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Accounting_Account_ID"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             wherec.StaticInValues = values
         End If
     End Sub
@@ -612,7 +612,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         'precedingIFTemplate
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Text is stored as given once it is known not to be blank after trimming.
-            m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -662,7 +662,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Accounting_Item_TX_Equals only by the trailing True
             ' argument.
-            m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -680,7 +680,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
                 m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty option or Nothing selects this equality without the trailing True.
-                m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -688,7 +688,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' "ENC" selects the same call as EqualsNoCase. An empty option is already taken by
                 ' the "E" branch.
-                m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Accounting_Item_TX", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -706,7 +706,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Accounting_Item_TX"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             wherec.StaticInValues = values
         End If
     End Sub
@@ -739,7 +739,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Although the field is a code, it is handled as text. There is no numeric check, and
             ' leading zeros in the value are kept.
-            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -789,7 +789,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Ref_Accounting_Account_CD_Equals only by the trailing
             ' True argument.
-            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -807,7 +807,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
                 m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty option or Nothing selects this equality without the trailing True.
-                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -815,7 +815,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' "ENC" gives the EqualsNoCase call. An empty option never gets here because the
                 ' "E" branch is tested first.
-                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Accounting_Account_CD", value, GetType(String).Name, GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -833,7 +833,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Ref_Accounting_Account_CD"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             wherec.StaticInValues = values
         End If
     End Sub
@@ -866,7 +866,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A zero amount cannot be searched for with this method: "0" or "0.00" adds no
             ' criterion. SetWhere_Amnt_Nr_NotEqualTo does accept zero.
-            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), GetType(Decimal).Name, GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -897,7 +897,7 @@ Public Class V_InventoryAdjustByAccountSetReportQueryHelper
             Dim wherec As GalriVik.DataQueryCriteria
             wherec = DataQuery.NewQueryCriteria
             wherec.colname = "Amnt_Nr"
-            wherec.op = GalriVik.DataqueryOps.InList
+            wherec.op = GalriVik.DataqueryOps.InQuery
             ' Amounts stay as strings, so "5" and "5.00" are separate entries and neither is
             ' checked for being numeric.
             wherec.StaticInValues = values

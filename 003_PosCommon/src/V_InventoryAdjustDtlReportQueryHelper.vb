@@ -23,7 +23,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                     ' test and then throws OverflowException in CDec.
                     If CDbl(value) <> 0 Then
                         ' The converted Decimal is passed, not the input string.
-                        Me.m_DataQuery.AddCriteria("Amount", CDec(value), "Decimal", DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Amount", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
 
                 End If
@@ -56,7 +56,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
             ' this method makes no AddCriteria call.
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Amount"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -81,7 +81,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
 
                 End If
@@ -110,7 +110,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Qty_Nr"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -132,7 +132,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Diff_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Diff_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
 
                 End If
@@ -160,7 +160,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Diff_Qty_NR"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -180,7 +180,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -216,7 +216,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -235,13 +235,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                     ' This branch handles "E", an empty QueryOption, and Nothing. In VB, = treats
                     ' Nothing as equal to String.Empty, so a Nothing option gives an exact,
                     ' flag-less match.
-                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -255,7 +255,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Vendor_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -275,7 +275,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -307,7 +307,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -322,13 +322,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -341,7 +341,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Color_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -357,7 +357,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -389,7 +389,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -404,13 +404,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -423,7 +423,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Style_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -439,7 +439,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -471,7 +471,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -486,13 +486,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -505,7 +505,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Size_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -524,7 +524,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -556,7 +556,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -571,13 +571,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -590,7 +590,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "ItemNum"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -606,7 +606,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -638,7 +638,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -653,13 +653,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -672,7 +672,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -692,7 +692,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Ref_Adjust_CD_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -724,7 +724,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Ref_Adjust_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -738,13 +738,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -757,7 +757,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ref_Adjust_CD"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -776,7 +776,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_ref_adjust_name_tx_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -808,7 +808,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_ref_adjust_name_tx_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -822,13 +822,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("ref_adjust_name_tx", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -841,7 +841,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "ref_adjust_name_tx"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -863,7 +863,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
 
                 End If
@@ -892,7 +892,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Dept_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -908,7 +908,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_dept_name_tx_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -940,7 +940,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_dept_name_tx_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -954,13 +954,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -973,7 +973,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "dept_name_tx"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -994,7 +994,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
 
                 End If
@@ -1023,7 +1023,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Warehouse_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1039,7 +1039,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1071,7 +1071,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1085,13 +1085,13 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1104,7 +1104,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Warehouse_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1126,7 +1126,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsDate(value) Then
-                    Me.m_DataQuery.AddCriteria("Inventory_Adjust_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    Me.m_DataQuery.AddCriteria("Inventory_Adjust_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1155,7 +1155,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                     crit.colname = "Inventory_Adjust_DT"
                     crit.value = CDate(StartValue)
                     crit.Endvalue = CDate(EndValue)
-                    crit.op = DataqueryOps.Range
+                    crit.op = DataqueryOps.Between
                     ' TruncDateField is passed through unchanged, and the two-argument overload
                     ' supplies True.
                     crit.TruncDate = TruncDateField
@@ -1163,7 +1163,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                     Dim crit As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     crit.colname = "Inventory_Adjust_DT"
                     crit.value = CDate(StartValue)
-                    crit.op = DataqueryOps.Equals
+                    crit.op = DataqueryOps._Equals
                     crit.TruncDate = TruncDateField
                     ' Only the single-date branch sets DataType. The Range branch keeps whatever
                     ' DataType NewQueryCriteria gave it.
@@ -1184,7 +1184,7 @@ Public Class V_InventoryAdjustDtlReportQueryHelper
                     Dim crit As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     crit.colname = "Inventory_Adjust_DT"
                     crit.value = CDate(value)
-                    crit.op = DataqueryOps.Equals
+                    crit.op = DataqueryOps._Equals
                     crit.TruncDate = True
                     crit.DataType = "DateTime"
                 End If

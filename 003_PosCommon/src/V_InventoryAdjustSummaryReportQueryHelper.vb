@@ -26,7 +26,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsNumeric(value)) OrElse CType(value, System.Double) = 0 Then Exit Sub
         ' Converted to Decimal here, whereas the GreaterThan variant passes the caller's string
         ' unconverted.
-        m_DataQuery.AddCriteria("Adjust_Cost_Nr", CType(value, System.Decimal), "Decimal", 0)
+        m_DataQuery.AddCriteria("Adjust_Cost_Nr", CType(value, System.Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     '*********************************************************************************************
     'Property:	Adjust_Cost_Nr 
@@ -38,7 +38,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         ' whitespace-only or non-numeric text is ignored.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsNumeric(value)) Then Exit Sub
         ' The original string is passed untrimmed with the data type "Decimal".
-        m_DataQuery.AddCriteria("Adjust_Cost_Nr", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Adjust_Cost_Nr", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     '*********************************************************************************************
     'Property:	Adjust_Cost_Nr 
@@ -54,7 +54,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         ' AddCriteria call.
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Adjust_Cost_Nr"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************
@@ -85,7 +85,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Adjust_CD_Equals(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", 0)
+        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith, EndsWith and EqualsNoCase pass the trailing True flag. Plain Equals
@@ -93,22 +93,22 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Adjust_CD_Contains(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ref_Adjust_CD_StartsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ref_Adjust_CD_EndsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     ''' <summary>
     ''' Same operation as SetWhere_Ref_Adjust_CD_Equals except for the trailing True flag.
     ''' </summary>
     Public Sub SetWhere_Ref_Adjust_CD_EqualsNoCase(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' QueryOption picks the match. "C" means contains, "E" equals, "SW" starts with, "EW" ends
@@ -120,13 +120,13 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '*********************************************************************************************
@@ -140,7 +140,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         Dim Criteria As DataQueryCriteria
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Ref_Adjust_CD"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************
@@ -169,23 +169,23 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", 0)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Ref_Adjust_CD. An empty or Nothing option means plain Equals,
@@ -196,13 +196,13 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '*********************************************************************************************
@@ -216,7 +216,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         Dim Criteria As DataQueryCriteria
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Name_TX"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************
@@ -245,23 +245,23 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", 0)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_StartsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_EndsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_Ref_Adjust_CD. An empty or Nothing option means plain Equals,
@@ -272,13 +272,13 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '*********************************************************************************************
@@ -292,7 +292,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         Dim Criteria As DataQueryCriteria
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Warehouse_Name_TX"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************
@@ -326,7 +326,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsDate(value)) Then Exit Sub
         ' TruncDate is not set here, unlike in _DateTrunc. A string with no time part becomes
         ' midnight of that day.
-        m_DataQuery.AddCriteria("Inventory_Adjust_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_Adjust_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     '*********************************************************************************************
     'Property:	Inventory_Adjust_DT 
@@ -353,13 +353,13 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
             Q.colname = "Inventory_Adjust_DT"
             Q.value = CType(StartValue, DateTime)
             Q.Endvalue = CType(EndValue, DateTime)
-            Q.op = DataqueryOps.BetweenInclusive
+            Q.op = DataqueryOps.Between
             Q.TruncDate = TruncDateField
         ElseIf (IsDate(StartValue)) Then
             Dim Q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Q.colname = "Inventory_Adjust_DT"
             Q.value = CType(StartValue, DateTime)
-            Q.op = DataqueryOps.Equals
+            Q.op = DataqueryOps._Equals
             Q.TruncDate = TruncDateField
             Q.DataType = "DateTime"
         End If
@@ -376,7 +376,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         Dim Criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         Criteria.colname = "Inventory_Adjust_DT"
         Criteria.value = CType(value, DateTime)
-        Criteria.op = DataqueryOps.Equals
+        Criteria.op = DataqueryOps._Equals
         Criteria.TruncDate = True
         Criteria.DataType = "DateTime"
     End Sub
@@ -388,7 +388,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
     Public Sub SetWhere_Inventory_Adjust_DT_GreaterThan(ByVal value As System.DateTime)
         ' The parameter is not validated, so any DateTime, including the default value, adds a
         ' filter on every call.
-        m_DataQuery.AddCriteria("Inventory_Adjust_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Inventory_Adjust_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     '*********************************************************************************************
     'Property:	Inventory_Adjust_DT 
@@ -398,7 +398,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
     Public Sub SetWhere_Inventory_Adjust_DT_LessThan(ByVal value As System.DateTime)
         ' The parameter is not validated, so any DateTime, including the default value, adds a
         ' filter on every call.
-        m_DataQuery.AddCriteria("Inventory_Adjust_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Inventory_Adjust_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     '*********************************************************************************************
     'Property:	Inventory_Adjust_DT 
@@ -429,7 +429,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         ' A warehouse ID that parses to zero is ignored like blank input, so this method cannot
         ' filter on ID 0.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsNumeric(value)) OrElse CType(value, System.Double) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_ID", CType(value, System.Decimal), "Decimal", 0)
+        m_DataQuery.AddCriteria("Warehouse_ID", CType(value, System.Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     '*********************************************************************************************
     'Property:	Warehouse_ID 
@@ -440,7 +440,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         ' Zero is accepted here, unlike in _Equals. The string is passed unconverted and
         ' untrimmed.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsNumeric(value)) Then Exit Sub
-        m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     '*********************************************************************************************
     'Property:	Warehouse_ID 
@@ -454,7 +454,7 @@ Public Class V_InventoryAdjustSummaryReportQueryHelper
         Dim Criteria As DataQueryCriteria
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Warehouse_ID"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************

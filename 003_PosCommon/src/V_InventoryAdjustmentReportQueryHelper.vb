@@ -19,7 +19,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) AndAlso IsNumeric( value ) AndAlso CDbl( value ) <> 0 Then
 			' The value is converted to Decimal before it is stored, so the criterion holds a
 			' number rather than the caller's text.
-			m_DataQuery.AddCriteria( "Inventory_Adjust_ID", CDec( value ), "Decimal", DataqueryOps.Equals )
+			m_DataQuery.AddCriteria( "Inventory_Adjust_ID", CDec( value ), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 	''' <summary>
@@ -46,7 +46,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Inventory_Adjust_ID"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -68,7 +68,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Inventory_Adjust_DT_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) AndAlso IsDate( value ) Then
-			m_DataQuery.AddCriteria( "Inventory_Adjust_DT", CDate( value ), "DateTime", DataqueryOps.Equals )
+			m_DataQuery.AddCriteria( "Inventory_Adjust_DT", CDate( value ), "DateTime", DataqueryOps._Equals )
 		End If
 	End Sub
 	''' <summary>
@@ -91,13 +91,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 				_dq.colname = "Inventory_Adjust_DT"
 				_dq.value = CDate( StartValue )
 				_dq.Endvalue = CDate( EndValue )
-				_dq.op = DataqueryOps.ValueRange
+				_dq.op = DataqueryOps.Between
 				_dq.TruncDate = TruncDateField
 			ElseIf IsDate( StartValue ) Then
 				Dim _dq As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				_dq.colname = "Inventory_Adjust_DT"
 				_dq.value = CDate( StartValue )
-				_dq.op = DataqueryOps.Equals
+				_dq.op = DataqueryOps._Equals
 				' The caller's TruncDateField is applied in this branch too, so passing False
 				' here matches the exact stored timestamp.
 				_dq.TruncDate = TruncDateField
@@ -113,7 +113,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 		 	Dim _dq As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				_dq.colname = "Inventory_Adjust_DT"
 				_dq.value = CDate( value )
-				_dq.op = DataqueryOps.Equals
+				_dq.op = DataqueryOps._Equals
 				_dq.TruncDate = True
 				_dq.DataType = "DateTime"
 		End If
@@ -148,7 +148,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
 			' No fifth argument is passed. This is the only difference from EqualsNoCase
 			' below.
-			m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_adjustment_name_tx_Contains(ByVal value As String)
@@ -173,7 +173,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_adjustment_name_tx_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -191,13 +191,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			' Select Case takes the first Case that matches, so an empty code always reaches
 			' this plain Equals branch.
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "adjustment_name_tx", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -212,7 +212,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "adjustment_name_tx"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -229,7 +229,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Status_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_Status_Contains(ByVal value As String)
@@ -249,7 +249,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -263,13 +263,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "Status", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -283,7 +283,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Status"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -300,7 +300,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_ItemNum_Contains(ByVal value As String)
@@ -320,7 +320,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -333,13 +333,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "ItemNum", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -353,7 +353,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "ItemNum"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -369,7 +369,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_item_name_tx_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_item_name_tx_Contains(ByVal value As String)
@@ -389,7 +389,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_item_name_tx_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -402,13 +402,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "item_name_tx", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -422,7 +422,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "item_name_tx"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -438,7 +438,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -458,7 +458,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -471,13 +471,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "Style_TX", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -491,7 +491,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Style_TX"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -508,7 +508,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -528,7 +528,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -541,13 +541,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "Size_TX", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -561,7 +561,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Size_TX"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -577,7 +577,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
@@ -597,7 +597,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -610,13 +610,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "Color_Name_TX", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -630,7 +630,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Color_Name_TX"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -649,7 +649,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 		' Any value that CDbl turns into 0 is skipped, for example "0", "0.0" and "-0".
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) AndAlso IsNumeric( value ) AndAlso CDbl( value ) <> 0 Then
 			' Only this branch converts to Decimal. For example, "-3" becomes -3D.
-			m_DataQuery.AddCriteria( "Qty_NR", CDec( value ), "Decimal", DataqueryOps.Equals )
+			m_DataQuery.AddCriteria( "Qty_NR", CDec( value ), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 	''' <summary>
@@ -673,7 +673,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Qty_NR"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -692,7 +692,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) AndAlso IsNumeric( value ) AndAlso CDbl( value ) <> 0 Then
 			' The value is converted to Decimal, so "12.50" is stored as 12.5D.
-			m_DataQuery.AddCriteria( "Cost_NR", CDec( value ), "Decimal", DataqueryOps.Equals )
+			m_DataQuery.AddCriteria( "Cost_NR", CDec( value ), "Decimal", DataqueryOps._Equals )
 		End If
 	End Sub
 	''' <summary>
@@ -714,7 +714,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Cost_NR"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -731,7 +731,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_reason_tx_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_reason_tx_Contains(ByVal value As String)
@@ -751,7 +751,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_reason_tx_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -764,13 +764,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "reason_tx", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -784,7 +784,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "reason_tx"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -800,7 +800,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_Location_Name_TX_Contains(ByVal value As String)
@@ -820,7 +820,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -833,13 +833,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "Location_Name_TX", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -853,7 +853,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Location_Name_TX"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If
@@ -869,7 +869,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps.Equals  )
+			m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps._Equals  )
 		End If
 	End Sub
 	Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As String)
@@ -889,7 +889,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 	End Sub
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty( value.Trim() ) Then
-			m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps.Equals , True)
+			m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps._Equals , True)
 		End If
 	End Sub
 	''' <summary>
@@ -902,13 +902,13 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Case "C" ' Contains
 				m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True )
 			Case "E", "" ' Equals
-				m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps.Equals )
+				m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps._Equals )
 			Case "SW" ' Begins with
 				m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			Case "EW" ' Ends with
 				m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True )
 			Case "ENC", "" ' Equals, no case
-				m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps.Equals , True)
+				m_DataQuery.AddCriteria( "Warehouse_Name_TX", value, "String", DataqueryOps._Equals , True)
 			End Select
 
 		End If
@@ -922,7 +922,7 @@ Public Class V_InventoryAdjustmentReportQueryHelper
 			Dim _dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 
 			_dqc.colname = "Warehouse_Name_TX"
-			_dqc.op = DataqueryOps.InStaticValues
+			_dqc.op = DataqueryOps.InQuery
 			_dqc.StaticInValues = values
 
 		End If

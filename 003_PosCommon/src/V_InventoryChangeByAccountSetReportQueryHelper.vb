@@ -23,7 +23,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         ' A value that parses to zero, such as "0" or "0.00", adds no filter. This method
         ' therefore cannot select rows whose Value is exactly zero.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsNumeric(value)) OrElse CType(value, System.Double) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Value", CType(value, System.Decimal), "Decimal", 0)
+        m_DataQuery.AddCriteria("Value", CType(value, System.Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     '*********************************************************************************************
     'Property:	Value 
@@ -33,7 +33,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
     Public Sub SetWhere_Value_GreaterThan(ByVal value As System.String)
         ' Zero is accepted here, unlike in _Equals. The original string is passed unconverted.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsNumeric(value)) Then Exit Sub
-        m_DataQuery.AddCriteria("Value", value, "Decimal", 7)
+        m_DataQuery.AddCriteria("Value", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
     '*********************************************************************************************
     'Property:	Value 
@@ -47,7 +47,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         Dim Criteria As DataQueryCriteria
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Value"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************
@@ -77,26 +77,26 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_name_tx_Equals(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("name_tx", value, "String", 0)
+        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_name_tx_Contains(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("name_tx", value, "String", 2, True)
+        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_name_tx_StartsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("name_tx", value, "String", 1, True)
+        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_name_tx_EndsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("name_tx", value, "String", 3, True)
+        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     ''' <summary>
     ''' Same operation as SetWhere_name_tx_Equals except for the trailing True flag.
     ''' </summary>
     Public Sub SetWhere_name_tx_EqualsNoCase(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' "C", "E", "SW", "EW" and "ENC" pick the match. An empty or Nothing option takes the plain
@@ -108,13 +108,13 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '*********************************************************************************************
@@ -128,7 +128,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         Dim Criteria As DataQueryCriteria
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "name_tx"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************
@@ -160,7 +160,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         ' TruncDate is not set here, so a string with no time part becomes midnight of that day.
         ' Parsing follows the current culture.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not (IsDate(value)) Then Exit Sub
-        m_DataQuery.AddCriteria("dt", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("dt", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     '*********************************************************************************************
     'Property:	dt 
@@ -187,13 +187,13 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
             Q.colname = "dt"
             Q.value = CType(StartValue, DateTime)
             Q.Endvalue = CType(EndValue, DateTime)
-            Q.op = DataqueryOps.BetweenInclusive
+            Q.op = DataqueryOps.Between
             Q.TruncDate = TruncDateField
         ElseIf (IsDate(StartValue)) Then
             Dim Q As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Q.colname = "dt"
             Q.value = CType(StartValue, DateTime)
-            Q.op = DataqueryOps.Equals
+            Q.op = DataqueryOps._Equals
             Q.TruncDate = TruncDateField
             Q.DataType = "DateTime"
         End If
@@ -210,7 +210,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         Dim Criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         Criteria.colname = "dt"
         Criteria.value = CType(value, DateTime)
-        Criteria.op = DataqueryOps.Equals
+        Criteria.op = DataqueryOps._Equals
         Criteria.TruncDate = True
         Criteria.DataType = "DateTime"
     End Sub
@@ -221,7 +221,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
     '*********************************************************************************************
     Public Sub SetWhere_dt_GreaterThan(ByVal value As System.DateTime)
         ' The parameter is not validated, so any DateTime adds a filter on every call.
-        m_DataQuery.AddCriteria("dt", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("dt", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     '*********************************************************************************************
     'Property:	dt 
@@ -230,7 +230,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
     '*********************************************************************************************
     Public Sub SetWhere_dt_LessThan(ByVal value As System.DateTime)
         ' The parameter is not validated, so any DateTime adds a filter on every call.
-        m_DataQuery.AddCriteria("dt", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("dt", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     '*********************************************************************************************
     'Property:	dt 
@@ -257,23 +257,23 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reason_Equals(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Reason", value, "String", 0)
+        m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Reason_Contains(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Reason", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Reason_StartsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Reason", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Reason_EndsWith(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Reason", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Reason_EqualsNoCase(ByVal value As System.String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as SetWhere_name_tx. An empty or Nothing option means plain Equals, and an
@@ -284,13 +284,13 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Reason", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     '*********************************************************************************************
@@ -304,7 +304,7 @@ Public Class V_InventoryChangeByAccountSetReportQueryHelper
         Dim Criteria As DataQueryCriteria
         Criteria = MyBase.DataQuery.NewQueryCriteria()
         Criteria.colname = "Reason"
-        Criteria.op = DataqueryOps.InStaticList
+        Criteria.op = DataqueryOps.InQuery
         Criteria.StaticInValues = values
     End Sub
     '*********************************************************************************************

@@ -16,7 +16,7 @@ Public Class V_InventoryCountReportQueryHelper
         ' AndAlso short-circuits, so Trim runs only after the Nothing check. With And, a Nothing
         ' value would throw here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -48,7 +48,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -66,7 +66,7 @@ Public Class V_InventoryCountReportQueryHelper
                 ' Both an empty QueryOption and Nothing land here. VB compares a Nothing string as
                 ' equal to "", and Select Case runs only the first Case that matches.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -77,7 +77,7 @@ Public Class V_InventoryCountReportQueryHelper
                 ' Only "ENC" reaches this branch. String.Empty has already been taken by the "E"
                 ' case above.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -91,7 +91,7 @@ Public Class V_InventoryCountReportQueryHelper
             ' rather than going through AddCriteria.
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Name_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             ' Entries are not checked. Blank, duplicate or padded strings go through as given.
             incrit.StaticInValues = values
         End If
@@ -115,7 +115,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Count_Sts_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -139,7 +139,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Ref_Count_Sts_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -155,7 +155,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -164,7 +164,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Count_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -177,7 +177,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Ref_Count_Sts_CD"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -199,7 +199,7 @@ Public Class V_InventoryCountReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
             ' This path sets no TruncDate. SetWhere_Inventory_Count_DT_DateTrunc is the variant
             ' that sets it True.
-            m_DataQuery.AddCriteria("Inventory_Count_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Count_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -235,7 +235,7 @@ Public Class V_InventoryCountReportQueryHelper
                     Dim incrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     incrit.colname = "Inventory_Count_DT"
                     incrit.value = CType(StartValue, Date)
-                    incrit.op = GalriVik.DataqueryOps.Equals
+                    incrit.op = GalriVik.DataqueryOps._Equals
                     incrit.TruncDate = TruncDateField
                     incrit.DataType = "DateTime"
                 End If
@@ -252,7 +252,7 @@ Public Class V_InventoryCountReportQueryHelper
             Dim incrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             incrit.colname = "Inventory_Count_DT"
             incrit.value = CType(value, Date)
-            incrit.op = GalriVik.DataqueryOps.Equals
+            incrit.op = GalriVik.DataqueryOps._Equals
             incrit.TruncDate = True
             incrit.DataType = "DateTime"
         End If
@@ -286,7 +286,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Status_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -310,7 +310,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -326,7 +326,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -335,7 +335,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -347,7 +347,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Status"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -370,7 +370,7 @@ Public Class V_InventoryCountReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
             ' CType turns "12.50" into 12.5D. Parsing follows the current culture, so a decimal
             ' comma is accepted only where the culture uses one.
-            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -391,7 +391,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Dept_ID"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -406,7 +406,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Cat_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -430,7 +430,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Cat_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -445,7 +445,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -454,7 +454,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Cat_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -466,7 +466,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Cat_Name_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -481,7 +481,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -505,7 +505,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -520,7 +520,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -529,7 +529,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -538,7 +538,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Dept_Name_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -557,7 +557,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -581,7 +581,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -596,7 +596,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -605,7 +605,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -617,7 +617,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "UPC_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -636,7 +636,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Current_Inventory_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Current_Inventory_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Current_Inventory_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -653,7 +653,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Current_Inventory_NR"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -671,7 +671,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Current_Inventory_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Current_Inventory_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Current_Inventory_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -698,7 +698,7 @@ Public Class V_InventoryCountReportQueryHelper
                     Dim incrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     incrit.colname = "Current_Inventory_DT"
                     incrit.value = CType(StartValue, Date)
-                    incrit.op = GalriVik.DataqueryOps.Equals
+                    incrit.op = GalriVik.DataqueryOps._Equals
                     incrit.TruncDate = TruncDateField
                     incrit.DataType = "DateTime"
                 End If
@@ -714,7 +714,7 @@ Public Class V_InventoryCountReportQueryHelper
             Dim incrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             incrit.colname = "Current_Inventory_DT"
             incrit.value = CType(value, Date)
-            incrit.op = GalriVik.DataqueryOps.Equals
+            incrit.op = GalriVik.DataqueryOps._Equals
             incrit.TruncDate = True
             incrit.DataType = "DateTime"
         End If
@@ -745,7 +745,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Count_Dtl_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Count_Dtl_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -762,7 +762,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Inventory_Count_Dtl_ID"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -780,7 +780,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Count_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Inventory_Count_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Count_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -794,7 +794,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Inventory_Count_ID"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -813,7 +813,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -830,7 +830,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Qty_NR"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -849,7 +849,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -866,7 +866,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Cost_NR"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -884,7 +884,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -911,7 +911,7 @@ Public Class V_InventoryCountReportQueryHelper
                     Dim incrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     incrit.colname = "Creat_DT"
                     incrit.value = CType(StartValue, Date)
-                    incrit.op = GalriVik.DataqueryOps.Equals
+                    incrit.op = GalriVik.DataqueryOps._Equals
                     incrit.TruncDate = TruncDateField
                     incrit.DataType = "DateTime"
                 End If
@@ -927,7 +927,7 @@ Public Class V_InventoryCountReportQueryHelper
             Dim incrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             incrit.colname = "Creat_DT"
             incrit.value = CType(value, Date)
-            incrit.op = GalriVik.DataqueryOps.Equals
+            incrit.op = GalriVik.DataqueryOps._Equals
             incrit.TruncDate = True
             incrit.DataType = "DateTime"
         End If
@@ -957,7 +957,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -981,7 +981,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -996,7 +996,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1005,7 +1005,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1017,7 +1017,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Creat_BY"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1035,7 +1035,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1059,7 +1059,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -1074,7 +1074,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1083,7 +1083,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1092,7 +1092,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Activ_YN"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1107,7 +1107,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1131,7 +1131,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -1146,7 +1146,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1155,7 +1155,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1164,7 +1164,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Style_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1179,7 +1179,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1203,7 +1203,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -1218,7 +1218,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1227,7 +1227,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1236,7 +1236,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Size_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1254,7 +1254,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1268,7 +1268,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Item_ID"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1286,7 +1286,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1300,7 +1300,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Mfg_ID"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1319,7 +1319,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1339,7 +1339,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Ref_Unit_CD"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1357,7 +1357,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1381,7 +1381,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -1396,7 +1396,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1405,7 +1405,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1414,7 +1414,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Ref_Item_CD"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1429,7 +1429,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Item_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1453,7 +1453,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Item_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -1468,7 +1468,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1477,7 +1477,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1486,7 +1486,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Item_Name_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1505,7 +1505,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1519,7 +1519,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Category_ID"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1534,7 +1534,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Mfg_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1558,7 +1558,7 @@ Public Class V_InventoryCountReportQueryHelper
     
     Public Sub SetWhere_Mfg_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -1573,7 +1573,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 
                 Case "SW"
                     m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1582,7 +1582,7 @@ Public Class V_InventoryCountReportQueryHelper
                     m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1591,7 +1591,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Mfg_Name_TX"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub
@@ -1610,7 +1610,7 @@ Public Class V_InventoryCountReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (value <> 0) Then
-            m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     
@@ -1630,7 +1630,7 @@ Public Class V_InventoryCountReportQueryHelper
         If (values.Count > 0) Then
             Dim incrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             incrit.colname = "Amnt_NR"
-            incrit.op = GalriVik.DataqueryOps.InList
+            incrit.op = GalriVik.DataqueryOps.InQuery
             incrit.StaticInValues = values
         End If
     End Sub

@@ -29,7 +29,7 @@ Public Class V_InventoryExpirationReportQueryHelper
                 ' The number is converted twice, to Double for the zero test and to Decimal for
                 ' the criterion. A string outside the Decimal range, such as "1E30", passes the
                 ' Double test and then throws OverflowException here.
-                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -50,7 +50,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Item_ID"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             ' The entries are not trimmed or checked as numbers, and no DataType is set on this
             ' criterion, although Item_ID is passed as Decimal elsewhere.
             critValue.StaticInValues = values
@@ -74,7 +74,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -102,7 +102,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -116,13 +116,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -131,7 +131,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Name_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -151,7 +151,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -172,7 +172,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Dept_ID"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -187,7 +187,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -211,7 +211,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -223,13 +223,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -238,7 +238,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Dept_Name_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -257,7 +257,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -272,7 +272,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Category_ID"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -287,7 +287,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -311,7 +311,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -323,13 +323,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -338,7 +338,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Category_Name_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -357,7 +357,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -372,7 +372,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Mfg_ID"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -387,7 +387,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Mfg_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -411,7 +411,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Mfg_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -423,13 +423,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -438,7 +438,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Mfg_Name_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -457,7 +457,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -472,7 +472,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Vendor_ID"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -487,7 +487,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -511,7 +511,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -523,13 +523,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -538,7 +538,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Vendor_Name_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -557,7 +557,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Vendor_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -581,7 +581,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -593,13 +593,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -608,7 +608,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Default_Vendor_YN"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -623,7 +623,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -647,7 +647,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -659,13 +659,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -674,7 +674,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "VendorPartNo"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -693,7 +693,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Product_Exp_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Exp_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -719,14 +719,14 @@ Public Class V_InventoryExpirationReportQueryHelper
                     .colname = "Product_Exp_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Product_Exp_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -743,7 +743,7 @@ Public Class V_InventoryExpirationReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Product_Exp_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -776,7 +776,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -800,7 +800,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -812,13 +812,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -827,7 +827,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Warehouse_Name_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -846,7 +846,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -861,7 +861,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Warehouse_ID"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -880,7 +880,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Warehouse_Location_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Warehouse_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -895,7 +895,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Warehouse_Location_ID"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -910,7 +910,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -934,7 +934,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -946,13 +946,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -961,7 +961,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Location_Name_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -981,7 +981,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -996,7 +996,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Qty_NR"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -1015,7 +1015,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Inventory_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1030,7 +1030,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Inventory"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -1049,7 +1049,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Value_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Value_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Value_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1064,7 +1064,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Value_NR"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -1082,7 +1082,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1106,7 +1106,7 @@ Public Class V_InventoryExpirationReportQueryHelper
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1118,13 +1118,13 @@ Public Class V_InventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1133,7 +1133,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "UPC_TX"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -1153,7 +1153,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Reg_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Reg_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1168,7 +1168,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Reg_Price_NR"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -1187,7 +1187,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Current_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Current_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Current_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1202,7 +1202,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Current_Price_NR"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub
@@ -1221,7 +1221,7 @@ Public Class V_InventoryExpirationReportQueryHelper
     Public Sub SetWhere_Location_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0.0 Then
-                m_DataQuery.AddCriteria("Location_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1236,7 +1236,7 @@ Public Class V_InventoryExpirationReportQueryHelper
         If values.Count > 0 Then
             Dim critValue As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             critValue.colname = "Location_Qty_NR"
-            critValue.op = DataqueryOps.INList
+            critValue.op = DataqueryOps.InQuery
             critValue.StaticInValues = values
         End If
     End Sub

@@ -23,7 +23,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If IsNumeric(value) = False Then Return
       ' The value is converted to Decimal before it is handed over, to match the "Decimal" type
       ' name.
-      m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqualTo)
+      m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
    End Sub
 
    ''' <summary>
@@ -36,7 +36,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       ' The zero test runs on CDbl, so any spelling of zero is skipped. For example "0", "0.00"
       ' and "-0" add nothing, while "0.01" passes and is sent as 0.01D.
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    ''' <summary>
@@ -64,7 +64,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    ''' <summary>
@@ -88,7 +88,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
@@ -108,7 +108,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
    ''' </summary>
    Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    ''' <summary>
@@ -132,7 +132,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -149,7 +149,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
          ' VB's string = also treats Nothing as equal to String.Empty, so a Nothing option gives
          ' this Equals without the trailing True. Moving this branch below the "ENC" one would
          ' change what an empty option does.
-         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
@@ -157,7 +157,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
          ' Uses the same Equals operator as the "E" branch. The trailing True is the only
          ' difference, as in SetWhere_Name_TX_EqualsNoCase.
-         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -175,7 +175,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -196,7 +196,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    ''' <summary>
@@ -218,7 +218,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
    ''' </summary>
    Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -238,7 +238,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -250,13 +250,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -266,7 +266,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -286,7 +286,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -297,13 +297,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -318,7 +318,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -338,7 +338,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -353,7 +353,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Category_Name_Tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Category_Name_Tx_Contains(ByVal value As String)
@@ -373,7 +373,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Category_Name_Tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -384,13 +384,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -400,7 +400,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Dept_Name_Tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Dept_Name_Tx_Contains(ByVal value As String)
@@ -420,7 +420,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Dept_Name_Tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -431,13 +431,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -452,7 +452,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Value_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Value_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    ''' <summary>
@@ -477,7 +477,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    ''' <summary>
@@ -495,7 +495,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_SubCategory_Name_Tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_SubCategory_Name_Tx_Contains(ByVal value As String)
@@ -515,7 +515,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_SubCategory_Name_Tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -526,13 +526,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -542,7 +542,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -562,7 +562,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -573,13 +573,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -595,7 +595,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
@@ -610,7 +610,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As String)
@@ -630,7 +630,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -641,13 +641,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -657,7 +657,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Mfg_Name_Tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Mfg_Name_Tx_Contains(ByVal value As String)
@@ -677,7 +677,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Mfg_Name_Tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -688,13 +688,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -708,7 +708,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
    ''' </summary>
    Public Sub SetWhere_ItemNo_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_ItemNo_Contains(ByVal value As String)
@@ -728,7 +728,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_ItemNo_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -739,13 +739,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("ItemNo", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -755,7 +755,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_color_name_tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_color_name_tx_Contains(ByVal value As String)
@@ -775,7 +775,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_color_name_tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -786,13 +786,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("color_name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -808,7 +808,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    ''' <summary>
@@ -832,7 +832,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Loc_Row_ID_GreaterThan(ByVal value As String)
@@ -847,7 +847,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Loc_Row_Name_Tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Loc_Row_Name_Tx_Contains(ByVal value As String)
@@ -867,7 +867,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Loc_Row_Name_Tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -878,13 +878,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Loc_Row_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -899,7 +899,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Loc_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Loc_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Loc_Level_ID_GreaterThan(ByVal value As String)
@@ -914,7 +914,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Loc_Level_Name_Tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Loc_Level_Name_Tx_Contains(ByVal value As String)
@@ -934,7 +934,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Loc_Level_Name_Tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -945,13 +945,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Loc_Level_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -966,7 +966,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Loc_Bin_ID_GreaterThan(ByVal value As String)
@@ -981,7 +981,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Loc_Bin_Name_Tx_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Loc_Bin_Name_Tx_Contains(ByVal value As String)
@@ -1001,7 +1001,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Loc_Bin_Name_Tx_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -1012,13 +1012,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Loc_Bin_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1032,7 +1032,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
    ''' </summary>
    Public Sub SetWhere_Ref_Bin_Type_CD_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Ref_Bin_Type_CD_Contains(ByVal value As String)
@@ -1052,7 +1052,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Ref_Bin_Type_CD_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -1063,13 +1063,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1079,7 +1079,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Ref_Bin_Type_Name_TX_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Ref_Bin_Type_Name_TX_Contains(ByVal value As String)
@@ -1099,7 +1099,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Ref_Bin_Type_Name_TX_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -1110,13 +1110,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Ref_Bin_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -1132,7 +1132,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
       If IsNumeric(value) = False Then Return
       If CDbl(value) = 0 Then Return
-      m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Warehouse_Location_ID_GreaterThan(ByVal value As String)
@@ -1147,7 +1147,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Location_Name_TX_Contains(ByVal value As String)
@@ -1167,7 +1167,7 @@ Public Class V_InventoryItemsByLocationQueryHelper
 
    Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
       If value Is Nothing OrElse (String.IsNullOrEmpty(value.Trim())) = True Then Return
-      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
    End Sub
 
    ''' <summary>
@@ -1178,13 +1178,13 @@ Public Class V_InventoryItemsByLocationQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
    End Sub
 

@@ -15,7 +15,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             ' CDec turns "12.50" into 12.5D, which is stored with the Decimal type name. Text such
             ' as "1E30" passes IsNumeric and the CDbl test but is too large for Decimal, so CDec
             ' throws OverflowException.
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -38,7 +38,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Vendor_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
 
         End If
@@ -60,7 +60,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -87,7 +87,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -103,13 +103,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -117,7 +117,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Vendor_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -133,7 +133,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Color_Name_TX_Contains(ByVal value As String)
@@ -153,7 +153,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -166,13 +166,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -180,7 +180,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Color_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -197,7 +197,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_Nr_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -215,7 +215,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Amnt_Nr"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
 
         End If
@@ -234,7 +234,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -265,7 +265,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
                 Dim Criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Criteria.colname = "Inventory_Receive_DT"
                 Criteria.value = CDate(StartValue)
-                Criteria.op = GalriVik.DataqueryOps.Equals
+                Criteria.op = GalriVik.DataqueryOps._Equals
                 Criteria.TruncDate = TruncDateField
                 Criteria.DataType = "DateTime"
             End If
@@ -280,7 +280,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             Dim Criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Criteria.colname = "Inventory_Receive_DT"
             Criteria.value = CDate(value)
-            Criteria.op = GalriVik.DataqueryOps.Equals
+            Criteria.op = GalriVik.DataqueryOps._Equals
             Criteria.TruncDate = True
             Criteria.DataType = "DateTime"
         End If
@@ -314,7 +314,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -338,7 +338,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -351,13 +351,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -365,7 +365,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "UPC_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -382,7 +382,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -399,7 +399,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Item_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
 
         End If
@@ -416,7 +416,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -436,7 +436,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -449,13 +449,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -463,7 +463,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -480,7 +480,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -500,7 +500,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -513,13 +513,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -527,7 +527,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Size_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -544,7 +544,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -564,7 +564,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -576,13 +576,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -590,7 +590,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Style_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -607,7 +607,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
@@ -627,7 +627,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -640,13 +640,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -654,7 +654,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "VendorPartNo"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -670,7 +670,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Name_TX_Contains(ByVal value As String)
@@ -690,7 +690,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -702,13 +702,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -716,7 +716,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Mfg_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -733,7 +733,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Nr_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -750,7 +750,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Qty_Nr"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
 
         End If
@@ -768,7 +768,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -785,7 +785,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Category_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
 
         End If
@@ -802,7 +802,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(ByVal value As String)
@@ -822,7 +822,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -835,13 +835,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -849,7 +849,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Category"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -866,7 +866,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -881,7 +881,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Dept_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -899,7 +899,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
@@ -919,7 +919,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -931,13 +931,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -945,7 +945,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Dept"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -962,7 +962,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_PO_No_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -985,7 +985,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_PO_No_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -997,13 +997,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1011,7 +1011,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "PO_No_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1027,7 +1027,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Account_Set_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1042,7 +1042,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Account_Set_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1059,7 +1059,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Account_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Account_Name_TX_Contains(ByVal value As String)
@@ -1079,7 +1079,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Account_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1091,13 +1091,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1105,7 +1105,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Account_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1122,7 +1122,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Receive_Sts_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_Contains(ByVal value As String)
@@ -1142,7 +1142,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Receive_Sts_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1155,13 +1155,13 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
             If QueryOption = "C" Then 'contains
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'equals
-                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'starts with
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ends with
                 m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'equals no case
-                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1169,7 +1169,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Ref_Receive_Sts_CD"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1186,7 +1186,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1203,7 +1203,7 @@ Public Class V_InventoryItemsReceivingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             Criteria.colname = "Inventory_Receive_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList_static
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
 
         End If

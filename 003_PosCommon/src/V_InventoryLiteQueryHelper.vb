@@ -28,7 +28,7 @@ Public Class V_InventoryLiteQueryHelper
                 ' The zero test goes through Double. A value inside Double range but beyond
                 ' Decimal range, such as "1E30", passes IsNumeric and then makes CDec throw
                 ' OverflowException.
-                m_DataQuery.AddCriteria("Qty_Available_NR", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Qty_Available_NR", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -52,7 +52,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Qty_Available_NR"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -76,7 +76,7 @@ Public Class V_InventoryLiteQueryHelper
                 If CDbl(value) = 0d Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -98,7 +98,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Location_ID"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -120,7 +120,7 @@ Public Class V_InventoryLiteQueryHelper
                 If CDbl(value) = 0d Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -142,7 +142,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -165,7 +165,7 @@ Public Class V_InventoryLiteQueryHelper
                 If CDbl(value) = 0d Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Total_Cost_NR", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Total_Cost_NR", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -187,7 +187,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Total_Cost_NR"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -211,7 +211,7 @@ Public Class V_InventoryLiteQueryHelper
         ' the machine's settings. Text that fails IsDate is dropped silently.
         If IsDate(value) Then
             ' No TruncDate flag is set here, unlike the DateTrunc form.
-            m_DataQuery.AddCriteria("First_Receive_DT", CDate(value), "DateTime", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("First_Receive_DT", CDate(value), "DateTime", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -253,7 +253,7 @@ Public Class V_InventoryLiteQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "First_Receive_DT"
                     .value = CDate(StartValue)
-                    .op = DataQueryOps.Equals
+                    .op = DataQueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -274,7 +274,7 @@ Public Class V_InventoryLiteQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "First_Receive_DT"
                 .value = CDate(value)
-                .op = DataQueryOps.Equals
+                .op = DataQueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -312,7 +312,7 @@ Public Class V_InventoryLiteQueryHelper
         End if
 
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Receive_DT", CDate(value), "DateTime", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Receive_DT", CDate(value), "DateTime", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -347,7 +347,7 @@ Public Class V_InventoryLiteQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Last_Receive_DT"
                     .value = CDate(StartValue)
-                    .op = DataQueryOps.Equals
+                    .op = DataQueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -368,7 +368,7 @@ Public Class V_InventoryLiteQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Last_Receive_DT"
                 .value = CDate(value)
-                .op = DataQueryOps.Equals
+                .op = DataQueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -402,7 +402,7 @@ Public Class V_InventoryLiteQueryHelper
         End if
 
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -436,7 +436,7 @@ Public Class V_InventoryLiteQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Product_Exp_DT"
                     .value = CDate(StartValue)
-                    .op = DataQueryOps.Equals
+                    .op = DataQueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -457,7 +457,7 @@ Public Class V_InventoryLiteQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Product_Exp_DT"
                 .value = CDate(value)
-                .op = DataQueryOps.Equals
+                .op = DataQueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -489,7 +489,7 @@ Public Class V_InventoryLiteQueryHelper
         ' spaces are part of the match. Plain Equals passes no extra flag, while EqualsNoCase
         ' passes True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub    
 
@@ -517,7 +517,7 @@ Public Class V_InventoryLiteQueryHelper
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -538,13 +538,13 @@ Public Class V_InventoryLiteQueryHelper
         If QueryOption = "C" then
             m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Contains,True)
         ElseIf QueryOption = "E" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals)
         ElseIf QueryOption = "SW" then
             m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.StartsWith,True)
         ElseIf QueryOption = "EW" then
             m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.EndsWith,True)
         ElseIf QueryOption = "ENC" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -554,7 +554,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Location_Name_TX"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -577,7 +577,7 @@ Public Class V_InventoryLiteQueryHelper
                 If CDbl(value) = 0d Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -599,7 +599,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Warehouse_ID"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -616,7 +616,7 @@ Public Class V_InventoryLiteQueryHelper
 
         ' The value is untrimmed, so surrounding spaces stay in the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub    
 
@@ -644,7 +644,7 @@ Public Class V_InventoryLiteQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -661,13 +661,13 @@ Public Class V_InventoryLiteQueryHelper
         If QueryOption = "C" then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps.Contains,True)
         ElseIf QueryOption = "E" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps._Equals)
         ElseIf QueryOption = "SW" then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps.StartsWith,True)
         ElseIf QueryOption = "EW" then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps.EndsWith,True)
         ElseIf QueryOption = "ENC" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -677,7 +677,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Warehouse_Name_TX"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -699,7 +699,7 @@ Public Class V_InventoryLiteQueryHelper
                 If CDbl(value) = 0d Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -721,7 +721,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Dept_ID"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -738,7 +738,7 @@ Public Class V_InventoryLiteQueryHelper
 
         ' Whitespace-only text is skipped. Other text is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub    
 
@@ -766,7 +766,7 @@ Public Class V_InventoryLiteQueryHelper
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -783,13 +783,13 @@ Public Class V_InventoryLiteQueryHelper
         If QueryOption = "C" then
             m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps.Contains,True)
         ElseIf QueryOption = "E" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps._Equals)
         ElseIf QueryOption = "SW" then
             m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps.StartsWith,True)
         ElseIf QueryOption = "EW" then
             m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps.EndsWith,True)
         ElseIf QueryOption = "ENC" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -799,7 +799,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Dept_Name_TX"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -821,7 +821,7 @@ Public Class V_InventoryLiteQueryHelper
                 If CDbl(value) = 0d Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -843,7 +843,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Category_ID"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -860,7 +860,7 @@ Public Class V_InventoryLiteQueryHelper
 
         ' The value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub    
 
@@ -888,7 +888,7 @@ Public Class V_InventoryLiteQueryHelper
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -904,13 +904,13 @@ Public Class V_InventoryLiteQueryHelper
         If QueryOption = "C" then
             m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps.Contains,True)
         ElseIf QueryOption = "E" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps._Equals)
         ElseIf QueryOption = "SW" then
             m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps.StartsWith,True)
         ElseIf QueryOption = "EW" then
             m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps.EndsWith,True)
         ElseIf QueryOption = "ENC" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -920,7 +920,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Category_Name_TX"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -942,7 +942,7 @@ Public Class V_InventoryLiteQueryHelper
                 If CDbl(value) = 0d Then
                     Exit Sub
                 End If
-                m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub  
@@ -964,7 +964,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Sub_Category_ID"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  
@@ -981,7 +981,7 @@ Public Class V_InventoryLiteQueryHelper
 
         ' The value is passed untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub    
 
@@ -1009,7 +1009,7 @@ Public Class V_InventoryLiteQueryHelper
     Public Sub SetWhere_Sub_Category_Name_TX_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -1025,13 +1025,13 @@ Public Class V_InventoryLiteQueryHelper
         If QueryOption = "C" then
             m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps.Contains,True)
         ElseIf QueryOption = "E" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps._Equals)
         ElseIf QueryOption = "SW" then
             m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps.StartsWith,True)
         ElseIf QueryOption = "EW" then
             m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps.EndsWith,True)
         ElseIf QueryOption = "ENC" OrElse QueryOption = String.Empty then
-            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps.Equals,True)
+            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataQueryOps._Equals,True)
         End If
     End Sub    
 
@@ -1041,7 +1041,7 @@ Public Class V_InventoryLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Sub_Category_Name_TX"
-            qc.op = DataQueryOps.IN_List
+            qc.op = DataQueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub  

@@ -15,7 +15,7 @@ Public Class V_InventoryLocationAmountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_NotEqual(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 #End Region
@@ -26,7 +26,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         ' so this method cannot match an ID of 0. Numbers beyond the Decimal range pass IsNumeric
         ' and CDbl, but the CType to Decimal can throw an OverflowException.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Inventory_In_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_In_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -48,7 +48,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Inventory_In_ID"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class V_InventoryLocationAmountQueryHelper
 #Region "Warehouse_ID"
     Public Sub SetWhere_Warehouse_ID_Equals(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -83,7 +83,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Warehouse_ID"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub
@@ -100,7 +100,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         ' The trim is only used for the blank check. The untrimmed value is what gets added, so
         ' surrounding spaces take part in the match.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -128,7 +128,7 @@ Public Class V_InventoryLocationAmountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -143,13 +143,13 @@ Public Class V_InventoryLocationAmountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Warehouse_Name_TX"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub
@@ -175,7 +175,7 @@ Public Class V_InventoryLocationAmountQueryHelper
 #Region "Item_ID"
     Public Sub SetWhere_Item_ID_Equals(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -192,7 +192,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Item_ID"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub
@@ -209,7 +209,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         ' Zero adds no filter, so Equals("0") cannot select rows with no stock. NotEqual and
         ' GreaterThan do accept "0".
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -229,7 +229,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Inventory"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub
@@ -244,7 +244,7 @@ Public Class V_InventoryLocationAmountQueryHelper
 #Region "Warehouse_Location_ID"
     Public Sub SetWhere_Warehouse_Location_ID_Equals(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Warehouse_Location_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Location_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -260,7 +260,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Warehouse_Location_ID"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub
@@ -277,7 +277,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         ' The blank check uses the trimmed text, but the original value, spaces included, is
         ' passed on.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -301,7 +301,7 @@ Public Class V_InventoryLocationAmountQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -314,13 +314,13 @@ Public Class V_InventoryLocationAmountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -331,7 +331,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Location_Name_TX"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub
@@ -348,7 +348,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         ' IsDate gates the conversion, so CType to Date does not fail here. Text that IsDate
         ' rejects adds no filter.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Product_Exp_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Exp_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -375,7 +375,7 @@ Public Class V_InventoryLocationAmountQueryHelper
                     .colname = "Product_Exp_DT"
                     .value = CType(StartValue, Date)
                     .Endvalue = CType(EndValue, Date)
-                    .op = GalriVik.DataqueryOps.DateBetween
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -384,7 +384,7 @@ Public Class V_InventoryLocationAmountQueryHelper
                 With cti
                     .colname = "Product_Exp_DT"
                     .value = CType(StartValue, Date)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -401,7 +401,7 @@ Public Class V_InventoryLocationAmountQueryHelper
             With cti
                 .colname = "Product_Exp_DT"
                 .value = CType(value, Date)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -439,7 +439,7 @@ Public Class V_InventoryLocationAmountQueryHelper
     Public Sub SetWhere_Serial_TX_Equals(value As String)
         ' Whitespace-only serials are skipped. Otherwise the value is passed untrimmed.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -463,7 +463,7 @@ Public Class V_InventoryLocationAmountQueryHelper
 
     Public Sub SetWhere_Serial_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -476,13 +476,13 @@ Public Class V_InventoryLocationAmountQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Serial_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -493,7 +493,7 @@ Public Class V_InventoryLocationAmountQueryHelper
         If (values.Count > 0) Then
             Dim cti As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             cti.colname = "Serial_TX"
-            cti.op = GalriVik.DataqueryOps.IN
+            cti.op = GalriVik.DataqueryOps.InQuery
             cti.StaticInValues = values
         End If
     End Sub

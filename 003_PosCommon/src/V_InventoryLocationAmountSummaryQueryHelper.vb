@@ -14,7 +14,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' and "abc" are skipped. The zero test runs on the Double value before CDec
             ' converts the text.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -38,7 +38,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim dqCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqCrit.colname = "Warehouse_ID"
-            dqCrit.op = GalriVik.DataqueryOps.InList
+            dqCrit.op = GalriVik.DataqueryOps.InQuery
             dqCrit.StaticInValues = values
         End If
 
@@ -59,7 +59,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' Trim is used only for the blank test. The untrimmed text is what gets compared,
             ' so " Main" and "Main" are different filters.
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -97,7 +97,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             If Not (String.IsNullOrEmpty(value.Trim)) Then
                 ' Identical to _Equals except for the trailing True argument, which the
                 ' Contains, StartsWith and EndsWith setters also pass.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -118,13 +118,13 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                     ' The code "C" selects Contains.
                     m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -136,7 +136,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim dqCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqCrit.colname = "Warehouse_Name_TX"
-            dqCrit.op = GalriVik.DataqueryOps.InList
+            dqCrit.op = GalriVik.DataqueryOps.InQuery
             dqCrit.StaticInValues = values
         End If
 
@@ -156,7 +156,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If value IsNot Nothing Then
             ' Same rule as the warehouse ID: "0", blank and non-numeric text add nothing.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -176,7 +176,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim dqCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqCrit.colname = "Item_ID"
-            dqCrit.op = GalriVik.DataqueryOps.InList
+            dqCrit.op = GalriVik.DataqueryOps.InQuery
             dqCrit.StaticInValues = values
         End If
 
@@ -194,7 +194,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' As with the IDs, "0" adds nothing here, so a zero stock amount cannot be matched
             ' through this method. For example, "2.5" adds Inventory = 2.5D.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -215,7 +215,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim dqCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqCrit.colname = "Inventory"
-            dqCrit.op = GalriVik.DataqueryOps.InList
+            dqCrit.op = GalriVik.DataqueryOps.InQuery
             dqCrit.StaticInValues = values
         End If
 
@@ -232,7 +232,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If value IsNot Nothing Then
             ' Same rule as the warehouse ID: "0", blank and non-numeric text add nothing.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -251,7 +251,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim dqCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqCrit.colname = "Warehouse_Location_ID"
-            dqCrit.op = GalriVik.DataqueryOps.InList
+            dqCrit.op = GalriVik.DataqueryOps.InQuery
             dqCrit.StaticInValues = values
         End If
 
@@ -267,7 +267,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -303,7 +303,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -322,13 +322,13 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Location_Name_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -338,7 +338,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim dqCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqCrit.colname = "Location_Name_TX"
-            dqCrit.op = GalriVik.DataqueryOps.InList
+            dqCrit.op = GalriVik.DataqueryOps.InQuery
             dqCrit.StaticInValues = values
         End If
 
@@ -357,7 +357,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' give a different date, or fail to parse, under other regional settings. Text
             ' that does not parse adds nothing.
             If Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-                m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -379,13 +379,13 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                     dqCrit.colname = "Product_Exp_DT"
                     dqCrit.value = CDate(StartValue)
                     dqCrit.Endvalue = CDate(EndValue)
-                    dqCrit.op = GalriVik.DataqueryOps.Range
+                    dqCrit.op = GalriVik.DataqueryOps.Between
                     dqCrit.TruncDate = TruncDateField
                 ElseIf IsDate(StartValue) Then
                     Dim dqCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     dqCrit.colname = "Product_Exp_DT"
                     dqCrit.value = CDate(StartValue)
-                    dqCrit.op = GalriVik.DataqueryOps.Equals
+                    dqCrit.op = GalriVik.DataqueryOps._Equals
                     dqCrit.TruncDate = TruncDateField
                     dqCrit.DataType = "DateTime"
                 End If
@@ -403,7 +403,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                 Dim dqCrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dqCrit.colname = "Product_Exp_DT"
                 dqCrit.value = CDate(value)
-                dqCrit.op = GalriVik.DataqueryOps.Equals
+                dqCrit.op = GalriVik.DataqueryOps._Equals
                 dqCrit.TruncDate = True
                 dqCrit.DataType = "DateTime"
             End If
@@ -437,7 +437,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
             ' Trim is used only for the blank test. Serial numbers are compared with any
             ' leading or trailing spaces kept.
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
             End If
 
         End If
@@ -473,7 +473,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
     Public Sub SetWhere_Serial_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not (String.IsNullOrEmpty(value.Trim)) Then
-                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
             End If
 
         End If
@@ -492,13 +492,13 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Serial_TX", CStr(value), "String", GalriVik.DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -510,7 +510,7 @@ Public Class V_InventoryLocationAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim dqCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqCrit.colname = "Serial_TX"
-            dqCrit.op = GalriVik.DataqueryOps.InList
+            dqCrit.op = GalriVik.DataqueryOps.InQuery
             dqCrit.StaticInValues = values
         End If
 

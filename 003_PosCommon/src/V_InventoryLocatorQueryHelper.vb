@@ -46,7 +46,7 @@ Public Class V_InventoryLocatorQueryHelper
             If strValue <> String.Empty Then
                 qc = DataQuery.NewQueryCriteria
                 qc.colname = "Item_ID"
-                qc.op = GalriVik.DataqueryOps.InOperator
+                qc.op = GalriVik.DataqueryOps.InQuery
                 qc.NamedSubQuery = strValue
             End If
         End If
@@ -67,7 +67,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' CDec(value). A numeric string beyond Decimal's range passes this test but makes CDec
             ' throw OverflowException.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -100,7 +100,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' An empty list adds nothing, and a Nothing list throws at values.Count.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Warehouse_ID"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -135,7 +135,7 @@ Public Class V_InventoryLocatorQueryHelper
         ' Whitespace-only input adds nothing. A non-blank value is passed untrimmed, so " Main "
         ' is compared with its spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
         End If
 
     End Sub
@@ -184,7 +184,7 @@ Public Class V_InventoryLocatorQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Same operator as SetWhere_Warehouse_Name_TX_Equals; only the trailing True differs.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps), True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps), True)
         End If
 
     End Sub
@@ -206,13 +206,13 @@ Public Class V_InventoryLocatorQueryHelper
             If QueryOption = "C" Then 'compare Warehouse_Name_TX containing value 
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps.Contains, GalriVik.DataqueryOps), True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  'compare Warehouse_Name_TX matching value. Consider value as string if no dataType speicified
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             ElseIf QueryOption = "SW" Then  'compare Warehouse_Name_TX starting with value
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps.StartsWith, GalriVik.DataqueryOps), True)
             ElseIf QueryOption = "EW" Then  'compare Warehouse_Name_TX ending with value
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps.EndsWith, GalriVik.DataqueryOps), True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then  'compare Warehouse_Name_TX matching value ignoring case. Consider value as string if no dataType speicified
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps), True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps), True)
             End If
         End If
 
@@ -230,7 +230,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' throws at values.Count.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Warehouse_Name_TX"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -266,7 +266,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Zero adds no condition, so Item_ID 0 cannot be matched here. A numeric string beyond
             ' Decimal's range makes CDec throw OverflowException.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -299,7 +299,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -334,7 +334,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' An on-hand quantity of zero cannot be matched through this method, because "0" adds
             ' no condition. Use SetWhere_Inventory_IN_List with "0" to match it.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -367,7 +367,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' throws at values.Count.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Inventory"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -402,7 +402,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' "0" adds no condition, so Invoice_Qty = 0 needs the IN_List form. A value beyond
             ' Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Invoice_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Invoice_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -433,7 +433,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Invoice_Qty"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -467,7 +467,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' "0" adds no condition, so Order_Qty = 0 needs the IN_List form. A value beyond
             ' Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -498,7 +498,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Order_Qty"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -533,7 +533,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' of a typed date depends on the machine's regional settings. Text that is not a date
             ' adds no condition.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -566,14 +566,14 @@ Public Class V_InventoryLocatorQueryHelper
                     .colname = "Ship_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = CType(GalriVik.DataqueryOps.Range, GalriVik.DataqueryOps)
+                    .op = CType(GalriVik.DataqueryOps.Between, GalriVik.DataqueryOps)
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Ship_DT"
                     .value = CDate(StartValue)
-                    .op = CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps)
+                    .op = CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps)
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -594,7 +594,7 @@ Public Class V_InventoryLocatorQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Ship_DT"
                     .value = CDate(value)
-                    .op = CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps)
+                    .op = CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps)
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -655,7 +655,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' The date text is parsed under the current culture. Text that is not a date adds no
             ' condition.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -688,14 +688,14 @@ Public Class V_InventoryLocatorQueryHelper
                     .colname = "Product_Exp_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = CType(GalriVik.DataqueryOps.Range, GalriVik.DataqueryOps)
+                    .op = CType(GalriVik.DataqueryOps.Between, GalriVik.DataqueryOps)
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Product_Exp_DT"
                     .value = CDate(StartValue)
-                    .op = CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps)
+                    .op = CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps)
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -715,7 +715,7 @@ Public Class V_InventoryLocatorQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Product_Exp_DT"
                     .value = CDate(value)
-                    .op = CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps)
+                    .op = CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps)
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -775,7 +775,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' "0" adds no condition, so a zero minimum cannot be matched through this method. A
             ' value beyond Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Current_Min_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Current_Min_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -806,7 +806,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Current_Min_Qty"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -839,7 +839,7 @@ Public Class V_InventoryLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' "0" adds no condition. A value beyond Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Current_Max_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Current_Max_Qty", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -870,7 +870,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Current_Max_Qty"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -903,7 +903,7 @@ Public Class V_InventoryLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' "0" adds no condition. A value beyond Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("PO_BackOrdered_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("PO_BackOrdered_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -935,7 +935,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "PO_BackOrdered_NR"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -968,7 +968,7 @@ Public Class V_InventoryLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' "0" adds no condition. A value beyond Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -999,7 +999,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Current_Min_Order_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -1032,7 +1032,7 @@ Public Class V_InventoryLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' "0" adds no condition. A value beyond Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Current_Order_Multiplier_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Current_Order_Multiplier_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -1063,7 +1063,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Current_Order_Multiplier_NR"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -1096,7 +1096,7 @@ Public Class V_InventoryLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' "0" adds no condition. A value beyond Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -1127,7 +1127,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Skid_NR"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -1159,7 +1159,7 @@ Public Class V_InventoryLocatorQueryHelper
         ' Whitespace-only input adds nothing. A non-blank value is passed untrimmed, so "Y " keeps
         ' its trailing space.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+            m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
         End If
 
     End Sub
@@ -1206,7 +1206,7 @@ Public Class V_InventoryLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Same operator as SetWhere_Primary_Warehouse_YN_Equals; only the trailing True
             ' differs.
-            m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps), True)
+            m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps), True)
         End If
 
     End Sub
@@ -1228,13 +1228,13 @@ Public Class V_InventoryLocatorQueryHelper
             If QueryOption = "C" Then 'compare Primary_Warehouse_YN containing value 
                 m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps.Contains, GalriVik.DataqueryOps), True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then  'compare Primary_Warehouse_YN matching value. Consider value as string if no dataType speicified
-                m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             ElseIf QueryOption = "SW" Then  'compare Primary_Warehouse_YN starting with value
                 m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps.StartsWith, GalriVik.DataqueryOps), True)
             ElseIf QueryOption = "EW" Then  'compare Primary_Warehouse_YN ending with value
                 m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps.EndsWith, GalriVik.DataqueryOps), True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then  'compare Primary_Warehouse_YN matching value ignoring case. Consider value as string if no dataType speicified
-                m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps), True)
+                m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps), True)
             End If
         End If
 
@@ -1252,7 +1252,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' throws at values.Count.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Primary_Warehouse_YN"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 
@@ -1287,7 +1287,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' "0" adds no condition, so a zero case quantity needs the IN_List form. A value
             ' beyond Decimal's range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps.Equals, GalriVik.DataqueryOps))
+                m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", CType(GalriVik.DataqueryOps._Equals, GalriVik.DataqueryOps))
             End If
         End If
 
@@ -1318,7 +1318,7 @@ Public Class V_InventoryLocatorQueryHelper
             ' Entries are passed on as given. An empty list adds nothing.
             qc = DataQuery.NewQueryCriteria
             qc.colname = "Case_Qty_NR"
-            qc.op = GalriVik.DataqueryOps.InOperator
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
 

@@ -14,7 +14,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Item_ID"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -32,7 +32,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			If CDbl(value) <> 0 Then
 				' The value has passed IsNumeric and CDbl, but CDec still throws OverflowException
 				' if it lies outside the Decimal range.
-				Me.DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -42,7 +42,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' The untrimmed string goes through with the type name "Decimal", not a converted
 			' number. Zero is not skipped here, so "0" yields Warehouse_ID > 0.
-			Me.DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -54,7 +54,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' though the column is Decimal.
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Warehouse_ID"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -79,7 +79,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Nothing is tested before Trim, because Trim on Nothing would throw
 			' NullReferenceException. A blank or all-space value adds nothing. A value that passes
 			' is sent untrimmed, so " Main " keeps its spaces.
-			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -89,28 +89,28 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Contains, StartsWith, EndsWith and EqualsNoCase all pass True as the last argument.
 			' Plain Equals omits it, and that flag is the only difference between Equals and
 			' EqualsNoCase.
-			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.LikeContains, True)
+			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_StartsWith(ByVal value As String)
 		'Warehouse_Name_TX Warehouse Name
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.LeftLike, True)
+			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_EndsWith(ByVal value As String)
 		'Warehouse_Name_TX Warehouse Name
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.RightLike, True)
+			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
 		'Warehouse_Name_TX Warehouse Name
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -122,19 +122,19 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Nothing does the same, since VB compares Nothing as equal to "".
 			If QueryOption = "C" Then
 				'Contains
-				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.LikeContains, True)
+				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = "" Then
 				'Equals
-				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				'Starts With
-				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.LeftLike, True)
+				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
 				'Ends With
-				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.RightLike, True)
+				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 				'EqualsNoCase
-				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				Me.DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -144,7 +144,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Warehouse_Name_TX"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -165,7 +165,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Zero adds no criterion, as for Warehouse_ID. Values outside the Decimal range make
 			' CDec throw.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -174,7 +174,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Item_ID Product_ID
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Passes the raw string, and "0" is accepted, giving Item_ID > 0.
-			Me.DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -185,7 +185,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' strings.
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Item_ID"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -206,7 +206,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Zero adds no criterion, so Inventory = 0 cannot be asked for here. Use the IN list
 			' with "0".
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -215,7 +215,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Inventory Inventory
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Unlike Equals, zero is allowed here, so "0" filters to positive Inventory.
-			Me.DataQuery.AddCriteria("Inventory", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Inventory", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -225,7 +225,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Nothing throws and an empty list adds nothing. Entries are not validated as numbers.
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Inventory"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -245,7 +245,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Invoice_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Invoice_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -254,7 +254,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Invoice_Qty Invoice_Qty
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Invoice_Qty > 0.
-			Me.DataQuery.AddCriteria("Invoice_Qty", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Invoice_Qty", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -263,7 +263,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Invoice_Qty"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -283,7 +283,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -292,7 +292,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Order_Qty Order_Qty
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Order_Qty > 0.
-			Me.DataQuery.AddCriteria("Order_Qty", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Order_Qty", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -301,7 +301,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Order_Qty"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -320,7 +320,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Ship_DT Ship Date
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
 			' No TruncDate flag is set here, unlike SetWhere_Ship_DT_DateTrunc.
-			Me.DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			Me.DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -354,7 +354,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 					With Me.DataQuery.NewQueryCriteria
 						.colname = "Ship_DT"
 						.value = CDate(StartValue)
-						.op = GalriVik.DataqueryOps.Equals
+						.op = GalriVik.DataqueryOps._Equals
 						.TruncDate = TruncDateField
 						.DataType = "DateTime"
 					End With
@@ -370,7 +370,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			With Me.DataQuery.NewQueryCriteria
 				.colname = "Ship_DT"
 				.value = CDate(value)
-				.op = GalriVik.DataqueryOps.Equals
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -383,7 +383,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ship_DT_GreaterThan(ByVal value As Date)
 		'Ship_DT	Ship Date
-		Me.DataQuery.AddCriteria("Ship_DT", value, "DateTime", GalriVik.DataqueryOps.GreatThan)
+		Me.DataQuery.AddCriteria("Ship_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -408,7 +408,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Product_Exp_DT Expiry Date
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
 			' No TruncDate flag is set here, unlike SetWhere_Product_Exp_DT_DateTrunc.
-			Me.DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			Me.DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -438,7 +438,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 					With Me.DataQuery.NewQueryCriteria
 						.colname = "Product_Exp_DT"
 						.value = CDate(StartValue)
-						.op = GalriVik.DataqueryOps.Equals
+						.op = GalriVik.DataqueryOps._Equals
 						.TruncDate = TruncDateField
 						.DataType = "DateTime"
 					End With
@@ -454,7 +454,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			With Me.DataQuery.NewQueryCriteria
 				.colname = "Product_Exp_DT"
 				.value = CDate(value)
-				.op = GalriVik.DataqueryOps.Equals
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -466,7 +466,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Product_Exp_DT_GreaterThan(ByVal value As Date)
 		'Product_Exp_DT	Expiry Date
-		Me.DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", GalriVik.DataqueryOps.GreatThan)
+		Me.DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -492,7 +492,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Current_Min_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Current_Min_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -501,7 +501,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Current_Min_Qty Current_Min_Qty
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Current_Min_Qty > 0.
-			Me.DataQuery.AddCriteria("Current_Min_Qty", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Current_Min_Qty", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -510,7 +510,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Current_Min_Qty"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -530,7 +530,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Current_Max_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Current_Max_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -539,7 +539,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Current_Max_Qty Current_Max_Qty
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Current_Max_Qty > 0.
-			Me.DataQuery.AddCriteria("Current_Max_Qty", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Current_Max_Qty", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -548,7 +548,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Current_Max_Qty"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -569,7 +569,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Zero adds no criterion, so an unbackordered row cannot be matched here. Use the IN
 			' list with "0".
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("PO_BackOrdered_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("PO_BackOrdered_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -578,7 +578,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'PO_BackOrdered_NR Purchase Order Backordered Quantity
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' "0" is accepted, so this selects rows with a positive backordered quantity.
-			Me.DataQuery.AddCriteria("PO_BackOrdered_NR", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("PO_BackOrdered_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -587,7 +587,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "PO_BackOrdered_NR"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -607,7 +607,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -616,7 +616,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Current_Min_Order_Qty_NR Current Min Order Qty
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Current_Min_Order_Qty_NR > 0.
-			Me.DataQuery.AddCriteria("Current_Min_Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Current_Min_Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -625,7 +625,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Current_Min_Order_Qty_NR"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -645,7 +645,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Current_Order_Multiplier_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Current_Order_Multiplier_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -654,7 +654,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Current_Order_Multiplier_NR Current Order Multiplier
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Current_Order_Multiplier_NR > 0.
-			Me.DataQuery.AddCriteria("Current_Order_Multiplier_NR", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Current_Order_Multiplier_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -663,7 +663,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Current_Order_Multiplier_NR"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -683,7 +683,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -692,7 +692,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Skid_NR Product Skid Qty
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Skid_NR > 0.
-			Me.DataQuery.AddCriteria("Skid_NR", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Skid_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -701,7 +701,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If (values.Count > 0) Then
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Skid_NR"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -721,35 +721,35 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' Case-sensitive, with the value sent untrimmed, so " Y" does not equal "Y". Use
 			' EqualsNoCase for a case-insensitive match.
-			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Primary_Warehouse_YN_Contains(ByVal value As String)
 		'Primary_Warehouse_YN Primary Warehouse ?
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.LikeContains, True)
+			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Primary_Warehouse_YN_StartsWith(ByVal value As String)
 		'Primary_Warehouse_YN Primary Warehouse ?
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.LeftLike, True)
+			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Primary_Warehouse_YN_EndsWith(ByVal value As String)
 		'Primary_Warehouse_YN Primary Warehouse ?
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.RightLike, True)
+			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Primary_Warehouse_YN_EqualsNoCase(ByVal value As String)
 		'Primary_Warehouse_YN Primary Warehouse ?
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -760,19 +760,19 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' case-sensitive Equals, and an unknown code adds nothing.
 			If QueryOption = "C" Then
 				'Contains
-				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.LikeContains, True)
+				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = "" Then
 				'Equals
-				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				'Starts With
-				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.LeftLike, True)
+				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
 				'Ends With
-				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.RightLike, True)
+				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 				'EqualsNoCase
-				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				Me.DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -784,7 +784,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' untrimmed.
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Primary_Warehouse_YN"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub
@@ -804,7 +804,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Zero adds no criterion. Use the IN list with "0" to match zero.
 			If CDbl(value) <> 0 Then
-				Me.DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+				Me.DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -813,7 +813,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 		'Case_Qty_NR Product Case Qty
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			' Raw string passed, and "0" gives Case_Qty_NR > 0.
-			Me.DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+			Me.DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -823,7 +823,7 @@ Public Class V_InventoryLocatorWarehouseQueryHelper
 			' Nothing throws and an empty list adds nothing. Entries are not validated as numbers.
 			Dim crit1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			crit1.colname = "Case_Qty_NR"
-			crit1.op = GalriVik.DataqueryOps.INValues
+			crit1.op = GalriVik.DataqueryOps.InQuery
 			crit1.StaticInValues = values
 		End If
 	End Sub

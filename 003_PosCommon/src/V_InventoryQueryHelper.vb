@@ -20,7 +20,7 @@ Public Class V_InventoryQueryHelper
             'get all vendor Item Numbers for this Vendor
             QCrit = Me.DataQuery.NewQueryCriteria()
             QCrit.colname = "Item_ID"
-            QCrit.op = GalriVik.DataqueryOps.InStatic
+            QCrit.op = GalriVik.DataqueryOps.InQuery
             QCrit.NamedSubQuery = "Select Item_ID from VendorPartNo"
 
             Dim QCritSub As GalriVik.DataQueryCriteria
@@ -29,7 +29,7 @@ Public Class V_InventoryQueryHelper
             ' added instead of adding another one.
             QCritSub = New GalriVik.DataQueryCriteria
             QCritSub.colname = "Vendor_ID"
-            QCritSub.op = GalriVik.DataqueryOps.EqualsCriteria
+            QCritSub.op = GalriVik.DataqueryOps._Equals
             QCritSub.value = Vendor_ID
             QCrit.NameSubQueryCriteria.Add(QCritSub)
 
@@ -38,7 +38,7 @@ Public Class V_InventoryQueryHelper
             If Default_YN Then
                 QCritSub = New GalriVik.DataQueryCriteria
                 QCritSub.colname = "Default_Vendor_YN"
-                QCritSub.op = GalriVik.DataqueryOps.EqualsCriteria
+                QCritSub.op = GalriVik.DataqueryOps._Equals
                 QCritSub.value = "Y"
                 QCrit.NameSubQueryCriteria.Add(QCritSub)
             End If
@@ -48,7 +48,7 @@ Public Class V_InventoryQueryHelper
             ' separate from the view column filtered by SetWhere_Activ_YN.
             QCritSub = New GalriVik.DataQueryCriteria
             QCritSub.colname = "Activ_YN"
-            QCritSub.op = GalriVik.DataqueryOps.EqualsCriteria
+            QCritSub.op = GalriVik.DataqueryOps._Equals
             QCritSub.value = "Y"
             QCrit.NameSubQueryCriteria.Add(QCritSub)
         End If
@@ -66,7 +66,7 @@ Public Class V_InventoryQueryHelper
             ' follows.
             QCrit = Me.DataQuery.NewQueryCriteria()
             QCrit.colname = "Item_ID"
-            QCrit.op = GalriVik.DataqueryOps.InStatic
+            QCrit.op = GalriVik.DataqueryOps.InQuery
             QCrit.StaticInValues = ids
         End If
     End Sub
@@ -84,7 +84,7 @@ Public Class V_InventoryQueryHelper
 				' The value goes in as a Decimal. A string that IsNumeric accepts can still be
 				' outside the Decimal range, for example "1E30" (Decimal tops out near 7.9E28),
 				' and CDec then throws OverflowException.
-				m_DataQuery.AddCriteria("Warehouse_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Warehouse_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -97,7 +97,7 @@ Public Class V_InventoryQueryHelper
 			If (IsNumeric(value)) Then
 				' Unlike Equals, zero passes this check. The original string is passed rather than
 				' a converted Decimal, with "Decimal" as the declared type.
-				m_DataQuery.AddCriteria("Warehouse_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Warehouse_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -111,18 +111,18 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Warehouse_ID"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_ID_IsNull()
 		' No comparison value applies to a null test, so String.Empty fills the value argument.
-		m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	''' <summary>
@@ -131,7 +131,7 @@ Public Class V_InventoryQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		
@@ -139,19 +139,19 @@ Public Class V_InventoryQueryHelper
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Contains, StartsWith and EndsWith all pass True as the last argument. Plain Equals
 			' does not.
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_Name_TX_StartsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_Name_TX_EndsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			End If
 		End Sub
 		
@@ -159,7 +159,7 @@ Public Class V_InventoryQueryHelper
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' This differs from SetWhere_Warehouse_Name_TX_Equals only by the trailing True
 			' argument.
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		
@@ -172,15 +172,15 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Warehouse_Name_TX(value As String, QueryOption As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -193,46 +193,46 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Warehouse_Name_TX"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_Name_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_WarehouseActiv_YN_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_WarehouseActiv_YN_Contains(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_WarehouseActiv_YN_StartsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_WarehouseActiv_YN_EndsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_WarehouseActiv_YN_EqualsNoCase(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+			m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		
@@ -243,15 +243,15 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_WarehouseActiv_YN(value As String, QueryOption As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("WarehouseActiv_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -261,17 +261,17 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "WarehouseActiv_YN"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_WarehouseActiv_YN_IsNull()
-		m_DataQuery.AddCriteria("WarehouseActiv_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("WarehouseActiv_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_WarehouseActiv_YN_IsNotNull()
-		m_DataQuery.AddCriteria("WarehouseActiv_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("WarehouseActiv_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
@@ -279,7 +279,7 @@ Public Class V_InventoryQueryHelper
 			' As with Warehouse_ID, zero converts to False here and adds no Item_ID criterion.
 			' Values beyond Decimal range make CDec throw.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Item_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Item_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -288,7 +288,7 @@ Public Class V_InventoryQueryHelper
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
 				' Zero passes here, and the raw string is handed on.
-				m_DataQuery.AddCriteria("Item_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Item_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -298,24 +298,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Item_ID"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Item_ID_IsNull()
-		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Item_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Inventory_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so asking for Inventory equal to 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Inventory",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Inventory",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -323,7 +323,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Inventory_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Inventory",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Inventory",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -333,24 +333,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Inventory"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Inventory_IsNull()
-		m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Inventory_IsNotNull()
-		m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Invoice_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so Invoice_Qty equal to 0 is not filtered.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Invoice_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Invoice_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -358,7 +358,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Invoice_Qty_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Invoice_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Invoice_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -368,24 +368,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Invoice_Qty"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Invoice_Qty_IsNull()
-		m_DataQuery.AddCriteria("Invoice_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Invoice_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Invoice_Qty_IsNotNull()
-		m_DataQuery.AddCriteria("Invoice_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Invoice_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Order_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so Order_Qty equal to 0 is not filtered.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Order_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Order_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -393,7 +393,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Order_Qty_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Order_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Order_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -403,17 +403,17 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Order_Qty"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Order_Qty_IsNull()
-		m_DataQuery.AddCriteria("Order_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Order_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Order_Qty_IsNotNull()
-		m_DataQuery.AddCriteria("Order_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Order_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	''' <summary>
@@ -423,7 +423,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Ship_DT_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Ship_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Ship_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -453,14 +453,14 @@ Public Class V_InventoryQueryHelper
 				tmpObj.colname = "Ship_DT"
 				tmpObj.value = CDate(StartValue)
 				tmpObj.Endvalue = CDate(EndValue)
-				tmpObj.op = GalriVik.DataqueryOps.BetweenCriteria
+				tmpObj.op = GalriVik.DataqueryOps.Between
 				tmpObj.TruncDate = TruncDateField
 			elseif IsDate(StartValue) Then
 				Dim tmpObj As GalriVik.DataQueryCriteria
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Ship_DT"
 				tmpObj.value = CDate(StartValue)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = TruncDateField
 				tmpObj.DataType = "DateTime"
 				End If
@@ -478,7 +478,7 @@ Public Class V_InventoryQueryHelper
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Ship_DT"
 				tmpObj.value = CDate(value)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = True
 				tmpObj.DataType = "DateTime"
 				End If
@@ -490,19 +490,19 @@ Public Class V_InventoryQueryHelper
 	''' as it is.
 	''' </summary>
 	Public Sub SetWhere_Ship_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+		m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 		End Sub
 		
 	Public Sub SetWhere_Ship_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanCriteria)
+		m_DataQuery.AddCriteria("Ship_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 		End Sub
 		
 	Public Sub SetWhere_Ship_DT_IsNull()
-		m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Ship_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Ship_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	''' <summary>
@@ -511,7 +511,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Product_Exp_DT_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Product_Exp_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Product_Exp_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -535,14 +535,14 @@ Public Class V_InventoryQueryHelper
 				tmpObj.colname = "Product_Exp_DT"
 				tmpObj.value = CDate(StartValue)
 				tmpObj.Endvalue = CDate(EndValue)
-				tmpObj.op = GalriVik.DataqueryOps.BetweenCriteria
+				tmpObj.op = GalriVik.DataqueryOps.Between
 				tmpObj.TruncDate = TruncDateField
 			elseif IsDate(StartValue) Then
 				Dim tmpObj As GalriVik.DataQueryCriteria
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Product_Exp_DT"
 				tmpObj.value = CDate(StartValue)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = TruncDateField
 				tmpObj.DataType = "DateTime"
 				End If
@@ -556,7 +556,7 @@ Public Class V_InventoryQueryHelper
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Product_Exp_DT"
 				tmpObj.value = CDate(value)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = True
 				tmpObj.DataType = "DateTime"
 				End If
@@ -567,26 +567,26 @@ Public Class V_InventoryQueryHelper
 	''' Takes a DateTime directly, with no blank or parse check.
 	''' </summary>
 	Public Sub SetWhere_Product_Exp_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+		m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 		End Sub
 		
 	Public Sub SetWhere_Product_Exp_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanCriteria)
+		m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 		End Sub
 		
 	Public Sub SetWhere_Product_Exp_DT_IsNull()
-		m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Product_Exp_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_AvgCost_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so an AvgCost of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("AvgCost",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("AvgCost",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -594,7 +594,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_AvgCost_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("AvgCost",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("AvgCost",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -604,24 +604,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "AvgCost"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_AvgCost_IsNull()
-		m_DataQuery.AddCriteria("AvgCost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("AvgCost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_AvgCost_IsNotNull()
-		m_DataQuery.AddCriteria("AvgCost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("AvgCost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Min_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Current_Min_Qty of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Current_Min_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Current_Min_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -629,7 +629,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Current_Min_Qty_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Current_Min_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Current_Min_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -639,24 +639,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Current_Min_Qty"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Current_Min_Qty_IsNull()
-		m_DataQuery.AddCriteria("Current_Min_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Current_Min_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Min_Qty_IsNotNull()
-		m_DataQuery.AddCriteria("Current_Min_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Current_Min_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Max_Qty_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Current_Max_Qty of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Current_Max_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Current_Max_Qty",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -664,7 +664,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Current_Max_Qty_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Current_Max_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Current_Max_Qty",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -674,24 +674,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Current_Max_Qty"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Current_Max_Qty_IsNull()
-		m_DataQuery.AddCriteria("Current_Max_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Current_Max_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Max_Qty_IsNotNull()
-		m_DataQuery.AddCriteria("Current_Max_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Current_Max_Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Min_Order_Qty_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Current_Min_Order_Qty_NR of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -699,7 +699,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Current_Min_Order_Qty_NR_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -709,24 +709,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Current_Min_Order_Qty_NR"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Current_Min_Order_Qty_NR_IsNull()
-		m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Min_Order_Qty_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Order_Multiplier_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Current_Order_Multiplier_NR of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Current_Order_Multiplier_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Current_Order_Multiplier_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -734,7 +734,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Current_Order_Multiplier_NR_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Current_Order_Multiplier_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Current_Order_Multiplier_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -744,24 +744,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Current_Order_Multiplier_NR"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Current_Order_Multiplier_NR_IsNull()
-		m_DataQuery.AddCriteria("Current_Order_Multiplier_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Current_Order_Multiplier_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Current_Order_Multiplier_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Current_Order_Multiplier_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Current_Order_Multiplier_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Min_Max_ID_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Min_Max_ID of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Min_Max_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Min_Max_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -769,7 +769,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Min_Max_ID_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Min_Max_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Min_Max_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -779,17 +779,17 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Min_Max_ID"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Min_Max_ID_IsNull()
-		m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Min_Max_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Min_Max_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	''' <summary>
@@ -798,31 +798,31 @@ Public Class V_InventoryQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		
@@ -833,15 +833,15 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Activ_YN(value As String, QueryOption As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -851,46 +851,46 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Activ_YN"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Activ_YN_IsNull()
-		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Activ_YN_IsNotNull()
-		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		
@@ -901,15 +901,15 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Creat_BY(value As String, QueryOption As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -919,17 +919,17 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Creat_BY"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Creat_BY_IsNull()
-		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Creat_BY_IsNotNull()
-		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	''' <summary>
@@ -938,7 +938,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Creat_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Creat_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -961,14 +961,14 @@ Public Class V_InventoryQueryHelper
 				tmpObj.colname = "Creat_DT"
 				tmpObj.value = CDate(StartValue)
 				tmpObj.Endvalue = CDate(EndValue)
-				tmpObj.op = GalriVik.DataqueryOps.BetweenCriteria
+				tmpObj.op = GalriVik.DataqueryOps.Between
 				tmpObj.TruncDate = TruncDateField
 			elseif IsDate(StartValue) Then
 				Dim tmpObj As GalriVik.DataQueryCriteria
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Creat_DT"
 				tmpObj.value = CDate(StartValue)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = TruncDateField
 				tmpObj.DataType = "DateTime"
 				End If
@@ -982,7 +982,7 @@ Public Class V_InventoryQueryHelper
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Creat_DT"
 				tmpObj.value = CDate(value)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = True
 				tmpObj.DataType = "DateTime"
 				End If
@@ -990,48 +990,48 @@ Public Class V_InventoryQueryHelper
 		End Sub
 		
 	Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 		End Sub
 		
 	Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 		End Sub
 		
 	Public Sub SetWhere_Creat_DT_IsNull()
-		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Creat_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		
@@ -1042,15 +1042,15 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Mod_BY(value As String, QueryOption As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -1060,17 +1060,17 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Mod_BY"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Mod_BY_IsNull()
-		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Mod_BY_IsNotNull()
-		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	''' <summary>
@@ -1079,7 +1079,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Mod_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Mod_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -1102,14 +1102,14 @@ Public Class V_InventoryQueryHelper
 				tmpObj.colname = "Mod_DT"
 				tmpObj.value = CDate(StartValue)
 				tmpObj.Endvalue = CDate(EndValue)
-				tmpObj.op = GalriVik.DataqueryOps.BetweenCriteria
+				tmpObj.op = GalriVik.DataqueryOps.Between
 				tmpObj.TruncDate = TruncDateField
 			elseif IsDate(StartValue) Then
 				Dim tmpObj As GalriVik.DataQueryCriteria
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Mod_DT"
 				tmpObj.value = CDate(StartValue)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = TruncDateField
 				tmpObj.DataType = "DateTime"
 				End If
@@ -1123,7 +1123,7 @@ Public Class V_InventoryQueryHelper
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Mod_DT"
 				tmpObj.value = CDate(value)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = True
 				tmpObj.DataType = "DateTime"
 				End If
@@ -1131,25 +1131,25 @@ Public Class V_InventoryQueryHelper
 		End Sub
 		
 	Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 		End Sub
 		
 	Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 		End Sub
 		
 	Public Sub SetWhere_Mod_DT_IsNull()
-		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Mod_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Start_DT_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Start_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Start_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -1172,14 +1172,14 @@ Public Class V_InventoryQueryHelper
 				tmpObj.colname = "Start_DT"
 				tmpObj.value = CDate(StartValue)
 				tmpObj.Endvalue = CDate(EndValue)
-				tmpObj.op = GalriVik.DataqueryOps.BetweenCriteria
+				tmpObj.op = GalriVik.DataqueryOps.Between
 				tmpObj.TruncDate = TruncDateField
 			elseif IsDate(StartValue) Then
 				Dim tmpObj As GalriVik.DataQueryCriteria
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Start_DT"
 				tmpObj.value = CDate(StartValue)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = TruncDateField
 				tmpObj.DataType = "DateTime"
 				End If
@@ -1193,7 +1193,7 @@ Public Class V_InventoryQueryHelper
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "Start_DT"
 				tmpObj.value = CDate(value)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = True
 				tmpObj.DataType = "DateTime"
 				End If
@@ -1201,25 +1201,25 @@ Public Class V_InventoryQueryHelper
 		End Sub
 		
 	Public Sub SetWhere_Start_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+		m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 		End Sub
 		
 	Public Sub SetWhere_Start_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanCriteria)
+		m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 		End Sub
 		
 	Public Sub SetWhere_Start_DT_IsNull()
-		m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Start_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Start_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_End_DT_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("End_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("End_DT",  CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -1242,14 +1242,14 @@ Public Class V_InventoryQueryHelper
 				tmpObj.colname = "End_DT"
 				tmpObj.value = CDate(StartValue)
 				tmpObj.Endvalue = CDate(EndValue)
-				tmpObj.op = GalriVik.DataqueryOps.BetweenCriteria
+				tmpObj.op = GalriVik.DataqueryOps.Between
 				tmpObj.TruncDate = TruncDateField
 			elseif IsDate(StartValue) Then
 				Dim tmpObj As GalriVik.DataQueryCriteria
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "End_DT"
 				tmpObj.value = CDate(StartValue)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = TruncDateField
 				tmpObj.DataType = "DateTime"
 				End If
@@ -1263,7 +1263,7 @@ Public Class V_InventoryQueryHelper
 				tmpObj = m_DataQuery.NewQueryCriteria
 				tmpObj.colname = "End_DT"
 				tmpObj.value = CDate(value)
-				tmpObj.op = GalriVik.DataqueryOps.EqualsCriteria
+				tmpObj.op = GalriVik.DataqueryOps._Equals
 				tmpObj.TruncDate = True
 				tmpObj.DataType = "DateTime"
 				End If
@@ -1271,26 +1271,26 @@ Public Class V_InventoryQueryHelper
 		End Sub
 		
 	Public Sub SetWhere_End_DT_GreaterThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("End_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+		m_DataQuery.AddCriteria("End_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 		End Sub
 		
 	Public Sub SetWhere_End_DT_LessThan(ByVal value As DateTime)
-		m_DataQuery.AddCriteria("End_DT", value, "DateTime", GalriVik.DataqueryOps.LessThanCriteria)
+		m_DataQuery.AddCriteria("End_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 		End Sub
 		
 	Public Sub SetWhere_End_DT_IsNull()
-		m_DataQuery.AddCriteria("End_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("End_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_End_DT_IsNotNull()
-		m_DataQuery.AddCriteria("End_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("End_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Last_Cost_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Last_Cost of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Last_Cost",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Last_Cost",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -1298,7 +1298,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Last_Cost_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Last_Cost",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Last_Cost",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -1308,17 +1308,17 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Last_Cost"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Last_Cost_IsNull()
-		m_DataQuery.AddCriteria("Last_Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Last_Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Last_Cost_IsNotNull()
-		m_DataQuery.AddCriteria("Last_Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Last_Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	''' <summary>
@@ -1327,31 +1327,31 @@ Public Class V_InventoryQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Psuedo_Min_Max_ID_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Psuedo_Min_Max_ID_Contains(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Psuedo_Min_Max_ID_StartsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Psuedo_Min_Max_ID_EndsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Psuedo_Min_Max_ID_EqualsNoCase(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+			m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		
@@ -1362,15 +1362,15 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Psuedo_Min_Max_ID(value As String, QueryOption As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -1380,24 +1380,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Psuedo_Min_Max_ID"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Psuedo_Min_Max_ID_IsNull()
-		m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Psuedo_Min_Max_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Psuedo_Min_Max_ID", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_Item_Detail_ID_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Warehouse_Item_Detail_ID of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -1405,7 +1405,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Warehouse_Item_Detail_ID_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -1415,24 +1415,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Warehouse_Item_Detail_ID"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_Item_Detail_ID_IsNull()
-		m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Warehouse_Item_Detail_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Skid_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Skid_NR of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Skid_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Skid_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -1440,7 +1440,7 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Skid_NR_GreaterThan(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				m_DataQuery.AddCriteria("Skid_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Skid_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -1450,46 +1450,46 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Skid_NR"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Skid_NR_IsNull()
-		m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Skid_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Skid_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Primary_Warehouse_YN_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Primary_Warehouse_YN_Contains(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Primary_Warehouse_YN_StartsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Primary_Warehouse_YN_EndsWith(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Primary_Warehouse_YN_EqualsNoCase(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		
@@ -1500,15 +1500,15 @@ Public Class V_InventoryQueryHelper
 	Public Sub SetWhere_Primary_Warehouse_YN(value As String, QueryOption As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.ContainsCriteria, True)
+				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.StartsWithCriteria, True)
+				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EndsWithCriteria, True)
+				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -1518,24 +1518,24 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Primary_Warehouse_YN"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Primary_Warehouse_YN_IsNull()
-		m_DataQuery.AddCriteria("Primary_Warehouse_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Primary_Warehouse_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Primary_Warehouse_YN_IsNotNull()
-		m_DataQuery.AddCriteria("Primary_Warehouse_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Primary_Warehouse_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 	Public Sub SetWhere_Case_Qty_NR_Equals(ByVal value As String)
 		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
 			' Zero converts to False, so a Case_Qty_NR of 0 adds no criterion.
 			If (IsNumeric(value)) AndAlso (CDbl(value)) Then
-				m_DataQuery.AddCriteria("Case_Qty_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Case_Qty_NR",  CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End Sub
@@ -1545,7 +1545,7 @@ Public Class V_InventoryQueryHelper
 			If (IsNumeric(value)) Then
 				' Zero passes here. The original string is passed with "Decimal" as the declared
 				' type, as in the other GreaterThan methods.
-				m_DataQuery.AddCriteria("Case_Qty_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+				m_DataQuery.AddCriteria("Case_Qty_NR",  value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 				End If
 			End If
 		End Sub
@@ -1558,17 +1558,17 @@ Public Class V_InventoryQueryHelper
 			Dim QCrit As GalriVik.DataQueryCriteria
 			QCrit = Me.DataQuery.NewQueryCriteria()
 			QCrit.colname = "Case_Qty_NR"
-			QCrit.op = GalriVik.DataqueryOps.InStatic
+			QCrit.op = GalriVik.DataqueryOps.InQuery
 			QCrit.StaticInValues = values
 			End If
 		End Sub
 		
 	Public Sub SetWhere_Case_Qty_NR_IsNull()
-		m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		End Sub
 		
 	Public Sub SetWhere_Case_Qty_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNullCriteria)
+		m_DataQuery.AddCriteria("Case_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 		End Sub
 		
 End Class

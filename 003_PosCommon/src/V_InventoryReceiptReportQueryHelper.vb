@@ -19,7 +19,7 @@ Public Class V_InventoryReceiptReportQueryHelper
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' The value is compared as a Decimal parsed under the current culture, so "12" and
             ' "12.00" give the same criterion.
-            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -44,7 +44,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ' instead of through AddCriteria. No DataType is assigned on this path.
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Inventory_Receive_ID"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -70,7 +70,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_DT_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -112,7 +112,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Inventory_Receive_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -131,7 +131,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Inventory_Receive_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -169,7 +169,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_PO_No_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -199,7 +199,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_PO_No_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -213,7 +213,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -221,7 +221,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PO_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -234,7 +234,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "PO_No_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -256,7 +256,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Receive_Status_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -282,7 +282,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Receive_Status_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -295,7 +295,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps.StartsWith, True)
@@ -303,7 +303,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Receive_Status", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -316,7 +316,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Receive_Status"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -335,7 +335,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -356,7 +356,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Vendor_ID"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -375,7 +375,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -401,7 +401,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -414,7 +414,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -422,7 +422,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -435,7 +435,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Vendor_Name_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -480,7 +480,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -493,7 +493,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -501,7 +501,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -514,7 +514,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Color_Name_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -533,7 +533,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -555,7 +555,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Cost_NR"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -574,7 +574,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_Dtl_ID_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -594,7 +594,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Inventory_Receive_Dtl_ID"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -613,7 +613,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -639,7 +639,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -652,7 +652,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartsWith, True)
@@ -660,7 +660,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -673,7 +673,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "ItemNum"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -692,7 +692,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -712,7 +712,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -731,7 +731,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_ID_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -751,7 +751,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Location_ID"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -770,7 +770,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -796,7 +796,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -809,7 +809,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -817,7 +817,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -830,7 +830,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Name_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -849,7 +849,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -875,7 +875,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -888,7 +888,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -896,7 +896,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -909,7 +909,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Size_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -928,7 +928,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -954,7 +954,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -967,7 +967,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -975,7 +975,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -988,7 +988,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Style_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1007,7 +1007,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1033,7 +1033,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1046,7 +1046,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
@@ -1054,7 +1054,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1067,7 +1067,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "VendorPartNo"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1086,7 +1086,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_Name_Tx_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1112,7 +1112,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_Name_Tx_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1125,7 +1125,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
@@ -1133,7 +1133,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1146,7 +1146,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Mfg_Name_Tx"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1165,7 +1165,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1191,7 +1191,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1204,7 +1204,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1212,7 +1212,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1225,7 +1225,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Location_Name_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1244,7 +1244,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1270,7 +1270,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1283,7 +1283,7 @@ Public Class V_InventoryReceiptReportQueryHelper
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
 
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1291,7 +1291,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1304,7 +1304,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Warehouse_Name_TX"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1323,7 +1323,7 @@ Public Class V_InventoryReceiptReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If (Not (value Is Nothing) AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1345,7 +1345,7 @@ Public Class V_InventoryReceiptReportQueryHelper
             Dim crit As GalriVik.DataQueryCriteria
             crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "Qty_NR"
-            crit.op = GalriVik.DataqueryOps.InValueList
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

@@ -26,7 +26,7 @@ Public Class V_InventoryReceiveActivityQueryHelper
         ' IsNumeric accepts numbers outside the Decimal range, so CDec can still throw. For
         ' example, "1E30" passes both guards but exceeds Decimal's maximum of about 7.9E28 and
         ' raises OverflowException.
-        m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -41,7 +41,7 @@ Public Class V_InventoryReceiveActivityQueryHelper
         End If
         ' The original string is passed on, not a CDec result, so conversion is left to the query
         ' layer.
-        m_DataQuery.AddCriteria("Qty", value, "Decimal", GalriVik.DataqueryOps._gt)
+        m_DataQuery.AddCriteria("Qty", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -52,20 +52,20 @@ Public Sub SetWhere_Qty_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "Qty"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_Qty_IsNull()
 
         ' The null tests take no value. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Qty_IsNotNull()
 
-        m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -80,7 +80,7 @@ Public Sub SetWhere_Qty_IN_List(values As List(Of String))
             CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Cost", CDec(value), "Decimal", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Cost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -91,7 +91,7 @@ Public Sub SetWhere_Qty_IN_List(values As List(Of String))
             Not IsNumeric(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Cost", value, "Decimal", GalriVik.DataqueryOps._gt)
+        m_DataQuery.AddCriteria("Cost", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -100,19 +100,19 @@ Public Sub SetWhere_Cost_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "Cost"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_Cost_IsNull()
 
-        m_DataQuery.AddCriteria("Cost", String.Empty, "Decimal", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Cost_IsNotNull()
 
-        m_DataQuery.AddCriteria("Cost", String.Empty, "Decimal", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Cost", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -127,7 +127,7 @@ Public Sub SetWhere_Cost_IN_List(values As List(Of String))
             CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("ExtCost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("ExtCost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -138,7 +138,7 @@ Public Sub SetWhere_Cost_IN_List(values As List(Of String))
             Not IsNumeric(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("ExtCost_NR", value, "Decimal", GalriVik.DataqueryOps._gt)
+        m_DataQuery.AddCriteria("ExtCost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -147,19 +147,19 @@ Public Sub SetWhere_ExtCost_NR_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "ExtCost_NR"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_ExtCost_NR_IsNull()
 
-        m_DataQuery.AddCriteria("ExtCost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("ExtCost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_ExtCost_NR_IsNotNull()
 
-        m_DataQuery.AddCriteria("ExtCost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("ExtCost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -174,7 +174,7 @@ Public Sub SetWhere_ExtCost_NR_IN_List(values As List(Of String))
         End If
         ' IsDate and CDate parse with the current culture, so the same text can read day and month
         ' in a different order on another machine.
-        m_DataQuery.AddCriteria("Activity_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Activity_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -199,14 +199,14 @@ Public Sub SetWhere_ExtCost_NR_IN_List(values As List(Of String))
                 .colname = "Activity_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = GalriVik.DataqueryOps._range
+                .op = GalriVik.DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Activity_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps._eq
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -227,7 +227,7 @@ Public Sub SetWhere_ExtCost_NR_IN_List(values As List(Of String))
         With m_DataQuery.NewQueryCriteria()
             .colname = "Activity_DT"
             .value = CDate(value)
-            .op = GalriVik.DataqueryOps._eq
+            .op = GalriVik.DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -238,25 +238,25 @@ Public Sub SetWhere_ExtCost_NR_IN_List(values As List(Of String))
     ''' </summary>
     Public Sub SetWhere_Activity_DT_GreaterThan(value As DateTime)
 
-        m_DataQuery.AddCriteria("Activity_DT", value, "DateTime", GalriVik.DataqueryOps._gt)
+        m_DataQuery.AddCriteria("Activity_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
     Public Sub SetWhere_Activity_DT_LessThan(value As DateTime)
 
-        m_DataQuery.AddCriteria("Activity_DT", value, "DateTime", GalriVik.DataqueryOps._lt)
+        m_DataQuery.AddCriteria("Activity_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
 
     End Sub
 
     Public Sub SetWhere_Activity_DT_IsNull()
 
-        m_DataQuery.AddCriteria("Activity_DT", String.Empty, "DateTime", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Activity_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Activity_DT_IsNotNull()
 
-        m_DataQuery.AddCriteria("Activity_DT", String.Empty, "DateTime", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Activity_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -271,7 +271,7 @@ Public Sub SetWhere_ExtCost_NR_IN_List(values As List(Of String))
             CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -282,7 +282,7 @@ Public Sub SetWhere_ExtCost_NR_IN_List(values As List(Of String))
             Not IsNumeric(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", GalriVik.DataqueryOps._gt)
+        m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -291,19 +291,19 @@ Public Sub SetWhere_Inventory_Receive_ID_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "Inventory_Receive_ID"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_Inventory_Receive_ID_IsNull()
 
-        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Inventory_Receive_ID_IsNotNull()
 
-        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -315,7 +315,7 @@ Public Sub SetWhere_Inventory_Receive_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -327,7 +327,7 @@ Public Sub SetWhere_Inventory_Receive_ID_IN_List(values As List(Of String))
         End If
         ' The extra True argument is passed for the contains, starts-with, ends-with and no-case
         ' variants only. Plain Equals omits it.
-        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._contains, True)
+        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Contains, True)
 
     End Sub
 
@@ -337,7 +337,7 @@ Public Sub SetWhere_Inventory_Receive_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._starts, True)
+        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_action_EndsWith(value As String)
@@ -346,7 +346,7 @@ Public Sub SetWhere_Inventory_Receive_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._ends, True)
+        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
     End Sub
     Public Sub SetWhere_action_EqualsNoCase(value As String)
@@ -355,7 +355,7 @@ Public Sub SetWhere_Inventory_Receive_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._eq, True)
+        m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -372,15 +372,15 @@ Public Sub SetWhere_Inventory_Receive_ID_IN_List(values As List(Of String))
         ' A Nothing string compares equal to String.Empty in Visual Basic, so a Nothing
         ' QueryOption takes the "E" branch.
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._contains, True)
+            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._eq)
+            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._starts, True)
+            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._ends, True)
+            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._eq, True)
+            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -391,19 +391,19 @@ Public Sub SetWhere_action_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "action"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_action_IsNull()
 
-        m_DataQuery.AddCriteria("action", String.Empty, "String", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("action", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_action_IsNotNull()
 
-        m_DataQuery.AddCriteria("action", String.Empty, "String", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("action", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -415,7 +415,7 @@ Public Sub SetWhere_action_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -425,7 +425,7 @@ Public Sub SetWhere_action_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._contains, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
     End Sub
 
@@ -435,7 +435,7 @@ Public Sub SetWhere_action_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._starts, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_EndsWith(value As String)
@@ -444,7 +444,7 @@ Public Sub SetWhere_action_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._ends, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
@@ -453,7 +453,7 @@ Public Sub SetWhere_action_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._eq, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -467,15 +467,15 @@ Public Sub SetWhere_action_IN_List(values As List(Of String))
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._contains, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._eq)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._starts, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._ends, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._eq, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -485,19 +485,19 @@ Public Sub SetWhere_Warehouse_Name_TX_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "Warehouse_Name_TX"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_Warehouse_Name_TX_IsNull()
 
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Warehouse_Name_TX_IsNotNull()
 
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -512,7 +512,7 @@ Public Sub SetWhere_Warehouse_Name_TX_IN_List(values As List(Of String))
             CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -523,7 +523,7 @@ Public Sub SetWhere_Warehouse_Name_TX_IN_List(values As List(Of String))
             Not IsNumeric(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_ID", value, "Decimal", GalriVik.DataqueryOps._gt)
+        m_DataQuery.AddCriteria("Location_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -532,19 +532,19 @@ Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "Location_ID"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_Location_ID_IsNull()
 
-        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Location_ID_IsNotNull()
 
-        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Location_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -556,7 +556,7 @@ Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -566,7 +566,7 @@ Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._contains, True)
+        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 
     End Sub
 
@@ -576,7 +576,7 @@ Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._starts, True)
+        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 
     End Sub
     Public Sub SetWhere_Location_Name_TX_EndsWith(value As String)
@@ -585,7 +585,7 @@ Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._ends, True)
+        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 
     End Sub
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(value As String)
@@ -594,7 +594,7 @@ Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
             String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._eq, True)
+        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -608,15 +608,15 @@ Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._contains, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._eq)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._starts, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._ends, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._eq, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -626,19 +626,19 @@ Public Sub SetWhere_Location_Name_TX_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "Location_Name_TX"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_Location_Name_TX_IsNull()
 
-        m_DataQuery.AddCriteria("Location_Name_TX", String.Empty, "String", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Location_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Location_Name_TX_IsNotNull()
 
-        m_DataQuery.AddCriteria("Location_Name_TX", String.Empty, "String", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Location_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -653,7 +653,7 @@ Public Sub SetWhere_Location_Name_TX_IN_List(values As List(Of String))
             CDbl(value) = 0 Then
             Return
         End If
-        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._eq)
+        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -666,7 +666,7 @@ Public Sub SetWhere_Location_Name_TX_IN_List(values As List(Of String))
         End If
         ' The raw string is passed through, as for the other GreaterThan methods, and zero is
         ' allowed.
-        m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", GalriVik.DataqueryOps._gt)
+        m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -675,19 +675,19 @@ Public Sub SetWhere_Warehouse_ID_IN_List(values As List(Of String))
     If values.Count <= 0 Then Return
     With DataQuery.NewQueryCriteria()
       .colname = "Warehouse_ID"
-      .op = GalriVik.DataqueryOps._in
+      .op = GalriVik.DataqueryOps.InQuery
       .StaticInValues = values
     End With
   End Sub 
     Public Sub SetWhere_Warehouse_ID_IsNull()
 
-        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps._isnull)
+        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Warehouse_ID_IsNotNull()
 
-        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps._isnotnull)
+        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 

@@ -49,7 +49,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 
         ' CDec throws OverflowException on text that passes IsNumeric and CDbl but lies outside
         ' Decimal's range, such as "1E30".
-        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -91,7 +91,7 @@ Public Class V_InventoryReceiveReportQueryHelper
         Dim crit As GalriVik.DataQueryCriteria
         crit = Me.DataQuery.NewQueryCriteria()
         crit.colname = "Warehouse_ID"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
         crit.StaticInValues = values 
 
     End Sub
@@ -123,7 +123,7 @@ Public Class V_InventoryReceiveReportQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-		m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -178,7 +178,7 @@ Public Class V_InventoryReceiveReportQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-		m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -200,13 +200,13 @@ Public Class V_InventoryReceiveReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Warehouse", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
 
@@ -228,7 +228,7 @@ Public Class V_InventoryReceiveReportQueryHelper
         Dim crit As GalriVik.DataQueryCriteria
         crit = Me.DataQuery.NewQueryCriteria()
         crit.colname = "Warehouse"
-        crit.op = GalriVik.DataqueryOps.InList
+        crit.op = GalriVik.DataqueryOps.InQuery
         crit.StaticInValues = values 
 
     End Sub
@@ -257,7 +257,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -308,7 +308,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -327,13 +327,13 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 
@@ -354,7 +354,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Item_Name_TX"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -383,7 +383,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -434,7 +434,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -453,13 +453,13 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 
@@ -480,7 +480,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "UPC"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -516,7 +516,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -556,7 +556,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Inventory"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -590,7 +590,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Inventory_Date_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Inventory_Date_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -625,7 +625,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			crit = m_DataQuery.NewQueryCriteria
 			crit.colname = "Inventory_Date_DT"
 			crit.value = CDate(StartValue)
-			crit.op = GalriVik.DataqueryOps.EqualTo
+			crit.op = GalriVik.DataqueryOps._Equals
 			crit.TruncDate = TruncDateField
 			crit.DataType = "DateTime"
 			Return
@@ -663,7 +663,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		crit = m_DataQuery.NewQueryCriteria()
 		crit.colname = "Inventory_Date_DT"
 		crit.value = CDate(value)
-		crit.op = GalriVik.DataqueryOps.EqualTo
+		crit.op = GalriVik.DataqueryOps._Equals
 		crit.TruncDate = True
 		crit.DataType = "DateTime"
 	End Sub
@@ -716,7 +716,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Cost", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Cost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -754,7 +754,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Cost"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -789,7 +789,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Total_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Total_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -827,7 +827,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Total_Cost_NR"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -856,7 +856,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -907,7 +907,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -925,13 +925,13 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Activity_Type_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 
@@ -952,7 +952,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Activity_Type_TX"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -987,7 +987,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Inventory_In_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1025,7 +1025,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Inventory_In_ID"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -1058,7 +1058,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1087,7 +1087,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			crit = m_DataQuery.NewQueryCriteria
 			crit.colname = "Mod_DT"
 			crit.value = CDate(StartValue)
-			crit.op = GalriVik.DataqueryOps.EqualTo
+			crit.op = GalriVik.DataqueryOps._Equals
 			crit.TruncDate = TruncDateField
 			crit.DataType = "DateTime"
 			Return
@@ -1123,7 +1123,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		crit = m_DataQuery.NewQueryCriteria()
 		crit.colname = "Mod_DT"
 		crit.value = CDate(value)
-		crit.op = GalriVik.DataqueryOps.EqualTo
+		crit.op = GalriVik.DataqueryOps._Equals
 		crit.TruncDate = True
 		crit.DataType = "DateTime"
 	End Sub
@@ -1171,7 +1171,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1209,7 +1209,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Dept_ID"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -1234,7 +1234,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1285,7 +1285,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -1303,13 +1303,13 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 
@@ -1330,7 +1330,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Dept_Name_TX"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -1365,7 +1365,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1403,7 +1403,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Category_ID"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -1428,7 +1428,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1479,7 +1479,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -1497,13 +1497,13 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 
@@ -1524,7 +1524,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Category_Name_TX"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -1559,7 +1559,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 			Return
 		End If
 
-		m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1597,7 +1597,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Sub_Category_ID"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub
@@ -1622,7 +1622,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+		m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
 	End Sub
 
@@ -1673,7 +1673,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -1691,13 +1691,13 @@ Public Class V_InventoryReceiveReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 
 
@@ -1718,7 +1718,7 @@ Public Class V_InventoryReceiveReportQueryHelper
 		Dim crit As GalriVik.DataQueryCriteria
 		crit = Me.DataQuery.NewQueryCriteria()
 		crit.colname = "Sub_Category_Name_TX"
-		crit.op = GalriVik.DataqueryOps.InList
+		crit.op = GalriVik.DataqueryOps.InQuery
 		crit.StaticInValues = values 
 
 	End Sub

@@ -17,7 +17,7 @@ Public Class V_InventoryReorderReportQueryHelper
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 			' Plain equality sends no trailing flag. EqualsNoCase differs from this call only by
 			' passing True.
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -27,7 +27,7 @@ Public Class V_InventoryReorderReportQueryHelper
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 			' Contains, StartsWith and EndsWith all pass True as the last argument, the same as
 			' EqualsNoCase.
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
@@ -35,21 +35,21 @@ Public Class V_InventoryReorderReportQueryHelper
 	Public Sub SetWhere_UPC_TX_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 			' StartsWith uses c_Like. No wildcard is added to the value here.
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_UPC_TX_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_UPC_TX_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -66,19 +66,19 @@ Public Sub SetWhere_UPC_TX(value as String, QueryOption as String)
 		' other code, such as "c" or "SW " with a trailing space, matches no branch and silently
 		' adds no criterion.
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -96,7 +96,7 @@ End Sub
 			' duplicates.
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "UPC_TX"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -108,10 +108,10 @@ End Sub
 	''' and IsNotNull on the same column adds both.
 	''' </summary>
 	Public Sub SetWhere_UPC_TX_IsNull()
-	    m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_UPC_TX_IsNotNull()
-	    m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Item_ID_Equals(value as String)
@@ -122,7 +122,7 @@ End Sub
 		' IsNumeric and CDbl and then makes CDec throw OverflowException.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
 			' CDec normalises the text, so "007" and "7.0" both give a criterion equal to 7.
-			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -133,7 +133,7 @@ End Sub
 		' on as given, spaces included, with the "Decimal" tag, and is not converted with CDec
 		' here.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -148,7 +148,7 @@ End Sub
 			' list entry of "0" or "abc" is not filtered out.
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Item_ID"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -160,17 +160,17 @@ End Sub
 	''' rows whose Item_ID is missing, since Equals ignores zero and blank input.
 	''' </summary>
 	Public Sub SetWhere_Item_ID_IsNull()
-	    m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Item_ID_IsNotNull()
-	    m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Category_ID_Equals(value as String)
 		' The zero rule from Item_ID applies. "0" adds nothing, and a numeric string past
 		' Decimal's range throws from CDec.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -178,7 +178,7 @@ End Sub
 
 	Public Sub SetWhere_Category_ID_GreaterThan(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -191,7 +191,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Category_ID"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -199,16 +199,16 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Category_ID_IsNull()
-	    m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Category_ID_IsNotNull()
-	    m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Sub_Category_ID_Equals(value as String)
 		' The zero rule and the CDec overflow apply as for Category_ID.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -216,7 +216,7 @@ End Sub
 
 	Public Sub SetWhere_Sub_Category_ID_GreaterThan(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -229,7 +229,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Sub_Category_ID"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -237,17 +237,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Sub_Category_ID_IsNull()
-	    m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Sub_Category_ID_IsNotNull()
-	    m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Sub_Category_Name_TX_Equals(value as String)
 		' As with UPC_TX, the value keeps any surrounding spaces and is compared without the True
 		' flag.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -255,28 +255,28 @@ End Sub
 
 	Public Sub SetWhere_Sub_Category_Name_TX_Contains(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Sub_Category_Name_TX_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Sub_Category_Name_TX_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Sub_Category_Name_TX_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -288,19 +288,19 @@ Public Sub SetWhere_Sub_Category_Name_TX(value as String, QueryOption as String)
 	If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -316,7 +316,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Sub_Category_Name_TX"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -324,15 +324,15 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Sub_Category_Name_TX_IsNull()
-	    m_DataQuery.AddCriteria("Sub_Category_Name_TX", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Sub_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Sub_Category_Name_TX_IsNotNull()
-	    m_DataQuery.AddCriteria("Sub_Category_Name_TX", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Sub_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Category_Name_TX_Equals(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -340,28 +340,28 @@ End Sub
 
 	Public Sub SetWhere_Category_Name_TX_Contains(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Category_Name_TX_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Category_Name_TX_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Category_Name_TX_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -373,19 +373,19 @@ Public Sub SetWhere_Category_Name_TX(value as String, QueryOption as String)
 	If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -401,7 +401,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Category_Name_TX"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -409,16 +409,16 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Category_Name_TX_IsNull()
-	    m_DataQuery.AddCriteria("Category_Name_TX", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Category_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Category_Name_TX_IsNotNull()
-	    m_DataQuery.AddCriteria("Category_Name_TX", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Category_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Dept_ID_Equals(value as String)
 		' The zero rule and the CDec overflow apply as for Category_ID.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -426,7 +426,7 @@ End Sub
 
 	Public Sub SetWhere_Dept_ID_GreaterThan(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -439,7 +439,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Dept_ID"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -447,15 +447,15 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Dept_ID_IsNull()
-	    m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Dept_ID_IsNotNull()
-	    m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Dept_Name_TX_Equals(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -463,28 +463,28 @@ End Sub
 
 	Public Sub SetWhere_Dept_Name_TX_Contains(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Dept_Name_TX_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Dept_Name_TX_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -496,19 +496,19 @@ Public Sub SetWhere_Dept_Name_TX(value as String, QueryOption as String)
 	If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -524,7 +524,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Dept_Name_TX"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -532,17 +532,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Dept_Name_TX_IsNull()
-	    m_DataQuery.AddCriteria("Dept_Name_TX", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Dept_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Dept_Name_TX_IsNotNull()
-	    m_DataQuery.AddCriteria("Dept_Name_TX", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Dept_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Name_TX_Equals(value as String)
 		' As with UPC_TX, the value keeps any surrounding spaces and is compared without the True
 		' flag.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -550,28 +550,28 @@ End Sub
 
 	Public Sub SetWhere_Name_TX_Contains(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Name_TX_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Name_TX_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Name_TX_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -583,19 +583,19 @@ Public Sub SetWhere_Name_TX(value as String, QueryOption as String)
 	If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -611,7 +611,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Name_TX"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -619,17 +619,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Name_TX_IsNull()
-	    m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Name_TX_IsNotNull()
-	    m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Current_Inventory_NR_Equals(value as String)
 		' An item with no stock on hand cannot be selected here, because "0" is dropped by the
 		' zero test. The GreaterThan and IN list forms below accept "0".
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Current_Inventory_NR", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Current_Inventory_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -638,7 +638,7 @@ End Sub
 	Public Sub SetWhere_Current_Inventory_NR_GreaterThan(value as String)
 		' This accepts "0", unlike the Equals method above. The string is passed on unconverted.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Current_Inventory_NR", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Current_Inventory_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -653,7 +653,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Current_Inventory_NR"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -661,16 +661,16 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Current_Inventory_NR_IsNull()
-	    m_DataQuery.AddCriteria("Current_Inventory_NR", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Current_Inventory_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Current_Inventory_NR_IsNotNull()
-	    m_DataQuery.AddCriteria("Current_Inventory_NR", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Current_Inventory_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_ID_Equals(value as String)
 		' Zero and blank input add nothing. "03" and "3" select the same Warehouse_ID after CDec.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -678,7 +678,7 @@ End Sub
 
 	Public Sub SetWhere_Warehouse_ID_GreaterThan(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -691,7 +691,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Warehouse_ID"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -699,15 +699,15 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Warehouse_ID_IsNull()
-	    m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Warehouse_ID_IsNotNull()
-	    m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -715,28 +715,28 @@ End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_Contains(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Warehouse_Name_TX_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Warehouse_Name_TX_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -748,19 +748,19 @@ Public Sub SetWhere_Warehouse_Name_TX(value as String, QueryOption as String)
 	If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -776,7 +776,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Warehouse_Name_TX"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -784,17 +784,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Warehouse_Name_TX_IsNull()
-	    m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Warehouse_Name_TX_IsNotNull()
-	    m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Min_Qty_NR_Equals(value as String)
 		' A minimum quantity of zero cannot be matched here, because "0" is skipped by the zero
 		' test. Use GreaterThan or the IN list for it.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -803,7 +803,7 @@ End Sub
 	Public Sub SetWhere_Min_Qty_NR_GreaterThan(value as String)
 		' This accepts "0" and negative numbers, since only IsNumeric is checked.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Min_Qty_NR", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Min_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -816,7 +816,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Min_Qty_NR"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -824,17 +824,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Min_Qty_NR_IsNull()
-	    m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Min_Qty_NR_IsNotNull()
-	    m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Max_Qty_NR_Equals(value as String)
 		' A maximum quantity of zero cannot be matched here, because "0" is skipped by the zero
 		' test.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Max_Qty_NR", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Max_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -842,7 +842,7 @@ End Sub
 
 	Public Sub SetWhere_Max_Qty_NR_GreaterThan(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Max_Qty_NR", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Max_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -855,7 +855,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Max_Qty_NR"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -863,17 +863,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Max_Qty_NR_IsNull()
-	    m_DataQuery.AddCriteria("Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Max_Qty_NR_IsNotNull()
-	    m_DataQuery.AddCriteria("Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Max_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Cost_NR_Equals(value as String)
 		' A zero cost cannot be matched with Equals. "12.5" and "12.50" give equal Decimal values,
 		' so both select the same rows.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -883,7 +883,7 @@ End Sub
 		' Only IsNumeric is checked, so "-1" or "0" adds a criterion. The text is not converted
 		' here.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -896,7 +896,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Cost_NR"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -904,17 +904,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Cost_NR_IsNull()
-	    m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Cost_NR_IsNotNull()
-	    m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_VendorPartNo_Equals(value as String)
 		' Part numbers are matched with the spacing the caller sent. Only whitespace-only input is
 		' skipped.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -922,28 +922,28 @@ End Sub
 
 	Public Sub SetWhere_VendorPartNo_Contains(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_VendorPartNo_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_VendorPartNo_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_VendorPartNo_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -955,19 +955,19 @@ Public Sub SetWhere_VendorPartNo(value as String, QueryOption as String)
 	If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -983,7 +983,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "VendorPartNo"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -991,16 +991,16 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_VendorPartNo_IsNull()
-	    m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_VendorPartNo_IsNotNull()
-	    m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Vendor_ID_Equals(value as String)
 		' Zero and blank input add nothing, so Vendor_ID 0 is not selectable through Equals.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0)
-			m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1008,7 +1008,7 @@ End Sub
 
 	Public Sub SetWhere_Vendor_ID_GreaterThan(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0) AndAlso IsNumeric(value))
-			m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.c_GTe)
+			m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -1021,7 +1021,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Vendor_ID"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -1029,17 +1029,17 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Vendor_ID_IsNull()
-	    m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Vendor_ID_IsNotNull()
-	    m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Vendor_Name_TX_Equals(value as String)
 		' As with UPC_TX, the value keeps any surrounding spaces and is compared without the True
 		' flag.
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1047,28 +1047,28 @@ End Sub
 
 	Public Sub SetWhere_Vendor_Name_TX_Contains(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Vendor_Name_TX_StartsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Vendor_Name_TX_EndsWith(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value as String)
 		If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1080,19 +1080,19 @@ Public Sub SetWhere_Vendor_Name_TX(value as String, QueryOption as String)
 	If((value IsNot Nothing) AndAlso (value?.Trim().Length > 0))
 
 		If QueryOption = "C"
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Contains, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 		ElseIf QueryOption = "E" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Equal)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 
 		ElseIf QueryOption = "SW"
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Like, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
 
 		ElseIf QueryOption = "EW"
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Ends, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
 		ElseIf QueryOption = "ENC" or QueryOption = String.Empty
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.c_Equal, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End If
@@ -1108,7 +1108,7 @@ End Sub
 		If(values.Count > 0)
 			Dim criteria as DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Vendor_Name_TX"
-			criteria.op = DataqueryOps.c_IN
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -1116,10 +1116,10 @@ End Sub
 #End Region
 
 	Public Sub SetWhere_Vendor_Name_TX_IsNull()
-	    m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.c_IsNull)
+	    m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Vendor_Name_TX_IsNotNull()
-	    m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.c_IsNotNull)
+	    m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 End Class

@@ -18,7 +18,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The value is converted with CDec, so the criterion gets a Decimal and never the
             ' raw text.
-            Me.m_DataQuery.AddCriteria(colname:="Cost_Nr", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Cost_Nr", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Cost_Nr"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             ' The entries stay strings even though the column is numeric; no DataType is set
             ' on this criterion.
             crit.StaticInValues = values
@@ -66,7 +66,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         ' The same zero rule applies as for cost: a quantity filter of "0" or "-0" adds
         ' nothing, so Equals cannot look for zero quantities.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Qty_Nr", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Qty_Nr", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -84,7 +84,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Qty_Nr"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -106,7 +106,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' No ignorecase argument is passed here; EqualsNoCase is the variant that passes
             ' ignorecase:=True.
-            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -115,7 +115,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The text is matched anywhere in Name_TX with case ignored, so "ap" finds "Soap"
             ' and "APPLE".
-            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
@@ -124,7 +124,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The match is anchored at the start with case ignored, so "so" finds "Soap" but
             ' not "Resole".
-            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
@@ -132,14 +132,14 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Name_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The match is anchored at the end with case ignored.
-            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is the same exact match as Equals, but with case ignored.
-            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -154,15 +154,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         ' adds a criterion.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -174,7 +174,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -194,7 +194,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         ' An item ID of 0 is treated as no filter, and decimal text such as "7.5" is accepted
         ' as it stands.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Item_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Item_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -211,7 +211,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -230,7 +230,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(value As String)
         ' A subcategory ID of 0 adds no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Sub_Category_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Sub_Category_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -246,7 +246,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Sub_Category_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -266,34 +266,34 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         ' The subcategory name is matched exactly with no ignorecase argument, and the value
         ' keeps any surrounding spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Sub_Category_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Sub_Category_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Sub_Category_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -305,15 +305,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Sub_Category(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Sub_Category", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -324,7 +324,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Sub_Category"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -343,7 +343,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Category_ID_Equals(value As String)
         ' A category ID of 0 adds no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Category_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Category_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -359,7 +359,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Category_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -377,34 +377,34 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
 
     Public Sub SetWhere_Category_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Category_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Category_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Category_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -412,15 +412,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Category(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Category", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -430,7 +430,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Category"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -449,7 +449,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(value As String)
         ' A department ID of 0 adds no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Dept_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Dept_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -464,7 +464,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Dept_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -482,34 +482,34 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
 
     Public Sub SetWhere_Dept_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Dept_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Dept_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Dept_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -517,15 +517,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Dept(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Dept", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -535,7 +535,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Dept"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -554,7 +554,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Warehouse_Location_ID_Equals(value As String)
         ' A warehouse location ID of 0 adds no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Location_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Location_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -569,7 +569,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Warehouse_Location_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -587,34 +587,34 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Location_Name_TX_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Location_Name_TX_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Location_Name_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -622,15 +622,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Location_Name_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Location_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -640,7 +640,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Location_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -659,7 +659,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Warehouse_ID_Equals(value As String)
         ' A warehouse ID of 0 adds no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Warehouse_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Warehouse_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -674,7 +674,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Warehouse_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -692,34 +692,34 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Warehouse_Name_TX_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Warehouse_Name_TX_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Warehouse_Name_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -727,15 +727,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Warehouse_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -745,7 +745,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Warehouse_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -767,7 +767,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' TruncDate is not set here, so any time part given in the text takes part in the
             ' equality; SetWhere_Inventory_Adjust_DT_DateTrunc is the variant that truncates.
-            Me.m_DataQuery.AddCriteria(colname:="Inventory_Adjust_DT", value:=CDate(value), DataType:="DateTime", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Inventory_Adjust_DT", value:=CDate(value), DataType:="DateTime", op:=DataqueryOps._Equals)
         End If
 
     End Sub
@@ -804,7 +804,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Inventory_Adjust_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EqualTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -821,7 +821,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             With Me.m_DataQuery.NewQueryCriteria
                 .colname = "Inventory_Adjust_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -857,7 +857,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_UPC_TX_Equals(value As String)
         ' UPC_TX is text, so leading zeros in a barcode are kept and compared as typed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -866,27 +866,27 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The barcode fragment is matched anywhere in UPC_TX, so "123" finds any code
             ' containing those digits.
-            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_TX_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -894,15 +894,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_UPC_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="UPC_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -913,7 +913,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "UPC_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -932,7 +932,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Store_ID_Equals(value As String)
         ' A store ID of 0 adds no filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria(colname:="Store_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Store_ID", value:=CDec(value), DataType:="Decimal", op:=DataqueryOps._Equals)
         End If
     End Sub
 
@@ -948,7 +948,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Store_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -966,34 +966,34 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
 
     Public Sub SetWhere_Store_Name_TX_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Store_Name_TX_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Store_Name_TX_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Store_Name_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
         End If
     End Sub
 
     Public Sub SetWhere_Store_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+            Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
         End If
     End Sub
 
@@ -1001,15 +1001,15 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
     Public Sub SetWhere_Store_Name_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.Contains, ForceCase:=True)
             ElseIf QueryOption = "E" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo)
+                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.StartsWith, ForceCase:=True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EndsWith, ForceCase:=True)
             ElseIf QueryOption = "ENC" = True Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps.EqualTo, ignorecase:=True)
+                Me.m_DataQuery.AddCriteria(colname:="Store_Name_TX", value:=value, DataType:="String", op:=DataqueryOps._Equals, ForceCase:=True)
             End If
         End If
     End Sub
@@ -1020,7 +1020,7 @@ Public Class V_InventorySystemAdjustedToZeroReportQueryHelper
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
             crit.colname = "Store_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 

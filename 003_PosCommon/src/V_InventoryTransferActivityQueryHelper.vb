@@ -18,7 +18,7 @@ Public Class V_InventoryTransferActivityQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
             ' The value is converted with CDec before it is added, so "5.0" and "5" give the same
             ' filter value.
-            m_DataQuery.AddCriteria("Qty_In_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_In_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -44,7 +44,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Qty_In_NR"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -68,7 +68,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Out_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Qty_Out_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_Out_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -86,7 +86,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Qty_Out_NR"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -106,7 +106,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -121,7 +121,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Cost_NR"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -140,7 +140,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_ExtCost_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("ExtCost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtCost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -155,7 +155,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "ExtCost_NR"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -177,7 +177,7 @@ Public Class V_InventoryTransferActivityQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' No TruncDate is set here, unlike the Range and DateTrunc methods. The filter
             ' compares against the exact converted value, time part included.
-            m_DataQuery.AddCriteria("Activity_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activity_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -216,7 +216,7 @@ Public Class V_InventoryTransferActivityQueryHelper
                 With qc
                     .colname = "Activity_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     ' DataType is set in this branch but not in the Between branch above.
                     .DataType = "DateTime"
@@ -235,7 +235,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             With qc
                 .colname = "Activity_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -270,7 +270,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -302,7 +302,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -316,13 +316,13 @@ Public Class V_InventoryTransferActivityQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -335,7 +335,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Name_TX"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -355,7 +355,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_action_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -379,7 +379,7 @@ Public Class V_InventoryTransferActivityQueryHelper
 
     Public Sub SetWhere_action_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -392,13 +392,13 @@ Public Class V_InventoryTransferActivityQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("action", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -411,7 +411,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "action"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -430,7 +430,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -454,7 +454,7 @@ Public Class V_InventoryTransferActivityQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -467,13 +467,13 @@ Public Class V_InventoryTransferActivityQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -486,7 +486,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Warehouse_Name_TX"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -505,7 +505,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -526,7 +526,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Location_ID"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -542,7 +542,7 @@ Public Class V_InventoryTransferActivityQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -566,7 +566,7 @@ Public Class V_InventoryTransferActivityQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -578,13 +578,13 @@ Public Class V_InventoryTransferActivityQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -597,7 +597,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Location_Name_TX"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -616,7 +616,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -637,7 +637,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Item_ID"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -656,7 +656,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -677,7 +677,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Warehouse_ID"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -696,7 +696,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -717,7 +717,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Dept_ID"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -736,7 +736,7 @@ Public Class V_InventoryTransferActivityQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -760,7 +760,7 @@ Public Class V_InventoryTransferActivityQueryHelper
 
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -773,13 +773,13 @@ Public Class V_InventoryTransferActivityQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -792,7 +792,7 @@ Public Class V_InventoryTransferActivityQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             With qc
                 .colname = "Dept_Name_TX"
-                .op = GalriVik.DataqueryOps.InConjunction
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

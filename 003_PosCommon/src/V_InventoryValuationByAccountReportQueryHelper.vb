@@ -19,7 +19,7 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 			' zero value cannot be selected through this method.
 			If dvalue = 0 Then Exit Sub
 			' CDec keeps decimal precision for the comparison, so "12.50" is compared as 12.5.
-			m_DataQuery.AddCriteria("Value", CDec(value), "Decimal", DataqueryOps.EqualTest)
+			m_DataQuery.AddCriteria("Value", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -36,17 +36,17 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Value"
-			crit.op = DataqueryOps.InValues
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Value_IsNull()
-		m_DataQuery.AddCriteria("Value", "", "Decimal", DataqueryOps.IsNothing)
+		m_DataQuery.AddCriteria("Value", "", "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Value_IsNotNull()
-		m_DataQuery.AddCriteria("Value", "", "Decimal", DataqueryOps.IsNotNothing)
+		m_DataQuery.AddCriteria("Value", "", "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Account_Set_ID_Equals(value As String)
@@ -55,7 +55,7 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 			Dim dvalue As Double = CDbl(value)
 			' As with Value, an ID of zero is treated as no filter.
 			If dvalue = 0 Then Exit Sub
-			m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps.EqualTest)
+			m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -70,22 +70,22 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Account_Set_ID"
-			crit.op = DataqueryOps.InValues
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Account_Set_ID_IsNull()
-		m_DataQuery.AddCriteria("Account_Set_ID", "", "Decimal", DataqueryOps.IsNothing)
+		m_DataQuery.AddCriteria("Account_Set_ID", "", "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Account_Set_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Account_Set_ID", "", "Decimal", DataqueryOps.IsNotNothing)
+		m_DataQuery.AddCriteria("Account_Set_ID", "", "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Name_TX_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTest)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -105,7 +105,7 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 
 	Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTest, True)
+		m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	Public Sub SetWhere_Name_TX(value As String, QueryOption As String)
@@ -116,13 +116,13 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTest)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTest, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -130,17 +130,17 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Name_TX"
-			crit.op = DataqueryOps.InValues
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Name_TX", "", "String", DataqueryOps.IsNothing)
+		m_DataQuery.AddCriteria("Name_TX", "", "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Name_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Name_TX", "", "String", DataqueryOps.IsNotNothing)
+		m_DataQuery.AddCriteria("Name_TX", "", "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_ID_Equals(value As String)
@@ -149,7 +149,7 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 			Dim dvalue As Double = CDbl(value)
 			' A Warehouse_ID of zero is treated as no filter, the same as the other numeric IDs.
 			If dvalue = 0 Then Exit Sub
-			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EqualTest)
+			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -164,22 +164,22 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Warehouse_ID"
-			crit.op = DataqueryOps.InValues
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Warehouse_ID_IsNull()
-		m_DataQuery.AddCriteria("Warehouse_ID", "", "Decimal", DataqueryOps.IsNothing)
+		m_DataQuery.AddCriteria("Warehouse_ID", "", "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Warehouse_ID", "", "Decimal", DataqueryOps.IsNotNothing)
+		m_DataQuery.AddCriteria("Warehouse_ID", "", "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTest)
+		m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_Contains(value As String)
@@ -199,7 +199,7 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTest, True)
+		m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX(value As String, QueryOption As String)
@@ -208,13 +208,13 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTest)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTest, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -222,17 +222,17 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Warehouse_Name_TX"
-			crit.op = DataqueryOps.InValues
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Warehouse_Name_TX", "", "String", DataqueryOps.IsNothing)
+		m_DataQuery.AddCriteria("Warehouse_Name_TX", "", "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Warehouse_Name_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Warehouse_Name_TX", "", "String", DataqueryOps.IsNotNothing)
+		m_DataQuery.AddCriteria("Warehouse_Name_TX", "", "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Inventory_In_DT_Equals(value As String)
@@ -240,7 +240,7 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 		' IsDate and CDate parse using the current culture, so "03/04" can mean different dates on
 		' different machines.
 		If IsDate(value) Then
-			m_DataQuery.AddCriteria("Inventory_In_DT", CDate(value), "DateTime", DataqueryOps.EqualTest)
+			m_DataQuery.AddCriteria("Inventory_In_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -259,13 +259,13 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 			crit.colname = "Inventory_In_DT"
 			crit.value = CDate(StartValue)
 			crit.Endvalue = CDate(EndValue)
-			crit.op = DataqueryOps.SetRange
+			crit.op = DataqueryOps.Between
 			crit.TruncDate = TruncDateField
 		ElseIf IsDate(StartValue) Then
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "Inventory_In_DT"
 			crit.value = CDate(StartValue)
-			crit.op = DataqueryOps.EqualTest
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = TruncDateField
 			crit.DataType = "DateTime"
 		End If
@@ -281,7 +281,7 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "Inventory_In_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.EqualTest
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -300,11 +300,11 @@ Public Class V_InventoryValuationByAccountReportQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Inventory_In_DT_IsNull()
-		m_DataQuery.AddCriteria("Inventory_In_DT", "", "DateTime", DataqueryOps.IsNothing)
+		m_DataQuery.AddCriteria("Inventory_In_DT", "", "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Inventory_In_DT_IsNotNull()
-		m_DataQuery.AddCriteria("Inventory_In_DT", "", "DateTime", DataqueryOps.IsNotNothing)
+		m_DataQuery.AddCriteria("Inventory_In_DT", "", "DateTime", DataqueryOps.IsNotNull)
 	End Sub
 
 #End Region

@@ -22,7 +22,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	Public Sub SetWhere_Value_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Value", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Value", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -49,7 +49,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "Value"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -77,7 +77,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	Public Sub SetWhere_Qty_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Qty", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Qty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -98,7 +98,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "Qty"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -122,7 +122,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -140,7 +140,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "Warehouse_ID"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -163,7 +163,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -191,7 +191,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -206,13 +206,13 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -226,7 +226,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "Warehouse_Name_TX"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -246,7 +246,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	Public Sub SetWhere_item_id_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("item_id", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("item_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -264,7 +264,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "item_id"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -283,7 +283,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_name_tx_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -307,7 +307,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_name_tx_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -321,13 +321,13 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -337,7 +337,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "name_tx"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -356,7 +356,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_dept_name_tx_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -380,7 +380,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_dept_name_tx_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -390,13 +390,13 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -406,7 +406,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "dept_name_tx"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -425,7 +425,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_category_name_tx_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -449,7 +449,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_category_name_tx_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -459,13 +459,13 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -475,7 +475,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "category_name_tx"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -495,7 +495,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	Public Sub SetWhere_dept_id_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("dept_id", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("dept_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -513,7 +513,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "dept_id"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -533,7 +533,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	Public Sub SetWhere_category_id_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsNumeric(value)) Then
-				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("category_id", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+				If (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("category_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -551,7 +551,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "category_id"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -574,7 +574,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	''' </summary>
 	Public Sub SetWhere_upc_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -598,7 +598,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 
 	Public Sub SetWhere_upc_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -608,13 +608,13 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			If (QueryOption = "C") Then
 				m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then
 				m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then
 				m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("upc", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -624,7 +624,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 			Dim dcr As GalriVik.DataQueryCriteria
 			dcr = Me.DataQuery.NewQueryCriteria()
 			dcr.colname = "upc"
-			dcr.op = GalriVik.DataqueryOps.InClause
+			dcr.op = GalriVik.DataqueryOps.InQuery
 			dcr.StaticInValues = values
 		End If
 	End Sub
@@ -648,7 +648,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 	Public Sub SetWhere_Inventory_In_DT_Equals(ByVal value As String)
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
 			If (IsDate(value)) Then
-				m_DataQuery.AddCriteria("Inventory_In_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Inventory_In_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -674,14 +674,14 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 				qcr.colname = "Inventory_In_DT"
 				qcr.value = CType(StartValue, Date)
 				qcr.Endvalue = CType(EndValue, Date)
-				qcr.op = DataqueryOps.BetweenAnd
+				qcr.op = DataqueryOps.Between
 				qcr.TruncDate = TruncDateField
 			ElseIf (IsDate(StartValue)) Then
 				Dim qcr As GalriVik.DataQueryCriteria
 				qcr = m_DataQuery.NewQueryCriteria()
 				qcr.colname = "Inventory_In_DT"
 				qcr.value = CType(StartValue, Date)
-				qcr.op = DataqueryOps.EqualTo
+				qcr.op = DataqueryOps._Equals
 				qcr.TruncDate = TruncDateField
 				qcr.DataType = "DateTime"
 			End If
@@ -699,7 +699,7 @@ Public Class V_InventoryValuationByItemReportQueryHelper
 				qcr = m_DataQuery.NewQueryCriteria()
 				qcr.colname = "Inventory_In_DT"
 				qcr.value = CType(value, Date)
-				qcr.op = DataqueryOps.EqualTo
+				qcr.op = DataqueryOps._Equals
 				qcr.TruncDate = True
 				qcr.DataType = "DateTime"
 			End If

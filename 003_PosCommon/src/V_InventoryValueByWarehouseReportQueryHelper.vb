@@ -17,7 +17,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			' Zero means "no filter" here: "0" or "0.00" adds nothing, so Amnt_Nr = 0 cannot be
 			' requested through this method.
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -45,7 +45,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			Dim c As DataQueryCriteria
 			c = DataQuery.NewQueryCriteria
 			c.colname = "Amnt_Nr"
-			c.op = DataqueryOps.IN
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -78,7 +78,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 	Public Sub SetWhere_Dept_ID_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -98,7 +98,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			Dim c As DataQueryCriteria
 			c = DataQuery.NewQueryCriteria
 			c.colname = "Dept_ID"
-			c.op = DataqueryOps.IN
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -126,7 +126,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 		' Blankness is tested on the trimmed text, but the untrimmed value is passed, so leading
 		' and trailing spaces stay part of the match.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -160,7 +160,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 	#Region "部门 Dept EqualsNoCase value"
 	Public Sub SetWhere_Dept_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -176,13 +176,13 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -194,7 +194,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			Dim c As DataQueryCriteria
 			c = DataQuery.NewQueryCriteria
 			c.colname = "Dept"
-			c.op = DataqueryOps.IN
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -225,7 +225,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 	Public Sub SetWhere_Warehouse_ID_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -248,7 +248,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			Dim c As DataQueryCriteria
 			c = DataQuery.NewQueryCriteria
 			c.colname = "Warehouse_ID"
-			c.op = DataqueryOps.IN
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub
@@ -274,7 +274,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 	#Region "库位 Warehouse_Name_TX == value"
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	#End Region
@@ -306,7 +306,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 	#Region "库位 Warehouse_Name_TX EqualsNoCase value"
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	#End Region
@@ -321,13 +321,13 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -339,7 +339,7 @@ Public Class V_InventoryValueByWarehouseReportQueryHelper
 			Dim c As DataQueryCriteria
 			c = DataQuery.NewQueryCriteria
 			c.colname = "Warehouse_Name_TX"
-			c.op = DataqueryOps.IN
+			c.op = DataqueryOps.InQuery
 			c.StaticInValues = values
 		End If
 	End Sub

@@ -27,7 +27,7 @@ If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsN
     ' CDec throws OverflowException for numbers beyond the Decimal range, even though IsNumeric
     ' and CDbl accept them. For example, "1E30" passes the guard and then throws here. Both
     ' conversions read the text by the current culture's number format.
-    m_DataQuery.AddCriteria("Item_ID", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Item_ID", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -55,7 +55,7 @@ Public Sub SetWhere_Item_ID_IN_List(values As List(Of String))
         ' strings with no numeric check, even though this column is numeric.
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Item_ID"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -80,7 +80,7 @@ Public Sub SetWhere_Category_ID_Equals(value As String)
 ' cannot be requested. "3" adds Category_ID = 3.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Category_ID", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Category_ID", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -104,7 +104,7 @@ Public Sub SetWhere_Category_ID_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Category_ID"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -128,7 +128,7 @@ Public Sub SetWhere_Color_ID_Equals(value As String)
 ' CDec below.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Color_ID", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Color_ID", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -151,7 +151,7 @@ Public Sub SetWhere_Color_ID_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Color_ID"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -175,7 +175,7 @@ Public Sub SetWhere_Name_TX_Equals(value As String)
     ' shirt" is searched with its leading spaces. This is the plain exact match with no trailing
     ' flag.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -211,7 +211,7 @@ Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
 
     ' This differs from SetWhere_Name_TX_Equals only by the trailing True argument.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -229,13 +229,13 @@ Public Sub SetWhere_Name_TX(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -250,7 +250,7 @@ Public Sub SetWhere_Name_TX_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Name_TX"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -274,7 +274,7 @@ Public Sub SetWhere_Mfg_ID_Equals(value As String)
 ' passes this test but throws in CDec.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Mfg_ID", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Mfg_ID", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -297,7 +297,7 @@ Public Sub SetWhere_Mfg_ID_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Mfg_ID"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -321,7 +321,7 @@ Public Sub SetWhere_Ref_Unit_CD_Equals(value As String)
 ' and add no filter, and "0" adds none either.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -345,7 +345,7 @@ Public Sub SetWhere_Ref_Unit_CD_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Ref_Unit_CD"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -368,7 +368,7 @@ Public Sub SetWhere_Size_TX_Equals(value As String)
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed. This is
     ' the plain exact match with no trailing flag.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -401,7 +401,7 @@ End Sub
 Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -417,13 +417,13 @@ Public Sub SetWhere_Size_TX(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -437,7 +437,7 @@ Public Sub SetWhere_Size_TX_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Size_TX"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -458,7 +458,7 @@ Public Sub SetWhere_Style_TX_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -491,7 +491,7 @@ End Sub
 Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -506,13 +506,13 @@ Public Sub SetWhere_Style_TX(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -526,7 +526,7 @@ Public Sub SetWhere_Style_TX_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Style_TX"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -548,7 +548,7 @@ Public Sub SetWhere_Sub_Category_ID_Equals(value As String)
 ' Blank, non-numeric or zero input adds no filter, so Sub_Category_ID = 0 cannot be requested.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -572,7 +572,7 @@ Public Sub SetWhere_Sub_Category_ID_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Sub_Category_ID"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -595,7 +595,7 @@ Public Sub SetWhere_Dept_ID_Equals(value As String)
 ' Blank, non-numeric or zero input adds no filter. "4" adds Dept_ID = 4.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Dept_ID", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Dept_ID", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -618,7 +618,7 @@ Public Sub SetWhere_Dept_ID_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Dept_ID"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -640,7 +640,7 @@ Public Sub SetWhere_Category_Name_Tx_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -673,7 +673,7 @@ End Sub
 Public Sub SetWhere_Category_Name_Tx_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -688,13 +688,13 @@ Public Sub SetWhere_Category_Name_Tx(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -708,7 +708,7 @@ Public Sub SetWhere_Category_Name_Tx_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Category_Name_Tx"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -729,7 +729,7 @@ Public Sub SetWhere_Dept_Name_Tx_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -762,7 +762,7 @@ End Sub
 Public Sub SetWhere_Dept_Name_Tx_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -777,13 +777,13 @@ Public Sub SetWhere_Dept_Name_Tx(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -797,7 +797,7 @@ Public Sub SetWhere_Dept_Name_Tx_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Dept_Name_Tx"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -821,7 +821,7 @@ Public Sub SetWhere_Value_Nr_Equals(value As String)
 ' Value_Nr = 250.5.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Value_Nr", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Value_Nr", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -846,7 +846,7 @@ Public Sub SetWhere_Value_Nr_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Value_Nr"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -870,7 +870,7 @@ Public Sub SetWhere_Qty_Nr_Equals(value As String)
 ' SetWhere_Qty_Nr_GreaterThan("0") gives the items with a positive quantity instead.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Qty_Nr", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Qty_Nr", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -895,7 +895,7 @@ Public Sub SetWhere_Qty_Nr_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Qty_Nr"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -917,7 +917,7 @@ Public Sub SetWhere_SubCategory_Name_Tx_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -950,7 +950,7 @@ End Sub
 Public Sub SetWhere_SubCategory_Name_Tx_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -965,13 +965,13 @@ Public Sub SetWhere_SubCategory_Name_Tx(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -985,7 +985,7 @@ Public Sub SetWhere_SubCategory_Name_Tx_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "SubCategory_Name_Tx"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1006,7 +1006,7 @@ Public Sub SetWhere_Unit_Name_TX_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -1039,7 +1039,7 @@ End Sub
 Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -1054,13 +1054,13 @@ Public Sub SetWhere_Unit_Name_TX(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -1074,7 +1074,7 @@ Public Sub SetWhere_Unit_Name_TX_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Unit_Name_TX"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1096,7 +1096,7 @@ Public Sub SetWhere_Warehouse_ID_Equals(value As String)
 ' Blank, non-numeric or zero input adds no filter, so Warehouse_ID = 0 cannot be requested.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Warehouse_ID", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Warehouse_ID", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -1120,7 +1120,7 @@ Public Sub SetWhere_Warehouse_ID_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Warehouse_ID"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1142,7 +1142,7 @@ Public Sub SetWhere_Warehouse_Name_TX_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -1175,7 +1175,7 @@ End Sub
 Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -1190,13 +1190,13 @@ Public Sub SetWhere_Warehouse_Name_TX(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -1210,7 +1210,7 @@ Public Sub SetWhere_Warehouse_Name_TX_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Warehouse_Name_TX"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1231,7 +1231,7 @@ Public Sub SetWhere_Mfg_Name_Tx_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -1264,7 +1264,7 @@ End Sub
 Public Sub SetWhere_Mfg_Name_Tx_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -1279,13 +1279,13 @@ Public Sub SetWhere_Mfg_Name_Tx(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -1299,7 +1299,7 @@ Public Sub SetWhere_Mfg_Name_Tx_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Mfg_Name_Tx"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1321,7 +1321,7 @@ Public Sub SetWhere_ItemNo_Equals(value As String)
     ' ItemNo is a text column, so numbers with leading zeros are kept as typed. "007" is searched
     ' as "007", not as 7. Only blank input is rejected.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -1354,7 +1354,7 @@ End Sub
 Public Sub SetWhere_ItemNo_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -1369,13 +1369,13 @@ Public Sub SetWhere_ItemNo(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -1390,7 +1390,7 @@ Public Sub SetWhere_ItemNo_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "ItemNo"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1411,7 +1411,7 @@ Public Sub SetWhere_size_with_unit_tx_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -1444,7 +1444,7 @@ End Sub
 Public Sub SetWhere_size_with_unit_tx_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -1459,13 +1459,13 @@ Public Sub SetWhere_size_with_unit_tx(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("size_with_unit_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -1479,7 +1479,7 @@ Public Sub SetWhere_size_with_unit_tx_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "size_with_unit_tx"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1500,7 +1500,7 @@ Public Sub SetWhere_color_name_tx_Equals(value As String)
 
     ' Only null or whitespace-only input is rejected, and the value is passed untrimmed.
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals)
     End If
     
 End Sub
@@ -1533,7 +1533,7 @@ End Sub
 Public Sub SetWhere_color_name_tx_EqualsNoCase(value As String)
 
     If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-        m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals, True)
     End If
     
 End Sub
@@ -1548,13 +1548,13 @@ Public Sub SetWhere_color_name_tx(value As String, QueryOption As String)
         If QueryOption = "C"  Then
             m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW"  Then
             m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW"  Then
             m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty  Then
-            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End If
 End Sub
@@ -1568,7 +1568,7 @@ Public Sub SetWhere_color_name_tx_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "color_name_tx"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    
@@ -1591,7 +1591,7 @@ Public Sub SetWhere_Sell_Price_Nr_Equals(value As String)
 ' Sell_Price_Nr = 9.99, read by the current culture's decimal separator.
 If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0.0 Then
     
-    m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value),"Decimal", DataqueryOps.Equals) 
+    m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value),"Decimal", DataqueryOps._Equals) 
           
 End If
 End Sub
@@ -1616,7 +1616,7 @@ Public Sub SetWhere_Sell_Price_Nr_IN_List(values As List(Of String))
         Dim crit As DataQueryCriteria
         crit = MyBase.DataQuery.NewQueryCriteria()
         crit.colname = "Sell_Price_Nr"
-        crit.op=DataqueryOps.InC
+        crit.op=DataqueryOps.InQuery
         crit.StaticInValues = values
    End If
    

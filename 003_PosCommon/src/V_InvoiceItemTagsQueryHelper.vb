@@ -15,7 +15,7 @@ Public Class V_InvoiceItemTagsQueryHelper
         If ids.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Invoice_Dtl_ID"
-            crit.op = DataqueryOps.in
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = ids
         End If
     End Sub
@@ -24,7 +24,7 @@ Public Class V_InvoiceItemTagsQueryHelper
         ' the stored value is CDec. Text with more digits than Decimal can hold passes IsNumeric
         ' and the zero test, then makes CDec throw OverflowException.
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Invoice_Item_Tags_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_Item_Tags_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -44,7 +44,7 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Invoice_Dtl_ID_Equals(value As String)
         ' Zero means no filter here. For a list of invoice lines, use SetWhere_Invoice_Dtl_ID_In.
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -59,7 +59,7 @@ Public Class V_InvoiceItemTagsQueryHelper
     End Sub
     Public Sub SetWhere_Options_Value_ID_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -74,7 +74,7 @@ Public Class V_InvoiceItemTagsQueryHelper
     End Sub
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -100,7 +100,7 @@ Public Class V_InvoiceItemTagsQueryHelper
                 crit.colname = "Creat_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.Range
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 ' This fallback sets DataType explicitly, and still honours TruncDateField, so a
@@ -108,7 +108,7 @@ Public Class V_InvoiceItemTagsQueryHelper
                 Dim crit2 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 crit2.colname = "Creat_DT"
                 crit2.value = CDate(StartValue)
-                crit2.op = DataqueryOps.Equals
+                crit2.op = DataqueryOps._Equals
                 crit2.TruncDate = TruncDateField
                 crit2.DataType = "DateTime"
 
@@ -124,7 +124,7 @@ Public Class V_InvoiceItemTagsQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             crit.colname = "Creat_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
 
@@ -150,25 +150,25 @@ Public Class V_InvoiceItemTagsQueryHelper
         ' The Trim is only used in the emptiness test. The untrimmed value is what gets matched,
         ' so " abc" and "abc" are different filters.
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
             ' Every pattern operator passes the trailing True flag. Plain Equals is the only
             ' string setter that omits it.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.SQLContains, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
@@ -177,7 +177,7 @@ Public Class V_InvoiceItemTagsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -189,15 +189,15 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.SQLContains, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -207,7 +207,7 @@ Public Class V_InvoiceItemTagsQueryHelper
     End Sub
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -227,13 +227,13 @@ Public Class V_InvoiceItemTagsQueryHelper
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
                 crit.Endvalue = CDate(EndValue)
-                crit.op = DataqueryOps.Range
+                crit.op = DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim crit2 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 crit2.colname = "Mod_DT"
                 crit2.value = CDate(StartValue)
-                crit2.op = DataqueryOps.Equals
+                crit2.op = DataqueryOps._Equals
                 crit2.TruncDate = TruncDateField
                 crit2.DataType = "DateTime"
 
@@ -248,7 +248,7 @@ Public Class V_InvoiceItemTagsQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             crit.colname = "Mod_DT"
             crit.value = CDate(value)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
 
@@ -271,29 +271,29 @@ Public Class V_InvoiceItemTagsQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.SQLContains, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -303,15 +303,15 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.SQLContains, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -325,29 +325,29 @@ Public Class V_InvoiceItemTagsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.SQLContains, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -356,15 +356,15 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.SQLContains, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -375,7 +375,7 @@ Public Class V_InvoiceItemTagsQueryHelper
         ' As with the other ID setters, zero means no filter and out-of-range Decimal text throws
         ' from CDec.
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -390,29 +390,29 @@ Public Class V_InvoiceItemTagsQueryHelper
     End Sub
     Public Sub SetWhere_Options_Value_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Options_Value_Name_TX_Contains(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.SQLContains, True)
+            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Contains, True)
 
         End If
     End Sub
     Public Sub SetWhere_Options_Value_Name_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Options_Value_Name_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
     Public Sub SetWhere_Options_Value_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -421,15 +421,15 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Options_Value_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.SQLContains, True)
+                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Options_Value_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -440,7 +440,7 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Options_Category_ID_Equals(value As String)
         ' Zero or blank input adds no criterion, while GreaterThan below still accepts zero.
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -455,29 +455,29 @@ Public Class V_InvoiceItemTagsQueryHelper
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_Contains(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.SQLContains, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
 
         End If
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -486,15 +486,15 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Options_Category_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.SQLContains, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -504,29 +504,29 @@ Public Class V_InvoiceItemTagsQueryHelper
     End Sub
     Public Sub SetWhere_Notes_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Notes_TX_Contains(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.SQLContains, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
 
         End If
     End Sub
     Public Sub SetWhere_Notes_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Notes_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
 
         End If
     End Sub
     Public Sub SetWhere_Notes_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -536,15 +536,15 @@ Public Class V_InvoiceItemTagsQueryHelper
     Public Sub SetWhere_Notes_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso value.Trim() <> String.Empty Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.SQLContains, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If

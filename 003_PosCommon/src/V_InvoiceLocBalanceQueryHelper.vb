@@ -17,7 +17,7 @@ Public Class V_InvoiceLocBalanceQueryHelper
     End If
     ' The value is converted to Decimal here, while the greater-than filter passes the string
     ' through as given.
-    m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
   End Sub
   ''' <summary>
   ''' Set Where query Invoice_ID Greater Than specific decimal value
@@ -42,7 +42,7 @@ Public Class V_InvoiceLocBalanceQueryHelper
     If values.Count > 0 Then
       With MyBase.DataQuery.NewQueryCriteria
         .colname = "Invoice_ID"
-        .op = GalriVik.DataqueryOps.In
+        .op = GalriVik.DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -71,7 +71,7 @@ Public Class V_InvoiceLocBalanceQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
       Exit Sub
     End If
-    m_DataQuery.AddCriteria("Pymt_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("Pymt_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
   End Sub
   ''' <summary>
   ''' Set Where query Pymt_Amnt_NR Greater Than specific decimal value
@@ -91,7 +91,7 @@ Public Class V_InvoiceLocBalanceQueryHelper
     If values.Count > 0 Then
       With MyBase.DataQuery.NewQueryCriteria
         .colname = "Pymt_Amnt_NR"
-        .op = GalriVik.DataqueryOps.In
+        .op = GalriVik.DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -119,7 +119,7 @@ Public Class V_InvoiceLocBalanceQueryHelper
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
       Exit Sub
     End If
-    m_DataQuery.AddCriteria("Grand_Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+    m_DataQuery.AddCriteria("Grand_Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
   End Sub
   ''' <summary>
   ''' Set Where query Grand_Total_NR Greater Than specific decimal value
@@ -139,7 +139,7 @@ Public Class V_InvoiceLocBalanceQueryHelper
     If values.Count > 0 Then
       With MyBase.DataQuery.NewQueryCriteria
         .colname = "Grand_Total_NR"
-        .op = GalriVik.DataqueryOps.In
+        .op = GalriVik.DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If

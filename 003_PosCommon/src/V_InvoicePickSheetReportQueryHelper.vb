@@ -25,7 +25,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' The value is converted to Decimal here, while _GreaterThan passes the raw text.
                 ' The "Decimal" type name must stay in step with the column.
-                m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -58,7 +58,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Invoice_Dtl_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -92,7 +92,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -120,7 +120,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Invoice_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -146,7 +146,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -175,7 +175,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Item_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -201,7 +201,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -229,7 +229,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Qty_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -255,7 +255,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -283,7 +283,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Location_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -312,7 +312,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             ' IsDate and CDate parse with the current culture, so the day/month order in the text
             ' depends on the thread's settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -344,7 +344,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 ' swapped here.
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 ' The caller's TruncDateField is applied in both branches, so the fallback
                 ' equality is truncated exactly when the range would have been.
                 criteria.TruncDate = TruncDateField
@@ -353,7 +353,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -373,7 +373,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -423,7 +423,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -469,7 +469,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -485,13 +485,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -506,7 +506,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_BY"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -534,7 +534,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -562,14 +562,14 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria As DataQueryCriteria
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -588,7 +588,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -632,7 +632,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -664,7 +664,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -679,13 +679,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -700,7 +700,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_BY"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -725,7 +725,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -757,7 +757,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -772,13 +772,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -793,7 +793,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -818,7 +818,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String")
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -850,7 +850,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -865,13 +865,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String")
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -886,7 +886,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Style_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -911,7 +911,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String")
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -943,7 +943,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -957,13 +957,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String")
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -978,7 +978,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Size_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1003,7 +1003,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1028,7 +1028,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Mfg_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1053,7 +1053,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1078,7 +1078,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Color_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1102,7 +1102,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1134,7 +1134,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1148,13 +1148,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1169,7 +1169,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Vendor_Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1193,7 +1193,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1225,7 +1225,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1239,13 +1239,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1257,7 +1257,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Color_Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1282,7 +1282,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String")
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1314,7 +1314,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1328,13 +1328,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String")
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1349,7 +1349,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "ItemNum"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1375,7 +1375,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1400,7 +1400,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Unit_CD"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1424,7 +1424,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1456,7 +1456,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1470,13 +1470,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1488,7 +1488,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1513,7 +1513,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_SourceLocation_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SourceLocation", value, "String")
+            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1545,7 +1545,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_SourceLocation_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1559,13 +1559,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SourceLocation", value, "String")
+                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1577,7 +1577,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "SourceLocation"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1602,7 +1602,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1627,7 +1627,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Source_Warehouse_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1652,7 +1652,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Source_Location_Order_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Source_Location_Order_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1677,7 +1677,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Source_Location_Order_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1703,7 +1703,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Qty_Available_Nr", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Qty_Available_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1732,7 +1732,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Qty_Available_Nr"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1756,7 +1756,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1788,7 +1788,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1802,13 +1802,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1820,7 +1820,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Category_Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1844,7 +1844,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1876,7 +1876,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1890,13 +1890,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1908,7 +1908,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Dept_Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1933,7 +1933,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1955,7 +1955,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Category_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -1980,7 +1980,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2002,7 +2002,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Dept_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2027,7 +2027,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_SubCategory_Name_Tx_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String")
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -2059,7 +2059,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_SubCategory_Name_Tx_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -2073,13 +2073,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String")
+                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -2091,7 +2091,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "SubCategory_Name_Tx"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2116,7 +2116,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2138,7 +2138,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Sub_Category_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2164,7 +2164,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2193,7 +2193,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Sell_Price_Nr"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2218,7 +2218,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Exp_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Exp_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2242,14 +2242,14 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria.colname = "Exp_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria As DataQueryCriteria
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Exp_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -2268,7 +2268,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Exp_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -2310,7 +2310,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2334,14 +2334,14 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria.colname = "Discount_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria As DataQueryCriteria
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Discount_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -2360,7 +2360,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Discount_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -2399,7 +2399,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2423,14 +2423,14 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria.colname = "Last_Sellable_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria As DataQueryCriteria
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Last_Sellable_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -2449,7 +2449,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Last_Sellable_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -2487,7 +2487,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Source_Warehouse_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Source_Warehouse", value, "String")
+            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -2519,7 +2519,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_Source_Warehouse_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -2533,13 +2533,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Source_Warehouse", value, "String")
+                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -2551,7 +2551,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Source_Warehouse"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2576,7 +2576,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2601,7 +2601,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Cost_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2626,7 +2626,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("order_qty_nr", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("order_qty_nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2651,7 +2651,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "order_qty_nr"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2677,7 +2677,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Special_Price_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Special_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2702,7 +2702,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Special_Price_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2727,7 +2727,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ordered_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Ordered_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2749,7 +2749,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Ordered_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2774,7 +2774,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Last_Received_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Last_Received_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2797,14 +2797,14 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria.colname = "Last_Received_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.Range
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria As DataQueryCriteria
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Last_Received_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -2823,7 +2823,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
                 criteria = Me.m_DataQuery.NewQueryCriteria
                 criteria.colname = "Last_Received_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EqualTo
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -2865,7 +2865,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2887,7 +2887,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Current_Min_Order_Qty_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2912,7 +2912,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Order_Multiple_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Order_Multiple_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2934,7 +2934,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Order_Multiple_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -2959,7 +2959,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2981,7 +2981,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Skid_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 
@@ -3006,7 +3006,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_Equals(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String")
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -3038,7 +3038,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -3053,13 +3053,13 @@ Public Class V_InvoicePickSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String")
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -3075,7 +3075,7 @@ Public Class V_InvoicePickSheetReportQueryHelper
             Dim criteria As DataQueryCriteria
             criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "InvoiceNo_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
 

@@ -19,7 +19,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
 
             Dim itemIDCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             itemIDCrit.colname = "Item_ID"
-            itemIDCrit.op = DataqueryOps.In
+            itemIDCrit.op = DataqueryOps.InQuery
 
             Dim subQryClause As String = String.Empty
             For Each itemID As String In itemIds
@@ -34,7 +34,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
                 subQryClause &= FormatNumericId(itemID)
             Next
             itemIDCrit.NamedSubQuery = subQryClause
-            itemIDCrit.DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+            itemIDCrit.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
 
     End Sub
@@ -50,7 +50,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
 
             Dim itemIDCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             itemIDCrit.colname = "Parent_Item_ID"
-            itemIDCrit.op = DataqueryOps.In
+            itemIDCrit.op = DataqueryOps.InQuery
 
             Dim subQryClause As String = String.Empty
             For Each itemID As String In itemIds
@@ -60,7 +60,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
                 subQryClause &= FormatNumericId(itemID)
             Next
             itemIDCrit.NamedSubQuery = subQryClause
-            itemIDCrit.DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+            itemIDCrit.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
 
     End Sub
@@ -72,7 +72,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         ' A null, blank or non-numeric value adds no filter. Zero is treated the same way, so
         ' Equals("0") leaves the column unfiltered. A value that passes is sent as a Decimal.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -94,7 +94,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             ' The list is handed over as given, with no numeric check or formatting, unlike the
             ' List2 variants. An empty list adds no filter, and a Nothing list throws on Count.
             crit.StaticInValues = values
@@ -121,7 +121,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
     Public Sub SetWhere_Parent_Item_ID_Equals(ByVal value As String)
         ' Zero, blank or non-numeric input adds no filter, as in SetWhere_Item_ID_Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -141,7 +141,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Parent_Item_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -165,7 +165,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         ' Zero, blank or non-numeric input adds no filter, so a zero unit cost cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -186,7 +186,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Cost_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -210,7 +210,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         ' Zero, blank or non-numeric input adds no filter, so a zero case quantity cannot be
         ' matched through this method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -230,7 +230,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Case_Qty_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -254,7 +254,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         ' Zero, blank or non-numeric input adds no filter, so a zero case cost cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -274,7 +274,7 @@ Public Class V_ItemCaseCostLiteQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Case_Cost_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

@@ -15,14 +15,14 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If Ref_Cust_Group_ID > 0 Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Cust_ID"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.NamedSubQuery = "Select Cust_ID from Cust_Group"
 
             ' This criterion and the next are placed in the subquery's own criteria list, so
             ' they filter Cust_Group rows. They are not added to the outer view query.
             Dim nested_query_criteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             nested_query_criteria.colname = "Cust_Group.Ref_Cust_Group_ID"
-            nested_query_criteria.op = GalriVik.DataqueryOps.EqualsTo
+            nested_query_criteria.op = GalriVik.DataqueryOps._Equals
             nested_query_criteria.value = Ref_Cust_Group_ID
             subquerycriteria.NameSubQueryCriteria.Add(nested_query_criteria)
 
@@ -30,7 +30,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' does not bring a customer into the report.
             Dim active_query_criteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             active_query_criteria.colname = "Cust_Group.Activ_YN"
-            active_query_criteria.op = GalriVik.DataqueryOps.EqualsTo
+            active_query_criteria.op = GalriVik.DataqueryOps._Equals
             active_query_criteria.value = "Y"
             subquerycriteria.NameSubQueryCriteria.Add(active_query_criteria)
         End If
@@ -46,7 +46,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
             ' IsNumeric and CDbl accept values beyond the Decimal range, such as "1E30". CDec
             ' then throws OverflowException, because Decimal tops out near 7.9E28.
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -66,7 +66,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Cust_ID"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -87,7 +87,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -133,13 +133,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                    m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                    m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -151,7 +151,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "FullName"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -167,7 +167,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -194,7 +194,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Card_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -207,13 +207,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                    m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                    m_DataQuery.AddCriteria("Card_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -224,7 +224,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Card_TX"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -240,7 +240,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -259,7 +259,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Item_ID"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -276,7 +276,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -303,7 +303,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -316,13 +316,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                    m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -333,7 +333,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "UPC_TX"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -349,7 +349,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -376,7 +376,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -389,13 +389,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -403,7 +403,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Name_TX"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -419,7 +419,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -434,7 +434,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Dept_ID"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -450,7 +450,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -477,7 +477,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -490,13 +490,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                    m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -504,7 +504,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Dept_Name_TX"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -520,7 +520,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -535,7 +535,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Category_ID"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -551,7 +551,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -578,7 +578,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -591,13 +591,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                    m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                    m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -605,7 +605,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Category_Name_TX"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -623,7 +623,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_DT_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -646,13 +646,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 rangecriteria.colname = "Invoice_DT"
                 rangecriteria.value = CDate(StartValue)
                 rangecriteria.Endvalue = CDate(EndValue)
-                rangecriteria.op = GalriVik.DataqueryOps.InRange
+                rangecriteria.op = GalriVik.DataqueryOps.Between
                 rangecriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim likecriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 likecriteria.colname = "Invoice_DT"
                 likecriteria.value = CDate(StartValue)
-                likecriteria.op = GalriVik.DataqueryOps.EqualsTo
+                likecriteria.op = GalriVik.DataqueryOps._Equals
                 likecriteria.TruncDate = TruncDateField
                 likecriteria.DataType = "DateTime"
             End If
@@ -667,7 +667,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
             Dim eqcriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             eqcriteria.colname = "Invoice_DT"
             eqcriteria.value = CDate(value)
-            eqcriteria.op = GalriVik.DataqueryOps.EqualsTo
+            eqcriteria.op = GalriVik.DataqueryOps._Equals
             eqcriteria.TruncDate = True
             eqcriteria.DataType = "DateTime"
         End If
@@ -698,7 +698,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_TotalMonths_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("TotalMonths", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("TotalMonths", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -717,7 +717,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "TotalMonths"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -734,7 +734,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Start_DT_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -754,13 +754,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 rangecriteria.colname = "Start_DT"
                 rangecriteria.value = CDate(StartValue)
                 rangecriteria.Endvalue = CDate(EndValue)
-                rangecriteria.op = GalriVik.DataqueryOps.InRange
+                rangecriteria.op = GalriVik.DataqueryOps.Between
                 rangecriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim likecriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 likecriteria.colname = "Start_DT"
                 likecriteria.value = CDate(StartValue)
-                likecriteria.op = GalriVik.DataqueryOps.EqualsTo
+                likecriteria.op = GalriVik.DataqueryOps._Equals
                 likecriteria.TruncDate = TruncDateField
                 likecriteria.DataType = "DateTime"
             End If
@@ -774,7 +774,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
             Dim eqcriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             eqcriteria.colname = "Start_DT"
             eqcriteria.value = CDate(value)
-            eqcriteria.op = GalriVik.DataqueryOps.EqualsTo
+            eqcriteria.op = GalriVik.DataqueryOps._Equals
             eqcriteria.TruncDate = True
             eqcriteria.DataType = "DateTime"
         End If
@@ -804,7 +804,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Depreciation_DT_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Depreciation_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Depreciation_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -824,13 +824,13 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
                 rangecriteria.colname = "Depreciation_DT"
                 rangecriteria.value = CDate(StartValue)
                 rangecriteria.Endvalue = CDate(EndValue)
-                rangecriteria.op = GalriVik.DataqueryOps.InRange
+                rangecriteria.op = GalriVik.DataqueryOps.Between
                 rangecriteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim likecriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 likecriteria.colname = "Depreciation_DT"
                 likecriteria.value = CDate(StartValue)
-                likecriteria.op = GalriVik.DataqueryOps.EqualsTo
+                likecriteria.op = GalriVik.DataqueryOps._Equals
                 likecriteria.TruncDate = TruncDateField
                 likecriteria.DataType = "DateTime"
             End If
@@ -845,7 +845,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
             Dim eqcriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             eqcriteria.colname = "Depreciation_DT"
             eqcriteria.value = CDate(value)
-            eqcriteria.op = GalriVik.DataqueryOps.EqualsTo
+            eqcriteria.op = GalriVik.DataqueryOps._Equals
             eqcriteria.TruncDate = True
             eqcriteria.DataType = "DateTime"
         End If
@@ -875,7 +875,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -891,7 +891,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Qty_NR"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -907,7 +907,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -922,7 +922,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Amnt_NR"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -938,7 +938,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ext_Amnt_NR_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ext_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Ext_Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -953,7 +953,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Ext_Amnt_NR"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub
@@ -969,7 +969,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -988,7 +988,7 @@ Public Class V_ItemDepreciationQueryHelper : Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim subquerycriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             subquerycriteria.colname = "Invoice_ID"
-            subquerycriteria.op = GalriVik.DataqueryOps.InValues
+            subquerycriteria.op = GalriVik.DataqueryOps.InQuery
             subquerycriteria.StaticInValues = values
         End If
     End Sub

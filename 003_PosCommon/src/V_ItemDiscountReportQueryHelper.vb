@@ -21,7 +21,7 @@ Public Class V_ItemDiscountReportQueryHelper
             ' Store_ID of exactly 0 cannot be selected through this method. IsNumeric has already
             ' passed, so CDbl cannot fail on non-numeric text here.
             If Not CDbl(Value) = 0 Then  'Check if int or real is equal to 0.Decimal types can be compared to 0.Since equalautomatically converts the value to 0.
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -47,7 +47,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria()
             cr.colname = "Store_ID"
-            cr.op = DataqueryOps.InList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -77,7 +77,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 'Check if Value is null or empty
             ' This leaves out the final True argument that the EqualsNoCase variant passes. That
             ' argument is the only difference between the two.
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -120,7 +120,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 'Check if Value is null or empty
             ' This is the same call as SetWhere_Store_Name_TX_Equals except for the final True,
             ' which is what makes it the no-case form.
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -140,7 +140,7 @@ Public Class V_ItemDiscountReportQueryHelper
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 'Set Criteria for Equals
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -149,7 +149,7 @@ Public Class V_ItemDiscountReportQueryHelper
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 'Set Criteria for Equals
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -163,7 +163,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria()
             cr.colname = "Store_Name_TX"
-            cr.op = DataqueryOps.InList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -189,7 +189,7 @@ Public Class V_ItemDiscountReportQueryHelper
     ''' <param name="value"></param>
     Public Sub SetWhere_Discount_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 'Check if Value is null or empty
-            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -232,7 +232,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 'Check if Value is null or empty
             ' This is the same call as SetWhere_Discount_Name_TX_Equals except for the final True,
             ' which is what makes it the no-case form.
-            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Public Class V_ItemDiscountReportQueryHelper
                 m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 'Set Criteria for Equals
-                m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Starts with
                 m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -260,7 +260,7 @@ Public Class V_ItemDiscountReportQueryHelper
                 m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 'Set Criteria for Equals
-                m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -274,7 +274,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria()
             cr.colname = "Discount_Name_TX"
-            cr.op = DataqueryOps.InList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class V_ItemDiscountReportQueryHelper
         ' cannot be matched here.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(Value) Then 'Check if Value is null or empty
             If Not CDbl(Value) = 0 Then  'Check if int or real is equal to 0.Decimal types can be compared to 0.Since equalautomatically converts the value to 0.
-                m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -325,7 +325,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria()
             cr.colname = "Amnt_Nr"
-            cr.op = DataqueryOps.InList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -351,7 +351,7 @@ Public Class V_ItemDiscountReportQueryHelper
         ' A value that parses to zero adds nothing, so a Qty of exactly 0 cannot be matched here.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(Value) Then 'Check if Value is null or empty
             If Not CDbl(Value) = 0 Then  'Check if int or real is equal to 0.Decimal types can be compared to 0.Since equalautomatically converts the value to 0.
-                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -375,7 +375,7 @@ Public Class V_ItemDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = DataQuery.NewQueryCriteria()
             cr.colname = "Qty"
-            cr.op = DataqueryOps.InList
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -402,7 +402,7 @@ Public Class V_ItemDiscountReportQueryHelper
             ' The time part is kept here, unlike SetWhere_Sale_DT_DateTrunc, which sets TruncDate.
             ' IsDate and CDate both parse with the current culture, so ambiguous text like "03/04"
             ' follows the machine's day and month order.
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -434,7 +434,7 @@ Public Class V_ItemDiscountReportQueryHelper
                 cr.colname = "Sale_DT"
                 cr.value = CDate(StartValue)
                 cr.Endvalue = CDate(EndValue)
-                cr.op = DataqueryOps.Range
+                cr.op = DataqueryOps.Between
                 ' TruncDateField is passed straight through, and the single-date fallback below
                 ' uses the same flag.
                 cr.TruncDate = TruncDateField
@@ -444,7 +444,7 @@ Public Class V_ItemDiscountReportQueryHelper
                     Dim cr As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     cr.colname = "Sale_DT"
                     cr.value = CDate(StartValue)
-                    cr.op = DataqueryOps.Equals
+                    cr.op = DataqueryOps._Equals
                     cr.TruncDate = TruncDateField
                     cr.DataType = "DateTime"
                 End If
@@ -464,7 +464,7 @@ Public Class V_ItemDiscountReportQueryHelper
             Dim cr As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             cr.colname = "Sale_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.Equals
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If

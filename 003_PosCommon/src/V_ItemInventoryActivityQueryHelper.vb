@@ -21,7 +21,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
         ' Equals converts the value to Decimal before passing it, while GreaterThan below passes
         ' the original string.
-        Me.m_DataQuery.AddCriteria("Qty_IN_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Qty_IN_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	        ' No DataType is set on list criteria, only the column, operator and the given list of
 	        ' strings.
 	        qc.colname = "Qty_IN_NR"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -70,7 +70,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Qty_Out_NR_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Qty_Out_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Qty_Out_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -84,7 +84,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Qty_Out_NR"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -103,7 +103,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cost_NR_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -117,7 +117,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Cost_NR"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -137,7 +137,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activity_DT_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-    	    Me.m_DataQuery.AddCriteria("Activity_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+    	    Me.m_DataQuery.AddCriteria("Activity_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -162,13 +162,13 @@ Public Class V_ItemInventoryActivityQueryHelper
 	            qc.colname = "Activity_DT"
     	        qc.value = CType(StartValue, Date)
         	    qc.Endvalue = CType(EndValue, Date)
-                qc.op = GalriVik.DataqueryOps.Range
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc = Me.m_DataQuery.NewQueryCriteria()
 	            qc.colname = "Activity_DT"
 	            qc.value = CType(StartValue, Date)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 ' Only this branch sets DataType. The Range branch above leaves it as
                 ' NewQueryCriteria returned it.
@@ -186,7 +186,7 @@ Public Class V_ItemInventoryActivityQueryHelper
     	    Dim qc = Me.m_DataQuery.NewQueryCriteria()
     	    qc.colname = "Activity_DT"
     	    qc.value = CType(value, Date)
-    	    qc.op = GalriVik.DataqueryOps.Equals
+    	    qc.op = GalriVik.DataqueryOps._Equals
     	    qc.TruncDate = True
             qc.DataType = "DateTime"
 		End If
@@ -221,7 +221,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Description_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
     
@@ -250,7 +250,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Description_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
     End Sub
     
@@ -264,13 +264,13 @@ Public Class V_ItemInventoryActivityQueryHelper
 		If QueryOption = "C" Then
     	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	    ElseIf QueryOption = "SW" Then
     	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 	    ElseIf QueryOption = "EW" Then
     	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
         End If
@@ -283,7 +283,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Description_TX"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Action_Type_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
     
@@ -325,7 +325,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 
 	Public Sub SetWhere_Action_Type_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
     End Sub
     
@@ -337,13 +337,13 @@ Public Class V_ItemInventoryActivityQueryHelper
 		If QueryOption = "C" Then
     	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps._Equals)
 	    ElseIf QueryOption = "SW" Then
     	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 	    ElseIf QueryOption = "EW" Then
     	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Action_Type", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
         End If
@@ -353,7 +353,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Action_Type"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -371,7 +371,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Warehouse_Name_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
     
@@ -395,7 +395,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 
 	Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
     End Sub
     
@@ -407,13 +407,13 @@ Public Class V_ItemInventoryActivityQueryHelper
 		If QueryOption = "C" Then
     	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	    ElseIf QueryOption = "SW" Then
     	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 	    ElseIf QueryOption = "EW" Then
     	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
         End If
@@ -423,7 +423,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Warehouse_Name_TX"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -441,7 +441,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Location_Name_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
     
@@ -465,7 +465,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 
 	Public Sub SetWhere_Location_Name_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
     End Sub
     
@@ -477,13 +477,13 @@ Public Class V_ItemInventoryActivityQueryHelper
 		If QueryOption = "C" Then
     	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	    ElseIf QueryOption = "SW" Then
     	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 	    ElseIf QueryOption = "EW" Then
     	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
         End If
@@ -493,7 +493,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Location_Name_TX"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -512,7 +512,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Item_ID_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -526,7 +526,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Item_ID"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -544,7 +544,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Warehouse_ID_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -558,7 +558,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Warehouse_ID"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -576,7 +576,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Table_ID_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Table_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Table_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
 
@@ -590,7 +590,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Table_ID"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub
@@ -608,7 +608,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Table_CD_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
     End Sub
     
@@ -632,7 +632,7 @@ Public Class V_ItemInventoryActivityQueryHelper
 
 	Public Sub SetWhere_Table_CD_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
     End Sub
     
@@ -644,13 +644,13 @@ Public Class V_ItemInventoryActivityQueryHelper
 		If QueryOption = "C" Then
     	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps.Equals)
+    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	    ElseIf QueryOption = "SW" Then
     	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 	    ElseIf QueryOption = "EW" Then
     	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+    	Me.m_DataQuery.AddCriteria("Table_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
         End If
@@ -660,7 +660,7 @@ Public Class V_ItemInventoryActivityQueryHelper
         If values.Count > 0 Then
             Dim qc = Me.DataQuery.NewQueryCriteria()
 	        qc.colname = "Table_CD"
-    	    qc.op = GalriVik.DataqueryOps.IN_List_Values
+    	    qc.op = GalriVik.DataqueryOps.InQuery
     	    qc.StaticInValues = values
         End If
     End Sub

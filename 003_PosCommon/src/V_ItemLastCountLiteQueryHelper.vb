@@ -16,7 +16,7 @@ Public Class V_ItemLastCountLiteQueryHelper
             Dim WhereCrit As GalriVik.DataQueryCriteria
             WhereCrit = MyBase.DataQuery.NewQueryCriteria
             WhereCrit.colname = "Item_ID"
-            WhereCrit.op = GalriVik.DataqueryOps.IN
+            WhereCrit.op = GalriVik.DataqueryOps.InQuery
             Dim DelimtStr As String = String.Empty
 
             For Each valstr As String In values
@@ -49,7 +49,7 @@ Public Class V_ItemLastCountLiteQueryHelper
         ' A zero ID, such as "0" or "0.00", counts as no input and adds no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
           AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -64,7 +64,7 @@ Public Class V_ItemLastCountLiteQueryHelper
         ' IsNumeric.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
         AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
 
     End Sub
@@ -78,17 +78,17 @@ Public Class V_ItemLastCountLiteQueryHelper
             Dim WhereCrit As GalriVik.DataQueryCriteria
             WhereCrit = MyBase.DataQuery.NewQueryCriteria
             WhereCrit.colname = "Item_ID"
-            WhereCrit.op = GalriVik.DataqueryOps.IN
+            WhereCrit.op = GalriVik.DataqueryOps.InQuery
             WhereCrit.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOTNULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -96,7 +96,7 @@ Public Class V_ItemLastCountLiteQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
           AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Count_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Last_Count_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -132,7 +132,7 @@ Public Class V_ItemLastCountLiteQueryHelper
                     ltcrit = m_DataQuery.NewQueryCriteria
                     ltcrit.colname = "Last_Count_DT"
                     ltcrit.value = CDate(StartValue)
-                    ltcrit.op = GalriVik.DataqueryOps.EQUAL
+                    ltcrit.op = GalriVik.DataqueryOps._Equals
                     ltcrit.TruncDate = TruncDateField
                     ltcrit.DataType = "DateTime"
                 End If
@@ -152,7 +152,7 @@ Public Class V_ItemLastCountLiteQueryHelper
             crit = m_DataQuery.NewQueryCriteria
             crit.colname = "Last_Count_DT"
             crit.value = CDate(value)
-            crit.op = GalriVik.DataqueryOps.EQUAL
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -163,21 +163,21 @@ Public Class V_ItemLastCountLiteQueryHelper
     ''' Strict comparison on the DateTime as given; no TruncDate is set here.
     ''' </summary>
     Public Sub SetWhere_Last_Count_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Last_Count_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Count_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Last_Count_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Last_Count_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Last_Count_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
 
     Public Sub SetWhere_Last_Count_DT_IsNull()
-        m_DataQuery.AddCriteria("Last_Count_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Last_Count_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Last_Count_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Last_Count_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IS_NOTNULL)
+        m_DataQuery.AddCriteria("Last_Count_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 

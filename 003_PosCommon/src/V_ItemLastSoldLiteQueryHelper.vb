@@ -17,7 +17,7 @@ Public Class V_ItemLastSoldLiteQueryHelper
             Dim WhereCrit As GalriVik.DataQueryCriteria
             WhereCrit = MyBase.DataQuery.NewQueryCriteria
             WhereCrit.colname = "Item_ID"
-            WhereCrit.op = GalriVik.DataqueryOps.IN
+            WhereCrit.op = GalriVik.DataqueryOps.InQuery
             Dim DelimtStr As New StringBuilder
             Dim FirstValue As Boolean = True
             For Each valstr As String In values
@@ -53,7 +53,7 @@ Public Class V_ItemLastSoldLiteQueryHelper
         ' A zero ID, such as "0" or "0.00", counts as no input and adds no filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
           AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -68,7 +68,7 @@ Public Class V_ItemLastSoldLiteQueryHelper
         ' IsNumeric.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
         AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
 
     End Sub
@@ -82,17 +82,17 @@ Public Class V_ItemLastSoldLiteQueryHelper
             Dim WhereCrit As GalriVik.DataQueryCriteria
             WhereCrit = MyBase.DataQuery.NewQueryCriteria
             WhereCrit.colname = "Item_ID"
-            WhereCrit.op = GalriVik.DataqueryOps.IN
+            WhereCrit.op = GalriVik.DataqueryOps.InQuery
             WhereCrit.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOTNULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -100,7 +100,7 @@ Public Class V_ItemLastSoldLiteQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
           AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -136,7 +136,7 @@ Public Class V_ItemLastSoldLiteQueryHelper
                     ltcrit = m_DataQuery.NewQueryCriteria
                     ltcrit.colname = "Last_Sale_DT"
                     ltcrit.value = CDate(StartValue)
-                    ltcrit.op = GalriVik.DataqueryOps.EQUAL
+                    ltcrit.op = GalriVik.DataqueryOps._Equals
                     ltcrit.TruncDate = TruncDateField
                     ltcrit.DataType = "DateTime"
                 End If
@@ -156,7 +156,7 @@ Public Class V_ItemLastSoldLiteQueryHelper
             crit = m_DataQuery.NewQueryCriteria
             crit.colname = "Last_Sale_DT"
             crit.value = CDate(value)
-            crit.op = GalriVik.DataqueryOps.EQUAL
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -167,21 +167,21 @@ Public Class V_ItemLastSoldLiteQueryHelper
     ''' Strict comparison on the DateTime as given; no TruncDate is set here.
     ''' </summary>
     Public Sub SetWhere_Last_Sale_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
 
     Public Sub SetWhere_Last_Sale_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
 
     Public Sub SetWhere_Last_Sale_DT_IsNull()
-        m_DataQuery.AddCriteria("Last_Sale_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Last_Sale_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Last_Sale_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Last_Sale_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IS_NOTNULL)
+        m_DataQuery.AddCriteria("Last_Sale_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 

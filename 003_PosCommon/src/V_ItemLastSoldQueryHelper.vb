@@ -26,7 +26,7 @@ Public Class V_ItemLastSoldQueryHelper
 
             Dim dqueryCriteria1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             dqueryCriteria1.colname = "Item_ID"
-            dqueryCriteria1.op = GalriVik.DataqueryOps.[in]
+            dqueryCriteria1.op = GalriVik.DataqueryOps.InQuery
 
             Dim subqStr As New Text.StringBuilder
             Dim firstval As Boolean = True
@@ -56,7 +56,7 @@ Public Class V_ItemLastSoldQueryHelper
         ' Zero counts as "no filter", so this method can never match Item_ID 0. Blank or
         ' non-numeric input also adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -64,7 +64,7 @@ Public Class V_ItemLastSoldQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Unlike Equals, zero is accepted here, and the raw string is passed rather than a
             ' Decimal. So "0" yields Item_ID > 0.
-            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -74,7 +74,7 @@ Public Class V_ItemLastSoldQueryHelper
         If values.Count > 0 Then
             Dim dqueryCriteria1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqueryCriteria1.colname = "Item_ID"
-            dqueryCriteria1.op = GalriVik.DataqueryOps.[in]
+            dqueryCriteria1.op = GalriVik.DataqueryOps.InQuery
             ' The list is handed over as is, with no numeric check or removal of blanks, unlike
             ' the List2 variant.
             dqueryCriteria1.StaticInValues = values
@@ -102,13 +102,13 @@ Public Class V_ItemLastSoldQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Same rule as Item_ID: zero, blank or non-numeric input adds no Store_ID filter.
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class V_ItemLastSoldQueryHelper
         If values.Count > 0 Then
             Dim dqueryCriteria1 As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             dqueryCriteria1.colname = "Store_ID"
-            dqueryCriteria1.op = GalriVik.DataqueryOps.[in]
+            dqueryCriteria1.op = GalriVik.DataqueryOps.InQuery
             dqueryCriteria1.StaticInValues = values
         End If
 
@@ -142,7 +142,7 @@ Public Class V_ItemLastSoldQueryHelper
     '"? Store_ID|in|<value>|<value>|<value>"
     Public Sub SetWhere_Last_Sale_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -173,7 +173,7 @@ Public Class V_ItemLastSoldQueryHelper
 
                 dqueryCriteria2.colname = "Last_Sale_DT"
                 dqueryCriteria2.value = CDate(StartValue)
-                dqueryCriteria2.op = GalriVik.DataqueryOps.eq
+                dqueryCriteria2.op = GalriVik.DataqueryOps._Equals
                 dqueryCriteria2.TruncDate = TruncDateField
                 ' Only this branch sets DataType. The between branch above leaves it unset.
                 dqueryCriteria2.DataType = "DateTime"
@@ -193,7 +193,7 @@ Public Class V_ItemLastSoldQueryHelper
 
             dqueryCriteria1.colname = "Last_Sale_DT"
             dqueryCriteria1.value = CDate(value)
-            dqueryCriteria1.op = GalriVik.DataqueryOps.eq
+            dqueryCriteria1.op = GalriVik.DataqueryOps._Equals
             dqueryCriteria1.TruncDate = True
             dqueryCriteria1.DataType = "DateTime"
 
@@ -204,11 +204,11 @@ Public Class V_ItemLastSoldQueryHelper
     Public Sub SetWhere_Last_Sale_DT_GreaterThan(ByVal value As Date)
         ' A Date parameter cannot be Nothing, so this always adds a filter, with no blank-input
         ' skip as in the string overloads.
-        Me.m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.gt)
+        Me.m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Last_Sale_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.lt)
+        Me.m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Last_Sale_DT_IsNull()

@@ -26,7 +26,7 @@ Public Class V_ItemLiteQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
             ' CDec turns the checked text into a Decimal. For example, "42" becomes 42D, so the
             ' stored comparison value is numeric rather than the caller's text.
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -68,7 +68,7 @@ Public Class V_ItemLiteQueryHelper
         ' This takes a Decimal, so there is no parsing or blank check and every call adds a
         ' criterion, including one for 0D. The same holds for LessThan and LessThanOrEqualTo
         ' below.
-        Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Item_ID
@@ -84,7 +84,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Item_ID</param>
     ''' <seealso cref="ItemScanListDataTable.Item_IDColumn">ItemScanList.Item_ID</seealso>
     Public Sub SetWhere_Item_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Item_ID
@@ -111,7 +111,7 @@ Public Class V_ItemLiteQueryHelper
             ' the whole definition of this filter.
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Item_ID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The list is typed String even though Item_ID is compared as Decimal everywhere else
             ' in this region. That is why each element is turned into text with ToString below
             ' instead of being stored as T.
@@ -167,7 +167,7 @@ Public Class V_ItemLiteQueryHelper
         ' untrimmed value is what gets compared, so " Milk " keeps its spaces. Equals passes no
         ' trailing flag, which is the only difference from EqualsNoCase below.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -226,7 +226,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Name_TX_Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -249,7 +249,7 @@ Public Class V_ItemLiteQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' E, Nothing and "" produce the same criterion as SetWhere_Name_TX_Equals, with no
                 ' trailing flag.
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -257,7 +257,7 @@ Public Class V_ItemLiteQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after C, E, SW and EW have not matched. It adds the same
                 ' criterion as SetWhere_Name_TX_EqualsNoCase.
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -273,7 +273,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Name_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The caller's list becomes the value list as given, including blank strings and
             ' duplicates.
             q1.StaticInValues = values
@@ -305,7 +305,7 @@ Public Class V_ItemLiteQueryHelper
         ' Same rule as Item_ID Equals: blank, non-numeric or zero text, such as "0.00", adds no
         ' criterion. "7" becomes 7D.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -343,7 +343,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Ref_Unit_CD_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means no input check, so every call adds a criterion. LessThan and
         ' LessThanOrEqualTo below behave the same.
-        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Ref_Unit_CD
@@ -359,7 +359,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Ref_Unit_CD</param>
     ''' <seealso cref="ItemScanListDataTable.Ref_Unit_CDColumn">ItemScanList.Ref_Unit_CD</seealso>
     Public Sub SetWhere_Ref_Unit_CD_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Ref_Unit_CD
@@ -380,7 +380,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Ref_Unit_CD"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' String typing is why every element goes through ToString below, even for Decimal
             ' items.
             q1.DataType = "String"
@@ -427,7 +427,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank text adds nothing, and the value is compared untrimmed. Equals passes no trailing
         ' flag, unlike EqualsNoCase.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -482,7 +482,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -499,14 +499,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after C, E, SW and EW have not matched.
-                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -520,7 +520,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Unit_Name_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The caller's list is used as given, including blanks and duplicates.
             q1.StaticInValues = values
         End If
@@ -550,7 +550,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         ' Blank text adds nothing. The untrimmed value is compared without the trailing flag.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -584,7 +584,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Tax_YN_Is_Y()
         ' This adds Tax_YN = "Y" on every call. It uses the literal uppercase Y with no trailing
         ' flag, which is the same criterion as SetWhere_Tax_YN_Equals("Y").
-        Me.m_DataQuery.AddCriteria("Tax_YN", "Y", "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Tax_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Filter the query where failed Tax_YN
@@ -593,7 +593,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Tax_YN_Is_N()
         ' This adds Tax_YN = "N" on every call, which is the same criterion as
         ' SetWhere_Tax_YN_Equals("N").
-        Me.m_DataQuery.AddCriteria("Tax_YN", "N", "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Tax_YN", "N", "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Filter the query where starts with Tax_YN
@@ -623,7 +623,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -640,14 +640,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -661,7 +661,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Tax_YN"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given, including blanks and duplicates.
             q1.StaticInValues = values
         End If
@@ -691,7 +691,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Blank text adds nothing. The untrimmed value is compared without the trailing flag.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -724,7 +724,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <seealso cref="ItemScanListDataTable.Activ_YNColumn">ItemScanList.Activ_YN</seealso>
     Public Sub SetWhere_Activ_YN_Is_Y()
         ' This adds Activ_YN = "Y" on every call, the same as SetWhere_Activ_YN_Equals("Y").
-        Me.m_DataQuery.AddCriteria("Activ_YN", "Y", "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Activ_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Filter the query where failed Activ_YN
@@ -732,7 +732,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <seealso cref="ItemScanListDataTable.Activ_YNColumn">ItemScanList.Activ_YN</seealso>
     Public Sub SetWhere_Activ_YN_Is_N()
         ' This adds Activ_YN = "N" on every call, the same as SetWhere_Activ_YN_Equals("N").
-        Me.m_DataQuery.AddCriteria("Activ_YN", "N", "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Activ_YN", "N", "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Filter the query where starts with Activ_YN
@@ -762,7 +762,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -778,14 +778,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after C, E, SW and EW have not matched.
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -799,7 +799,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Activ_YN"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The caller's items are used unfiltered.
             q1.StaticInValues = values
         End If
@@ -829,7 +829,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -884,7 +884,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -900,14 +900,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -921,7 +921,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Creat_BY"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given, duplicates included.
             q1.StaticInValues = values
         End If
@@ -955,7 +955,7 @@ Public Class V_ItemLiteQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsDate(value) Then
             ' The parsed Date keeps any time part it was given. Unlike DateTrunc and Range, this
             ' call sets no TruncDate value itself.
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1012,7 +1012,7 @@ Public Class V_ItemLiteQueryHelper
                 Dim q2 As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 q2.colname = "Creat_DT"
                 q2.value = CDate(StartValue)
-                q2.op = DataqueryOps.EQUALS
+                q2.op = DataqueryOps._Equals
                 q2.TruncDate = TruncDateField
                 q2.DataType = "DateTime"
             End If
@@ -1030,7 +1030,7 @@ Public Class V_ItemLiteQueryHelper
             Dim q2 As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             q2.colname = "Creat_DT"
             q2.value = CDate(value)
-            q2.op = DataqueryOps.EQUALS
+            q2.op = DataqueryOps._Equals
             q2.TruncDate = True
             q2.DataType = "DateTime"
         End If
@@ -1080,7 +1080,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1135,7 +1135,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1151,14 +1151,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1172,7 +1172,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Mod_BY"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -1203,7 +1203,7 @@ Public Class V_ItemLiteQueryHelper
         ' Zero in any spelling adds no criterion, so Category_ID 0 cannot be selected through
         ' Equals. Use NotEquals or the Decimal comparisons for that value.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1241,7 +1241,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Category_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means every call adds a criterion, including for 0D. The two Less
         ' methods below behave the same.
-        Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Category_ID
@@ -1257,7 +1257,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Category_ID</param>
     ''' <seealso cref="ItemScanListDataTable.Category_IDColumn">ItemScanList.Category_ID</seealso>
     Public Sub SetWhere_Category_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Category_ID
@@ -1277,7 +1277,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Category_ID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The String list type is why items are converted with ToString instead of being kept
             ' as T.
             q1.DataType = "String"
@@ -1322,7 +1322,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank, non-numeric or zero input adds nothing. For example, "0" and "0.0" are ignored,
         ' and "15" becomes 15D.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1360,7 +1360,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Mfg_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' This takes a Decimal, so every call adds a criterion. The Less variants below behave the
         ' same.
-        Me.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Mfg_ID
@@ -1376,7 +1376,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Mfg_ID</param>
     ''' <seealso cref="ItemScanListDataTable.Mfg_IDColumn">ItemScanList.Mfg_ID</seealso>
     Public Sub SetWhere_Mfg_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Mfg_ID
@@ -1396,7 +1396,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Mfg_ID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Values are sent as text, hence the ToString conversion below.
             q1.DataType = "String"
             ' This relies on StaticInValues being a non-Nothing list, and it empties that list
@@ -1441,7 +1441,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank text adds nothing, and the value is compared untrimmed, so "12 oz " keeps its
         ' trailing space.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1496,7 +1496,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1512,14 +1512,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1533,7 +1533,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Size_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -1564,7 +1564,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank text adds nothing. The value is compared as text and untrimmed, so leading zeros
         ' and spaces are kept as entered.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1619,7 +1619,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Primary_UPC_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1635,14 +1635,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Primary_UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1656,7 +1656,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Primary_UPC_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -1686,7 +1686,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_EBMS_GUID_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared as untrimmed text.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1741,7 +1741,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_EBMS_GUID_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1757,14 +1757,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("EBMS_GUID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1778,7 +1778,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "EBMS_GUID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -1808,7 +1808,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_EBMS_Item_ID_Equals(ByVal value As String)
         ' Blank text adds nothing. EBMS_Item_ID is compared as text, not as a number.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1863,7 +1863,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_EBMS_Item_ID_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1879,14 +1879,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("EBMS_Item_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1900,7 +1900,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "EBMS_Item_ID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -1931,7 +1931,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank text adds nothing. PLU_TX is compared as untrimmed text, so leading zeros are kept
         ' as entered.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1986,7 +1986,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2002,14 +2002,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2023,7 +2023,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "PLU_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -2053,7 +2053,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_No_Name_Overwrite_YN_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2086,7 +2086,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <seealso cref="ItemScanListDataTable.No_Name_Overwrite_YNColumn">ItemScanList.No_Name_Overwrite_YN</seealso>
     Public Sub SetWhere_No_Name_Overwrite_YN_Is_Y()
         ' This adds No_Name_Overwrite_YN = "Y" on every call, the same as Equals("Y").
-        Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", "Y", "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", "Y", "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Filter the query where failed No_Name_Overwrite_YN
@@ -2094,7 +2094,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <seealso cref="ItemScanListDataTable.No_Name_Overwrite_YNColumn">ItemScanList.No_Name_Overwrite_YN</seealso>
     Public Sub SetWhere_No_Name_Overwrite_YN_Is_N()
         ' This adds No_Name_Overwrite_YN = "N" on every call, the same as Equals("N").
-        Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", "N", "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", "N", "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Filter the query where starts with No_Name_Overwrite_YN
@@ -2124,7 +2124,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_No_Name_Overwrite_YN_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2140,14 +2140,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2161,7 +2161,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "No_Name_Overwrite_YN"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -2193,7 +2193,7 @@ Public Class V_ItemLiteQueryHelper
         ' cannot select zero-priced rows. For example, "9.99" becomes 9.99D, with the separator
         ' read under the current culture.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2231,7 +2231,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Price_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means no input check. For example, 0D gives Price_NR >= 0. The Less
         ' variants below behave the same.
-        Me.m_DataQuery.AddCriteria("Price_NR", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Price_NR", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Price_NR
@@ -2247,7 +2247,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Price_NR</param>
     ''' <seealso cref="ItemScanListDataTable.Price_NRColumn">ItemScanList.Price_NR</seealso>
     Public Sub SetWhere_Price_NR_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Price_NR", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Price_NR", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Price_NR
@@ -2267,7 +2267,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Price_NR"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Prices are sent as text in this list, which is why ToString is applied below.
             q1.DataType = "String"
             ' StaticInValues must be a non-Nothing list. Clear makes sure it starts empty.
@@ -2311,7 +2311,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank, non-numeric or zero input adds nothing. For example, "0" is ignored, and "3"
         ' becomes 3D.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2349,7 +2349,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Store_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means every call adds a criterion. The Less variants below behave
         ' the same.
-        Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Store_ID
@@ -2365,7 +2365,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Store_ID</param>
     ''' <seealso cref="ItemScanListDataTable.Store_IDColumn">ItemScanList.Store_ID</seealso>
     Public Sub SetWhere_Store_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Store_ID
@@ -2385,7 +2385,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Store_ID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The String list type is why items go through ToString.
             q1.DataType = "String"
             ' This relies on StaticInValues being a non-Nothing list, and it empties that list
@@ -2429,7 +2429,7 @@ Public Class V_ItemLiteQueryHelper
         ' Zero in any spelling adds no criterion, so Equals never selects rows with Inventory_NR
         ' 0. For example, "0.000" is ignored as well.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Inventory_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Inventory_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2468,7 +2468,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Inventory_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means no check, so every call adds a criterion, including for
         ' negative values. The Less variants below behave the same.
-        Me.m_DataQuery.AddCriteria("Inventory_NR", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Inventory_NR", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Inventory_NR
@@ -2484,7 +2484,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Inventory_NR</param>
     ''' <seealso cref="ItemScanListDataTable.Inventory_NRColumn">ItemScanList.Inventory_NR</seealso>
     Public Sub SetWhere_Inventory_NR_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Inventory_NR", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Inventory_NR", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Inventory_NR
@@ -2504,7 +2504,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Inventory_NR"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Values are sent as text, so numeric items are converted below.
             q1.DataType = "String"
             q1.StaticInValues.Clear()
@@ -2546,7 +2546,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank, non-numeric or zero input adds nothing. For example, "0" is ignored, and "12"
         ' becomes 12D.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2584,7 +2584,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_UserID_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means every call adds a criterion. The Less variants below behave
         ' the same.
-        Me.m_DataQuery.AddCriteria("UserID", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("UserID", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < UserID
@@ -2600,7 +2600,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">UserID</param>
     ''' <seealso cref="ItemScanListDataTable.UserIDColumn">ItemScanList.UserID</seealso>
     Public Sub SetWhere_UserID_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("UserID", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("UserID", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In UserID
@@ -2620,7 +2620,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "UserID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The String list type is why ToString is applied below.
             q1.DataType = "String"
             q1.StaticInValues.Clear()
@@ -2661,7 +2661,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         ' Zero in any spelling adds no criterion. For example, "4" becomes 4D.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2699,7 +2699,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Warehouse_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means every call adds a criterion. The Less variants below behave
         ' the same.
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Warehouse_ID
@@ -2715,7 +2715,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Warehouse_ID</param>
     ''' <seealso cref="ItemScanListDataTable.Warehouse_IDColumn">ItemScanList.Warehouse_ID</seealso>
     Public Sub SetWhere_Warehouse_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Warehouse_ID
@@ -2735,7 +2735,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Warehouse_ID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Values are sent as text, hence the ToString conversion.
             q1.DataType = "String"
             q1.StaticInValues.Clear()
@@ -2777,7 +2777,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank, non-numeric or zero input adds nothing, so Location_ID 0 cannot be selected
         ' through Equals.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            Me.m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2815,7 +2815,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Location_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
         ' A Decimal parameter means every call adds a criterion. The Less variants below behave
         ' the same.
-        Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.GREATER_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  < Location_ID
@@ -2831,7 +2831,7 @@ Public Class V_ItemLiteQueryHelper
     ''' <param name="value">Location_ID</param>
     ''' <seealso cref="ItemScanListDataTable.Location_IDColumn">ItemScanList.Location_ID</seealso>
     Public Sub SetWhere_Location_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.LESS_THAN_OR_EQUALS)
+        Me.m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.LessThanOrEqualTo)
     End Sub
     ''' <summary>
     ''' Filter the query where  In Location_ID
@@ -2851,7 +2851,7 @@ Public Class V_ItemLiteQueryHelper
         If values IsNot Nothing AndAlso values.Any Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Location_ID"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' The String list type is why items are converted with ToString.
             q1.DataType = "String"
             q1.StaticInValues.Clear()
@@ -2893,7 +2893,7 @@ Public Class V_ItemLiteQueryHelper
         ' Blank text adds nothing. Ref_Adjust_CD is compared as text, unlike the Decimal
         ' Ref_Unit_CD.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2948,7 +2948,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Ref_Adjust_CD_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2964,14 +2964,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Ref_Adjust_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2985,7 +2985,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Ref_Adjust_CD"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -3015,7 +3015,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_UPC1_TX_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3070,7 +3070,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_UPC1_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3086,14 +3086,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("UPC1_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3107,7 +3107,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "UPC1_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -3137,7 +3137,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_UPC2_TX_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3192,7 +3192,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_UPC2_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3208,14 +3208,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("UPC2_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3229,7 +3229,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "UPC2_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -3259,7 +3259,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_UPC3_TX_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3314,7 +3314,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_UPC3_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3330,14 +3330,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("UPC3_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3351,7 +3351,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "UPC3_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If
@@ -3381,7 +3381,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Unit_UPC_TX_Equals(ByVal value As String)
         ' Blank text adds nothing, and the value is compared untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -3436,7 +3436,7 @@ Public Class V_ItemLiteQueryHelper
     Public Sub SetWhere_Unit_UPC_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Equals only by the trailing True argument.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty((value.Trim))) Then
-            Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -3452,14 +3452,14 @@ Public Class V_ItemLiteQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps.EQUALS)
+                Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is reached only after the earlier codes have not matched.
-                Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps.EQUALS, True)
+                Me.m_DataQuery.AddCriteria("Unit_UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3473,7 +3473,7 @@ Public Class V_ItemLiteQueryHelper
         If values.Count > 0 Then
             Dim q1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             q1.colname = "Unit_UPC_TX"
-            q1.op = DataqueryOps.INLIST
+            q1.op = DataqueryOps.InQuery
             ' Items are used as given.
             q1.StaticInValues = values
         End If

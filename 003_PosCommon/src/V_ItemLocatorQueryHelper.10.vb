@@ -18,7 +18,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 			' IsNumeric and CDbl accept magnitudes beyond the Decimal range (for example "1E30";
 			' Decimal tops out near 7.9E28). Such input passes the guard, and CDec then throws
 			' OverflowException.
-			m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -29,7 +29,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			' The untrimmed string goes through as the value, with "Decimal" as the type name,
 			' rather than the CDec result used by _Equals.
-			m_DataQuery.AddCriteria("Ref_Web_Template_ID", value, "Decimal", DataqueryOps.Greater_Than)
+			m_DataQuery.AddCriteria("Ref_Web_Template_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -41,7 +41,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Ref_Web_Template_ID"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			' StaticInValues is given the caller's list reference, so changes the caller makes to
 			' that list afterwards are visible through dqc.
 			dqc.StaticInValues = values
@@ -53,17 +53,17 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' for an operator that compares against no operand value.
 	''' </summary>
 	Public Sub SetWhere_Ref_Web_Template_ID_IsNull()
-		m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Ref_Web_Template_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Ship_Length_NR_Equals(value As String)
 		' Same guard as the template ID: Nothing, blank, non-numeric or zero input adds nothing.
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -71,7 +71,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		' Zero passes this guard, so a ship length greater than 0 can be requested even though
 		' _Equals rejects 0.
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Ship_Length_NR", value, "Decimal", DataqueryOps.Greater_Than)
+			m_DataQuery.AddCriteria("Ship_Length_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -79,28 +79,28 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Ship_Length_NR"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ship_Length_NR_IsNull()
-		m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Ship_Length_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Ship_Width_NR_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ship_Width_NR_GreaterThan(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Ship_Width_NR", value, "Decimal", DataqueryOps.Greater_Than)
+			m_DataQuery.AddCriteria("Ship_Width_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -108,28 +108,28 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Ship_Width_NR"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ship_Width_NR_IsNull()
-		m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Ship_Width_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Ship_Height_NR_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ship_Height_NR_GreaterThan(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Ship_Height_NR", value, "Decimal", DataqueryOps.Greater_Than)
+			m_DataQuery.AddCriteria("Ship_Height_NR", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -137,17 +137,17 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Ship_Height_NR"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ship_Height_NR_IsNull()
-		m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Ship_Height_NR_IsNotNull()
-		m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	''' <summary>
@@ -156,7 +156,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SEO_Title_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -172,13 +172,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_SEO_Title_TX_StartsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Starts_With, True)
+			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_SEO_Title_TX_EndsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Ends_With, True)
+			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SEO_Title_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -202,13 +202,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Starts_With, True)
+				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Ends_With, True)
+				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -217,17 +217,17 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "SEO_Title_TX"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_SEO_Title_TX_IsNull()
-		m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_SEO_Title_TX_IsNotNull()
-		m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	''' <summary>
@@ -236,7 +236,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SEO_Desc_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -248,19 +248,19 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_SEO_Desc_TX_StartsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Starts_With, True)
+			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_SEO_Desc_TX_EndsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Ends_With, True)
+			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_SEO_Desc_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -273,13 +273,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Starts_With, True)
+				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Ends_With, True)
+				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -291,22 +291,22 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "SEO_Desc_TX"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_SEO_Desc_TX_IsNull()
-		m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_SEO_Desc_TX_IsNotNull()
-		m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Web_Desc_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -318,19 +318,19 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Web_Desc_TX_StartsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Starts_With, True)
+			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Web_Desc_TX_EndsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Ends_With, True)
+			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Web_Desc_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -343,13 +343,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Starts_With, True)
+				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Ends_With, True)
+				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -358,17 +358,17 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Web_Desc_TX"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Web_Desc_TX_IsNull()
-		m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Web_Desc_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Web_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	''' <summary>
@@ -376,7 +376,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Web_Variant_Item_ID_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Web_Variant_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Web_Variant_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -385,7 +385,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Web_Variant_Item_ID_GreaterThan(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-			m_DataQuery.AddCriteria("Web_Variant_Item_ID", value, "Decimal", DataqueryOps.Greater_Than)
+			m_DataQuery.AddCriteria("Web_Variant_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
 		End If
 	End Sub
 
@@ -393,22 +393,22 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Web_Variant_Item_ID"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Web_Variant_Item_ID_IsNull()
-		m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Web_Variant_Item_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Web_Variant_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Label_Format_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -420,19 +420,19 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Label_Format_TX_StartsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Starts_With, True)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Label_Format_TX_EndsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Ends_With, True)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Label_Format_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -445,13 +445,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Starts_With, True)
+				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Ends_With, True)
+				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -460,22 +460,22 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Label_Format_TX"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Label_Format_TX_IsNull()
-		m_DataQuery.AddCriteria("Label_Format_TX", String.Empty, "String", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Label_Format_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Label_Format_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Label_Format_TX", String.Empty, "String", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Label_Format_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	Public Sub SetWhere_Label_Format2_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -487,19 +487,19 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Label_Format2_TX_StartsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Starts_With, True)
+			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Label_Format2_TX_EndsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Ends_With, True)
+			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Label_Format2_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -512,13 +512,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Starts_With, True)
+				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
-				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Ends_With, True)
+				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -527,17 +527,17 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Label_Format2_TX"
-			dqc.op = DataqueryOps.IN_List
+			dqc.op = DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
 
 	Public Sub SetWhere_Label_Format2_TX_IsNull()
-		m_DataQuery.AddCriteria("Label_Format2_TX", String.Empty, "String", DataqueryOps.Is_Null)
+		m_DataQuery.AddCriteria("Label_Format2_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Label_Format2_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Label_Format2_TX", String.Empty, "String", DataqueryOps.Is_Not_Null)
+		m_DataQuery.AddCriteria("Label_Format2_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 
 	''' <summary>
@@ -546,7 +546,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Product_Group_TX_Equals(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -558,19 +558,19 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Product_Group_TX_StartsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Starts_With, True)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Startswith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Product_Group_TX_EndsWith(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Ends_With, True)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EndsWith, True)
 		End If
 	End Sub
 
 	Public Sub SetWhere_Product_Group_TX_EqualsNoCase(value As String)
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 

@@ -25,7 +25,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -42,7 +42,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' An empty QueryOption lands here, and so does Nothing, because VB's string =
 				' treats Nothing as "". The default is therefore the exact match without the
 				' trailing True.
-				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
@@ -50,7 +50,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch, because an empty option is already taken by the
 				' "E" branch above.
-				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -59,7 +59,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Desc_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -81,7 +81,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
 			' A value such as "1E30" passes IsNumeric and CDbl but is beyond Decimal's range, so
 			' CDec throws OverflowException here.
-			m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -97,7 +97,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Dept_ID"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -116,7 +116,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		' The rules match Dept_ID: zero, blank or non-numeric input adds nothing, and an
 		' out-of-range number makes CDec throw.
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-			m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -131,7 +131,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Category_ID"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -148,7 +148,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
 		' The rules match Dept_ID: zero, blank or non-numeric input adds nothing.
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-			m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -163,7 +163,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Sub_Category_ID"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -183,7 +183,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -207,7 +207,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -222,7 +222,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				' An empty or Nothing QueryOption lands here, so the default is the exact match
 				' without the trailing True.
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
@@ -230,7 +230,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch, because an empty option is already taken by the
 				' "E" branch.
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -239,7 +239,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Style_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -260,7 +260,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -284,7 +284,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -297,13 +297,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -312,7 +312,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Size_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -329,7 +329,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
 		' Zero, blank or non-numeric input adds nothing. "5" adds Ref_Unit_CD = 5 as a Decimal.
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-			m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -344,7 +344,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Ref_Unit_CD"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -361,7 +361,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
 		' Zero, blank or non-numeric input adds nothing. An out-of-range number makes CDec throw.
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-			m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -376,7 +376,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Color_ID"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -393,7 +393,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
 		' Zero, blank or non-numeric input adds nothing. An out-of-range number makes CDec throw.
 		If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-			m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -408,7 +408,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Mfg_ID"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -428,7 +428,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -452,7 +452,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -465,13 +465,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -480,7 +480,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Vendor_Name_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -500,7 +500,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -524,7 +524,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -537,13 +537,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -552,7 +552,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			criteria.colname = "Ref_Item_CD"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -572,7 +572,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -596,7 +596,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
 	Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 

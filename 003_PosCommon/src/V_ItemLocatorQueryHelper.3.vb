@@ -21,13 +21,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -42,7 +42,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' unlike the single AddCriteria call used elsewhere.
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Image_Url_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -67,7 +67,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
 
 
     End Sub
@@ -99,7 +99,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The dispatch is identical to SetWhere_Image_Url_TX. Keep the option codes in step across
@@ -112,13 +112,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -131,7 +131,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count() > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Tax_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -148,7 +148,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
 
 
     End Sub
@@ -176,7 +176,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and branch order as SetWhere_Image_Url_TX, so an empty or Nothing
@@ -189,13 +189,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -207,7 +207,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count() > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Fract_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -225,7 +225,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
 
 
     End Sub
@@ -257,7 +257,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and branch order as the other flag fields. An unrecognised code leaves the
@@ -271,13 +271,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -289,7 +289,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count() > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Prompt_For_Price_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -308,7 +308,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
 
 
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and branch order as the other flag fields.
@@ -348,13 +348,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -366,7 +366,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count() > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "POS_Discountable_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -386,7 +386,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
 
 
     End Sub
@@ -414,7 +414,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and branch order as the other flag fields.
@@ -426,13 +426,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -444,7 +444,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count() > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Variable_Weight_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -462,7 +462,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
 
 
     End Sub
@@ -490,7 +490,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and branch order as the other flag fields.
@@ -502,13 +502,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -520,7 +520,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count() > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Food_Stamps_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -543,7 +543,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDbl is used only for the zero test. The compared value comes from CDec and is
             ' tagged "Decimal", so "12.5" keeps its fractional digits.
-            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Parent_Item_ID_GreaterThan(ByVal value As String)
@@ -564,7 +564,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count() > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Parent_Item_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
 
@@ -585,7 +585,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
 
 
     End Sub
@@ -613,7 +613,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If (value Is Nothing) OrElse (String.IsNullOrEmpty(value.Trim)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes and branch order as the other flag fields, so only the literal "ENC"
@@ -626,13 +626,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

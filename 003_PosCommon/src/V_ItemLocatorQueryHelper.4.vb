@@ -14,7 +14,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Rain_Check_YN"
-            c.op = DataqueryOps.IN_
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -38,7 +38,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -47,17 +47,17 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.LIKE_Contains, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.LIKE_StartWith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.LIKE_EndsWith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -66,7 +66,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -77,15 +77,15 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.LIKE_Contains, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '- “Starts with”
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.LIKE_StartWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then ' - “Ends with”
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.LIKE_EndsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -97,7 +97,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Creat_BY"
-            c.op = DataqueryOps.IN_
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -118,7 +118,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -140,13 +140,13 @@ Partial Public Class V_ItemLocatorQueryHelper
             c.colname = "Creat_DT"
             c.value = CDate(StartValue)
             c.Endvalue = CDate(EndValue)
-            c.op = GalriVik.DataqueryOps.Range
+            c.op = GalriVik.DataqueryOps.Between
             c.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Creat_DT"
             c.value = CDate(StartValue)
-            c.op = GalriVik.DataqueryOps.Equals_To
+            c.op = GalriVik.DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
         End If
@@ -162,7 +162,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         c.colname = "Creat_DT"
         c.value = CDate(value)
-        c.op = GalriVik.DataqueryOps.Equals_To
+        c.op = GalriVik.DataqueryOps._Equals
         c.TruncDate = True
         c.DataType = "DateTime"
     End Sub
@@ -200,22 +200,22 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.LIKE_Contains, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.LIKE_StartWith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.LIKE_EndsWith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -223,7 +223,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -233,15 +233,15 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.LIKE_Contains, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '- “Starts with”
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.LIKE_StartWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then ' - “Ends with”
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.LIKE_EndsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -253,7 +253,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Mod_BY"
-            c.op = DataqueryOps.IN_
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -272,7 +272,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -293,13 +293,13 @@ Partial Public Class V_ItemLocatorQueryHelper
             c.colname = "Mod_DT"
             c.value = CDate(StartValue)
             c.Endvalue = CDate(EndValue)
-            c.op = GalriVik.DataqueryOps.Range
+            c.op = GalriVik.DataqueryOps.Between
             c.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Mod_DT"
             c.value = CDate(StartValue)
-            c.op = GalriVik.DataqueryOps.Equals_To
+            c.op = GalriVik.DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
         End If
@@ -314,7 +314,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         c.colname = "Mod_DT"
         c.value = CDate(value)
-        c.op = GalriVik.DataqueryOps.Equals_To
+        c.op = GalriVik.DataqueryOps._Equals
         c.TruncDate = True
         c.DataType = "DateTime"
     End Sub
@@ -345,22 +345,22 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.LIKE_Contains, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.LIKE_StartWith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.LIKE_EndsWith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -368,7 +368,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -378,15 +378,15 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.LIKE_Contains, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '- “Starts with”
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.LIKE_StartWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then ' - “Ends with”
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.LIKE_EndsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -398,7 +398,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Activ_YN"
-            c.op = DataqueryOps.IN_
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -417,22 +417,22 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.LIKE_Contains, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.LIKE_StartWith, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.LIKE_EndsWith, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -440,7 +440,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -450,15 +450,15 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_UPC_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.LIKE_Contains, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '- “Starts with”
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.LIKE_StartWith, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then ' - “Ends with”
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.LIKE_EndsWith, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -470,7 +470,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "UPC_TX"
-            c.op = DataqueryOps.IN_
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -488,22 +488,22 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Color_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.LIKE_Contains, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Color_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.LIKE_StartWith, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Color_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.LIKE_EndsWith, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -511,7 +511,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -521,15 +521,15 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Color(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.LIKE_Contains, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '- “Starts with”
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.LIKE_StartWith, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then ' - “Ends with”
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.LIKE_EndsWith, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -541,7 +541,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Color"
-            c.op = DataqueryOps.IN_
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -559,22 +559,22 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemType_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_ItemType_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.LIKE_Contains, True)
+        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_ItemType_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.LIKE_StartWith, True)
+        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_ItemType_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.LIKE_EndsWith, True)
+        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -582,7 +582,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemType_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -592,15 +592,15 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_ItemType(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.LIKE_Contains, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals_To)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then '- “Starts with”
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.LIKE_StartWith, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then ' - “Ends with”
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.LIKE_EndsWith, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals_To, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -612,7 +612,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "ItemType"
-            c.op = DataqueryOps.IN_
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -630,22 +630,22 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals_To)
+        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.LIKE_Contains, True)
+        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Dept_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.LIKE_StartWith, True)
+        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Dept_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.LIKE_EndsWith, True)
+        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -653,7 +653,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals_To, True)
+        m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 

@@ -18,13 +18,13 @@ Partial Public Class V_ItemLocatorQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.CONTAINS, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.STARTSWITH, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.ENDSWITH, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -40,7 +40,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' is not called.
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Dept"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -65,7 +65,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -101,7 +101,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -116,13 +116,13 @@ Partial Public Class V_ItemLocatorQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.CONTAINS, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.STARTSWITH, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.ENDSWITH, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -136,7 +136,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Category"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -161,7 +161,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Sub_Category_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -196,7 +196,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Sub_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -211,13 +211,13 @@ Partial Public Class V_ItemLocatorQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.CONTAINS, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.STARTSWITH, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.ENDSWITH, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -230,7 +230,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Sub_Category"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -255,7 +255,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                        m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -283,7 +283,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Reg_Price_NR"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -310,7 +310,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                        m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -337,7 +337,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Amnt_NR"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -360,7 +360,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsDate(value) Then
-                    m_DataQuery.AddCriteria("Last_Price_Change_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Last_Price_Change_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -394,7 +394,7 @@ Partial Public Class V_ItemLocatorQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     criteria.colname = "Last_Price_Change_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.EQUALS
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -412,7 +412,7 @@ Partial Public Class V_ItemLocatorQueryHelper
                     Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     criteria.colname = "Last_Price_Change_DT"
                     criteria.value = CDate(value)
-                    criteria.op = DataqueryOps.EQUALS
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = True
                     criteria.DataType = "DateTime"
                 End If
@@ -455,7 +455,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_UPC_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -490,7 +490,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_UPC_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -505,13 +505,13 @@ Partial Public Class V_ItemLocatorQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.CONTAINS, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.STARTSWITH, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.ENDSWITH, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -524,7 +524,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "UPC"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -546,7 +546,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_AutoSku_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -578,7 +578,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_AutoSku_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -592,13 +592,13 @@ Partial Public Class V_ItemLocatorQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.CONTAINS, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.STARTSWITH, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.ENDSWITH, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("AutoSku", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -611,7 +611,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "AutoSku"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -634,7 +634,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -662,7 +662,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_ID"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -683,7 +683,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Vendor_Part_No_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -715,7 +715,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Vendor_Part_No_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -729,13 +729,13 @@ Partial Public Class V_ItemLocatorQueryHelper
                 If QueryOption = "C" Then
                     m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.CONTAINS, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.STARTSWITH, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.ENDSWITH, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EQUALS, True)
+                    m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -748,7 +748,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_Part_No"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -771,7 +771,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CDbl(value) <> 0 Then
-                        m_DataQuery.AddCriteria("Min_Qty_Nr", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                        m_DataQuery.AddCriteria("Min_Qty_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -798,7 +798,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Min_Qty_Nr"
-            criteria.op = DataqueryOps.INLIST
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

@@ -44,7 +44,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 					' search unfiltered. To match zero, use the IN_List variant. IsNumeric runs
 					' first so that CDbl never receives text it cannot convert.
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Invoice_Qty", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Invoice_Qty", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -78,7 +78,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 			' sets no type name, unlike the other filters on this column.
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Invoice_Qty"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -117,7 +117,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If Not String.IsNullOrEmpty(value.Trim()) Then
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -147,7 +147,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "PrimaryCaseOrder_Qty"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -185,7 +185,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 			If Not String.IsNullOrEmpty(value.Trim()) Then
 				' There is no trailing True here. That flag is the only difference from
 				' EqualsNoCase below.
-				m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -209,7 +209,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Custom_StartsWith(ByVal value As String)
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+				m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End If
 	End Sub
@@ -231,7 +231,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -250,13 +250,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 				If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Contains, True)
 				ElseIf (QueryOption = "E") Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals)
+					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
 				ElseIf QueryOption = "SW" Then
-					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Startswith, True)
 				ElseIf QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				ElseIf (QueryOption = "ENC") Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals, True)
+					m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End If
@@ -271,7 +271,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Custom"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -307,7 +307,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		' Nothing and whitespace-only values are skipped, and the value is sent untrimmed.
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -330,7 +330,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End If
 	End Sub
@@ -352,7 +352,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -369,13 +369,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 				If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 				ElseIf (QueryOption = "E") Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 				ElseIf QueryOption = "SW" Then
-					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 				ElseIf QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				ElseIf (QueryOption = "ENC") Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+					m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End If
@@ -389,7 +389,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Unit_Name_TX"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -423,7 +423,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		' Nothing and whitespace-only values are skipped, and the value is sent untrimmed.
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -446,7 +446,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Mfg_Type_Name_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+				m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			End If
 		End If
 	End Sub
@@ -468,7 +468,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 	Public Sub SetWhere_Mfg_Type_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing Then
 			If Not String.IsNullOrEmpty(value.Trim()) Then
-				m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -485,13 +485,13 @@ Partial Public Class V_ItemLocatorQueryHelper
 				If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 				ElseIf (QueryOption = "E") Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 				ElseIf QueryOption = "SW" Then
-					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 				ElseIf QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				ElseIf (QueryOption = "ENC") Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+					m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End If
@@ -505,7 +505,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Mfg_Type_Name_TX"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -542,7 +542,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Mfg_Type_CD", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Mfg_Type_CD", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -572,7 +572,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Mfg_Type_CD"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -609,7 +609,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' zero here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Deposit_Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -639,7 +639,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Deposit_Item_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -675,7 +675,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' Zero adds no criterion, so Tax1_ID cannot be matched exactly against zero here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Tax1_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Tax1_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -705,7 +705,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Tax1_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -741,7 +741,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' Zero adds no criterion, so Tax2_ID cannot be matched exactly against zero here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -771,7 +771,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Tax2_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -807,7 +807,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' Zero adds no criterion, so Tax3_ID cannot be matched exactly against zero here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -837,7 +837,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Tax3_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -873,7 +873,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' Zero adds no criterion, so Tax4_ID cannot be matched exactly against zero here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Tax4_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Tax4_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -903,7 +903,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Tax4_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -939,7 +939,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' Zero adds no criterion, so Tax5_ID cannot be matched exactly against zero here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Tax5_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Tax5_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -969,7 +969,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Tax5_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -1005,7 +1005,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' Zero adds no criterion, so Tax6_ID cannot be matched exactly against zero here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Tax6_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Tax6_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -1035,7 +1035,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Tax6_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -1072,7 +1072,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 				' here.
 				If IsNumeric(value) Then
 					If Not CDbl(value) = 0 Then
-						m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 					End If
 				End If
 			End If
@@ -1102,7 +1102,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 		If values.Count > 0 Then
 			Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			qc.colname = "Ref_Custom_ID"
-			qc.op = GalriVik.DataqueryOps.InList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub

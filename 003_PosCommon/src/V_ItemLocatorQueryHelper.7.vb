@@ -20,7 +20,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' CDec raises OverflowException for input that passes IsNumeric but exceeds the
         ' Decimal range, for example "1E30". CDbl above accepts that value, so the guard does
         ' not stop it. Both conversions read separators by the current culture.
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -33,7 +33,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Return
         ' The caller's string goes to AddCriteria as given, with any surrounding spaces. It is
         ' not converted here, so only the "Decimal" type tag describes it.
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -46,7 +46,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "Inventory_Qty_NR"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -79,7 +79,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' No case flag is passed, so this is the case-sensitive form. The EqualsNoCase method
         ' differs from this one only by the trailing True.
-        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -120,7 +120,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' The trailing True is the only difference from the Equals method, and it makes the
         ' comparison ignore case.
-        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -140,7 +140,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' String.Empty. Any code not listed, for example "X", falls through every Case and
             ' adds no criterion.
             Case "E", String.Empty '//EQUALS
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
             Case "SW" '//STARTS WITH
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.STARTSWITH, True)
             Case "EW" '//ENDS WITH
@@ -149,7 +149,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' matches, because Select Case runs the first matching Case, and the E branch
             ' above already claims the empty string.
             Case "ENC", String.Empty '//EQUALS NO CASE
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -162,7 +162,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "Discontinued_YN"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -192,7 +192,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Only whitespace is tested for emptiness. The value itself is passed untrimmed and
         ' compared case-sensitively.
-        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -231,7 +231,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value">string value</param>
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -250,7 +250,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' An empty or Nothing QueryOption lands here as a case-sensitive match. An
             ' unlisted code adds no criterion.
             Case "E", String.Empty '//EQUALS
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
             Case "SW" '//STARTS WITH
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.STARTSWITH, True)
             Case "EW" '//ENDS WITH
@@ -258,7 +258,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' This branch is reached only for "ENC". Its String.Empty never matches, because
             ' the E branch above is tested first.
             Case "ENC", String.Empty '//EQUALS NO CASE
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -271,7 +271,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "TransmitToScale_YN"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -299,7 +299,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Only whitespace is tested for emptiness. The value itself is passed untrimmed and
         ' compared case-sensitively.
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -335,7 +335,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value">string value</param>
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -354,7 +354,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' An empty or Nothing QueryOption lands here as a case-sensitive match. An
             ' unlisted code adds no criterion.
             Case "E", String.Empty '//EQUALS
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
             Case "SW" '//STARTS WITH
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.STARTSWITH, True)
             Case "EW" '//ENDS WITH
@@ -362,7 +362,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' This branch is reached only for "ENC". Its String.Empty is already taken by the
             ' E branch above.
             Case "ENC", String.Empty '//EQUALS NO CASE
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -375,7 +375,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "CalculateQtyFromPrice_YN"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -402,7 +402,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Only whitespace is tested for emptiness. The value itself is passed untrimmed and
         ' compared case-sensitively.
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -438,7 +438,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value">string value</param>
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -456,7 +456,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' An empty or Nothing QueryOption lands here as a case-sensitive match. An
             ' unlisted code adds no criterion.
             Case "E", String.Empty '//EQUALS
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
             Case "SW" '//STARTS WITH
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.STARTSWITH, True)
             Case "EW" '//ENDS WITH
@@ -464,7 +464,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' This branch is reached only for "ENC". Its String.Empty is already taken by the
             ' E branch above.
             Case "ENC", String.Empty '//EQUALS NO CASE
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -477,7 +477,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "SendSpecialPrices_YN"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -504,7 +504,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' PLU_TX is compared as text, not as a number. This exact match needs every character
         ' to agree, so "0120" and "120" are different values.
-        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -543,7 +543,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value">string value</param>
     Public Sub SetWhere_PLU_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -561,7 +561,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' An empty or Nothing QueryOption lands here as a case-sensitive match. An
             ' unlisted code adds no criterion.
             Case "E", String.Empty '//EQUALS
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             Case "SW" '//STARTS WITH
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.STARTSWITH, True)
             Case "EW" '//ENDS WITH
@@ -569,7 +569,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' This branch is reached only for "ENC". Its String.Empty is already taken by the
             ' E branch above.
             Case "ENC", String.Empty '//EQUALS NO CASE
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -582,7 +582,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "PLU_TX"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -609,7 +609,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' This is an exact, case-sensitive match on the description. Use EqualsNoCase or the
         ' ENC option to ignore case.
-        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -646,7 +646,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value">string value</param>
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -665,7 +665,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' An empty or Nothing QueryOption lands here as a case-sensitive match. An
             ' unlisted code adds no criterion.
             Case "E", String.Empty '//EQUALS
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
             Case "SW" '//STARTS WITH
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.STARTSWITH, True)
             Case "EW" '//ENDS WITH
@@ -673,7 +673,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' This branch is reached only for "ENC". Its String.Empty is already taken by the
             ' E branch above.
             Case "ENC", String.Empty '//EQUALS NO CASE
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -686,7 +686,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "Scale_Desc_TX"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -713,7 +713,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Only whitespace is tested for emptiness. The value itself is passed untrimmed and
         ' compared case-sensitively.
-        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -749,7 +749,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value">string value</param>
     Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -767,7 +767,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' An empty or Nothing QueryOption lands here as a case-sensitive match. An
             ' unlisted code adds no criterion.
             Case "E", String.Empty '//EQUALS
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
             Case "SW" '//STARTS WITH
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.STARTSWITH, True)
             Case "EW" '//ENDS WITH
@@ -775,7 +775,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' This branch is reached only for "ENC". Its String.Empty is already taken by the
             ' E branch above.
             Case "ENC", String.Empty '//EQUALS NO CASE
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
 
@@ -788,7 +788,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim m_DataQueryCriteria = DataQuery.NewQueryCriteria
             m_DataQueryCriteria.colname = "Override_Desc_YN"
-            m_DataQueryCriteria.op = DataqueryOps.IN
+            m_DataQueryCriteria.op = DataqueryOps.InQuery
             m_DataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -818,7 +818,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
         ' As with the quantity filter, a number beyond the Decimal range passes the guard and
         ' then raises OverflowException here.
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -831,7 +831,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then Return
         ' The string is handed over without conversion or trimming. Only the "Decimal" tag
         ' marks it as numeric.
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
 End Class

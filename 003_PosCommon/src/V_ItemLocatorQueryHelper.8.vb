@@ -15,7 +15,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' the column is numeric.
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Wrapped_Tare_Wght_NR"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -43,7 +43,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' CDec makes the criterion value a Decimal. A numeric string outside Decimal range,
             ' for example "1E30", passes IsNumeric and CDbl but makes CDec raise an
             ' OverflowException.
-            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -54,7 +54,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Unlike Equals, zero is accepted here, so "0" gives a > 0 filter. The string is passed to
         ' AddCriteria as given, without CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.g)
+            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -67,7 +67,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Unwrapped_Tare_Wght_NR"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -87,7 +87,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' The Trim is used only for the emptiness test. AddCriteria receives the value untrimmed,
         ' so " abc" and "abc" are passed as different values.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -107,7 +107,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Ingredients_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.startwith, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     ''' <summary>  
@@ -116,7 +116,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Ingredients_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>  
@@ -127,7 +127,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This uses the same op as Equals. The trailing True is the only difference, which
             ' makes this the case-insensitive variant.
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.e, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -166,7 +166,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ingredients_TX"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -188,7 +188,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A numeric string beyond Decimal range passes the checks above but raises an
             ' OverflowException in CDec.
-            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -199,7 +199,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Zero passes here, unlike in Equals, so "0" becomes Ingredients_ID > 0. The raw string
         ' goes to AddCriteria.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", GalriVik.DataqueryOps.g)
+            m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -214,7 +214,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ingredients_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -235,7 +235,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Whitespace-only input counts as empty and adds no filter. Any other value is passed as
         ' given, including leading or trailing spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -254,7 +254,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Shelf_Life_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.startwith, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     ''' <summary>  
@@ -263,7 +263,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Shelf_Life_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>  
@@ -273,7 +273,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Shelf_Life_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.e, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -310,7 +310,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Shelf_Life_TX"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -330,7 +330,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Nothing, empty and whitespace-only values are skipped. The untrimmed value is what is
         ' compared.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -348,7 +348,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Product_Life_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.startwith, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     ''' <summary>  
@@ -357,7 +357,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Product_Life_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>  
@@ -367,7 +367,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Same op as the Equals variant. Only the trailing True separates the two.
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.e, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -404,7 +404,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Product_Life_TX"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -424,7 +424,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Web_Item_YN is filtered as text. Whitespace-only input is ignored, and other input is
         ' passed without trimming.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -442,7 +442,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Web_Item_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.startwith, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     ''' <summary>  
@@ -451,7 +451,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Web_Item_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>  
@@ -461,7 +461,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Web_Item_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The trailing True is the only difference from the Equals call above.
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.e, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -498,7 +498,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Web_Item_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -519,7 +519,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' A blank or Nothing value leaves Web_Deactivate_YN unfiltered. The value itself is passed
         ' untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -537,7 +537,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Web_Deactivate_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps.startwith, True)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     ''' <summary>  
@@ -546,7 +546,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Web_Deactivate_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>  
@@ -556,7 +556,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Web_Deactivate_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Same op as Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps.e, True)
+            m_DataQuery.AddCriteria("Web_Deactivate_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -593,7 +593,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Web_Deactivate_YN"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -613,7 +613,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Zero counts as no filter here, like in the other numeric Equals filters. A value outside
         ' Decimal range raises an OverflowException in CDec on the next line.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -624,7 +624,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Zero is allowed, so "0" produces Ref_Web_Category_ID > 0. The value is passed as the
         ' original string.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Web_Category_ID", value, "Decimal", GalriVik.DataqueryOps.g)
+            m_DataQuery.AddCriteria("Ref_Web_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -639,7 +639,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Web_Category_ID"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -660,7 +660,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Web_Category_Num_TX is treated as text with the "String" tag, so numeric-looking input
         ' is not converted or checked.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -679,7 +679,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Web_Category_Num_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.startwith, True)
+            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     ''' <summary>  
@@ -688,7 +688,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     ''' <param name="value"></param>  
     Public Sub SetWhere_Web_Category_Num_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.endwith, True)
+            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>  
@@ -698,7 +698,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Web_Category_Num_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Only the trailing True separates this call from SetWhere_Web_Category_Num_TX_Equals.
-            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps.e, True)
+            m_DataQuery.AddCriteria("Web_Category_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     
@@ -735,7 +735,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Web_Category_Num_TX"
-            criteria.op = GalriVik.DataqueryOps.InList
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -755,7 +755,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Nothing, empty and whitespace-only names add no filter. Other input is passed untrimmed,
         ' so surrounding spaces take part in the comparison.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("WebCatName", value, "String", GalriVik.DataqueryOps.e)
+            m_DataQuery.AddCriteria("WebCatName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>  
@@ -775,7 +775,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_WebCatName_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Same guard and trailing True as Contains. Only the op differs.
-            m_DataQuery.AddCriteria("WebCatName", value, "String", GalriVik.DataqueryOps.startwith, True)
+            m_DataQuery.AddCriteria("WebCatName", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 #End Region

@@ -24,7 +24,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_WebCatName_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -39,13 +39,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
             ' Plain Equals leaves off the trailing True that the other string operators pass.
             ' EqualsNoCase differs from this call only by that argument.
-            m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals,No Case
-            m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("WebCatName", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -56,7 +56,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "WebCatName"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -82,7 +82,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' criterion is added, so this method never matches an exact zero.
         If CDbl(value) = 0 Then Exit Sub
         ' The criterion holds a Decimal converted from the text, so "12.50" is stored as 12.5D.
-        m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_GreaterThan(ByVal value As String)
@@ -102,7 +102,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Web_Link_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -124,7 +124,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
@@ -138,7 +138,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Cost_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -157,7 +157,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' IsDate guards CDate, which throws InvalidCastException on an unparsable string. Both
         ' parse by the current culture's date format.
         If Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("LastCount_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("LastCount_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -182,7 +182,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             c.colname = "LastCount_DT"
             c.value = CDate(StartValue)
             c.Endvalue = CDate(EndValue)
-            c.op = DataqueryOps.Range
+            c.op = DataqueryOps.Between
             c.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then 'if only start is valid then force equals
             ' With only StartValue valid, the range becomes an Equals criterion on StartValue and
@@ -190,7 +190,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "LastCount_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
         End If
@@ -207,7 +207,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         c.colname = "LastCount_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         c.DataType = "DateTime"
     End Sub
@@ -240,7 +240,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Store_Ingredients_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Store_Ingredients_TX_Contains(ByVal value As String)
@@ -267,7 +267,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Store_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -279,13 +279,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals,No Case
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -298,7 +298,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Store_Ingredients_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -315,7 +315,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Last_Sale_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -332,13 +332,13 @@ Partial Public Class V_ItemLocatorQueryHelper
             c.colname = "Last_Sale_DT"
             c.value = CDate(StartValue)
             c.Endvalue = CDate(EndValue)
-            c.op = DataqueryOps.Range
+            c.op = DataqueryOps.Between
             c.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then 'if only start is valid then force equals
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Last_Sale_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
         End If
@@ -355,7 +355,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         c.colname = "Last_Sale_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         c.DataType = "DateTime"
     End Sub
@@ -387,7 +387,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Web_Inventory_Item_ID_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Web_Inventory_Item_ID_Contains(ByVal value As String)
@@ -411,7 +411,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Web_Inventory_Item_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -423,13 +423,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals,No Case
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -442,7 +442,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Web_Inventory_Item_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -458,7 +458,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Website_Title_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_Contains(ByVal value As String)
@@ -482,7 +482,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Website_Title_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -494,13 +494,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals,No Case
-            m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -509,7 +509,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Website_Title_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -525,7 +525,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Website_Handle_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_Contains(ByVal value As String)
@@ -549,7 +549,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_Website_Handle_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -561,13 +561,13 @@ Partial Public Class V_ItemLocatorQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals,No Case
-            m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -576,7 +576,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Website_Handle_TX"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -598,7 +598,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Shipping_Weight_NR_GreaterThan(ByVal value As String)
@@ -612,7 +612,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Shipping_Weight_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

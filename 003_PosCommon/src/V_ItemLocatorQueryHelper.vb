@@ -16,41 +16,41 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' Keep that split when adding conditions.
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Item_ID from UPC"
             ' StartParen with LogicalOR opens a group whose next criterion is ORed in. EndParen
             ' with LogicalAND on that next criterion closes the group and ANDs it to whatever is
             ' added afterwards. The opening criterion must be created first.
             crit.StartParen = True
-            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             Dim subcrit As New GalriVik.DataQueryCriteria
             subcrit.colname = "UPC_TX"
             subcrit.value = value
-            subcrit.op = GalriVik.DataqueryOps.Equals
+            subcrit.op = GalriVik.DataqueryOps._Equals
             crit.NameSubQueryCriteria.Add(subcrit)
             Dim subcrit2 As New GalriVik.DataQueryCriteria
             subcrit2.colname = "Activ_YN"
             subcrit2.value = "Y"
-            subcrit2.op = GalriVik.DataqueryOps.Equals
+            subcrit2.op = GalriVik.DataqueryOps._Equals
             crit.NameSubQueryCriteria.Add(subcrit2)
 
             ' This is the alternative to the barcode match: an active vendor part number equal to
             ' the text.
             Dim crit2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit2.colname = "Item_ID"
-            crit2.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit2.op = GalriVik.DataqueryOps.InQuery
             crit2.NamedSubQuery = "Select Item_ID from VendorPartNo"
             crit2.EndParen = True
-            crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalAND
+            crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
             Dim subcrit3 As New GalriVik.DataQueryCriteria
             subcrit3.colname = "VendorPartNo"
             subcrit3.value = value
-            subcrit3.op = GalriVik.DataqueryOps.Equals
+            subcrit3.op = GalriVik.DataqueryOps._Equals
             crit2.NameSubQueryCriteria.Add(subcrit3)
             Dim subcrit4 As New GalriVik.DataQueryCriteria
             subcrit4.colname = "Activ_YN"
             subcrit4.value = "Y"
-            subcrit4.op = GalriVik.DataqueryOps.Equals
+            subcrit4.op = GalriVik.DataqueryOps._Equals
             crit2.NameSubQueryCriteria.Add(subcrit4)
         End If
     End Sub
@@ -68,7 +68,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' "ABC" gives Equals ABC, %123 gives EndsWith 123 and 123% gives StartsWith 123.
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 2))
-                dataQueryOps = GalriVik.DataqueryOps.Equals
+                dataQueryOps = GalriVik.DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 1))
                 dataQueryOps = GalriVik.DataqueryOps.EndsWith
@@ -86,10 +86,10 @@ Partial Public Class V_ItemLocatorQueryHelper
             For Each item In ListOfValue
                 Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
                 crit.colname = "Item_ID"
-                crit.op = GalriVik.DataqueryOps.InSelectSubquery
+                crit.op = GalriVik.DataqueryOps.InQuery
                 crit.NamedSubQuery = "Select Item_ID from UPC"
                 crit.StartParen = True
-                crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+                crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
                 Dim subcrit1 As New GalriVik.DataQueryCriteria
                 subcrit1.colname = "UPC_TX"
                 subcrit1.value = item
@@ -98,16 +98,16 @@ Partial Public Class V_ItemLocatorQueryHelper
                 Dim subcrit2 As New GalriVik.DataQueryCriteria
                 subcrit2.colname = "Activ_YN"
                 subcrit2.value = "Y"
-                subcrit2.op = GalriVik.DataqueryOps.Equals
+                subcrit2.op = GalriVik.DataqueryOps._Equals
                 crit.NameSubQueryCriteria.Add(subcrit2)
 
 
                 Dim crit2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
                 crit2.colname = "Item_ID"
-                crit2.op = GalriVik.DataqueryOps.InSelectSubquery
+                crit2.op = GalriVik.DataqueryOps.InQuery
                 crit2.NamedSubQuery = "Select Item_ID from VendorPartNo"
                 crit2.EndParen = True
-                crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalAND
+                crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
                 Dim subcrit3 As New GalriVik.DataQueryCriteria
                 subcrit3.colname = "VendorPartNo"
                 subcrit3.value = item
@@ -116,7 +116,7 @@ Partial Public Class V_ItemLocatorQueryHelper
                 Dim subcrit4 As New GalriVik.DataQueryCriteria
                 subcrit4.colname = "Activ_YN"
                 subcrit4.value = "Y"
-                subcrit4.op = GalriVik.DataqueryOps.Equals
+                subcrit4.op = GalriVik.DataqueryOps._Equals
                 crit2.NameSubQueryCriteria.Add(subcrit4)
 
             Next
@@ -130,17 +130,17 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_ItemID_NotIN_Promo(ByVal PromoID As Integer)
         Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         crit.colname = "Item_ID"
-        crit.op = GalriVik.DataqueryOps.NotInSelectSubquery
+        crit.op = GalriVik.DataqueryOps.NotInQuery
         crit.NamedSubQuery = "Select Item_ID from Price"
         Dim subcrit As New GalriVik.DataQueryCriteria
         subcrit.colname = "Promo_ID"
-        subcrit.op = GalriVik.DataqueryOps.Equals
+        subcrit.op = GalriVik.DataqueryOps._Equals
         subcrit.value = PromoID
         crit.NameSubQueryCriteria.Add(subcrit)
 
         Dim subcrit2 As New GalriVik.DataQueryCriteria
         subcrit2.colname = "Activ_YN"
-        subcrit2.op = GalriVik.DataqueryOps.Equals
+        subcrit2.op = GalriVik.DataqueryOps._Equals
         subcrit2.value = "Y"
         crit.NameSubQueryCriteria.Add(subcrit2)
 
@@ -151,11 +151,11 @@ Partial Public Class V_ItemLocatorQueryHelper
         If Vendor_ID > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Item_ID from VendorPartNo"
             Dim subStartParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subStartParen.colname = "Vendor_ID"
-            subStartParen.op = GalriVik.DataqueryOps.Equals
+            subStartParen.op = GalriVik.DataqueryOps._Equals
             subStartParen.value = Vendor_ID
             crit.NameSubQueryCriteria.Add(subStartParen)
             ' With Default_YN, only rows flagged as the default vendor count; otherwise any active
@@ -163,13 +163,13 @@ Partial Public Class V_ItemLocatorQueryHelper
             If Default_YN Then
                 Dim subMiddleParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
                 subMiddleParen.colname = "Default_Vendor_YN"
-                subMiddleParen.op = GalriVik.DataqueryOps.Equals
+                subMiddleParen.op = GalriVik.DataqueryOps._Equals
                 subMiddleParen.value = "Y"
                 crit.NameSubQueryCriteria.Add(subMiddleParen)
             End If
             Dim subEndParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subEndParen.colname = "Activ_YN"
-            subEndParen.op = GalriVik.DataqueryOps.Equals
+            subEndParen.op = GalriVik.DataqueryOps._Equals
             subEndParen.value = "Y"
             crit.NameSubQueryCriteria.Add(subEndParen)
         End If
@@ -179,21 +179,21 @@ Partial Public Class V_ItemLocatorQueryHelper
         If Vendor_ID > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Item_ID from VendorPartNo"
             Dim subStartParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subStartParen.colname = "Vendor_ID"
-            subStartParen.op = GalriVik.DataqueryOps.Equals
+            subStartParen.op = GalriVik.DataqueryOps._Equals
             subStartParen.value = Vendor_ID
             crit.NameSubQueryCriteria.Add(subStartParen)
             Dim subMiddleParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subMiddleParen.colname = "VendorPartNo"
-            subMiddleParen.op = GalriVik.DataqueryOps.Equals
+            subMiddleParen.op = GalriVik.DataqueryOps._Equals
             subMiddleParen.value = value
             crit.NameSubQueryCriteria.Add(subMiddleParen)
             Dim subEndParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subEndParen.colname = "Activ_YN"
-            subEndParen.op = GalriVik.DataqueryOps.Equals
+            subEndParen.op = GalriVik.DataqueryOps._Equals
             subEndParen.value = "Y"
             crit.NameSubQueryCriteria.Add(subEndParen)
         End If
@@ -205,16 +205,16 @@ Partial Public Class V_ItemLocatorQueryHelper
 
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Item_ID from Inventory_Receive_Dtl"
             Dim subStartParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subStartParen.colname = "Inventory_Receive_ID"
-            subStartParen.op = GalriVik.DataqueryOps.Equals
+            subStartParen.op = GalriVik.DataqueryOps._Equals
             subStartParen.value = Receive_ID
             crit.NameSubQueryCriteria.Add(subStartParen)
             Dim subEndParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subEndParen.colname = "Activ_YN"
-            subEndParen.op = GalriVik.DataqueryOps.Equals
+            subEndParen.op = GalriVik.DataqueryOps._Equals
             subEndParen.value = "Y"
             crit.NameSubQueryCriteria.Add(subEndParen)
         End If
@@ -224,16 +224,16 @@ Partial Public Class V_ItemLocatorQueryHelper
         If PO_ID > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Item_ID from PO_Detail"
             Dim subStartParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subStartParen.colname = "PO_ID"
-            subStartParen.op = GalriVik.DataqueryOps.Equals
+            subStartParen.op = GalriVik.DataqueryOps._Equals
             subStartParen.value = PO_ID
             crit.NameSubQueryCriteria.Add(subStartParen)
             Dim subEndParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subEndParen.colname = "Activ_YN"
-            subEndParen.op = GalriVik.DataqueryOps.Equals
+            subEndParen.op = GalriVik.DataqueryOps._Equals
             subEndParen.value = "Y"
             crit.NameSubQueryCriteria.Add(subEndParen)
         End If
@@ -242,16 +242,16 @@ Partial Public Class V_ItemLocatorQueryHelper
         If Invoice_ID > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Item_ID from Invoice_Dtl"
             Dim subStartParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subStartParen.colname = "Invoice_ID"
-            subStartParen.op = GalriVik.DataqueryOps.Equals
+            subStartParen.op = GalriVik.DataqueryOps._Equals
             subStartParen.value = Invoice_ID
             crit.NameSubQueryCriteria.Add(subStartParen)
             Dim subEndParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subEndParen.colname = "Activ_YN"
-            subEndParen.op = GalriVik.DataqueryOps.Equals
+            subEndParen.op = GalriVik.DataqueryOps._Equals
             subEndParen.value = "Y"
             crit.NameSubQueryCriteria.Add(subEndParen)
         End If
@@ -264,18 +264,18 @@ Partial Public Class V_ItemLocatorQueryHelper
         Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         crit.colname = "TransmitToScale_YN"
         crit.value = "Y"
-        crit.op = GalriVik.DataqueryOps.Equals
+        crit.op = GalriVik.DataqueryOps._Equals
         crit.StartParen = True
-        crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+        crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
         Dim crit2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         crit2.colname = "TransmitToScale_YN"
         crit2.value = "A"
-        crit2.op = GalriVik.DataqueryOps.Equals
+        crit2.op = GalriVik.DataqueryOps._Equals
         crit2.EndParen = True
 
 
-        crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalAND
+        crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
     End Sub
 
@@ -285,7 +285,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             Dim ListOfValue As New List(Of String)
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 2))
-                dataQueryOps = GalriVik.DataqueryOps.Equals
+                dataQueryOps = GalriVik.DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 1))
                 dataQueryOps = GalriVik.DataqueryOps.EndsWith
@@ -303,18 +303,18 @@ Partial Public Class V_ItemLocatorQueryHelper
                 crit.value = item
                 crit.op = dataQueryOps
                 crit.StartParen = True
-                crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+                crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
                 Dim crit1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
                 crit1.colname = "Style_TX"
                 crit1.value = item
                 crit1.op = dataQueryOps
-                crit1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+                crit1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
                 Dim crit2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
                 crit2.colname = "Desc_TX"
                 crit2.value = item
                 crit2.op = dataQueryOps
                 crit2.EndParen = True
-                crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalAND
+                crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
             Next
         End If
     End Sub
@@ -330,22 +330,22 @@ Partial Public Class V_ItemLocatorQueryHelper
             crit.value = value
             crit.op = GalriVik.DataqueryOps.Contains
             crit.StartParen = True
-            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             Dim crit1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit1.colname = "Style_TX"
             crit1.value = value
             crit1.op = GalriVik.DataqueryOps.Contains
-            crit1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+            crit1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             Dim crit2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit2.colname = "Desc_TX"
             crit2.value = value
             crit2.op = GalriVik.DataqueryOps.Contains
-            crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+            crit2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             Dim crit3 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit3.colname = "Item_ID"
-            crit3.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit3.op = GalriVik.DataqueryOps.InQuery
             crit3.NamedSubQuery = "Select Item_ID from UPC"
-            crit3.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+            crit3.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             Dim subcrit As New GalriVik.DataQueryCriteria
             subcrit.colname = "UPC_TX"
             subcrit.value = value
@@ -354,16 +354,16 @@ Partial Public Class V_ItemLocatorQueryHelper
             Dim subcrit2 As New GalriVik.DataQueryCriteria
             subcrit2.colname = "Activ_YN"
             subcrit2.value = "Y"
-            subcrit2.op = GalriVik.DataqueryOps.Equals
+            subcrit2.op = GalriVik.DataqueryOps._Equals
             crit3.NameSubQueryCriteria.Add(subcrit2)
 
 
             Dim crit4 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit4.colname = "Item_ID"
-            crit4.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit4.op = GalriVik.DataqueryOps.InQuery
             crit4.NamedSubQuery = "Select Item_ID from VendorPartNo"
             crit4.EndParen = True
-            crit4.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalAND
+            crit4.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
             Dim subcrit3 As New GalriVik.DataQueryCriteria
             subcrit3.colname = "VendorPartNo"
             subcrit3.value = value
@@ -372,7 +372,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             Dim subcrit4 As New GalriVik.DataQueryCriteria
             subcrit4.colname = "Activ_YN"
             subcrit4.value = "Y"
-            subcrit4.op = GalriVik.DataqueryOps.Equals
+            subcrit4.op = GalriVik.DataqueryOps._Equals
             crit4.NameSubQueryCriteria.Add(subcrit4)
         End If
     End Sub
@@ -390,19 +390,19 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' parenthesised OR group.
         Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         crit.colname = "Store_ID"
-        crit.op = GalriVik.DataqueryOps.Equals
+        crit.op = GalriVik.DataqueryOps._Equals
         crit.value = value
         crit.StartParen = True
-        crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+        crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
         'Add 0 store ID as well
         Dim crit0 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         crit0.colname = "Store_ID"
-        crit0.op = GalriVik.DataqueryOps.Equals
+        crit0.op = GalriVik.DataqueryOps._Equals
         crit0.value = 0
         ' The middle criterion leaves the group open; only the IsNull criterion closes it.
         crit0.EndParen = False
-        crit0.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.LogicalOR
+        crit0.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
         'Add null as well
         Dim crit2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
@@ -418,7 +418,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             Dim ListOfValue As New List(Of String)
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 2))
-                dataQueryOps = GalriVik.DataqueryOps.Equals
+                dataQueryOps = GalriVik.DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 ListOfValue.Add(value.Substring(1, value.Length - 1))
                 dataQueryOps = GalriVik.DataqueryOps.EndsWith
@@ -441,18 +441,18 @@ Partial Public Class V_ItemLocatorQueryHelper
 
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Item_ID from V_Warehouse_Inventory"
             Dim subStartParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subStartParen.colname = "Warehouse_ID"
-            subStartParen.op = GalriVik.DataqueryOps.Equals
+            subStartParen.op = GalriVik.DataqueryOps._Equals
             subStartParen.value = Warehouse_ID
             crit.NameSubQueryCriteria.Add(subStartParen)
             Dim subEndParen As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             subEndParen.colname = "Inventory"
             ' Only warehouse rows with Inventory above zero count, and no Activ_YN test is applied
             ' to this view.
-            subEndParen.op = GalriVik.DataqueryOps.GreatherThan
+            subEndParen.op = GalriVik.DataqueryOps.GreaterThan
             subEndParen.value = "0"
             crit.NameSubQueryCriteria.Add(subEndParen)
         End If
@@ -463,7 +463,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If Option_Value_IDs.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             Dim Value As String = String.Empty
             For Each item In Option_Value_IDs
                 If Value <> String.Empty Then
@@ -486,7 +486,7 @@ Partial Public Class V_ItemLocatorQueryHelper
             ' the text. For example, 5 gives " dbo.getinventoryinwarehouse(item_id, 5) ". The id
             ' is an Integer and is above zero here, so only digits reach the text.
             crit.colname = " dbo.getinventoryinwarehouse(item_id, " & Warehouse_ID.ToString & ") "
-            crit.op = GalriVik.DataqueryOps.GreatherThan
+            crit.op = GalriVik.DataqueryOps.GreaterThan
             crit.value = "0"
         End If
     End Sub
@@ -494,7 +494,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             Dim tempValues As String = String.Empty
             For Each value In values
                 If tempValues <> String.Empty Then
@@ -512,7 +512,7 @@ Partial Public Class V_ItemLocatorQueryHelper
     Public Sub SetWhere_PriceChange_IN_DT(ByVal value As Date)
         Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
         crit.colname = "Item_ID"
-        crit.op = GalriVik.DataqueryOps.InSelectSubquery
+        crit.op = GalriVik.DataqueryOps.InQuery
         ' The fixed text ends in "and " so that the sub-criteria below continue the same WHERE.
         ' Only price rows with these two Ref_Price_CD codes count.
         crit.NamedSubQuery = "Select Item_ID from Price where Ref_Price_CD in ('SLPRC','OTSSP') and "
@@ -543,7 +543,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
         Dim crit4 As New GalriVik.DataQueryCriteria
         crit4.colname = "Activ_YN"
-        crit4.op = GalriVik.DataqueryOps.Equals
+        crit4.op = GalriVik.DataqueryOps._Equals
         crit4.value = "Y"
         crit.NameSubQueryCriteria.Add(crit4)
     End Sub
@@ -551,7 +551,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         ' Zero is treated as no filter, and the text must pass IsNumeric. The value is sent as a
         ' Decimal.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -560,7 +560,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Unlike SetWhere_Item_ID_Equals, zero is accepted here and the string is passed
             ' without conversion.
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreatherThan)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -568,7 +568,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             ' The list goes into StaticInValues with the InSelectSubquery op. No quoting is done
             ' here, unlike in SetWhere_Item_ID_IN_List2.
             crit.StaticInValues = values
@@ -587,7 +587,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -611,7 +611,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, QueryOption As String)
@@ -623,13 +623,13 @@ Partial Public Class V_ItemLocatorQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -640,7 +640,7 @@ Partial Public Class V_ItemLocatorQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Name_TX"
-            crit.op = GalriVik.DataqueryOps.InSelectSubquery
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -656,7 +656,7 @@ Partial Public Class V_ItemLocatorQueryHelper
 
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 

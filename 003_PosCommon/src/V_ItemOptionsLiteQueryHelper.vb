@@ -17,7 +17,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			dqc.colname = "Item_ID"
-			dqc.op = GalriVik.DataqueryOps.InValues
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			Dim sQuery As String = String.Empty
 			For Each value As String In values
 				If sQuery <> String.Empty Then
@@ -33,7 +33,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 		' Blank, non-numeric and zero values add no condition, so "0" and "  " leave Item_ID
 		' unfiltered. The value is passed as a Decimal.
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -54,7 +54,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			dqc.colname = "Item_ID"
-			dqc.op = GalriVik.DataqueryOps.InValues
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -69,7 +69,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 
 		' Same rule as the Item_ID filter: blank, non-numeric and zero values are skipped.
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -84,7 +84,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			dqc.colname = "Options_Category_ID"
-			dqc.op = GalriVik.DataqueryOps.InValues
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -99,7 +99,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 
 		' Whitespace-only text is treated as no filter. The untrimmed value is what gets passed.
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -130,7 +130,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End Sub
@@ -145,13 +145,13 @@ Public Class V_ItemOptionsLiteQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 
@@ -160,7 +160,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			dqc.colname = "Name_TX"
-			dqc.op = GalriVik.DataqueryOps.InValues
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -174,7 +174,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 	Public Sub SetWhere_Option_Value_TX_Equals(ByVal value As String)
 
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-			m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps._Equals)
 		End If
 
 	End Sub
@@ -205,7 +205,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 	Public Sub SetWhere_Option_Value_TX_EqualsNoCase(ByVal value As String)
 
 		If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-			m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 
 	End Sub
@@ -218,13 +218,13 @@ Public Class V_ItemOptionsLiteQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Option_Value_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 
@@ -233,7 +233,7 @@ Public Class V_ItemOptionsLiteQueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			dqc.colname = "Option_Value_TX"
-			dqc.op = GalriVik.DataqueryOps.InValues
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub

@@ -24,7 +24,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -39,13 +39,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -60,7 +60,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             ' called. The date range and DateTrunc setters follow the same pattern.
             Dim pIn As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             pIn.colname = "Food_Stamps_YN"
-            pIn.op = DataqueryOps.In
+            pIn.op = DataqueryOps.InQuery
             pIn.StaticInValues = values
         End If
     End Sub
@@ -78,7 +78,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -102,7 +102,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -114,13 +114,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -133,7 +133,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim pIn As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             pIn.colname = "Rain_Check_YN"
-            pIn.op = DataqueryOps.In
+            pIn.op = DataqueryOps.InQuery
             pIn.StaticInValues = values
         End If
     End Sub
@@ -148,7 +148,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -172,7 +172,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -185,13 +185,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -200,7 +200,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim pIn As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             pIn.colname = "Creat_BY"
-            pIn.op = DataqueryOps.In
+            pIn.op = DataqueryOps.InQuery
             pIn.StaticInValues = values
         End If
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' culture, so the same digit string can give day and month swapped on another locale.
         ' TruncDate is not set here, unlike in the DateTrunc setter.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -248,7 +248,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
                 Dim s1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 s1.colname = "Creat_DT"
                 s1.value = CDate(StartValue)
-                s1.op = DataqueryOps.eq
+                s1.op = DataqueryOps._Equals
                 s1.TruncDate = TruncDateField
                 s1.DataType = "DateTime"
             End If
@@ -264,7 +264,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim pEq As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             pEq.colname = "Creat_DT"
             pEq.value = CDate(value)
-            pEq.op = DataqueryOps.eq
+            pEq.op = DataqueryOps._Equals
             pEq.TruncDate = True
             pEq.DataType = "DateTime"
         End If
@@ -275,7 +275,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' bounds the column on both sides.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -283,7 +283,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' truncation flag is set.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -299,7 +299,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -323,7 +323,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -336,13 +336,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -351,7 +351,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim pIn As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             pIn.colname = "Mod_BY"
-            pIn.op = DataqueryOps.In
+            pIn.op = DataqueryOps.InQuery
             pIn.StaticInValues = values
         End If
     End Sub
@@ -370,7 +370,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -396,7 +396,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
                 Dim s1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 s1.colname = "Mod_DT"
                 s1.value = CDate(StartValue)
-                s1.op = DataqueryOps.eq
+                s1.op = DataqueryOps._Equals
                 s1.TruncDate = TruncDateField
                 s1.DataType = "DateTime"
             End If
@@ -411,7 +411,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim pEq As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             pEq.colname = "Mod_DT"
             pEq.value = CDate(value)
-            pEq.op = DataqueryOps.eq
+            pEq.op = DataqueryOps._Equals
             pEq.TruncDate = True
             pEq.DataType = "DateTime"
         End If
@@ -421,11 +421,11 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' No parsing step here; the caller supplies a DateTime directly.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
@@ -438,7 +438,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -462,7 +462,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -475,13 +475,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -490,7 +490,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim pIn As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             pIn.colname = "Activ_YN"
-            pIn.op = DataqueryOps.In
+            pIn.op = DataqueryOps.InQuery
             pIn.StaticInValues = values
         End If
     End Sub
@@ -509,7 +509,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -533,7 +533,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -546,13 +546,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -565,7 +565,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim pIn As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             pIn.colname = "UPC_TX"
-            pIn.op = DataqueryOps.In
+            pIn.op = DataqueryOps.InQuery
             pIn.StaticInValues = values
         End If
     End Sub
@@ -584,7 +584,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -612,7 +612,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

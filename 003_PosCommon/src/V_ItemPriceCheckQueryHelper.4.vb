@@ -21,13 +21,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
                 ' "ENC" all pass it.
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -40,7 +40,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Color"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -59,7 +59,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemType_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -82,7 +82,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_ItemType_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -93,13 +93,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -111,7 +111,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "ItemType"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -127,7 +127,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(value As String)
@@ -147,7 +147,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Dept_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -159,13 +159,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -174,7 +174,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Dept"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -190,7 +190,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(value As String)
@@ -210,7 +210,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Category_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -221,13 +221,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -236,7 +236,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Category"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -252,7 +252,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_Contains(value As String)
@@ -272,7 +272,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Sub_Category_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -283,13 +283,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -298,7 +298,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Sub_Category"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -318,7 +318,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' The zero test runs on a Double, but the stored value is converted with CDec, which
         ' matches the "Decimal" type given for the column.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -338,7 +338,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Reg_Price_NR"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -355,7 +355,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -372,7 +372,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Amnt_NR"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -389,7 +389,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_PriceChange_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("PriceChange_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PriceChange_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -422,7 +422,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
                 Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "PriceChange_DT"
                 criteria.value = CType(StartValue, Date)
-                criteria.op = DataqueryOps.Equals
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -437,7 +437,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "PriceChange_DT"
             criteria.value = CType(value, Date)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -466,7 +466,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_PriceEnd_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("PriceEnd_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PriceEnd_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -496,7 +496,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
                 Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "PriceEnd_DT"
                 criteria.value = CType(StartValue, Date)
-                criteria.op = DataqueryOps.Equals
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -510,7 +510,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             criteria.colname = "PriceEnd_DT"
             criteria.value = CType(value, Date)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -539,7 +539,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mix_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mix_Name_TX_Contains(value As String)
@@ -562,7 +562,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mix_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -574,13 +574,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -592,7 +592,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Mix_Name_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

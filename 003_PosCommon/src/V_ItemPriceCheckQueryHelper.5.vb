@@ -11,7 +11,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' This exact match leaves off the trailing True argument. EqualsNoCase passes it, and that
         ' argument is the only difference between the two.
-        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UPC_Contains(ByVal value As String)
@@ -33,7 +33,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_UPC_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -46,13 +46,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -64,7 +64,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "UPC"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -83,7 +83,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_PLU_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_PLU_Contains(ByVal value As String)
@@ -103,7 +103,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_PLU_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -115,13 +115,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("PLU", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "PLU"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -147,7 +147,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_AutoSku_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_AutoSku_Contains(ByVal value As String)
@@ -167,7 +167,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_AutoSku_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -178,13 +178,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("AutoSku", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -195,7 +195,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "AutoSku"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -219,7 +219,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
             ' CDec turns the text into a Decimal, e.g. " 42 " becomes 42 without the spaces.
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -241,7 +241,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Ref_Custom_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -259,7 +259,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Custom_Contains(ByVal value As String)
@@ -279,7 +279,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -290,13 +290,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -307,7 +307,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Custom"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -322,7 +322,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -342,7 +342,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -353,13 +353,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -370,7 +370,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Unit_Name_TX"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -385,7 +385,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Mfg_Type_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mfg_Type_Name_TX_Contains(ByVal value As String)
@@ -405,7 +405,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Mfg_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -416,13 +416,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -433,7 +433,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Mfg_Type_Name_TX"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -454,7 +454,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -475,7 +475,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Mfg_Type_CD"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -496,7 +496,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -517,7 +517,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Deposit_Item_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -538,7 +538,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -559,7 +559,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Tax1_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -579,7 +579,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -600,7 +600,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Tax2_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -33,7 +33,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
         ' The operand is converted to Decimal here, matching the "Decimal" type passed alongside
         ' it.
-        m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Unlike the Equals setter, zero is accepted here, so "0" yields Tax3_ID &gt; 0. The operand
@@ -61,7 +61,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Tax3_ID"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     ''' <summary>
@@ -83,7 +83,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith, EndsWith and EqualsNoCase pass a trailing True to AddCriteria. Plain
@@ -122,7 +122,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches on QueryOption: "C" is contains, "E" is equals, "SW" is starts with, "EW" is ends
@@ -141,13 +141,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -159,7 +159,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Deposit_Item_Name_TX"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_Deposit_Item_Name_TX_IsNull()
@@ -182,7 +182,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted here and gives Inventory_Qty_NR &gt; 0. Any text IsNumeric accepts is passed
@@ -209,7 +209,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Inventory_Qty_NR"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_Inventory_Qty_NR_IsNull()
@@ -232,7 +232,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is allowed as the lower bound. The string operand is not converted to Decimal here.
@@ -258,7 +258,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Average_Margin_Cost_NR"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_Average_Margin_Cost_NR_IsNull()
@@ -280,7 +280,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is allowed as the lower bound. The string operand is not converted to Decimal here.
@@ -306,7 +306,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Catalog_Margin_Cost_NR"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_Catalog_Margin_Cost_NR_IsNull()
@@ -325,7 +325,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Substring matching on a flag column still goes through the same blank check. A single space
@@ -361,7 +361,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch and branch order as the deposit item name setter.
@@ -376,13 +376,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -394,7 +394,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Discontinued_YN"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_Discontinued_YN_IsNull()
@@ -412,7 +412,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -444,7 +444,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. Unknown option codes add nothing.
@@ -459,13 +459,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -477,7 +477,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "TransmitToScale_YN"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_IsNull()
@@ -495,7 +495,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -527,7 +527,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. Unknown option codes add nothing.
@@ -542,13 +542,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -560,7 +560,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "CalculateQtyFromPrice_YN"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_IsNull()
@@ -578,7 +578,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -610,7 +610,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. Unknown option codes add nothing.
@@ -625,13 +625,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -643,7 +643,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         End If
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "SendSpecialPrices_YN"
-        qc.op = DataqueryOps.InList
+        qc.op = DataqueryOps.InQuery
         qc.StaticInValues = values
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_IsNull()
@@ -662,7 +662,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse
@@ -700,7 +700,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns. An unknown code such as "X" adds no PLU criterion
@@ -717,13 +717,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", CStr(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
 End Class

@@ -10,7 +10,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "PLU_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -33,7 +33,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' milk " keeps its spaces. The Nothing test must come first because value.Trim throws
         ' NullReferenceException on Nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -60,7 +60,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The trailing True is the only difference from the Equals method above.
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -78,13 +78,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -94,7 +94,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Override_Desc_YN"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -112,7 +112,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Same blank rule as the other text filters. Only Nothing, empty or whitespace-only text
         ' is skipped, and the value is sent untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -150,13 +150,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -166,7 +166,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Scale_Desc_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -187,7 +187,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' OverflowException, because Decimal only reaches about 7.9E28.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec turns the text into a Decimal here, so "12.50" is stored as 12.5D.
-            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -208,7 +208,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Wrapped_Tare_Wght_NR"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -228,7 +228,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Same zero and overflow rules as the Wrapped_Tare_Wght_NR Equals method: zero or blank
         ' input adds nothing, and values beyond the Decimal range make CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -248,7 +248,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Unwrapped_Tare_Wght_NR"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -264,7 +264,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -302,13 +302,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -318,7 +318,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Ingredients_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -336,7 +336,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Same zero and overflow rules as the other numeric Equals methods, so an ID of 0 cannot
         ' be matched this way.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -356,7 +356,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Ingredients_ID"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -372,7 +372,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -396,7 +396,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -410,13 +410,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -426,7 +426,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Shelf_Life_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -442,7 +442,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -466,7 +466,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -480,13 +480,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -496,7 +496,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Product_Life_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -514,7 +514,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Same zero and overflow rules as the other numeric Equals methods, so department 0 cannot
         ' be matched this way.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -534,7 +534,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Dept_Num_ID"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -552,7 +552,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Same zero and overflow rules as the other numeric Equals methods, so a margin of 0
         ' cannot be matched this way. A value such as "-5" passes IsNumeric and is kept.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -572,7 +572,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim oCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             oCriteria.colname = "Target_Margin_NR"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -592,7 +592,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Ingredients_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -616,7 +616,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
     Public Sub SetWhere_Store_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 

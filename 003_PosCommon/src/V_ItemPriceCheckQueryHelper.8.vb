@@ -23,7 +23,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 			' An empty or Nothing option lands here, so plain Equals is the default for this
 			' method.
-			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
@@ -31,7 +31,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Uses the same operator as the "E" branch. The only difference is the trailing True
 			' argument.
-			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -41,7 +41,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "Store_Ingredients_TX"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If String.IsNullOrEmpty(value.Trim) Then Return
 		' Each call adds another criterion, so calling twice with different names adds two
 		' conditions on Store_Name_TX.
-		m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -100,7 +100,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -113,13 +113,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -129,7 +129,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "Store_Name_TX"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -148,7 +148,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_No_Name_Overwrite_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -180,7 +180,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_No_Name_Overwrite_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -193,13 +193,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -209,7 +209,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "No_Name_Overwrite_YN"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -227,7 +227,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_No_Ingredients_Overwrite_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_No_Ingredients_Overwrite_YN_Contains(ByVal value As String)
@@ -254,7 +254,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_No_Ingredients_Overwrite_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -267,13 +267,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -283,7 +283,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "No_Ingredients_Overwrite_YN"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -302,7 +302,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Label_Format_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Label_Format_TX_Contains(ByVal value As String)
@@ -330,7 +330,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -342,13 +342,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -358,7 +358,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "Label_Format_TX"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -376,7 +376,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Force_Tare_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Force_Tare_YN_Contains(ByVal value As String)
@@ -403,7 +403,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -416,13 +416,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -432,7 +432,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "Force_Tare_YN"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -451,7 +451,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Product_Group_TX_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Product_Group_TX_Contains(ByVal value As String)
@@ -479,7 +479,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Product_Group_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -491,13 +491,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -507,7 +507,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "Product_Group_TX"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -525,7 +525,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Update_Base_Case_Costs_YN_Equals(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Update_Base_Case_Costs_YN_Contains(ByVal value As String)
@@ -552,7 +552,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 	Public Sub SetWhere_Update_Base_Case_Costs_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing Then Return
 		If String.IsNullOrEmpty(value.Trim) Then Return
-		m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -565,13 +565,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -581,7 +581,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 		Dim criteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 
 		criteria.colname = "Update_Base_Case_Costs_YN"
-		criteria.op = GalriVik.DataqueryOps.In
+		criteria.op = GalriVik.DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 

@@ -18,7 +18,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' No trailing flag, which makes this the case-sensitive form. EqualsNoCase differs
             ' from it only there.
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -34,7 +34,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Same blank-input rule as the Equals method. The operator matches the value
             ' anywhere in the column text.
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.LIKE_NOCASE, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -48,7 +48,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Auto_Update_Cost_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.STARTS_WITH_NOCASE, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Auto_Update_Cost_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.ENDS_WITH_NOCASE, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -78,7 +78,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This differs from the Equals method only by the trailing True, so that argument
             ' alone carries the case-insensitive match the summary describes.
-            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -103,23 +103,23 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             ' "Contains" or "X", falls through every branch and adds no criterion, without an
             ' error.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.LIKE_NOCASE, True) 'Contains
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Contains, True) 'Contains
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty QueryOption lands here, and so does Nothing, because VB string
                 ' equality treats Nothing as empty. The default is therefore the
                 ' case-sensitive equals.
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EQUALS)   'Equals(default)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals)   'Equals(default)
 
             ElseIf QueryOption = "SW" Then 'Starts With
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.STARTS_WITH_NOCASE, True)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.ENDS_WITH_NOCASE, True)  'Ends With()
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EndsWith, True)  'Ends With()
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached by "ENC". It gives the same case-insensitive equals as EqualsNoCase.
-                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Auto_Update_Cost_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -140,7 +140,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim col01 As DataQueryCriteria
             col01 = Me.DataQuery.NewQueryCriteria()
             col01.colname = "Auto_Update_Cost_YN"
-            col01.op = DataqueryOps.IN_STATIC_LIST
+            col01.op = DataqueryOps.InQuery
             col01.StaticInValues = values
         End If
     End Sub
@@ -155,7 +155,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Takes no input, so unlike the value-based methods each call always adds a criterion.
         ' String.Empty only fills the value slot, since a null test compares against no
         ' operand.
-        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -167,7 +167,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Auto_Update_Cost_YN_IsNotNull()
         ' Always adds a criterion, as IsNull does. The two are opposites and are meant to be
         ' called one at a time.
-        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Auto_Update_Cost_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -182,7 +182,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Same blank-input rule as the Auto_Update_Cost_YN group. This column has the same set
         ' of methods, one for one.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -196,7 +196,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Web_Item_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.LIKE_NOCASE, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -210,7 +210,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Web_Item_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.STARTS_WITH_NOCASE, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Web_Item_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.ENDS_WITH_NOCASE, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -238,7 +238,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Web_Item_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -260,19 +260,19 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' empty or Nothing option gives the case-sensitive equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.LIKE_NOCASE, True) 'Contains
+                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Contains, True) 'Contains
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.EQUALS)   'Equals(default)
+                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals)   'Equals(default)
 
             ElseIf QueryOption = "SW" Then 'Starts With
-                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.STARTS_WITH_NOCASE, True)
+                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.ENDS_WITH_NOCASE, True)  'Ends With()
+                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.EndsWith, True)  'Ends With()
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -292,7 +292,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim col01 As DataQueryCriteria
             col01 = Me.DataQuery.NewQueryCriteria()
             col01.colname = "Web_Item_YN"
-            col01.op = DataqueryOps.IN_STATIC_LIST
+            col01.op = DataqueryOps.InQuery
             col01.StaticInValues = values
         End If
     End Sub
@@ -304,7 +304,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Web_Item_YN_IsNull()
-        m_DataQuery.AddCriteria("Web_Item_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Item_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -314,7 +314,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Web_Item_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Item_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Item_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -332,7 +332,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Converted before it is passed, so "12.50" goes on as 12.5D. IsNumeric also
             ' accepts padded text such as " 7 ", which CDec reads as 7.
-            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Web_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -348,7 +348,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' above zero. Negative text is accepted too. The text is passed on unconverted, with
         ' "Decimal" as its type name.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Web_Category_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Ref_Web_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim col01 As DataQueryCriteria
             col01 = Me.DataQuery.NewQueryCriteria()
             col01.colname = "Ref_Web_Category_ID"
-            col01.op = DataqueryOps.IN_STATIC_LIST
+            col01.op = DataqueryOps.InQuery
             col01.StaticInValues = values
         End If
     End Sub
@@ -381,7 +381,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Web_Category_ID_IsNull()
         ' Keeps the "Decimal" type name of this column even though no value is compared.
-        m_DataQuery.AddCriteria("Ref_Web_Category_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Web_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -391,7 +391,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Web_Category_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Web_Category_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Web_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -406,7 +406,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Same blank-input rule as the other string columns. Surrounding spaces in the value
         ' are kept.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -420,7 +420,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Prompt_For_Description_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.LIKE_NOCASE, True)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -434,7 +434,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Prompt_For_Description_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.STARTS_WITH_NOCASE, True)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -448,7 +448,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Prompt_For_Description_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.ENDS_WITH_NOCASE, True)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -462,7 +462,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Prompt_For_Description_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -484,19 +484,19 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' value adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.LIKE_NOCASE, True) 'Contains
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.Contains, True) 'Contains
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EQUALS)   'Equals(default)
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals)   'Equals(default)
 
             ElseIf QueryOption = "SW" Then 'Starts With
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.STARTS_WITH_NOCASE, True)
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.ENDS_WITH_NOCASE, True)  'Ends With()
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EndsWith, True)  'Ends With()
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -516,7 +516,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim col01 As DataQueryCriteria
             col01 = Me.DataQuery.NewQueryCriteria()
             col01.colname = "Prompt_For_Description_YN"
-            col01.op = DataqueryOps.IN_STATIC_LIST
+            col01.op = DataqueryOps.InQuery
             col01.StaticInValues = values
         End If
     End Sub
@@ -528,7 +528,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Prompt_For_Description_YN_IsNull()
-        m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -538,7 +538,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Prompt_For_Description_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Prompt_For_Description_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -553,7 +553,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' cannot be selected here. Decimal overflow on very large numeric text raises an
         ' OverflowException at CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -568,7 +568,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         ' Zero and negative values are accepted, and the text is passed unconverted. "0" keeps
         ' only stores with an ID above zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -587,7 +587,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim col01 As DataQueryCriteria
             col01 = Me.DataQuery.NewQueryCriteria()
             col01.colname = "Store_ID"
-            col01.op = DataqueryOps.IN_STATIC_LIST
+            col01.op = DataqueryOps.InQuery
             col01.StaticInValues = values
         End If
     End Sub
@@ -600,7 +600,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_ID_IsNull()
         ' Always adds a criterion. String.Empty only fills the value slot.
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -610,6 +610,6 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 End Class

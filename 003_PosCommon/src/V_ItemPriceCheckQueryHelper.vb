@@ -18,7 +18,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             Dim subQCrit As DataQueryCriteria
             subQCrit = Me.DataQuery.NewQueryCriteria
             subQCrit.colname = "Item_ID"
-            subQCrit.op = DataqueryOps.IN_
+            subQCrit.op = DataqueryOps.InQuery
             ' The criteria added to NameSubQueryCriteria below restrict the rows of this UPC
             ' subquery, not the outer item query.
             subQCrit.NamedSubQuery = "Select Item_ID from UPC"
@@ -27,7 +27,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
             newDQC.colname = "UPC_TX"
             newDQC.value = value
-            newDQC.op = DataqueryOps.EQUALS
+            newDQC.op = DataqueryOps._Equals
 
             subQCrit.NameSubQueryCriteria.Add(newDQC)
 
@@ -37,7 +37,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
 
             newDQCActivY.colname = "Activ_YN"
             newDQCActivY.value = "Y"
-            newDQCActivY.op = DataqueryOps.EQUALS
+            newDQCActivY.op = DataqueryOps._Equals
 
             subQCrit.NameSubQueryCriteria.Add(newDQCActivY)
 
@@ -57,23 +57,23 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         Me.DataQuery.SelectStr = "Select * from v_item_store"
         TempPriceCheckCriteria = Me.DataQuery.NewQueryCriteria
         TempPriceCheckCriteria.colname = "Store_ID"
-        TempPriceCheckCriteria.op = DataqueryOps.EQUALS
+        TempPriceCheckCriteria.op = DataqueryOps._Equals
         TempPriceCheckCriteria.value = value
         ' The parenthesis opened here is closed on the third criterion, so the three stay grouped
         ' as one unit. The three NewQueryCriteria calls must keep this order or the parentheses
         ' move.
         TempPriceCheckCriteria.StartParen = True
-        TempPriceCheckCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+        TempPriceCheckCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         TempPriceCheckCriteria2 = Me.DataQuery.NewQueryCriteria
         TempPriceCheckCriteria2.colname = "Store_ID"
-        TempPriceCheckCriteria2.op = DataqueryOps.EQUALS
+        TempPriceCheckCriteria2.op = DataqueryOps._Equals
         ' Rows with Store_ID 0 are matched alongside the requested store.
         TempPriceCheckCriteria2.value = 0
-        TempPriceCheckCriteria2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+        TempPriceCheckCriteria2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         TempPriceCheckCriteria3 = Me.DataQuery.NewQueryCriteria
         TempPriceCheckCriteria3.colname = "Activ_YN"
-        TempPriceCheckCriteria3.op = DataqueryOps.EQUALS
+        TempPriceCheckCriteria3.op = DataqueryOps._Equals
         TempPriceCheckCriteria3.value = "Y"
         ' Closing here keeps Activ_YN inside the group opened on the first criterion.
         TempPriceCheckCriteria3.EndParen = True
@@ -91,7 +91,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' The zero test converts to Double, while the criterion gets a Decimal.
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -101,7 +101,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)    ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -112,7 +112,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Item_ID"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
@@ -120,17 +120,17 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' Always adds the criterion, because there is no input to check.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IsNull()    ' Decimal
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_ID_IsNotNull()    ' Decimal
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match. This differs from EqualsNoCase only in leaving off the trailing True argument.
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)    ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -144,17 +144,17 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)    ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)    ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)   ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -167,13 +167,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps.CONTAINS, DataqueryOps), True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps))
+                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps))
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps.STARTS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps.Startswith, DataqueryOps), True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps.ENDS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps.EndsWith, DataqueryOps), True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps), True)
             End If
         End If
     End Sub
@@ -184,7 +184,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Name_TX"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
@@ -192,17 +192,17 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' Always adds the criterion, because there is no input to check.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull() ' String
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Name_TX_IsNotNull()    ' String
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match. This differs from EqualsNoCase only in leaving off the trailing True argument.
     ''' </summary>
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)    ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)  ' String
@@ -212,17 +212,17 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Desc_TX_StartsWith(ByVal value As String)   ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_EndsWith(ByVal value As String)   ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -234,13 +234,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps.CONTAINS, DataqueryOps), True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps))
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps))
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps.STARTS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps.Startswith, DataqueryOps), True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps.ENDS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps.EndsWith, DataqueryOps), True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps), True)
             End If
         End If
     End Sub
@@ -251,15 +251,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Desc_TX"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_IsNull() ' String
-        m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Desc_TX_IsNotNull() ' String
-        m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Numeric, nonzero input only. "0" adds no filter, and a value beyond Decimal's range throws
@@ -268,7 +268,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)   ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -277,7 +277,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String) ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -288,15 +288,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Dept_ID"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_IsNull()  ' Decimal
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Dept_ID_IsNotNull() ' Decimal
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Numeric, nonzero input only. "0" adds no filter, and a value beyond Decimal's range throws
@@ -305,7 +305,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)  ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -314,7 +314,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String) ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -325,15 +325,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Category_ID"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Category_ID_IsNull()  ' Decimal
-        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Category_ID_IsNotNull() ' Decimal
-        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Numeric, nonzero input only. "0" adds no filter, and a value beyond Decimal's range throws
@@ -342,7 +342,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)  ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -351,7 +351,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String) ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -362,22 +362,22 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Sub_Category_ID"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_IsNull()  ' Decimal
-        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sub_Category_ID_IsNotNull()  ' Decimal
-        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match. This differs from EqualsNoCase only in leaving off the trailing True argument.
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)  ' String
@@ -387,17 +387,17 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_EndsWith(ByVal value As String)   ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -409,13 +409,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps.CONTAINS, DataqueryOps), True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps))
+                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps))
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps.STARTS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps.Startswith, DataqueryOps), True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps.ENDS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps.EndsWith, DataqueryOps), True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps), True)
             End If
         End If
     End Sub
@@ -426,22 +426,22 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Style_TX"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Style_TX_IsNull() ' String
-        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Style_TX_IsNotNull() ' String
-        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match. This differs from EqualsNoCase only in leaving off the trailing True argument.
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String) ' String
@@ -451,17 +451,17 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String) ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -473,13 +473,13 @@ Partial Public Class V_ItemPriceCheckQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps.CONTAINS, DataqueryOps), True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps))
+                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps))
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps.STARTS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps.Startswith, DataqueryOps), True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps.ENDS_WITH, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps.EndsWith, DataqueryOps), True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps.EQUALS, DataqueryOps), True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", CType(DataqueryOps._Equals, DataqueryOps), True)
             End If
         End If
     End Sub
@@ -490,15 +490,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Size_TX"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Size_TX_IsNull() ' String
-        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Size_TX_IsNotNull()  ' String
-        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Numeric, nonzero input only. "0" adds no filter, and a value beyond Decimal's range throws
@@ -507,7 +507,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)   ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -516,7 +516,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)   ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -527,15 +527,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Ref_Unit_CD"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_IsNull() ' Decimal
-        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_IsNotNull() ' Decimal
-        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Numeric, nonzero input only. "0" adds no filter, and a value beyond Decimal's range throws
@@ -544,7 +544,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)  ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -553,7 +553,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String) ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -564,15 +564,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Color_ID"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Color_ID_IsNull() ' Decimal
-        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Color_ID_IsNotNull()  ' Decimal
-        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Numeric, nonzero input only. "0" adds no filter, and a value beyond Decimal's range throws
@@ -581,7 +581,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)  ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CType(value, Double) <> 0 Then
-                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -590,7 +590,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String) ' Decimal
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -601,15 +601,15 @@ Partial Public Class V_ItemPriceCheckQueryHelper
         If values.Count > 0 Then
             Dim CheckCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             CheckCriteria.colname = "Mfg_ID"
-            CheckCriteria.op = DataqueryOps.IN_
+            CheckCriteria.op = DataqueryOps.InQuery
             CheckCriteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_IsNull()  ' Decimal
-        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_ID_IsNotNull() ' Decimal
-        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Exact match. This differs from EqualsNoCase only in leaving off the trailing True argument.
@@ -617,7 +617,7 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)  ' String
@@ -627,17 +627,17 @@ Partial Public Class V_ItemPriceCheckQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)  ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)    ' String
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region

@@ -15,7 +15,7 @@ Partial Public Class V_ItemQueryHelper
             ' time. Every copy of this name in the column's methods must change together.
             m_DataQuery.AddCriteria("Label_Format_TX",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Label_Format_TX_Contains(value As String)
@@ -53,7 +53,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Label_Format_TX",
                                 value,
-                                GetType(String).Name, DataqueryOps.EqualTo, True)
+                                GetType(String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Label_Format_TX(value As String, QueryOption As String)
@@ -85,7 +85,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Label_Format_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -115,7 +115,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Force_Tare_YN",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Force_Tare_YN_Contains(value As String)
@@ -147,7 +147,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Force_Tare_YN",
                                 value,
-                                GetType(String).Name, DataqueryOps.EqualTo, True)
+                                GetType(String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Force_Tare_YN(value As String, QueryOption As String)
@@ -172,7 +172,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Force_Tare_YN"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -195,7 +195,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Product_Group_TX",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Group_TX_Contains(value As String)
@@ -227,7 +227,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Product_Group_TX",
                                 value,
-                                GetType(String).Name, DataqueryOps.EqualTo, True)
+                                GetType(String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Product_Group_TX(value As String, QueryOption As String)
@@ -250,7 +250,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Product_Group_TX"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -273,7 +273,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Update_Base_Case_Costs_YN_Contains(value As String)
@@ -305,7 +305,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Update_Base_Case_Costs_YN",
                                 value,
-                                GetType(String).Name, DataqueryOps.EqualTo, True)
+                                GetType(String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Update_Base_Case_Costs_YN(value As String, QueryOption As String)
@@ -328,7 +328,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Update_Base_Case_Costs_YN"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -351,7 +351,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Auto_Update_Cost_YN",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Auto_Update_Cost_YN_Contains(value As String)
@@ -383,7 +383,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Auto_Update_Cost_YN",
                                 value,
-                                GetType(String).Name, DataqueryOps.EqualTo, True)
+                                GetType(String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Auto_Update_Cost_YN(value As String, QueryOption As String)
@@ -406,7 +406,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Auto_Update_Cost_YN"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Web_Item_YN",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Item_YN_Contains(value As String)
@@ -461,7 +461,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Web_Item_YN",
                                 value,
-                                GetType(String).Name, DataqueryOps.EqualTo, True)
+                                GetType(String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Web_Item_YN(value As String, QueryOption As String)
@@ -484,7 +484,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Web_Item_YN"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -507,7 +507,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Web_Deactivate_YN",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Deactivate_YN_Contains(value As String)
@@ -539,7 +539,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Web_Deactivate_YN",
                                 value,
-                                GetType(String).Name, DataqueryOps.EqualTo, True)
+                                GetType(String).Name, DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Web_Deactivate_YN(value As String, QueryOption As String)
@@ -562,7 +562,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Web_Deactivate_YN"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -592,7 +592,7 @@ Partial Public Class V_ItemQueryHelper
             ' skipped.
             m_DataQuery.AddCriteria("Ref_Web_Category_ID",
                                     CType(value, Decimal),
-                                    GetType(Decimal).Name, DataqueryOps.EqualTo)
+                                    GetType(Decimal).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Web_Category_ID_GreaterThan(value As String)
@@ -615,7 +615,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Web_Category_ID"
-            criteria.op = DataqueryOps.InList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -639,7 +639,7 @@ Partial Public Class V_ItemQueryHelper
          String.IsNullOrEmpty(value.Trim) = False Then
             m_DataQuery.AddCriteria("Prompt_For_Description_YN",
                                     value,
-                                    GetType(String).Name, DataqueryOps.EqualTo)
+                                    GetType(String).Name, DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Prompt_For_Description_YN_Contains(value As String)

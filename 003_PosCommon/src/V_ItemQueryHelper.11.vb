@@ -25,7 +25,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -41,13 +41,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Prompt_For_Description_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -63,7 +63,7 @@ Partial Public Class V_ItemQueryHelper
 
             s1.colname = "Prompt_For_Description_YN"
 
-            s1.op = DataqueryOps.InValueList
+            s1.op = DataqueryOps.InQuery
 
 
             s1.StaticInValues = values
@@ -86,7 +86,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -134,13 +134,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -153,7 +153,7 @@ Partial Public Class V_ItemQueryHelper
 
             s1.colname = "Serving_Size_Per_Container_TX"
 
-            s1.op = DataqueryOps.InValueList
+            s1.op = DataqueryOps.InQuery
 
 
             s1.StaticInValues = values
@@ -174,7 +174,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -206,7 +206,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -218,13 +218,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -237,7 +237,7 @@ Partial Public Class V_ItemQueryHelper
 
             s1.colname = "Serving_Size_Name_TX"
 
-            s1.op = DataqueryOps.InValueList
+            s1.op = DataqueryOps.InQuery
 
 
             s1.StaticInValues = values
@@ -258,7 +258,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -290,7 +290,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -302,13 +302,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -321,7 +321,7 @@ Partial Public Class V_ItemQueryHelper
 
             s1.colname = "Label_Format2_TX"
 
-            s1.op = DataqueryOps.InValueList
+            s1.op = DataqueryOps.InQuery
 
 
             s1.StaticInValues = values
@@ -345,7 +345,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -369,7 +369,7 @@ Partial Public Class V_ItemQueryHelper
 
             s1.colname = "Web_Link_ID"
 
-            s1.op = DataqueryOps.InValueList
+            s1.op = DataqueryOps.InQuery
 
 
             s1.StaticInValues = values
@@ -392,7 +392,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -424,7 +424,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -436,13 +436,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Serialize_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -455,7 +455,7 @@ Partial Public Class V_ItemQueryHelper
 
             s1.colname = "Serialize_YN"
 
-            s1.op = DataqueryOps.InValueList
+            s1.op = DataqueryOps.InQuery
 
 
             s1.StaticInValues = values
@@ -478,7 +478,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Master_Mfg_Template_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Master_Mfg_Template_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -500,7 +500,7 @@ Partial Public Class V_ItemQueryHelper
 
             s1.colname = "Master_Mfg_Template_ID"
 
-            s1.op = DataqueryOps.InValueList
+            s1.op = DataqueryOps.InQuery
 
 
             s1.StaticInValues = values
@@ -524,7 +524,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("LastCount_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("LastCount_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -557,7 +557,7 @@ Partial Public Class V_ItemQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "LastCount_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -576,7 +576,7 @@ Partial Public Class V_ItemQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "LastCount_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -618,7 +618,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("StoreLiveCloud_LastLocalUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -647,7 +647,7 @@ Partial Public Class V_ItemQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -666,7 +666,7 @@ Partial Public Class V_ItemQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "StoreLiveCloud_LastLocalUpdate_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -701,7 +701,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 

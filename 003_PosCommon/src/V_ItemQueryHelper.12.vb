@@ -16,7 +16,7 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "PrimaryCaseOrder_Qty"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
@@ -26,11 +26,11 @@ Partial Public Class V_ItemQueryHelper
     ''' this numeric column.
     ''' </summary>
     Public Sub SetWhere_PrimaryCaseOrder_Qty_IsNull()
-        Me.m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_PrimaryCaseOrder_Qty_IsNotNull()
-        Me.m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("PrimaryCaseOrder_Qty", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -42,7 +42,7 @@ Partial Public Class V_ItemQueryHelper
         ' is only used for the blank test. The untrimmed value is what gets compared, so " A1 " is
         ' matched with its spaces.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -56,12 +56,12 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_Web_Inventory_Item_ID_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.STARTS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Web_Inventory_Item_ID_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.ENDS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -69,7 +69,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Inventory_Item_ID_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EQUALS, True)
+        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -87,21 +87,21 @@ Partial Public Class V_ItemQueryHelper
         ' VB's "=" treats Nothing as equal to String.Empty, so a Nothing or empty QueryOption
         ' lands here and gets plain EQUALS without the trailing True.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Startswith, True)
             Return
         End If
         If QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EndsWith, True)
             Return
         End If
         ' Only "ENC" reaches this EQUALS, because an empty option has already returned in the "E"
         ' branch above. There is no Return because nothing follows.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -110,7 +110,7 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Web_Inventory_Item_ID"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
@@ -120,11 +120,11 @@ Partial Public Class V_ItemQueryHelper
     ''' String.Empty fills the value slot.
     ''' </summary>
     Public Sub SetWhere_Web_Inventory_Item_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Web_Inventory_Item_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -132,7 +132,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Website_Title_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_Contains(ByVal value As String)
@@ -142,17 +142,17 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_Website_Title_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EQUALS, True)
+        Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -166,20 +166,20 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.Startswith, True)
             Return
         End If
         If QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EndsWith, True)
             Return
         End If
         ' Only "ENC" gets here; an empty option returned at the "E" branch.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Website_Title_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -188,17 +188,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Website_Title_TX"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Website_Title_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Website_Title_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -206,7 +206,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Website_Handle_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_Contains(ByVal value As String)
@@ -216,17 +216,17 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_Website_Handle_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EQUALS, True)
+        Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -239,20 +239,20 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.Startswith, True)
             Return
         End If
         If QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EndsWith, True)
             Return
         End If
         ' Only "ENC" gets here; an empty option returned at the "E" branch.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("Website_Handle_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -261,17 +261,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Website_Handle_TX"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Website_Handle_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Website_Handle_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -285,7 +285,7 @@ Partial Public Class V_ItemQueryHelper
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec keeps decimal digits exact, so "0.1" reaches the query as 0.1 rather than a
             ' binary double.
-            Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -296,7 +296,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Shipping_Weight_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -308,7 +308,7 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Shipping_Weight_NR"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
@@ -317,11 +317,11 @@ Partial Public Class V_ItemQueryHelper
     ''' The "Decimal" tag matches _Equals and _GreaterThan on this column.
     ''' </summary>
     Public Sub SetWhere_Shipping_Weight_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Shipping_Weight_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Shipping_Weight_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -331,7 +331,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec runs only after IsNumeric passed, so it sees numeric text.
-            Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -341,7 +341,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ref_Web_Template_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -350,17 +350,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Ref_Web_Template_ID"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Web_Template_ID_IsNull()
-        Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ref_Web_Template_ID_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Ref_Web_Template_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -370,7 +370,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ship_Length_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ship_Length_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -380,7 +380,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ship_Length_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Ship_Length_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Ship_Length_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -389,17 +389,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Ship_Length_NR"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Ship_Length_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ship_Length_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Ship_Length_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -408,7 +408,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ship_Width_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ship_Width_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -418,7 +418,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ship_Width_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Ship_Width_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Ship_Width_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -427,17 +427,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Ship_Width_NR"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Ship_Width_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ship_Width_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Ship_Width_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -446,7 +446,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ship_Height_NR_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("Ship_Height_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -456,7 +456,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ship_Height_NR_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Ship_Height_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            Me.m_DataQuery.AddCriteria("Ship_Height_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -465,17 +465,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "Ship_Height_NR"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Ship_Height_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ship_Height_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("Ship_Height_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -483,7 +483,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_SEO_Title_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_Contains(ByVal value As String)
@@ -493,17 +493,17 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_SEO_Title_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EQUALS, True)
+        Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -517,20 +517,20 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.Startswith, True)
             Return
         End If
         If QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EndsWith, True)
             Return
         End If
         ' Only "ENC" gets here; an empty option returned at the "E" branch.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("SEO_Title_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -539,17 +539,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "SEO_Title_TX"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_SEO_Title_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("SEO_Title_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -557,7 +557,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_SEO_Desc_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_SEO_Desc_TX_Contains(ByVal value As String)
@@ -567,17 +567,17 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_SEO_Desc_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_SEO_Desc_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_SEO_Desc_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EQUALS, True)
+        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -590,20 +590,20 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EQUALS)
+            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals)
             Return
         End If
         If QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.Startswith, True)
             Return
         End If
         If QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             Return
         End If
         ' Only "ENC" gets here; an empty option returned at the "E" branch.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps.EQUALS, True)
+            Me.m_DataQuery.AddCriteria("SEO_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -612,17 +612,17 @@ Partial Public Class V_ItemQueryHelper
             Dim criteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             criteria2.colname = "SEO_Desc_TX"
-            criteria2.op = DataqueryOps.IN_List
+            criteria2.op = DataqueryOps.InQuery
             criteria2.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_SEO_Desc_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_SEO_Desc_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        Me.m_DataQuery.AddCriteria("SEO_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -630,7 +630,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Desc_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.EQUALS)
+        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Web_Desc_TX_Contains(ByVal value As String)
@@ -640,12 +640,12 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_Web_Desc_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Web_Desc_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -653,7 +653,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Desc_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.EQUALS, True)
+        Me.m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 #End Region
 

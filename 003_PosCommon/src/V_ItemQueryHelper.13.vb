@@ -24,7 +24,7 @@ Partial Public Class V_ItemQueryHelper
             ' An empty option lands here, and so does Nothing, because VB string comparison treats
             ' Nothing as an empty string. This is the only branch that leaves out the fifth
             ' argument.
-            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
@@ -32,7 +32,7 @@ Partial Public Class V_ItemQueryHelper
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch, since the E branch above has already taken an empty
             ' option.
-            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -45,7 +45,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Web_Desc_TX"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -66,7 +66,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -102,7 +102,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -116,14 +116,14 @@ Partial Public Class V_ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch, because the E branch handles an empty option.
-            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Depreciation_Item_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -136,7 +136,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Depreciation_Item_YN"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -156,7 +156,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -188,7 +188,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -203,14 +203,14 @@ Partial Public Class V_ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch.
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -223,7 +223,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Force_Shelf_Life_YN"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -240,7 +240,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -272,7 +272,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -286,14 +286,14 @@ Partial Public Class V_ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch.
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -306,7 +306,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Force_Product_Life_YN"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -329,7 +329,7 @@ Partial Public Class V_ItemQueryHelper
 
         ' The value is passed as a Decimal here, whereas the GreaterThan form passes the original
         ' string.
-        m_DataQuery.AddCriteria("Tax_Category_Code_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Tax_Category_Code_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -353,7 +353,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Tax_Category_Code_ID"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -372,7 +372,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -404,7 +404,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -418,14 +418,14 @@ Partial Public Class V_ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch.
-            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -438,7 +438,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Ref_Tax_CD"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -455,7 +455,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -487,7 +487,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -501,14 +501,14 @@ Partial Public Class V_ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch.
-            m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Code_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -521,7 +521,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Code_Name_TX"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -538,7 +538,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -570,7 +570,7 @@ Partial Public Class V_ItemQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
 
-        m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -584,14 +584,14 @@ Partial Public Class V_ItemQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch.
-            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -604,7 +604,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Dont_Send_Nutrifacts_YN"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -623,7 +623,7 @@ Partial Public Class V_ItemQueryHelper
         ' Decimal range passes both checks and then throws from CDec.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
 
-        m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -645,7 +645,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Store_Catalog_ID"
-            criteria.op = DataqueryOps.InValueList
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

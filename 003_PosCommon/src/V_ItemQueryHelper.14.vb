@@ -14,7 +14,7 @@ Partial Public Class V_ItemQueryHelper
             ' A zero Parent_Item_ID is treated as "no filter", so "0" or "0.00" adds no criterion;
             ' any other numeric text is converted to Decimal for an exact match.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -31,7 +31,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Parent_Item_ID"
-            dqc.op = DataqueryOps.IN
+            dqc.op = DataqueryOps.InQuery
             ' The list is assigned by reference, so changes the caller makes to it afterwards may
             ' show up in the criterion.
             dqc.StaticInValues = values
@@ -51,27 +51,27 @@ Partial Public Class V_ItemQueryHelper
         ' Whitespace-only input is rejected, but the untrimmed value is what gets matched, so
         ' leading and trailing spaces remain part of the filter.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Show_Description_On_Invoice_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Show_Description_On_Invoice_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.StringStartsWith, True)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Show_Description_On_Invoice_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.StringEndsWith, True)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Show_Description_On_Invoice_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Show_Description_On_Invoice_YN(ByVal value As String, ByVal QueryOption As String)
@@ -80,16 +80,16 @@ Partial Public Class V_ItemQueryHelper
             ' "E" branch. Since "E" also catches the empty string, the "ENC" branch is reached
             ' only for "ENC". An unrecognised option adds no criterion.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.StringStartsWith, True)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.StringEndsWith, True)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This differs from the "E" branch only by the trailing True argument.
-                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Show_Description_On_Invoice_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -97,7 +97,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Show_Description_On_Invoice_YN"
-            dqc.op = DataqueryOps.IN
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -111,27 +111,27 @@ Partial Public Class V_ItemQueryHelper
 #Region "          Auto_Expand_Kit_YN          "
     Public Sub SetWhere_Auto_Expand_Kit_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Auto_Expand_Kit_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.StringContains, True)
+            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Auto_Expand_Kit_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.StringStartsWith, True)
+            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Auto_Expand_Kit_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.StringEndsWith, True)
+            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Auto_Expand_Kit_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -141,15 +141,15 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Auto_Expand_Kit_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.StringContains, True)
+                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.StringStartsWith, True)
+                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.StringEndsWith, True)
+                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Auto_Expand_Kit_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -159,7 +159,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim dqc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             dqc.colname = "Auto_Expand_Kit_YN"
-            dqc.op = DataqueryOps.IN
+            dqc.op = DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub

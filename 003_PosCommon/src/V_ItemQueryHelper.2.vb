@@ -25,7 +25,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Criteria with Equals 
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Criteria with StartWith 
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -34,7 +34,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Criteria with EqualsNoCase
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -49,7 +49,7 @@ Partial Public Class V_ItemQueryHelper
             ' object that NewQueryCriteria returns.
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Desc_TX"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             ' The caller's list object itself is assigned, so changing that list afterwards
             ' changes the values this object holds.
             Criteria.StaticInValues = values
@@ -79,7 +79,7 @@ Partial Public Class V_ItemQueryHelper
         ' converts to 0 counts as "no department chosen" rather than as a filter for ID 0.
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             'Numeric Criteria with Equals 
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -100,7 +100,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Dept_ID"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -126,7 +126,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             'Numeric Criteria with Equals 
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -142,7 +142,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Category_ID"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -164,7 +164,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             'Numeric Criteria with Equals 
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -181,7 +181,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Sub_Category_ID"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -203,7 +203,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with Equals 
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -234,7 +234,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with EqualsNoCase 
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -250,7 +250,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Criteria with Equals 
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Criteria with StartWith 
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -259,7 +259,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Criteria with EqualsNoCase
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -271,7 +271,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Style_TX"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -297,7 +297,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with Equals 
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -321,7 +321,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with EqualsNoCase 
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -335,7 +335,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Criteria with Equals 
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Criteria with StartWith 
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -344,7 +344,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Criteria with EqualsNoCase
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -353,7 +353,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Size_TX"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -375,7 +375,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             'Numeric Criteria with Equals 
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -392,7 +392,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Ref_Unit_CD"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -413,7 +413,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             'Numeric Criteria with Equals 
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -429,7 +429,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Color_ID"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -451,7 +451,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             'Numeric Criteria with Equals 
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -467,7 +467,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Mfg_ID"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -489,7 +489,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with Equals 
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -513,7 +513,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with EqualsNoCase 
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -527,7 +527,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Criteria with Equals 
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Criteria with StartWith 
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -536,7 +536,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Criteria with EqualsNoCase
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -548,7 +548,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Vendor_Name_TX"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -570,7 +570,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with Equals 
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -594,7 +594,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with EqualsNoCase 
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -608,7 +608,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Criteria with Equals 
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Criteria with StartWith 
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -617,7 +617,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Criteria with EqualsNoCase
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -626,7 +626,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim Criteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             Criteria.colname = "Ref_Item_CD"
-            Criteria.op = DataqueryOps.InList
+            Criteria.op = DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -648,7 +648,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with Equals 
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Image_Url_TX_Contains(ByVal value As String)
@@ -672,7 +672,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (String.IsNullOrEmpty(value.Trim) = False) Then
             'Criteria with EqualsNoCase 
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -686,7 +686,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 'Criteria with Equals 
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 'Criteria with StartWith 
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -695,7 +695,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 'Criteria with EqualsNoCase
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If

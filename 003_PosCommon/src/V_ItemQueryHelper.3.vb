@@ -12,7 +12,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "Image_Url_TX"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -39,7 +39,7 @@ Partial Public Class V_ItemQueryHelper
         ' this field. The Trim only feeds the test; the untrimmed value is passed on, so " Y" goes
         ' to AddCriteria with its leading space.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -70,7 +70,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -84,13 +84,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -104,7 +104,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "Tax_YN"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -127,7 +127,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_Equals(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -158,7 +158,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -170,13 +170,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -189,7 +189,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "Fract_YN"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -209,7 +209,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -236,7 +236,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -248,13 +248,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -267,7 +267,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "Prompt_For_Price_YN"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -287,7 +287,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_Equals(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -326,13 +326,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -345,7 +345,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "POS_Discountable_YN"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -365,7 +365,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_Equals(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -392,7 +392,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -404,13 +404,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -423,7 +423,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "Variable_Weight_YN"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -443,7 +443,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_Equals(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -482,13 +482,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -501,7 +501,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "Food_Stamps_YN"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -521,7 +521,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Rain_Check_YN_Equals(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -548,7 +548,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -560,13 +560,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -579,7 +579,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim OneCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             OneCriteria.colname = "Rain_Check_YN"
-            OneCriteria.op = DataqueryOps.IN
+            OneCriteria.op = DataqueryOps.InQuery
             OneCriteria.StaticInValues = values
         End If
     End Sub
@@ -599,7 +599,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -629,7 +629,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As System.String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

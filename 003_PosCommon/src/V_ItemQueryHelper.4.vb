@@ -20,15 +20,15 @@ Partial Public Class V_ItemQueryHelper
         If QueryOption = "C" Then
             ' The trailing True is passed by every pattern match and by ENC. It is the only
             ' difference between the E and ENC branches.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 0)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -51,11 +51,11 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_Creat_BY_IsNull()
         ' IsNull and IsNotNull take no value and are never skipped. Every call adds the criterion.
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -66,35 +66,35 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("CreateName", value, "String", 0)
+        m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_CreateName_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("CreateName", value, "String", 2, True)
+        m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_CreateName_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("CreateName", value, "String", 1, True)
+        m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_CreateName_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("CreateName", value, "String", 3, True)
+        m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_CreateName_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("CreateName", value, "String", 0, True)
+        m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -106,15 +106,15 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("CreateName", value, "String", 2, True)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CreateName", value, "String", 0)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("CreateName", value, "String", 1, True)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("CreateName", value, "String", 3, True)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("CreateName", value, "String", 0, True)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -131,46 +131,46 @@ Partial Public Class V_ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_CreateName_IsNull()
-        m_DataQuery.AddCriteria("CreateName", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("CreateName", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_CreateName_IsNotNull()
-        m_DataQuery.AddCriteria("CreateName", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("CreateName", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_ModName_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("ModName", value, "String", 0)
+        m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_ModName_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("ModName", value, "String", 2, True)
+        m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_ModName_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("ModName", value, "String", 1, True)
+        m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_ModName_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("ModName", value, "String", 3, True)
+        m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_ModName_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("ModName", value, "String", 0, True)
+        m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -181,15 +181,15 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("ModName", value, "String", 2, True)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ModName", value, "String", 0)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("ModName", value, "String", 1, True)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("ModName", value, "String", 3, True)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ModName", value, "String", 0, True)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -206,11 +206,11 @@ Partial Public Class V_ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_ModName_IsNull()
-        m_DataQuery.AddCriteria("ModName", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("ModName", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_ModName_IsNotNull()
-        m_DataQuery.AddCriteria("ModName", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("ModName", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -226,7 +226,7 @@ Partial Public Class V_ItemQueryHelper
         End If
         ' TruncDate is not set here, unlike SetWhere_Creat_DT_DateTrunc. This passes the full
         ' parsed value, including any time part.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", 0)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -285,57 +285,57 @@ Partial Public Class V_ItemQueryHelper
     ''' skips. Whether the bound is inclusive is decided by op 7 in the query layer.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Like GreaterThan, this always adds the criterion, with no parsing or skip.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", 0)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -346,15 +346,15 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 0)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -371,11 +371,11 @@ Partial Public Class V_ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -388,7 +388,7 @@ Partial Public Class V_ItemQueryHelper
         If Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", 0)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -442,19 +442,19 @@ Partial Public Class V_ItemQueryHelper
     ''' This always adds the criterion; the Date argument is used as given.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -465,35 +465,35 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 0)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -504,15 +504,15 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -529,11 +529,11 @@ Partial Public Class V_ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -543,35 +543,35 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", 0)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", 2, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", 1, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", 3, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", 0, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -582,15 +582,15 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -607,46 +607,46 @@ Partial Public Class V_ItemQueryHelper
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNotNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Color_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Color", value, "String", 0)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Color_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Color", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Color_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Color", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Color_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Color", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Color", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -657,15 +657,15 @@ Partial Public Class V_ItemQueryHelper
             Return
         End If
         If QueryOption = "C" Then
-            m_DataQuery.AddCriteria("Color", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color", value, "String", 0)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            m_DataQuery.AddCriteria("Color", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            m_DataQuery.AddCriteria("Color", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Color", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -685,7 +685,7 @@ Partial Public Class V_ItemQueryHelper
     ''' Color has an IsNull filter here but no IsNotNull counterpart.
     ''' </summary>
     Public Sub SetWhere_Color_IsNull()
-        m_DataQuery.AddCriteria("Color", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 End Class

@@ -6,14 +6,14 @@ Partial Public Class V_ItemQueryHelper
     ''' as in the other IsNull and IsNotNull methods.
     ''' </summary>
     Public Sub SetWhere_Color_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Color", String.Empty, "String", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("Color", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_ItemType_Equals(ByVal value As String)
         ' Blank or whitespace-only input adds no condition. The untrimmed value is what gets
         ' passed on, so surrounding spaces take part in the match.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String")
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -21,19 +21,19 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
             ' The trailing True is passed on every Contains, StartsWith, EndsWith and EqualsNoCase
             ' call, and never on plain Equals.
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemType_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemType_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -43,7 +43,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemType_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -56,15 +56,15 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_ItemType(ByVal value As String, QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String")
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -81,50 +81,50 @@ Partial Public Class V_ItemQueryHelper
 
             newcri.colname = "ItemType"
 
-            newcri.op = GalriVik.DataqueryOps.OP_IN_LIST
+            newcri.op = GalriVik.DataqueryOps.InQuery
 
             newcri.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_ItemType_IsNull()
-        Me.m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_ItemType_IsNotNull()
-        Me.m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("ItemType", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         ' Blank or whitespace-only input adds no condition, and the untrimmed value is passed on.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String")
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -135,15 +135,15 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Dept(ByVal value As String, QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String")
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -158,50 +158,50 @@ Partial Public Class V_ItemQueryHelper
 
             newcri.colname = "Dept"
 
-            newcri.op = GalriVik.DataqueryOps.OP_IN_LIST
+            newcri.op = GalriVik.DataqueryOps.InQuery
 
             newcri.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Dept_IsNull()
-        Me.m_DataQuery.AddCriteria("Dept", String.Empty, "String", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("Dept", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Dept_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Dept", String.Empty, "String", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("Dept", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         ' Blank or whitespace-only input adds no condition, and the untrimmed value is passed on.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String")
+            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Category_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -212,15 +212,15 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Category(ByVal value As String, QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String")
+                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -235,50 +235,50 @@ Partial Public Class V_ItemQueryHelper
 
             newcri.colname = "Category"
 
-            newcri.op = GalriVik.DataqueryOps.OP_IN_LIST
+            newcri.op = GalriVik.DataqueryOps.InQuery
 
             newcri.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Category_IsNull()
-        Me.m_DataQuery.AddCriteria("Category", String.Empty, "String", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("Category", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Category_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Category", String.Empty, "String", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("Category", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
     Public Sub SetWhere_Sub_Category_Equals(ByVal value As String)
         ' Blank or whitespace-only input adds no condition, and the untrimmed value is passed on.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String")
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -289,15 +289,15 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Sub_Category(ByVal value As String, QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String")
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -312,19 +312,19 @@ Partial Public Class V_ItemQueryHelper
 
             newcri.colname = "Sub_Category"
 
-            newcri.op = GalriVik.DataqueryOps.OP_IN_LIST
+            newcri.op = GalriVik.DataqueryOps.InQuery
 
             newcri.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_IsNull()
-        Me.m_DataQuery.AddCriteria("Sub_Category", String.Empty, "String", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("Sub_Category", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Sub_Category_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Sub_Category", String.Empty, "String", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("Sub_Category", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -334,7 +334,7 @@ Partial Public Class V_ItemQueryHelper
         ' stored value is converted with CDec.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -342,7 +342,7 @@ Partial Public Class V_ItemQueryHelper
         ' Unlike Equals, zero is accepted here, so "0" adds Reg_Price_NR > 0. The string itself is
         ' passed on unconverted, with "Decimal" given as its type.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", GalriVik.DataqueryOps.OP_GT)
+            Me.m_DataQuery.AddCriteria("Reg_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -356,19 +356,19 @@ Partial Public Class V_ItemQueryHelper
 
             newcri.colname = "Reg_Price_NR"
 
-            newcri.op = GalriVik.DataqueryOps.OP_IN_LIST
+            newcri.op = GalriVik.DataqueryOps.InQuery
 
             newcri.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Reg_Price_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Reg_Price_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("Reg_Price_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -377,14 +377,14 @@ Partial Public Class V_ItemQueryHelper
         ' adds nothing here.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, so "0" adds Amnt_NR > 0. The string is passed unconverted.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.OP_GT)
+            Me.m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -398,19 +398,19 @@ Partial Public Class V_ItemQueryHelper
 
             newcri.colname = "Amnt_NR"
 
-            newcri.op = GalriVik.DataqueryOps.OP_IN_LIST
+            newcri.op = GalriVik.DataqueryOps.InQuery
 
             newcri.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNull()
-        Me.m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -418,7 +418,7 @@ Partial Public Class V_ItemQueryHelper
         ' Text that IsDate rejects is silently ignored instead of raising an error, and no
         ' TruncDate is set on this path.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("PriceChange_DT", CDate(value), "DateTime")
+            Me.m_DataQuery.AddCriteria("PriceChange_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -446,7 +446,7 @@ Partial Public Class V_ItemQueryHelper
 
                     .Endvalue = CDate(EndValue)
 
-                    .op = GalriVik.DataqueryOps.OP_BT
+                    .op = GalriVik.DataqueryOps.Between
 
                     .TruncDate = TruncDateField
 
@@ -460,7 +460,7 @@ Partial Public Class V_ItemQueryHelper
 
                     .value = CDate(StartValue)
 
-                    .op = GalriVik.DataqueryOps.OP_EQUAL
+                    .op = GalriVik.DataqueryOps._Equals
 
                     .TruncDate = TruncDateField
 
@@ -483,7 +483,7 @@ Partial Public Class V_ItemQueryHelper
 
                 .value = CDate(value)
 
-                .op = GalriVik.DataqueryOps.OP_EQUAL
+                .op = GalriVik.DataqueryOps._Equals
 
                 .TruncDate = True
 
@@ -499,20 +499,20 @@ Partial Public Class V_ItemQueryHelper
     ''' equal to value matches neither GreaterThan nor LessThan.
     ''' </summary>
     Public Sub SetWhere_PriceChange_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("PriceChange_DT", value, "DateTime", GalriVik.DataqueryOps.OP_GT)
+        Me.m_DataQuery.AddCriteria("PriceChange_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_PriceChange_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("PriceChange_DT", value, "DateTime", GalriVik.DataqueryOps.OP_LT)
+        Me.m_DataQuery.AddCriteria("PriceChange_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_PriceChange_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("PriceChange_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("PriceChange_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_PriceChange_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("PriceChange_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("PriceChange_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
@@ -520,7 +520,7 @@ Partial Public Class V_ItemQueryHelper
         ' Text that IsDate rejects is silently ignored instead of raising an error, and no
         ' TruncDate is set on this path.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("PriceEnd_DT", CDate(value), "DateTime")
+            Me.m_DataQuery.AddCriteria("PriceEnd_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -545,7 +545,7 @@ Partial Public Class V_ItemQueryHelper
 
                     .Endvalue = CDate(EndValue)
 
-                    .op = GalriVik.DataqueryOps.OP_BT
+                    .op = GalriVik.DataqueryOps.Between
 
                     .TruncDate = TruncDateField
 
@@ -559,7 +559,7 @@ Partial Public Class V_ItemQueryHelper
 
                     .value = CDate(StartValue)
 
-                    .op = GalriVik.DataqueryOps.OP_EQUAL
+                    .op = GalriVik.DataqueryOps._Equals
 
                     .TruncDate = TruncDateField
 
@@ -582,7 +582,7 @@ Partial Public Class V_ItemQueryHelper
 
                 .value = CDate(value)
 
-                .op = GalriVik.DataqueryOps.OP_EQUAL
+                .op = GalriVik.DataqueryOps._Equals
 
                 .TruncDate = True
 
@@ -598,51 +598,51 @@ Partial Public Class V_ItemQueryHelper
     ''' equal to value matches neither GreaterThan nor LessThan.
     ''' </summary>
     Public Sub SetWhere_PriceEnd_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("PriceEnd_DT", value, "DateTime", GalriVik.DataqueryOps.OP_GT)
+        Me.m_DataQuery.AddCriteria("PriceEnd_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_PriceEnd_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("PriceEnd_DT", value, "DateTime", GalriVik.DataqueryOps.OP_LT)
+        Me.m_DataQuery.AddCriteria("PriceEnd_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_PriceEnd_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("PriceEnd_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("PriceEnd_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_PriceEnd_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("PriceEnd_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("PriceEnd_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
     Public Sub SetWhere_Mix_Name_TX_Equals(ByVal value As String)
         ' Blank or whitespace-only input adds no condition, and the untrimmed value is passed on.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String")
+            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mix_Name_TX_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mix_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mix_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mix_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+            Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -653,15 +653,15 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Mix_Name_TX(ByVal value As String, QueryOption As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String")
+                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+                Me.m_DataQuery.AddCriteria("Mix_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -676,50 +676,50 @@ Partial Public Class V_ItemQueryHelper
 
             newcri.colname = "Mix_Name_TX"
 
-            newcri.op = GalriVik.DataqueryOps.OP_IN_LIST
+            newcri.op = GalriVik.DataqueryOps.InQuery
 
             newcri.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mix_Name_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("Mix_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.OP_ISNULL)
+        Me.m_DataQuery.AddCriteria("Mix_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 
     End Sub
 
     Public Sub SetWhere_Mix_Name_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mix_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.OP_HAVEDATA)
+        Me.m_DataQuery.AddCriteria("Mix_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
 
     End Sub
 
     Public Sub SetWhere_UPC_Equals(ByVal value As String)
         ' Blank or whitespace-only input adds no condition, and the untrimmed value is passed on.
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String")
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_Contains(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.OP_CONTAIN, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_StartsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.OP_STARTSWITH, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_EndsWith(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.OP_ENDSWITH, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_EqualsNoCase(ByVal value As String)
         If value Is Nothing = False AndAlso String.IsNullOrEmpty(value.Trim()) = False Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.OP_EQUAL, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -15,13 +15,13 @@ Inherits BaseQueryHelper
          If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("UPC", CObj(value), "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -32,7 +32,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "UPC"
-            dk.op = DataqueryOps.InList
+            dk.op = DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -52,7 +52,7 @@ Inherits BaseQueryHelper
         ' The value is checked trimmed but passed untrimmed, so surrounding spaces stay part of
         ' the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PLU_Contains(ByVal value As String)
@@ -62,7 +62,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_PLU_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_PLU_EndsWith(ByVal value As String)
@@ -75,7 +75,7 @@ Inherits BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -86,13 +86,13 @@ Inherits BaseQueryHelper
          If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("PLU", CObj(value), "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -102,7 +102,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "PLU"
-            dk.op = DataqueryOps.InList
+            dk.op = DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -114,7 +114,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_AutoSku_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_AutoSku_Contains(ByVal value As String)
@@ -124,7 +124,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_AutoSku_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_AutoSku_EndsWith(ByVal value As String)
@@ -134,7 +134,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_AutoSku_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -145,13 +145,13 @@ Inherits BaseQueryHelper
          If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("AutoSku", CObj(value), "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -161,7 +161,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "AutoSku"
-            dk.op = DataqueryOps.InList
+            dk.op = DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -178,7 +178,7 @@ Inherits BaseQueryHelper
       ' then throws OverflowException, because Decimal tops out near 7.9E28.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
          ' CDbl serves only the zero test; the value handed on is the CDec result.
-         Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CObj(CDec(value)), "Decimal", DataqueryOps.Equals)
+         Me.m_DataQuery.AddCriteria("Ref_Custom_ID", CObj(CDec(value)), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
@@ -197,7 +197,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "Ref_Custom_ID"
-            dk.op = GalriVik.DataqueryOps.InList
+            dk.op = GalriVik.DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -210,7 +210,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Custom_Contains(ByVal value As String)
@@ -220,7 +220,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Custom_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_EndsWith(ByVal value As String)
@@ -230,7 +230,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -241,13 +241,13 @@ Inherits BaseQueryHelper
          If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Custom", CObj(value), "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -257,7 +257,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "Custom"
-            dk.op = DataqueryOps.InList
+            dk.op = DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -269,7 +269,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -279,7 +279,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
@@ -289,7 +289,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -300,13 +300,13 @@ Inherits BaseQueryHelper
          If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Unit_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -316,7 +316,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "Unit_Name_TX"
-            dk.op = DataqueryOps.InList
+            dk.op = DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -328,7 +328,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_Contains(ByVal value As String)
@@ -338,7 +338,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_EndsWith(ByVal value As String)
@@ -348,7 +348,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -359,13 +359,13 @@ Inherits BaseQueryHelper
          If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Zenviria_Code_TX", CObj(value), "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -375,7 +375,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "Zenviria_Code_TX"
-            dk.op = DataqueryOps.InList
+            dk.op = DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -387,7 +387,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_Contains(ByVal value As String)
@@ -397,7 +397,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_EndsWith(ByVal value As String)
@@ -407,7 +407,7 @@ Inherits BaseQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -418,13 +418,13 @@ Inherits BaseQueryHelper
          If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Contains, True)
          ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals)
          ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.BeginsWith, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Startswith, True)
          ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.EndsWith, True)
          ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_Name_TX", CObj(value), "String", DataqueryOps._Equals, True)
          End If
       End If
     End Sub
@@ -434,7 +434,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "Mfg_Type_Name_TX"
-            dk.op = DataqueryOps.InList
+            dk.op = DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -448,7 +448,7 @@ Inherits BaseQueryHelper
       ' Same rules as SetWhere_Ref_Custom_ID_Equals. Zero is skipped, and more than about 29
       ' digits makes CDec throw OverflowException.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CObj(CDec(value)), "Decimal", DataqueryOps.Equals)
+         Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CObj(CDec(value)), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Mfg_Type_CD_GreaterThan(ByVal value As String)
@@ -466,7 +466,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "Mfg_Type_CD"
-            dk.op = GalriVik.DataqueryOps.InList
+            dk.op = GalriVik.DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub
@@ -481,7 +481,7 @@ Inherits BaseQueryHelper
       ' Same rules as SetWhere_Ref_Custom_ID_Equals. Zero is skipped, and more than about 29
       ' digits makes CDec throw OverflowException.
       If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CObj(CDec(value)), "Decimal", DataqueryOps.Equals)
+         Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CObj(CDec(value)), "Decimal", DataqueryOps._Equals)
       End If
     End Sub
     Public Sub SetWhere_Deposit_Item_ID_GreaterThan(ByVal value As String)
@@ -499,7 +499,7 @@ Inherits BaseQueryHelper
         If values.Count > 0 Then
             dk = MyBase.DataQuery.NewQueryCriteria()
             dk.colname = "Deposit_Item_ID"
-            dk.op = GalriVik.DataqueryOps.InList
+            dk.op = GalriVik.DataqueryOps.InQuery
             dk.StaticInValues = values
         End If
     End Sub

@@ -18,7 +18,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -29,7 +29,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -42,7 +42,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Tax1_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -54,11 +54,11 @@ Partial Public Class V_ItemQueryHelper
     ''' operand.
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax1_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -67,7 +67,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Tax2_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -88,7 +88,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Tax2_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -96,11 +96,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Tax2_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax2_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -109,7 +109,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Tax3_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -130,7 +130,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Tax3_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -138,11 +138,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Tax3_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax3_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -151,7 +151,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax4_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -160,7 +160,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax4_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax4_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Tax4_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -172,7 +172,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Tax4_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -180,11 +180,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Tax4_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax4_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Tax4_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -193,7 +193,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax5_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -202,7 +202,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax5_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax5_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Tax5_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -214,7 +214,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Tax5_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -222,11 +222,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Tax5_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax5_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Tax5_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -235,7 +235,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax6_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -244,7 +244,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax6_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Tax6_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Tax6_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -256,7 +256,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Tax6_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -264,11 +264,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Tax6_ID_IsNull()
-        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax6_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Tax6_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -279,7 +279,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Deposit_Item_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -295,13 +295,13 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_Deposit_Item_Name_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Deposit_Item_Name_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -310,7 +310,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Deposit_Item_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -324,13 +324,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -343,7 +343,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Deposit_Item_Name_TX"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -354,11 +354,11 @@ Partial Public Class V_ItemQueryHelper
     ''' String.Empty only fills the value slot for the null test.
     ''' </summary>
     Public Sub SetWhere_Deposit_Item_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Deposit_Item_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Deposit_Item_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -368,7 +368,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Qty_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -377,7 +377,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Qty_NR_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -389,7 +389,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Inventory_Qty_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -397,11 +397,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Inventory_Qty_NR_IsNull()
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Inventory_Qty_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -410,7 +410,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Average_Margin_Cost_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -419,7 +419,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Average_Margin_Cost_NR_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Average_Margin_Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -431,7 +431,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Average_Margin_Cost_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -439,11 +439,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Average_Margin_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Average_Margin_Cost_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Average_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -452,7 +452,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Catalog_Margin_Cost_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -461,7 +461,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Catalog_Margin_Cost_NR_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+            m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -473,7 +473,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Catalog_Margin_Cost_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -481,11 +481,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Catalog_Margin_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Catalog_Margin_Cost_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Catalog_Margin_Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -495,7 +495,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -507,13 +507,13 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_Discontinued_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Discontinued_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -522,7 +522,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -535,13 +535,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -554,7 +554,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "Discontinued_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -562,11 +562,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_Discontinued_YN_IsNull()
-        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Discontinued_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -576,7 +576,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -588,13 +588,13 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_TransmitToScale_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -603,7 +603,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -616,13 +616,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -635,7 +635,7 @@ Partial Public Class V_ItemQueryHelper
             Dim DataCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With DataCriteria
                 .colname = "TransmitToScale_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -643,11 +643,11 @@ Partial Public Class V_ItemQueryHelper
 
 
     Public Sub SetWhere_TransmitToScale_YN_IsNull()
-        m_DataQuery.AddCriteria("TransmitToScale_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_IsNotNull()
-        m_DataQuery.AddCriteria("TransmitToScale_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -657,7 +657,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_DeleteFromScale_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -669,13 +669,13 @@ Partial Public Class V_ItemQueryHelper
 
     Public Sub SetWhere_DeleteFromScale_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_DeleteFromScale_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -684,7 +684,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_DeleteFromScale_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -697,13 +697,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

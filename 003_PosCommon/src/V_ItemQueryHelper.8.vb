@@ -22,7 +22,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "DeleteFromScale_YN"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             ' The list holds strings even for numeric columns, so values such as {1, 2, 3}
             ' from the remark have to be converted to strings before they are passed in.
             item.StaticInValues = values
@@ -66,7 +66,7 @@ Partial Public Class V_ItemQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is plain equality with no trailing True argument. That missing argument is
             ' the only difference from the EqualsNoCase variant further down.
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -127,7 +127,7 @@ Partial Public Class V_ItemQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' EQUAL is used with True, the same operator as Equals. Changing or dropping that
             ' flag silently turns this into the plain Equals filter.
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -151,7 +151,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Forces EQUALS 
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' Forces STARTSWITH 
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.STARTSWITH, True)
@@ -162,7 +162,7 @@ Partial Public Class V_ItemQueryHelper
                 ' Only "ENC" reaches this call, because an empty option is already taken by
                 ' the EQUALS branch above. Reordering the branches would change what an empty
                 ' option means.
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -183,7 +183,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "CalculateQtyFromPrice_YN"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             ' The values are carried as strings with no type name, unlike AddCriteria, which
             ' receives "String" or "Decimal".
             item.StaticInValues = values
@@ -223,7 +223,7 @@ Partial Public Class V_ItemQueryHelper
         ' Nothing, empty or whitespace-only input adds no criterion. The value is stored as
         ' given, without trimming.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -271,7 +271,7 @@ Partial Public Class V_ItemQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -294,7 +294,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Forces EQUALS 
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' Forces STARTSWITH 
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.STARTSWITH, True)
@@ -304,7 +304,7 @@ Partial Public Class V_ItemQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This branch is reachable only through "ENC", since String.Empty is already
                 ' handled as EQUALS.
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -324,7 +324,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "SendSpecialPrices_YN"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -357,7 +357,7 @@ Partial Public Class V_ItemQueryHelper
         ' PLU_TX is a text column, so the PLU is compared as a string. "00123" and "123" are
         ' different values, and no numeric normalising happens here.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -407,7 +407,7 @@ Partial Public Class V_ItemQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -430,7 +430,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Forces EQUALS 
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' Forces STARTSWITH 
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.STARTSWITH, True)
@@ -439,7 +439,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" gets here.
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -460,7 +460,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "PLU_TX"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -493,7 +493,7 @@ Partial Public Class V_ItemQueryHelper
         ' This uses the standard blank-input guard. A value of " " is treated as no filter
         ' rather than as a space to match.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -541,7 +541,7 @@ Partial Public Class V_ItemQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -564,7 +564,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Forces EQUALS 
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' Forces STARTSWITH 
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.STARTSWITH, True)
@@ -572,7 +572,7 @@ Partial Public Class V_ItemQueryHelper
                 ' Forces ENDSWITH 
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -591,7 +591,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "Override_Desc_YN"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -624,7 +624,7 @@ Partial Public Class V_ItemQueryHelper
         ' Descriptions are matched exactly as passed, including inner and surrounding spaces,
         ' because the value is not trimmed.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -673,7 +673,7 @@ Partial Public Class V_ItemQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -696,7 +696,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Forces EQUALS 
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' Forces STARTSWITH 
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.STARTSWITH, True)
@@ -704,7 +704,7 @@ Partial Public Class V_ItemQueryHelper
                 ' Forces ENDSWITH 
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -724,7 +724,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "Scale_Desc_TX"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -762,7 +762,7 @@ Partial Public Class V_ItemQueryHelper
             ' CDec and IsNumeric both follow the current thread culture for decimal and group
             ' separators. A value beyond Decimal's range of about 7.9E+28, such as "1E+30",
             ' passes IsNumeric and CDbl but throws OverflowException here.
-            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -797,7 +797,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "Wrapped_Tare_Wght_NR"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -834,7 +834,7 @@ Partial Public Class V_ItemQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Out-of-range input such as "1E+30" throws OverflowException on CDec after
             ' passing the earlier checks.
-            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -867,7 +867,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "Unwrapped_Tare_Wght_NR"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -901,7 +901,7 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         ' Ingredient text must match in full, and the untrimmed value is stored.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -951,7 +951,7 @@ Partial Public Class V_ItemQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -974,7 +974,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Forces EQUALS 
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' Forces STARTSWITH 
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.STARTSWITH, True)
@@ -983,7 +983,7 @@ Partial Public Class V_ItemQueryHelper
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1002,7 +1002,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "Ingredients_TX"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -1037,7 +1037,7 @@ Partial Public Class V_ItemQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec follows the current culture. Values beyond Decimal's range throw
             ' OverflowException here after passing IsNumeric and CDbl.
-            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -1069,7 +1069,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim item As DataQueryCriteria = DataQuery.NewQueryCriteria
             item.colname = "Ingredients_ID"
-            item.op = DataqueryOps.IN_LIST
+            item.op = DataqueryOps.InQuery
             item.StaticInValues = values
         End If
     End Sub
@@ -1102,7 +1102,7 @@ Partial Public Class V_ItemQueryHelper
         ' Shelf life is matched as text, so "7" and "07" are distinct values. The untrimmed
         ' value is stored.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region

@@ -14,17 +14,17 @@ Partial Public Class V_ItemQueryHelper
         ' Trim is used only for the blank test. The untrimmed value is what gets passed, so " 12
         ' months" keeps its leading space in the criterion.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -36,24 +36,24 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Shelf_Life_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 ' This test runs before the "ENC" test, so an empty QueryOption always ends here
                 ' with a case-sensitive exact match.
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 0)
+                    m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 1, True)
+                        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 3, True)
+                            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             ' An empty QueryOption never reaches this point because the "E" branch
                             ' has already taken it. Only "ENC" gets the case-insensitive match
                             ' here.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", 0, True)
+                                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -71,7 +71,7 @@ Partial Public Class V_ItemQueryHelper
             ' values are set here. No AddCriteria call is made, unlike the other filters.
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Shelf_Life_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -80,10 +80,10 @@ Partial Public Class V_ItemQueryHelper
     ''' does the same with code 5.
     ''' </summary>
     Public Sub SetWhere_Shelf_Life_TX_IsNull()
-        m_DataQuery.AddCriteria("Shelf_Life_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Shelf_Life_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -92,27 +92,27 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Life_TX_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -122,19 +122,19 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Product_Life_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 0)
+                    m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 1, True)
+                        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 3, True)
+                            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", 0, True)
+                                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -149,15 +149,15 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Product_Life_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_IsNull()
-        m_DataQuery.AddCriteria("Product_Life_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Product_Life_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Product_Life_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Product_Life_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Product_Life_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -168,7 +168,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Desc_Font_Size_NR_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -177,7 +177,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Desc_Font_Size_NR_GreaterThan(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Desc_Font_Size_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Desc_Font_Size_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -188,7 +188,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Desc_Font_Size_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -196,10 +196,10 @@ Partial Public Class V_ItemQueryHelper
     ''' Code 4 with String.Empty as the value, typed "Decimal" to match the column's other criteria.
     ''' </summary>
     Public Sub SetWhere_Desc_Font_Size_NR_IsNull()
-        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Desc_Font_Size_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Desc_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -208,7 +208,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredient_Font_Size_NR_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -216,22 +216,22 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredient_Font_Size_NR_GreaterThan(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Ingredient_Font_Size_NR_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Ingredient_Font_Size_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ingredient_Font_Size_NR_IsNull()
-        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ingredient_Font_Size_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -240,7 +240,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Num_ID_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -248,22 +248,22 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Num_ID_GreaterThan(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dept_Num_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Dept_Num_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Dept_Num_ID_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Dept_Num_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Dept_Num_ID_IsNull()
-        m_DataQuery.AddCriteria("Dept_Num_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Dept_Num_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Dept_Num_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Dept_Num_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Dept_Num_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -272,7 +272,7 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Target_Margin_NR_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", 0)
+            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -280,22 +280,22 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Target_Margin_NR_GreaterThan(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Target_Margin_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Target_Margin_NR_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Target_Margin_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Target_Margin_NR_IsNull()
-        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Target_Margin_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -304,27 +304,27 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Ingredients_TX_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -333,19 +333,19 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Store_Ingredients_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 0)
+                    m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 1, True)
+                        m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 3, True)
+                            m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", 0, True)
+                                m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -360,15 +360,15 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Store_Ingredients_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_IsNull()
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Store_Ingredients_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Ingredients_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Store_Ingredients_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -376,27 +376,27 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Name_TX_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_Name_TX_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Store_Name_TX_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Store_Name_TX_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Store_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 0, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -406,19 +406,19 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_Store_Name_TX(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 0)
+                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 1, True)
+                        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 3, True)
+                            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", 0, True)
+                                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -433,15 +433,15 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "Store_Name_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Store_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Store_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Store_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Store_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Name_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Store_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -450,27 +450,27 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_No_Name_Overwrite_YN_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_No_Name_Overwrite_YN_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_No_Name_Overwrite_YN_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_No_Name_Overwrite_YN_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_No_Name_Overwrite_YN_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -479,19 +479,19 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_No_Name_Overwrite_YN(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 0)
+                    m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 1, True)
+                        m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 3, True)
+                            m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", 0, True)
+                                m_DataQuery.AddCriteria("No_Name_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -506,15 +506,15 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "No_Name_Overwrite_YN"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_No_Name_Overwrite_YN_IsNull()
-        m_DataQuery.AddCriteria("No_Name_Overwrite_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("No_Name_Overwrite_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_No_Name_Overwrite_YN_IsNotNull()
-        m_DataQuery.AddCriteria("No_Name_Overwrite_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("No_Name_Overwrite_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -523,27 +523,27 @@ Partial Public Class V_ItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_Equals(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_Contains(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_StartsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_EndsWith(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 0, True)
+            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -552,19 +552,19 @@ Partial Public Class V_ItemQueryHelper
     Public Sub SetWhere_No_Ingredients_Overwrite_YN(value As String, QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 0)
+                    m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
-                        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 1, True)
+                        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.Startswith, True)
                     Else
                         If QueryOption = "EW" Then
-                            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 3, True)
+                            m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", 0, True)
+                                m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -579,7 +579,7 @@ Partial Public Class V_ItemQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             crit.colname = "No_Ingredients_Overwrite_YN"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -587,10 +587,10 @@ Partial Public Class V_ItemQueryHelper
     ''' Takes no search value: code 4 with String.Empty, and IsNotNull below uses code 5.
     ''' </summary>
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_IsNull()
-        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_No_Ingredients_Overwrite_YN_IsNotNull()
-        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("No_Ingredients_Overwrite_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 End Class

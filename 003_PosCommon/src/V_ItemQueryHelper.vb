@@ -24,13 +24,13 @@ Partial Public Class V_ItemQueryHelper
             ' and belong only to this subquery through NameSubQueryCriteria.
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
             c7.NamedSubQuery = "Select Item_ID from UPC"
 
             Dim c11 As New DataQueryCriteria
             c11.colname = "UPC_TX"
             c11.value = value
-            c11.op = DataqueryOps.Equals
+            c11.op = DataqueryOps._Equals
 
             c7.NameSubQueryCriteria.Add(c11)
 
@@ -38,7 +38,7 @@ Partial Public Class V_ItemQueryHelper
             Dim c8 As New DataQueryCriteria
             c8.colname = "Activ_YN"
             c8.value = "Y"
-            c8.op = DataqueryOps.Equals
+            c8.op = DataqueryOps._Equals
 
             c7.NameSubQueryCriteria.Add(c8)
         End If
@@ -51,32 +51,32 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
             c7.NamedSubQuery = "Select Item_ID from UPC"
             c7.StartParen = True
 
             ' The Or joins this subquery to the next criterion, and StartParen/EndParen keep the
             ' pair in one group.
-            c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+            c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
             Dim c11 As New DataQueryCriteria
             c11.colname = "UPC_TX"
             c11.value = value
-            c11.op = DataqueryOps.Equals
+            c11.op = DataqueryOps._Equals
 
             c7.NameSubQueryCriteria.Add(c11)
 
             Dim c8 As New DataQueryCriteria
             c8.colname = "Activ_YN"
             c8.value = "Y"
-            c8.op = DataqueryOps.Equals
+            c8.op = DataqueryOps._Equals
 
             c7.NameSubQueryCriteria.Add(c8)
 
 
             Dim c77 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c77.colname = "Item_ID"
-            c77.op = DataqueryOps.InSubQuery
+            c77.op = DataqueryOps.InQuery
             c77.NamedSubQuery = "Select Item_ID from UPC"
             c77.EndParen = True
 
@@ -85,7 +85,7 @@ Partial Public Class V_ItemQueryHelper
             ' A second subquery matches the same code with an "x-" prefix, joined to the first by
             ' the Or and the parentheses. ForceCase is set only on this prefixed value.
             c111.value = "x-" & value
-            c111.op = DataqueryOps.Equals
+            c111.op = DataqueryOps._Equals
             c111.ForceCase = True
 
             c77.NameSubQueryCriteria.Add(c111)
@@ -93,7 +93,7 @@ Partial Public Class V_ItemQueryHelper
             Dim c88 As New DataQueryCriteria
             c88.colname = "Activ_YN"
             c88.value = "Y"
-            c88.op = DataqueryOps.Equals
+            c88.op = DataqueryOps._Equals
 
             c77.NameSubQueryCriteria.Add(c88)
         End If
@@ -110,19 +110,19 @@ Partial Public Class V_ItemQueryHelper
         Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c7.colname = "Item_ID"
         ' NotInSubQuery is used here, unlike the other subquery filters.
-        c7.op = DataqueryOps.NotInSubQuery
+        c7.op = DataqueryOps.NotInQuery
         c7.NamedSubQuery = "Select Item_ID from Price"
 
         Dim c11 As New DataQueryCriteria
         c11.colname = "Promo_ID"
-        c11.op = DataqueryOps.Equals
+        c11.op = DataqueryOps._Equals
         c11.value = PromoID
 
         c7.NameSubQueryCriteria.Add(c11)
 
         Dim c8 As New DataQueryCriteria
         c8.colname = "Activ_YN"
-        c8.op = DataqueryOps.Equals
+        c8.op = DataqueryOps._Equals
         c8.value = "Y"
 
         c7.NameSubQueryCriteria.Add(c8)
@@ -140,12 +140,12 @@ Partial Public Class V_ItemQueryHelper
 
         Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c7.colname = "Item_ID"
-        c7.op = DataqueryOps.InSubQuery
+        c7.op = DataqueryOps.InQuery
         c7.NamedSubQuery = "Select Item_ID from VendorPartNo"
 
         Dim c11 As New DataQueryCriteria
         c11.colname = "Vendor_ID"
-        c11.op = DataqueryOps.Equals
+        c11.op = DataqueryOps._Equals
         c11.value = Vendor_ID
 
         c7.NameSubQueryCriteria.Add(c11)
@@ -154,14 +154,14 @@ Partial Public Class V_ItemQueryHelper
         If Default_YN Then
             Dim c77 As New DataQueryCriteria
             c77.colname = "Default_Vendor_YN"
-            c77.op = DataqueryOps.Equals
+            c77.op = DataqueryOps._Equals
             c77.value = "Y"
             c7.NameSubQueryCriteria.Add(c77)
         End If
 
         Dim c8 As New DataQueryCriteria
         c8.colname = "Activ_YN"
-        c8.op = DataqueryOps.Equals
+        c8.op = DataqueryOps._Equals
         c8.value = "Y"
 
         c7.NameSubQueryCriteria.Add(c8)
@@ -175,12 +175,12 @@ Partial Public Class V_ItemQueryHelper
         If Vendor_ID > 0 Then
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
             c7.NamedSubQuery = "Select Item_ID from VendorPartNo"
 
             Dim c11 As New DataQueryCriteria
             c11.colname = "Vendor_ID"
-            c11.op = DataqueryOps.Equals
+            c11.op = DataqueryOps._Equals
             c11.value = Vendor_ID
 
             c7.NameSubQueryCriteria.Add(c11)
@@ -188,14 +188,14 @@ Partial Public Class V_ItemQueryHelper
             If Default_YN Then
                 Dim c77 As New DataQueryCriteria
                 c77.colname = "Default_Vendor_YN"
-                c77.op = DataqueryOps.Equals
+                c77.op = DataqueryOps._Equals
                 c77.value = "Y"
                 c7.NameSubQueryCriteria.Add(c77)
             End If
 
             Dim c8 As New DataQueryCriteria
             c8.colname = "Activ_YN"
-            c8.op = DataqueryOps.Equals
+            c8.op = DataqueryOps._Equals
             c8.value = "Y"
 
             c7.NameSubQueryCriteria.Add(c8)
@@ -211,26 +211,26 @@ Partial Public Class V_ItemQueryHelper
         If Vendor_ID > 0 And VendorPartNo <> String.Empty Then
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
             c7.NamedSubQuery = "Select Item_ID from VendorPartNo"
 
             Dim c11 As New DataQueryCriteria
             c11.colname = "Vendor_ID"
-            c11.op = DataqueryOps.Equals
+            c11.op = DataqueryOps._Equals
             c11.value = Vendor_ID
 
             c7.NameSubQueryCriteria.Add(c11)
 
             Dim c77 As New DataQueryCriteria
             c77.colname = "VendorPartNo"
-            c77.op = DataqueryOps.Equals
+            c77.op = DataqueryOps._Equals
             c77.value = VendorPartNo
 
             c7.NameSubQueryCriteria.Add(c77)
 
             Dim c8 As New DataQueryCriteria
             c8.colname = "Activ_YN"
-            c8.op = DataqueryOps.Equals
+            c8.op = DataqueryOps._Equals
             c8.value = "Y"
 
             c7.NameSubQueryCriteria.Add(c8)
@@ -245,12 +245,12 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
             c7.NamedSubQuery = "Select Item_ID from VendorPartNo "
 
             Dim c8 As New DataQueryCriteria
             c8.colname = "Activ_YN"
-            c8.op = DataqueryOps.Equals
+            c8.op = DataqueryOps._Equals
             c8.value = "Y"
 
             c7.NameSubQueryCriteria.Add(c8)
@@ -268,7 +268,7 @@ Partial Public Class V_ItemQueryHelper
             ' "VendorPartNo in (...) and 1 = 1". For example, {"A1", "O'B"} gives "VendorPartNo in
             ' ('A1','O''B') and 1", compared to 1.
             c77.colname = "VendorPartNo in (" + nos.ToString + ") and 1"
-            c77.op = DataqueryOps.Equals
+            c77.op = DataqueryOps._Equals
             c77.value = 1
 
             c7.NameSubQueryCriteria.Add(c77)
@@ -289,15 +289,15 @@ Partial Public Class V_ItemQueryHelper
         Dim c77 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c77.colname = "TransmitToScale_YN"
         c77.value = "Y"
-        c77.op = DataqueryOps.Equals
+        c77.op = DataqueryOps._Equals
         c77.StartParen = True
-        c77.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+        c77.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         Dim c78 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c78.colname = "TransmitToScale_YN"
         c78.value = "A"
-        c78.op = DataqueryOps.Equals
+        c78.op = DataqueryOps._Equals
         c78.EndParen = True
-        c78.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+        c78.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End Sub
     Public Sub SetWhere_PriceStoreIdEquals(ByVal value As String)
         ' This replaces the select with the v_item_store view, so it must run before anything that
@@ -305,22 +305,22 @@ Partial Public Class V_ItemQueryHelper
         DataQuery.SelectStr = "Select * from v_item_store"
         Dim oquerycriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
         oquerycriteria.colname = "Store_ID"
-        oquerycriteria.op = DataqueryOps.Equals
+        oquerycriteria.op = DataqueryOps._Equals
         oquerycriteria.value = value
         oquerycriteria.StartParen = True
-        oquerycriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+        oquerycriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         ' Rows with Store_ID 0 are matched as well as rows for the requested store. Activ_YN
         ' closes the parenthesised group.
         Dim c811 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c811.colname = "Store_ID"
-        c811.op = DataqueryOps.Equals
+        c811.op = DataqueryOps._Equals
         c811.value = 0
-        c811.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+        c811.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
         Dim c8 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c8.colname = "Activ_YN"
-        c8.op = DataqueryOps.Equals
+        c8.op = DataqueryOps._Equals
         c8.value = "Y"
         c8.EndParen = True
 
@@ -340,7 +340,7 @@ Partial Public Class V_ItemQueryHelper
             ' text is split on spaces into one Contains criterion per word.
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 vals.Add(value.Substring(1, value.Length - 2))
-                _Op = DataqueryOps.Equals
+                _Op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 vals.Add(value.Substring(1, value.Length - 1))
                 _Op = DataqueryOps.EndsWith
@@ -371,7 +371,7 @@ Partial Public Class V_ItemQueryHelper
             ' for each word.
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 vals.Add(value.Substring(1, value.Length - 2))
-                _Op = DataqueryOps.Equals
+                _Op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 vals.Add(value.Substring(1, value.Length - 1))
                 _Op = DataqueryOps.EndsWith
@@ -389,10 +389,10 @@ Partial Public Class V_ItemQueryHelper
 
                 Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
                 c7.colname = "Item_ID"
-                c7.op = DataqueryOps.InSubQuery
+                c7.op = DataqueryOps.InQuery
                 c7.NamedSubQuery = "Select Item_ID from UPC"
                 c7.StartParen = True
-                c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+                c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim c11 As New DataQueryCriteria
                 c11.colname = "UPC_TX"
@@ -404,17 +404,17 @@ Partial Public Class V_ItemQueryHelper
                 Dim c8 As New DataQueryCriteria
                 c8.colname = "Activ_YN"
                 c8.value = "Y"
-                c8.op = DataqueryOps.Equals
+                c8.op = DataqueryOps._Equals
 
                 c7.NameSubQueryCriteria.Add(c8)
 
 
                 Dim c747 As DataQueryCriteria = DataQuery.NewQueryCriteria
                 c747.colname = "Item_ID"
-                c747.op = DataqueryOps.InSubQuery
+                c747.op = DataqueryOps.InQuery
                 c747.NamedSubQuery = "Select Item_ID from VendorPartNo"
                 c747.EndParen = True
-                c747.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+                c747.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
                 Dim c117 As New DataQueryCriteria
                 c117.colname = "VendorPartNo"
@@ -426,7 +426,7 @@ Partial Public Class V_ItemQueryHelper
                 Dim c87 As New DataQueryCriteria
                 c87.colname = "Activ_YN"
                 c87.value = "Y"
-                c87.op = DataqueryOps.Equals
+                c87.op = DataqueryOps._Equals
 
                 c747.NameSubQueryCriteria.Add(c87)
 
@@ -442,7 +442,7 @@ Partial Public Class V_ItemQueryHelper
             Dim vals As New List(Of String)
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 vals.Add(value.Substring(1, value.Length - 2))
-                _Op = DataqueryOps.Equals
+                _Op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 vals.Add(value.Substring(1, value.Length - 1))
                 _Op = DataqueryOps.EndsWith
@@ -462,20 +462,20 @@ Partial Public Class V_ItemQueryHelper
                 c2.value = item
                 c2.op = _Op
                 c2.StartParen = True
-                c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+                c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim c3 As DataQueryCriteria = DataQuery.NewQueryCriteria
                 c3.colname = "Style_TX"
                 c3.value = item
                 c3.op = _Op
-                c3.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+                c3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim c33 As DataQueryCriteria = DataQuery.NewQueryCriteria
                 c33.colname = "Desc_TX"
                 c33.value = item
                 c33.op = _Op
                 c33.EndParen = True
-                c33.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+                c33.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             Next
 
         End If
@@ -496,7 +496,7 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
 
             Dim subquery As String = String.Empty
 
@@ -522,7 +522,7 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Parent_Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
 
             Dim subquery As String = String.Empty
 
@@ -547,7 +547,7 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "UPC_TX"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
 
             Dim subquery As String = String.Empty
 
@@ -574,7 +574,7 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.InSubQuery
+            c7.op = DataqueryOps.InQuery
 
             Dim subquery As String = String.Empty
 
@@ -589,15 +589,15 @@ Partial Public Class V_ItemQueryHelper
 
 
             c7.NamedSubQuery = subquery
-            c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+            c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         Else
             ' An empty list still adds a filter, Item_ID = 0, instead of adding none, so the query
             ' stays restricted.
             Dim c7 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c7.colname = "Item_ID"
-            c7.op = DataqueryOps.Equals
+            c7.op = DataqueryOps._Equals
             c7.value = 0
-            c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition.And
+            c7.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
 
 
@@ -609,14 +609,14 @@ Partial Public Class V_ItemQueryHelper
         Dim c2 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c2.colname = "Invatron_Code_TX"
         c2.value = "BC"
-        c2.op = DataqueryOps.Equals
-        c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+        c2.op = DataqueryOps._Equals
+        c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         c2.StartParen = True
 
         Dim c3 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c3.colname = "Invatron_Code_TX"
         c3.value = "LB"
-        c3.op = DataqueryOps.Equals
+        c3.op = DataqueryOps._Equals
         c3.EndParen = True
     End Sub
 
@@ -627,14 +627,14 @@ Partial Public Class V_ItemQueryHelper
         Dim c2 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c2.colname = "PLU_TX"
         c2.value = value
-        c2.op = DataqueryOps.Equals
-        c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+        c2.op = DataqueryOps._Equals
+        c2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         c2.StartParen = True
 
         Dim c6 As DataQueryCriteria = DataQuery.NewQueryCriteria
         c6.colname = "Parent_Item_ID"
         c6.value = value1
-        c6.op = DataqueryOps.Equals
+        c6.op = DataqueryOps._Equals
         c6.EndParen = True
     End Sub
 
@@ -644,7 +644,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
 
         Else
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -664,7 +664,7 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c2 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c2.colname = "Item_ID"
-            c2.op = DataqueryOps.InSubQuery
+            c2.op = DataqueryOps.InQuery
             ' The values are passed as they are, without the decimal formatting used by the List2
             ' methods.
             c2.StaticInValues = values
@@ -683,7 +683,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 
         Else
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -714,7 +714,7 @@ Partial Public Class V_ItemQueryHelper
 
         Else
             ' This differs from SetWhere_Name_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -727,13 +727,13 @@ Partial Public Class V_ItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -742,7 +742,7 @@ Partial Public Class V_ItemQueryHelper
 
             Dim c2 As DataQueryCriteria = DataQuery.NewQueryCriteria
             c2.colname = "Name_TX"
-            c2.op = DataqueryOps.InSubQuery
+            c2.op = DataqueryOps.InQuery
             c2.StaticInValues = values
         End If
     End Sub
@@ -758,7 +758,7 @@ Partial Public Class V_ItemQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 
         Else
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)
@@ -789,7 +789,7 @@ Partial Public Class V_ItemQueryHelper
 
         Else
             ' This differs from SetWhere_Desc_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -19,7 +19,7 @@ Public Class V_ItemSaleQueryHelper
             ' Zero counts as "no filter" here, so "0" or "0.00" adds nothing and a search for
             ' rows equal to zero cannot be built with this method.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -34,7 +34,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -51,7 +51,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Qty", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Qty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -62,7 +62,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Qty", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                m_DataQuery.AddCriteria("Qty", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -77,7 +77,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Total", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Total", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -88,7 +88,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Total", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                m_DataQuery.AddCriteria("Total", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -103,7 +103,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -114,7 +114,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -131,7 +131,7 @@ Public Class V_ItemSaleQueryHelper
             ' IsDate and the Date conversion follow the current culture, so text such as
             ' "03/04" depends on the machine's regional settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Sale_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
             End If
         End If
 
@@ -164,7 +164,7 @@ Public Class V_ItemSaleQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -182,7 +182,7 @@ Public Class V_ItemSaleQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DT"
                     .value = CType(value, DateTime)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -195,7 +195,7 @@ Public Class V_ItemSaleQueryHelper
     ''' inclusive.
     ''' </summary>
     Public Sub SetWhere_Sale_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.GreaterThanOrEqual)
+        m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     'Null
@@ -207,7 +207,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -218,7 +218,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -233,7 +233,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Dol_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dol_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -244,7 +244,7 @@ Public Class V_ItemSaleQueryHelper
         If ((Not value Is Nothing) _
                     AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Dol_Sold_NR", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                m_DataQuery.AddCriteria("Dol_Sold_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 

@@ -35,7 +35,7 @@ Inherits GalriVik.BaseQueryHelper
             ' "1E30" and CDbl reads it as non-zero, but it is beyond the Decimal range, so CDec
             ' throws OverflowException instead of skipping the filter. Fractions are kept as they
             ' are: "12.5" becomes 12.5D, not 12 or 13.
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -70,7 +70,7 @@ Inherits GalriVik.BaseQueryHelper
             ' class.
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Warehouse_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -111,7 +111,7 @@ Inherits GalriVik.BaseQueryHelper
         ' spaces. No trailing True is passed here, unlike the other single-value string matches in
         ' this region.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Inherits GalriVik.BaseQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' Column, value and operator are the same as in SetWhere_Warehouse_Name_TX_Equals. The
             ' trailing True is the only difference between the two calls.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -191,7 +191,7 @@ Inherits GalriVik.BaseQueryHelper
                 ' operator treats a Nothing string as equal to an empty one. No trailing True is
                 ' passed, so this branch matches the same way as
                 ' SetWhere_Warehouse_Name_TX_Equals.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 ' "SW" gives the same call as SetWhere_Warehouse_Name_TX_StartsWith.
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -202,7 +202,7 @@ Inherits GalriVik.BaseQueryHelper
                 ' "ENC" selects equality with the trailing True, the same call as
                 ' SetWhere_Warehouse_Name_TX_EqualsNoCase. An empty option never reaches this
                 ' test, because the "E" branch above takes it first.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -219,7 +219,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Warehouse_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -257,7 +257,7 @@ Inherits GalriVik.BaseQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' A numeric string beyond the Decimal range passes the guard above and then throws
             ' OverflowException in CDec.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -286,7 +286,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Item_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -324,7 +324,7 @@ Inherits GalriVik.BaseQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' The same Decimal conversion applies. A value such as "1E30" passes IsNumeric and
             ' then throws OverflowException.
-            m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -354,7 +354,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Inventory"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -392,7 +392,7 @@ Inherits GalriVik.BaseQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' CDec throws OverflowException for a numeric string outside the Decimal range, even
             ' though the guard above let it through.
-            m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -422,7 +422,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Warehouse_Location_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -457,7 +457,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Whitespace-only input adds nothing. Other input is passed untrimmed, so "A1 " and "A1"
         ' are different search values.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -508,7 +508,7 @@ Inherits GalriVik.BaseQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This is the same call as SetWhere_Location_Name_TX_Equals apart from the trailing
             ' True.
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -528,7 +528,7 @@ Inherits GalriVik.BaseQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' An empty or Nothing QueryOption lands here, because Visual Basic compares a
                 ' Nothing string as equal to an empty one.
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
@@ -536,7 +536,7 @@ Inherits GalriVik.BaseQueryHelper
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' "ENC" reaches this branch. An empty option has already been taken by the "E"
                 ' branch above.
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -553,7 +553,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Location_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -588,7 +588,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Blank input is skipped, and other input is passed untrimmed. No trailing True is passed,
         ' which sets this call apart from SetWhere_Name_TX_EqualsNoCase.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -636,7 +636,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_Name_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -656,14 +656,14 @@ Inherits GalriVik.BaseQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing, which the = operator
                 ' treats as empty.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Reached for "ENC" only, since an empty option is taken by the "E" branch first.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -679,7 +679,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -714,7 +714,7 @@ Inherits GalriVik.BaseQueryHelper
         ' UPC_TX is matched as a string, so leading zeros are kept: "0123" is searched as "0123",
         ' not as 123. Blank input is skipped.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -762,7 +762,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This is the same call as SetWhere_UPC_TX_Equals apart from the trailing True.
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -781,7 +781,7 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Empty and Nothing options land here as well as "E".
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
@@ -789,7 +789,7 @@ Inherits GalriVik.BaseQueryHelper
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch. An empty option has already gone to the "E"
                 ' branch.
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -806,7 +806,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "UPC_TX"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -843,7 +843,7 @@ Inherits GalriVik.BaseQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' A numeric string outside the Decimal range throws OverflowException in CDec after
             ' passing the guard.
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -870,7 +870,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Dept_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -905,7 +905,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Blank input is skipped, and other input is passed untrimmed. No trailing True is passed,
         ' unlike in SetWhere_Dept_EqualsNoCase.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -951,7 +951,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This is the same call as SetWhere_Dept_Equals apart from the trailing True.
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -970,14 +970,14 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing.
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch, because an empty option is taken earlier.
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -993,7 +993,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Dept"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1026,7 +1026,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         ' Blank input is skipped, and other input is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1071,7 +1071,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_Category_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1090,14 +1090,14 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing.
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch.
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1113,7 +1113,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Category"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1148,7 +1148,7 @@ Inherits GalriVik.BaseQueryHelper
         ' unfiltered.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' CDec throws OverflowException for a numeric string beyond the Decimal range.
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1174,7 +1174,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Category_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1207,7 +1207,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Sub_Category_Equals(ByVal value As String)
         ' Blank input is skipped, and other input is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1252,7 +1252,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Sub_Category_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_Sub_Category_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1271,14 +1271,14 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing.
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch.
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1294,7 +1294,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Sub_Category"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1329,7 +1329,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Sub_Category_ID unfiltered.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' CDec throws OverflowException for a numeric string beyond the Decimal range.
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1355,7 +1355,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Sub_Category_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1389,7 +1389,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Zero, blank, Nothing and non-numeric input add no criterion. "9" adds Mfg_ID = 9.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' CDec throws OverflowException for a numeric string beyond the Decimal range.
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1415,7 +1415,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Mfg_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1448,7 +1448,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mfg_Name_TX_Equals(ByVal value As String)
         ' Blank input is skipped, and other input is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1493,7 +1493,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mfg_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_Mfg_Name_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1512,14 +1512,14 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing.
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch.
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1535,7 +1535,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Mfg_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1570,7 +1570,7 @@ Inherits GalriVik.BaseQueryHelper
         ' unfiltered.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' CDec throws OverflowException for a numeric string beyond the Decimal range.
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1596,7 +1596,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Vendor_ID"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1629,7 +1629,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         ' Blank input is skipped, and other input is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1674,7 +1674,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_Vendor_Name_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1693,14 +1693,14 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1716,7 +1716,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Vendor_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1750,7 +1750,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Any non-blank string is accepted. Input is not limited to "Y" or "N", and "y" is passed
         ' as typed, without trimming.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1798,7 +1798,7 @@ Inherits GalriVik.BaseQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_Default_Vendor_YN_Equals only by the trailing True, so
             ' "y" and "Y" reach AddCriteria with different flags.
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1817,14 +1817,14 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing.
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch.
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1841,7 +1841,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "Default_Vendor_YN"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
@@ -1875,7 +1875,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Part numbers stay strings, so leading zeros and dashes are kept. Blank input is skipped,
         ' and other input is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1921,7 +1921,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This differs from SetWhere_VendorPartNo_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1940,14 +1940,14 @@ Inherits GalriVik.BaseQueryHelper
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", for an empty option and for Nothing.
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Only "ENC" reaches this branch.
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1963,7 +1963,7 @@ Inherits GalriVik.BaseQueryHelper
         If (values.Count > 0) Then
             Dim Criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             Criteria.colname = "VendorPartNo"
-            Criteria.op = GalriVik.DataqueryOps.IN_List
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub

@@ -22,7 +22,7 @@ Public Class V_LotDtlQueryHelper
         ' "abc" would throw InvalidCastException. A numeric string beyond the Decimal range, such
         ' as "1E30", passes every check here and then makes CDec throw OverflowException.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Lot_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -47,7 +47,7 @@ Public Class V_LotDtlQueryHelper
             ' NewQueryCriteria.
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Lot_Dtl_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -70,7 +70,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Lot_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -91,7 +91,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Lot_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -110,7 +110,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -130,7 +130,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Item_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scan_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -187,7 +187,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -202,13 +202,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -220,7 +220,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Scan_TX"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -240,7 +240,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amount_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -260,7 +260,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Amount_NR"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -279,7 +279,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -299,7 +299,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Qty_NR"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -317,7 +317,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ExtPrice_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -337,7 +337,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "ExtPrice"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -356,7 +356,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -386,7 +386,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -399,13 +399,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -417,7 +417,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Creat_BY"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -437,7 +437,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -462,7 +462,7 @@ Public Class V_LotDtlQueryHelper
                 Qce.colname = "Creat_DT"
                 Qce.value = CDate(StartValue)
                 Qce.Endvalue = CDate(EndValue)
-                Qce.op = DataqueryOps.Range
+                Qce.op = DataqueryOps.Between
                 Qce.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 'leave this in here to catch invalid end date value
@@ -471,7 +471,7 @@ Public Class V_LotDtlQueryHelper
                 ' the start date matches the whole day when truncation is applied.
                 Qc.colname = "Creat_DT"
                 Qc.value = CDate(StartValue)
-                Qc.op = DataqueryOps.Equals
+                Qc.op = DataqueryOps._Equals
                 Qc.TruncDate = TruncDateField
                 Qc.DataType = "DateTime"
             End If
@@ -487,7 +487,7 @@ Public Class V_LotDtlQueryHelper
             Dim Qb As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             Qb.colname = "Creat_DT"
             Qb.value = CDate(value)
-            Qb.op = DataqueryOps.Equals
+            Qb.op = DataqueryOps._Equals
             Qb.TruncDate = True
             Qb.DataType = "DateTime"
         End If
@@ -525,7 +525,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -555,7 +555,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -568,13 +568,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -586,7 +586,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Mod_BY"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -605,7 +605,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -627,14 +627,14 @@ Public Class V_LotDtlQueryHelper
                 Qce.colname = "Mod_DT"
                 Qce.value = CDate(StartValue)
                 Qce.Endvalue = CDate(EndValue)
-                Qce.op = DataqueryOps.Range
+                Qce.op = DataqueryOps.Between
                 Qce.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 'leave this in here to catch invalid end date value
                 Dim Qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 Qc.colname = "Mod_DT"
                 Qc.value = CDate(StartValue)
-                Qc.op = DataqueryOps.Equals
+                Qc.op = DataqueryOps._Equals
                 Qc.TruncDate = TruncDateField
                 Qc.DataType = "DateTime"
             End If
@@ -650,7 +650,7 @@ Public Class V_LotDtlQueryHelper
             Dim Qb As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             Qb.colname = "Mod_DT"
             Qb.value = CDate(value)
-            Qb.op = DataqueryOps.Equals
+            Qb.op = DataqueryOps._Equals
             Qb.TruncDate = True
             Qb.DataType = "DateTime"
         End If
@@ -680,7 +680,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -710,7 +710,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -723,13 +723,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -741,7 +741,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Activ_YN"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -760,7 +760,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -790,7 +790,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -803,13 +803,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -821,7 +821,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Name_TX"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -840,7 +840,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -870,7 +870,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -883,13 +883,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -901,7 +901,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Desc_TX"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -920,7 +920,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -947,7 +947,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -960,13 +960,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -978,7 +978,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Style_TX"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -997,7 +997,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1024,7 +1024,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1037,13 +1037,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1055,7 +1055,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Size_TX"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1074,7 +1074,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1094,7 +1094,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Category_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1112,7 +1112,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1132,7 +1132,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Sub_Category_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1150,7 +1150,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1170,7 +1170,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Color_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1188,7 +1188,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1208,7 +1208,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Mfg_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1226,7 +1226,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Custom_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1246,7 +1246,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Ref_Custom_ID"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1265,7 +1265,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1292,7 +1292,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1305,13 +1305,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1323,7 +1323,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Ref_Item_CD"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1342,7 +1342,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1362,7 +1362,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Ref_Unit_CD"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1381,7 +1381,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1408,7 +1408,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1421,13 +1421,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1439,7 +1439,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Unit_Name_TX"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1457,7 +1457,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Session_ID_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1484,7 +1484,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Session_ID_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1497,13 +1497,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Session_ID_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1515,7 +1515,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "Session_ID_TX"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1534,7 +1534,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserNum_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1561,7 +1561,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserNum_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1574,13 +1574,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1592,7 +1592,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "UserNum"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub
@@ -1611,7 +1611,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserName_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1638,7 +1638,7 @@ Public Class V_LotDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserName_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1651,13 +1651,13 @@ Public Class V_LotDtlQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1669,7 +1669,7 @@ Public Class V_LotDtlQueryHelper
         If values.Count > 0 Then
             Dim Qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Qc.colname = "UserName"
-            Qc.op = DataqueryOps.IN_List
+            Qc.op = DataqueryOps.InQuery
             Qc.StaticInValues = values
         End If
     End Sub

@@ -24,8 +24,8 @@ Public Class V_LotQueryHelper
 			Dim dqc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			dqc1.colname = "Store_ID"
 			dqc1.value = value
-			dqc1.op = GalriVik.DataqueryOps.EqualsCriteria
-			dqc1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR_Condition
+			dqc1.op = GalriVik.DataqueryOps._Equals
+			dqc1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 			' StartParen here and EndParen on dqc2 mark the first and last criteria of the
 			' group. Keep dqc1 first and dqc2 last when reordering or adding terms.
 			dqc1.StartParen = True
@@ -34,13 +34,13 @@ Public Class V_LotQueryHelper
 			dqc0.colname = "Store_ID"
 			' Stored as an Integer, while dqc1 keeps the caller's string as given.
 			dqc0.value = CInt(0)
-			dqc0.op = GalriVik.DataqueryOps.EqualsCriteria
-			dqc0.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR_Condition
+			dqc0.op = GalriVik.DataqueryOps._Equals
+			dqc0.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 			
 			Dim dqc2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 			dqc2.colname = "Store_ID"
-			dqc2.op = GalriVik.DataqueryOps.IsNullCriteria
-			dqc2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND_Condition
+			dqc2.op = GalriVik.DataqueryOps.IsNull
+			dqc2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 			dqc2.EndParen = True
 
 		End If
@@ -54,7 +54,7 @@ Public Class V_LotQueryHelper
 		
 		Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
 		dqc.colname = "Item_ID"
-		dqc.op = GalriVik.DataqueryOps.SubQuery
+		dqc.op = GalriVik.DataqueryOps.InQuery
 		
 		Dim SubQueryValue As String = string.Empty
 		' Joins the IDs exactly as given, with no quoting or trimming: {"12", "15"} becomes
@@ -71,7 +71,7 @@ Public Class V_LotQueryHelper
 		' The joined list goes into NamedSubQuery together with the SubQuery operator, not
 		' into value.
 		dqc.NamedSubQuery = SubQueryValue
-		dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND_Condition
+		dqc.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 		
 	End If
 	End Sub
@@ -82,7 +82,7 @@ Public Class V_LotQueryHelper
 	''' CDec sends the value as a Decimal.
 	''' </summary>
 	Public Sub SetWhere_Lot_ID_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Lot_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	''' <summary>
@@ -90,7 +90,7 @@ Public Class V_LotQueryHelper
 	''' greater than 0.
 	''' </summary>
 	Public Sub SetWhere_Lot_ID_GreaterThan(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Lot_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Lot_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	
 	''' <summary>
@@ -98,7 +98,7 @@ Public Class V_LotQueryHelper
 	''' value argument.
 	''' </summary>
 	Public Sub SetWhere_Lot_ID_IsNull()
-		m_DataQuery.AddCriteria("Lot_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Lot_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -107,7 +107,7 @@ Public Class V_LotQueryHelper
 	''' A1 " stays " A1 ".
 	''' </summary>
 	Public Sub SetWhere_Lot_Name_TX_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Lot_Name_TX_Contains(ByVal value As String)
@@ -127,7 +127,7 @@ Public Class V_LotQueryHelper
 	''' EndsWith filters also pass.
 	''' </summary>
 	Public Sub SetWhere_Lot_Name_TX_EqualsNoCase(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -140,19 +140,19 @@ Public Class V_LotQueryHelper
 			If QueryOption = "C" Then 
 				m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then 
 				m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 	
 	Public Sub SetWhere_Lot_Name_TX_IsNull() 
-		m_DataQuery.AddCriteria("Lot_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Lot_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -160,15 +160,15 @@ Public Class V_LotQueryHelper
 	''' A Vendor_ID of 0 is skipped, just as in the other _Equals filters on numeric IDs.
 	''' </summary>
 	Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	
 	Public Sub SetWhere_Vendor_ID_IsNull()
-		m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -177,7 +177,7 @@ Public Class V_LotQueryHelper
 	''' differently on a machine with another culture.
 	''' </summary>
 	Public Sub SetWhere_Receipt_DT_Equals(ByVal value As String) 
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then m_DataQuery.AddCriteria("Receipt_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then m_DataQuery.AddCriteria("Receipt_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
        End Sub
 
@@ -206,7 +206,7 @@ Public Class V_LotQueryHelper
                    dqc0.colname = "Receipt_DT"
                    dqc0.value = CDate(StartValue)
                    dqc0.Endvalue = CDate(EndValue)
-                   dqc0.op = GalriVik.DataqueryOps.BetweenCriteria
+                   dqc0.op = GalriVik.DataqueryOps.Between
                    ' TruncDateField decides whether the time of day takes part in the Between
                    ' test.
                    dqc0.TruncDate = TruncDateField
@@ -214,7 +214,7 @@ Public Class V_LotQueryHelper
                    Dim dqc0 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                    dqc0.colname = "Receipt_DT"
                    dqc0.value = CDate(StartValue)
-                   dqc0.op = GalriVik.DataqueryOps.EqualsCriteria
+                   dqc0.op = GalriVik.DataqueryOps._Equals
                    dqc0.TruncDate = TruncDateField
 				
                    ' DataType is set only on this branch. The Between branch above leaves it as
@@ -232,7 +232,7 @@ Public Class V_LotQueryHelper
 			Dim dqc0 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			dqc0.colname = "Receipt_DT"
 			dqc0.value = CDate(value)
-			dqc0.op = GalriVik.DataqueryOps.EqualsCriteria
+			dqc0.op = GalriVik.DataqueryOps._Equals
 			dqc0.TruncDate = True
 			dqc0.DataType = "DateTime"
 		End If
@@ -243,11 +243,11 @@ Public Class V_LotQueryHelper
 	''' call adds a filter.
 	''' </summary>
 	Public Sub SetWhere_Receipt_DT_GreaterThan(ByVal value As DateTime) 
-		m_DataQuery.AddCriteria("Receipt_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+		m_DataQuery.AddCriteria("Receipt_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	
 	Public Sub SetWhere_Receipt_DT_IsNull()
-		m_DataQuery.AddCriteria("Receipt_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Receipt_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -255,18 +255,18 @@ Public Class V_LotQueryHelper
 	''' A cost of 0 cannot be matched through this method, because zero means "no filter" here.
 	''' </summary>
 	Public Sub SetWhere_Lot_Cost_NR_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Lot_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Lot_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	''' <summary>
 	''' The string is passed unconverted, and zero is accepted.
 	''' </summary>
 	Public Sub SetWhere_Lot_Cost_NR_GreaterThan(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Lot_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Lot_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	
 	Public Sub SetWhere_Lot_Cost_NR_IsNull()
-		m_DataQuery.AddCriteria("Lot_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Lot_Cost_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -274,7 +274,7 @@ Public Class V_LotQueryHelper
 	''' Flag values are not limited to Y or N. Any non-blank text is compared as given.
 	''' </summary>
 	Public Sub SetWhere_Lot_Completed_YN_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Lot_Completed_YN_Contains(ByVal value As String)
@@ -290,7 +290,7 @@ Public Class V_LotQueryHelper
 	End Sub
 	
 	Public Sub SetWhere_Lot_Completed_YN_EqualsNoCase(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -302,19 +302,19 @@ Public Class V_LotQueryHelper
 			If QueryOption = "C" Then 
 				m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then 
 				m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 	
 	Public Sub SetWhere_Lot_Completed_YN_IsNull() 
-		m_DataQuery.AddCriteria("Lot_Completed_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Lot_Completed_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -323,15 +323,15 @@ Public Class V_LotQueryHelper
 	''' also covers 0 and null.
 	''' </summary>
 	Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	
 	Public Sub SetWhere_Store_ID_IsNull()
-		m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -340,7 +340,7 @@ Public Class V_LotQueryHelper
        ''' trimmed.
        ''' </summary>
        Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
-           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
        End Sub
 
        Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -356,7 +356,7 @@ Public Class V_LotQueryHelper
        End Sub
        
        Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
-           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
        End Sub
        
        ''' <summary>
@@ -368,19 +368,19 @@ Public Class V_LotQueryHelper
                If QueryOption = "C" Then 
 		        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-		        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+		        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                ElseIf QueryOption = "SW" Then 
 		        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                ElseIf QueryOption = "EW" Then 
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                End If
            End If
        End Sub
        
        Public Sub SetWhere_Creat_BY_IsNull() 
-           m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+           m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
            
        End Sub
        
@@ -388,7 +388,7 @@ Public Class V_LotQueryHelper
        ''' Compares the full date and time with no truncation. Use _DateTrunc to match a whole day.
        ''' </summary>
        Public Sub SetWhere_Creat_DT_Equals(ByVal value As String) 
-           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
        End Sub
 
@@ -417,13 +417,13 @@ Public Class V_LotQueryHelper
                    dqc0.colname = "Creat_DT"
                    dqc0.value = CDate(StartValue)
                    dqc0.Endvalue = CDate(EndValue)
-                   dqc0.op = GalriVik.DataqueryOps.BetweenCriteria
+                   dqc0.op = GalriVik.DataqueryOps.Between
                    dqc0.TruncDate = TruncDateField
                ElseIf (IsDate(StartValue)) Then
                    Dim dqc0 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                    dqc0.colname = "Creat_DT"
                    dqc0.value = CDate(StartValue)
-                   dqc0.op = GalriVik.DataqueryOps.EqualsCriteria
+                   dqc0.op = GalriVik.DataqueryOps._Equals
                    dqc0.TruncDate = TruncDateField
 				
                    ' DataType is set only on this branch, not on the Between branch above.
@@ -439,7 +439,7 @@ Public Class V_LotQueryHelper
                Dim dqc0 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                dqc0.colname = "Creat_DT"
                dqc0.value = CDate(value)
-               dqc0.op = GalriVik.DataqueryOps.EqualsCriteria
+               dqc0.op = GalriVik.DataqueryOps._Equals
                dqc0.TruncDate = True
                dqc0.DataType = "DateTime"
            End If
@@ -449,16 +449,16 @@ Public Class V_LotQueryHelper
        ''' Takes a DateTime with no blank or parse check, so every call adds a filter.
        ''' </summary>
        Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime) 
-           m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+           m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
        End Sub
        
        Public Sub SetWhere_Creat_DT_IsNull()
-           m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+           m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
            
        End Sub
        
        Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
-           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
        End Sub
 
        Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -474,7 +474,7 @@ Public Class V_LotQueryHelper
        End Sub
        
        Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
-           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
        End Sub
        
        ''' <summary>
@@ -486,19 +486,19 @@ Public Class V_LotQueryHelper
                If QueryOption = "C" Then 
 		        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-		        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+		        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                ElseIf QueryOption = "SW" Then 
 		        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
                ElseIf QueryOption = "EW" Then 
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
                End If
            End If
        End Sub
        
        Public Sub SetWhere_Mod_BY_IsNull() 
-           m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+           m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
            
        End Sub
        
@@ -506,7 +506,7 @@ Public Class V_LotQueryHelper
        ''' Compares the full date and time with no truncation. Use _DateTrunc to match a whole day.
        ''' </summary>
        Public Sub SetWhere_Mod_DT_Equals(ByVal value As String) 
-           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCriteria)
+           If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
        End Sub
 
@@ -535,13 +535,13 @@ Public Class V_LotQueryHelper
                    dqc0.colname = "Mod_DT"
                    dqc0.value = CDate(StartValue)
                    dqc0.Endvalue = CDate(EndValue)
-                   dqc0.op = GalriVik.DataqueryOps.BetweenCriteria
+                   dqc0.op = GalriVik.DataqueryOps.Between
                    dqc0.TruncDate = TruncDateField
                ElseIf (IsDate(StartValue)) Then
                    Dim dqc0 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                    dqc0.colname = "Mod_DT"
                    dqc0.value = CDate(StartValue)
-                   dqc0.op = GalriVik.DataqueryOps.EqualsCriteria
+                   dqc0.op = GalriVik.DataqueryOps._Equals
                    dqc0.TruncDate = TruncDateField
 				
                    ' DataType is set only on this branch, not on the Between branch above.
@@ -557,7 +557,7 @@ Public Class V_LotQueryHelper
                Dim dqc0 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                dqc0.colname = "Mod_DT"
                dqc0.value = CDate(value)
-               dqc0.op = GalriVik.DataqueryOps.EqualsCriteria
+               dqc0.op = GalriVik.DataqueryOps._Equals
                dqc0.TruncDate = True
                dqc0.DataType = "DateTime"
            End If
@@ -567,11 +567,11 @@ Public Class V_LotQueryHelper
        ''' Takes a DateTime with no blank or parse check, so every call adds a filter.
        ''' </summary>
        Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime) 
-           m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThanCriteria)
+           m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
        End Sub
        
        Public Sub SetWhere_Mod_DT_IsNull()
-           m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNullCriteria)
+           m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
            
        End Sub
        
@@ -579,7 +579,7 @@ Public Class V_LotQueryHelper
 	''' Flag values are not limited to Y or N. Any non-blank text is compared as given.
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -595,7 +595,7 @@ Public Class V_LotQueryHelper
 	End Sub
 	
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -606,23 +606,23 @@ Public Class V_LotQueryHelper
 			If QueryOption = "C" Then 
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then 
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 	
 	Public Sub SetWhere_Activ_YN_IsNull() 
-		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -638,7 +638,7 @@ Public Class V_LotQueryHelper
 	End Sub
 	
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -650,19 +650,19 @@ Public Class V_LotQueryHelper
 			If QueryOption = "C" Then 
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then 
 				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 	
 	Public Sub SetWhere_Vendor_Name_TX_IsNull() 
-		m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -670,18 +670,18 @@ Public Class V_LotQueryHelper
 	''' A value of 0 is skipped, and CDec sends it as a Decimal.
 	''' </summary>
 	Public Sub SetWhere_Inventory_Receive_ID_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Inventory_Receive_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	''' <summary>
 	''' Zero is accepted here, and the string is passed unconverted.
 	''' </summary>
 	Public Sub SetWhere_Inventory_Receive_ID_GreaterThan(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	
 	Public Sub SetWhere_Inventory_Receive_ID_IsNull()
-		m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
@@ -690,23 +690,23 @@ Public Class V_LotQueryHelper
 	''' filter" here.
 	''' </summary>
 	Public Sub SetWhere_Box_Qty_NR_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Box_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then m_DataQuery.AddCriteria("Box_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 	
 	''' <summary>
 	''' Zero is accepted, so "0" gives Box_Qty_NR greater than 0.
 	''' </summary>
 	Public Sub SetWhere_Box_Qty_NR_GreaterThan(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Box_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then m_DataQuery.AddCriteria("Box_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
 	End Sub
 	
 	Public Sub SetWhere_Box_Qty_NR_IsNull()
-		m_DataQuery.AddCriteria("Box_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Box_Qty_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	
 	Public Sub SetWhere_Ref_Lot_CD_Equals(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	Public Sub SetWhere_Ref_Lot_CD_Contains(ByVal value As String)
@@ -722,7 +722,7 @@ Public Class V_LotQueryHelper
 	End Sub
 	
 	Public Sub SetWhere_Ref_Lot_CD_EqualsNoCase(ByVal value As String)
-		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+		If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 	
 	''' <summary>
@@ -733,19 +733,19 @@ Public Class V_LotQueryHelper
 			If QueryOption = "C" Then 
 				m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps.EqualsCriteria)
+				m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then 
 			m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then 
 				m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 
-				m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps.EqualsCriteria, True)
+				m_DataQuery.AddCriteria("Ref_Lot_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 	
 	Public Sub SetWhere_Ref_Lot_CD_IsNull() 
-		m_DataQuery.AddCriteria("Ref_Lot_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNullCriteria)
+		m_DataQuery.AddCriteria("Ref_Lot_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
 		
 	End Sub
 	

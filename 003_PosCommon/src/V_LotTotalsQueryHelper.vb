@@ -11,7 +11,7 @@ Public Class V_LotTotalsQueryHelper
         ' Blank, non-numeric or zero input adds no condition, so "0" can never filter for Lot_ID =
         ' 0.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.addCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.addCriteria("Lot_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -29,7 +29,7 @@ Public Class V_LotTotalsQueryHelper
 
     Public Sub SetWhere_LotTotal_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.addCriteria("LotTotal", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.addCriteria("LotTotal", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 

@@ -16,7 +16,7 @@ Public Class V_MfgDiscountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(ByVal value As String)
@@ -40,7 +40,7 @@ Public Class V_MfgDiscountQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -52,10 +52,10 @@ Public Class V_MfgDiscountQueryHelper
             ' The first matching Case wins, so an empty QueryOption runs the "E" branch.
             Select Case QueryOption
                 Case "C" : m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
-                Case "E", "" : m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EqualTo)
+                Case "E", "" : m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
                 Case "SW" : m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW" : m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
-                Case "ENC", "" : m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EqualTo, True)
+                Case "ENC", "" : m_DataQuery.addCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
                 Case Else : 'do nothing
             End Select
         End If
@@ -68,7 +68,7 @@ Public Class V_MfgDiscountQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ref_Sale_Dtl_CD"
-                .op = DataqueryOps.StaticInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -85,7 +85,7 @@ Public Class V_MfgDiscountQueryHelper
         ' Zero is skipped, so "0" adds no condition; the accepted value is converted to Decimal
         ' first.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.addCriteria("Amount", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.addCriteria("Amount", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -103,7 +103,7 @@ Public Class V_MfgDiscountQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Amount"
-                .op = DataqueryOps.StaticInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -118,7 +118,7 @@ Public Class V_MfgDiscountQueryHelper
 
     Public Sub SetWhere_name_tx_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_name_tx_Contains(ByVal value As String)
@@ -138,17 +138,17 @@ Public Class V_MfgDiscountQueryHelper
     End Sub
     Public Sub SetWhere_name_tx_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_name_tx(ByVal value As String, ByVal QueryOption As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             Select Case QueryOption
                 Case "C" : m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps.Contains, True)
-                Case "E", "" : m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps.EqualTo)
+                Case "E", "" : m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps._Equals)
                 Case "SW" : m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW" : m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps.EndsWith, True)
-                Case "ENC", "" : m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps.EqualTo, True)
+                Case "ENC", "" : m_DataQuery.addCriteria("name_tx", value, "String", DataqueryOps._Equals, True)
                 Case Else : 'do nothing
             End Select
         End If
@@ -157,7 +157,7 @@ Public Class V_MfgDiscountQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "name_tx"
-                .op = DataqueryOps.StaticInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -173,7 +173,7 @@ Public Class V_MfgDiscountQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         ' Same zero rule as Amount: "0" adds no condition.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.addCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.addCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -187,7 +187,7 @@ Public Class V_MfgDiscountQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Store_ID"
-                .op = DataqueryOps.StaticInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -203,7 +203,7 @@ Public Class V_MfgDiscountQueryHelper
     Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
         ' IsDate is checked first so CDate is only reached with text that parses as a date.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.addCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.addCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sale_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -227,7 +227,7 @@ Public Class V_MfgDiscountQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.EqualTo
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -242,7 +242,7 @@ Public Class V_MfgDiscountQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.EqualTo
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With

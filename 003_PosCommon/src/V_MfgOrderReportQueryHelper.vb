@@ -17,7 +17,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' skipped. This path goes through AddCriteria and sets no TruncDate flag, unlike
         ' SetWhere_Mfg_Order_DT_DateTrunc.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mfg_Order_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Mfg_Order_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -50,7 +50,7 @@ Public Class V_MfgOrderReportQueryHelper
                      ' above uses the same rules, so this cast does not throw.
                      .Value = CDate(StartValue)
                      .EndValue = CDate(EndValue)
-                     .Op = GalriVik.DataqueryOps.InRange
+                     .Op = GalriVik.DataqueryOps.Between
                      ' The flag is passed through unchanged. The two-argument overload always
                      ' supplies True.
                      .TruncDate = TruncDateField
@@ -62,7 +62,7 @@ Public Class V_MfgOrderReportQueryHelper
                     With m_DataQuery.NewQueryCriteria
                          .ColName = "Mfg_Order_DT"
                          .Value = CDate(StartValue)
-                         .Op = GalriVik.DataqueryOps.EQUALS
+                         .Op = GalriVik.DataqueryOps._Equals
                          .TruncDate = TruncDateField
                          .DataType = "DateTime"
                     End With
@@ -85,7 +85,7 @@ Public Class V_MfgOrderReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                      .ColName = "Mfg_Order_DT"
                      .Value = CDate(value)
-                     .Op = GalriVik.DataqueryOps.EQUALS
+                     .Op = GalriVik.DataqueryOps._Equals
                      .TruncDate = True
                      .DataType = "DateTime"
                 End With
@@ -145,7 +145,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' non-numeric text would throw. The zero test uses Double but the stored value is Decimal,
         ' so a number longer than 29 digits passes both checks and then overflows in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Mfg_Order_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -169,9 +169,9 @@ Public Class V_MfgOrderReportQueryHelper
         ' values must not be Nothing, because Count is read without a check. An empty list adds no
         ' criterion. Entries are not tested for being numeric.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Mfg_Order_ID"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -208,7 +208,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' untrimmed, so " A1" keeps its leading space. This is the only string method that omits
         ' the trailing True flag.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -251,7 +251,7 @@ Public Class V_MfgOrderReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The operator is the same as in Equals. The trailing True flag is the only difference
             ' between the two methods.
-            m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -271,14 +271,14 @@ Public Class V_MfgOrderReportQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' VB's = on String treats Nothing as equal to an empty string, so a Nothing
                 ' QueryOption also lands in this branch.
-                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC builds the same criterion as SetWhere_Ref_Mfg_Order_Sts_CD_EqualsNoCase.
-                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Mfg_Order_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -291,9 +291,9 @@ Public Class V_MfgOrderReportQueryHelper
         ' values must not be Nothing, because Count is read before any check. An empty list adds
         ' no criterion.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Ref_Mfg_Order_Sts_CD"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -329,7 +329,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' Whitespace-only text adds nothing. Passing text is stored as given, without trimming,
         ' and without the trailing True flag.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -368,7 +368,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Mfg_Order_Name_TX_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -386,13 +386,13 @@ Public Class V_MfgOrderReportQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption reaches this branch, giving equality without the
                 ' True flag.
-                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mfg_Order_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -404,9 +404,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Count is read directly, so values must not be Nothing. An empty list is a no-op.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Mfg_Order_Name_TX"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -441,7 +441,7 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' A blank or whitespace-only Status adds no criterion. Other values go through untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -480,7 +480,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Status_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -497,13 +497,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing QueryOption compares equal to String.Empty and lands here.
-                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Status", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -515,9 +515,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing, because Count is read unguarded. An empty list adds nothing.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Status"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -553,7 +553,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' "0", "0.00" and "-0" are skipped like blanks. Text beyond Decimal's range passes
         ' IsNumeric and the zero test, then overflows in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Mfg_Order_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -576,9 +576,9 @@ Public Class V_MfgOrderReportQueryHelper
         ' values must not be Nothing. An empty list is ignored, and entries are not checked for
         ' being numeric.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Mfg_Order_Dtl_ID"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -614,7 +614,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' A value that CDbl reads as zero adds no criterion, so Item_ID zero cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -636,9 +636,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' A Nothing list raises an error at Count. An empty list adds no criterion.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Item_ID"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -674,7 +674,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' A quantity that reads as zero is skipped like a blank, so this method cannot select rows
         ' whose Qty_NR equals zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -697,9 +697,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing. An empty list adds nothing.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Qty_NR"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -735,7 +735,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' A cost that reads as zero, such as "0.00", adds no criterion, so zero-cost rows cannot
         ' be selected through this method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -757,9 +757,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Count is read unguarded, so values must not be Nothing. An empty list is a no-op.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Cost_NR"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -795,7 +795,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' Zero counts as blank. Text longer than 29 digits passes the checks and then overflows in
         ' CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -817,9 +817,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing. An empty list adds no criterion.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Location_ID"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -854,7 +854,7 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Whitespace-only text adds nothing. Passing text keeps its surrounding spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -893,7 +893,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -910,13 +910,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption ends up here.
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -928,9 +928,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing, because Count is read unguarded. An empty list is ignored.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Style_TX"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -965,7 +965,7 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Blank or whitespace-only text is skipped. Other text is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1004,7 +1004,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1020,13 +1020,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption reaches this branch.
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1038,9 +1038,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing. An empty list adds no criterion.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Size_TX"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1076,7 +1076,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' Zero, in any spelling that CDbl reads as zero, adds no criterion. Text beyond Decimal's
         ' range overflows in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -1098,9 +1098,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Count is read without a check, so values must not be Nothing. An empty list is ignored.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Mfg_ID"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1135,7 +1135,7 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' A Color_ID that reads as zero is skipped like a blank.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -1157,9 +1157,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing. An empty list adds nothing.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Color_ID"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1194,7 +1194,7 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Whitespace-only text is treated as blank. Passing text is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1233,7 +1233,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1249,13 +1249,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption lands in this branch.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1267,9 +1267,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing. An empty list adds no criterion.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Vendor_Name_TX"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1304,7 +1304,7 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Blank or whitespace-only text is skipped. Passing text keeps any surrounding spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1343,7 +1343,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1360,13 +1360,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption reaches here.
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1378,9 +1378,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Count is read unguarded, so values must not be Nothing. An empty list is a no-op.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Color_Name_TX"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1416,7 +1416,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' ItemNum is matched as text, not as a number, so " 12" and "12" are different values.
         ' Whitespace-only input adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1456,7 +1456,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1472,13 +1472,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption takes this branch.
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1491,9 +1491,9 @@ Public Class V_MfgOrderReportQueryHelper
         ' values must not be Nothing. An empty list adds no criterion. Entries are compared as
         ' text.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "ItemNum"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1528,7 +1528,7 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Whitespace-only text adds nothing. Passing text is stored untrimmed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1567,7 +1567,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1583,13 +1583,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption ends up here.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1601,9 +1601,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' Count is read without a check, so values must not be Nothing. An empty list is ignored.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Name_TX"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1639,7 +1639,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' Location is the text column, separate from Location_ID. Whitespace-only input adds
         ' nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1678,7 +1678,7 @@ Public Class V_MfgOrderReportQueryHelper
     Public Sub SetWhere_Location_EqualsNoCase(ByVal value as String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1694,13 +1694,13 @@ Public Class V_MfgOrderReportQueryHelper
                 m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' A Nothing or empty QueryOption reaches this branch.
-                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Location", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1712,9 +1712,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing. An empty list adds nothing.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Location"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If
@@ -1750,7 +1750,7 @@ Public Class V_MfgOrderReportQueryHelper
         ' A value that reads as zero is skipped, so Size_Units_NR equal to zero cannot be selected
         ' here. Text longer than 29 digits overflows in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Size_Units_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS )
+            m_DataQuery.AddCriteria("Size_Units_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals )
         End If
     End Sub
     
@@ -1772,9 +1772,9 @@ Public Class V_MfgOrderReportQueryHelper
 
         ' values must not be Nothing, because Count is read unguarded. An empty list is a no-op.
         If values.Count > 0 Then
-             With base.DataQuery.NewQueryCriteria
+             With MyBase.DataQuery.NewQueryCriteria
              .colname = "Size_Units_NR"
-             .op = GalriVik.DataqueryOps.IN
+             .op = GalriVik.DataqueryOps.InQuery
              .StaticInValues = values
              End With
         End If

@@ -8,7 +8,7 @@ Inherits GalriVik.BaseQueryHelper
 		' Null, empty, whitespace-only, non-numeric and zero values add no criterion, so a zero id
 		' means "no filter". For example, "0" or "0.00" is skipped and "12" matches id 12.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then 
-		 m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		 m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If 
 	 End Sub
 	 Public Sub SetWhere_Vendor_ID_GreaterThan(value As String)
@@ -21,7 +21,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 		Dim newcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			newcrit.colname = "Vendor_ID"
-			newcrit.op = GalriVik.DataqueryOps.ListIn
+			newcrit.op = GalriVik.DataqueryOps.InQuery
 			newcrit.StaticInValues = values
 		End If
 	End Sub
@@ -33,7 +33,7 @@ Inherits GalriVik.BaseQueryHelper
 	 End Sub
 	 Public Sub SetWhere_Vendor_Name_TX_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 
-		 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+		 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If 
 	 End Sub
 	 Public Sub SetWhere_Vendor_Name_TX_Contains(value As String)
@@ -53,7 +53,7 @@ Inherits GalriVik.BaseQueryHelper
 	 End Sub
 	 Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 
-		 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If 
 	 End Sub
 	 ''' <summary>
@@ -66,13 +66,13 @@ Inherits GalriVik.BaseQueryHelper
      	    If QueryOption = "C" Then
   		    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 	        ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-  		    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+  		    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	        ElseIf QueryOption = "SW" Then
   		    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 	        ElseIf QueryOption = "EW" Then
   		    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	        ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-  		    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+  		    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If 
         End If 
 	 End Sub
@@ -80,7 +80,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 		Dim newcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			newcrit.colname = "Vendor_Name_TX"
-			newcrit.op = GalriVik.DataqueryOps.ListIn
+			newcrit.op = GalriVik.DataqueryOps.InQuery
 			newcrit.StaticInValues = values
 		End If
 	End Sub
@@ -93,7 +93,7 @@ Inherits GalriVik.BaseQueryHelper
 	 Public Sub SetWhere_Mfg_Type_CD_Equals(value As String)
 		' Same rule as the vendor id: a zero type code means "no filter" and adds nothing.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then 
-		 m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		 m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If 
 	 End Sub
 	 Public Sub SetWhere_Mfg_Type_CD_GreaterThan(value As String)
@@ -105,7 +105,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 		Dim newcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			newcrit.colname = "Mfg_Type_CD"
-			newcrit.op = GalriVik.DataqueryOps.ListIn
+			newcrit.op = GalriVik.DataqueryOps.InQuery
 			newcrit.StaticInValues = values
 		End If
 	End Sub
@@ -118,7 +118,7 @@ Inherits GalriVik.BaseQueryHelper
 	 Public Sub SetWhere_Mod_DT_Equals(value As String)
 		' Text that IsDate rejects, such as "31/31/2020", adds no criterion rather than throwing.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then 
-		 m_DataQuery.AddCriteria("Mod_DT", CDate(Value), "DateTime", GalriVik.DataqueryOps.Equals)
+		 m_DataQuery.AddCriteria("Mod_DT", CDate(Value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If 
 	 End Sub
 	''' <summary>
@@ -145,7 +145,7 @@ Inherits GalriVik.BaseQueryHelper
                       Dim newcrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                       newcrit.colname = "Mod_DT"
                       newcrit.value = CDate(StartValue)
-                      newcrit.op = GalriVik.DataqueryOps.Equals
+                      newcrit.op = GalriVik.DataqueryOps._Equals
                       newcrit.TruncDate = TruncDateField
                       newcrit.DataType = "DateTime"
                   End if 
@@ -161,7 +161,7 @@ Inherits GalriVik.BaseQueryHelper
                   Dim newcrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                   newcrit.colname = "Mod_DT"
                   newcrit.value = CDate(Value)
-                  newcrit.op = GalriVik.DataqueryOps.Equals
+                  newcrit.op = GalriVik.DataqueryOps._Equals
                   newcrit.TruncDate = true
                   newcrit.DataType = "DateTime"
 
@@ -185,7 +185,7 @@ Inherits GalriVik.BaseQueryHelper
 	 End Sub
 	 Public Sub SetWhere_Activ_YN_Equals(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 
-		 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+		 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If 
 	 End Sub
 	 Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -205,7 +205,7 @@ Inherits GalriVik.BaseQueryHelper
 	 End Sub
 	 Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then 
-		 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If 
 	 End Sub
 	 ''' <summary>
@@ -217,13 +217,13 @@ Inherits GalriVik.BaseQueryHelper
      	    If QueryOption = "C" Then
   		    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 	        ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-  		    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+  		    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	        ElseIf QueryOption = "SW" Then
   		    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 	        ElseIf QueryOption = "EW" Then
   		    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 	        ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-  		    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+  		    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If 
         End If 
 	 End Sub
@@ -231,7 +231,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 		Dim newcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			newcrit.colname = "Activ_YN"
-			newcrit.op = GalriVik.DataqueryOps.ListIn
+			newcrit.op = GalriVik.DataqueryOps.InQuery
 			newcrit.StaticInValues = values
 		End If
 	End Sub

@@ -41,7 +41,7 @@ Public Class V_MiscItemReportsQueryHelper
             ' method cannot ask for equality with zero. A number past the Decimal range, such as
             ' "1E30", passes IsNumeric and CDbl, and then CDec throws OverflowException.
             ' IsNumeric, CDbl and CDec all parse with the current culture.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -70,7 +70,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Item_ID"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -103,7 +103,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' untrimmed, so " A1" keeps its leading space. This is the one text matcher that passes no
         ' final True argument.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -142,7 +142,7 @@ Public Class V_MiscItemReportsQueryHelper
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
             ' This differs from SetWhere_ItemNo_Equals only by the final True argument.
-            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -161,13 +161,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("ItemNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -181,7 +181,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "ItemNo"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -212,7 +212,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' Any non-blank text is accepted. The value is not limited to particular letters here, and
         ' it is passed untrimmed.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -248,7 +248,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -263,13 +263,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -283,7 +283,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Discontinued_YN"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -315,7 +315,7 @@ Public Class V_MiscItemReportsQueryHelper
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
             ' Input beyond the Decimal range, such as "1E30", gets past the guards, and then CDec
             ' throws OverflowException.
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -340,7 +340,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Mfg_ID"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -371,7 +371,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' case-insensitive or contains setters when the stored spelling may differ in case or
         ' spacing.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -407,7 +407,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_mfg_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -423,13 +423,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("mfg_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -443,7 +443,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "mfg_name_tx"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -473,7 +473,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' Only a blank value is skipped. A value of spaces around text, such as " cap ", is kept
         ' as it is and must match exactly.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -509,7 +509,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_item_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -524,13 +524,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("item_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -543,7 +543,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "item_name_tx"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -573,7 +573,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' Only Nothing, empty and whitespace-only values are skipped, and the rest is passed
         ' untrimmed.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -609,7 +609,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -624,13 +624,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -643,7 +643,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Style_TX"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -673,7 +673,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' The untrimmed value is passed, and no case folding is asked for, since no final True
         ' argument is given.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -709,7 +709,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_size_unit_tx_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -724,13 +724,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("size_unit_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -743,7 +743,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "size_unit_tx"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -772,7 +772,7 @@ Public Class V_MiscItemReportsQueryHelper
 
         ' Only a blank value is skipped, and the match is exact on the untrimmed text.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -808,7 +808,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_color_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -823,13 +823,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("color_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -842,7 +842,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "color_name_tx"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -872,7 +872,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' PLU_TX is matched as text with no numeric check. "00123" and "123" are different values
         ' here, and the leading zeros take part in the match.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -908,7 +908,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -923,13 +923,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -942,7 +942,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "PLU_TX"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -975,7 +975,7 @@ Public Class V_MiscItemReportsQueryHelper
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
             ' "12.50" becomes the Decimal 12.50 here. A value past the Decimal range makes CDec
             ' throw OverflowException.
-            m_DataQuery.AddCriteria("Price_Nr", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Price_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -999,7 +999,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Price_Nr"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1029,7 +1029,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' An on-order quantity of zero cannot be matched through this setter, because a zero value
         ' adds nothing. "0" passed to the greater-than setter gives rows above zero instead.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            m_DataQuery.AddCriteria("On_Order_Qty", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("On_Order_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1053,7 +1053,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "On_Order_Qty"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1083,7 +1083,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' This uses the same guard chain as Item_ID, so a zero or non-numeric Category_ID adds no
         ' condition. Only a nonzero number reaches CDec.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1107,7 +1107,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Category_ID"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1136,7 +1136,7 @@ Public Class V_MiscItemReportsQueryHelper
 
         ' This is exact and case sensitive on the untrimmed value, and only blank text is skipped.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1172,7 +1172,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_category_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1187,13 +1187,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("category_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1206,7 +1206,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "category_name_tx"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1236,7 +1236,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' As with Item_ID, Nothing, blank, non-numeric and zero values add nothing. " 7 " becomes
         ' 7D.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1258,7 +1258,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Dept_ID"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1287,7 +1287,7 @@ Public Class V_MiscItemReportsQueryHelper
 
         ' Only blank text is skipped, and the match is exact on the untrimmed value.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1323,7 +1323,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_dept_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1338,13 +1338,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("dept_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1357,7 +1357,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "dept_name_tx"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1387,7 +1387,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' This uses the same guard chain as Item_ID. Zero is treated as no filter, and a value
         ' beyond the Decimal range makes CDec throw.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1409,7 +1409,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Sub_Category_ID"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1438,7 +1438,7 @@ Public Class V_MiscItemReportsQueryHelper
 
         ' This is exact and case sensitive on the untrimmed value.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1474,7 +1474,7 @@ Public Class V_MiscItemReportsQueryHelper
     Public Sub SetWhere_sub_category_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1489,13 +1489,13 @@ Public Class V_MiscItemReportsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("sub_category_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1508,7 +1508,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "sub_category_name_tx"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1538,7 +1538,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' A minimum quantity of zero cannot be matched for equality here, because zero adds no
         ' condition.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1560,7 +1560,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Min_Qty_NR"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1590,7 +1590,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' A maximum quantity of zero cannot be matched for equality here, because zero adds no
         ' condition.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            m_DataQuery.AddCriteria("Max_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Max_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1613,7 +1613,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Max_Qty_NR"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 
@@ -1643,7 +1643,7 @@ Public Class V_MiscItemReportsQueryHelper
         ' A quantity of zero adds no equality condition. "3" becomes 3D, and "3.0" becomes the
         ' Decimal 3.0.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0) Then
-            m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1667,7 +1667,7 @@ Public Class V_MiscItemReportsQueryHelper
             Dim other As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             other.colname = "Qty_Nr"
-            other.op = DataqueryOps.IN_List
+            other.op = DataqueryOps.InQuery
             other.StaticInValues = values
         End If
 

@@ -17,7 +17,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Item_ID"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
 
             '------------- Value list for IN clause
             dqc.StaticInValues = values
@@ -49,7 +49,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The value is converted to Decimal before it is stored, so "42" and "42.0" give
             ' the same criterion.
-            m_DataQuery.AddCriteria("Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -63,7 +63,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' above zero. The original string is passed unconverted, with "Decimal" naming the
         ' column type.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Nutrition_Facts_ID", value, "Decimal", GalriVik.DataqueryOps.GREATERTHEN)
+            m_DataQuery.AddCriteria("Nutrition_Facts_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -81,7 +81,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Nutrition_Facts_ID"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -95,7 +95,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' There is no guard, so every call adds another criterion. String.Empty only fills the
         ' value argument, and the NULLVALUE operator carries the meaning. Nothing here stops a
         ' caller from also adding IsNotNull for the same column.
-        m_DataQuery.AddCriteria("Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -106,7 +106,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Nutrition_Facts_ID_IsNotNull()
         ' Unconditional. Combined with an Equals filter on the same column, this adds a second
         ' criterion rather than replacing the first.
-        m_DataQuery.AddCriteria("Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -120,7 +120,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' can throw.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Decimal conversion makes "7" and "7.00" produce the same criterion.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -133,7 +133,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Zero passes this guard, unlike in Equals. The value stays as the caller's string
         ' rather than being converted with CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GREATERTHEN)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -150,7 +150,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Item_ID"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -163,7 +163,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Item_ID_IsNull()
         ' Unconditional. The empty string only fills the value argument, and the operator
         ' decides the test.
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -173,7 +173,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Item_ID_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -187,7 +187,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' bad text never reaches CDbl.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Decimal conversion makes equivalent numeric strings produce one criterion.
-            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -199,7 +199,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Ref_Nutrition_Facts_ID_GreaterThan(ByVal value As String)
         ' Zero passes here, unlike in Equals. The text is handed over unconverted.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", value, "Decimal", GalriVik.DataqueryOps.GREATERTHEN)
+            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -216,7 +216,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Ref_Nutrition_Facts_ID"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -228,7 +228,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Ref_Nutrition_Facts_ID_IsNull()
         ' Unconditional. String.Empty only fills the value argument for the NULLVALUE test.
-        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -238,7 +238,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Ref_Nutrition_Facts_ID_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -251,7 +251,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' column unconstrained. The guard trims only for the test, and the untrimmed value is
         ' what gets stored, so " abc" keeps its leading space.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -264,7 +264,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Same guard as Equals. The trailing True is the only extra argument, and StartsWith,
         ' EndsWith and EqualsNoCase share it.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -301,7 +301,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Value_TX_EqualsNoCase(ByVal value As String)
         ' This is identical to SetWhere_Value_TX_Equals except for the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -323,11 +323,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' QueryOption compares equal to String.Empty under VB string rules, so it takes
             ' the E branch below. The blank-value guard above applies to every option.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is tested here first, so a blank QueryOption means plain
                 ' Equals without the trailing True argument.
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -335,7 +335,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because an empty option has already matched the E
                 ' branch above. This differs from E only in the trailing True argument.
-                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -353,7 +353,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Value_TX"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -366,7 +366,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Value_TX_IsNull()
         ' Unconditional. For a text column this tests for null only, and an empty string
         ' stored in Value_TX is a separate value.
-        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -376,7 +376,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Value_TX_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Value_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -387,7 +387,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Percentage_Value_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. The stored value is the untrimmed original.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -399,7 +399,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Percentage_Value_TX_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -437,7 +437,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' This differs from SetWhere_Percentage_Value_TX_Equals only by the trailing True
         ' argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -458,11 +458,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -470,7 +470,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Percentage_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -488,7 +488,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Percentage_Value_TX"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -500,7 +500,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Percentage_Value_TX_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Percentage_Value_TX", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Percentage_Value_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -510,7 +510,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Percentage_Value_TX_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Percentage_Value_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Percentage_Value_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -523,7 +523,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' SetWhere_Creat_DT_DateTrunc sets TruncDate for whole-day matches. Parsing follows
         ' the current culture.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -568,7 +568,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dqc.colname = "Creat_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.EQUALS
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -589,7 +589,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "Creat_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.EQUALS
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
 
@@ -604,7 +604,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
         ' The parameter is a DateTime, so there is no parse check and nothing is skipped. Even
         ' DateTime.MinValue, the default of an unset DateTime, is added as a filter.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GREATERTHEN)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -615,7 +615,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
         ' There is no guard here either: any DateTime, including DateTime.MinValue, becomes a
         ' criterion. The bound is strict, so the given instant itself is excluded.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LESSTHEN)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -626,7 +626,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_DT_IsNull()
         ' Unconditional. String.Empty fills the value argument even though the column is a
         ' DateTime, because the operator needs no value.
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -636,7 +636,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Creat_DT_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -647,7 +647,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. The stored value is the untrimmed original.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -659,7 +659,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -696,7 +696,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Creat_BY_Equals only by the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -717,11 +717,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -729,7 +729,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -747,7 +747,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Creat_BY"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -759,7 +759,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Creat_BY_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -769,7 +769,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Creat_BY_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -781,7 +781,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Plain equality keeps the time part. Use SetWhere_Mod_DT_DateTrunc to match anywhere
         ' within a day. Parsing follows the current culture.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -826,7 +826,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
                 Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dqc.colname = "Mod_DT"
                 dqc.value = CDate(StartValue)
-                dqc.op = GalriVik.DataqueryOps.EQUALS
+                dqc.op = GalriVik.DataqueryOps._Equals
                 dqc.TruncDate = TruncDateField
                 dqc.DataType = "DateTime"
             End If
@@ -847,7 +847,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             Dim dqc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dqc.colname = "Mod_DT"
             dqc.value = CDate(value)
-            dqc.op = GalriVik.DataqueryOps.EQUALS
+            dqc.op = GalriVik.DataqueryOps._Equals
             dqc.TruncDate = True
             dqc.DataType = "DateTime"
 
@@ -862,7 +862,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
         ' No parse check and no skip: any DateTime, including DateTime.MinValue, is added as a
         ' filter.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GREATERTHEN)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -872,7 +872,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
         ' Every call adds a criterion, even for a default DateTime. The bound is strict.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LESSTHEN)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -883,7 +883,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_DT_IsNull()
         ' Unconditional. String.Empty fills the value argument of a DateTime criterion,
         ' because the operator needs no value.
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -893,7 +893,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Mod_DT_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -904,7 +904,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. The stored value is the untrimmed original.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -916,7 +916,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -953,7 +953,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Mod_BY_Equals only by the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -974,11 +974,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -986,7 +986,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1004,7 +1004,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Mod_BY"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1016,7 +1016,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Mod_BY_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1026,7 +1026,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Mod_BY_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1038,7 +1038,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Whitespace-only input adds no filter. Any non-blank text is accepted, not only
         ' particular flag values.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1050,7 +1050,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1087,7 +1087,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Activ_YN_Equals only by the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1108,11 +1108,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -1120,7 +1120,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1138,7 +1138,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Activ_YN"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1150,7 +1150,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Activ_YN_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1160,7 +1160,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Activ_YN_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1171,7 +1171,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Ref_Name_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. The stored value is the untrimmed original.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1183,7 +1183,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Ref_Name_TX_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1220,7 +1220,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Ref_Name_TX_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Ref_Name_TX_Equals only by the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1241,11 +1241,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -1253,7 +1253,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1271,7 +1271,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Ref_Name_TX"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1283,7 +1283,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Ref_Name_TX_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Ref_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Ref_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1293,7 +1293,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Ref_Name_TX_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Ref_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1305,7 +1305,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Whitespace-only input adds no filter. Any non-blank text is accepted as the flag
         ' value.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1317,7 +1317,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Value_YN_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1354,7 +1354,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Value_YN_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Value_YN_Equals only by the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1375,11 +1375,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -1387,7 +1387,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1405,7 +1405,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Value_YN"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1417,7 +1417,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Value_YN_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Value_YN", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Value_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1427,7 +1427,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Value_YN_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Value_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Value_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1438,7 +1438,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Percentage_Value_YN_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. Any non-blank text is accepted.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1450,7 +1450,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Percentage_Value_YN_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1488,7 +1488,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' This differs from SetWhere_Percentage_Value_YN_Equals only by the trailing True
         ' argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1509,11 +1509,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -1521,7 +1521,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Percentage_Value_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1539,7 +1539,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Percentage_Value_YN"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1551,7 +1551,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Percentage_Value_YN_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Percentage_Value_YN", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Percentage_Value_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1561,7 +1561,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Percentage_Value_YN_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Percentage_Value_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Percentage_Value_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1572,7 +1572,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Unit_Of_Measure_TX_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. The stored value is the untrimmed original.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1584,7 +1584,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Unit_Of_Measure_TX_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1622,7 +1622,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' This differs from SetWhere_Unit_Of_Measure_TX_Equals only by the trailing True
         ' argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1643,11 +1643,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -1655,7 +1655,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1673,7 +1673,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Unit_Of_Measure_TX"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1685,7 +1685,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Unit_Of_Measure_TX_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1695,7 +1695,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Unit_Of_Measure_TX_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Unit_Of_Measure_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1709,7 +1709,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' away from CDbl.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec makes "2" and "2.0" equivalent.
-            m_DataQuery.AddCriteria("Daily_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Daily_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1721,7 +1721,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Daily_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted, unlike in Equals. The string is stored as given.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Daily_NR", value, "Decimal", GalriVik.DataqueryOps.GREATERTHEN)
+            m_DataQuery.AddCriteria("Daily_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1738,7 +1738,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Daily_NR"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1751,7 +1751,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Daily_NR_IsNull()
         ' Unconditional. String.Empty fills the value argument of a Decimal criterion, because
         ' the operator needs no value.
-        m_DataQuery.AddCriteria("Daily_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Daily_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1761,7 +1761,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Daily_NR_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Daily_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Daily_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1774,7 +1774,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' filter. A text value such as "A1" is silently ignored.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec turns "10" and "10.00" into the same criterion.
-            m_DataQuery.AddCriteria("Sort_Order_TX", CDec(value), "Decimal", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Sort_Order_TX", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1787,7 +1787,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Zero passes here, unlike in Equals. The string is stored as given, with "Decimal"
         ' naming the type.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sort_Order_TX", value, "Decimal", GalriVik.DataqueryOps.GREATERTHEN)
+            m_DataQuery.AddCriteria("Sort_Order_TX", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1804,7 +1804,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Sort_Order_TX"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1816,7 +1816,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Sort_Order_TX_IsNull()
         ' Unconditional. String.Empty fills the value argument of a Decimal criterion.
-        m_DataQuery.AddCriteria("Sort_Order_TX", String.Empty, "Decimal", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Sort_Order_TX", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1826,7 +1826,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Sort_Order_TX_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Sort_Order_TX", String.Empty, "Decimal", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Sort_Order_TX", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1837,7 +1837,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Ref_Nutrition_Facts_Activ_YN_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. Any non-blank text is accepted.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1849,7 +1849,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Ref_Nutrition_Facts_Activ_YN_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1887,7 +1887,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' This differs from SetWhere_Ref_Nutrition_Facts_Activ_YN_Equals only by the trailing
         ' True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1908,11 +1908,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -1920,7 +1920,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1938,7 +1938,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Ref_Nutrition_Facts_Activ_YN"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -1950,7 +1950,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Ref_Nutrition_Facts_Activ_YN_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -1960,7 +1960,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Ref_Nutrition_Facts_Activ_YN_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Nutrition_Facts_Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1971,7 +1971,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Invatron_CD_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. The stored value is the untrimmed original.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1983,7 +1983,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Invatron_CD_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2020,7 +2020,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Invatron_CD_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Invatron_CD_Equals only by the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2041,11 +2041,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -2053,7 +2053,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Invatron_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2071,7 +2071,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Invatron_CD"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -2083,7 +2083,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Invatron_CD_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Invatron_CD", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Invatron_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -2093,7 +2093,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Invatron_CD_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Invatron_CD", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Invatron_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -2105,7 +2105,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Eplum_CD_Equals(ByVal value As String)
         ' Whitespace-only input adds no filter. The stored value is the untrimmed original.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2117,7 +2117,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Eplum_CD_Contains(ByVal value As String)
         ' Same guard as Equals. The trailing True is the only extra argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.LIKE, True)
+            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -2154,7 +2154,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Eplum_CD_EqualsNoCase(ByVal value As String)
         ' This differs from SetWhere_Eplum_CD_Equals only by the trailing True argument.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2175,11 +2175,11 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ' Unlisted option codes add nothing. A Nothing QueryOption equals String.Empty
             ' under VB string rules and takes the E branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.LIKE, True)
+                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is caught here first, so a blank QueryOption gives plain
                 ' Equals.
-                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -2187,7 +2187,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC", because the empty option has already matched the E
                 ' branch above.
-                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Eplum_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2205,7 +2205,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             dqc.colname = "Eplum_CD"
-            dqc.op = GalriVik.DataqueryOps.INLIST
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -2217,7 +2217,7 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Eplum_CD_IsNull()
         ' Unconditional. String.Empty only fills the value argument.
-        m_DataQuery.AddCriteria("Eplum_CD", String.Empty, "String", GalriVik.DataqueryOps.NULLVALUE)
+        m_DataQuery.AddCriteria("Eplum_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
@@ -2227,6 +2227,6 @@ Public Class V_NutritionFactQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks>Conditional interface for query composition with the underlying Queryhelper data-object</remarks>
     Public Sub SetWhere_Eplum_CD_IsNotNull()
         ' Unconditional, and repeated calls add repeated criteria.
-        m_DataQuery.AddCriteria("Eplum_CD", String.Empty, "String", GalriVik.DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Eplum_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 End Class

@@ -20,7 +20,7 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Item_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Item_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		''' <summary>
@@ -29,7 +29,7 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-				m_DataQuery.AddCriteria("Item_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GT)
+				m_DataQuery.AddCriteria("Item_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GreaterThan)
 			End If
 		End Sub
 		''' <summary>
@@ -41,7 +41,7 @@ Public Class V_OnInvoiceQtyQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Item_ID"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
@@ -50,10 +50,10 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' Takes no input, and String.Empty only fills the value argument.
 		''' </summary>
 		Public Sub SetWhere_Item_ID_IsNull()
-			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Item_ID_IsNotNull()
-			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region
@@ -65,7 +65,7 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Warehouse_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Warehouse_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		''' <summary>
@@ -73,7 +73,7 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-				m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GT)
+				m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GreaterThan)
 			End If
 		End Sub
 		''' <summary>
@@ -84,16 +84,16 @@ Public Class V_OnInvoiceQtyQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Warehouse_ID"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
 		End Sub
 		Public Sub SetWhere_Warehouse_ID_IsNull()
-			m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Warehouse_ID_IsNotNull()
-			m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region
@@ -105,7 +105,7 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Qty_NR", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Qty_NR", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		''' <summary>
@@ -113,7 +113,7 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Qty_NR_GreaterThan(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-				m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", Global.GalriVik.DataqueryOps.GT)
+				m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", Global.GalriVik.DataqueryOps.GreaterThan)
 			End If
 		End Sub
 		''' <summary>
@@ -124,16 +124,16 @@ Public Class V_OnInvoiceQtyQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Qty_NR"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
 		End Sub
 		Public Sub SetWhere_Qty_NR_IsNull()
-			m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Qty_NR_IsNotNull()
-			m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region
@@ -145,12 +145,12 @@ Public Class V_OnInvoiceQtyQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Kit_Invoice_Dtl_ID_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		Public Sub SetWhere_Kit_Invoice_Dtl_ID_GreaterThan(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-				m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GT)
+				m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GreaterThan)
 			End If
 		End Sub
 		''' <summary>
@@ -161,16 +161,16 @@ Public Class V_OnInvoiceQtyQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Kit_Invoice_Dtl_ID"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
 		End Sub
 		Public Sub SetWhere_Kit_Invoice_Dtl_ID_IsNull()
-			m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Kit_Invoice_Dtl_ID_IsNotNull()
-			m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Kit_Invoice_Dtl_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region

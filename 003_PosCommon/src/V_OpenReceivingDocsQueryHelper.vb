@@ -19,7 +19,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Inventory_Receive_ID_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Inventory_Receive_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Inventory_Receive_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		''' <summary>
@@ -27,7 +27,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Inventory_Receive_ID_GreaterThan(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-				m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GT)
+				m_DataQuery.AddCriteria("Inventory_Receive_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GreaterThan)
 			End If
 		End Sub
 		''' <summary>
@@ -39,16 +39,16 @@ Public Class V_OpenReceivingDocsQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Inventory_Receive_ID"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
 		End Sub
 		Public Sub SetWhere_Inventory_Receive_ID_IsNull()
-			m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Inventory_Receive_ID_IsNotNull()
-			m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Inventory_Receive_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region
@@ -61,7 +61,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Ref_Receive_Sts_CD_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-				m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		''' <summary>
@@ -88,7 +88,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Ref_Receive_Sts_CD_EqualsNoCase(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-				m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps.EQ, True)
+				m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		''' <param name="QueryOption">C for contains, E for equals, SW for starts with, EW for Ends With, ENC for equals no case</param>
@@ -101,13 +101,13 @@ Public Class V_OpenReceivingDocsQueryHelper
 				If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
 				ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps.EQ)
+					m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				ElseIf QueryOption = "SW" Then
 					m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps.StartsWith, True)
 				ElseIf QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
 				ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps.EQ, True)
+					m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -119,7 +119,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Ref_Receive_Sts_CD"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
@@ -128,10 +128,10 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' Takes no input, and String.Empty only fills the value argument, tagged "String".
 		''' </summary>
 		Public Sub SetWhere_Ref_Receive_Sts_CD_IsNull()
-			m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Ref_Receive_Sts_CD_IsNotNull()
-			m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Ref_Receive_Sts_CD", String.Empty, "String", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region
@@ -143,7 +143,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Item_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Item_ID", CType(value, System.Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		''' <summary>
@@ -151,7 +151,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
-				m_DataQuery.AddCriteria("Item_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GT)
+				m_DataQuery.AddCriteria("Item_ID", value, "Decimal", Global.GalriVik.DataqueryOps.GreaterThan)
 			End If
 		End Sub
 		''' <summary>
@@ -162,16 +162,16 @@ Public Class V_OpenReceivingDocsQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Item_ID"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
 		End Sub
 		Public Sub SetWhere_Item_ID_IsNull()
-			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Item_ID_IsNotNull()
-			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region
@@ -184,7 +184,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' </summary>
 		Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.EQ)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End Sub
 		''' <summary>
@@ -207,7 +207,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 		End Sub
 		Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 			If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.EQ, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 			End If
 		End Sub
 		''' <param name="QueryOption">C for contains, E for equals, SW for starts with, EW for Ends With, ENC for equals no case</param>
@@ -220,13 +220,13 @@ Public Class V_OpenReceivingDocsQueryHelper
 				If QueryOption = "C" Then
 					m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
 				ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.EQ)
+					m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				ElseIf QueryOption = "SW" Then
 					m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.StartsWith, True)
 				ElseIf QueryOption = "EW" Then
 					m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
 				ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-					m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.EQ, True)
+					m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				End If
 			End If
 		End Sub
@@ -238,7 +238,7 @@ Public Class V_OpenReceivingDocsQueryHelper
 				Dim where_criteria = MyBase.DataQuery.NewQueryCriteria
 				With where_criteria
 					.colname = "Activ_YN"
-					.op = Global.GalriVik.DataqueryOps.IN_List
+					.op = Global.GalriVik.DataqueryOps.InQuery
 					.StaticInValues = values
 				End With
 			End If
@@ -247,10 +247,10 @@ Public Class V_OpenReceivingDocsQueryHelper
 		''' Takes no input, and String.Empty only fills the value argument.
 		''' </summary>
 		Public Sub SetWhere_Activ_YN_IsNull()
-			m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", Global.GalriVik.DataqueryOps.NULL)
+			m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", Global.GalriVik.DataqueryOps.IsNull)
 		End Sub
 		Public Sub SetWhere_Activ_YN_IsNotNull()
-			m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", Global.GalriVik.DataqueryOps.NOT_NULL)
+			m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", Global.GalriVik.DataqueryOps.IsNotNull)
 		End Sub
     #End Region
 #End Region

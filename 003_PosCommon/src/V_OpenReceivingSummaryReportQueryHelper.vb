@@ -21,7 +21,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         ' Decimal range, such as "1E30", passes every check, and then CDec throws
         ' OverflowException.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) AndAlso CDbl(Value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Rcvd_Qty_NR", CDec(Value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Rcvd_Qty_NR", CDec(Value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -39,7 +39,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         If (values.Count > 0) Then
             Dim SI As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             SI.colname = "Rcvd_Qty_NR"
-            SI.op = DataqueryOps.StaticInClause
+            SI.op = DataqueryOps.InQuery
             SI.StaticInValues = values
         End If
     End Sub
@@ -55,7 +55,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
     Public Sub SetWhere_Cost_NR_Equals(ByVal value As String)
         ' Like the other numeric Equals setters, a cost of 0 adds no condition.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) AndAlso CDbl(Value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(Value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(Value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -69,7 +69,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         If (values.Count > 0) Then
             Dim SI As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             SI.colname = "Cost_NR"
-            SI.op = DataqueryOps.StaticInClause
+            SI.op = DataqueryOps.InQuery
             SI.StaticInValues = values
         End If
     End Sub
@@ -86,7 +86,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         ' An invoiced quantity of 0 adds no condition, so this setter cannot select rows with
         ' nothing invoiced.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) AndAlso CDbl(Value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Invoiced_Qty", CDec(Value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoiced_Qty", CDec(Value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -100,7 +100,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         If (values.Count > 0) Then
             Dim SI As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             SI.colname = "Invoiced_Qty"
-            SI.op = DataqueryOps.StaticInClause
+            SI.op = DataqueryOps.InQuery
             SI.StaticInValues = values
         End If
     End Sub
@@ -120,7 +120,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Receive_DT_Equals(ByVal value As String)
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsDate(Value) Then
-            m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(Value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Receive_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -150,7 +150,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Inventory_Receive_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -166,7 +166,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Inventory_Receive_DT"
             qc.value = CDate(Value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -198,7 +198,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         ' As with the quantity filters, a warehouse ID of 0 adds no condition.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) AndAlso CDbl(Value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(Value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(Value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -212,7 +212,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         If (values.Count > 0) Then
             Dim SI As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             SI.colname = "Warehouse_ID"
-            SI.op = DataqueryOps.StaticInClause
+            SI.op = DataqueryOps.InQuery
             SI.StaticInValues = values
         End If
     End Sub
@@ -229,7 +229,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         ' This only checks for blank text. The value is passed untrimmed, so " North" keeps
         ' its leading space.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -254,7 +254,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -269,7 +269,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps.Contains, True)
 
             ElseIf (QueryOption = "E") Or (QueryOption = "") Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps.StartsWith, True)
@@ -278,7 +278,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = "") Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", Value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -287,7 +287,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         If (values.Count > 0) Then
             Dim SI As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             SI.colname = "Warehouse_Name_TX"
-            SI.op = DataqueryOps.StaticInClause
+            SI.op = DataqueryOps.InQuery
             SI.StaticInValues = values
         End If
     End Sub
@@ -303,7 +303,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
     Public Sub SetWhere_Account_Set_ID_Equals(ByVal value As String)
         ' An account set ID of 0 adds no condition.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsNumeric(Value) AndAlso CDbl(Value) <> 0.0 Then
-            m_DataQuery.AddCriteria("Account_Set_ID", CDec(Value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Set_ID", CDec(Value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -317,7 +317,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         If (values.Count > 0) Then
             Dim SI As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             SI.colname = "Account_Set_ID"
-            SI.op = DataqueryOps.StaticInClause
+            SI.op = DataqueryOps.InQuery
             SI.StaticInValues = values
         End If
     End Sub
@@ -334,7 +334,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         ' This only checks for blank text. The value is passed untrimmed and without the flag
         ' the EqualsNoCase variant sets.
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -358,7 +358,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
 
     Public Sub SetWhere_Account_Set_Name_TX_EqualsNoCase(ByVal value As String)
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -372,7 +372,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
                 m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps.Contains, True)
 
             ElseIf (QueryOption = "E") Or (QueryOption = "") Then
-                m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps.StartsWith, True)
@@ -381,7 +381,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
                 m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = "") Then
-                m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_Set_Name_TX", Value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -390,7 +390,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
         If (values.Count > 0) Then
             Dim SI As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             SI.colname = "Account_Set_Name_TX"
-            SI.op = DataqueryOps.StaticInClause
+            SI.op = DataqueryOps.InQuery
             SI.StaticInValues = values
         End If
     End Sub
@@ -405,7 +405,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
 
     Public Sub SetWhere_Complete_DT_Equals(ByVal value As String)
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsDate(Value) Then
-            m_DataQuery.AddCriteria("Complete_DT", CDate(Value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Complete_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -430,7 +430,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Complete_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -445,7 +445,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Complete_DT"
             qc.value = CDate(Value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -469,7 +469,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
 
     Public Sub SetWhere_Invoiced_DT_Equals(ByVal value As String)
         If Value IsNot Nothing AndAlso Not String.IsNullOrEmpty(Value.Trim()) AndAlso IsDate(Value) Then
-            m_DataQuery.AddCriteria("Invoiced_DT", CDate(Value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoiced_DT", CDate(Value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -494,7 +494,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Invoiced_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -509,7 +509,7 @@ Public Class V_OpenReceivingSummaryReportQueryHelper
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Invoiced_DT"
             qc.value = CDate(Value)
-            qc.op = DataqueryOps.Equals
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If

@@ -16,7 +16,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
             ' Zero means no store filter, so "0" or "0.00" adds no condition. CDbl is used only
             ' for the zero test, and the value stored in the condition is the CDec conversion.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -37,7 +37,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Store_ID"
-            criteria.op = DataqueryOps.InStatic
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -56,7 +56,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
     Public Sub SetWhere_Trans_DT_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -86,7 +86,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Trans_DT"
                         .value = CDate(StartValue)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -103,7 +103,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Trans_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' TruncDate is always set here, whatever the time part of the input.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -141,7 +141,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
         ' Whitespace-only input is ignored, but a non-blank value is passed untrimmed, so leading
         ' and trailing spaces stay part of the compared text.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -174,7 +174,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This differs from SetWhere_Name_TX_Equals only in the trailing True argument.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -188,13 +188,13 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Name_TX"
-            criteria.op = DataqueryOps.InStatic
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -220,7 +220,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' Zero means no sales-number filter, the same rule as for Store_ID.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Sales_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -238,7 +238,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Sales_NR"
-            criteria.op = DataqueryOps.InStatic
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -254,7 +254,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
     Public Sub SetWhere_Ref_Reg_Bal_Sts_CD_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -286,7 +286,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
     Public Sub SetWhere_Ref_Reg_Bal_Sts_CD_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -298,13 +298,13 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Reg_Bal_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -312,7 +312,7 @@ Public Class V_OpenRegisterBalancingReportQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Reg_Bal_Sts_CD"
-            criteria.op = DataqueryOps.InStatic
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

@@ -40,7 +40,7 @@ Public Class V_OptionValueQueryHelper
         ' follows, so every setting must be made on crit itself.
         Dim crit = DataQuery.NewQueryCriteria
         crit.colname = "Options_Value_ID"
-        crit.op = GalriVik.DataqueryOps.InStatic
+        crit.op = GalriVik.DataqueryOps.InQuery
         ' This is a two-level match. The inner select finds items that carry any of the given
         ' values, and the outer select returns every value on those items. The result therefore
         ' includes sibling values on the same items, not only the IDs passed in. Both levels count
@@ -56,21 +56,21 @@ Public Class V_OptionValueQueryHelper
         If InvoiceDtlID > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Options_Value_ID"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.NamedSubQuery = "Select Options_Value_ID FROM [Invoice_Item_Tags]"
-            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.NULL
+            crit.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
             ' c2 and c1 are created with New and go only into the sub-query's criteria list, so
             ' they filter Invoice_Item_Tags rows and not the outer view.
             Dim c2 = New GalriVik.DataQueryCriteria
             c2.colname = "Invoice_Dtl_ID"
-            c2.op = GalriVik.DataqueryOps.Equals
+            c2.op = GalriVik.DataqueryOps._Equals
             c2.value = InvoiceDtlID
             crit.NameSubQueryCriteria.Add(c2)
 
             Dim c1 = New GalriVik.DataQueryCriteria
             c1.colname = "Activ_YN"
-            c1.op = GalriVik.DataqueryOps.Equals
+            c1.op = GalriVik.DataqueryOps._Equals
             c1.value = "Y"
             crit.NameSubQueryCriteria.Add(c1)
 
@@ -88,7 +88,7 @@ Public Class V_OptionValueQueryHelper
             ' The op codes used in this class line up with the method names: 0 is equals, 1 starts
             ' with, 2 contains, 3 ends with, 4 is null, 5 is not null, 6 range, 7 greater than and
             ' 8 less than.
-            If IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", 0)
+            If IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -96,7 +96,7 @@ Public Class V_OptionValueQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Unlike Equals, zero is accepted here, and the value is passed as the original string
             ' rather than as a Decimal.
-            If IsNumeric(value) Then m_DataQuery.AddCriteria("Options_Value_ID", value, "Decimal", 7)
+            If IsNumeric(value) Then m_DataQuery.AddCriteria("Options_Value_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -109,15 +109,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Options_Value_ID"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Options_Value_ID_IsNull()
-        m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Value_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Options_Value_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -127,29 +127,29 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith and EndsWith pass True as a fifth argument, which plain Equals omits.
     ''' </summary>
     Public Sub SetWhere_Name_TX_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     ''' <summary>
     ''' This differs from Equals only by the trailing True argument.
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' QueryOption picks the match: "C" for contains, "E" or empty for equals without the True
@@ -162,13 +162,13 @@ Public Class V_OptionValueQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -179,15 +179,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Name_TX"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -197,7 +197,7 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", 0)
+            If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -256,19 +256,19 @@ Public Class V_OptionValueQueryHelper
     ''' as is.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Creat_DT_LessThan(value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Op 4 ignores its value argument here, so String.Empty is passed even for a DateTime column.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -277,36 +277,36 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 0)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Creat_BY(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -317,15 +317,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Creat_BY"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -334,7 +334,7 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", 0)
+            If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
@@ -381,50 +381,50 @@ Public Class V_OptionValueQueryHelper
     ''' No validation is done; Date.MinValue passes through.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_LessThan(value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 0)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Mod_BY(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -432,15 +432,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Mod_BY"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -450,36 +450,36 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Activ_YN(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -490,15 +490,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Activ_YN"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -508,36 +508,36 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Category_Activ_YN_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Category_Activ_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Category_Activ_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Category_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Category_Activ_YN(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -545,15 +545,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Category_Activ_YN"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Category_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Category_Activ_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Category_Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Category_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Category_Activ_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Category_Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -562,7 +562,7 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", 0)
+            If IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -571,7 +571,7 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsNumeric(value) Then m_DataQuery.AddCriteria("Store_ID", value, "Decimal", 7)
+            If IsNumeric(value) Then m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -583,15 +583,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Store_ID"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -600,7 +600,7 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Category_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", 0)
+            If IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -609,7 +609,7 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Options_Category_ID_GreaterThan(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsNumeric(value) Then m_DataQuery.AddCriteria("Options_Category_ID", value, "Decimal", 7)
+            If IsNumeric(value) Then m_DataQuery.AddCriteria("Options_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -621,50 +621,50 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Options_Category_ID"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Options_Category_ID_IsNull()
-        m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Category_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Options_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
     Public Sub SetWhere_Options_Category_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", 0)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Options_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -672,15 +672,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Options_Category_Name_TX"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Options_Category_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Options_Category_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -689,36 +689,36 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_LookupValue_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("LookupValue", value, "String", 0)
+            m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_LookupValue_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("LookupValue", value, "String", 2, True)
+            m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_LookupValue_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("LookupValue", value, "String", 1, True)
+            m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_LookupValue_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("LookupValue", value, "String", 3, True)
+            m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_LookupValue_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_LookupValue(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("LookupValue", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -729,15 +729,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "LookupValue"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_LookupValue_IsNull()
-        m_DataQuery.AddCriteria("LookupValue", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("LookupValue", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_LookupValue_IsNotNull()
-        m_DataQuery.AddCriteria("LookupValue", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("LookupValue", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -746,36 +746,36 @@ Public Class V_OptionValueQueryHelper
     ''' </summary>
     Public Sub SetWhere_Show_On_POS_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", 0)
+            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_Contains(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", 2, True)
+            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_StartsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", 1, True)
+            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_EndsWith(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", 3, True)
+            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then _
-            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN(value As String, QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Show_On_POS_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -786,15 +786,15 @@ Public Class V_OptionValueQueryHelper
         If values.Count > 0 Then
             Dim crit = DataQuery.NewQueryCriteria
             crit.colname = "Show_On_POS_YN"
-            crit.op = GalriVik.DataqueryOps.InStatic
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_IsNull()
-        m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Show_On_POS_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Show_On_POS_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 

@@ -17,14 +17,14 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 	''' passes IsNumeric and CDbl but makes CDec throw OverflowException.
 	''' </summary>
 	Public Sub SetWhere_PO_ID_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Whitespace-only or non-numeric input adds nothing. Unlike Equals, zero is accepted, and CDec
 	''' can overflow the same way.
 	''' </summary>
 	Public Sub SetWhere_PO_ID_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", DataqueryOps.NotEqual)
 	End Sub
 	Public Sub SetWhere_PO_ID_GreaterThan(ByVal value As String)
 		' The text is passed as given with type "Decimal", not converted by CDec as Equals and
@@ -63,7 +63,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 			' NewQueryCriteria returns.
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "PO_ID"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.DataType = "String"
 			' Cleared first so the list holds only the values given in this call.
 			qc.StaticInValues.Clear()
@@ -78,22 +78,22 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 	''' No value is compared here; String.Empty only fills the value argument.
 	''' </summary>
 	Public Sub SetWhere_PO_ID_IsNull()
-		MyBase.m_DataQuery.AddCriteria("PO_ID", String.Empty, "Decimal", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("PO_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_PO_ID_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("PO_ID", String.Empty, "Decimal", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("PO_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Blank or whitespace-only input adds nothing. The value itself is passed untrimmed, so
 	''' leading or trailing spaces stay in the filter.
 	''' </summary>
 	Public Sub SetWhere_Ref_PO_Sts_CD_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Ref_PO_Sts_CD_NotEquals(ByVal value As String)
 		' Uses IsNullOrWhiteSpace instead of Trim with the same result: whitespace-only input adds
 		' nothing.
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.NotEqual)
 	End Sub
 	Public Sub SetWhere_Ref_PO_Sts_CD_Contains(ByVal value As String)
 		' Contains, StartsWith and EndsWith pass the same True flag as EqualsNoCase, while Equals
@@ -107,7 +107,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Ref_PO_Sts_CD_EqualsNoCase(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.Equals, True)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' QueryOption picks the operator: "C" is contains, "E" is equals, "SW" is starts with, "EW" is
@@ -120,13 +120,13 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 			If QueryOption = "C" Then
 				MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.Equals)
+				MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps.Equals, True)
+				MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -139,7 +139,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values.Count > 0 Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Ref_PO_Sts_CD"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -147,20 +147,20 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 	''' As with PO_ID, String.Empty only fills the value argument.
 	''' </summary>
 	Public Sub SetWhere_Ref_PO_Sts_CD_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", String.Empty, "String", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Ref_PO_Sts_CD_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", String.Empty, "String", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Ref_PO_Sts_CD", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same rules as the Ref_PO_Sts_CD methods: blank input adds nothing and the value is passed
 	''' untrimmed.
 	''' </summary>
 	Public Sub SetWhere_Location_TX_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Location_TX_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.NotEqual)
 	End Sub
 	Public Sub SetWhere_Location_TX_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Contains, True)
@@ -172,7 +172,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Location_TX_EqualsNoCase(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals, True)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same QueryOption mapping as SetWhere_Ref_PO_Sts_CD. An empty or Nothing option means "E",
@@ -183,13 +183,13 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 			If QueryOption = "C" Then
 				MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals)
+				MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps.Equals, True)
+				MyBase.m_DataQuery.AddCriteria("Location_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -200,24 +200,24 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values.Count > 0 Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Location_TX"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Location_TX_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Location_TX", String.Empty, "String", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Location_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Location_TX_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Location_TX", String.Empty, "String", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Location_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same rules as the Ref_PO_Sts_CD methods. The barcode text is kept untrimmed.
 	''' </summary>
 	Public Sub SetWhere_UPC_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_UPC_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.NotEqual)
 	End Sub
 	Public Sub SetWhere_UPC_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Contains, True)
@@ -229,7 +229,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_UPC_EqualsNoCase(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equals, True)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same QueryOption mapping as SetWhere_Ref_PO_Sts_CD.
@@ -239,13 +239,13 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 			If QueryOption = "C" Then
 				MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equals)
+				MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Equals, True)
+				MyBase.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -256,24 +256,24 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values.Count > 0 Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "UPC"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_UPC_IsNull()
-		MyBase.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_UPC_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same rules as the Ref_PO_Sts_CD methods.
 	''' </summary>
 	Public Sub SetWhere_Item_Desc_TX_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Item_Desc_TX_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.NotEqual)
 	End Sub
 	Public Sub SetWhere_Item_Desc_TX_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Contains, True)
@@ -285,7 +285,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Item_Desc_TX_EqualsNoCase(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Equals, True)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same QueryOption mapping as SetWhere_Ref_PO_Sts_CD.
@@ -295,13 +295,13 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 			If QueryOption = "C" Then
 				MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Equals)
+				MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps.Equals, True)
+				MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -312,25 +312,25 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values.Count > 0 Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Item_Desc_TX"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Item_Desc_TX_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Item_Desc_TX_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Item_Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' As with PO_ID, zero adds no criterion here, so a zero quantity is matched only through
 	''' NotEquals, the range methods or the in-list.
 	''' </summary>
 	Public Sub SetWhere_Qty_NR_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Qty_NR_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.NotEqual)
 	End Sub
 	''' <summary>
 	''' The text is passed unconverted with type "Decimal", as in the PO_ID form.
@@ -360,7 +360,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values IsNot Nothing AndAlso values.Any Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Qty_NR"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.DataType = "String"
 			qc.StaticInValues.Clear()
 			For Each v In values
@@ -371,19 +371,19 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		End If
 	End Sub
 	Public Sub SetWhere_Qty_NR_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Qty_NR_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' As with PO_ID, a zero case count adds no criterion.
 	''' </summary>
 	Public Sub SetWhere_Case_NR_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Case_NR_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Case_NR", CDec(value), "Decimal", DataqueryOps.NotEqual)
 	End Sub
 	''' <summary>
 	''' The text is passed unconverted, as in the PO_ID form.
@@ -412,7 +412,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values IsNot Nothing AndAlso values.Any Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Case_NR"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.DataType = "String"
 			qc.StaticInValues.Clear()
 			For Each v In values
@@ -423,19 +423,19 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		End If
 	End Sub
 	Public Sub SetWhere_Case_NR_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Case_NR", String.Empty, "Decimal", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Case_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Case_NR_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Case_NR", String.Empty, "Decimal", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Case_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' As with PO_ID, zero adds no criterion.
 	''' </summary>
 	Public Sub SetWhere_Inventory_Qty_NR_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Inventory_Qty_NR_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.NotEqual)
 	End Sub
 	''' <summary>
 	''' The text is passed unconverted, as in the PO_ID form.
@@ -464,7 +464,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values IsNot Nothing AndAlso values.Any Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Inventory_Qty_NR"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.DataType = "String"
 			qc.StaticInValues.Clear()
 			For Each v In values
@@ -475,19 +475,19 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		End If
 	End Sub
 	Public Sub SetWhere_Inventory_Qty_NR_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Inventory_Qty_NR_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Inventory_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same rules as the Ref_PO_Sts_CD methods.
 	''' </summary>
 	Public Sub SetWhere_Comments_TX_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Comments_TX_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.NotEqual)
 	End Sub
 	Public Sub SetWhere_Comments_TX_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Contains, True)
@@ -499,7 +499,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.EndsWith, True)
 	End Sub
 	Public Sub SetWhere_Comments_TX_EqualsNoCase(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals, True)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same QueryOption mapping as SetWhere_Ref_PO_Sts_CD.
@@ -509,13 +509,13 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 			If QueryOption = "C" Then
 				MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals)
+				MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals, True)
+				MyBase.m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -526,24 +526,24 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values.Count > 0 Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Comments_TX"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Comments_TX_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Comments_TX_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' As with PO_ID, zero adds no criterion.
 	''' </summary>
 	Public Sub SetWhere_Location_Order_Nr_Equals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Location_Order_Nr_NotEquals(ByVal value As String)
-		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", CDec(value), "Decimal", DataqueryOps.NotEqualTo)
+		If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", CDec(value), "Decimal", DataqueryOps.NotEqual)
 	End Sub
 	''' <summary>
 	''' The text is passed unconverted, as in the PO_ID form.
@@ -572,7 +572,7 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		If values IsNot Nothing AndAlso values.Any Then
 			Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Location_Order_Nr"
-			qc.op = DataqueryOps.IN_List
+			qc.op = DataqueryOps.InQuery
 			qc.DataType = "String"
 			qc.StaticInValues.Clear()
 			For Each v In values
@@ -583,9 +583,9 @@ Public Class V_POItemsWithLocationsReportQueryHelper
 		End If
 	End Sub
 	Public Sub SetWhere_Location_Order_Nr_IsNull()
-		MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", String.Empty, "Decimal", DataqueryOps.Null)
+		MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Location_Order_Nr_IsNotNull()
-		MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", String.Empty, "Decimal", DataqueryOps.NotNull)
+		MyBase.m_DataQuery.AddCriteria("Location_Order_Nr", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 End Class

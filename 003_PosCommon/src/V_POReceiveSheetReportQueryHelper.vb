@@ -13,7 +13,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' No fifth argument is passed here. EqualsNoCase sends the same operator with True,
             ' and that flag is the only difference between the two.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(value As String)
@@ -35,7 +35,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is identical to Equals apart from the trailing True.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX(value As String, QueryOption As String)
@@ -50,7 +50,7 @@ Public Class V_POReceiveSheetReportQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty option lands here, because this branch is tested before "ENC". So does
                 ' Nothing, since VB string comparison treats Nothing as an empty string.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -58,7 +58,7 @@ Public Class V_POReceiveSheetReportQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This is the same Equals operator as the "E" branch, plus the trailing True flag
                 ' used by EqualsNoCase.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -72,7 +72,7 @@ Public Class V_POReceiveSheetReportQueryHelper
                 .colname = "Vendor_Name_TX"
                 ' Entries go in as given. Blanks and repeats are not removed, and nothing is
                 ' trimmed.
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -91,7 +91,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' Same value rules as Vendor_Name_TX: null or whitespace-only input adds nothing, and the
         ' untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Order_No_TX_Contains(value As String)
@@ -111,7 +111,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Order_No_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Order_No_TX(value As String, QueryOption As String)
@@ -121,13 +121,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Order_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Vendor_Order_No_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -156,7 +156,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_PO_No_TX_Equals(value As String)
         ' Null or whitespace-only input adds nothing, and the untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PO_No_TX_Contains(value As String)
@@ -176,7 +176,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_PO_No_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_PO_No_TX(value As String, QueryOption As String)
@@ -185,13 +185,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PO_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "PO_No_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -222,7 +222,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' day under another date order. Text that is not a date adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' No TruncDate is set here, unlike DateTrunc and the Range overloads.
-            m_DataQuery.AddCriteria("PO_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PO_DT_Range(StartValue As String, EndValue As String)
@@ -241,7 +241,7 @@ Public Class V_POReceiveSheetReportQueryHelper
                     .colname = "PO_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -251,7 +251,7 @@ Public Class V_POReceiveSheetReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "PO_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -265,7 +265,7 @@ Public Class V_POReceiveSheetReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "PO_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -293,7 +293,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Ship_To_Name_TX_Equals(value As String)
         ' Null or whitespace-only input adds nothing, and the untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ship_To_Name_TX_Contains(value As String)
@@ -313,7 +313,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Ship_To_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ship_To_Name_TX(value As String, QueryOption As String)
@@ -322,13 +322,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -339,7 +339,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ship_To_Name_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -360,7 +360,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' "12.50" is passed as the Decimal 12.5. A digit string beyond the Decimal range of
             ' about 7.9E+28 passes both checks above, then throws OverflowException here.
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Qty_NR_GreaterThan(value As String)
@@ -378,7 +378,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Qty_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -397,7 +397,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' Same rules as Qty_NR_Equals: zero or non-numeric input adds nothing, and values past the
         ' Decimal range throw in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Case_Qty_NR_GreaterThan(value As String)
@@ -413,7 +413,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Case_Qty_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -430,7 +430,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Cost_NR_Equals(value As String)
         ' Same rules as Qty_NR_Equals, so a cost of zero cannot be searched for with this method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cost_NR_GreaterThan(value As String)
@@ -446,7 +446,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Cost_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -463,7 +463,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Case_Cost_NR_Equals(value As String)
         ' Same rules as Qty_NR_Equals: zero or non-numeric input adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Case_Cost_NR_GreaterThan(value As String)
@@ -479,7 +479,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Case_Cost_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -497,7 +497,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' An Item_ID of zero adds nothing here. A GreaterThan of "0" is the way to reach ids above
         ' zero.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(value As String)
@@ -513,7 +513,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Item_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -530,7 +530,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Item_Desc_TX_Equals(value As String)
         ' Null or whitespace-only input adds nothing, and the untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX_Contains(value As String)
@@ -550,7 +550,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Item_Desc_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Item_Desc_TX(value As String, QueryOption As String)
@@ -559,13 +559,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -576,7 +576,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Item_Desc_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -594,7 +594,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' UPC text is matched as a string, not a number, so leading zeros and their count matter
         ' for Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_Contains(value As String)
@@ -614,7 +614,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX(value As String, QueryOption As String)
@@ -623,13 +623,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -640,7 +640,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "UPC_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -658,7 +658,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' Same rules as Qty_NR_Equals, so a sell price of zero cannot be searched for with this
         ' method.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sell_Price_NR_GreaterThan(value As String)
@@ -674,7 +674,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sell_Price_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -691,7 +691,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Size_TX_Equals(value As String)
         ' Null or whitespace-only input adds nothing, and the untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(value As String)
@@ -711,7 +711,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX(value As String, QueryOption As String)
@@ -720,13 +720,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -737,7 +737,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Size_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -754,7 +754,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_Equals(value As String)
         ' Null or whitespace-only input adds nothing, and the untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(value As String)
@@ -774,7 +774,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX(value As String, QueryOption As String)
@@ -783,13 +783,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -800,7 +800,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Unit_Name_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -818,7 +818,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' A PO_Detail_ID of zero adds nothing. Non-numeric input adds nothing, and values past the
         ' Decimal range throw in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("PO_Detail_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_Detail_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PO_Detail_ID_GreaterThan(value As String)
@@ -834,7 +834,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "PO_Detail_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -851,7 +851,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         ' The value is passed exactly as given, untrimmed. Whitespace-only input adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -871,7 +871,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN(value As String, QueryOption As String)
@@ -880,13 +880,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -897,7 +897,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -914,7 +914,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         ' Null or whitespace-only input adds nothing, and the untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -934,7 +934,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY(value As String, QueryOption As String)
@@ -943,13 +943,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -960,7 +960,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -977,7 +977,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         ' Null or whitespace-only input adds nothing, and the untrimmed text is passed.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -997,7 +997,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY(value As String, QueryOption As String)
@@ -1006,13 +1006,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1023,7 +1023,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1041,7 +1041,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' Parsing follows the current culture, and text that is not a date adds nothing. No
         ' TruncDate is set here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
@@ -1058,7 +1058,7 @@ Public Class V_POReceiveSheetReportQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -1068,7 +1068,7 @@ Public Class V_POReceiveSheetReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1081,7 +1081,7 @@ Public Class V_POReceiveSheetReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1109,7 +1109,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' Parsing follows the current culture, and text that is not a date adds nothing. No
         ' TruncDate is set here.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_DT_Range(StartValue As String, EndValue As String)
@@ -1126,7 +1126,7 @@ Public Class V_POReceiveSheetReportQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -1136,7 +1136,7 @@ Public Class V_POReceiveSheetReportQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1149,7 +1149,7 @@ Public Class V_POReceiveSheetReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1176,7 +1176,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_PO_ID_Equals(value As String)
         ' A PO_ID of zero adds nothing here. Values past the Decimal range throw in CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PO_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PO_ID_GreaterThan(value As String)
@@ -1192,7 +1192,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "PO_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1210,7 +1210,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' The text is matched as stored, so formatting characters in the number must match for
         ' Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Phone_TX_Contains(value As String)
@@ -1230,7 +1230,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Phone_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Phone_TX(value As String, QueryOption As String)
@@ -1239,13 +1239,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Phone_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1256,7 +1256,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Phone_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1274,7 +1274,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         ' The text is matched as stored, so formatting characters in the number must match for
         ' Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Fax_TX_Contains(value As String)
@@ -1294,7 +1294,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     End Sub
     Public Sub SetWhere_Fax_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Fax_TX(value As String, QueryOption As String)
@@ -1303,13 +1303,13 @@ Public Class V_POReceiveSheetReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fax_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1320,7 +1320,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Fax_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1337,7 +1337,7 @@ Public Class V_POReceiveSheetReportQueryHelper
     Public Sub SetWhere_Sort_Order_NR_Equals(value As String)
         ' A Sort_Order_NR of zero adds nothing here, so zero can only be reached through IN_List.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sort_Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sort_Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sort_Order_NR_GreaterThan(value As String)
@@ -1353,7 +1353,7 @@ Public Class V_POReceiveSheetReportQueryHelper
         If Not values.Count <= 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sort_Order_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -39,7 +39,7 @@ Public Class V_PartsListQueryHelper
                 Dim dc As DataQueryCriteria
                 dc = Me.DataQuery.NewQueryCriteria
                 dc.colname = "Item_ID"
-                dc.op = DataqueryOps.IN
+                dc.op = DataqueryOps.InQuery
 
                 Dim csv As New System.Text.StringBuilder
 
@@ -56,7 +56,7 @@ Public Class V_PartsListQueryHelper
                 ' The list goes into NamedSubQuery as ready-made text rather than into
                 ' StaticInValues.
                 dc.NamedSubQuery = csv.ToString
-                dc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+                dc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             End If
         End If
 
@@ -73,7 +73,7 @@ Public Class V_PartsListQueryHelper
                 Dim dc As DataQueryCriteria
                 dc = Me.DataQuery.NewQueryCriteria
                 dc.colname = "Options_Value_ID"
-                dc.op = DataqueryOps.IN
+                dc.op = DataqueryOps.InQuery
                 Dim dl As String = String.Empty
                 For Each r As String In OptionValueIDs
                     If dl <> String.Empty Then
@@ -82,7 +82,7 @@ Public Class V_PartsListQueryHelper
                     dl += ToSqlNumber(r)
                 Next
                 dc.NamedSubQuery = dl
-                dc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND_
+                dc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             End If
         End If
     End Sub
@@ -100,7 +100,7 @@ Public Class V_PartsListQueryHelper
             AndAlso CDbl(value) <> 0 Then
             ' A numeric string beyond Decimal range passes IsNumeric and CDbl, but CDec throws an
             ' OverflowException here.
-            Me.m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Options_Value_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -111,7 +111,7 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Options_Value_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Options_Value_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -124,7 +124,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Options_Value_ID"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -139,25 +139,25 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_OptionValue_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_OptionValue_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_OptionValue_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_OptionValue_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     ''' <summary>
@@ -167,7 +167,7 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_OptionValue_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -179,15 +179,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("OptionValue", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -198,7 +198,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "OptionValue"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -220,14 +220,14 @@ Public Class V_PartsListQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Options_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Options_Category_ID_GreaterThan(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Options_Category_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Options_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -236,7 +236,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Options_Category_ID"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -251,31 +251,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_Option_Category_Name_TX_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Option_Category_Name_TX_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Option_Category_Name_TX_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Option_Category_Name_TX_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Option_Category_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -286,15 +286,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Option_Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -305,7 +305,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Option_Category_Name_TX"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -327,7 +327,7 @@ Public Class V_PartsListQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -337,7 +337,7 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -350,7 +350,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Item_ID"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -365,31 +365,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -400,15 +400,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -419,7 +419,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Name_TX"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -434,31 +434,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_Desc_TX_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -468,15 +468,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -487,7 +487,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Desc_TX"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -509,7 +509,7 @@ Public Class V_PartsListQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -519,7 +519,7 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Adjust_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -528,7 +528,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Adjust_Price_NR"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -549,14 +549,14 @@ Public Class V_PartsListQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -565,7 +565,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Dept_ID"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -586,14 +586,14 @@ Public Class V_PartsListQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -602,7 +602,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Category_ID"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -623,14 +623,14 @@ Public Class V_PartsListQueryHelper
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) _
             AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) _
             AndAlso IsNumeric(value) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -639,7 +639,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Sub_Category_ID"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -658,31 +658,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_UPC_TX_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -692,15 +692,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -711,7 +711,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "UPC_TX"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -726,31 +726,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_Color_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Color_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Color_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Color_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Color_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -760,15 +760,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -779,7 +779,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Color"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -794,31 +794,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_ItemType_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ItemType_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_ItemType_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_ItemType_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_ItemType_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -828,15 +828,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -847,7 +847,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "ItemType"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -862,31 +862,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_Dept_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Dept_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Dept_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Dept_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -896,15 +896,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -915,7 +915,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Dept"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -930,31 +930,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_Category_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Category_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Category_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Category_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -964,15 +964,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -983,7 +983,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Category"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -998,31 +998,31 @@ Public Class V_PartsListQueryHelper
     Public Sub SetWhere_Sub_Category_Equals(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_Contains(value As String)
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.ct, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_StartsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.sw, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_EndsWith(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.ew, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_EqualsNoCase(value As String)
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1032,15 +1032,15 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
             AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If "C" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.ct, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Contains, True)
             ElseIf "E" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
             ElseIf "SW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.sw, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Startswith, True)
             ElseIf "EW" = QueryOption Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.ew, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf "ENC" = QueryOption Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
             Else
             End If
         End If
@@ -1051,7 +1051,7 @@ Public Class V_PartsListQueryHelper
             Dim dc As DataQueryCriteria
             dc = Me.DataQuery.NewQueryCriteria
             dc.colname = "Sub_Category"
-            dc.op = DataqueryOps.IN
+            dc.op = DataqueryOps.InQuery
             dc.StaticInValues = values
         End If
     End Sub
@@ -1072,7 +1072,7 @@ Public Class V_PartsListQueryHelper
         If Not value Is Nothing _
            AndAlso Not String.IsNullOrEmpty(value.Trim()) _
            AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            Me.m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1098,7 +1098,7 @@ Public Class V_PartsListQueryHelper
             dc.colname = "Product_Exp_DT"
             dc.value = CDate(StartValue)
             dc.Endvalue = CDate(EndValue)
-            dc.op = DataqueryOps.bt
+            dc.op = DataqueryOps.Between
             ' TruncDateField is passed through unchanged, so the single-argument overload always
             ' sends True.
             dc.TruncDate = TruncDateField
@@ -1107,7 +1107,7 @@ Public Class V_PartsListQueryHelper
             dc = Me.m_DataQuery.NewQueryCriteria
             dc.colname = "Product_Exp_DT"
             dc.value = CDate(StartValue)
-            dc.op = DataqueryOps.eq
+            dc.op = DataqueryOps._Equals
             dc.TruncDate = TruncDateField
             dc.DataType = "DateTime"
         End If
@@ -1124,7 +1124,7 @@ Public Class V_PartsListQueryHelper
             dc = Me.m_DataQuery.NewQueryCriteria
             dc.colname = "Product_Exp_DT"
             dc.value = CDate(value)
-            dc.op = DataqueryOps.eq
+            dc.op = DataqueryOps._Equals
             dc.TruncDate = True
             dc.DataType = "DateTime"
         End If
@@ -1134,14 +1134,14 @@ Public Class V_PartsListQueryHelper
     ''' VB gives DateTime.MinValue.
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_GreaterThan(value As DateTime)
-        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.gt)
+        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Strict less-than, the same as GreaterThan. No validation is done, and every call adds a
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_LessThan(value As DateTime)
-        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.lt)
+        Me.m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Product_Exp_DT_IsNull()
         Me.m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.isnull)

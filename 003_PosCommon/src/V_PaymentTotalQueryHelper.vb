@@ -11,7 +11,7 @@ Public Class V_PaymentTotalQueryHelper
         ' Trim is used only for the blank test, and the untrimmed value is passed on. So " abc "
         ' is matched with its spaces.
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("pymt_name_tx", value, "String")
+            m_DataQuery.AddCriteria("pymt_name_tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -37,7 +37,7 @@ Public Class V_PaymentTotalQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' The omitted operator argument takes its default, as in the plain Equals form, and
             ' only the trailing True flag is added.
-            m_DataQuery.AddCriteria("pymt_name_tx", value, "String", , True)
+            m_DataQuery.AddCriteria("pymt_name_tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -54,13 +54,13 @@ Public Class V_PaymentTotalQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("pymt_name_tx", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("pymt_name_tx", value, "String")
+                m_DataQuery.AddCriteria("pymt_name_tx", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("pymt_name_tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("pymt_name_tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("pymt_name_tx", value, "String", , True)
+                m_DataQuery.AddCriteria("pymt_name_tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -71,7 +71,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "pymt_name_tx"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             ' The items stay as strings even for numeric columns, and no DataType is set on this
             ' criterion.
             NewCriteria.StaticInValues = values
@@ -97,7 +97,7 @@ Public Class V_PaymentTotalQueryHelper
             ' Zero adds no criterion, so "0" acts like a blank field and never filters for zero.
             ' For example, "12.50" passes and is stored as Decimal 12.5.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Amount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -115,7 +115,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "Amount_NR"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub
@@ -136,7 +136,7 @@ Public Class V_PaymentTotalQueryHelper
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
             ' TruncDate is not set here. Use SetWhere_Pay_DT_DateTrunc to compare with TruncDate
             ' on.
-            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -163,7 +163,7 @@ Public Class V_PaymentTotalQueryHelper
                 Dim NewCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 NewCriteria.colname = "Pay_DT"
                 NewCriteria.value = CDate(StartValue)
-                NewCriteria.op = DataqueryOps.Equals
+                NewCriteria.op = DataqueryOps._Equals
                 NewCriteria.TruncDate = TruncDateField
                 NewCriteria.DataType = "DateTime"
             End If
@@ -179,7 +179,7 @@ Public Class V_PaymentTotalQueryHelper
             Dim NewCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             NewCriteria.colname = "Pay_DT"
             NewCriteria.value = CDate(value)
-            NewCriteria.op = DataqueryOps.Equals
+            NewCriteria.op = DataqueryOps._Equals
             NewCriteria.TruncDate = True
             NewCriteria.DataType = "DateTime"
         End If
@@ -207,7 +207,7 @@ Public Class V_PaymentTotalQueryHelper
 
     Public Sub SetWhere_Ref_Sale_Pay_CD_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -231,7 +231,7 @@ Public Class V_PaymentTotalQueryHelper
 
     Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", , True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -243,13 +243,13 @@ Public Class V_PaymentTotalQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String")
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", , True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -258,7 +258,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "Ref_Sale_Pay_CD"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub
@@ -274,7 +274,7 @@ Public Class V_PaymentTotalQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -290,7 +290,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "Store_ID"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub
@@ -306,7 +306,7 @@ Public Class V_PaymentTotalQueryHelper
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -322,7 +322,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "Reg_Num_NR"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub
@@ -338,7 +338,7 @@ Public Class V_PaymentTotalQueryHelper
     Public Sub SetWhere_Users_UserID_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -354,7 +354,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "Users_UserID"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub
@@ -370,7 +370,7 @@ Public Class V_PaymentTotalQueryHelper
     Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -386,7 +386,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "Sale_ID"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub
@@ -406,7 +406,7 @@ Public Class V_PaymentTotalQueryHelper
     Public Sub SetWhere_GiftCardSold_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("GiftCardSold", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("GiftCardSold", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -422,7 +422,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "GiftCardSold"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub
@@ -441,7 +441,7 @@ Public Class V_PaymentTotalQueryHelper
     Public Sub SetWhere_HousePymt_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("HousePymt", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("HousePymt", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
 
         End If
@@ -457,7 +457,7 @@ Public Class V_PaymentTotalQueryHelper
         If values.Count > 0 Then
             Dim NewCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             NewCriteria.colname = "HousePymt"
-            NewCriteria.op = DataqueryOps.InList
+            NewCriteria.op = DataqueryOps.InQuery
             NewCriteria.StaticInValues = values
         End If
     End Sub

@@ -27,7 +27,7 @@ Public Class V_PaymentsReportQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Zero and non-numeric text add nothing, so "0" means "no filter", not a match on
                 ' 0. The text is converted to Decimal first, so "42.0" is sent as 42D.
-                m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -54,7 +54,7 @@ Public Class V_PaymentsReportQueryHelper
             ' filter on this column.
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Pymt_ID"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class V_PaymentsReportQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Zero counts as "no filter" here, so no sale number 0 can be matched through
                 ' Equals. Other numbers are sent as Decimal, so "7" becomes 7D.
-                m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -107,7 +107,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "POS_Sale_NR"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -136,7 +136,7 @@ Public Class V_PaymentsReportQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' "0" and non-numeric text are skipped. Others are sent as Decimal, so "3" becomes
                 ' 3D.
-                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Reg_Num_NR"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -184,7 +184,7 @@ Public Class V_PaymentsReportQueryHelper
             ' IsDate and CDate parse with the current culture, so the same text can give different
             ' dates under different regional settings. Text that does not parse adds nothing.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -217,7 +217,7 @@ Public Class V_PaymentsReportQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Sale_DT"
                         .value = CDate(StartValue)
-                        .op = GalriVik.DataqueryOps.Equalz
+                        .op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -238,7 +238,7 @@ Public Class V_PaymentsReportQueryHelper
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equalz
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -281,7 +281,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' No trailing flag is passed here. EqualsNoCase uses the same operator with True.
-            m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+            m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -315,7 +315,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' The trailing True is the only difference from Equals.
-            m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+            m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -333,14 +333,14 @@ Public Class V_PaymentsReportQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty option is caught here first. It gets the exact match without the True
                 ' flag, and the ENC branch below only ever sees "ENC".
-                m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 '//default option
-                m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+                m_DataQuery.AddCriteria("Pymt_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -351,7 +351,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Pymt_Name_TX"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -375,7 +375,7 @@ Public Class V_PaymentsReportQueryHelper
         If String.IsNullOrEmpty(value) OrElse value.Trim = String.Empty Then
             '//do nothing
         Else
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equalz)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -409,7 +409,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' The True flag is all that separates this from Equals.
-            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equalz, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -424,14 +424,14 @@ Public Class V_PaymentsReportQueryHelper
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing option lands here, not on the ENC branch.
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 '//default option
-                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps.Equalz, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -441,7 +441,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Ref_Sale_Pay_CD"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -462,7 +462,7 @@ Public Class V_PaymentsReportQueryHelper
         If String.IsNullOrEmpty(value) OrElse value.Trim = String.Empty Then
             '//do nothing
         Else
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -496,7 +496,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' Identical to Equals except for the trailing True.
-            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+            m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -511,14 +511,14 @@ Public Class V_PaymentsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 '//default option
-                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+                m_DataQuery.AddCriteria("Card_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -528,7 +528,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Card_Name_TX"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -554,7 +554,7 @@ Public Class V_PaymentsReportQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' Zero is skipped, so an amount of 0 cannot be matched through Equals. Decimal
                 ' keeps fractions, so "12.50" is sent as 12.5D.
-                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -578,7 +578,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Amnt_NR"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -604,7 +604,7 @@ Public Class V_PaymentsReportQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' "0" and non-numeric text add nothing. Other text is sent as Decimal, so "15"
                 ' becomes 15D.
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -627,7 +627,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Store_ID"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -648,7 +648,7 @@ Public Class V_PaymentsReportQueryHelper
         If String.IsNullOrEmpty(value) OrElse value.Trim = String.Empty Then
             '//do nothing
         Else
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -682,7 +682,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' Same as Equals apart from the trailing True.
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -697,14 +697,14 @@ Public Class V_PaymentsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 '//default option
-                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+                m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -714,7 +714,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Store_Name_TX"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -740,7 +740,7 @@ Public Class V_PaymentsReportQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' A user ID of 0 is treated as "no filter" and skipped. Others are sent as
                 ' Decimal.
-                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -764,7 +764,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Users_UserID"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -785,7 +785,7 @@ Public Class V_PaymentsReportQueryHelper
         If String.IsNullOrEmpty(value) OrElse value.Trim = String.Empty Then
             '//do nothing
         Else
-            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equalz)
+            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -819,7 +819,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' Differs from Equals only in the trailing True.
-            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equalz, True)
+            m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -834,14 +834,14 @@ Public Class V_PaymentsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 '//default option
-                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equalz, True)
+                m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -851,7 +851,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Name"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -873,7 +873,7 @@ Public Class V_PaymentsReportQueryHelper
         If String.IsNullOrEmpty(value) OrElse value.Trim = String.Empty Then
             '//do nothing
         Else
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -907,7 +907,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' The trailing True is the only difference from Equals.
-            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+            m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -922,14 +922,14 @@ Public Class V_PaymentsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 '//default option
-                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+                m_DataQuery.AddCriteria("Doc_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -939,7 +939,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "Doc_Num_TX"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -962,7 +962,7 @@ Public Class V_PaymentsReportQueryHelper
         Else
             ' The text is parsed with the current culture. Unparseable text adds nothing.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("Pay_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -995,7 +995,7 @@ Public Class V_PaymentsReportQueryHelper
                     With Me.m_DataQuery.NewQueryCriteria
                         .colname = "Pay_DT"
                         .value = CDate(StartValue)
-                        .op = GalriVik.DataqueryOps.Equalz
+                        .op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -1015,7 +1015,7 @@ Public Class V_PaymentsReportQueryHelper
                 With Me.m_DataQuery.NewQueryCriteria
                     .colname = "Pay_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equalz
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -1056,7 +1056,7 @@ Public Class V_PaymentsReportQueryHelper
         If String.IsNullOrEmpty(value) OrElse value.Trim = String.Empty Then
             '//do nothing
         Else
-            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1090,7 +1090,7 @@ Public Class V_PaymentsReportQueryHelper
             '//do nothing
         Else
             ' Same as Equals except for the trailing True.
-            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+            m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1105,14 +1105,14 @@ Public Class V_PaymentsReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equalz)
+                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 '//default option
-                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps.Equalz, True)
+                m_DataQuery.AddCriteria("APROVCODE_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1122,7 +1122,7 @@ Public Class V_PaymentsReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             newCrit.colname = "APROVCODE_TX"
-            newCrit.op = GalriVik.DataqueryOps.InList
+            newCrit.op = GalriVik.DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub

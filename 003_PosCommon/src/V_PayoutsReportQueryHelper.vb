@@ -19,7 +19,7 @@ Public Class V_PayoutsReportQueryHelper
       ' A zero value adds no filter, so "0" or "0.00" means "not set" rather than "match zero".
       ' Non-numeric text is also ignored.
       If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
    End Sub
    ''' <summary>
@@ -42,7 +42,7 @@ Public Class V_PayoutsReportQueryHelper
       If values.Count > 0 Then
          Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
          c.colname = "Store_ID"
-         c.op = DataqueryOps.in_
+         c.op = DataqueryOps.InQuery
          c.StaticInValues = values
       End If
    End Sub
@@ -58,7 +58,7 @@ Public Class V_PayoutsReportQueryHelper
       End If
 
       If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
    End Sub
    Public Sub SetWhere_Reg_Num_NR_GreaterThan(value As String)
@@ -75,7 +75,7 @@ Public Class V_PayoutsReportQueryHelper
       If values.Count > 0 Then
          Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
          c.colname = "Reg_Num_NR"
-         c.op = DataqueryOps.in_
+         c.op = DataqueryOps.InQuery
          c.StaticInValues = values
       End If
    End Sub
@@ -91,7 +91,7 @@ Public Class V_PayoutsReportQueryHelper
       End If
 
       If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
    End Sub
    Public Sub SetWhere_POS_Sale_NR_GreaterThan(value As String)
@@ -108,7 +108,7 @@ Public Class V_PayoutsReportQueryHelper
       If values.Count > 0 Then
          Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
          c.colname = "POS_Sale_NR"
-         c.op = DataqueryOps.in_
+         c.op = DataqueryOps.InQuery
          c.StaticInValues = values
       End If
    End Sub
@@ -124,7 +124,7 @@ Public Class V_PayoutsReportQueryHelper
       End If
 
       If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-         m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
    End Sub
    Public Sub SetWhere_Amnt_Nr_GreaterThan(value As String)
@@ -141,7 +141,7 @@ Public Class V_PayoutsReportQueryHelper
       If values.Count > 0 Then
          Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
          c.colname = "Amnt_Nr"
-         c.op = DataqueryOps.in_
+         c.op = DataqueryOps.InQuery
          c.StaticInValues = values
       End If
    End Sub
@@ -157,7 +157,7 @@ Public Class V_PayoutsReportQueryHelper
       End If
       ' The untrimmed value is matched, so leading or trailing spaces stay part of the name. The
       ' blank check above trims only for the test.
-      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
    End Sub
    Public Sub SetWhere_Name_TX_Contains(value As String)
       If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
@@ -187,7 +187,7 @@ Public Class V_PayoutsReportQueryHelper
          Exit Sub
       End If
 
-      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
    End Sub
    ''' <summary>
    ''' Option codes: "C" contains, "E" or empty equals, "SW" starts with, "EW" ends with, "ENC"
@@ -201,13 +201,13 @@ Public Class V_PayoutsReportQueryHelper
       If QueryOption = "C" Then
          m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
          m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
          m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
       Else
          ' An unrecognised option adds no condition rather than failing.
          Exit Sub
@@ -218,7 +218,7 @@ Public Class V_PayoutsReportQueryHelper
       If values.Count > 0 Then
          Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
          c.colname = "Name_TX"
-         c.op = DataqueryOps.in_
+         c.op = DataqueryOps.InQuery
          c.StaticInValues = values
       End If
    End Sub
@@ -234,7 +234,7 @@ Public Class V_PayoutsReportQueryHelper
       End If
 
       If IsDate(value) Then
-         m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+         m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
       End If
    End Sub
    ''' <summary>
@@ -261,7 +261,7 @@ Public Class V_PayoutsReportQueryHelper
          Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
          c.colname = "Sale_DT"
          c.value = CDate(StartValue)
-         c.op = DataqueryOps.Equals
+         c.op = DataqueryOps._Equals
          c.TruncDate = TruncDateField
          c.DataType = "DateTime"
       Else
@@ -281,7 +281,7 @@ Public Class V_PayoutsReportQueryHelper
          Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
          c.colname = "Sale_DT"
          c.value = CDate(value)
-         c.op = DataqueryOps.Equals
+         c.op = DataqueryOps._Equals
          c.TruncDate = True
          c.DataType = "DateTime"
       Else

@@ -25,7 +25,7 @@ Public Class V_PickListDetailQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' The value is converted to Decimal to go with the "Decimal" type name. IsNumeric and
             ' CDec both read numbers using the current culture's format.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -52,7 +52,7 @@ Public Class V_PickListDetailQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Item_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class V_PickListDetailQueryHelper
         ' Zero and blank input add no condition, as in SetWhere_Item_ID_Equals. IsNumeric guards
         ' the CDbl call.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -107,7 +107,7 @@ Public Class V_PickListDetailQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Transfer_Dtl_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -138,7 +138,7 @@ Public Class V_PickListDetailQueryHelper
         ' Zero and blank input add no condition. IsNumeric is tested before CDbl so that
         ' non-numeric text is skipped.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -162,7 +162,7 @@ Public Class V_PickListDetailQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Transfer_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -193,7 +193,7 @@ Public Class V_PickListDetailQueryHelper
         ' A quantity of zero adds no condition, so this method cannot find rows whose last
         ' transferred quantity is exactly zero.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Last_Transfer_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Transfer_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -218,7 +218,7 @@ Public Class V_PickListDetailQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Last_Transfer_Qty_NR"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -250,7 +250,7 @@ Public Class V_PickListDetailQueryHelper
         ' throwing. Both read dates in the current culture's format. No TruncDate setting is
         ' applied here, unlike SetWhere_Mod_DT_DateTrunc.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -290,7 +290,7 @@ Public Class V_PickListDetailQueryHelper
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -307,7 +307,7 @@ Public Class V_PickListDetailQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Mod_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If
@@ -358,7 +358,7 @@ Public Class V_PickListDetailQueryHelper
         ' Whitespace-only input adds nothing. Any other value is passed untrimmed, so leading and
         ' trailing spaces stay part of the search value.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -400,7 +400,7 @@ Public Class V_PickListDetailQueryHelper
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' The trailing True is the only thing that separates this from
             ' SetWhere_Activ_YN_Equals.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -417,7 +417,7 @@ Public Class V_PickListDetailQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -425,7 +425,7 @@ Public Class V_PickListDetailQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This branch is reached only for "ENC". An empty QueryOption has already been
                 ' taken by the "E" branch, so the String.Empty test here never matches.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -439,7 +439,7 @@ Public Class V_PickListDetailQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Activ_YN"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -469,7 +469,7 @@ Public Class V_PickListDetailQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. A non-blank value is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -510,7 +510,7 @@ Public Class V_PickListDetailQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' The trailing True is the only difference from SetWhere_Mod_BY_Equals.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -526,7 +526,7 @@ Public Class V_PickListDetailQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -534,7 +534,7 @@ Public Class V_PickListDetailQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This branch is reached only for "ENC", because the "E" branch takes the empty
                 ' option first.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -548,7 +548,7 @@ Public Class V_PickListDetailQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Mod_BY"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -578,7 +578,7 @@ Public Class V_PickListDetailQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing. A non-blank value is passed untrimmed.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -619,7 +619,7 @@ Public Class V_PickListDetailQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' The trailing True is the only difference from SetWhere_Creat_BY_Equals.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -635,7 +635,7 @@ Public Class V_PickListDetailQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -643,7 +643,7 @@ Public Class V_PickListDetailQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This branch is reached only for "ENC", because the "E" branch takes the empty
                 ' option first.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -657,7 +657,7 @@ Public Class V_PickListDetailQueryHelper
         If values.Count > 0 Then
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             c.colname = "Creat_BY"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
     End Sub
@@ -688,7 +688,7 @@ Public Class V_PickListDetailQueryHelper
         ' IsDate guards CDate, so unparseable text adds nothing. Unlike
         ' SetWhere_Creat_DT_DateTrunc, no TruncDate setting is applied.
         If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -726,7 +726,7 @@ Public Class V_PickListDetailQueryHelper
                 Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -743,7 +743,7 @@ Public Class V_PickListDetailQueryHelper
             Dim c As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             c.colname = "Creat_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
         End If

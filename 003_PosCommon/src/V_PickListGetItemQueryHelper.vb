@@ -13,12 +13,12 @@ Public Class V_PickListGetItemQueryHelper
         ' matched through this method. The value is passed as a Decimal, so a numeric string
         ' outside the Decimal range, such as "1E30", passes IsNumeric and CDbl but makes CDec
         ' throw OverflowException.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(value As String)
         ' Unlike Equals, zero is accepted here, so "0" gives Item_ID > 0. The caller's string
         ' is passed on unconverted, with only the "Decimal" tag saying how to treat it.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -29,7 +29,7 @@ Public Class V_PickListGetItemQueryHelper
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "Item_ID"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -45,18 +45,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_category_id_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("category_id", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("category_id", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_category_id_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("category_id", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("category_id", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_category_id_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "category_id"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -69,18 +69,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_dept_id_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("dept_id", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("dept_id", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_dept_id_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("dept_id", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("dept_id", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_dept_id_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "dept_id"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -93,18 +93,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_Location_ID_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Location_ID_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Location_ID_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "Location_ID"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -117,18 +117,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_Warehouse_ID_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Warehouse_ID_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Warehouse_ID_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "Warehouse_ID"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -141,18 +141,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_store_id_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("store_id", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("store_id", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_store_id_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("store_id", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("store_id", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_store_id_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "store_id"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -165,18 +165,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_order_nr_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("order_nr", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("order_nr", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_order_nr_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("order_nr", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("order_nr", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_order_nr_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "order_nr"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -189,18 +189,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_Source_Location_ID_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Source_Location_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Source_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Source_Location_ID_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Source_Location_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Source_Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Source_Location_ID_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "Source_Location_ID"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -213,18 +213,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_Source_Location_Warehouse_ID_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Source_Location_Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Source_Location_Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Source_Location_Warehouse_ID_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Source_Location_Warehouse_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Source_Location_Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Source_Location_Warehouse_ID_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "Source_Location_Warehouse_ID"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -237,18 +237,18 @@ Public Class V_PickListGetItemQueryHelper
     End Sub
     Public Sub SetWhere_Cost_NR_Equals(value As String)
         ' Blank, non-numeric or zero input adds no filter, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cost_NR_GreaterThan(value As String)
         ' Zero is accepted and the string passes unconverted, as for Item_ID.
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Cost_NR_IN_List(values As List(Of String))
         If values.Count > 0 Then
             Dim cr As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             cr.colname = "Cost_NR"
-            cr.op = DataqueryOps.INLIST
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub

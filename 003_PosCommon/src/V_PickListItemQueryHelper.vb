@@ -24,14 +24,14 @@ Public Class V_PickListItemQueryHelper
         Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 
         LogicalCriteria.colname = "Item_ID"
-        LogicalCriteria.op = DataqueryOps.IN
+        LogicalCriteria.op = DataqueryOps.InQuery
         ' The IN values come from this subquery rather than a static list. The subquery's own
         ' WHERE is supplied by the criteria in NameSubQueryCriteria.
         LogicalCriteria.NamedSubQuery = "Select Item_ID from Transfer_Dtl"
 
         Dim sbCriteria As New DataQueryCriteria
         sbCriteria.colname = "Transfer_ID"
-        sbCriteria.op = DataqueryOps.EQUALS
+        sbCriteria.op = DataqueryOps._Equals
         ' The transfer number is compared on the Transfer_Dtl side, so only detail lines of that
         ' transfer supply Item_ID values.
         sbCriteria.value = TransferID
@@ -53,7 +53,7 @@ Public Class V_PickListItemQueryHelper
                (CDbl(value) <> 0) Then
                 ' Zero is also skipped, so "0" or "0.00" can never filter for zero. For example,
                 ' "12.50" is sent as Decimal 12.5.
-                m_DataQuery.AddCriteria("Transfer_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Transfer_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -68,7 +68,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Transfer_Dtl_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Transfer_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -82,7 +82,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Transfer_Dtl_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -109,7 +109,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Transfer_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Transfer_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -123,7 +123,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Transfer_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Transfer_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -136,7 +136,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Transfer_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -158,7 +158,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -172,7 +172,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -185,7 +185,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Item_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -207,7 +207,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -222,7 +222,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -235,7 +235,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Qty_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -257,7 +257,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Source_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Source_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -271,7 +271,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Source_Location_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Source_Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -284,7 +284,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Source_Location_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -306,7 +306,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Destination_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Destination_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -320,7 +320,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Destination_Location_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Destination_Location_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -333,7 +333,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Destination_Location_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -357,7 +357,7 @@ Public Class V_PickListItemQueryHelper
             If IsDate(value) Then
                 ' No TruncDate is set here. Any time part is compared as given, unlike in the
                 ' DateTrunc method.
-                m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -388,7 +388,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Creat_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -403,7 +403,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Creat_DT"
                 qc.value = CType(value, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -416,7 +416,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
         ' Strict bound: the given instant itself is excluded. There is no validation, because the
         ' argument is already a Date.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -425,7 +425,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
         ' Strict bound; the given instant is excluded.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Set criteria on date field Creat_DT is null
@@ -450,7 +450,7 @@ Public Class V_PickListItemQueryHelper
         ' keeps its spaces.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -470,7 +470,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -488,7 +488,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -506,15 +506,15 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This branch is reached only for "ENC", because an empty option has already gone
                 ' to "E".
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -529,7 +529,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Creat_BY"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -550,7 +550,7 @@ Public Class V_PickListItemQueryHelper
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -578,7 +578,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -593,7 +593,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CType(value, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -605,7 +605,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -614,7 +614,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Set criteria on date field Mod_DT is null
@@ -638,7 +638,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; a value that is not blank is sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -655,7 +655,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -673,7 +673,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -689,14 +689,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC"; empty options are taken by the "E" branch.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -711,7 +711,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Mod_BY"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -731,7 +731,7 @@ Public Class V_PickListItemQueryHelper
         ' The value is matched as text, not as a flag, and whitespace-only input is skipped.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -745,7 +745,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -763,7 +763,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -779,14 +779,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -801,7 +801,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Activ_YN"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -821,7 +821,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -835,7 +835,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -853,7 +853,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -869,14 +869,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -891,7 +891,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Style_TX"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -911,7 +911,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -925,7 +925,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -943,7 +943,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -959,14 +959,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -981,7 +981,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Size_TX"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1003,7 +1003,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1017,7 +1017,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1030,7 +1030,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Mfg_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1052,7 +1052,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1066,7 +1066,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1079,7 +1079,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Color_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1099,7 +1099,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1113,7 +1113,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1131,7 +1131,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1147,14 +1147,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1169,7 +1169,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Vendor_Name_TX"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1189,7 +1189,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1203,7 +1203,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Color_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1221,7 +1221,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1237,14 +1237,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1259,7 +1259,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Color_Name_TX"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1279,7 +1279,7 @@ Public Class V_PickListItemQueryHelper
         ' ItemNum is matched as text, so "007" and "7" are different values here.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1293,7 +1293,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_ItemNum_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1311,7 +1311,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1327,14 +1327,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1349,7 +1349,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "ItemNum"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1371,7 +1371,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1385,7 +1385,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1398,7 +1398,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Ref_Unit_CD"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1418,7 +1418,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1432,7 +1432,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1450,7 +1450,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1466,14 +1466,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1488,7 +1488,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Name_TX"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1508,7 +1508,7 @@ Public Class V_PickListItemQueryHelper
         ' Text column, separate from the numeric Source_Location_ID filters.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1522,7 +1522,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_SourceLocation_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1540,7 +1540,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_SourceLocation_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1556,14 +1556,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1578,7 +1578,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "SourceLocation"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1598,7 +1598,7 @@ Public Class V_PickListItemQueryHelper
         ' Text column, separate from the numeric Destination_Location_ID filters.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1612,7 +1612,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_DestinationLocation_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1630,7 +1630,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_DestinationLocation_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1646,14 +1646,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1668,7 +1668,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "DestinationLocation"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1690,7 +1690,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Source_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Source_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1704,7 +1704,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Source_Warehouse_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Source_Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1717,7 +1717,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Source_Warehouse_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1739,7 +1739,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Destination_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Destination_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1753,7 +1753,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Destination_Warehouse_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Destination_Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1766,7 +1766,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Destination_Warehouse_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1788,7 +1788,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Qty_Available_Nr", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Qty_Available_Nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1802,7 +1802,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Qty_Available_Nr", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Qty_Available_Nr", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1815,7 +1815,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Qty_Available_Nr"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1837,7 +1837,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Dest_Current_Qty_Available_Nr", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Dest_Current_Qty_Available_Nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1851,7 +1851,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Dest_Current_Qty_Available_Nr", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Dest_Current_Qty_Available_Nr", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -1864,7 +1864,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Dest_Current_Qty_Available_Nr"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1884,7 +1884,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1898,7 +1898,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Category_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1916,7 +1916,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1932,14 +1932,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1954,7 +1954,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Category_Name_TX"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -1974,7 +1974,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1988,7 +1988,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Dept_Name_TX_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2006,7 +2006,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2022,14 +2022,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2044,7 +2044,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Dept_Name_TX"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2066,7 +2066,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2080,7 +2080,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2093,7 +2093,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Category_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2115,7 +2115,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2129,7 +2129,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2142,7 +2142,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Dept_ID"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2162,7 +2162,7 @@ Public Class V_PickListItemQueryHelper
         ' Whitespace-only input is skipped; other values are sent untrimmed.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2176,7 +2176,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_SubCategory_Name_Tx_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2194,7 +2194,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_SubCategory_Name_Tx_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2210,14 +2210,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2232,7 +2232,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "SubCategory_Name_Tx"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2254,7 +2254,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Sell_Price_Nr", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Sell_Price_Nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2268,7 +2268,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Sell_Price_Nr", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Sell_Price_Nr", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2281,7 +2281,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Sell_Price_Nr"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2303,7 +2303,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Reg_Price_Nr", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Reg_Price_Nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2317,7 +2317,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Reg_Price_Nr", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Reg_Price_Nr", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2330,7 +2330,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Reg_Price_Nr"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2351,7 +2351,7 @@ Public Class V_PickListItemQueryHelper
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Exp_DT", CType(value, Date), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Exp_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2378,7 +2378,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Exp_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2393,7 +2393,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Exp_DT"
                 qc.value = CType(value, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -2405,7 +2405,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Exp_DT_GreaterThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Exp_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Exp_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -2414,7 +2414,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Exp_DT_LessThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Exp_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Exp_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Set criteria on date field Exp_DT is null
@@ -2439,7 +2439,7 @@ Public Class V_PickListItemQueryHelper
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Discount_DT", CType(value, Date), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Discount_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2466,7 +2466,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Discount_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2481,7 +2481,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Discount_DT"
                 qc.value = CType(value, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -2493,7 +2493,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discount_DT_GreaterThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -2502,7 +2502,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discount_DT_LessThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Discount_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Set criteria on date field Discount_DT is null
@@ -2527,7 +2527,7 @@ Public Class V_PickListItemQueryHelper
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Last_Sellable_DT", CType(value, Date), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Last_Sellable_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2554,7 +2554,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Last_Sellable_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -2569,7 +2569,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Last_Sellable_DT"
                 qc.value = CType(value, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -2581,7 +2581,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Sellable_DT_GreaterThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -2590,7 +2590,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Sellable_DT_LessThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Last_Sellable_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Set criteria on date field Last_Sellable_DT is null
@@ -2615,7 +2615,7 @@ Public Class V_PickListItemQueryHelper
         ' input is skipped.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2629,7 +2629,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Source_Warehouse_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2647,7 +2647,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Source_Warehouse_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2663,14 +2663,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Source_Warehouse", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2685,7 +2685,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Source_Warehouse"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2706,7 +2706,7 @@ Public Class V_PickListItemQueryHelper
         ' input is skipped.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2720,7 +2720,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Dest_Warehouse_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -2738,7 +2738,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Dest_Warehouse_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2754,14 +2754,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -2776,7 +2776,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Dest_Warehouse"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2798,7 +2798,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2812,7 +2812,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2825,7 +2825,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Cost_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2847,7 +2847,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Last_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Last_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2861,7 +2861,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Last_Cost_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Last_Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2874,7 +2874,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Last_Cost_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2896,7 +2896,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("order_qty_nr", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("order_qty_nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2910,7 +2910,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("order_qty_nr", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("order_qty_nr", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2923,7 +2923,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "order_qty_nr"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2945,7 +2945,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Special_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Special_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2959,7 +2959,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Special_Price_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Special_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -2972,7 +2972,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Special_Price_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -2992,7 +2992,7 @@ Public Class V_PickListItemQueryHelper
         ' Matched as text, not as a flag; whitespace-only input is skipped.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3006,7 +3006,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Wholesale_YN_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -3024,7 +3024,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Wholesale_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3040,14 +3040,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -3062,7 +3062,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Wholesale_YN"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -3084,7 +3084,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Ordered_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ordered_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -3098,7 +3098,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Ordered_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Ordered_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -3111,7 +3111,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Ordered_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -3131,7 +3131,7 @@ Public Class V_PickListItemQueryHelper
         ' Matched as text, not as a flag; whitespace-only input is skipped.
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3145,7 +3145,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Finished_YN_StartsWith(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.StartWidth, True)
+            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -3163,7 +3163,7 @@ Public Class V_PickListItemQueryHelper
     Public Sub SetWhere_Finished_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3179,14 +3179,14 @@ Public Class V_PickListItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.StartWidth, True)
+                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC".
-                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -3201,7 +3201,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Finished_YN"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -3222,7 +3222,7 @@ Public Class V_PickListItemQueryHelper
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Last_Received_DT", CType(value, Date), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Last_Received_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -3249,7 +3249,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Last_Received_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -3264,7 +3264,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Last_Received_DT"
                 qc.value = CType(value, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -3276,7 +3276,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Received_DT_GreaterThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Last_Received_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Received_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -3285,7 +3285,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Received_DT_LessThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Last_Received_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Last_Received_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Set criteria on date field Last_Received_DT is null
@@ -3311,7 +3311,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -3325,7 +3325,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -3338,7 +3338,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Current_Min_Order_Qty_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -3360,7 +3360,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Order_Multiple_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Order_Multiple_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -3374,7 +3374,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Order_Multiple_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Order_Multiple_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -3387,7 +3387,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Order_Multiple_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -3409,7 +3409,7 @@ Public Class V_PickListItemQueryHelper
             ' Check if we have valid number
             If (IsNumeric(value)) AndAlso
                (CDbl(value) <> 0) Then
-                m_DataQuery.AddCriteria("Skid_NR", CType(value, Decimal), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Skid_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -3423,7 +3423,7 @@ Public Class V_PickListItemQueryHelper
            AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Check if we have valid number
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Skid_NR", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Skid_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -3436,7 +3436,7 @@ Public Class V_PickListItemQueryHelper
         If values.Count > 0 Then
             Dim LogicalCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             LogicalCriteria.colname = "Skid_NR"
-            LogicalCriteria.op = DataqueryOps.IN
+            LogicalCriteria.op = DataqueryOps.InQuery
             LogicalCriteria.StaticInValues = values
         End If
     End Sub
@@ -3457,7 +3457,7 @@ Public Class V_PickListItemQueryHelper
         If (value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
 
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Oldest_Receive_DT", CType(value, Date), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Oldest_Receive_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -3484,7 +3484,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Oldest_Receive_DT"
                 qc.value = CType(StartValue, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -3499,7 +3499,7 @@ Public Class V_PickListItemQueryHelper
                 Dim qc = m_DataQuery.NewQueryCriteria
                 qc.colname = "Oldest_Receive_DT"
                 qc.value = CType(value, Date)
-                qc.op = DataqueryOps.EQUALS
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -3511,7 +3511,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Oldest_Receive_DT_GreaterThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Oldest_Receive_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Oldest_Receive_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
 
@@ -3520,7 +3520,7 @@ Public Class V_PickListItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Oldest_Receive_DT_LessThan(ByVal value As Date)
         ' Strict bound on an already-typed Date.
-        m_DataQuery.AddCriteria("Oldest_Receive_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Oldest_Receive_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' Set criteria on date field Oldest_Receive_DT is null

@@ -22,7 +22,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             ' The value is converted with CDec before it is stored, so "12.50" becomes the Decimal
             ' 12.5. A numeric string outside the Decimal range passes IsNumeric and CDbl but makes
             ' CDec throw OverflowException, and then no condition is added.
-            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -47,7 +47,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             ' criteria object directly and fills in the column, operator and list.
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Sale_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             ' The entries are used as given. Unlike _Equals, they get no numeric check and no zero
             ' filter, so "0" in the list does take part in the match.
             criteria.StaticInValues = values
@@ -72,7 +72,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -92,7 +92,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Store_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -108,7 +108,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Sale_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -127,7 +127,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "POS_Sale_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -142,7 +142,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Num_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -160,7 +160,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Reg_Num_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -176,7 +176,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_User_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -194,7 +194,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "User_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -210,7 +210,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -228,7 +228,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -247,7 +247,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         ' IsDate is tested before CDate so unparseable text is skipped instead of throwing. Both
         ' follow the current culture's date format.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -286,7 +286,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
                     Dim criteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Sale_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.Equals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     ' This branch sets DataType to "DateTime"; the Between branch above sets no
                     ' DataType.
@@ -305,7 +305,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             Dim criteria = Me.m_DataQuery.NewQueryCriteria
             criteria.colname = "Sale_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -338,7 +338,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Trans_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -369,7 +369,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
                     Dim criteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Trans_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.Equals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -384,7 +384,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             Dim criteria = Me.m_DataQuery.NewQueryCriteria
             criteria.colname = "Trans_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -415,7 +415,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Void_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -448,7 +448,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Void_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -463,13 +463,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -481,7 +481,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Void_YN"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -500,7 +500,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -526,7 +526,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -538,13 +538,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Sale_Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -555,7 +555,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Sale_Activ_YN"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -571,7 +571,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -589,7 +589,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Sale_Dtl_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -605,7 +605,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dol_Sold_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -624,7 +624,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Dol_Sold_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -640,7 +640,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Sold_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -658,7 +658,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Qty_Sold_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -673,7 +673,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -699,7 +699,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -711,13 +711,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -728,7 +728,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Name_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -743,7 +743,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_ERRCRCT_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ERRCRCT_YN_Contains(value As String)
@@ -763,7 +763,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_ERRCRCT_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -775,13 +775,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -792,7 +792,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "ERRCRCT_YN"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -807,7 +807,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -837,7 +837,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
                     Dim criteria = Me.m_DataQuery.NewQueryCriteria
                     criteria.colname = "Sale_Dtl_DT"
                     criteria.value = CDate(StartValue)
-                    criteria.op = DataqueryOps.Equals
+                    criteria.op = DataqueryOps._Equals
                     criteria.TruncDate = TruncDateField
                     criteria.DataType = "DateTime"
                 End If
@@ -852,7 +852,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             Dim criteria = Me.m_DataQuery.NewQueryCriteria
             criteria.colname = "Sale_Dtl_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.Equals
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -880,7 +880,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sale_Dtl_Activ_YN_Contains(value As String)
@@ -900,7 +900,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Sale_Dtl_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -911,13 +911,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Sale_Dtl_Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -928,7 +928,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Sale_Dtl_Activ_YN"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -944,7 +944,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(value As String)
@@ -964,7 +964,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -975,13 +975,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -992,7 +992,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Sale_Dtl_CD"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1007,7 +1007,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(value As String)
@@ -1027,7 +1027,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Tax_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1038,13 +1038,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1055,7 +1055,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Tax_YN"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1071,7 +1071,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sku_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1094,7 +1094,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Sku_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1106,13 +1106,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Sku_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1123,7 +1123,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Sku_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1139,7 +1139,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1157,7 +1157,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Sub_Category_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1172,7 +1172,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Modifiers_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Modifiers_TX_Contains(value As String)
@@ -1192,7 +1192,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Modifiers_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1203,13 +1203,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1220,7 +1220,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Modifiers_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1236,7 +1236,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ext_Price_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1255,7 +1255,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Ext_Price_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1270,7 +1270,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Price_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1288,7 +1288,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Unit_Price_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1304,7 +1304,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1322,7 +1322,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Tax1_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1337,7 +1337,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1352,7 +1352,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Tax2_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1367,7 +1367,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax3_ID_GreaterThan(value As String)
@@ -1379,7 +1379,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Tax3_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1394,7 +1394,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax4_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax4_ID_GreaterThan(value As String)
@@ -1406,7 +1406,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Tax4_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1421,7 +1421,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax5_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax5_ID_GreaterThan(value As String)
@@ -1433,7 +1433,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Tax5_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1448,7 +1448,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax6_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax6_ID_GreaterThan(value As String)
@@ -1460,7 +1460,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Tax6_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1476,7 +1476,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1494,7 +1494,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cost_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1509,7 +1509,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Old_Price_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1524,7 +1524,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Old_Price_NR"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1539,7 +1539,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1557,7 +1557,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Item_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1573,7 +1573,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1592,7 +1592,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Unit_CD"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1607,7 +1607,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(value As String)
@@ -1627,7 +1627,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1638,13 +1638,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1652,7 +1652,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Style_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1667,7 +1667,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1682,7 +1682,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Mfg_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1697,7 +1697,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(value As String)
@@ -1717,7 +1717,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1728,13 +1728,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1742,7 +1742,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Size_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1757,7 +1757,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Info_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_Info_TX_Contains(value As String)
@@ -1777,7 +1777,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Cust_Info_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1788,13 +1788,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1802,7 +1802,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_Info_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1817,7 +1817,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_No_Inventory_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Location_No_Inventory_TX_Contains(value As String)
@@ -1837,7 +1837,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Location_No_Inventory_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1848,13 +1848,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Location_No_Inventory_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1862,7 +1862,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Location_No_Inventory_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1878,7 +1878,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1893,7 +1893,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1908,7 +1908,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(value As String)
@@ -1920,7 +1920,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Category_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1935,7 +1935,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(value As String)
@@ -1947,7 +1947,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Dept_ID"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1963,7 +1963,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Number_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_Number_TX_Contains(value As String)
@@ -1983,7 +1983,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Store_Number_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1994,13 +1994,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2008,7 +2008,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Store_Number_TX"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2023,7 +2023,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Suspended_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Suspended_YN_Contains(value As String)
@@ -2043,7 +2043,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Suspended_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2054,13 +2054,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Suspended_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2068,7 +2068,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Suspended_YN"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2083,7 +2083,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Suspend_Sale_Status_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Suspend_Sale_Status_CD_Contains(value As String)
@@ -2103,7 +2103,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Suspend_Sale_Status_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2114,13 +2114,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Suspend_Sale_Status_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2128,7 +2128,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Suspend_Sale_Status_CD"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2144,7 +2144,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Name_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_Name_Contains(value As String)
@@ -2164,7 +2164,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Cust_Name_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2175,13 +2175,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Cust_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2189,7 +2189,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_Name"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2204,7 +2204,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Street_Address_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_Street_Address_Contains(value As String)
@@ -2224,7 +2224,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Cust_Street_Address_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Cust_Street_Address(value As String, QueryOption As String)
@@ -2232,13 +2232,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Cust_Street_Address", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2246,7 +2246,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_Street_Address"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2261,7 +2261,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_City_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_City_Contains(value As String)
@@ -2281,7 +2281,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Cust_City_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Cust_City(value As String, QueryOption As String)
@@ -2289,13 +2289,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Cust_City", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2303,7 +2303,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_City"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2318,7 +2318,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_State_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_State_Contains(value As String)
@@ -2338,7 +2338,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Cust_State_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Cust_State(value As String, QueryOption As String)
@@ -2346,13 +2346,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Cust_State", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2360,7 +2360,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_State"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2376,7 +2376,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Zip_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_Zip_Contains(value As String)
@@ -2396,7 +2396,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Cust_Zip_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2407,13 +2407,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Cust_Zip", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2421,7 +2421,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_Zip"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2437,7 +2437,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Phone_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cust_Phone_Contains(value As String)
@@ -2457,7 +2457,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
     End Sub
     Public Sub SetWhere_Cust_Phone_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2468,13 +2468,13 @@ Public Class V_PosJournalDetailLocatorQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Cust_Phone", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2486,7 +2486,7 @@ Public Class V_PosJournalDetailLocatorQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Cust_Phone"
-            criteria.op = DataqueryOps.InCollection
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

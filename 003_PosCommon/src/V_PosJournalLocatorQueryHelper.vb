@@ -32,7 +32,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ' subquery returns.
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
 
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
@@ -49,7 +49,7 @@ Public Class V_PosJournalLocatorQueryHelper
             child = New GalriVik.DataQueryCriteria
             child.colname = "UPC_TX"
             child.value = value
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
 
             master.NameSubQueryCriteria.Add(child)
 
@@ -72,7 +72,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
 
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
@@ -85,7 +85,7 @@ Public Class V_PosJournalLocatorQueryHelper
             child = New GalriVik.DataQueryCriteria
             child.colname = "Item_ID"
             child.value = value
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
 
             master.NameSubQueryCriteria.Add(child)
 
@@ -106,7 +106,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
 
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
@@ -117,7 +117,7 @@ Public Class V_PosJournalLocatorQueryHelper
             child = New GalriVik.DataQueryCriteria
             child.colname = "Unit_Price_NR"
             child.value = value
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
 
             master.NameSubQueryCriteria.Add(child)
 
@@ -138,7 +138,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
 
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
@@ -152,7 +152,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ' which rounds to 4.00. In that case "4" matches and "3.999" does not.
             child.colname = "ROUND((Qty_Sold_NR * Unit_Price_NR), 2)"
             child.value = value
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
 
             master.NameSubQueryCriteria.Add(child)
 
@@ -173,13 +173,13 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             master.NamedSubQuery = "Select Sale_ID from Pymt"
 
             child = New GalriVik.DataQueryCriteria
             child.colname = "Amnt_NR"
             child.value = value
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
 
             master.NameSubQueryCriteria.Add(child)
 
@@ -198,7 +198,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             master.NamedSubQuery = "Select Sale_ID from Pymt"
 
             child = New GalriVik.DataQueryCriteria
@@ -225,7 +225,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             master.NamedSubQuery = "Select Sale_ID from Pymt"
 
             child = New GalriVik.DataQueryCriteria
@@ -251,10 +251,10 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             master.NamedSubQuery = "Select Sale_ID from Pymt"
             master.StartParen = True
-            master.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.And
+            master.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
             ' This child goes into the Pymt subquery. It matches payments whose Doc_Num_TX
             ' contains the value anywhere.
@@ -267,10 +267,10 @@ Public Class V_PosJournalLocatorQueryHelper
 
             child = Me.DataQuery.NewQueryCriteria()
             child.colname = "Card_No_TX"
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
             child.value = value
             child.EndParen = True
-            child.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.Or
+            child.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
 
         End If
@@ -290,7 +290,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             master.NamedSubQuery = "Select Sale_ID from Pymt"
 
             ' Ref_Sale_Pay_CD is matched as a substring. A short code therefore also matches
@@ -318,7 +318,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
                 childTableName = "Sale_Dtl_Suspend"
@@ -346,7 +346,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
 
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
@@ -380,7 +380,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
                 childTableName = "Sale_Dtl_Suspend"
@@ -391,7 +391,7 @@ Public Class V_PosJournalLocatorQueryHelper
             child = New GalriVik.DataQueryCriteria
             child.colname = "Dept_ID"
             child.value = value
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
 
             master.NameSubQueryCriteria.Add(child)
 
@@ -411,7 +411,7 @@ Public Class V_PosJournalLocatorQueryHelper
             Dim master As GalriVik.DataQueryCriteria
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             Dim childTableName As String
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
@@ -453,7 +453,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             master = Me.DataQuery.NewQueryCriteria()
             master.colname = "Sale_ID"
-            master.op = GalriVik.DataqueryOps.InList
+            master.op = GalriVik.DataqueryOps.InQuery
             childTableName = "Sale_Dtl"
             If (isSuspend) Then
                 childTableName = "Sale_Dtl_Suspend"
@@ -464,7 +464,7 @@ Public Class V_PosJournalLocatorQueryHelper
             child = New GalriVik.DataQueryCriteria
             child.colname = "Category_ID"
             child.value = value
-            child.op = GalriVik.DataqueryOps.EqualsTo
+            child.op = GalriVik.DataqueryOps._Equals
 
             master.NameSubQueryCriteria.Add(child)
 
@@ -483,7 +483,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' search for a Sale_ID of zero. IsNumeric and CDec use the current culture.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -524,7 +524,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ' DataQuery.NewQueryCriteria and only configured here.
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Sale_ID"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -555,7 +555,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -592,7 +592,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Store_ID"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -621,7 +621,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so register 0 cannot be searched for with this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -658,7 +658,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Reg_Num_NR"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -687,7 +687,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so User_ID 0 cannot be searched for with this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -724,7 +724,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "User_ID"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -753,7 +753,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so Invoice_ID 0 cannot be searched for with this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -790,7 +790,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Invoice_ID"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -819,7 +819,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so POS_Sale_NR 0 cannot be searched for with this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -856,7 +856,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "POS_Sale_NR"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -886,7 +886,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' part takes part in the comparison. A date-only string converts to midnight.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -940,7 +940,7 @@ Public Class V_PosJournalLocatorQueryHelper
                 Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dataQueryCriteria.colname = "Trans_DT"
                 dataQueryCriteria.value = CDate(StartValue)
-                dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+                dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
                 dataQueryCriteria.TruncDate = TruncDateField
                 dataQueryCriteria.DataType = "DateTime"
 
@@ -965,7 +965,7 @@ Public Class V_PosJournalLocatorQueryHelper
             Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dataQueryCriteria.colname = "Trans_DT"
             dataQueryCriteria.value = CDate(value)
-            dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+            dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             dataQueryCriteria.TruncDate = True
             dataQueryCriteria.DataType = "DateTime"
 
@@ -1023,7 +1023,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' part in the comparison.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1073,7 +1073,7 @@ Public Class V_PosJournalLocatorQueryHelper
                 Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dataQueryCriteria.colname = "Sale_DT"
                 dataQueryCriteria.value = CDate(StartValue)
-                dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+                dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
                 dataQueryCriteria.TruncDate = TruncDateField
                 dataQueryCriteria.DataType = "DateTime"
 
@@ -1097,7 +1097,7 @@ Public Class V_PosJournalLocatorQueryHelper
             Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dataQueryCriteria.colname = "Sale_DT"
             dataQueryCriteria.value = CDate(value)
-            dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+            dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             dataQueryCriteria.TruncDate = True
             dataQueryCriteria.DataType = "DateTime"
 
@@ -1151,7 +1151,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag. Use EqualsNoCase for the lowercased comparison.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1215,7 +1215,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -1239,7 +1239,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
                 ' An empty QueryOption, or Nothing (which VB treats as equal to an empty string),
                 ' is taken by this branch because it is tested before ENC.
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -1251,7 +1251,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1272,7 +1272,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Void_YN"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -1302,7 +1302,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1339,7 +1339,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Total_NR"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -1368,7 +1368,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' No TruncDate is set, so the time part of Trans_Complete_DT must match too.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1417,7 +1417,7 @@ Public Class V_PosJournalLocatorQueryHelper
                 Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dataQueryCriteria.colname = "Trans_Complete_DT"
                 dataQueryCriteria.value = CDate(StartValue)
-                dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+                dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
                 dataQueryCriteria.TruncDate = TruncDateField
                 dataQueryCriteria.DataType = "DateTime"
 
@@ -1441,7 +1441,7 @@ Public Class V_PosJournalLocatorQueryHelper
             Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dataQueryCriteria.colname = "Trans_Complete_DT"
             dataQueryCriteria.value = CDate(value)
-            dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+            dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             dataQueryCriteria.TruncDate = True
             dataQueryCriteria.DataType = "DateTime"
 
@@ -1495,7 +1495,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag; EqualsNoCase compares lowercased values.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1558,7 +1558,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -1579,7 +1579,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -1591,7 +1591,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Trans_UID", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1612,7 +1612,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Trans_UID"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -1641,7 +1641,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1704,7 +1704,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -1724,7 +1724,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -1736,7 +1736,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -1757,7 +1757,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Creat_BY"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -1786,7 +1786,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' No TruncDate is set; the time part of Creat_DT must match too.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1834,7 +1834,7 @@ Public Class V_PosJournalLocatorQueryHelper
                 Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dataQueryCriteria.colname = "Creat_DT"
                 dataQueryCriteria.value = CDate(StartValue)
-                dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+                dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
                 dataQueryCriteria.TruncDate = TruncDateField
                 dataQueryCriteria.DataType = "DateTime"
 
@@ -1858,7 +1858,7 @@ Public Class V_PosJournalLocatorQueryHelper
             Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dataQueryCriteria.colname = "Creat_DT"
             dataQueryCriteria.value = CDate(value)
-            dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+            dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             dataQueryCriteria.TruncDate = True
             dataQueryCriteria.DataType = "DateTime"
 
@@ -1912,7 +1912,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -1975,7 +1975,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -1995,7 +1995,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -2007,7 +2007,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2028,7 +2028,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Mod_BY"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2057,7 +2057,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' No TruncDate is set; the time part of Mod_DT must match too.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2105,7 +2105,7 @@ Public Class V_PosJournalLocatorQueryHelper
                 Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dataQueryCriteria.colname = "Mod_DT"
                 dataQueryCriteria.value = CDate(StartValue)
-                dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+                dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
                 dataQueryCriteria.TruncDate = TruncDateField
                 dataQueryCriteria.DataType = "DateTime"
 
@@ -2129,7 +2129,7 @@ Public Class V_PosJournalLocatorQueryHelper
             Dim dataQueryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dataQueryCriteria.colname = "Mod_DT"
             dataQueryCriteria.value = CDate(value)
-            dataQueryCriteria.op = GalriVik.DataqueryOps.EqualsTo
+            dataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             dataQueryCriteria.TruncDate = True
             dataQueryCriteria.DataType = "DateTime"
 
@@ -2183,7 +2183,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag. For a lowercased match use EqualsNoCase.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2246,7 +2246,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -2266,7 +2266,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -2278,7 +2278,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2299,7 +2299,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Activ_YN"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2328,7 +2328,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2393,7 +2393,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -2413,7 +2413,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -2425,7 +2425,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2446,7 +2446,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Cust_Info_TX"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2475,7 +2475,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so ItemNum 0 cannot be searched for with this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("ItemNum", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("ItemNum", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2512,7 +2512,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "ItemNum"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2541,7 +2541,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so an ItemTotal of exactly 0 cannot be searched for.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("ItemTotal", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("ItemTotal", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2577,7 +2577,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "ItemTotal"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2606,7 +2606,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so a SaleTotal of exactly 0 cannot be searched for.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("SaleTotal", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("SaleTotal", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2642,7 +2642,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "SaleTotal"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2671,7 +2671,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so Users_UserID 0 cannot be searched for with this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2706,7 +2706,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Users_UserID"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2735,7 +2735,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so Cust_ID 0 cannot be searched for with this method.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2772,7 +2772,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Cust_ID"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2802,7 +2802,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' payment-row search use SetWhere_CardNumber_Equals.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -2867,7 +2867,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -2887,7 +2887,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -2899,7 +2899,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -2920,7 +2920,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Card_No_TX"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -2949,7 +2949,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -3012,7 +3012,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -3032,7 +3032,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -3044,7 +3044,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -3065,7 +3065,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "FullName"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -3094,7 +3094,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Plain equality with no case flag.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -3157,7 +3157,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 
-            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
 
@@ -3177,7 +3177,7 @@ Public Class V_PosJournalLocatorQueryHelper
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
                 ' Empty QueryOption lands here because this branch is tested before ENC.
-                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
 
@@ -3189,7 +3189,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End If
 
@@ -3210,7 +3210,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "Sale_Sts_CD"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -3239,7 +3239,7 @@ Public Class V_PosJournalLocatorQueryHelper
         ' Zero counts as "no filter", so a PaymentTotal_NR of exactly 0 cannot be searched for.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("PaymentTotal_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("PaymentTotal_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -3276,7 +3276,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "PaymentTotal_NR"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If
@@ -3304,7 +3304,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
 
-            m_DataQuery.AddCriteria("StoreName", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("StoreName", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
 
@@ -3339,7 +3339,7 @@ Public Class V_PosJournalLocatorQueryHelper
 
             Dim child As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             child.colname = "StoreName"
-            child.op = GalriVik.DataqueryOps.InList
+            child.op = GalriVik.DataqueryOps.InQuery
             child.StaticInValues = values
 
         End If

@@ -11,7 +11,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Ref_File_ID_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Ref_File_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_File_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -25,7 +25,7 @@ Public Class V_PosRefFilesQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Ref_File_ID"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -41,7 +41,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -65,7 +65,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -74,13 +74,13 @@ Public Class V_PosRefFilesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -89,7 +89,7 @@ Public Class V_PosRefFilesQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Name_TX"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -105,7 +105,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Type_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -129,7 +129,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Type_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -138,13 +138,13 @@ Public Class V_PosRefFilesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Type", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -153,7 +153,7 @@ Public Class V_PosRefFilesQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Type"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -182,7 +182,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -206,7 +206,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -215,13 +215,13 @@ Public Class V_PosRefFilesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -230,7 +230,7 @@ Public Class V_PosRefFilesQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Activ_YN"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -246,7 +246,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -261,13 +261,13 @@ Public Class V_PosRefFilesQueryHelper
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.Range
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -279,7 +279,7 @@ Public Class V_PosRefFilesQueryHelper
             Dim qc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -305,7 +305,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_FilePath_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -329,7 +329,7 @@ Public Class V_PosRefFilesQueryHelper
 
     Public Sub SetWhere_FilePath_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -338,13 +338,13 @@ Public Class V_PosRefFilesQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("FilePath", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -353,7 +353,7 @@ Public Class V_PosRefFilesQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "FilePath"
-            qc.op = GalriVik.DataqueryOps.INList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

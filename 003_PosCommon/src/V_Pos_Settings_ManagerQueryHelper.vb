@@ -25,7 +25,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         Dim cr = DataQuery.NewQueryCriteria()
         With cr
             .colname = "Store_ID"
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             ' value is not checked. Nothing, an empty string or non-numeric text still produces
             ' both criteria, and the text is passed as given, without the CDec conversion that
             ' SetWhere_Store_ID_Equals applies.
@@ -33,7 +33,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
             .StartParen = True
             ' The OR is set on the opening criterion, which links it to the IS NULL criterion that
             ' follows. The closing criterion sets no link of its own.
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.DBOR
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
 
         ' cr is reused for the closing half. Nothing below touches the first criterion again, so
@@ -61,12 +61,12 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         Dim cr = DataQuery.NewQueryCriteria()
         With cr
             .colname = "Reg_No_NR"
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             .value = value
             .StartParen = True
             ' The OR link on the opening criterion is what joins it to the IS NULL test. Without
             ' it the two criteria would no longer form an either-or.
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.DBOR
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
 
         ' The closing half carries EndParen. Keep it after the opening half so the parentheses
@@ -92,7 +92,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' becomes 42D. A numeric string beyond the Decimal range, such as "1E+30", passes
         ' IsNumeric and CDbl, and then CDec throws OverflowException.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("SETTING_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("SETTING_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -106,7 +106,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' SETTING_ID > 0. The text itself is handed on, not the CDec result, so the Decimal
         ' overflow in Equals does not arise here.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("SETTING_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("SETTING_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -120,7 +120,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "SETTING_ID"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             ' The caller's list object is stored, not a copy. Adding to or clearing it after this
             ' call changes what this criterion holds. Entries are not trimmed, checked for numbers
             ' or deduplicated here.
@@ -145,7 +145,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_SETTING_ID_IsNotNull()
         ' Counterpart of SetWhere_SETTING_ID_IsNull with the notnull operator. Calling both adds
         ' two contradictory criteria, and nothing here prevents that.
-        m_DataQuery.AddCriteria("SETTING_ID", String.Empty, "Decimal", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("SETTING_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Name_TX eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -157,7 +157,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' compared with its spaces. No case flag is passed, which is what separates this from
         ' SetWhere_Name_TX_EqualsNoCase.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -171,7 +171,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
             ' Contains, StartsWith and EndsWith all pass the same trailing True that EqualsNoCase
             ' uses. The value is passed untrimmed, so surrounding spaces become part of the
             ' pattern.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -197,7 +197,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same emptiness rule and trailing flag as SetWhere_Name_TX_Contains, with the
             ' endssswith operator.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -210,7 +210,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same operator as SetWhere_Name_TX_Equals. The trailing True is the only difference
             ' and makes this the case-insensitive form.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -237,18 +237,18 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 ' Select Case takes the first case that matches. An empty or Nothing QueryOption
                 ' (VB string comparison treats Nothing as "") therefore lands here as an exact,
                 ' case-sensitive match.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -262,7 +262,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Name_TX"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             ' Stores the caller's list itself. Later changes to that list show up in this
             ' criterion.
             cr.StaticInValues = values
@@ -283,7 +283,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Value_Tx eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -294,7 +294,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same rules as SetWhere_Name_TX_Equals. Whitespace-only input adds nothing, otherwise the
         ' value goes in untrimmed and case-sensitive.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -306,7 +306,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Value_Tx_Contains(value As String)
         ' Untrimmed value with the same trailing flag as SetWhere_Value_Tx_EqualsNoCase.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -328,7 +328,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Value_Tx_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -340,7 +340,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Value_Tx_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_Value_Tx_Equals.
-            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -366,17 +366,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.Contains, True)
                 ' An empty or Nothing QueryOption is served by this first matching case, giving an
                 ' exact, case-sensitive match.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Value_Tx", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -391,7 +391,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Value_Tx"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -409,7 +409,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Value_Tx_IsNotNull()
-        m_DataQuery.AddCriteria("Value_Tx", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Value_Tx", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Store_ID eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -420,7 +420,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same checks as SetWhere_SETTING_ID_Equals. Zero and non-numeric text add nothing, and
         ' "7" becomes 7D. A string beyond the Decimal range throws OverflowException in CDec.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -433,7 +433,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Zero is accepted here, unlike Equals, so "0" gives Store_ID > 0. The text is passed on
         ' without CDec.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -447,7 +447,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Store_ID"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -467,7 +467,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf REG_NO_NR eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -478,7 +478,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same checks as SetWhere_SETTING_ID_Equals: zero, blank and non-numeric input add
         ' nothing, and overflow beyond Decimal throws in CDec.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), "Decimal", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("REG_NO_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -490,7 +490,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_REG_NO_NR_GreaterThan(value As String)
         ' Zero is accepted, so "0" gives REG_NO_NR > 0. The value stays text.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("REG_NO_NR", value, "Decimal", DataqueryOps.gt)
+            m_DataQuery.AddCriteria("REG_NO_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -504,7 +504,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "REG_NO_NR"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -524,7 +524,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_REG_NO_NR_IsNotNull()
-        m_DataQuery.AddCriteria("REG_NO_NR", String.Empty, "Decimal", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("REG_NO_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf ENCRYPT_YN eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -535,7 +535,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same emptiness rule as SetWhere_Name_TX_Equals. The value is not restricted to any set
         ' of letters here and is compared untrimmed and case-sensitively.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -546,7 +546,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_ENCRYPT_YN_Contains(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -568,7 +568,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_ENCRYPT_YN_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -580,7 +580,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_ENCRYPT_YN_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_ENCRYPT_YN_Equals.
-            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -606,17 +606,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.Contains, True)
                 ' An empty or Nothing QueryOption falls into this case first, so it means exact,
                 ' case-sensitive equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("ENCRYPT_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -631,7 +631,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "ENCRYPT_YN"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -649,7 +649,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_ENCRYPT_YN_IsNotNull()
-        m_DataQuery.AddCriteria("ENCRYPT_YN", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("ENCRYPT_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Ref_POS_Settings_Type_CD eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -660,7 +660,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same rules as SetWhere_Name_TX_Equals: whitespace-only input adds nothing, other input
         ' is compared untrimmed and case-sensitively.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -671,7 +671,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_Contains(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -693,7 +693,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -705,7 +705,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_Ref_POS_Settings_Type_CD_Equals.
-            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -731,17 +731,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.Contains, True)
                 ' The first case to match an empty or Nothing QueryOption, so that input means
                 ' exact, case-sensitive equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -756,7 +756,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Ref_POS_Settings_Type_CD"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -774,7 +774,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Ref_POS_Settings_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Ref_POS_Settings_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Creat_DT eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -787,7 +787,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' flag is set, in contrast to SetWhere_Creat_DT_DateTrunc, which sets it for the same
         ' equality.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -822,13 +822,13 @@ Public Class V_Pos_Settings_ManagerQueryHelper
                 cr.colname = "Creat_DT"
                 cr.value = CDate(StartValue)
                 cr.Endvalue = CDate(EndValue)
-                cr.op = DataqueryOps.range
+                cr.op = DataqueryOps.Between
                 cr.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim cr = m_DataQuery.NewQueryCriteria()
                 cr.colname = "Creat_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.eq
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 ' DataType is set on this single-date path. The range path above leaves it unset.
                 cr.DataType = "DateTime"
@@ -849,7 +849,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
             Dim cr = m_DataQuery.NewQueryCriteria()
             cr.colname = "Creat_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.eq
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -863,7 +863,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(value As Date)
         ' A Date parameter cannot be Nothing, so every call adds a criterion with no input check.
         ' The bound itself is excluded by gt.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -874,7 +874,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Creat_DT_LessThan(value As Date)
         ' Strict lt, so the given moment itself does not match. Combined with GreaterThan, both
         ' ends are exclusive.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -891,7 +891,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Creat_By eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -902,7 +902,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same rules as SetWhere_Name_TX_Equals, applied to the column name creat_by: blank input
         ' adds nothing, and other input is compared untrimmed and case-sensitively.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -913,7 +913,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_creat_by_Contains(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -935,7 +935,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_creat_by_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -947,7 +947,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_creat_by_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_creat_by_Equals.
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -972,17 +972,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Contains, True)
                 ' The first match for an empty or Nothing QueryOption, which therefore selects
                 ' exact, case-sensitive equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -997,7 +997,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "creat_by"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -1015,7 +1015,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_creat_by_IsNotNull()
-        m_DataQuery.AddCriteria("creat_by", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("creat_by", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf MOD_DT eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -1026,7 +1026,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same parsing rules as SetWhere_Creat_DT_Equals: culture-dependent, blank or unparsable
         ' input adds nothing, no TruncDate flag.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("MOD_DT", CDate(value), "DateTime", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("MOD_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1060,13 +1060,13 @@ Public Class V_Pos_Settings_ManagerQueryHelper
                 cr.colname = "MOD_DT"
                 cr.value = CDate(StartValue)
                 cr.Endvalue = CDate(EndValue)
-                cr.op = DataqueryOps.range
+                cr.op = DataqueryOps.Between
                 cr.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim cr = m_DataQuery.NewQueryCriteria()
                 cr.colname = "MOD_DT"
                 cr.value = CDate(StartValue)
-                cr.op = DataqueryOps.eq
+                cr.op = DataqueryOps._Equals
                 cr.TruncDate = TruncDateField
                 cr.DataType = "DateTime"
             End If
@@ -1085,7 +1085,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
             Dim cr = m_DataQuery.NewQueryCriteria()
             cr.colname = "MOD_DT"
             cr.value = CDate(value)
-            cr.op = DataqueryOps.eq
+            cr.op = DataqueryOps._Equals
             cr.TruncDate = True
             cr.DataType = "DateTime"
         End If
@@ -1099,7 +1099,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_MOD_DT_GreaterThan(value As Date)
         ' Date is a value type, so no empty case exists and a criterion is always added. The bound
         ' is excluded.
-        m_DataQuery.AddCriteria("MOD_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("MOD_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -1109,7 +1109,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_MOD_DT_LessThan(value As Date)
         ' Strict lt, so the given moment is excluded.
-        m_DataQuery.AddCriteria("MOD_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("MOD_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -1125,7 +1125,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_MOD_DT_IsNotNull()
-        m_DataQuery.AddCriteria("MOD_DT", String.Empty, "DateTime", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("MOD_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf mod_by eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -1136,7 +1136,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same rules as SetWhere_Name_TX_Equals: whitespace-only input adds nothing, and other
         ' input is compared untrimmed and case-sensitively.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1147,7 +1147,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_mod_by_Contains(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1169,7 +1169,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_mod_by_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1181,7 +1181,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_mod_by_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_mod_by_Equals.
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1206,17 +1206,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Contains, True)
                 ' An empty or Nothing QueryOption stops at this first matching case and gives
                 ' exact, case-sensitive equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1231,7 +1231,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "mod_by"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -1249,7 +1249,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_mod_by_IsNotNull()
-        m_DataQuery.AddCriteria("mod_by", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("mod_by", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Activ_YN eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -1260,7 +1260,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same emptiness rule as SetWhere_Name_TX_Equals. The value is compared untrimmed and
         ' case-sensitively and is not limited to particular letters here.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1271,7 +1271,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1293,7 +1293,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Activ_YN_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1305,7 +1305,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_Activ_YN_Equals.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1330,17 +1330,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ' The first match for an empty or Nothing QueryOption, meaning exact,
                 ' case-sensitive equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1355,7 +1355,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Activ_YN"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -1373,7 +1373,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Default_Value_TX eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -1384,7 +1384,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same rules as SetWhere_Name_TX_Equals: blank input adds nothing, and other input is
         ' compared untrimmed and case-sensitively.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1395,7 +1395,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Default_Value_TX_Contains(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1417,7 +1417,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Default_Value_TX_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1429,7 +1429,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Default_Value_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_Default_Value_TX_Equals.
-            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1454,17 +1454,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Contains, True)
                 ' Empty or Nothing QueryOption is taken by this first matching case, giving exact,
                 ' case-sensitive equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1479,7 +1479,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Default_Value_TX"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -1497,7 +1497,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Default_Value_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Default_Value_TX", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Default_Value_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Acceptable_Values_TX eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -1508,7 +1508,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same rules as SetWhere_Name_TX_Equals. The whole stored text must match, untrimmed and
         ' case-sensitively.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1521,7 +1521,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Contains searches the stored text as a whole and does not split it into separate
             ' values. The same trailing flag as EqualsNoCase is passed.
-            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1543,7 +1543,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Acceptable_Values_TX_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1555,7 +1555,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Acceptable_Values_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_Acceptable_Values_TX_Equals.
-            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1581,17 +1581,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Contains, True)
                 ' An empty or Nothing QueryOption is served here first, as exact, case-sensitive
                 ' equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1606,7 +1606,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Acceptable_Values_TX"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -1624,7 +1624,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Acceptable_Values_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Acceptable_Values_TX", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Acceptable_Values_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Setzt gezielt auf Explanation_TX eine Equals-Abfrage Query Where-Criteria in die verwendete DataQuery-Instanz 
@@ -1635,7 +1635,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         ' Same rules as SetWhere_Name_TX_Equals: blank input adds nothing, and other input is
         ' compared untrimmed and case-sensitively.
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1646,7 +1646,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Explanation_TX_Contains(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.[like], True)
+            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -1668,7 +1668,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Explanation_TX_EndsWith(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.endssswith, True)
+            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -1680,7 +1680,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     Public Sub SetWhere_Explanation_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Only the trailing True differs from SetWhere_Explanation_TX_Equals.
-            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1706,17 +1706,17 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             Select Case QueryOption
                 Case "C"
-                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.[like], True)
+                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Contains, True)
                 ' The first case that an empty or Nothing QueryOption matches, so that input means
                 ' exact, case-sensitive equality.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.startswith, True)
                 Case "EW"
-                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.endssswith, True)
+                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1731,7 +1731,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
         If values.Count > 0 Then
             Dim cr = DataQuery.NewQueryCriteria()
             cr.colname = "Explanation_TX"
-            cr.op = DataqueryOps.in
+            cr.op = DataqueryOps.InQuery
             cr.StaticInValues = values
         End If
     End Sub
@@ -1749,7 +1749,7 @@ Public Class V_Pos_Settings_ManagerQueryHelper
     ''' </summary>
     ''' <remarks>Value to set into Criteria</remarks>
     Public Sub SetWhere_Explanation_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Explanation_TX", String.Empty, "String", DataqueryOps.notnull)
+        m_DataQuery.AddCriteria("Explanation_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region

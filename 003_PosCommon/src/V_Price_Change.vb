@@ -13,13 +13,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the only branch that leaves off the trailing True, so it is the
                 ' exact match made without that flag. An empty QueryOption is handled here.
-                m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -33,7 +33,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             ' AddCriteria call follows.
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Force_Shelf_Life_YN"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -53,7 +53,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Force_Product_Life_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Force_Product_Life_YN_Contains(ByVal value As String)
@@ -73,7 +73,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     End Sub
     Public Sub SetWhere_Force_Product_Life_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -85,13 +85,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -99,7 +99,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Force_Product_Life_YN"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -123,7 +123,7 @@ Public Class V_SaleDtlLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -136,7 +136,7 @@ Public Class V_SaleDtlLiteQueryHelper
     Public Sub SetWhere_Sale_Dtl_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -155,7 +155,7 @@ Public Class V_SaleDtlLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Sale_Dtl_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -171,7 +171,7 @@ Public Class V_SaleDtlLiteQueryHelper
     Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -186,7 +186,7 @@ Public Class V_SaleDtlLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Sale_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class V_SaleDtlLiteQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -217,7 +217,7 @@ Public Class V_SaleDtlLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Dept_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -234,7 +234,7 @@ Public Class V_SaleDtlLiteQueryHelper
     Public Sub SetWhere_Trans_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -271,7 +271,7 @@ Public Class V_SaleDtlLiteQueryHelper
                 qc.colname = "Trans_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.InRange
+                qc.op = GalriVik.DataqueryOps.Between
                 ' With True, the column's time part is cut to 00:00:00 before comparison, as
                 ' the parameter note says.
                 qc.TruncDate = TruncDateField
@@ -279,7 +279,7 @@ Public Class V_SaleDtlLiteQueryHelper
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc.colname = "Trans_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -300,7 +300,7 @@ Public Class V_SaleDtlLiteQueryHelper
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc.colname = "Trans_DT"
                 qc.value = CDate(value)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -332,7 +332,7 @@ Public Class V_SaleDtlLiteQueryHelper
     Public Sub SetWhere_Ext_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -350,7 +350,7 @@ Public Class V_SaleDtlLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Ext_Price_NR"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -367,7 +367,7 @@ Public Class V_SaleDtlLiteQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -382,7 +382,7 @@ Public Class V_SaleDtlLiteQueryHelper
         If values.Count > 0 Then
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             qc.colname = "Store_ID"
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -399,7 +399,7 @@ Public Class V_SaleDtlLiteQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -433,13 +433,13 @@ Public Class V_SaleDtlLiteQueryHelper
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
                 qc.Endvalue = CDate(EndValue)
-                qc.op = GalriVik.DataqueryOps.InRange
+                qc.op = GalriVik.DataqueryOps.Between
                 qc.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -460,7 +460,7 @@ Public Class V_SaleDtlLiteQueryHelper
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc.colname = "Mod_DT"
                 qc.value = CDate(value)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If

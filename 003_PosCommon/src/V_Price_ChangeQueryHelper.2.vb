@@ -46,7 +46,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -54,7 +54,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch. It differs from the "E" call above only by the
                 ' final True argument, which the summary describes as matching regardless of case.
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -70,7 +70,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             ' argument.
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Style_TX"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -100,7 +100,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' An exact match passes no trailing True argument, unlike the partial matches below. A
         ' blank or Nothing value adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -147,7 +147,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -160,7 +160,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -168,7 +168,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches here, because an empty option is caught by the "E" branch
                 ' first.
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -180,7 +180,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Size_TX"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -209,7 +209,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' The value is converted to Decimal before it is passed, so "012" and "12" produce
                 ' the same criterion value.
-                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -234,7 +234,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Color_ID"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -260,7 +260,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' out-of-range number that IsNumeric accepts throws an OverflowException in CType.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -285,7 +285,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Mfg_ID"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -310,7 +310,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' Blank input is skipped. Any other value is an exact match with no trailing True
         ' argument.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -355,7 +355,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -368,13 +368,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -386,7 +386,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Ref_Item_CD"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -411,7 +411,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' Blank input is skipped. An exact match on Image_Url_TX passes the text as given, without
         ' trimming.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -456,7 +456,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -469,13 +469,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -487,7 +487,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Image_Url_TX"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -512,7 +512,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' Tax_YN is searched as text. An exact match uses whatever the caller passes, untrimmed,
         ' with no trailing True argument.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -557,7 +557,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -569,13 +569,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -587,7 +587,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Tax_YN"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -611,7 +611,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         ' Blank input is skipped. This is an exact match with no trailing True argument.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -656,7 +656,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -668,13 +668,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -686,7 +686,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Fract_YN"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -710,7 +710,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         ' Blank input is skipped. This is an exact match with no trailing True argument.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -755,7 +755,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -767,13 +767,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -785,7 +785,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             Dim NewQC As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             NewQC.colname = "Prompt_For_Price_YN"
-            NewQC.op = GalriVik.DataqueryOps.Exists_In_Static_List
+            NewQC.op = GalriVik.DataqueryOps.InQuery
             NewQC.StaticInValues = values
         End If
     End Sub
@@ -809,7 +809,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         ' Blank input is skipped. This is an exact match with no trailing True argument.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -855,7 +855,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -16,13 +16,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''' <summary>
@@ -33,7 +33,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "POS_Discountable_YN"
-			criteria.op = DataqueryOps.In
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -53,7 +53,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Variable_Weight_YN_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Variable_Weight_YN_Contains(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -72,7 +72,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Same dispatch as the discountable filter: "E" or empty gives a flagless Equals, "C",
@@ -83,13 +83,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''' <summary>
@@ -99,7 +99,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Variable_Weight_YN"
-			criteria.op = DataqueryOps.In
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -112,7 +112,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
 	Public Sub SetWhere_Food_Stamps_YN_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Food_Stamps_YN_Contains(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -128,7 +128,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	End Sub
 	Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' An empty QueryOption is caught by the "E" branch first. Codes outside "C", "E", "SW",
@@ -139,13 +139,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''' <summary>
@@ -155,7 +155,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Food_Stamps_YN"
-			criteria.op = DataqueryOps.In
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -168,7 +168,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
 	Public Sub SetWhere_Rain_Check_YN_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Rain_Check_YN_Contains(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -184,7 +184,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	End Sub
 	Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' Dispatch matches the other flag columns. An unrecognised QueryOption silently adds no
@@ -195,13 +195,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''' <summary>
@@ -211,7 +211,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Rain_Check_YN"
-			criteria.op = DataqueryOps.In
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -224,7 +224,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
 	Public Sub SetWhere_Creat_BY_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -240,7 +240,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' "E" or empty gives a flagless Equals, "ENC" gives Equals with True, and an unknown code
@@ -251,13 +251,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''' <summary>
@@ -267,7 +267,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Creat_BY"
-			criteria.op = DataqueryOps.In
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -284,7 +284,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		' IsDate and CDate read the text by the current culture, so the same string can parse
 		' differently on another machine.
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Defaults TruncDateField to True, the same flag DateTrunc always sets.
@@ -303,13 +303,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 			criteria.colname = "Creat_DT"
 			criteria.value = CDate(StartValue)
 			criteria.Endvalue = CDate(EndValue)
-			criteria.op = DataqueryOps.Range
+			criteria.op = DataqueryOps.Between
 			criteria.TruncDate = TruncDateField
 		Else If IsDate(StartValue) Then
 			Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			criteria.colname = "Creat_DT"
 			criteria.value = CDate(StartValue)
-			criteria.op = DataqueryOps.Equals
+			criteria.op = DataqueryOps._Equals
 			criteria.TruncDate = TruncDateField
 			criteria.DataType = "DateTime"
 		End If
@@ -323,7 +323,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 		criteria.colname = "Creat_DT"
 		criteria.value = CDate(value)
-		criteria.op = DataqueryOps.Equals
+		criteria.op = DataqueryOps._Equals
 		criteria.TruncDate = True
 		criteria.DataType = "DateTime"
 	End Sub
@@ -354,7 +354,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -370,7 +370,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 	''' <summary>
 	''' "E" or empty gives a flagless Equals, "C", "SW", "EW" and "ENC" pass True, and any other
@@ -381,13 +381,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains)
 		Else If QueryOption = "SW" Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "EW" Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		Else If QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		End If
 	End Sub
 	''' <summary>
@@ -397,7 +397,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		If values.Count > 0 Then
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
 			criteria.colname = "Mod_BY"
-			criteria.op = DataqueryOps.In
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -414,7 +414,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Exit Sub
-		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 	End Sub
 	''' <summary>
 	''' Defaults TruncDateField to True.
@@ -433,13 +433,13 @@ Partial Public Class V_Price_ChangeQueryHelper
 			criteria.colname = "Mod_DT"
 			criteria.value = CDate(StartValue)
 			criteria.Endvalue = CDate(EndValue)
-			criteria.op = DataqueryOps.Range
+			criteria.op = DataqueryOps.Between
 			criteria.TruncDate = TruncDateField
 		Else If IsDate(StartValue) Then
 			Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			criteria.colname = "Mod_DT"
 			criteria.value = CDate(StartValue)
-			criteria.op = DataqueryOps.Equals
+			criteria.op = DataqueryOps._Equals
 			criteria.TruncDate = TruncDateField
 			criteria.DataType = "DateTime"
 		End If
@@ -452,7 +452,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 		Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 		criteria.colname = "Mod_DT"
 		criteria.value = CDate(value)
-		criteria.op = DataqueryOps.Equals
+		criteria.op = DataqueryOps._Equals
 		criteria.TruncDate = True
 		criteria.DataType = "DateTime"
 	End Sub
@@ -481,7 +481,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -497,6 +497,6 @@ Partial Public Class V_Price_ChangeQueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 End Class

@@ -29,14 +29,14 @@ Partial Public Class V_Price_ChangeQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Plain equality leaves out the trailing flag. That flag is the only difference
                 ' between this branch and ENC.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' This is the same call SetWhere_Activ_YN_EqualsNoCase would make for this column.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -53,7 +53,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "Activ_YN"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -96,7 +96,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -163,7 +163,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' trailing True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -187,14 +187,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality, without the trailing flag that ENC passes.
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Gives the same criterion as SetWhere_UPC_TX_EqualsNoCase.
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -211,7 +211,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "UPC_TX"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -257,7 +257,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' The string is converted to Decimal before it is stored, so "12.50" is added as
                 ' 12.5D.
-                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -291,7 +291,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "Amnt_NR"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -333,7 +333,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -400,7 +400,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' trailing True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -424,14 +424,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality, without the trailing flag that ENC passes.
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Gives the same criterion as SetWhere_Ref_Price_CD_EqualsNoCase.
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -448,7 +448,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "Ref_Price_CD"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -490,7 +490,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -557,7 +557,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -581,14 +581,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality, without the trailing flag that ENC passes.
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Gives the same criterion as SetWhere_Color_EqualsNoCase.
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -605,7 +605,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "Color"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -647,7 +647,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -714,7 +714,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' trailing True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -738,14 +738,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality, without the trailing flag that ENC passes.
-                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Gives the same criterion as SetWhere_ItemType_EqualsNoCase.
-                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -762,7 +762,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "ItemType"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -804,7 +804,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -871,7 +871,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -895,14 +895,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality, without the trailing flag that ENC passes.
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Gives the same criterion as SetWhere_Dept_EqualsNoCase.
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -919,7 +919,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "Dept"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -961,7 +961,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -1028,7 +1028,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' trailing True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -1052,14 +1052,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality, without the trailing flag that ENC passes.
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Gives the same criterion as SetWhere_Category_EqualsNoCase.
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1076,7 +1076,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "Category"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -1118,7 +1118,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
 
         End If
 
@@ -1185,7 +1185,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' trailing True.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
 
         End If
 
@@ -1209,14 +1209,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact equality, without the trailing flag that ENC passes.
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Gives the same criterion as SetWhere_Sub_Category_EqualsNoCase.
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1233,7 +1233,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim dct As DataQueryCriteria = DataQuery.NewQueryCriteria
             dct.colname = "Sub_Category"
-            dct.op = DataqueryOps.In_List
+            dct.op = DataqueryOps.InQuery
             dct.StaticInValues = values
         End If
 
@@ -1278,7 +1278,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             If IsDate(value) Then
                 ' CDate parses using the current culture, so the same text can give a different
                 ' date on a machine with different regional settings.
-                m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
 

@@ -18,7 +18,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                     ' The two bounds are not compared, so a start later than the end is passed on
                     ' unchanged.
                     .Endvalue = CType(EndValue, Date)
-                    .op = DataQueryOps.BW
+                    .op = DataQueryOps.Between
                     .TruncDate = TruncDateField
                 End With
 
@@ -29,7 +29,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Start_Time_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataQueryOps.EQ
+                    .op = DataQueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -48,7 +48,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Start_Time_DT"
                 .value = CType(value, Date)
-                .op = DataQueryOps.EQ
+                .op = DataQueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -60,20 +60,20 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' Nothing, the value becomes Date.MinValue (1/1/0001 00:00).
     ''' </summary>
     Public Sub SetWhere_Start_Time_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Start_Time_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     ''' <summary>
     ''' This takes no input, so every call adds a criterion. String.Empty only fills the value slot
     ''' that AddCriteria requires.
     ''' </summary>
     Public Sub SetWhere_Start_Time_DT_IsNull()
-        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Start_Time_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     'DECIMAL FIELDS
     Public Sub SetWhere_NewPrice_Equals(ByVal value As String)
@@ -82,7 +82,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
             ' The value is passed as a Decimal here, while the GreaterThan variant below passes
             ' the raw string.
-            m_DataQuery.AddCriteria("NewPrice", CType(value, Decimal), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("NewPrice", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_NewPrice_GreaterThan(ByVal value As String)
@@ -90,7 +90,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
             ' The original string is passed on, not a converted number, so surrounding spaces
             ' reach AddCriteria unchanged.
-            m_DataQuery.AddCriteria("NewPrice", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("NewPrice", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -102,7 +102,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "NewPrice"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 ' The strings are stored as given, with no numeric check, trimming or
                 ' de-duplication at this point.
                 .StaticInValues = values
@@ -110,10 +110,10 @@ Partial Public Class V_Price_ChangeQueryHelper
         End If
     End Sub
     Public Sub SetWhere_NewPrice_IsNull()
-        m_DataQuery.AddCriteria("NewPrice", String.Empty, "Decimal", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("NewPrice", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_NewPrice_IsNotNull()
-        m_DataQuery.AddCriteria("NewPrice", String.Empty, "Decimal", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("NewPrice", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     'TEXT FIELDS
     Public Sub SetWhere_NewFormula_Equals(ByVal value As String)
@@ -122,27 +122,27 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' This is the only Equals form without the trailing True argument. The EqualsNoCase
             ' method below differs from it only by that argument.
-            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_NewFormula_Contains(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.LK, True)
+            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_NewFormula_StartsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.BGNSW, True)
+            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_NewFormula_EndsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_NewFormula_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -154,17 +154,17 @@ Partial Public Class V_Price_ChangeQueryHelper
             ' In Visual Basic string comparison, a QueryOption of Nothing compares equal to
             ' String.Empty, so it takes the "E" branch.
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.LK, True)
+                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.BGNSW, True)
+                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = System.String.Empty Then
                 ' An empty QueryOption is already caught by the "E" branch, so only "ENC" reaches
                 ' this call.
-                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("NewFormula", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -176,22 +176,22 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "NewFormula"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_NewFormula_IsNull()
-        m_DataQuery.AddCriteria("NewFormula", String.Empty, "String", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("NewFormula", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_NewFormula_IsNotNull()
-        m_DataQuery.AddCriteria("NewFormula", String.Empty, "String", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("NewFormula", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     'DECIMAL FIELDS
     Public Sub SetWhere_NewFormulaCustGroup_ID_Equals(ByVal value As String)
         ' Same rule as NewPrice Equals: an ID that parses to zero adds no filter.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -199,77 +199,77 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_NewFormulaCustGroup_ID_GreaterThan(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_NewFormulaCustGroup_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "NewFormulaCustGroup_ID"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_NewFormulaCustGroup_ID_IsNull()
-        m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", String.Empty, "Decimal", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_NewFormulaCustGroup_ID_IsNotNull()
-        m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", String.Empty, "Decimal", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("NewFormulaCustGroup_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Zero is skipped here too, so a store price of exactly 0 cannot be matched through Equals.
     ''' </summary>
     Public Sub SetWhere_PriceStore_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("PriceStore", CType(value, Decimal), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("PriceStore", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PriceStore_GreaterThan(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("PriceStore", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("PriceStore", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_PriceStore_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "PriceStore"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_PriceStore_IsNull()
-        m_DataQuery.AddCriteria("PriceStore", String.Empty, "Decimal", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("PriceStore", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_PriceStore_IsNotNull()
-        m_DataQuery.AddCriteria("PriceStore", String.Empty, "Decimal", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("PriceStore", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     'TEXT FIELDS
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         ' The whitespace and untrimmed-value rules are the same as for NewFormula.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Custom_Contains(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.LK, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_StartsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.BGNSW, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_EndsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -279,15 +279,15 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Custom(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.LK, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.BGNSW, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -295,43 +295,43 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Custom"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Custom_IsNull()
-        m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Custom_IsNotNull()
-        m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     'DECIMAL FIELDS
     Public Sub SetWhere_Ref_Custom_ID_Equals(ByVal value As String)
         ' An ID that parses to zero adds no filter.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_IN_List(ByVal values As System.Collections.Generic.List(Of String))
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ref_Custom_ID"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_IsNull()
-        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Ref_Unit_CD is handled as a Decimal, so non-numeric text adds no filter, and a value that
@@ -339,12 +339,12 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -355,41 +355,41 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ref_Unit_CD"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     'TEXT FIELDS
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.LK, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.BGNSW, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -398,15 +398,15 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Unit_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.LK, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.BGNSW, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -414,41 +414,41 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Unit_Name_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Unit_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     'TEXT FIELDS
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.LK, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.BGNSW, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -457,15 +457,15 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.LK, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.BGNSW, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -473,41 +473,41 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Vendor_Name_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     'TEXT FIELDS
     Public Sub SetWhere_Mfg_Type_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_Contains(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.LK, True)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_StartsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.BGNSW, True)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_EndsWith(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.ENDSW, True)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -516,15 +516,15 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Mfg_Type_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.LK, True)
+                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.BGNSW, True)
+                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.ENDSW, True)
+                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = System.String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Mfg_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -535,15 +535,15 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Mfg_Type_Name_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", String.Empty, "String", DataqueryOps.NULL)
+        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_Type_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", String.Empty, "String", DataqueryOps.NNULL)
+        m_DataQuery.AddCriteria("Mfg_Type_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 End Class

@@ -30,7 +30,7 @@ Inherits GalriVik.BaseQueryHelper
 
             ' For example, "12.50" becomes 12.5D. A numeric string beyond Decimal's range, such as
             ' "1E30", passes IsNumeric and CDbl but makes CDec throw OverflowException.
-            Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Mfg_Type_CD"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -99,7 +99,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -130,7 +130,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Deposit_Item_ID"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -163,7 +163,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -193,7 +193,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Tax1_ID"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -222,7 +222,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -246,7 +246,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Tax2_ID"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -275,7 +275,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -299,7 +299,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Tax3_ID"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -328,7 +328,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Tax4_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -352,7 +352,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Tax4_ID"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -381,7 +381,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -405,7 +405,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Tax5_ID"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -434,7 +434,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -458,7 +458,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Tax6_ID"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -487,7 +487,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+        Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -535,7 +535,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+        Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -556,13 +556,13 @@ Inherits GalriVik.BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
             Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf (QueryOption = "EW") Then
             Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            Me.m_DataQuery.AddCriteria("Deposit_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -579,7 +579,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Deposit_Item_Name_TX"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -615,7 +615,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -645,7 +645,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Cost_NR"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -678,7 +678,7 @@ Inherits GalriVik.BaseQueryHelper
             If CDbl(value) = 0 Then
                 Exit Sub
             End If
-            Me.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -709,7 +709,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Inventory_Qty_NR"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -738,7 +738,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+        Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -785,7 +785,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+        Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -802,13 +802,13 @@ Inherits GalriVik.BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
             Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf (QueryOption = "EW") Then
             Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            Me.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -825,7 +825,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "Discontinued_YN"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -854,7 +854,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -894,7 +894,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+        Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 
@@ -911,13 +911,13 @@ Inherits GalriVik.BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
             Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf (QueryOption = "EW") Then
             Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+            Me.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -934,7 +934,7 @@ Inherits GalriVik.BaseQueryHelper
         Dim criter As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 
         criter.colname = "TransmitToScale_YN"
-        criter.op = GalriVik.DataqueryOps.IN_List
+        criter.op = GalriVik.DataqueryOps.InQuery
         criter.StaticInValues = values
 
     End Sub
@@ -963,7 +963,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+        Me.m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
     End Sub
 
@@ -1006,7 +1006,7 @@ Inherits GalriVik.BaseQueryHelper
             Exit Sub
         End If
 
-        Me.m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+        Me.m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
     End Sub
 

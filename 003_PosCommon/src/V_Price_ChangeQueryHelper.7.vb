@@ -18,13 +18,13 @@ Partial Public Class V_Price_ChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("DeleteFromScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_DeleteFromScale_YN_IN_List(ByVal values As List(Of String))
@@ -33,7 +33,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "DeleteFromScale_YN"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -49,7 +49,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(ByVal value As String)
@@ -74,7 +74,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Identical to the Equals method above except for the trailing True argument.
-        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -88,20 +88,20 @@ Partial Public Class V_Price_ChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "CalculateQtyFromPrice_YN"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -115,7 +115,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(ByVal value As String)
@@ -140,7 +140,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Identical to the Equals method above except for the trailing True argument.
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_SendSpecialPrices_YN(ByVal value As String, ByVal QueryOption As String)
@@ -150,20 +150,20 @@ Partial Public Class V_Price_ChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "SendSpecialPrices_YN"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -177,7 +177,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
@@ -202,7 +202,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Identical to the Equals method above except for the trailing True argument.
-        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_PLU_TX(ByVal value As String, ByVal QueryOption As String)
@@ -212,20 +212,20 @@ Partial Public Class V_Price_ChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_PLU_TX_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "PLU_TX"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -239,7 +239,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Override_Desc_YN_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Override_Desc_YN_Contains(ByVal value As String)
@@ -264,7 +264,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Identical to the Equals method above except for the trailing True argument.
-        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Override_Desc_YN(ByVal value As String, ByVal QueryOption As String)
@@ -274,20 +274,20 @@ Partial Public Class V_Price_ChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Override_Desc_YN_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "Override_Desc_YN"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -301,7 +301,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Scale_Desc_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Scale_Desc_TX_Contains(ByVal value As String)
@@ -326,7 +326,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Identical to the Equals method above except for the trailing True argument.
-        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Scale_Desc_TX(ByVal value As String, ByVal QueryOption As String)
@@ -336,20 +336,20 @@ Partial Public Class V_Price_ChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Scale_Desc_TX_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "Scale_Desc_TX"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -372,7 +372,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' IsNumeric and CDbl accept numbers beyond Decimal range. For example, "1E30" passes both
         ' checks and then throws OverflowException in CDec. Parsing in these calls follows the
         ' current culture, so "1,5" and "1.5" can read differently between machines.
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_GreaterThan(ByVal value As String)
@@ -390,7 +390,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "Wrapped_Tare_Wght_NR"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -412,7 +412,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If CDbl(value) = 0.0 Then Exit Sub
         ' Same Decimal range limit as above: a value like "1E30" passes IsNumeric and CDbl but
         ' throws in CDec.
-        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_GreaterThan(ByVal value As String)
@@ -429,7 +429,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "Unwrapped_Tare_Wght_NR"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -443,7 +443,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ingredients_TX_Contains(ByVal value As String)
@@ -468,7 +468,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If value Is Nothing Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Identical to the Equals method above except for the trailing True argument.
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Ingredients_TX(ByVal value As String, ByVal QueryOption As String)
@@ -478,20 +478,20 @@ Partial Public Class V_Price_ChangeQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ingredients_TX_IN_List(ByVal values As List(Of String))
         If (values.Count > 0) Then
             Dim d = DataQuery.NewQueryCriteria
             d.colname = "Ingredients_TX"
-            d.op = DataqueryOps.InList
+            d.op = DataqueryOps.InQuery
             d.StaticInValues = values
         End If
     End Sub
@@ -510,7 +510,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If CDbl(value) = 0.0 Then Exit Sub
         ' Same Decimal range limit as the tare methods: an IsNumeric value beyond Decimal range
         ' throws OverflowException in CDec.
-        m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 End Class

@@ -32,7 +32,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Ingredients_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -65,7 +65,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' untrimmed, so leading or trailing spaces become part of the match. This plain Equals
         ' passes no case flag.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -113,7 +113,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is the same call as Equals, with the case-insensitive flag added.
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the one branch without the trailing True, so only "E" and the empty
                 ' option compare with case.
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
@@ -145,7 +145,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                 ' Only the "ENC" code reaches this branch, because an empty option was already
                 ' taken by the "E" test above. Swapping the two tests would change what an empty
                 ' option means.
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -161,7 +161,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Shelf_Life_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -188,7 +188,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' <param name="value">The value to use for the criteria.</param>
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -232,7 +232,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' <param name="value">The value to use for the criteria.</param>
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -250,13 +250,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -270,7 +270,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Product_Life_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -302,7 +302,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' accepts but that lies outside Decimal's range, such as "1E30", passes the test and then
         ' throws OverflowException from CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -327,7 +327,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Dept_Num_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -356,7 +356,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' The same zero-means-no-filter rule applies as for Dept_Num_ID. Values beyond Decimal's
         ' range throw OverflowException from CDec after passing IsNumeric and CDbl.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -380,7 +380,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Target_Margin_NR"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -407,7 +407,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' <param name="value">The value to use for the criteria.</param>
     Public Sub SetWhere_Label_Format_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -451,7 +451,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' <param name="value">The value to use for the criteria.</param>
     Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -469,13 +469,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -489,7 +489,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Label_Format_TX"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -518,7 +518,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank input is skipped, and anything else is passed untrimmed with a case-sensitive
             ' match.
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -562,7 +562,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' <param name="value">The value to use for the criteria.</param>
     Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -578,13 +578,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -598,7 +598,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Force_Tare_YN"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -627,7 +627,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' Zero adds no criteria here, as in the other numeric Equals methods. An out-of-range
         ' value throws OverflowException from CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax_Category_Code_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Tax_Category_Code_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -651,7 +651,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Tax_Category_Code_ID"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -678,7 +678,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' <param name="value">The value to use for the criteria.</param>
     Public Sub SetWhere_Ref_Tax_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -722,7 +722,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     ''' <param name="value">The value to use for the criteria.</param>
     Public Sub SetWhere_Ref_Tax_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -738,13 +738,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Tax_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -758,7 +758,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = "Ref_Tax_CD"
-                .op = DataqueryOps.InList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -788,7 +788,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' dates on machines with different settings. Unparseable input adds nothing. TruncDate is
         ' not set on this path, unlike in SetWhere_PriceChange_DT_DateTrunc.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("PriceChange_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PriceChange_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -832,7 +832,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "PriceChange_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equal
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -854,7 +854,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "PriceChange_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equal
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -907,7 +907,7 @@ Partial Public Class V_Price_ChangeQueryHelper
         ' The same rules apply as for the other string columns: blank input is skipped, and the
         ' rest is passed untrimmed with a case-sensitive match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -953,7 +953,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Force_Shelf_Life_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from Equals only by the case-insensitive flag.
-            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             .colname = Fields.PriceChange_DT
             .value = value
             .op = DataqueryOps.greaterthan
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
     End Sub
 
@@ -23,12 +23,12 @@ Partial Public Class V_Price_ChangeQueryHelper
         If Vendor_ID > 0 Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = Fields.Item_ID
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .NamedSubQuery = "Select Item_ID from VendorPartNo"
                 Dim Sub_VendorID_Criteria As New DataQueryCriteria
                 With Sub_VendorID_Criteria
                     .colname = PosCommon.Fields.Vendor_ID
-                    .op = DataqueryOps.equals
+                    .op = DataqueryOps._Equals
                     .value = Vendor_ID
                 End With
                 .NameSubQueryCriteria.Add(Sub_VendorID_Criteria)
@@ -36,7 +36,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                     Dim Sub_Default_Criteria As New DataQueryCriteria
                     With Sub_Default_Criteria
                         .colname = PosCommon.Fields.Default_Vendor_YN
-                        .op = DataqueryOps.equals
+                        .op = DataqueryOps._Equals
                         .value = "Y"
                     End With
                     .NameSubQueryCriteria.Add(Sub_Default_Criteria)
@@ -44,7 +44,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                 Dim Sub_Activ_YN_Criteria As New DataQueryCriteria
                 With Sub_Activ_YN_Criteria
                     .colname = PosCommon.Fields.Activ_YN
-                    .op = GalriVik.DataqueryOps.equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .value = "Y"
                 End With
                 .NameSubQueryCriteria.Add(Sub_Activ_YN_Criteria)
@@ -56,26 +56,26 @@ Partial Public Class V_Price_ChangeQueryHelper
         If Vendor_ID > 0 And VendorPartNo <> String.Empty Then
             With Me.DataQuery.NewQueryCriteria
                 .colname = Fields.Item_ID
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .NamedSubQuery = "Select Item_ID from VendorPartNo"
                 Dim Sub_VendorID_Criteria As New DataQueryCriteria
                 With Sub_VendorID_Criteria
                     .colname = PosCommon.Fields.Vendor_ID
-                    .op = DataqueryOps.equals
+                    .op = DataqueryOps._Equals
                     .value = Vendor_ID
                 End With
                 .NameSubQueryCriteria.Add(Sub_VendorID_Criteria)
                 Dim Sub_VendorPartNo_Criteria As New DataQueryCriteria
                 With Sub_VendorPartNo_Criteria
                     .colname = PosCommon.Fields.VendorPartNo
-                    .op = DataqueryOps.equals
+                    .op = DataqueryOps._Equals
                     .value = VendorPartNo
                 End With
                 .NameSubQueryCriteria.Add(Sub_VendorPartNo_Criteria)
                 Dim Sub_Activ_YN_Criteria As New DataQueryCriteria
                 With Sub_Activ_YN_Criteria
                     .colname = PosCommon.Fields.Activ_YN
-                    .op = GalriVik.DataqueryOps.equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .value = "Y"
                 End With
                 .NameSubQueryCriteria.Add(Sub_Activ_YN_Criteria)
@@ -87,16 +87,16 @@ Partial Public Class V_Price_ChangeQueryHelper
         With DataQuery.NewQueryCriteria
             .colname = PosCommon.Fields.TransmitToScale_YN
             .value = "Y"
-            .op = DataqueryOps.equals
+            .op = DataqueryOps._Equals
             .StartParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrBetween
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         With DataQuery.NewQueryCriteria
             .colname = PosCommon.Fields.TransmitToScale_YN
             .value = "A"
-            .op = DataqueryOps.equals
+            .op = DataqueryOps._Equals
             .EndParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
     End Sub
 
@@ -107,7 +107,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim myList As New List(Of String)
             If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 myList.Add(value.Substring(1, value.Length - 2))
-                op = DataqueryOps.equals
+                op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 myList.Add(value.Substring(1, value.Length - 1))
                 op = DataqueryOps.endswith
@@ -130,7 +130,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim myList As New List(Of String)
             If value.Trim.StartsWith(Chr(34)) AndAlso value.Trim.EndsWith(Chr(34)) Then
                 myList.Add(value.Substring(1, value.Length - 2))
-                op = DataqueryOps.equals
+                op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 myList.Add(value.Substring(1, value.Length - 1))
                 op = DataqueryOps.endswith
@@ -144,10 +144,10 @@ Partial Public Class V_Price_ChangeQueryHelper
                 Dim UPCSearch As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 With UPCSearch
                     .colname = PosCommon.Fields.Item_ID
-                    .op = DataqueryOps.inlistsubquery
+                    .op = DataqueryOps.InQuery
                     .NamedSubQuery = "Select Item_ID from UPC"
                     .StartParen = True
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrBetween
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                     Dim Sub_Value_Criteria As New DataQueryCriteria
                     With Sub_Value_Criteria
@@ -160,17 +160,17 @@ Partial Public Class V_Price_ChangeQueryHelper
                     With Sub_Activ_YN_Criteria
                         .colname = PosCommon.Fields.Activ_YN
                         .value = "Y"
-                        .op = DataqueryOps.equals
+                        .op = DataqueryOps._Equals
                     End With
                     .NameSubQueryCriteria.Add(Sub_Activ_YN_Criteria)
                 End With
                 Dim VendorPartNoSearch As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 With VendorPartNoSearch
                     .colname = PosCommon.Fields.Item_ID
-                    .op = DataqueryOps.inlistsubquery
+                    .op = DataqueryOps.InQuery
                     .NamedSubQuery = "Select Item_ID from VendorPartNo"
                     .EndParen = True
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
                     Dim Sub_Value_Criteria As New DataQueryCriteria
                     With Sub_Value_Criteria
@@ -183,7 +183,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                     With Sub_Activ_YN_Criteria
                         .colname = PosCommon.Fields.Activ_YN
                         .value = "Y"
-                        .op = DataqueryOps.equals
+                        .op = DataqueryOps._Equals
                     End With
                     .NameSubQueryCriteria.Add(Sub_Activ_YN_Criteria)
                 End With
@@ -196,7 +196,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = PosCommon.Fields.UPC_TX
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 Dim tmp = "'"
                 For Each v As String In values
                     If tmp.Length > 1 Then
@@ -217,7 +217,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = PosCommon.Fields.PLU_TX
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 Dim tmp = "'"
                 For Each v As String In values
                     If tmp.Length > 1 Then
@@ -243,7 +243,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                 'We will search for the precise text the user entered without quotes
                 myList.Add(value.Substring(1, value.Length - 2))
                 'Change the query operator accordingly
-                op = DataqueryOps.equals
+                op = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 'We will search end with
                 myList.Add(value.Substring(1, value.Length - 1))
@@ -265,14 +265,14 @@ Partial Public Class V_Price_ChangeQueryHelper
                     .value = v
                     .op = op
                     .StartParen = True
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrBetween
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                 End With
                 Dim StyleSearch As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 With StyleSearch
                     .colname = PosCommon.Fields.Style_TX
                     .value = v
                     .op = op
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrBetween
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                 End With
                 Dim DescSearch As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                 With DescSearch
@@ -280,7 +280,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                     .value = v
                     .op = op
                     .EndParen = True
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                 End With
             Next
         End If
@@ -290,16 +290,16 @@ Partial Public Class V_Price_ChangeQueryHelper
         With DataQuery.NewQueryCriteria
             .colname = Fields.Amnt_NR
             .value = value
-            .op = DataqueryOps.greaterthanequalto
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+            .op = DataqueryOps.GreaterThanOrEqualTo
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
     End Sub
     Public Sub SetWhere_Amnt_NR_LessThanOrEqualTo(ByVal value As String)
         With DataQuery.NewQueryCriteria
             .colname = Fields.Amnt_NR
             .value = value
-            .op = DataqueryOps.lessthanequalto
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+            .op = DataqueryOps.LessThanOrEqualTo
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End With
     End Sub
     Public Sub SetWhere_Inventory_In_Warehouse(ByVal WarehouseID As Integer)
@@ -315,7 +315,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = PosCommon.Fields.Item_ID
-                .op = GalriVik.DataqueryOps.inlistsubquery
+                .op = GalriVik.DataqueryOps.InQuery
                 Dim tmp = String.Empty
                 For Each r In Items_IDs
                     If IsNumeric(r) Then
@@ -326,7 +326,7 @@ Partial Public Class V_Price_ChangeQueryHelper
                     End If
                 Next
                 .NamedSubQuery = tmp
-                .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+                .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
             End With
         End If
     End Sub
@@ -337,22 +337,22 @@ Partial Public Class V_Price_ChangeQueryHelper
             With StoreSearch
                 .colname = PosCommon.Fields.Store_ID
                 .value = StoreID
-                .op = DataqueryOps.equals
-                .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrBetween
+                .op = DataqueryOps._Equals
+                .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                 .StartParen = True
             End With
             Dim All_StoreSearch As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With All_StoreSearch
                 .colname = PosCommon.Fields.Store_ID
                 .value = 0
-                .op = DataqueryOps.equals
-                .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrBetween
+                .op = DataqueryOps._Equals
+                .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             End With
             Dim Is_NullSearch As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With Is_NullSearch
                 .colname = PosCommon.Fields.Store_ID
                 .op = DataqueryOps.isnull
-                .DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndBetween
+                .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
                 .EndParen = True
             End With
         End If
@@ -363,7 +363,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria(Fields.Item_ID, CDec(value), "Decimal", DataqueryOps.equals)
+                m_DataQuery.AddCriteria(Fields.Item_ID, CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -381,7 +381,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = Fields.Item_ID
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -399,7 +399,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 #Region "Name_TX"
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -432,13 +432,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria(Fields.Name_TX, value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -448,7 +448,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = Fields.Name_TX
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -467,7 +467,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 #Region "Desc_TX"
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -491,7 +491,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -500,13 +500,13 @@ Partial Public Class V_Price_ChangeQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps.equals)
+                m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps.equals, True)
+                m_DataQuery.AddCriteria(Fields.Desc_TX, value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -516,7 +516,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = Fields.Desc_TX
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -538,7 +538,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria(Fields.Dept_ID, CDec(value), "Decimal", DataqueryOps.equals)
+                m_DataQuery.AddCriteria(Fields.Dept_ID, CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -556,7 +556,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = Fields.Dept_ID
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -576,7 +576,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria(Fields.Category_ID, CDec(value), "Decimal", DataqueryOps.equals)
+                m_DataQuery.AddCriteria(Fields.Category_ID, CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -594,7 +594,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = Fields.Category_ID
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -614,7 +614,7 @@ Partial Public Class V_Price_ChangeQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria(Fields.Sub_Category_ID, CDec(value), "Decimal", DataqueryOps.equals)
+                m_DataQuery.AddCriteria(Fields.Sub_Category_ID, CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -632,7 +632,7 @@ Partial Public Class V_Price_ChangeQueryHelper
             Dim Criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             With Criteria
                 .colname = Fields.Sub_Category_ID
-                .op = DataqueryOps.inlistsubquery
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -652,7 +652,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria(Fields.Style_TX, value, "String", DataqueryOps.equals)
+            m_DataQuery.AddCriteria(Fields.Style_TX, value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -676,7 +676,7 @@ Partial Public Class V_Price_ChangeQueryHelper
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria(Fields.Style_TX, value, "String", DataqueryOps.equals, True)
+            m_DataQuery.AddCriteria(Fields.Style_TX, value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 

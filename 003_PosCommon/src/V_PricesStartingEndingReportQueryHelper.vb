@@ -16,7 +16,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec can still throw OverflowException for a numeric string beyond Decimal's range,
             ' such as "1E30". The guard only checks that the value is nonzero as a Double.
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -32,7 +32,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Dept_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             ' Entries stay strings and get no IsNumeric check, even though the numeric filters
             ' above validate their single value.
             Criteria.StaticInValues = values
@@ -41,7 +41,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     Public Sub SetWhere_Dept_ID_IsNull()
         ' Added unconditionally, since there is no input to check. String.Empty fills the value
         ' argument.
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Dept_ID_IsNotNull()
         m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
@@ -50,7 +50,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         ' Whitespace-only input adds nothing. A value that passes is used untrimmed, so " Dairy "
         ' keeps its spaces.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_DeptnameTx_Contains(ByVal value As String)
@@ -74,7 +74,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         ' Uses the same EqualsCI operator as the Equals filter. The only difference is the
         ' trailing True argument to AddCriteria.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_DeptnameTx(ByVal value As String, ByVal QueryOption As String)
@@ -86,13 +86,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("DeptnameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -100,12 +100,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "DeptnameTx"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_DeptnameTx_IsNull()
-        m_DataQuery.AddCriteria("DeptnameTx", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("DeptnameTx", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_DeptnameTx_IsNotNull()
         m_DataQuery.AddCriteria("DeptnameTx", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
@@ -114,7 +114,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         ' Same rules as the Dept_ID filter: blank, non-numeric or zero input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -128,19 +128,19 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Category_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Category_ID_IsNull()
-        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Category_ID_IsNotNull()
         m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_CatNameTx_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_CatNameTx_Contains(ByVal value As String)
@@ -160,7 +160,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_CatNameTx_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_CatNameTx(ByVal value As String, ByVal QueryOption As String)
@@ -169,13 +169,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("CatNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -183,12 +183,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "CatNameTx"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_CatNameTx_IsNull()
-        m_DataQuery.AddCriteria("CatNameTx", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("CatNameTx", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_CatNameTx_IsNotNull()
         m_DataQuery.AddCriteria("CatNameTx", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
@@ -197,7 +197,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         ' Blank, non-numeric or zero input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -210,19 +210,19 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Sub_Category_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_IsNull()
-        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sub_Category_ID_IsNotNull()
         m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Sub_Category_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_Name_TX_Contains(ByVal value As String)
@@ -242,7 +242,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_Sub_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -252,13 +252,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("Sub_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -266,12 +266,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Sub_Category_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Sub_Category_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Sub_Category_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sub_Category_Name_TX_IsNotNull()
         m_DataQuery.AddCriteria("Sub_Category_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
@@ -281,7 +281,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         ' UPC_TX is compared as text, so "0" or a code with leading zeros is a valid search here.
         ' The numeric Equals filters would skip a zero.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
@@ -301,7 +301,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX(ByVal value As String, ByVal QueryOption As String)
@@ -310,13 +310,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -325,19 +325,19 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "UPC_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_IsNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_UPC_TX_IsNotNull()
         m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_ItemNameTx_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ItemNameTx_Contains(ByVal value As String)
@@ -357,7 +357,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_ItemNameTx_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_ItemNameTx(ByVal value As String, ByVal QueryOption As String)
@@ -366,13 +366,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("ItemNameTx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -380,19 +380,19 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "ItemNameTx"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_ItemNameTx_IsNull()
-        m_DataQuery.AddCriteria("ItemNameTx", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("ItemNameTx", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_ItemNameTx_IsNotNull()
         m_DataQuery.AddCriteria("ItemNameTx", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -412,7 +412,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
@@ -422,13 +422,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -436,19 +436,19 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Size_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Size_TX_IsNull()
-        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Size_TX_IsNotNull()
         m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -468,7 +468,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -477,13 +477,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -491,12 +491,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Unit_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Unit_Name_TX_IsNotNull()
         m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
@@ -506,7 +506,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         ' Blank, non-numeric or zero input adds nothing, so Mfg_ID 0 cannot be selected with this
         ' method.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -519,19 +519,19 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Mfg_ID"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_IsNull()
-        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_ID_IsNotNull()
         m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Mfg_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Name_TX_Contains(ByVal value As String)
@@ -551,7 +551,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -560,13 +560,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -574,12 +574,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Mfg_Name_TX"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Mfg_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Mfg_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Mfg_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mfg_Name_TX_IsNotNull()
         m_DataQuery.AddCriteria("Mfg_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
@@ -588,7 +588,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         ' An amount of zero cannot be matched here, because "0" is treated as no filter. "2.5"
         ' adds Amnt_NR equal to 2.5.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
@@ -604,12 +604,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Amnt_NR"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Amnt_NR_IsNotNull()
         m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
@@ -619,7 +619,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         ' IsDate and CDate parse using the current culture, so the same text can give different
         ' dates under different regional settings. A string that IsDate rejects adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Start_Time_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -648,7 +648,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Start_Time_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EqualsCI
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -664,7 +664,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Start_Time_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualsCI
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -689,7 +689,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
 
     Public Sub SetWhere_Start_Time_DT_IsNull()
-        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Start_Time_DT_IsNotNull()
         m_DataQuery.AddCriteria("Start_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
@@ -698,7 +698,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Same culture-dependent parsing as the Start_Time_DT Equals filter. Text that IsDate
             ' rejects adds nothing.
-            m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_End_Time_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -720,7 +720,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "End_Time_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EqualsCI
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -735,7 +735,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "End_Time_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EqualsCI
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -758,14 +758,14 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
 
     Public Sub SetWhere_End_Time_DT_IsNull()
-        m_DataQuery.AddCriteria("End_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("End_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_End_Time_DT_IsNotNull()
         m_DataQuery.AddCriteria("End_Time_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_Contains(ByVal value As String)
@@ -785,7 +785,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD(ByVal value As String, ByVal QueryOption As String)
@@ -795,13 +795,13 @@ Public Class V_PricesStartingEndingReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EqualsCI)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EqualsCI, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -810,12 +810,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "Ref_Price_CD"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Price_CD_IsNotNull()
         m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
@@ -825,7 +825,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
         ' A previous price of zero cannot be matched here, because "0" adds no criterion. IsNull
         ' and IsNotNull are separate filters.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("PrevPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("PrevPrice", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PrevPrice_GreaterThan(ByVal value As String)
@@ -838,12 +838,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "PrevPrice"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_PrevPrice_IsNull()
-        m_DataQuery.AddCriteria("PrevPrice", String.Empty, "Decimal", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("PrevPrice", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_PrevPrice_IsNotNull()
         m_DataQuery.AddCriteria("PrevPrice", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
@@ -852,7 +852,7 @@ Public Class V_PricesStartingEndingReportQueryHelper
     Public Sub SetWhere_RegPrice_Equals(ByVal value As String)
         ' A regular price of zero cannot be matched here, because "0" and "0.00" add no criterion.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsCI)
+            m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_RegPrice_GreaterThan(ByVal value As String)
@@ -866,12 +866,12 @@ Public Class V_PricesStartingEndingReportQueryHelper
         If values.Count > 0 Then
             Dim Criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             Criteria.colname = "RegPrice"
-            Criteria.op = GalriVik.DataqueryOps.InList
+            Criteria.op = GalriVik.DataqueryOps.InQuery
             Criteria.StaticInValues = values
         End If
     End Sub
     Public Sub SetWhere_RegPrice_IsNull()
-        m_DataQuery.AddCriteria("RegPrice", String.Empty, "Decimal", GalriVik.DataqueryOps.Null)
+        m_DataQuery.AddCriteria("RegPrice", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_RegPrice_IsNotNull()
         m_DataQuery.AddCriteria("RegPrice", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)

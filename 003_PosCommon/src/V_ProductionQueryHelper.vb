@@ -28,7 +28,7 @@ Public Class V_ProductionQueryHelper
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The value is converted to Decimal here. A numeric string beyond the Decimal range,
             ' such as "1E+30", passes IsNumeric and CDbl but makes CDec throw OverflowException.
-            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -60,7 +60,7 @@ Public Class V_ProductionQueryHelper
             ' handed on for a numeric column.
             With DataQuery.NewQueryCriteria
                 .colname = "Invoice_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -92,7 +92,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -129,7 +129,7 @@ Public Class V_ProductionQueryHelper
 
             ' Same Equals op as SetWhere_InvoiceNo_TX_Equals. The fifth argument True is the only
             ' difference between the two.
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -162,7 +162,7 @@ Public Class V_ProductionQueryHelper
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' Branch order matters. An empty QueryOption is already taken by the "E" branch
                 ' above, so only "ENC" reaches this one.
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -177,7 +177,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "InvoiceNo_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -211,7 +211,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) AndAlso _
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -237,7 +237,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Item_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -268,7 +268,7 @@ Public Class V_ProductionQueryHelper
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' CDec throws OverflowException for numeric text beyond the Decimal range, as in the
             ' other Equals methods.
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -298,7 +298,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Qty_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -327,7 +327,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -360,7 +360,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -378,7 +378,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -388,7 +388,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -402,7 +402,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Item_Name_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -433,7 +433,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -466,7 +466,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -484,7 +484,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -494,7 +494,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cust_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -508,7 +508,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Cust_Name_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -541,7 +541,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) AndAlso _
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -567,7 +567,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Cust_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -598,7 +598,7 @@ Public Class V_ProductionQueryHelper
             ' IsDate and CDate both follow the current culture, so the same text can parse to a
             ' different day, or fail to parse, under other regional settings.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Production_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Production_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -638,7 +638,7 @@ Public Class V_ProductionQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Production_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -657,7 +657,7 @@ Public Class V_ProductionQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Production_DT"
                     .value = CDate(value)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -703,7 +703,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) AndAlso _
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -729,7 +729,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Category_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -756,7 +756,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -789,7 +789,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -807,7 +807,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -817,7 +817,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Customer_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -831,7 +831,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Customer_Notes_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -861,7 +861,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -894,7 +894,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -912,7 +912,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -922,7 +922,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Notes_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -936,7 +936,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Item_Notes_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -967,7 +967,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1000,7 +1000,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1018,7 +1018,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1028,7 +1028,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1042,7 +1042,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Category_Name_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -1073,7 +1073,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1106,7 +1106,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1124,7 +1124,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1134,7 +1134,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1149,7 +1149,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "UPC_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -1181,7 +1181,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) AndAlso _
            IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1207,7 +1207,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Invoice_Dtl_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1234,7 +1234,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1267,7 +1267,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1285,7 +1285,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1295,7 +1295,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Option_Values_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1309,7 +1309,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Option_Values_Tx"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -1340,7 +1340,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1373,7 +1373,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1391,7 +1391,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1401,7 +1401,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1415,7 +1415,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Ref_Invoice_Sts_CD"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With
@@ -1445,7 +1445,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1478,7 +1478,7 @@ Public Class V_ProductionQueryHelper
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1496,7 +1496,7 @@ Public Class V_ProductionQueryHelper
 
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
 
-                m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps._Equals)
 
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps.StartsWith, True)
@@ -1506,7 +1506,7 @@ Public Class V_ProductionQueryHelper
 
 
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Invoice_Status_Name", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1520,7 +1520,7 @@ Public Class V_ProductionQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Ref_Invoice_Status_Name"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
 
                 .StaticInValues = values
             End With

@@ -21,7 +21,7 @@ Public Class V_PromoDtlQueryHelper
         ' CDbl(value) is the second half of the condition, so any input that parses to zero ("0",
         ' "0.00") adds no filter. CDec can still throw OverflowException on input that IsNumeric
         ' accepts but Decimal cannot hold, for example "1e30".
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Promo_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Promo_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -45,7 +45,7 @@ Public Class V_PromoDtlQueryHelper
         ' is set, and the items are not checked to be numeric.
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Promo_Dtl_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -69,7 +69,7 @@ Public Class V_PromoDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Zero is skipped and out-of-range text can overflow CDec, as in the Promo_Dtl_ID Equals
         ' filter.
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -88,7 +88,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Item_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -106,7 +106,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_ID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -124,7 +124,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Promo_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -144,7 +144,7 @@ Public Class V_PromoDtlQueryHelper
         ' Whitespace-only text is ignored. Otherwise the value is sent untrimmed, so leading or
         ' trailing spaces take part in the match.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -178,7 +178,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -192,13 +192,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -209,7 +209,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Name_TX"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -229,7 +229,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -255,7 +255,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -267,13 +267,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -284,7 +284,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Style_TX"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -301,7 +301,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -324,7 +324,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -335,13 +335,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -352,7 +352,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Size_TX"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -370,7 +370,7 @@ Public Class V_PromoDtlQueryHelper
     Public Sub SetWhere_Color_ID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' CDec can overflow on large exponent input that IsNumeric accepts.
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -388,7 +388,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Color_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -405,7 +405,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -423,7 +423,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Mfg_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -440,7 +440,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Promo_Name_TX_Contains(value As String)
@@ -460,7 +460,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Promo_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -471,13 +471,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -488,7 +488,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Promo_Name_TX"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -507,7 +507,7 @@ Public Class V_PromoDtlQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' As with the other numeric Equals filters, zero fails the CDbl test and overflow surfaces
         ' from CDec.
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -525,7 +525,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Store_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -543,7 +543,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Start_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsDate(value) Then m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+        If IsDate(value) Then m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -574,7 +574,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Start_DT"
             crit.value = CDate(StartValue)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             ' The data type is set on this branch but not on the Between branch.
             crit.DataType = "DateTime"
@@ -591,7 +591,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Start_DT"
             crit.value = CDate(value)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -628,7 +628,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_End_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsDate(value) Then m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+        If IsDate(value) Then m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -656,7 +656,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "End_DT"
             crit.value = CDate(StartValue)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -671,7 +671,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "End_DT"
             crit.value = CDate(value)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -701,7 +701,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Type_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Promo_Type_Contains(value As String)
@@ -721,7 +721,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Promo_Type_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -732,13 +732,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -749,7 +749,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Promo_Type"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -766,7 +766,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PrimaryItemNum_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_PrimaryItemNum_Contains(value As String)
@@ -786,7 +786,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_PrimaryItemNum_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -797,13 +797,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -814,7 +814,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "PrimaryItemNum"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -831,7 +831,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_ID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -849,7 +849,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Vendor_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -866,7 +866,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_Contains(value As String)
@@ -886,7 +886,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -897,13 +897,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -914,7 +914,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Vendor_Name_TX"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -932,7 +932,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_RegPrice_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -950,7 +950,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "RegPrice"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -967,7 +967,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_RegPriceId_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("RegPriceId", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("RegPriceId", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_RegPriceId_GreaterThan(value As String)
@@ -979,7 +979,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "RegPriceId"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -996,7 +996,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_GroupPrice_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("GroupPrice", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("GroupPrice", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1011,7 +1011,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "GroupPrice"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1028,7 +1028,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_GroupPriceId_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("GroupPriceId", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("GroupPriceId", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_GroupPriceId_GreaterThan(value As String)
@@ -1040,7 +1040,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "GroupPriceId"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1057,7 +1057,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Split_Price_NR_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Promo_Split_Price_NR_GreaterThan(value As String)
@@ -1069,7 +1069,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Promo_Split_Price_NR"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1087,7 +1087,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -1107,7 +1107,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1118,13 +1118,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1135,7 +1135,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Activ_YN"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1152,7 +1152,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PromoPrice_ID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("PromoPrice_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("PromoPrice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_PromoPrice_ID_GreaterThan(value As String)
@@ -1164,7 +1164,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "PromoPrice_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1181,7 +1181,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PromoPrice_NR_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("PromoPrice_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("PromoPrice_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1196,7 +1196,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "PromoPrice_NR"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1213,7 +1213,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_MixMatchPrice_ID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("MixMatchPrice_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("MixMatchPrice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_MixMatchPrice_ID_GreaterThan(value As String)
@@ -1225,7 +1225,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "MixMatchPrice_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1242,7 +1242,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_MixMatchPrice_NR_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("MixMatchPrice_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("MixMatchPrice_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_MixMatchPrice_NR_GreaterThan(value As String)
@@ -1254,7 +1254,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "MixMatchPrice_NR"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1271,7 +1271,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_MixMatchID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("MixMatchID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("MixMatchID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_MixMatchID_GreaterThan(value As String)
@@ -1283,7 +1283,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "MixMatchID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1300,7 +1300,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Mix_Match_CD_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Mix_Match_CD_Contains(value As String)
@@ -1320,7 +1320,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Ref_Mix_Match_CD_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1331,13 +1331,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1348,7 +1348,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Ref_Mix_Match_CD"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1365,7 +1365,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mix_Match_Qty_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mix_Match_Qty_GreaterThan(value As String)
@@ -1377,7 +1377,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Mix_Match_Qty"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1394,7 +1394,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PromoActive_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_PromoActive_YN_Contains(value As String)
@@ -1414,7 +1414,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_PromoActive_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1425,13 +1425,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1439,7 +1439,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "PromoActive_YN"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1456,7 +1456,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(value As String)
@@ -1476,7 +1476,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1487,13 +1487,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1501,7 +1501,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Creat_BY"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1519,7 +1519,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+        If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1545,7 +1545,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Creat_DT"
             crit.value = CDate(StartValue)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1560,7 +1560,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Creat_DT"
             crit.value = CDate(value)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -1590,7 +1590,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(value As String)
@@ -1610,7 +1610,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1621,13 +1621,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1635,7 +1635,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Mod_BY"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1652,7 +1652,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+        If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1678,7 +1678,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Mod_DT"
             crit.value = CDate(StartValue)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1693,7 +1693,7 @@ Public Class V_PromoDtlQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Mod_DT"
             crit.value = CDate(value)
-            crit.op = GalriVik.DataqueryOps.Equal
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -1721,7 +1721,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1739,7 +1739,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Ref_Unit_CD"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1756,7 +1756,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_Contains(value As String)
@@ -1776,7 +1776,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1787,13 +1787,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1801,7 +1801,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Unit_Name_TX"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1818,7 +1818,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Combination_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Combination_YN_Contains(value As String)
@@ -1838,7 +1838,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Combination_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1849,13 +1849,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1863,7 +1863,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Combination_YN"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1880,7 +1880,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_TransmitToScale_YN_Contains(value As String)
@@ -1900,7 +1900,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1911,13 +1911,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1925,7 +1925,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "TransmitToScale_YN"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -1942,7 +1942,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SendSpecialPrices_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(value As String)
@@ -1962,7 +1962,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1973,13 +1973,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1987,7 +1987,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "SendSpecialPrices_YN"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -2005,7 +2005,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Price_Groups_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Price_Groups_Contains(value As String)
@@ -2025,7 +2025,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Price_Groups_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -2036,13 +2036,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Price_Groups", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2050,7 +2050,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Price_Groups"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -2067,7 +2067,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Part_No_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equal)
+        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Vendor_Part_No_Contains(value As String)
@@ -2087,7 +2087,7 @@ Public Class V_PromoDtlQueryHelper
 
     Public Sub SetWhere_Vendor_Part_No_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equal, True)
+        m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -2098,13 +2098,13 @@ Public Class V_PromoDtlQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2112,7 +2112,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Vendor_Part_No"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 
@@ -2129,7 +2129,7 @@ Public Class V_PromoDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scale_Dept_ID_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Scale_Dept_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+        If IsNumeric(value) AndAlso CDbl(value) Then m_DataQuery.AddCriteria("Scale_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -2147,7 +2147,7 @@ Public Class V_PromoDtlQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim criteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         criteria.colname = "Scale_Dept_ID"
-        criteria.op = GalriVik.DataqueryOps.IN_List
+        criteria.op = GalriVik.DataqueryOps.InQuery
         criteria.StaticInValues = values
     End Sub
 

@@ -29,7 +29,7 @@ Public Class V_PromoItemsQueryHelper
             ' at most 29 significant digits. IsNumeric and CDec both read the text with the
             ' current culture.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -59,7 +59,7 @@ Public Class V_PromoItemsQueryHelper
             ' column's Decimal type here.
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Item_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -94,7 +94,7 @@ Public Class V_PromoItemsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' A number past Decimal range throws in CDec after passing IsNumeric.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -117,7 +117,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Promo_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -147,7 +147,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -185,7 +185,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -204,7 +204,7 @@ Public Class V_PromoItemsQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Same call as SetWhere_Name_TX_Equals, so "E", "" and Nothing all match exactly
                 ' without the trailing flag.
-                m_DataQuery.AddCriteria("Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
@@ -213,7 +213,7 @@ Public Class V_PromoItemsQueryHelper
                 ' Only "ENC" reaches this call, because String.Empty is already taken by the "E"
                 ' test above. Moving this branch above "E" would turn an empty option into a match
                 ' with the trailing True.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -225,7 +225,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Name_TX"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -254,7 +254,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String")
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -278,7 +278,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -290,14 +290,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String")
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" gets here; "" was taken by the "E" branch.
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -309,7 +309,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Style_TX"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -335,7 +335,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String")
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -359,7 +359,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -371,14 +371,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String")
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -390,7 +390,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Size_TX"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -417,7 +417,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Color_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -440,7 +440,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Color_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -467,7 +467,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -490,7 +490,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Mfg_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -516,7 +516,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -540,7 +540,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -552,14 +552,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String")
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -571,7 +571,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Item_CD"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -597,7 +597,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -621,7 +621,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Promo_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -633,14 +633,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -652,7 +652,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Promo_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -679,7 +679,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Store_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -702,7 +702,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Store_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -729,7 +729,7 @@ Public Class V_PromoItemsQueryHelper
             ' dates on different machines. Unparsable text adds nothing, and no truncation flag is
             ' passed on this path.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -768,7 +768,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Start_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
 
@@ -786,7 +786,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Start_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -831,7 +831,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_End_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -863,7 +863,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "End_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
 
@@ -880,7 +880,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "End_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -922,7 +922,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Type_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String")
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -946,7 +946,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Promo_Type_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -958,14 +958,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Type", value, "String")
+                m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Promo_Type", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -977,7 +977,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Promo_Type"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1003,7 +1003,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_PrimaryItemNum_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String")
+            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1027,7 +1027,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_PrimaryItemNum_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1039,14 +1039,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PrimaryItemNum", value, "String")
+                m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("PrimaryItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1058,7 +1058,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "PrimaryItemNum"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1085,7 +1085,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Vendor_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1108,7 +1108,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1134,7 +1134,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1158,7 +1158,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1170,14 +1170,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1189,7 +1189,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1215,7 +1215,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_YN", value, "String")
+            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1239,7 +1239,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Vendor_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1251,14 +1251,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_YN", value, "String")
+                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1270,7 +1270,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1296,7 +1296,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mfg_YN", value, "String")
+            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1320,7 +1320,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Mfg_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1332,14 +1332,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_YN", value, "String")
+                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1351,7 +1351,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Mfg_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1377,7 +1377,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Rain_Check_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String")
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1401,7 +1401,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1413,14 +1413,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String")
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1432,7 +1432,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Rain_Check_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1459,7 +1459,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_PromoPrice_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("PromoPrice_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("PromoPrice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1482,7 +1482,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "PromoPrice_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1510,7 +1510,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Promo_Split_Price_NR_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Promo_Split_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1533,7 +1533,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Promo_Split_Price_NR"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1559,7 +1559,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Promo_Tier_Type_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String")
+            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1583,7 +1583,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Promo_Tier_Type_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1595,14 +1595,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String")
+                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Promo_Tier_Type", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1614,7 +1614,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Promo_Tier_Type"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1642,7 +1642,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_RegPrice_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("RegPrice", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1665,7 +1665,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "RegPrice"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1692,7 +1692,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_PromoPrice_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("PromoPrice", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("PromoPrice", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1715,7 +1715,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "PromoPrice"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1742,7 +1742,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_MixMatchPrice_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("MixMatchPrice", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("MixMatchPrice", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1765,7 +1765,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "MixMatchPrice"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1792,7 +1792,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_MixMatchID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("MixMatchID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("MixMatchID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1815,7 +1815,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "MixMatchID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1841,7 +1841,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Mix_Match_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1865,7 +1865,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Ref_Mix_Match_CD_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1877,14 +1877,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String")
+                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Mix_Match_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1896,7 +1896,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Mix_Match_CD"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1923,7 +1923,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Mix_Match_Qty_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Mix_Match_Qty", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1946,7 +1946,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Mix_Match_Qty"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -1972,7 +1972,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_PromoActive_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PromoActive_YN", value, "String")
+            m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1996,7 +1996,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_PromoActive_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2008,14 +2008,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PromoActive_YN", value, "String")
+                m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("PromoActive_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2027,7 +2027,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "PromoActive_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2053,7 +2053,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2077,7 +2077,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2089,14 +2089,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String")
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2108,7 +2108,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Creat_BY"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2135,7 +2135,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2167,7 +2167,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
 
@@ -2184,7 +2184,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -2229,7 +2229,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2253,7 +2253,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2265,14 +2265,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String")
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2284,7 +2284,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Mod_BY"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2311,7 +2311,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2343,7 +2343,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
 
@@ -2360,7 +2360,7 @@ Public Class V_PromoItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQUALS
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -2405,7 +2405,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2429,7 +2429,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2441,14 +2441,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String")
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2460,7 +2460,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Activ_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2487,7 +2487,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Ref_Unit_CD_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2510,7 +2510,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Unit_CD"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2536,7 +2536,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2560,7 +2560,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2572,14 +2572,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String")
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2591,7 +2591,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Unit_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2617,7 +2617,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Combination_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Combination_YN", value, "String")
+            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2641,7 +2641,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Combination_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2653,14 +2653,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Combination_YN", value, "String")
+                m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Combination_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2672,7 +2672,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Combination_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2698,7 +2698,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_SetCombinaton_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String")
+            m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2722,7 +2722,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_SetCombinaton_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2734,14 +2734,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String")
+                m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("SetCombinaton_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2753,7 +2753,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "SetCombinaton_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2779,7 +2779,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Part_No_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2803,7 +2803,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_Vendor_Part_No_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2815,14 +2815,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String")
+                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Vendor_Part_No", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2834,7 +2834,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_Part_No"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2860,7 +2860,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_TX_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String")
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2884,7 +2884,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_PLU_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2896,14 +2896,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String")
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2915,7 +2915,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "PLU_TX"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2942,7 +2942,7 @@ Public Class V_PromoItemsQueryHelper
     Public Sub SetWhere_Dept_Num_ID_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal")
+                m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2965,7 +2965,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "Dept_Num_ID"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -2991,7 +2991,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String")
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3015,7 +3015,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3027,14 +3027,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String")
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3046,7 +3046,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "TransmitToScale_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -3072,7 +3072,7 @@ Public Class V_PromoItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_SendSpecialPrices_YN_Equals(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String")
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3096,7 +3096,7 @@ Public Class V_PromoItemsQueryHelper
 
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3108,14 +3108,14 @@ Public Class V_PromoItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String")
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this call.
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3127,7 +3127,7 @@ Public Class V_PromoItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = Me.DataQuery.NewQueryCriteria
             criteria.colname = "SendSpecialPrices_YN"
-            criteria.op = GalriVik.DataqueryOps.IN
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

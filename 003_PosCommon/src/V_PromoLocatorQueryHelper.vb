@@ -23,11 +23,11 @@ Public Class V_PromoLocatorQueryHelper
         ' below that builds criteria directly.
         oCriteria = Me.DataQuery.NewQueryCriteria
         oCriteria.colname = "Promo_ID"
-        oCriteria.op = GalriVik.DataqueryOps.NotIn
+        oCriteria.op = GalriVik.DataqueryOps.NotInQuery
         oCriteria.NamedSubQuery = "Select Promo_ID from Price"
         Dim orderItemCri As New GalriVik.DataQueryCriteria
         orderItemCri.colname = "Item_ID"
-        orderItemCri.op = DataqueryOps.Equals
+        orderItemCri.op = DataqueryOps._Equals
         orderItemCri.value = ItemId
         oCriteria.NameSubQueryCriteria.Add(orderItemCri)
         ' The subquery must not return NULL. Under SQL rules a single NULL in a NOT IN list makes
@@ -40,7 +40,7 @@ Public Class V_PromoLocatorQueryHelper
         ' inactive still appears.
         Dim columnCriteria As New GalriVik.DataQueryCriteria
         columnCriteria.colname = "Activ_YN"
-        columnCriteria.op = GalriVik.DataqueryOps.Equals
+        columnCriteria.op = GalriVik.DataqueryOps._Equals
         columnCriteria.value = "Y"
         oCriteria.NameSubQueryCriteria.Add(columnCriteria)
     End Sub
@@ -56,24 +56,24 @@ Public Class V_PromoLocatorQueryHelper
         Dim oCriteria As GalriVik.DataQueryCriteria
         oCriteria = Me.DataQuery.NewQueryCriteria
         oCriteria.colname = "PROMO_ID"
-        oCriteria.op = GalriVik.DataqueryOps.In
+        oCriteria.op = GalriVik.DataqueryOps.InQuery
         oCriteria.NamedSubQuery = "Select promo_id from price inner join upc on price.item_id = upc.item_id"
         Dim NamedsubCol1 As New GalriVik.DataQueryCriteria
         NamedsubCol1.colname = "UPC_TX"
         NamedsubCol1.value = value
-        NamedsubCol1.op = GalriVik.DataqueryOps.Equals
+        NamedsubCol1.op = GalriVik.DataqueryOps._Equals
         oCriteria.NameSubQueryCriteria.Add(NamedsubCol1)
         Dim NamedsubCol2 As New GalriVik.DataQueryCriteria
         ' ACTIV_YN is qualified with its table because both joined tables carry that column, and
         ' an unqualified name would be ambiguous in the subquery.
         NamedsubCol2.colname = "UPC.ACTIV_YN"
         NamedsubCol2.value = "Y"
-        NamedsubCol2.op = GalriVik.DataqueryOps.Equals
+        NamedsubCol2.op = GalriVik.DataqueryOps._Equals
         oCriteria.NameSubQueryCriteria.Add(NamedsubCol2)
         Dim NamedsubCol3 As New GalriVik.DataQueryCriteria
         NamedsubCol3.colname = "PRICE.ACTIV_YN"
         NamedsubCol3.value = "Y"
-        NamedsubCol3.op = GalriVik.DataqueryOps.Equals
+        NamedsubCol3.op = GalriVik.DataqueryOps._Equals
         oCriteria.NameSubQueryCriteria.Add(NamedsubCol3)
 
     End Sub
@@ -93,10 +93,10 @@ Public Class V_PromoLocatorQueryHelper
         ' tests. Without it, SQL gives AND higher precedence than OR, and the OR would combine
         ' with neighbouring criteria, letting through rows that fail other filters.
         oCriteria.StartParen = True
-        oCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+        oCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
         oCriteria2 = Me.DataQuery.NewQueryCriteria
         oCriteria2.colname = "End_DT"
-        oCriteria2.op = GalriVik.DataqueryOps.GreatThan
+        oCriteria2.op = GalriVik.DataqueryOps.GreaterThan
         oCriteria2.EndParen = True
         ' Now is read once on the client clock when this method runs. A query built earlier and
         ' run later compares against that earlier moment.
@@ -104,7 +104,7 @@ Public Class V_PromoLocatorQueryHelper
         ' This criterion keeps the default condition and sits outside the parentheses.
         oCriteria3 = Me.DataQuery.NewQueryCriteria
         oCriteria3.colname = "PROMO_TYPE"
-        oCriteria3.op = GalriVik.DataqueryOps.NotEquals
+        oCriteria3.op = GalriVik.DataqueryOps.NotEqual
         oCriteria3.value = "REGPRICE"
 
     End Sub
@@ -119,7 +119,7 @@ Public Class V_PromoLocatorQueryHelper
         ' raising an InvalidCastException.
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Promo_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -133,7 +133,7 @@ Public Class V_PromoLocatorQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Promo_ID", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+            m_DataQuery.AddCriteria("Promo_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         Else
             Return
         End If
@@ -149,7 +149,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Promo_ID"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -169,7 +169,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Promo_Name_TX_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Promo_Name_TX_Contains(ByVal value As String)
@@ -193,7 +193,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Promo_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -206,13 +206,13 @@ Public Class V_PromoLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -225,7 +225,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Promo_Name_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -246,7 +246,7 @@ Public Class V_PromoLocatorQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
             If CDbl(value) = 0 Then Return
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -259,7 +259,7 @@ Public Class V_PromoLocatorQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreatThan)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         Else
             Return
         End If
@@ -273,7 +273,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Store_ID"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -296,7 +296,7 @@ Public Class V_PromoLocatorQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -326,14 +326,14 @@ Public Class V_PromoLocatorQueryHelper
             ' EndValue comes before StartValue.
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Range
+            DataQueryCriteria.op = GalriVik.DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As GalriVik.DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Start_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
         End If
@@ -351,7 +351,7 @@ Public Class V_PromoLocatorQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Start_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
         Else
@@ -363,7 +363,7 @@ Public Class V_PromoLocatorQueryHelper
     ''' Takes a Date, so there is no blank or parse check.
     ''' </summary>
     Public Sub SetWhere_Start_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.GreatThan)
+        m_DataQuery.AddCriteria("Start_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Start_DT_LessThan(ByVal value As Date)
@@ -385,7 +385,7 @@ Public Class V_PromoLocatorQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -411,14 +411,14 @@ Public Class V_PromoLocatorQueryHelper
             DataQueryCriteria.colname = "End_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Range
+            DataQueryCriteria.op = GalriVik.DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As GalriVik.DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "End_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
         End If
@@ -435,7 +435,7 @@ Public Class V_PromoLocatorQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "End_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
         Else
@@ -447,7 +447,7 @@ Public Class V_PromoLocatorQueryHelper
     ''' Takes a Date, so there is no blank or parse check.
     ''' </summary>
     Public Sub SetWhere_End_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("End_DT", value, "DateTime", GalriVik.DataqueryOps.GreatThan)
+        m_DataQuery.AddCriteria("End_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_End_DT_LessThan(ByVal value As Date)
@@ -469,7 +469,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Promo_Type_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Promo_Type_Contains(ByVal value As String)
@@ -493,7 +493,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Promo_Type_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -506,13 +506,13 @@ Public Class V_PromoLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Promo_Type", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -525,7 +525,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Promo_Type"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -545,7 +545,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -569,7 +569,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -582,13 +582,13 @@ Public Class V_PromoLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -601,7 +601,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Activ_YN"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -621,7 +621,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Store_Name_TX_Contains(ByVal value As String)
@@ -645,7 +645,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -658,13 +658,13 @@ Public Class V_PromoLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -677,7 +677,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Store_Name_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -697,7 +697,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -721,7 +721,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -734,13 +734,13 @@ Public Class V_PromoLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -753,7 +753,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Mod_BY"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -773,7 +773,7 @@ Public Class V_PromoLocatorQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -799,14 +799,14 @@ Public Class V_PromoLocatorQueryHelper
             DataQueryCriteria.colname = "Mod_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Range
+            DataQueryCriteria.op = GalriVik.DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As GalriVik.DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Mod_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
         End If
@@ -823,7 +823,7 @@ Public Class V_PromoLocatorQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Mod_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
         Else
@@ -835,7 +835,7 @@ Public Class V_PromoLocatorQueryHelper
     ''' Takes a Date, so there is no blank or parse check.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreatThan)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
@@ -857,7 +857,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -881,7 +881,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -894,13 +894,13 @@ Public Class V_PromoLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -913,7 +913,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Creat_BY"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub
@@ -933,7 +933,7 @@ Public Class V_PromoLocatorQueryHelper
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         Else
             Return
         End If
@@ -959,14 +959,14 @@ Public Class V_PromoLocatorQueryHelper
             DataQueryCriteria.colname = "Creat_DT"
             DataQueryCriteria.value = CDate(StartValue)
             DataQueryCriteria.Endvalue = CDate(EndValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Range
+            DataQueryCriteria.op = GalriVik.DataqueryOps.Between
             DataQueryCriteria.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim DataQueryCriteria As GalriVik.DataQueryCriteria
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Creat_DT"
             DataQueryCriteria.value = CDate(StartValue)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = TruncDateField
             DataQueryCriteria.DataType = "DateTime"
         End If
@@ -983,7 +983,7 @@ Public Class V_PromoLocatorQueryHelper
             DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DataQueryCriteria.colname = "Creat_DT"
             DataQueryCriteria.value = CDate(value)
-            DataQueryCriteria.op = GalriVik.DataqueryOps.Equals
+            DataQueryCriteria.op = GalriVik.DataqueryOps._Equals
             DataQueryCriteria.TruncDate = True
             DataQueryCriteria.DataType = "DateTime"
         Else
@@ -995,7 +995,7 @@ Public Class V_PromoLocatorQueryHelper
     ''' Takes a Date, so there is no blank or parse check.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreatThan)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
@@ -1017,7 +1017,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Promo_Type_Name_TX_Equals(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Promo_Type_Name_TX_Contains(ByVal value As String)
@@ -1041,7 +1041,7 @@ Public Class V_PromoLocatorQueryHelper
     Public Sub SetWhere_Promo_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Return
         If String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1054,13 +1054,13 @@ Public Class V_PromoLocatorQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Promo_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1073,7 +1073,7 @@ Public Class V_PromoLocatorQueryHelper
             Dim oCriteria As GalriVik.DataQueryCriteria
             oCriteria = Me.DataQuery.NewQueryCriteria
             oCriteria.colname = "Promo_Type_Name_TX"
-            oCriteria.op = GalriVik.DataqueryOps.In
+            oCriteria.op = GalriVik.DataqueryOps.InQuery
             oCriteria.StaticInValues = values
         End If
     End Sub

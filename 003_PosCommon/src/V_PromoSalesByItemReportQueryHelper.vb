@@ -22,14 +22,14 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Item_ID_IN_Promo(ByVal PromoID As Integer)
         Dim MainCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
         MainCriteria.colname = "Item_ID"
-        MainCriteria.op = DataqueryOps.IN
+        MainCriteria.op = DataqueryOps.InQuery
         ' The subquery text selects only Item_ID, so its single column lines up with the outer
         ' Item_ID for the IN test.
         MainCriteria.NamedSubQuery = "Select Item_ID from Price"
         Dim criteria As DataQueryCriteria
         criteria = New DataQueryCriteria()
         criteria.colname = "Promo_ID"
-        criteria.op = DataqueryOps.EQ
+        criteria.op = DataqueryOps._Equals
         criteria.value = PromoID
         ' Both conditions go on the subquery's own criteria list, not on the outer query.
         MainCriteria.NameSubQueryCriteria.Add(criteria)
@@ -39,7 +39,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         ' condition.
         criteria = New DataQueryCriteria()
         criteria.colname = "Activ_YN"
-        criteria.op = DataqueryOps.EQ
+        criteria.op = DataqueryOps._Equals
         criteria.value = "Y"
         MainCriteria.NameSubQueryCriteria.Add(criteria)
     End Sub
@@ -52,7 +52,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -62,25 +62,25 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -92,15 +92,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Dept(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -113,7 +113,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Dept"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -139,7 +139,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -148,25 +148,25 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -177,15 +177,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Category(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -197,7 +197,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Category"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -219,31 +219,31 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_ColorName_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_ColorName_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_ColorName_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ColorName_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ColorName_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -254,15 +254,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_ColorName(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -274,7 +274,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "ColorName"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -296,31 +296,31 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -330,15 +330,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -350,7 +350,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -375,7 +375,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If ((IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -387,7 +387,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -400,7 +400,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -426,31 +426,31 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -460,15 +460,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Style_TX(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -480,7 +480,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Style_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -502,31 +502,31 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -536,15 +536,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Size_TX(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -556,7 +556,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Size_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -578,31 +578,31 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -612,15 +612,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -632,7 +632,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Vendor_Name_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -656,7 +656,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Qty_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If ((IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -668,7 +668,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Qty_GreaterThan(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Qty", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Qty", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -680,7 +680,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Qty"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -704,7 +704,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_ExtPrice_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If ((IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-                m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -715,7 +715,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_ExtPrice_GreaterThan(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -727,7 +727,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "ExtPrice"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -751,7 +751,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If ((IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -762,7 +762,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (IsNumeric(value)) Then
-                m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GT)
+                m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -774,7 +774,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Store_ID"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -796,31 +796,31 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_SKU_TX_Contains(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.CT, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_SKU_TX_StartsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartWith, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_SKU_TX_EndsWith(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndWith, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -830,15 +830,15 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_SKU_TX(ByVal value As String, ByVal QueryOption As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (QueryOption = "C") Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.CT, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartWith, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf (QueryOption = "EW") Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndWith, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -850,7 +850,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
         If (values.Count > 0) Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SKU_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -875,7 +875,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
     Public Sub SetWhere_Sale_Dtl_DT_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
             If (IsDate(value)) Then
-                m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -900,13 +900,13 @@ Public Class V_PromoSalesByItemReportQueryHelper
                 criteria.colname = "Sale_Dtl_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.RANGE
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf (IsDate(StartValue)) Then
                 Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Sale_Dtl_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQ
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -923,7 +923,7 @@ Public Class V_PromoSalesByItemReportQueryHelper
                 Dim criteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Sale_Dtl_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.EQ
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = True
                 criteria.DataType = "DateTime"
             End If
@@ -936,14 +936,14 @@ Public Class V_PromoSalesByItemReportQueryHelper
     ''' still adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Same as GreaterThan: an unset DateTime.MinValue is still applied.
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>

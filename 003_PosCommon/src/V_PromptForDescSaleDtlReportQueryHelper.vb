@@ -26,7 +26,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
             ' such as "1E30", also passes CDbl and then makes CDec throw OverflowException.
             ' IsNumeric, CDbl and CDec follow the current culture, so group and decimal
             ' separators depend on the machine settings.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -48,7 +48,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
             ' the Sale_DT range and trunc setters build theirs. No DataType is set on it.
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Item_ID"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -68,7 +68,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' Whitespace-only input adds nothing. A value that passes is sent untrimmed, so " A1 "
         ' keeps its spaces. Equals passes no trailing flag, unlike the other text setters.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_SKU_TX_Contains(ByVal value As String)
@@ -92,7 +92,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -110,7 +110,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If (QueryOption = "SW") Then
@@ -122,7 +122,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -134,7 +134,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "SKU_TX"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -149,7 +149,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     Public Sub SetWhere_defaultDescription_Equals(ByVal value As String)
         ' Same blank guard and untrimmed pass-through as SetWhere_SKU_TX_Equals.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_defaultDescription_Contains(ByVal value As String)
@@ -169,7 +169,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     End Sub
     Public Sub SetWhere_defaultDescription_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -182,7 +182,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If (QueryOption = "SW") Then
@@ -194,7 +194,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("defaultDescription", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -205,7 +205,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "defaultDescription"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -222,7 +222,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' still accepts "0". "19.99" becomes 19.99D. Out-of-range numeric strings make CDec
         ' throw OverflowException.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -241,7 +241,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "ExtPrice"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -257,7 +257,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' Same zero-skip and CDec overflow behaviour as SetWhere_Item_ID_Equals. Dept_ID 0
         ' cannot be selected through Equals.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -275,7 +275,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Dept_ID"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -290,7 +290,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         ' Same blank guard and untrimmed pass-through as the SKU_TX setters.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
@@ -310,7 +310,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     End Sub
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -324,7 +324,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If (QueryOption = "SW") Then
@@ -336,7 +336,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -344,7 +344,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Dept"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -359,7 +359,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         ' Same zero-skip and CDec overflow behaviour as SetWhere_Item_ID_Equals.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -374,7 +374,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Category_ID"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -388,7 +388,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     'Category
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(ByVal value As String)
@@ -408,7 +408,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     End Sub
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -422,7 +422,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If (QueryOption = "SW") Then
@@ -434,7 +434,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -442,7 +442,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Category"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -458,7 +458,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' Same zero-skip and CDec overflow behaviour as SetWhere_Item_ID_Equals. Store_ID 0
         ' cannot be selected through Equals.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -473,7 +473,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Store_ID"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -487,7 +487,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     'StoreName
     Public Sub SetWhere_StoreName_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_StoreName_Contains(ByVal value As String)
@@ -507,7 +507,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     End Sub
     Public Sub SetWhere_StoreName_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -520,7 +520,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If (QueryOption = "SW") Then
@@ -532,7 +532,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -540,7 +540,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "StoreName"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -554,7 +554,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     'Name_TX
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -574,7 +574,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -587,7 +587,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If (QueryOption = "SW") Then
@@ -599,7 +599,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -607,7 +607,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Name_TX"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -623,7 +623,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' Only zero is skipped, so negative quantities such as "-1" still add an Equals
         ' criterion. A zero quantity cannot be matched this way.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -639,7 +639,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Qty"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -657,7 +657,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' current culture, so the day and month order of a numeric date string depends on the
         ' machine settings.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -690,7 +690,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                     With m_DataQuery.NewQueryCriteria
                         .colname = "Sale_DT"
                         .value = CDate(StartValue)
-                        .Op = GalriVik.DataqueryOps.Equals
+                        .Op = GalriVik.DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -707,7 +707,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_DT"
                 .value = CDate(value)
-                .Op = GalriVik.DataqueryOps.Equals
+                .Op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -742,7 +742,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' Same zero-skip and CDec overflow behaviour as SetWhere_Item_ID_Equals. Sale number 0
         ' cannot be selected through Equals.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -760,7 +760,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "POS_Sale_NR"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -777,7 +777,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         ' flag values. It is sent untrimmed and without the trailing flag that EqualsNoCase
         ' passes.
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Exclude_From_Report_YN_Contains(ByVal value As String)
@@ -797,7 +797,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
     End Sub
     Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -810,7 +810,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Exit Sub
             End If
             If (QueryOption = "SW") Then
@@ -822,7 +822,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
                 Exit Sub
             End If
             If (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -833,7 +833,7 @@ Public Class V_PromptForDescSaleDtlReportQueryHelper
         If (values.Count > 0) Then
             Dim aDataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             aDataQueryCriteria.colname = "Exclude_From_Report_YN"
-            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InList
+            aDataQueryCriteria.Op = GalriVik.DataqueryOps.InQuery
             aDataQueryCriteria.StaticInValues = values
         End If
     End Sub

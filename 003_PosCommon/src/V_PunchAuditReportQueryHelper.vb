@@ -17,7 +17,7 @@ Public Class V_PunchAuditReportQueryHelper
 
             ' The string is converted before it is stored, so "12.50" goes in as the decimal 12.5
             ' with type Decimal.
-            Me.m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -28,7 +28,7 @@ Public Class V_PunchAuditReportQueryHelper
 
             ' The original string is passed, untrimmed, with the type name Decimal, rather than a
             ' converted decimal as in the Equals filter.
-            Me.m_DataQuery.AddCriteria("Punch_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Punch_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
         End If
     End Sub
@@ -41,7 +41,7 @@ Public Class V_PunchAuditReportQueryHelper
             ' with no numeric, blank or zero check on each one.
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Punch_ID"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -64,7 +64,7 @@ Public Class V_PunchAuditReportQueryHelper
 
             ' The short overload, with no type, operator or trailing flag, is the same call the
             ' dispatcher makes for "E".
-            Me.m_DataQuery.AddCriteria("Activ_YN", value)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -103,7 +103,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -120,7 +120,7 @@ Public Class V_PunchAuditReportQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This branch catches both "E" and an empty option. Because it is tested first, an
                 ' empty option never reaches the ENC branch below.
-                Me.m_DataQuery.AddCriteria("Activ_YN", value)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -128,7 +128,7 @@ Public Class V_PunchAuditReportQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" arrives here, because an empty option is taken by the exact-match
                 ' branch above.
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -139,7 +139,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Activ_YN"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -158,7 +158,7 @@ Public Class V_PunchAuditReportQueryHelper
 
             ' TruncDate is not set here, unlike in the DateTrunc filter, so the parsed value is
             ' compared as given.
-            Me.m_DataQuery.AddCriteria("Punch_DT", CType(value, Date), "DateTime")
+            Me.m_DataQuery.AddCriteria("Punch_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -180,13 +180,13 @@ Public Class V_PunchAuditReportQueryHelper
                 where.Endvalue = CDate(EndValue)
                 ' This branch leaves DataType unset, while the single-date branch below sets it to
                 ' DateTime.
-                where.op = DataqueryOps.Range
+                where.op = DataqueryOps.Between
                 where.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim where = Me.m_DataQuery.NewQueryCriteria()
                 where.colname = "Punch_DT"
                 where.value = CDate(StartValue)
-                where.op = DataqueryOps.eq
+                where.op = DataqueryOps._Equals
                 where.TruncDate = TruncDateField
                 where.DataType = "DateTime"
             End If
@@ -203,7 +203,7 @@ Public Class V_PunchAuditReportQueryHelper
             Dim where = Me.m_DataQuery.NewQueryCriteria()
             where.colname = "Punch_DT"
             where.value = CDate(value)
-            where.op = DataqueryOps.eq
+            where.op = DataqueryOps._Equals
             where.TruncDate = True
             where.DataType = "DateTime"
         End If
@@ -215,7 +215,7 @@ Public Class V_PunchAuditReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Punch_DT_GreaterThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Punch_DT", value, "DateTime", DataqueryOps.gt)
+        Me.m_DataQuery.AddCriteria("Punch_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Calling this together with GreaterThan produces two separate strict comparisons. The Range
@@ -223,7 +223,7 @@ Public Class V_PunchAuditReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Punch_DT_LessThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Punch_DT", value, "DateTime", DataqueryOps.lt)
+        Me.m_DataQuery.AddCriteria("Punch_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Punch_DT_IsNull()
         Me.m_DataQuery.AddCriteria("Punch_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -238,7 +238,7 @@ Public Class V_PunchAuditReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
 
             ' Converted to decimal first, so " 42 " is stored as 42.
-            Me.m_DataQuery.AddCriteria("userid", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("userid", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -247,7 +247,7 @@ Public Class V_PunchAuditReportQueryHelper
 
             ' The string is passed as given, with type Decimal. Zero and negative inputs are
             ' accepted here.
-            Me.m_DataQuery.AddCriteria("userid", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("userid", value, "Decimal", DataqueryOps.GreaterThan)
 
         End If
     End Sub
@@ -257,7 +257,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "userid"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -274,7 +274,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' part of the match.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("UserNum", value)
+            Me.m_DataQuery.AddCriteria("UserNum", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -311,7 +311,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -324,13 +324,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserNum", value)
+                Me.m_DataQuery.AddCriteria("UserNum", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -340,7 +340,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "UserNum"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -356,7 +356,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' The value is used untrimmed, so trailing spaces typed into a form stay in the filter.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("UserName", value)
+            Me.m_DataQuery.AddCriteria("UserName", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -393,7 +393,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -406,13 +406,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserName", value)
+                Me.m_DataQuery.AddCriteria("UserName", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -422,7 +422,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "UserName"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -438,7 +438,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' The value is used untrimmed after the blank check.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Name", value)
+            Me.m_DataQuery.AddCriteria("Name", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -472,7 +472,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -485,13 +485,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name", value)
+                Me.m_DataQuery.AddCriteria("Name", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -501,7 +501,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Name"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -517,7 +517,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' The value is used untrimmed after the blank check.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value)
+            Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -551,7 +551,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -563,13 +563,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value)
+                Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -579,7 +579,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Ref_Punch_CD"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -594,7 +594,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value)
+            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -628,7 +628,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -640,13 +640,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value)
+                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -656,7 +656,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Ref_Punch_Type_CD"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -671,7 +671,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value)
+            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -705,7 +705,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -717,13 +717,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value)
+                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -733,7 +733,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Ref_Punch_Type_Name_TX"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -749,7 +749,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' Parsed with the current culture. Text IsDate rejects adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-            Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime")
+            Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
@@ -765,13 +765,13 @@ Public Class V_PunchAuditReportQueryHelper
                 where.value = CDate(StartValue)
                 where.Endvalue = CDate(EndValue)
                 ' DataType stays unset in this branch. The single-date branch sets DateTime.
-                where.op = DataqueryOps.Range
+                where.op = DataqueryOps.Between
                 where.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim where = Me.m_DataQuery.NewQueryCriteria()
                 where.colname = "Mod_DT"
                 where.value = CDate(StartValue)
-                where.op = DataqueryOps.eq
+                where.op = DataqueryOps._Equals
                 where.TruncDate = TruncDateField
                 where.DataType = "DateTime"
             End If
@@ -787,7 +787,7 @@ Public Class V_PunchAuditReportQueryHelper
             Dim where = Me.m_DataQuery.NewQueryCriteria()
             where.colname = "Mod_DT"
             where.value = CDate(value)
-            where.op = DataqueryOps.eq
+            where.op = DataqueryOps._Equals
             where.TruncDate = True
             where.DataType = "DateTime"
         End If
@@ -798,11 +798,11 @@ Public Class V_PunchAuditReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.gt)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_DT_LessThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.lt)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNull()
         Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -816,7 +816,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' Parsed with the current culture. Unparseable text adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-            Me.m_DataQuery.AddCriteria("Mod_Client_DT", CType(value, Date), "DateTime")
+            Me.m_DataQuery.AddCriteria("Mod_Client_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_Client_DT_Range(StartValue As String, EndValue As String)
@@ -832,13 +832,13 @@ Public Class V_PunchAuditReportQueryHelper
                 where.value = CDate(StartValue)
                 where.Endvalue = CDate(EndValue)
                 ' DataType stays unset here, but the single-date branch sets DateTime.
-                where.op = DataqueryOps.Range
+                where.op = DataqueryOps.Between
                 where.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim where = Me.m_DataQuery.NewQueryCriteria()
                 where.colname = "Mod_Client_DT"
                 where.value = CDate(StartValue)
-                where.op = DataqueryOps.eq
+                where.op = DataqueryOps._Equals
                 where.TruncDate = TruncDateField
                 where.DataType = "DateTime"
             End If
@@ -854,7 +854,7 @@ Public Class V_PunchAuditReportQueryHelper
             Dim where = Me.m_DataQuery.NewQueryCriteria()
             where.colname = "Mod_Client_DT"
             where.value = CDate(value)
-            where.op = DataqueryOps.eq
+            where.op = DataqueryOps._Equals
             where.TruncDate = True
             where.DataType = "DateTime"
         End If
@@ -865,11 +865,11 @@ Public Class V_PunchAuditReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_Client_DT_GreaterThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Mod_Client_DT", value, "DateTime", DataqueryOps.gt)
+        Me.m_DataQuery.AddCriteria("Mod_Client_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_Client_DT_LessThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Mod_Client_DT", value, "DateTime", DataqueryOps.lt)
+        Me.m_DataQuery.AddCriteria("Mod_Client_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_Client_DT_IsNull()
         Me.m_DataQuery.AddCriteria("Mod_Client_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -884,7 +884,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' read in local format, and nothing converts the result between zones.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-            Me.m_DataQuery.AddCriteria("Mod_UTC_DT", CType(value, Date), "DateTime")
+            Me.m_DataQuery.AddCriteria("Mod_UTC_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_UTC_DT_Range(StartValue As String, EndValue As String)
@@ -900,13 +900,13 @@ Public Class V_PunchAuditReportQueryHelper
                 where.value = CDate(StartValue)
                 where.Endvalue = CDate(EndValue)
                 ' DataType stays unset here, but the single-date branch sets DateTime.
-                where.op = DataqueryOps.Range
+                where.op = DataqueryOps.Between
                 where.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim where = Me.m_DataQuery.NewQueryCriteria()
                 where.colname = "Mod_UTC_DT"
                 where.value = CDate(StartValue)
-                where.op = DataqueryOps.eq
+                where.op = DataqueryOps._Equals
                 where.TruncDate = TruncDateField
                 where.DataType = "DateTime"
             End If
@@ -922,7 +922,7 @@ Public Class V_PunchAuditReportQueryHelper
             Dim where = Me.m_DataQuery.NewQueryCriteria()
             where.colname = "Mod_UTC_DT"
             where.value = CDate(value)
-            where.op = DataqueryOps.eq
+            where.op = DataqueryOps._Equals
             where.TruncDate = True
             where.DataType = "DateTime"
         End If
@@ -933,11 +933,11 @@ Public Class V_PunchAuditReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_UTC_DT_GreaterThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Mod_UTC_DT", value, "DateTime", DataqueryOps.gt)
+        Me.m_DataQuery.AddCriteria("Mod_UTC_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Mod_UTC_DT_LessThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Mod_UTC_DT", value, "DateTime", DataqueryOps.lt)
+        Me.m_DataQuery.AddCriteria("Mod_UTC_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Mod_UTC_DT_IsNull()
         Me.m_DataQuery.AddCriteria("Mod_UTC_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -951,7 +951,7 @@ Public Class V_PunchAuditReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
             ' The short overload, the same call the dispatcher makes for "E" or an empty option.
-            Me.m_DataQuery.AddCriteria("Mod_BY_User", value)
+            Me.m_DataQuery.AddCriteria("Mod_BY_User", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -985,7 +985,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Mod_BY_User", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY_User", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -997,13 +997,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY_User", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY_User", value)
+                Me.m_DataQuery.AddCriteria("Mod_BY_User", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY_User", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY_User", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY_User", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY_User", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1013,7 +1013,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Mod_BY_User"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1029,7 +1029,7 @@ Public Class V_PunchAuditReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
             ' The short overload, the same call the dispatcher makes for "E" or an empty option.
-            Me.m_DataQuery.AddCriteria("Mod_BY", value)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1063,7 +1063,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1075,13 +1075,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1091,7 +1091,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Mod_BY"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1107,7 +1107,7 @@ Public Class V_PunchAuditReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
             ' The short overload, the same call the dispatcher makes for "E" or an empty option.
-            Me.m_DataQuery.AddCriteria("Client_TX", value)
+            Me.m_DataQuery.AddCriteria("Client_TX", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1141,7 +1141,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1153,13 +1153,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Client_TX", value)
+                Me.m_DataQuery.AddCriteria("Client_TX", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Client_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1169,7 +1169,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Client_TX"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1184,7 +1184,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Client_Address_TX", value)
+            Me.m_DataQuery.AddCriteria("Client_Address_TX", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1218,7 +1218,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1230,13 +1230,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Client_Address_TX", value)
+                Me.m_DataQuery.AddCriteria("Client_Address_TX", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Client_Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1246,7 +1246,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Client_Address_TX"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1264,7 +1264,7 @@ Public Class V_PunchAuditReportQueryHelper
 
             ' Converted to decimal before storing, like the other Equals filters on numeric
             ' columns.
-            Me.m_DataQuery.AddCriteria("Change_From_ID", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Change_From_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1272,7 +1272,7 @@ Public Class V_PunchAuditReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 
             ' Raw string with type Decimal. Zero passes here, unlike in the Equals filter.
-            Me.m_DataQuery.AddCriteria("Change_From_ID", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Change_From_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
         End If
     End Sub
@@ -1282,7 +1282,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Change_From_ID"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1298,7 +1298,7 @@ Public Class V_PunchAuditReportQueryHelper
         ' Parsed with the current culture. Unparseable text adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
 
-            Me.m_DataQuery.AddCriteria("Old_Punch_DT", CType(value, Date), "DateTime")
+            Me.m_DataQuery.AddCriteria("Old_Punch_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Old_Punch_DT_Range(StartValue As String, EndValue As String)
@@ -1314,13 +1314,13 @@ Public Class V_PunchAuditReportQueryHelper
                 where.value = CDate(StartValue)
                 where.Endvalue = CDate(EndValue)
                 ' DataType stays unset here, but the single-date branch sets DateTime.
-                where.op = DataqueryOps.Range
+                where.op = DataqueryOps.Between
                 where.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim where = Me.m_DataQuery.NewQueryCriteria()
                 where.colname = "Old_Punch_DT"
                 where.value = CDate(StartValue)
-                where.op = DataqueryOps.eq
+                where.op = DataqueryOps._Equals
                 where.TruncDate = TruncDateField
                 where.DataType = "DateTime"
             End If
@@ -1336,7 +1336,7 @@ Public Class V_PunchAuditReportQueryHelper
             Dim where = Me.m_DataQuery.NewQueryCriteria()
             where.colname = "Old_Punch_DT"
             where.value = CDate(value)
-            where.op = DataqueryOps.eq
+            where.op = DataqueryOps._Equals
             where.TruncDate = True
             where.DataType = "DateTime"
         End If
@@ -1347,11 +1347,11 @@ Public Class V_PunchAuditReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Old_Punch_DT_GreaterThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Old_Punch_DT", value, "DateTime", DataqueryOps.gt)
+        Me.m_DataQuery.AddCriteria("Old_Punch_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     Public Sub SetWhere_Old_Punch_DT_LessThan(value As DateTime)
 
-        Me.m_DataQuery.AddCriteria("Old_Punch_DT", value, "DateTime", DataqueryOps.lt)
+        Me.m_DataQuery.AddCriteria("Old_Punch_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Old_Punch_DT_IsNull()
         Me.m_DataQuery.AddCriteria("Old_Punch_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
@@ -1365,7 +1365,7 @@ Public Class V_PunchAuditReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
             ' The short overload, the same call the dispatcher makes for "E" or an empty option.
-            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value)
+            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1399,7 +1399,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1411,13 +1411,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value)
+                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1427,7 +1427,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Old_Ref_Punch_CD"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1442,7 +1442,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value)
+            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1476,7 +1476,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1488,13 +1488,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value)
+                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1504,7 +1504,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Old_Ref_Punch_Type_Name_TX"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1519,7 +1519,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value)
+            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1553,7 +1553,7 @@ Public Class V_PunchAuditReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 
-            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, "String", DataqueryOps.eq, True)
+            Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1565,13 +1565,13 @@ Public Class V_PunchAuditReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value)
+                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, "String", DataqueryOps.eq, True)
+                Me.m_DataQuery.AddCriteria("Old_Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1581,7 +1581,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Old_Ref_Punch_Type_CD"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub
@@ -1599,7 +1599,7 @@ Public Class V_PunchAuditReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
 
             ' "-0.5" passes the checks and is stored as the decimal -0.5.
-            Me.m_DataQuery.AddCriteria("Hour_Diff", CDec(value), "Decimal")
+            Me.m_DataQuery.AddCriteria("Hour_Diff", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1610,7 +1610,7 @@ Public Class V_PunchAuditReportQueryHelper
 
             ' Passed as the original string with type Decimal, not converted like the Equals
             ' value.
-            Me.m_DataQuery.AddCriteria("Hour_Diff", value, "Decimal", DataqueryOps.gt)
+            Me.m_DataQuery.AddCriteria("Hour_Diff", value, "Decimal", DataqueryOps.GreaterThan)
 
         End If
     End Sub
@@ -1621,7 +1621,7 @@ Public Class V_PunchAuditReportQueryHelper
         If values.Count > 0 Then
             Dim where = Me.DataQuery.NewQueryCriteria
             where.colname = "Hour_Diff"
-            where.op = DataqueryOps.Inlist
+            where.op = DataqueryOps.InQuery
             where.StaticInValues = values
         End If
     End Sub

@@ -16,7 +16,7 @@ Public Class V_PunchDatesQueryHelper
             ' adds nothing.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' CDec supplies a Decimal to match the "Decimal" type tag.
-                m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -45,7 +45,7 @@ Public Class V_PunchDatesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
                 ' No TruncDate is set on this path, unlike _DateTrunc and the two-argument _Range.
-                m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -80,7 +80,7 @@ Public Class V_PunchDatesQueryHelper
                 Dim thisQryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 thisQryCriteria.colname = "Punch_DT"
                 thisQryCriteria.value = CDate(StartValue)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 ' TruncDateField also applies to this fallback, so through the two-argument
                 ' overload a lone start date still gets TruncDate set to True.
                 thisQryCriteria.TruncDate = TruncDateField
@@ -99,7 +99,7 @@ Public Class V_PunchDatesQueryHelper
 
                 thisQryCriteria.colname = "Punch_DT"
                 thisQryCriteria.value = CDate(value)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = True
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -131,7 +131,7 @@ Public Class V_PunchDatesQueryHelper
         ' spaces stay part of the text matched.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' No trailing True here, which is what separates this from _EqualsNoCase.
-            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Punch_CD_Contains(ByVal value As String)
@@ -154,7 +154,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Ref_Punch_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Differs from _Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -167,13 +167,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -189,7 +189,7 @@ Public Class V_PunchDatesQueryHelper
             ' Same zero rule as Punch_ID: "0" adds no UserID filter, while _GreaterThan accepts
             ' "0".
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -212,7 +212,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Whitespace-only input adds nothing; any other input goes through untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -233,7 +233,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Same as _Equals apart from the trailing True argument.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -243,13 +243,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -265,7 +265,7 @@ Public Class V_PunchDatesQueryHelper
             ' Unparseable text adds nothing rather than throwing, because IsDate runs before
             ' CDate.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -290,7 +290,7 @@ Public Class V_PunchDatesQueryHelper
                 Dim thisQryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 thisQryCriteria.colname = "Creat_DT"
                 thisQryCriteria.value = CDate(StartValue)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = TruncDateField
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -307,7 +307,7 @@ Public Class V_PunchDatesQueryHelper
 
                 thisQryCriteria.colname = "Creat_DT"
                 thisQryCriteria.value = CDate(value)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = True
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -332,7 +332,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Blank input is skipped, and non-blank input is passed without trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -352,7 +352,7 @@ Public Class V_PunchDatesQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
@@ -362,13 +362,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -382,7 +382,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -407,7 +407,7 @@ Public Class V_PunchDatesQueryHelper
                 Dim thisQryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 thisQryCriteria.colname = "Mod_DT"
                 thisQryCriteria.value = CDate(StartValue)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = TruncDateField
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -423,7 +423,7 @@ Public Class V_PunchDatesQueryHelper
 
                 thisQryCriteria.colname = "Mod_DT"
                 thisQryCriteria.value = CDate(value)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = True
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -447,7 +447,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Mod_Client_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_Client_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_Client_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -472,7 +472,7 @@ Public Class V_PunchDatesQueryHelper
                 Dim thisQryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 thisQryCriteria.colname = "Mod_Client_DT"
                 thisQryCriteria.value = CDate(StartValue)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = TruncDateField
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -488,7 +488,7 @@ Public Class V_PunchDatesQueryHelper
 
                 thisQryCriteria.colname = "Mod_Client_DT"
                 thisQryCriteria.value = CDate(value)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = True
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -512,7 +512,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Mod_UTC_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_UTC_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_UTC_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -537,7 +537,7 @@ Public Class V_PunchDatesQueryHelper
                 Dim thisQryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 thisQryCriteria.colname = "Mod_UTC_DT"
                 thisQryCriteria.value = CDate(StartValue)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = TruncDateField
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -553,7 +553,7 @@ Public Class V_PunchDatesQueryHelper
 
                 thisQryCriteria.colname = "Mod_UTC_DT"
                 thisQryCriteria.value = CDate(value)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = True
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -577,7 +577,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         ' Blank input is skipped, and non-blank input is passed without trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -597,7 +597,7 @@ Public Class V_PunchDatesQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -606,13 +606,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -625,7 +625,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Blank input is skipped, and non-blank input is passed without trimming or case change.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -645,7 +645,7 @@ Public Class V_PunchDatesQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
@@ -655,13 +655,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -674,7 +674,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Client_TX_Equals(ByVal value As String)
         ' Blank input is skipped, and non-blank input is passed without trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Client_TX_Contains(ByVal value As String)
@@ -694,7 +694,7 @@ Public Class V_PunchDatesQueryHelper
     End Sub
     Public Sub SetWhere_Client_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Client_TX(ByVal value As String, ByVal QueryOption As String)
@@ -703,13 +703,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Client_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -722,7 +722,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Client_Address_TX_Equals(ByVal value As String)
         ' Blank input is skipped, and non-blank input is passed without trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Client_Address_TX_Contains(ByVal value As String)
@@ -742,7 +742,7 @@ Public Class V_PunchDatesQueryHelper
     End Sub
     Public Sub SetWhere_Client_Address_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Client_Address_TX(ByVal value As String, ByVal QueryOption As String)
@@ -751,13 +751,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Client_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -771,7 +771,7 @@ Public Class V_PunchDatesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Zero counts as no filter: "0" adds nothing here, while "7" adds time_period_id = 7D.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("time_period_id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("time_period_id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -792,7 +792,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Time_Period_End_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Time_Period_End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Time_Period_End_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -817,7 +817,7 @@ Public Class V_PunchDatesQueryHelper
                 Dim thisQryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 thisQryCriteria.colname = "Time_Period_End_DT"
                 thisQryCriteria.value = CDate(StartValue)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = TruncDateField
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -833,7 +833,7 @@ Public Class V_PunchDatesQueryHelper
 
                 thisQryCriteria.colname = "Time_Period_End_DT"
                 thisQryCriteria.value = CDate(value)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = True
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -857,7 +857,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Time_Period_Start_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Time_Period_Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Time_Period_Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -882,7 +882,7 @@ Public Class V_PunchDatesQueryHelper
                 Dim thisQryCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 thisQryCriteria.colname = "Time_Period_Start_DT"
                 thisQryCriteria.value = CDate(StartValue)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = TruncDateField
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -898,7 +898,7 @@ Public Class V_PunchDatesQueryHelper
 
                 thisQryCriteria.colname = "Time_Period_Start_DT"
                 thisQryCriteria.value = CDate(value)
-                thisQryCriteria.op = GalriVik.DataqueryOps.Equals
+                thisQryCriteria.op = GalriVik.DataqueryOps._Equals
                 thisQryCriteria.TruncDate = True
                 thisQryCriteria.DataType = "DateTime"
             End If
@@ -922,7 +922,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Approved_YN_Equals(ByVal value As String)
         ' Blank input is skipped, and non-blank input is passed without trimming or case change.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Approved_YN_Contains(ByVal value As String)
@@ -942,7 +942,7 @@ Public Class V_PunchDatesQueryHelper
     End Sub
     Public Sub SetWhere_Approved_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Approved_YN(ByVal value As String, ByVal QueryOption As String)
@@ -951,13 +951,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Approved_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -972,7 +972,7 @@ Public Class V_PunchDatesQueryHelper
             ' Zero counts as no filter, so "0" adds nothing; IsNumeric runs first so CDbl cannot
             ' throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Punch_Day", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Punch_Day", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -994,7 +994,7 @@ Public Class V_PunchDatesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Zero counts as no filter, so "0" adds nothing.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Punch_Week", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Punch_Week", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1015,7 +1015,7 @@ Public Class V_PunchDatesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Zero counts as no filter: "0" adds nothing, while "2000" adds Punch_Year = 2000D.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Punch_Year", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Punch_Year", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1037,7 +1037,7 @@ Public Class V_PunchDatesQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Zero counts as no filter, so "0" adds no Punch_Day_of_Week criterion at all.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Punch_Day_of_Week", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Punch_Day_of_Week", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1058,7 +1058,7 @@ Public Class V_PunchDatesQueryHelper
     Public Sub SetWhere_Punch_Text_Day_Of_Week_Equals(ByVal value As String)
         ' Blank input is skipped, and non-blank input is passed without trimming or case change.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Punch_Text_Day_Of_Week_Contains(ByVal value As String)
@@ -1078,7 +1078,7 @@ Public Class V_PunchDatesQueryHelper
     End Sub
     Public Sub SetWhere_Punch_Text_Day_Of_Week_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Punch_Text_Day_Of_Week(ByVal value As String, ByVal QueryOption As String)
@@ -1088,13 +1088,13 @@ Public Class V_PunchDatesQueryHelper
             If QueryOption = "C" Then       ' 'C' contains will use the wildcard character '*' or '?' to determine type of where clause
                 m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then      ' 'E' means equals with no wildcard passed
-                m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' 'SW' starts with no wildcard passed
                 m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then   ' 'EW' ends with no wildcard passed
                 m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   ' 'ENC equals no case
-                m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Punch_Text_Day_Of_Week", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -17,7 +17,7 @@ Public Class V_PunchesListReportQueryHelper
         ' culture, so the same string can parse to a different date, or be skipped, under another
         ' culture setting.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -45,13 +45,13 @@ Public Class V_PunchesListReportQueryHelper
                 wc1.colname = "Punch_DT"
                 wc1.value = CDate(StartValue)
                 wc1.Endvalue = CDate(EndValue)
-                wc1.op = DataqueryOps.RANGE
+                wc1.op = DataqueryOps.Between
                 wc1.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim wc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 wc1.colname = "Punch_DT"
                 wc1.value = CDate(StartValue)
-                wc1.op = DataqueryOps.EQUAL
+                wc1.op = DataqueryOps._Equals
                 wc1.TruncDate = TruncDateField
                 wc1.DataType = "DateTime"
             End If
@@ -67,7 +67,7 @@ Public Class V_PunchesListReportQueryHelper
             Dim wc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             wc1.colname = "Punch_DT"
             wc1.value = CDate(value)
-            wc1.op = DataqueryOps.EQUAL
+            wc1.op = DataqueryOps._Equals
             wc1.TruncDate = True
             wc1.DataType = "DateTime"
         End If
@@ -77,13 +77,13 @@ Public Class V_PunchesListReportQueryHelper
     Public Sub SetWhere_Punch_DT_GreaterThan(ByVal value As DateTime)
         ' DateTime is a value type, so there is no null guard. Passing Nothing gives
         ' DateTime.MinValue, and that becomes the bound. CDate on a DateTime returns it unchanged.
-        m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps.GTTHAN)
+        m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>Sets the "Punch_DT less than" data query parameters to check for records where the Punch_DT is less than a specified value.</summary>
     Public Sub SetWhere_Punch_DT_LessThan(ByVal value As DateTime)
         ' There is no input check. A Nothing argument arrives as DateTime.MinValue and is used as
         ' the bound.
-        m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps.LSTHAN)
+        m_DataQuery.AddCriteria("Punch_DT", CDate(value), "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>Sets the "Punch_DT is null" data query selection parameters to check for null data.</summary>
     Public Sub SetWhere_Punch_DT_IsNull()
@@ -102,7 +102,7 @@ Public Class V_PunchesListReportQueryHelper
         ' accepts. Zero is rejected in any spelling: "0", "0.0" and "000" all add no criterion.
         ' Accepted text is stored as a Decimal through CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("userid", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("userid", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -111,7 +111,7 @@ Public Class V_PunchesListReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' Unlike the Equals form, zero and negative numbers pass here. The original string is
             ' handed on rather than a converted Decimal.
-            m_DataQuery.AddCriteria("userid", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("userid", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>Sets the userid in data query parameters to check for records that contain values within list.</summary>
@@ -121,7 +121,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "userid"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             ' Items are not checked for being numeric or non-blank before they are used.
             wc.StaticInValues = values
         End If
@@ -142,7 +142,7 @@ Public Class V_PunchesListReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Trim is used only for the blank test. Leading and trailing spaces stay in the value
             ' passed on, so " 12 " is compared with its spaces.
-            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -170,7 +170,7 @@ Public Class V_PunchesListReportQueryHelper
     Public Sub SetWhere_UserNum_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' This differs from SetWhere_UserNum_Equals only by the trailing True argument.
-            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -186,13 +186,13 @@ Public Class V_PunchesListReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -204,7 +204,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "UserNum"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             wc.StaticInValues = values
         End If
     End Sub
@@ -223,7 +223,7 @@ Public Class V_PunchesListReportQueryHelper
 
         ' Only the blank test uses Trim, and the value is passed on untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -248,7 +248,7 @@ Public Class V_PunchesListReportQueryHelper
     ''' <summary>Sets the UserName equals no case data query parameters to check for records where the UserName equals a value considering the case (upper and/or lower) of the value parameter.</summary>
     Public Sub SetWhere_UserName_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -261,13 +261,13 @@ Public Class V_PunchesListReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -279,7 +279,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "UserName"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             wc.StaticInValues = values
         End If
     End Sub
@@ -296,7 +296,7 @@ Public Class V_PunchesListReportQueryHelper
 
         ' Only the blank test uses Trim, and the value is passed on untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -321,7 +321,7 @@ Public Class V_PunchesListReportQueryHelper
     ''' <summary>Sets the Name equals no case data query parameters to check for records where the Name equals a value considering the case (upper and/or lower) of the value parameter.</summary>
     Public Sub SetWhere_Name_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -334,13 +334,13 @@ Public Class V_PunchesListReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -352,7 +352,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "Name"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             wc.StaticInValues = values
         End If
     End Sub
@@ -369,7 +369,7 @@ Public Class V_PunchesListReportQueryHelper
 
         ' Only the blank test uses Trim, and the value is passed on untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -394,7 +394,7 @@ Public Class V_PunchesListReportQueryHelper
     ''' <summary>Sets the Ref_Punch_CD equals no case data query parameters to check for records where the Ref_Punch_CD equals a value considering the case (upper and/or lower) of the value parameter.</summary>
     Public Sub SetWhere_Ref_Punch_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -407,13 +407,13 @@ Public Class V_PunchesListReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Ref_Punch_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -425,7 +425,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "Ref_Punch_CD"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             wc.StaticInValues = values
         End If
     End Sub
@@ -442,7 +442,7 @@ Public Class V_PunchesListReportQueryHelper
 
         ' Only the blank test uses Trim, and the value is passed on untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -467,7 +467,7 @@ Public Class V_PunchesListReportQueryHelper
     ''' <summary>Sets the Ref_Punch_Type_CD equals no case data query parameters to check for records where the Ref_Punch_Type_CD equals a value considering the case (upper and/or lower) of the value parameter.</summary>
     Public Sub SetWhere_Ref_Punch_Type_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -480,13 +480,13 @@ Public Class V_PunchesListReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -498,7 +498,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "Ref_Punch_Type_CD"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             wc.StaticInValues = values
         End If
     End Sub
@@ -515,7 +515,7 @@ Public Class V_PunchesListReportQueryHelper
 
         ' Only the blank test uses Trim, and the value is passed on untrimmed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -540,7 +540,7 @@ Public Class V_PunchesListReportQueryHelper
     ''' <summary>Sets the Ref_Punch_Type_Name_TX equals no case data query parameters to check for records where the Ref_Punch_Type_Name_TX equals a value considering the case (upper and/or lower) of the value parameter.</summary>
     Public Sub SetWhere_Ref_Punch_Type_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.EQUAL, True)
+            m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -553,13 +553,13 @@ Public Class V_PunchesListReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.EQUAL)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps.EQUAL, True)
+                m_DataQuery.AddCriteria("Ref_Punch_Type_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -571,7 +571,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "Ref_Punch_Type_Name_TX"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             wc.StaticInValues = values
         End If
     End Sub
@@ -589,7 +589,7 @@ Public Class V_PunchesListReportQueryHelper
         ' This follows the same rules as SetWhere_userid_Equals. A zero value in any spelling adds
         ' nothing, and accepted text is stored as a Decimal through CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso Not CDbl(value) = 0 Then
-            m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Punch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -598,7 +598,7 @@ Public Class V_PunchesListReportQueryHelper
         ' Zero and negative numbers are accepted here. The original string is passed on, not a
         ' converted Decimal.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Punch_ID", value, "Decimal", DataqueryOps.GTTHAN)
+            m_DataQuery.AddCriteria("Punch_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>Sets the Punch_ID in data query parameters to check for records that contain values within list.</summary>
@@ -608,7 +608,7 @@ Public Class V_PunchesListReportQueryHelper
         If values.Count > 0 Then
             Dim wc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             wc.colname = "Punch_ID"
-            wc.op = DataqueryOps.DATAIN
+            wc.op = DataqueryOps.InQuery
             wc.StaticInValues = values
         End If
     End Sub
@@ -628,7 +628,7 @@ Public Class V_PunchesListReportQueryHelper
         ' Whitespace-only text is skipped. IsDate and CDate parse under the current culture, as
         ' the Punch_DT setters do.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -652,13 +652,13 @@ Public Class V_PunchesListReportQueryHelper
                 wc1.colname = "Mod_DT"
                 wc1.value = CDate(StartValue)
                 wc1.Endvalue = CDate(EndValue)
-                wc1.op = DataqueryOps.RANGE
+                wc1.op = DataqueryOps.Between
                 wc1.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim wc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 wc1.colname = "Mod_DT"
                 wc1.value = CDate(StartValue)
-                wc1.op = DataqueryOps.EQUAL
+                wc1.op = DataqueryOps._Equals
                 wc1.TruncDate = TruncDateField
                 wc1.DataType = "DateTime"
             End If
@@ -674,7 +674,7 @@ Public Class V_PunchesListReportQueryHelper
             Dim wc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             wc1.colname = "Mod_DT"
             wc1.value = CDate(value)
-            wc1.op = DataqueryOps.EQUAL
+            wc1.op = DataqueryOps._Equals
             wc1.TruncDate = True
             wc1.DataType = "DateTime"
         End If
@@ -684,13 +684,13 @@ Public Class V_PunchesListReportQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
         ' There is no null guard on a value type. A Nothing argument becomes DateTime.MinValue and
         ' is used as the bound.
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.GTTHAN)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>Sets the Mod_DT less than data query parameters to check for records where the Mod_DT is less than a specified value.</summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
         ' There is no input check. A Nothing argument arrives as DateTime.MinValue and is used as
         ' the bound.
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.LSTHAN)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.LessThan)
     End Sub
     ''' <summary>Sets the "Mod_DT is null" data query selection parameters to check for null data.</summary>
     Public Sub SetWhere_Mod_DT_IsNull()

@@ -15,9 +15,9 @@ Public Class V_PymtDtlQueryHelper
     With qcm2
       .colname = "HouseChargeSale_ID"
       .value = value
-      .op = DataqueryOps.equals
+      .op = DataqueryOps._Equals
       .StartParen = True
-      .DataQueryCriteriaCondition = DataQueryCriteriaCondition.And_
+      .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End With
 
     Dim qcm3 As DataQueryCriteria
@@ -25,9 +25,9 @@ Public Class V_PymtDtlQueryHelper
     With qcm3
       .colname = "HouseChargeSale_ID"
       .value = value
-      .op = DataqueryOps.equals
+      .op = DataqueryOps._Equals
       .StartParen = True
-      .DataQueryCriteriaCondition = DataQueryCriteriaCondition.And_
+      .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End With
 
 
@@ -36,9 +36,9 @@ Public Class V_PymtDtlQueryHelper
     With qcm1
       .colname = "TransmitToScale_YN"
       .value = "A"
-      .op = DataqueryOps.equals
+      .op = DataqueryOps._Equals
       .EndParen = True
-      .DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+      .DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End With
   End Sub
 
@@ -53,7 +53,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' Text that is not numeric is skipped before the conversion could raise an error.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("Pymt_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Pymt_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -64,7 +64,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Pymt_Dtl_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("Pymt_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("Pymt_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -85,7 +85,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Takes a Decimal, so there is no parsing and no zero skip. Every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Pymt_Dtl_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("Pymt_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("Pymt_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -99,7 +99,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Inclusive bound. Paired with GreaterThanOrEqualTo, it gives a closed range.
   ''' </summary>
   Public Sub SetWhere_Pymt_Dtl_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("Pymt_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("Pymt_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -122,7 +122,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Pymt_Dtl_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' The type is String even though the single-value helpers use Decimal for this column.
         ' This matches the ToString conversion below, so 5D and "5" give the same entry.
         .DataType = GetType(String).Name
@@ -165,7 +165,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' Text like "12.50" passes the check and is sent as 12.50D.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -176,7 +176,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Amnt_NR_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -196,7 +196,7 @@ Public Class V_PymtDtlQueryHelper
   ''' A Decimal bound with no parsing. Every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Amnt_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("Amnt_NR", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("Amnt_NR", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -210,7 +210,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Inclusive bound. Every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Amnt_NR_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("Amnt_NR", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("Amnt_NR", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -232,7 +232,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Amnt_NR"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' The String type matches the ToString conversion of each item below.
         .DataType = GetType(String).Name
         ' Empties the list so that only this call's items are present.
@@ -270,7 +270,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -279,7 +279,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_BY_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -289,7 +289,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -316,7 +316,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -330,14 +330,14 @@ Public Class V_PymtDtlQueryHelper
     ' reach the query.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' A Nothing option also lands here, because VB string = treats Nothing as equal to an empty
       ' string.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -354,7 +354,7 @@ Public Class V_PymtDtlQueryHelper
       ' Order matters here. An empty option has already returned in the E test above, so this
       ' branch serves ENC alone. Moving it above E would change what an empty option does.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -371,7 +371,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Creat_BY"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -402,7 +402,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -414,7 +414,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Creat_DT_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -451,7 +451,7 @@ Public Class V_PymtDtlQueryHelper
         With qcm
           .colname = "Creat_DT"
           .value = CType(StartValue, DateTime)
-          .op = DataqueryOps.equals
+          .op = DataqueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = GetType(DateTime).Name
         End With
@@ -471,7 +471,7 @@ Public Class V_PymtDtlQueryHelper
         With qcm
           .colname = "Creat_DT"
           .value = CDate(value)
-          .op = DataqueryOps.equals
+          .op = DataqueryOps._Equals
           ' Forced on regardless of any flag; this is the only difference from calling Range
           ' without an end.
           .TruncDate = True
@@ -519,7 +519,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -528,7 +528,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Mod_BY_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -537,7 +537,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -564,7 +564,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -575,13 +575,13 @@ Public Class V_PymtDtlQueryHelper
     ' The trimmed form is only used for the check. The untrimmed value is what gets sent.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing and empty options both take this exact-match branch.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -597,7 +597,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Only ENC reaches here, because an empty option has already returned at the E test.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -614,7 +614,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Mod_BY"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -644,7 +644,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -655,7 +655,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Mod_DT_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -689,7 +689,7 @@ Public Class V_PymtDtlQueryHelper
         With qcm
           .colname = "Mod_DT"
           .value = CType(StartValue, DateTime)
-          .op = DataqueryOps.equals
+          .op = DataqueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = GetType(DateTime).Name
         End With
@@ -708,7 +708,7 @@ Public Class V_PymtDtlQueryHelper
         With qcm
           .colname = "Mod_DT"
           .value = CDate(value)
-          .op = DataqueryOps.equals
+          .op = DataqueryOps._Equals
           ' Always True here, whatever flag a Range caller might pass.
           .TruncDate = True
           .DataType = GetType(DateTime).Name
@@ -754,7 +754,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -763,7 +763,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Activ_YN_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -772,7 +772,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -780,14 +780,14 @@ Public Class V_PymtDtlQueryHelper
   ''' Fixed "Y" with no input, sent without the trailing True flag that EqualsNoCase passes.
   ''' </summary>
   Public Sub SetWhere_Activ_YN_Is_Y()
-    m_DataQuery.AddCriteria("Activ_YN", "Y", GetType(String).Name, DataqueryOps.equals)
+    m_DataQuery.AddCriteria("Activ_YN", "Y", GetType(String).Name, DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
   ''' Fixed "N" with no input, sent without the trailing True flag.
   ''' </summary>
   Public Sub SetWhere_Activ_YN_Is_N()
-    m_DataQuery.AddCriteria("Activ_YN", "N", GetType(String).Name, DataqueryOps.equals)
+    m_DataQuery.AddCriteria("Activ_YN", "N", GetType(String).Name, DataqueryOps._Equals)
   End Sub
 
   ''' <summary>
@@ -813,7 +813,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -824,13 +824,13 @@ Public Class V_PymtDtlQueryHelper
     ' The value is checked trimmed but sent as given.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' An empty or Nothing option gives exact match without the trailing flag.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -846,7 +846,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Only ENC gets this far, because an empty option returned at the E test.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -862,7 +862,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Activ_YN"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -893,7 +893,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero check runs on a Double conversion, so "0.0" is skipped as well.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -904,7 +904,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Cust_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -924,7 +924,7 @@ Public Class V_PymtDtlQueryHelper
   ''' A Decimal bound with no skip rule. Every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Cust_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("Cust_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("Cust_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -938,7 +938,7 @@ Public Class V_PymtDtlQueryHelper
   ''' A Decimal bound with no skip rule. Every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_Cust_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("Cust_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("Cust_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -959,7 +959,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Cust_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' The text type matches the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries before adding this call's items.
@@ -997,7 +997,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Ref_Sale_Pay_CD_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1006,7 +1006,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Ref_Sale_Pay_CD_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -1015,7 +1015,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Ref_Sale_Pay_CD_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -1042,7 +1042,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Ref_Sale_Pay_CD_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1053,13 +1053,13 @@ Public Class V_PymtDtlQueryHelper
     ' The untrimmed value is what gets sent.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options both mean exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -1075,7 +1075,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Ref_Sale_Pay_CD", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -1091,7 +1091,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Ref_Sale_Pay_CD"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -1120,7 +1120,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Pymt_Pay_Name_TX_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1129,7 +1129,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Pymt_Pay_Name_TX_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -1138,7 +1138,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Pymt_Pay_Name_TX_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -1165,7 +1165,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Pymt_Pay_Name_TX_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1176,13 +1176,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -1198,7 +1198,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Only ENC reaches this branch.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Pymt_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -1214,7 +1214,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Pymt_Pay_Name_TX"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -1244,7 +1244,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Pay_DT_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Pay_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Pay_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1255,7 +1255,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_Pay_DT_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Pay_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("Pay_DT", CType(value, DateTime), GetType(DateTime).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -1289,7 +1289,7 @@ Public Class V_PymtDtlQueryHelper
         With qcm
           .colname = "Pay_DT"
           .value = CType(StartValue, DateTime)
-          .op = DataqueryOps.equals
+          .op = DataqueryOps._Equals
           .TruncDate = TruncDateField
           .DataType = GetType(DateTime).Name
         End With
@@ -1308,7 +1308,7 @@ Public Class V_PymtDtlQueryHelper
         With qcm
           .colname = "Pay_DT"
           .value = CDate(value)
-          .op = DataqueryOps.equals
+          .op = DataqueryOps._Equals
           ' Always True, independent of any Range flag.
           .TruncDate = True
           .DataType = GetType(DateTime).Name
@@ -1356,7 +1356,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' Both "0" and "0.00" fail the nonzero test.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1367,7 +1367,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HousePymt_Sale_Dtl_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -1387,7 +1387,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymt_Sale_Dtl_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -1401,7 +1401,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymt_Sale_Dtl_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HousePymt_Sale_Dtl_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -1422,7 +1422,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HousePymt_Sale_Dtl_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item below.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -1462,7 +1462,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion of the text.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1473,7 +1473,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HouseCharge_Pymt_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -1493,7 +1493,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Pymt_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -1507,7 +1507,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Pymt_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HouseCharge_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -1528,7 +1528,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HouseCharge_Pymt_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -1568,7 +1568,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' Both "0" and "0.00" count as zero.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1579,7 +1579,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HouseCharge_Return_Pymt_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -1599,7 +1599,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Return_Pymt_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -1613,7 +1613,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Return_Pymt_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HouseCharge_Return_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -1634,7 +1634,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HouseCharge_Return_Pymt_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -1674,7 +1674,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HouseChargeSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HouseChargeSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1685,7 +1685,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HouseChargeSale_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HouseChargeSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HouseChargeSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -1705,7 +1705,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseChargeSale_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseChargeSale_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HouseChargeSale_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -1719,7 +1719,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseChargeSale_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseChargeSale_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HouseChargeSale_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -1740,7 +1740,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HouseChargeSale_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -1780,7 +1780,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HousePymtSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HousePymtSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1791,7 +1791,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HousePymtSale_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HousePymtSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HousePymtSale_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -1811,7 +1811,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymtSale_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymtSale_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HousePymtSale_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -1825,7 +1825,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymtSale_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymtSale_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HousePymtSale_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -1846,7 +1846,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HousePymtSale_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -1886,7 +1886,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' Both "0" and "0.00" fail the nonzero test.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1897,7 +1897,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HouseChargePOS_Sale_NR_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -1917,7 +1917,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseChargePOS_Sale_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -1931,7 +1931,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseChargePOS_Sale_NR_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HouseChargePOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -1952,7 +1952,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HouseChargePOS_Sale_NR"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -1992,7 +1992,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -2003,7 +2003,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HousePymtPOS_Sale_NR_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -2023,7 +2023,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymtPOS_Sale_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -2037,7 +2037,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymtPOS_Sale_NR_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HousePymtPOS_Sale_NR", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -2058,7 +2058,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HousePymtPOS_Sale_NR"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -2096,7 +2096,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Accounting_Link_ID_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -2105,7 +2105,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Accounting_Link_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -2114,7 +2114,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Accounting_Link_ID_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -2141,7 +2141,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseCharge_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -2152,13 +2152,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -2174,7 +2174,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("HouseCharge_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -2190,7 +2190,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HouseCharge_Accounting_Link_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -2219,7 +2219,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePymt_Accounting_Link_ID_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -2228,7 +2228,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePymt_Accounting_Link_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -2237,7 +2237,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePymt_Accounting_Link_ID_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -2264,7 +2264,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePymt_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -2275,13 +2275,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -2297,7 +2297,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("HousePymt_Accounting_Link_ID", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -2313,7 +2313,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HousePymt_Accounting_Link_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -2344,7 +2344,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("PrePayment_Invoice_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("PrePayment_Invoice_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -2355,7 +2355,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_PrePayment_Invoice_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("PrePayment_Invoice_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("PrePayment_Invoice_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -2375,7 +2375,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_PrePayment_Invoice_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("PrePayment_Invoice_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("PrePayment_Invoice_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -2389,7 +2389,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_PrePayment_Invoice_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("PrePayment_Invoice_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("PrePayment_Invoice_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -2410,7 +2410,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "PrePayment_Invoice_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -2448,7 +2448,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_PrePaymentInvoiceNo_TX_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -2457,7 +2457,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_PrePaymentInvoiceNo_TX_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -2466,7 +2466,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_PrePaymentInvoiceNo_TX_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -2493,7 +2493,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_PrePaymentInvoiceNo_TX_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -2504,13 +2504,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -2526,7 +2526,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("PrePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -2542,7 +2542,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "PrePaymentInvoiceNo_TX"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -2573,7 +2573,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HouseChargeInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HouseChargeInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -2584,7 +2584,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HouseChargeInvoiceID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HouseChargeInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HouseChargeInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -2604,7 +2604,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseChargeInvoiceID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseChargeInvoiceID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HouseChargeInvoiceID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -2618,7 +2618,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HouseChargeInvoiceID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HouseChargeInvoiceID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HouseChargeInvoiceID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -2639,7 +2639,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HouseChargeInvoiceID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -2677,7 +2677,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseChargeInvoiceNo_TX_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -2686,7 +2686,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseChargeInvoiceNo_TX_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -2695,7 +2695,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseChargeInvoiceNo_TX_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -2722,7 +2722,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HouseChargeInvoiceNo_TX_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -2733,13 +2733,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -2755,7 +2755,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("HouseChargeInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -2771,7 +2771,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HouseChargeInvoiceNo_TX"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -2802,7 +2802,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HousePymtInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HousePymtInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -2813,7 +2813,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HousePymtInvoiceID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HousePymtInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HousePymtInvoiceID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -2833,7 +2833,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymtInvoiceID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymtInvoiceID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HousePymtInvoiceID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -2847,7 +2847,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymtInvoiceID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymtInvoiceID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HousePymtInvoiceID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -2868,7 +2868,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HousePymtInvoiceID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -2906,7 +2906,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePaymentInvoiceNo_TX_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -2915,7 +2915,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePaymentInvoiceNo_TX_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -2924,7 +2924,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePaymentInvoiceNo_TX_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -2951,7 +2951,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_HousePaymentInvoiceNo_TX_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -2962,13 +2962,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -2984,7 +2984,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("HousePaymentInvoiceNo_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -3000,7 +3000,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HousePaymentInvoiceNo_TX"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -3031,7 +3031,7 @@ Public Class V_PymtDtlQueryHelper
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       ' The zero test runs on a Double conversion.
       If IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-        m_DataQuery.AddCriteria("HousePymt_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("HousePymt_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -3042,7 +3042,7 @@ Public Class V_PymtDtlQueryHelper
   Public Sub SetWhere_HousePymt_Pymt_ID_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
       If IsNumeric(value) Then
-        m_DataQuery.AddCriteria("HousePymt_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.notequals)
+        m_DataQuery.AddCriteria("HousePymt_Pymt_ID", CType(value, Decimal), GetType(Decimal).Name, DataqueryOps.NotEqual)
       End If
     End If
   End Sub
@@ -3062,7 +3062,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymt_Pymt_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymt_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterOrEqual)
+    m_DataQuery.AddCriteria("HousePymt_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.GreaterThanOrEqualTo)
   End Sub
 
   ''' <summary>
@@ -3076,7 +3076,7 @@ Public Class V_PymtDtlQueryHelper
   ''' Decimal bound; every call adds a criterion.
   ''' </summary>
   Public Sub SetWhere_HousePymt_Pymt_ID_LessThanOrEqualTo(ByVal value As Decimal)
-    m_DataQuery.AddCriteria("HousePymt_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.LessOrEqual)
+    m_DataQuery.AddCriteria("HousePymt_Pymt_ID", value, GetType(Decimal).Name, DataqueryOps.LessThanOrEqualTo)
   End Sub
 
 
@@ -3097,7 +3097,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "HousePymt_Pymt_ID"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         ' A text type, matching the ToString of each item.
         .DataType = GetType(String).Name
         ' Empties any earlier entries first.
@@ -3136,7 +3136,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Check_TX_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -3145,7 +3145,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Check_TX_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -3154,7 +3154,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Check_TX_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -3181,7 +3181,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Check_TX_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -3192,13 +3192,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -3214,7 +3214,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Check_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -3230,7 +3230,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Check_TX"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -3259,7 +3259,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Sale_Pay_Name_TX_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -3268,7 +3268,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Sale_Pay_Name_TX_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -3277,7 +3277,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Sale_Pay_Name_TX_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -3304,7 +3304,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Sale_Pay_Name_TX_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -3315,13 +3315,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -3337,7 +3337,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Sale_Pay_Name_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -3353,7 +3353,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Sale_Pay_Name_TX"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If
@@ -3382,7 +3382,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Doc_Num_TX_Equals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.equals)
+      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps._Equals)
     End If
   End Sub
 
@@ -3391,7 +3391,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Doc_Num_TX_NotEquals(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrWhiteSpace(value) Then
-      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.notequals)
+      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.NotEqual)
     End If
   End Sub
 
@@ -3400,7 +3400,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Doc_Num_TX_Contains(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.like, True)
+      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
     End If
   End Sub
 
@@ -3427,7 +3427,7 @@ Public Class V_PymtDtlQueryHelper
   ''' </summary>
   Public Sub SetWhere_Doc_Num_TX_EqualsNoCase(ByVal value As String)
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+      m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -3438,13 +3438,13 @@ Public Class V_PymtDtlQueryHelper
     ' Checked trimmed, sent untrimmed.
     If Not value Is Nothing AndAlso Not System.String.IsNullOrEmpty(value.Trim) Then
       If QueryOption = "C" Then
-        m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.like, True)
+        m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.Contains, True)
         Return
       End If
 
       ' Nothing or empty options give exact match.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.equals)
+        m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps._Equals)
         Return
       End If
 
@@ -3460,7 +3460,7 @@ Public Class V_PymtDtlQueryHelper
 
       ' Reached only for ENC.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps.equals, True)
+        m_DataQuery.AddCriteria("Doc_Num_TX", value, GetType(String).Name, DataqueryOps._Equals, True)
         Return
       End If
 
@@ -3476,7 +3476,7 @@ Public Class V_PymtDtlQueryHelper
       Dim qcm As DataQueryCriteria = DataQuery.NewQueryCriteria
       With qcm
         .colname = "Doc_Num_TX"
-        .op = DataqueryOps.inlist
+        .op = DataqueryOps.InQuery
         .StaticInValues = values
       End With
     End If

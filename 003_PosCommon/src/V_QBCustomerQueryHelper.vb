@@ -34,7 +34,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -61,7 +61,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Cust_ID"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -90,7 +90,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -136,7 +136,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -155,7 +155,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				' Also reached when QueryOption is empty or Nothing.
-				m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -166,7 +166,7 @@ Public Class V_QBCustomerQueryHelper
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch; an empty code has already been taken by the
 				' "E" branch. It differs from that branch only by the trailing True.
-				m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("First_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -180,7 +180,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "First_Name_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -206,7 +206,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -250,7 +250,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -267,7 +267,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -277,7 +277,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC"; the empty code stops at the "E" branch.
-				m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("MI_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -290,7 +290,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "MI_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -316,7 +316,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -360,7 +360,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -377,7 +377,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -388,7 +388,7 @@ Public Class V_QBCustomerQueryHelper
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" gets here; the trailing True is the sole difference from the "E"
 				' branch.
-				m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Last_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -401,7 +401,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Last_Name_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -427,7 +427,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -471,7 +471,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -487,7 +487,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -497,7 +497,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached by "ENC" only.
-				m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Company_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -510,7 +510,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Company_Name_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -536,7 +536,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -580,7 +580,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -597,7 +597,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -607,7 +607,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this line.
-				m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("SalesTax_FEIN_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -620,7 +620,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "SalesTax_FEIN_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -649,7 +649,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsDate(value) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("DOB_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("DOB_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -686,7 +686,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "DOB_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -706,7 +706,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "DOB_DT"
 					.value = CDate(value)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -752,7 +752,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -796,7 +796,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -813,7 +813,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -823,7 +823,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" matches here.
-				m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("DL_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -836,7 +836,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "DL_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -862,7 +862,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -906,7 +906,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -922,7 +922,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -932,7 +932,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC".
-				m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Accept_Checks_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -945,7 +945,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Accept_Checks_YN"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -971,7 +971,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1015,7 +1015,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1031,7 +1031,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1041,7 +1041,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch.
-				m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1054,7 +1054,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Notes_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -1082,7 +1082,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsDate(value) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1115,7 +1115,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Last_Sale_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -1134,7 +1134,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Last_Sale_DT"
 					.value = CDate(value)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -1182,7 +1182,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Balance_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Balance_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1207,7 +1207,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Balance_NR"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -1236,7 +1236,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Credit_Limit_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Credit_Limit_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1262,7 +1262,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Credit_Limit_NR"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -1288,7 +1288,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1332,7 +1332,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1349,7 +1349,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -1359,7 +1359,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC".
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1372,7 +1372,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Creat_BY"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -1400,7 +1400,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsDate(value) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1433,7 +1433,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -1452,7 +1452,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Creat_DT"
 					.value = CDate(value)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -1497,7 +1497,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1541,7 +1541,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1557,7 +1557,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -1567,7 +1567,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch.
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1580,7 +1580,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Mod_BY"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -1608,7 +1608,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsDate(value) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1641,7 +1641,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -1660,7 +1660,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Mod_DT"
 					.value = CDate(value)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -1705,7 +1705,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1749,7 +1749,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1766,7 +1766,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -1776,7 +1776,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached by "ENC" only.
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1789,7 +1789,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Activ_YN"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -1815,7 +1815,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1859,7 +1859,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1875,7 +1875,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1885,7 +1885,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" gets here.
-				m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1898,7 +1898,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Email_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -1924,7 +1924,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1968,7 +1968,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1984,7 +1984,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1994,7 +1994,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this line.
-				m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2007,7 +2007,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Web_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2033,7 +2033,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2077,7 +2077,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2093,7 +2093,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2103,7 +2103,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC".
-				m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2116,7 +2116,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Address_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2142,7 +2142,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2186,7 +2186,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2202,7 +2202,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2212,7 +2212,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch.
-				m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2225,7 +2225,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "City_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2251,7 +2251,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2295,7 +2295,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2311,7 +2311,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2321,7 +2321,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached by "ENC" only.
-				m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2334,7 +2334,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "State_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2360,7 +2360,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2404,7 +2404,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2420,7 +2420,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2430,7 +2430,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" gets here.
-				m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2443,7 +2443,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Zip_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2469,7 +2469,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2513,7 +2513,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2529,7 +2529,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2539,7 +2539,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC".
-				m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2552,7 +2552,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Country_TX"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2578,7 +2578,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2622,7 +2622,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2638,7 +2638,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -2648,7 +2648,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch.
-				m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2661,7 +2661,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Ref_Address_CD"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2687,7 +2687,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2731,7 +2731,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2747,7 +2747,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.StartsWith, True)
@@ -2757,7 +2757,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached by "ENC" only.
-				m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2770,7 +2770,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Home_Phone"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2796,7 +2796,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2840,7 +2840,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2856,7 +2856,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.StartsWith, True)
@@ -2866,7 +2866,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" gets here.
-				m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2879,7 +2879,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Cell_Phone"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -2905,7 +2905,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2949,7 +2949,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2965,7 +2965,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.StartsWith, True)
@@ -2975,7 +2975,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC".
-				m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -2988,7 +2988,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Fax_Phone"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3014,7 +3014,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3058,7 +3058,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3074,7 +3074,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.StartsWith, True)
@@ -3084,7 +3084,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch.
-				m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -3097,7 +3097,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "FullName"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3126,7 +3126,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3151,7 +3151,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Address_ID"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3177,7 +3177,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3221,7 +3221,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3237,7 +3237,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.StartsWith, True)
@@ -3247,7 +3247,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached by "ENC" only.
-				m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ShipAddress", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -3260,7 +3260,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "ShipAddress"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3286,7 +3286,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3330,7 +3330,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3346,7 +3346,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.StartsWith, True)
@@ -3356,7 +3356,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" gets here.
-				m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ShipCity", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -3369,7 +3369,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "ShipCity"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3395,7 +3395,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3439,7 +3439,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3455,7 +3455,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.StartsWith, True)
@@ -3465,7 +3465,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC".
-				m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ShipState", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -3478,7 +3478,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "ShipState"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3504,7 +3504,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3548,7 +3548,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3564,7 +3564,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps.StartsWith, True)
@@ -3574,7 +3574,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch.
-				m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ShipZip", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -3587,7 +3587,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "ShipZip"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3613,7 +3613,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3657,7 +3657,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3673,7 +3673,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.StartsWith, True)
@@ -3683,7 +3683,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached by "ENC" only.
-				m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ShipCountry", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -3696,7 +3696,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "ShipCountry"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3725,7 +3725,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("ShipAddress_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ShipAddress_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3750,7 +3750,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "ShipAddress_ID"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3776,7 +3776,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3820,7 +3820,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3836,7 +3836,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
@@ -3846,7 +3846,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" gets here.
-				m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -3859,7 +3859,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Accounting_Link_ID"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -3887,7 +3887,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsDate(value) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3920,7 +3920,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Last_Sync_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -3939,7 +3939,7 @@ Public Class V_QBCustomerQueryHelper
 				With m_DataQuery.NewQueryCriteria()
 					.colname = "Last_Sync_DT"
 					.value = CDate(value)
-					.op = DataqueryOps.Equals
+					.op = DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -3987,7 +3987,7 @@ Public Class V_QBCustomerQueryHelper
 		 IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -4012,7 +4012,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Default_Terms_ID"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -4038,7 +4038,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -4082,7 +4082,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -4098,7 +4098,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.StartsWith, True)
@@ -4108,7 +4108,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Reached only by "ENC".
-				m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Web_Link_ID", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -4121,7 +4121,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Web_Link_ID"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub
@@ -4147,7 +4147,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -4191,7 +4191,7 @@ Public Class V_QBCustomerQueryHelper
 		If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
 			'Build the criteria object
-			m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -4207,7 +4207,7 @@ Public Class V_QBCustomerQueryHelper
 				m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
 
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals)
 
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
@@ -4217,7 +4217,7 @@ Public Class V_QBCustomerQueryHelper
 
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 				' Only "ENC" reaches this branch.
-				m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Terms_Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -4230,7 +4230,7 @@ Public Class V_QBCustomerQueryHelper
 		If values.Count > 0 Then
 			Dim b As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 			b.colname = "Terms_Accounting_Link_ID"
-			b.op = DataqueryOps.IN
+			b.op = DataqueryOps.InQuery
 			b.StaticInValues = values
 		End If
 	End Sub

@@ -20,7 +20,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' non-numeric input. The "<> 0" comparison converts the text to a number, so "0" or
         ' "0.00" adds no criterion and an equality test on zero is never added. For example,
         ' "42" adds UserId eq 42D.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0) Then m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0) Then m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -31,7 +31,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_UserId_GreaterThan(ByVal value As String)
         ' There is no zero exclusion here, so "0" adds UserId gt 0. The text itself is passed
         ' with the "Decimal" tag, whereas _Equals passes the converted CDec(value).
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then m_DataQuery.AddCriteria("UserId", value, "Decimal", GalriVik.DataqueryOps.gt)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then m_DataQuery.AddCriteria("UserId", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -62,7 +62,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Name_Equals(ByVal value As String)
         ' Blankness is judged on the trimmed text, but the untrimmed value is passed, so " ab
         ' " is sent with its spaces.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -104,7 +104,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Name_EqualsNoCase(ByVal value As String)
         ' Differs from _Equals only by the trailing True argument. Column, value and op are
         ' identical.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -128,7 +128,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                 ' Visual Basic string comparison treats Nothing as equal to "". Both get a
                 ' plain eq without the trailing True argument.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     ' Same call as _Name_StartsWith.
                     m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -137,7 +137,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
                     ' Same call as _Name_EqualsNoCase.
-                    m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -167,7 +167,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Username_Equals(ByVal value As String)
         ' Username uses the same blank rule as Name. Whitespace-only text adds nothing, and
         ' the text is not trimmed before it is passed.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -205,7 +205,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Username_EqualsNoCase(ByVal value As String)
         ' The only difference from _Username_Equals is the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -222,13 +222,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing QueryOption ends here as a plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Username", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -258,7 +258,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Email_TX_Equals(ByVal value As String)
         ' Email_TX text is passed as given. No format check is made, so any non-blank text
         ' adds a criterion.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -296,7 +296,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Email_TX_EqualsNoCase(ByVal value As String)
         ' Differs from _Email_TX_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -314,13 +314,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option gives the plain eq here.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Email_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -351,7 +351,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' The guard order and the zero rule are the same as for UserId_Equals. "0" adds
         ' nothing, and "17" adds UserNum eq 17D. IsNumeric and CDec follow the current
         ' culture, so decimal and group separators are read the way that culture writes them.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0) Then m_DataQuery.AddCriteria("UserNum", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0) Then m_DataQuery.AddCriteria("UserNum", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -362,7 +362,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_UserNum_GreaterThan(ByVal value As String)
         ' Text that passes IsNumeric is sent unconverted with the "Decimal" tag. Zero is
         ' accepted here, unlike in _UserNum_Equals.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then m_DataQuery.AddCriteria("UserNum", value, "Decimal", GalriVik.DataqueryOps.gt)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then m_DataQuery.AddCriteria("UserNum", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -390,7 +390,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Home_Phone_Equals(ByVal value As String)
         ' Home_Phone is matched as text. Formatting characters in the value are not stripped,
         ' so they must match the stored text.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -428,7 +428,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Home_Phone_EqualsNoCase(ByVal value As String)
         ' Differs from _Home_Phone_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -445,13 +445,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing QueryOption selects this plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -481,7 +481,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Cell_Phone_Equals(ByVal value As String)
         ' Cell_Phone follows the same text rules as Home_Phone: it is not trimmed and not
         ' normalized.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -519,7 +519,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Cell_Phone_EqualsNoCase(ByVal value As String)
         ' Only the trailing True separates this from _Cell_Phone_Equals.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -536,13 +536,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option lands here.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -571,7 +571,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: Fax_Phone  DataType: String </remarks>
     Public Sub SetWhere_Fax_Phone_Equals(ByVal value As String)
         ' Fax_Phone is compared as text, exactly as given once it has passed the blank check.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -609,7 +609,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Fax_Phone_EqualsNoCase(ByVal value As String)
         ' Differs from _Fax_Phone_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -626,13 +626,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option gives a plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -662,7 +662,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Activ_YN is matched as text, with no restriction on which values are accepted. Any
         ' non-blank text adds a criterion.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -700,7 +700,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         ' Differs from _Activ_YN_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -717,13 +717,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option selects the plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -753,7 +753,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
         ' Accounting_Link_ID is a String column. The value is not converted to a number, so
         ' leading zeros and other characters are kept.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -791,7 +791,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         ' Differs from _Accounting_Link_ID_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -808,13 +808,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option falls to this plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -844,7 +844,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Address_ID_Equals(ByVal value As String)
         ' Same guard order and zero exclusion as UserId_Equals. "0" adds nothing, and "5" adds
         ' Address_ID eq 5D.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0) Then m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0) Then m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -854,7 +854,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Dateype: Decimal</remarks>
     Public Sub SetWhere_Address_ID_GreaterThan(ByVal value As String)
         ' The text goes in unconverted under the "Decimal" tag, and zero is allowed.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then m_DataQuery.AddCriteria("Address_ID", value, "Decimal", GalriVik.DataqueryOps.gt)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then m_DataQuery.AddCriteria("Address_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -882,7 +882,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         ' Address_TX is not trimmed, so surrounding spaces in the value take part in the
         ' match.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -920,7 +920,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         ' Only the trailing True separates this from _Address_TX_Equals.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -937,13 +937,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option gives the plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -972,7 +972,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: City_TX  DataType: String </remarks>
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         ' City_TX uses the blank-check-then-pass-untrimmed rule.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1010,7 +1010,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
         ' Differs from _City_TX_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1027,13 +1027,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option lands on the plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1062,7 +1062,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: State_TX  DataType: String </remarks>
     Public Sub SetWhere_State_TX_Equals(ByVal value As String)
         ' State_TX is matched as free text. Any non-blank value adds a criterion.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1100,7 +1100,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
         ' Differs from _State_TX_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1117,13 +1117,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option selects the plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("State_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1153,7 +1153,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
         ' Zip_TX stays text, with no numeric conversion, so leading zeros in the value are
         ' kept.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1192,7 +1192,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         ' Differs from _Zip_TX_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1209,13 +1209,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option gives the plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1244,7 +1244,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: Country_TX  DataType: String </remarks>
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
         ' Country_TX is compared as text, exactly as passed.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1282,7 +1282,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
         ' Differs from _Country_TX_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1299,13 +1299,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option falls here.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Country_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1337,7 +1337,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
         ' Parsing follows the current culture. Text with no time part yields midnight. This
         ' method sets no TruncDate; use _Mod_DT_DateTrunc to get a criterion with TruncDate
         ' set to True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1380,7 +1380,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                 crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
-                crit.op = GalriVik.DataqueryOps.eq
+                crit.op = GalriVik.DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -1402,7 +1402,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                 crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Mod_DT"
                 crit.value = CDate(value)
-                crit.op = GalriVik.DataqueryOps.eq
+                crit.op = GalriVik.DataqueryOps._Equals
                 crit.TruncDate = True
                 crit.DataType = "DateTime"
             End If
@@ -1417,7 +1417,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
         ' A Date cannot be Nothing, so every call adds a criterion. An unassigned Date passes
         ' its default value, Date.MinValue.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -1428,7 +1428,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
         ' There is no validation, as with _GreaterThan. Calling both gives a window with both
         ' ends excluded.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -1457,7 +1457,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: Creat_BY  DataType: String </remarks>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' Creat_BY is matched as the text passed, untrimmed.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1495,7 +1495,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         ' Differs from _Creat_BY_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1512,13 +1512,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option gives a plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1548,7 +1548,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         ' Same as _Mod_DT_Equals: the IsDate guard, culture-dependent parsing and no
         ' TruncDate.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1584,7 +1584,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                 crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Creat_DT"
                 crit.value = CDate(StartValue)
-                crit.op = GalriVik.DataqueryOps.eq
+                crit.op = GalriVik.DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -1605,7 +1605,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                 crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Creat_DT"
                 crit.value = CDate(value)
-                crit.op = GalriVik.DataqueryOps.eq
+                crit.op = GalriVik.DataqueryOps._Equals
                 crit.TruncDate = True
                 crit.DataType = "DateTime"
             End If
@@ -1620,7 +1620,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
         ' A Date argument cannot be Nothing, so this always adds. Date.MinValue is passed as
         ' is.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -1630,7 +1630,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: Creat_DT  DataType: DateTime </remarks>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
         ' Always adds. Together with _GreaterThan, both ends are excluded.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>
@@ -1657,7 +1657,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: Mod_BY  DataType: String </remarks>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' Mod_BY is matched as text, untrimmed after the blank check.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1695,7 +1695,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> DataType: String</remarks>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         ' Differs from _Mod_BY_Equals only by the trailing True.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.eq, True)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1712,13 +1712,13 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.contains, True)
                 ' An empty or Nothing option selects the plain eq.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.endswith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.eq, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1748,7 +1748,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Last_Sync_DT_Equals(ByVal value As String)
         ' The IsDate guard comes before CDate. Parsing follows the current culture, and no
         ' TruncDate is set.
-        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.eq)
+        If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1783,7 +1783,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                 crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Last_Sync_DT"
                 crit.value = CDate(StartValue)
-                crit.op = GalriVik.DataqueryOps.eq
+                crit.op = GalriVik.DataqueryOps._Equals
                 ' With TruncDateField True, this branch matches what _Last_Sync_DT_DateTrunc
                 ' sets.
                 crit.TruncDate = TruncDateField
@@ -1805,7 +1805,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
                 crit = m_DataQuery.NewQueryCriteria()
                 crit.colname = "Last_Sync_DT"
                 crit.value = CDate(value)
-                crit.op = GalriVik.DataqueryOps.eq
+                crit.op = GalriVik.DataqueryOps._Equals
                 crit.TruncDate = True
                 crit.DataType = "DateTime"
             End If
@@ -1819,7 +1819,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: Last_Sync_DT  DataType: DateTime </remarks>
     Public Sub SetWhere_Last_Sync_DT_GreaterThan(ByVal value As Date)
         ' Always adds, because a Date cannot be Nothing. An unset Date passes Date.MinValue.
-        m_DataQuery.AddCriteria("Last_Sync_DT", value, "DateTime", GalriVik.DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Last_Sync_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -1829,7 +1829,7 @@ Public Class V_QBEmployeeQueryHelper : Inherits GalriVik.BaseQueryHelper
     ''' <remarks> Field: Last_Sync_DT  DataType: DateTime </remarks>
     Public Sub SetWhere_Last_Sync_DT_LessThan(ByVal value As Date)
         ' Always adds. Pairing it with _GreaterThan excludes both bounds.
-        m_DataQuery.AddCriteria("Last_Sync_DT", value, "DateTime", GalriVik.DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Last_Sync_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     ''' <summary>

@@ -44,7 +44,7 @@ Public Class V_ReadyForProductionReportQueryHelper
                 If L_Item_ID = 0 Then
 
                 Else
-                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -61,7 +61,7 @@ Public Class V_ReadyForProductionReportQueryHelper
                 'Not appropriate to set the query parameter
                 Exit Sub
             Else
-                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.gt)
+                m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -77,7 +77,7 @@ Public Class V_ReadyForProductionReportQueryHelper
             ' no DataType is set on it.
             x = MyBase.DataQuery.NewQueryCriteria()
             x.colname = "Item_ID"
-            x.op = DataqueryOps.in_list
+            x.op = DataqueryOps.InQuery
             x.StaticInValues = values
         End If
     End Sub
@@ -103,7 +103,7 @@ Public Class V_ReadyForProductionReportQueryHelper
                 If L_Qty_NR = 0 Then
 
                 Else
-                    m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.eq)
+                    m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -120,7 +120,7 @@ Public Class V_ReadyForProductionReportQueryHelper
                 'Not appropriate to set the query parameter
                 Exit Sub
             Else
-                m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.gt)
+                m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
     End Sub
@@ -133,7 +133,7 @@ Public Class V_ReadyForProductionReportQueryHelper
             Dim x As DataQueryCriteria
             x = MyBase.DataQuery.NewQueryCriteria()
             x.colname = "Qty_NR"
-            x.op = DataqueryOps.in_list
+            x.op = DataqueryOps.InQuery
             x.StaticInValues = values
         End If
     End Sub
@@ -152,7 +152,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -160,7 +160,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ct, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -176,7 +176,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -188,7 +188,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -202,15 +202,15 @@ Public Class V_ReadyForProductionReportQueryHelper
             Exit Sub
         Else
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ct, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -223,7 +223,7 @@ Public Class V_ReadyForProductionReportQueryHelper
             Dim x As DataQueryCriteria
             x = MyBase.DataQuery.NewQueryCriteria()
             x.colname = "Size_TX"
-            x.op = DataqueryOps.in_list
+            x.op = DataqueryOps.InQuery
             x.StaticInValues = values
         End If
     End Sub
@@ -239,7 +239,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -247,7 +247,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.ct, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -255,7 +255,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -263,7 +263,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -274,7 +274,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -286,15 +286,15 @@ Public Class V_ReadyForProductionReportQueryHelper
             Exit Sub
         Else
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.ct, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -307,7 +307,7 @@ Public Class V_ReadyForProductionReportQueryHelper
             Dim x As DataQueryCriteria
             x = MyBase.DataQuery.NewQueryCriteria()
             x.colname = "Color_Name_TX"
-            x.op = DataqueryOps.in_list
+            x.op = DataqueryOps.InQuery
             x.StaticInValues = values
         End If
     End Sub
@@ -323,7 +323,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -331,7 +331,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ct, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -339,7 +339,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -347,7 +347,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -358,7 +358,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -370,15 +370,15 @@ Public Class V_ReadyForProductionReportQueryHelper
             Exit Sub
         Else
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ct, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -391,7 +391,7 @@ Public Class V_ReadyForProductionReportQueryHelper
             Dim x As DataQueryCriteria
             x = MyBase.DataQuery.NewQueryCriteria()
             x.colname = "UPC_TX"
-            x.op = DataqueryOps.in_list
+            x.op = DataqueryOps.InQuery
             x.StaticInValues = values
         End If
     End Sub
@@ -407,7 +407,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -415,7 +415,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.ct, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.sw, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -431,7 +431,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.ew, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -442,7 +442,7 @@ Public Class V_ReadyForProductionReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         Else
-            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -454,15 +454,15 @@ Public Class V_ReadyForProductionReportQueryHelper
             Exit Sub
         Else
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.ct, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.sw, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.ew, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps.eq, True)
+                m_DataQuery.AddCriteria("Item_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -475,7 +475,7 @@ Public Class V_ReadyForProductionReportQueryHelper
             Dim x As DataQueryCriteria
             x = MyBase.DataQuery.NewQueryCriteria()
             x.colname = "Item_Name_TX"
-            x.op = DataqueryOps.in_list
+            x.op = DataqueryOps.InQuery
             x.StaticInValues = values
         End If
     End Sub
@@ -501,7 +501,7 @@ Public Class V_ReadyForProductionReportQueryHelper
                 Exit Sub
             Else
                 Dim L_Production_DT As Date = CDate(value)
-                m_DataQuery.AddCriteria("Production_DT", L_Production_DT, "DateTime", DataqueryOps.eq)
+                m_DataQuery.AddCriteria("Production_DT", L_Production_DT, "DateTime", DataqueryOps._Equals)
             End If
 
         End If
@@ -532,14 +532,14 @@ Public Class V_ReadyForProductionReportQueryHelper
                 L_Production_DT.colname = "Production_DT"
                 L_Production_DT.value = CDate(StartValue)
                 L_Production_DT.Endvalue = CDate(EndValue)
-                L_Production_DT.op = DataqueryOps.range
+                L_Production_DT.op = DataqueryOps.Between
                 L_Production_DT.TruncDate = TruncDateField
             Else
                 If IsDate(StartValue) Then
                     Dim L_Production_DT As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                     L_Production_DT.colname = "Production_DT"
                     L_Production_DT.value = CDate(StartValue)
-                    L_Production_DT.op = DataqueryOps.eq
+                    L_Production_DT.op = DataqueryOps._Equals
                     L_Production_DT.TruncDate = TruncDateField
                     L_Production_DT.DataType = "DateTime"
                 End If
@@ -562,7 +562,7 @@ Public Class V_ReadyForProductionReportQueryHelper
                 Dim L_ReportDateFldName As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 L_ReportDateFldName.colname = "Production_DT"
                 L_ReportDateFldName.value = CDate(value)
-                L_ReportDateFldName.op = DataqueryOps.eq
+                L_ReportDateFldName.op = DataqueryOps._Equals
                 L_ReportDateFldName.TruncDate = True
                 L_ReportDateFldName.DataType = "DateTime"
             End If
@@ -574,14 +574,14 @@ Public Class V_ReadyForProductionReportQueryHelper
     ''' passes is used as it stands.
     ''' </summary>
     Sub SetWhere_Production_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' The parameter is a Date, so no parsing or blank check happens here; whatever Date the caller
     ''' passes is used as it stands.
     ''' </summary>
     Sub SetWhere_Production_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Production_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Sub SetWhere_Production_DT_IsNull()
         m_DataQuery.AddCriteria("Production_DT", String.Empty, "DateTime", DataqueryOps.isnull)

@@ -17,7 +17,7 @@ Public Class V_RefLocBinQueryHelper
         ' "abc" is skipped rather than throwing. A numeric string beyond the Decimal range still
         ' passes these checks and then throws from CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -25,7 +25,7 @@ Public Class V_RefLocBinQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
             ' The bound is inclusive because the op is GreaterThanEq. Unlike the Equals form, this
             ' one accepts zero. The string goes in unconverted, under the "Decimal" type name.
-            m_DataQuery.AddCriteria("Loc_Bin_ID", value, "Decimal", DataqueryOps.GreaterThanEq)
+            m_DataQuery.AddCriteria("Loc_Bin_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Public Class V_RefLocBinQueryHelper
         ' is matched with its spaces, while "   " adds nothing. Every text filter in this class
         ' follows this rule.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -66,7 +66,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Bin_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -80,13 +80,13 @@ Public Class V_RefLocBinQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bin_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -98,7 +98,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -135,13 +135,13 @@ Public Class V_RefLocBinQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -157,7 +157,7 @@ Public Class V_RefLocBinQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
             ' This goes through AddCriteria and never sets TruncDate, while DateTrunc always sets
             ' it to True.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -181,14 +181,14 @@ Public Class V_RefLocBinQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -203,7 +203,7 @@ Public Class V_RefLocBinQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -213,7 +213,7 @@ Public Class V_RefLocBinQueryHelper
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
         ' A DateTime argument cannot be blank, so this always adds a criterion, and the bound is
         ' inclusive of the given moment.
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThanEq)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
@@ -223,7 +223,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -241,14 +241,14 @@ Public Class V_RefLocBinQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -262,7 +262,7 @@ Public Class V_RefLocBinQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -272,7 +272,7 @@ Public Class V_RefLocBinQueryHelper
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
         ' This always adds a criterion, inclusive of the given moment, just like the Creat_DT
         ' form.
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThanEq)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
@@ -282,7 +282,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -306,7 +306,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -319,13 +319,13 @@ Public Class V_RefLocBinQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -338,7 +338,7 @@ Public Class V_RefLocBinQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Activ_YN is matched as free text, and nothing here limits it to particular letters.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -362,7 +362,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -375,13 +375,13 @@ Public Class V_RefLocBinQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -393,7 +393,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Ref_Bin_Type_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -417,7 +417,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Ref_Bin_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -430,13 +430,13 @@ Public Class V_RefLocBinQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -448,7 +448,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Bin_Type_Name_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -472,7 +472,7 @@ Public Class V_RefLocBinQueryHelper
 
     Public Sub SetWhere_Bin_Type_Name_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -485,13 +485,13 @@ Public Class V_RefLocBinQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Bin_Type_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

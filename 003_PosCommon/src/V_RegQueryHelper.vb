@@ -30,7 +30,7 @@ Public Partial Class V_RegQueryHelper
                 ' Decimal range, such as "1E30", passes both tests above and then makes CDec
                 ' throw OverflowException. IsNumeric and CDec read the text in the current
                 ' culture, so the decimal and group separators depend on it.
-                m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_No_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -72,7 +72,7 @@ Public Partial Class V_RegQueryHelper
             ' The same rule as Reg_No_NR applies. Zero adds no criterion, and a number beyond
             ' the Decimal range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -108,7 +108,7 @@ Public Partial Class V_RegQueryHelper
 
             ' The value is sent untrimmed. The Trim above only decides whether it is blank, so
             ' " abc " keeps its spaces in the criterion.
-            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -149,7 +149,7 @@ Public Partial Class V_RegQueryHelper
         If (value IsNot Nothing AndAlso _
             (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -162,13 +162,13 @@ Public Partial Class V_RegQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("IP_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -188,7 +188,7 @@ Public Partial Class V_RegQueryHelper
 
 
             ' The value is sent untrimmed, and only the blank test uses Trim.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -227,7 +227,7 @@ Public Partial Class V_RegQueryHelper
         If (value IsNot Nothing AndAlso _
             (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -237,13 +237,13 @@ Public Partial Class V_RegQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -266,7 +266,7 @@ Public Partial Class V_RegQueryHelper
                 ' the month comes first depends on it. No TruncDate is set here, unlike
                 ' SetWhere_Creat_DT_DateTrunc, which compares the same column with TruncDate
                 ' True.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -295,14 +295,14 @@ Public Partial Class V_RegQueryHelper
                 ' Start and end go in exactly as given. An EndValue earlier than StartValue is
                 ' not swapped.
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.GreaterThanEqualAndLessThanEqual
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria As DataQueryCriteria
                 criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.Equals
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -319,7 +319,7 @@ Public Partial Class V_RegQueryHelper
                 criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.Equals
+                criteria.op = DataqueryOps._Equals
                 ' This gives the same criterion as SetWhere_Creat_DT_Range with a blank
                 ' EndValue and TruncDateField True.
                 criteria.TruncDate = True
@@ -349,7 +349,7 @@ Public Partial Class V_RegQueryHelper
 
 
             ' The value is sent untrimmed, and only the blank test uses Trim.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -388,7 +388,7 @@ Public Partial Class V_RegQueryHelper
         If (value IsNot Nothing AndAlso _
             (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -398,13 +398,13 @@ Public Partial Class V_RegQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -425,7 +425,7 @@ Public Partial Class V_RegQueryHelper
             If IsDate(value) Then
                 ' The date is parsed in the current culture, and no TruncDate is set, unlike
                 ' SetWhere_Mod_DT_DateTrunc.
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -450,14 +450,14 @@ Public Partial Class V_RegQueryHelper
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
                 criteria.Endvalue = CDate(EndValue)
-                criteria.op = DataqueryOps.GreaterThanEqualAndLessThanEqual
+                criteria.op = DataqueryOps.Between
                 criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim criteria As DataQueryCriteria
                 criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.Equals
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -474,7 +474,7 @@ Public Partial Class V_RegQueryHelper
                 criteria = m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(value)
-                criteria.op = DataqueryOps.Equals
+                criteria.op = DataqueryOps._Equals
                 ' This gives the same criterion as SetWhere_Mod_DT_Range with a blank EndValue
                 ' and TruncDateField True.
                 criteria.TruncDate = True
@@ -503,7 +503,7 @@ Public Partial Class V_RegQueryHelper
 
 
             ' The value is sent untrimmed, so " Y" and "Y" are different criteria.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -542,7 +542,7 @@ Public Partial Class V_RegQueryHelper
         If (value IsNot Nothing AndAlso _
             (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -552,13 +552,13 @@ Public Partial Class V_RegQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -580,7 +580,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and a number beyond the Decimal range makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -617,7 +617,7 @@ Public Partial Class V_RegQueryHelper
             ' Zero adds no criterion, so a count of zero cannot be matched with Equals. An
             ' out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("One_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("One_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -654,7 +654,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Two_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Two_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -690,7 +690,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Five_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Five_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -726,7 +726,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ten_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ten_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -762,7 +762,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Twenty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Twenty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -798,7 +798,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Fifty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fifty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -834,7 +834,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Hundred_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Hundred_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -870,7 +870,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Loose_Coins_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Loose_Coins_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -906,7 +906,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Rolled_Coins_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Rolled_Coins_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -942,7 +942,7 @@ Public Partial Class V_RegQueryHelper
 
             ' Zero adds no criterion, and an out-of-range number makes CDec throw.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Other_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Other_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -976,7 +976,7 @@ Public Partial Class V_RegQueryHelper
 
 
             ' The value is sent untrimmed, and only the blank test uses Trim.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1015,7 +1015,7 @@ Public Partial Class V_RegQueryHelper
         If (value IsNot Nothing AndAlso _
             (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1025,13 +1025,13 @@ Public Partial Class V_RegQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1051,7 +1051,7 @@ Public Partial Class V_RegQueryHelper
 
 
             ' The value is sent untrimmed, so " Y" and "Y" are different criteria.
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1090,7 +1090,7 @@ Public Partial Class V_RegQueryHelper
         If (value IsNot Nothing AndAlso _
             (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1100,13 +1100,13 @@ Public Partial Class V_RegQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1126,7 +1126,7 @@ Public Partial Class V_RegQueryHelper
 
 
             ' The value is sent untrimmed, so " Y" and "Y" are different criteria.
-            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1165,7 +1165,7 @@ Public Partial Class V_RegQueryHelper
         If (value IsNot Nothing AndAlso _
             (Not String.IsNullOrEmpty(value.Trim))) Then
 
-            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1175,13 +1175,13 @@ Public Partial Class V_RegQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-                m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sales_Invoice_Reg_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

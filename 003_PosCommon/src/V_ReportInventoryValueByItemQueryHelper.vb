@@ -27,7 +27,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             ' CDec turns the checked text into a Decimal, so " 42 " becomes 42. Numeric text
             ' beyond the Decimal range, such as "1E30", passes IsNumeric but makes CDec throw
             ' OverflowException.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -49,7 +49,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Item_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -71,7 +71,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Category_ID_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(value As String)
@@ -85,7 +85,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Category_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
             ' This call passes no trailing True argument. SetWhere_Name_TX_EqualsNoCase makes the
             ' same call with True added.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -124,7 +124,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -137,13 +137,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -152,7 +152,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Mfg_ID_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_GreaterThan(value As String)
@@ -184,7 +184,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Mfg_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -202,7 +202,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Ref_Unit_CD_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Unit_CD_GreaterThan(value As String)
@@ -216,7 +216,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Ref_Unit_CD"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -229,7 +229,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
 
     Public Sub SetWhere_Size_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(value As String)
@@ -249,7 +249,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -261,13 +261,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -276,7 +276,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Size_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -289,7 +289,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
 
     Public Sub SetWhere_Style_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(value As String)
@@ -309,7 +309,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -321,13 +321,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -336,7 +336,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Style_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -354,7 +354,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(value As String)
@@ -368,7 +368,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Sub_Category_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -386,7 +386,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(value As String)
@@ -400,7 +400,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Dept_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -417,7 +417,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(value As String)
@@ -437,7 +437,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Category_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -449,13 +449,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -464,7 +464,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Category"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -481,7 +481,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(value As String)
@@ -501,7 +501,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Dept_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -513,13 +513,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -528,7 +528,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Dept"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -547,7 +547,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
             ' "12.50" becomes the Decimal 12.5, so trailing zeros in the text do not matter.
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -565,7 +565,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Amnt_NR"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -583,7 +583,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Qty_Nr_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -600,7 +600,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Qty_Nr"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -613,7 +613,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
 
     Public Sub SetWhere_Sub_Category_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_Contains(value As String)
@@ -633,7 +633,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Sub_Category_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -645,13 +645,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sub_Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -660,7 +660,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Sub_Category"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -673,7 +673,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(value As String)
@@ -693,7 +693,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -705,13 +705,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -720,7 +720,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Unit_Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -738,7 +738,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Warehouse_ID_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_ID_GreaterThan(value As String)
@@ -752,7 +752,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Warehouse_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -765,7 +765,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_Contains(value As String)
@@ -785,7 +785,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -797,13 +797,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -812,7 +812,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Warehouse_Name_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -825,7 +825,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
 
     Public Sub SetWhere_Mfg_Name_Tx_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_Name_Tx_Contains(value As String)
@@ -845,7 +845,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_Name_Tx_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -857,13 +857,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -872,7 +872,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Mfg_Name_Tx"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -889,7 +889,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_Contains(value As String)
@@ -909,7 +909,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -921,13 +921,13 @@ Public Class V_ReportInventoryValueByItemQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -936,7 +936,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "UPC_TX"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -954,7 +954,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
     Public Sub SetWhere_Vendor_ID_Equals(value As String)
         If value IsNot Nothing AndAlso value.Trim <> String.Empty AndAlso
             IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_ID_GreaterThan(value As String)
@@ -968,7 +968,7 @@ Public Class V_ReportInventoryValueByItemQueryHelper
         If values.Count > 0 Then
             Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             criteria.colname = "Vendor_ID"
-            criteria.op = DataqueryOps.IN_List
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub

@@ -15,7 +15,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     ' after the Nothing test, and CDbl only after IsNumeric. A numeric string beyond the Decimal
     ' range, such as "1E30", passes IsNumeric and CDbl but makes CDec throw OverflowException.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_ExtPrice_GreaterThan(ByVal value As String)
@@ -31,7 +31,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "ExtPrice"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -47,7 +47,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     ' Same rules as SetWhere_ExtPrice_Equals: zero, blank and non-numeric input are skipped, and
     ' out-of-range Decimal input throws.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -63,7 +63,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Dept_ID"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -76,7 +76,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
     ' Zero, blank and non-numeric input add no filter.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -88,7 +88,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Category_ID"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -101,7 +101,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
     ' Zero, blank and non-numeric input add no filter.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -113,7 +113,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Sub_Category_ID"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -127,7 +127,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     ' Only Nothing and whitespace-only input are skipped. The value is passed untrimmed, so "
     ' Deli" keeps its leading space.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Dept_Contains(ByVal value As String)
@@ -149,7 +149,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
       ' Differs from SetWhere_Dept_Equals only by the trailing True argument, the same flag that
       ' Contains, StartsWith and EndsWith pass.
-      Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops.Equals, True)
+      Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -162,13 +162,13 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops.Equals)
+        Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops.Equals, True)
+        Me.m_DataQuery.AddCriteria("Dept", value, "String", Dataqueryops._Equals, True)
       End If
     End If
   End Sub
@@ -179,7 +179,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Dept"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -191,7 +191,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   End Sub
   Public Sub SetWhere_Category_Equals(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Category_Contains(ByVal value As String)
@@ -211,7 +211,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   End Sub
   Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops.Equals, True)
+      Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -223,13 +223,13 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops.Equals)
+        Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops._Equals)
       ElseIf (QueryOption = "SW") Then
         Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops.StartsWith, True)
       ElseIf (QueryOption = "EW") Then
         Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops.Equals, True)
+        Me.m_DataQuery.AddCriteria("Category", value, "String", Dataqueryops._Equals, True)
       End If
     End If
   End Sub
@@ -237,7 +237,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Category"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -249,7 +249,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   End Sub
   Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_SubCategory_Contains(ByVal value As String)
@@ -269,7 +269,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   End Sub
   Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops.Equals, True)
+      Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -281,13 +281,13 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops.Equals)
+        Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops.Equals, True)
+        Me.m_DataQuery.AddCriteria("SubCategory", value, "String", Dataqueryops._Equals, True)
       End If
     End If
   End Sub
@@ -295,7 +295,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "SubCategory"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -308,7 +308,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
     ' Zero, blank and non-numeric input add no filter.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -321,7 +321,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Store_ID"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -336,7 +336,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     ' either way on different machines. TruncDate is not set here, unlike
     ' SetWhere_Sale_DT_DateTrunc.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
-      Me.m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Sale_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -359,7 +359,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
         Dim co As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         co.colname = "Sale_DT"
         co.value = CDate(StartValue)
-        co.op = Dataqueryops.Equals
+        co.op = Dataqueryops._Equals
         co.TruncDate = TruncDateField
         co.DataType = "DateTime"
       End If
@@ -371,7 +371,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
       Dim co As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
       co.colname = "Sale_DT"
       co.value = CDate(value)
-      co.op = Dataqueryops.Equals
+      co.op = Dataqueryops._Equals
       co.TruncDate = True
       co.DataType = "DateTime"
     End If
@@ -393,7 +393,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   End Sub
   Public Sub SetWhere_StoreName_Equals(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_StoreName_Contains(ByVal value As String)
@@ -413,7 +413,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   End Sub
   Public Sub SetWhere_StoreName_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops.Equals, True)
+      Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -425,13 +425,13 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops.Equals)
+        Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops.Equals, True)
+        Me.m_DataQuery.AddCriteria("StoreName", value, "String", Dataqueryops._Equals, True)
       End If
     End If
   End Sub
@@ -442,7 +442,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "StoreName"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -455,7 +455,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   Public Sub SetWhere_Exclude_From_Report_YN_Equals(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
       ' The value is matched as given, with no check that it is a Y/N flag.
-      Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Exclude_From_Report_YN_Contains(ByVal value As String)
@@ -475,7 +475,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
   End Sub
   Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(ByVal value As String)
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops.Equals, True)
+      Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops._Equals, True)
     End If
   End Sub
   ''' <summary>
@@ -487,13 +487,13 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
       If QueryOption = "C" Then
         Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops.Contains, True)
       ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops.Equals)
+        Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops._Equals)
       ElseIf QueryOption = "SW" Then
         Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops.EndsWith, True)
       ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-        Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops.Equals, True)
+        Me.m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", Dataqueryops._Equals, True)
       End If
     End If
   End Sub
@@ -504,7 +504,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Exclude_From_Report_YN"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -518,7 +518,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     ' Zero, blank and non-numeric input add no filter, so register 0 cannot be matched through
     ' this method.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Reg_Num_NR_GreaterThan(ByVal value As String)
@@ -531,7 +531,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Reg_Num_NR"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -545,7 +545,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     ' Zero, blank and non-numeric input add no filter, so Cust_ID 0 cannot be matched through this
     ' method.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
@@ -558,7 +558,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Cust_ID"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub
@@ -572,7 +572,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     ' A zero discount adds no filter, so undiscounted rows cannot be selected through Equals. A
     ' value past the Decimal range throws in CDec.
     If (Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0) Then
-      Me.m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", Dataqueryops.Equals)
+      Me.m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", Dataqueryops._Equals)
     End If
   End Sub
   Public Sub SetWhere_Discount_Amnt_NR_GreaterThan(ByVal value As String)
@@ -586,7 +586,7 @@ Public Class  V_Sales_Summary_With_Margin_DiscQueryHelper
     If values.Count > 0 Then
       Dim co As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
       co.colname = "Discount_Amnt_NR"
-      co.op = Dataqueryops.IN
+      co.op = Dataqueryops.InQuery
       co.StaticInValues = values
     End If
   End Sub

@@ -30,7 +30,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -57,7 +57,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Item_ID"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -85,7 +85,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -108,7 +108,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Store_ID"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -130,7 +130,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Store_Name_TX_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -158,7 +158,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Store_Name_TX_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -178,7 +178,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -190,7 +190,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -205,7 +205,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Store_Name_TX"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -226,7 +226,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -250,7 +250,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -266,7 +266,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -278,7 +278,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -292,7 +292,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Ref_Sale_Dtl_CD"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -316,7 +316,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -339,7 +339,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Sale_Dtl_ID"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -361,7 +361,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_UPC_TX_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -385,7 +385,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -401,7 +401,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -413,7 +413,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -427,7 +427,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "UPC_TX"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -448,7 +448,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Name_TX_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -472,7 +472,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -487,7 +487,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -499,7 +499,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -513,7 +513,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Name_TX"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -537,7 +537,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -562,7 +562,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Qty_Sold_NR"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -586,7 +586,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -609,7 +609,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Unit_Price_NR"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -632,7 +632,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -655,7 +655,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Reg_Price_NR"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -679,7 +679,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Discount_Percent_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Discount_Percent_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -703,7 +703,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Discount_Percent_NR"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -727,7 +727,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Discount_Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -750,7 +750,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Discount_Amnt_NR"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -771,7 +771,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Ref_Price_CD_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -795,7 +795,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -810,7 +810,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -822,7 +822,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -836,7 +836,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Ref_Price_CD"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -861,7 +861,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        Public Sub SetWhere_Sale_Dtl_DT_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso
                    IsDate(value) Then
-               m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -895,7 +895,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                    With m_DataQuery.NewQueryCriteria
                        .colname = "Sale_Dtl_DT"
                        .value = CDate(StartValue)
-                       .op = DataqueryOps.Equal
+                       .op = DataqueryOps._Equals
                        .TruncDate = TruncDateField
                        .DataType = "DateTime"
                    End With
@@ -914,7 +914,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                With m_DataQuery.NewQueryCriteria
                    .colname = "Sale_Dtl_DT"
                    .value = CDate(value)
-                   .op = DataqueryOps.Equal
+                   .op = DataqueryOps._Equals
                    .TruncDate = True
                    .DataType = "DateTime"
                End With
@@ -954,7 +954,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -977,7 +977,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Category_ID"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -998,7 +998,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Category_Name_TX_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1022,7 +1022,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Category_Name_TX_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -1037,7 +1037,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -1049,7 +1049,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -1063,7 +1063,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Category_Name_TX"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -1086,7 +1086,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso _
                    IsNumeric(value) AndAlso
                    CDbl(value) <> 0 Then
-               m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1109,7 +1109,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Dept_ID"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -1130,7 +1130,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Dept_Name_TX_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1154,7 +1154,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -1169,7 +1169,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -1181,7 +1181,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -1195,7 +1195,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Dept_Name_TX"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -1216,7 +1216,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Discount_Type_TX_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1240,7 +1240,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Discount_Type_TX_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -1256,7 +1256,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -1268,7 +1268,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Discount_Type_TX", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -1282,7 +1282,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Discount_Type_TX"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 
@@ -1303,7 +1303,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
        ''' </summary>
        Public Sub SetWhere_Promo_Name_TX_Equals(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal)
+               m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
            End If
        End Sub
 
@@ -1327,7 +1327,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
        Public Sub SetWhere_Promo_Name_TX_EqualsNoCase(value As String)
            If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-               m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal, True)
+               m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
            End If
        End Sub
 
@@ -1342,7 +1342,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "E" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal)
+                   m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals)
 
                ElseIf QueryOption = "SW" Then
 
@@ -1354,7 +1354,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
 
                ElseIf QueryOption = "ENC" Or QueryOption = "" Then
 
-                   m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps.Equal, True)
+                   m_DataQuery.AddCriteria("Promo_Name_TX", value, "String", DataqueryOps._Equals, True)
 
                End If
            End If
@@ -1368,7 +1368,7 @@ Public Class V_SaleDiscountAnalysisReportQueryHelper
                Dim qcs As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
                With qcs
                    .colname = "Promo_Name_TX"
-                   .op = DataqueryOps.IN
+                   .op = DataqueryOps.InQuery
                    .StaticInValues = values
                End With
 

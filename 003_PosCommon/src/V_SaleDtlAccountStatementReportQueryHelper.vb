@@ -31,7 +31,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_Dtl_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Dtl_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -59,7 +59,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             ' MyBase.DataQuery, not through AddCriteria.
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sale_Dtl_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -92,7 +92,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -114,7 +114,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sale_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -141,7 +141,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -164,7 +164,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Item_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -189,7 +189,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Sku_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -200,20 +200,20 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Sku_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Sku_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sku_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -224,7 +224,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -241,15 +241,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -262,7 +262,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sku_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -290,14 +290,14 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     ''' <summary>
@@ -306,14 +306,14 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -323,7 +323,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -335,15 +335,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -355,7 +355,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Name_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -382,7 +382,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Qty_Sold_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_Sold_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -404,7 +404,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Qty_Sold_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -431,7 +431,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Unit_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -453,7 +453,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Unit_Price_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -477,27 +477,27 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -507,7 +507,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -519,15 +519,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -539,7 +539,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Tax_YN"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -566,7 +566,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Percent_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Percent_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -588,7 +588,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Percent_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -612,34 +612,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Scan_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Scan_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Scan_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Scan_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -651,15 +651,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -671,7 +671,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Scan_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -695,34 +695,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -734,15 +734,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -754,7 +754,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ref_Sale_Dtl_CD"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -778,34 +778,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_ERRCRCT_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_ERRCRCT_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_ERRCRCT_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ERRCRCT_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ERRCRCT_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -816,15 +816,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -836,7 +836,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "ERRCRCT_YN"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -863,7 +863,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Calc_Qty_Sold", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Calc_Qty_Sold", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -885,7 +885,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Calc_Qty_Sold"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -916,7 +916,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
              Not String.IsNullOrEmpty(value.Trim) AndAlso _
              IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -949,14 +949,14 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
                     .colname = "Sale_Dtl_DT"
                     .value = CType(StartValue, DateTime)
                     .Endvalue = CType(EndValue, DateTime)
-                    .op = GalriVik.DataqueryOps.BetweenRange
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_Dtl_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -975,7 +975,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_Dtl_DT"
                 .value = CType(value, DateTime)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1017,7 +1017,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1039,7 +1039,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "POS_Sale_Dtl_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1066,7 +1066,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Old_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Old_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1088,7 +1088,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Old_Price_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1115,7 +1115,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1137,7 +1137,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Parent_POS_Sale_Dtl_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1163,7 +1163,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Return_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Return_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1185,7 +1185,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Return_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1209,34 +1209,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1247,15 +1247,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1267,7 +1267,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "POS_Discountable_YN"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1291,34 +1291,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1329,15 +1329,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1349,7 +1349,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Food_Stamps_YN"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1376,7 +1376,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1398,7 +1398,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Dept_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1424,7 +1424,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1446,7 +1446,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Category_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1472,7 +1472,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1494,7 +1494,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sub_Category_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1520,7 +1520,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1542,7 +1542,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Cost_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1568,7 +1568,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1590,7 +1590,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Reg_Sell_Price_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1615,34 +1615,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Sale_NR_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_POS_Sale_NR_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Sale_NR_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Sale_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1653,15 +1653,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1673,7 +1673,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "POS_Sale_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1699,7 +1699,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dol_Sold_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1721,7 +1721,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Dol_Sold_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1745,34 +1745,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Account_Tx_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Account_Tx_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Account_Tx_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1783,15 +1783,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1803,7 +1803,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Account_Tx"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1827,34 +1827,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1865,15 +1865,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1885,7 +1885,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1912,7 +1912,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
              Not String.IsNullOrEmpty(value.Trim) AndAlso _
              IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1936,14 +1936,14 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
                     .colname = "Creat_DT"
                     .value = CType(StartValue, DateTime)
                     .Endvalue = CType(EndValue, DateTime)
-                    .op = GalriVik.DataqueryOps.BetweenRange
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1962,7 +1962,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CType(value, DateTime)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2003,34 +2003,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2041,15 +2041,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2061,7 +2061,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2087,7 +2087,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
              Not String.IsNullOrEmpty(value.Trim) AndAlso _
              IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2111,14 +2111,14 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
                     .colname = "Mod_DT"
                     .value = CType(StartValue, DateTime)
                     .Endvalue = CType(EndValue, DateTime)
-                    .op = GalriVik.DataqueryOps.BetweenRange
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -2136,7 +2136,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CType(value, DateTime)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2175,34 +2175,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2213,15 +2213,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2233,7 +2233,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2259,7 +2259,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2281,7 +2281,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Store_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2307,7 +2307,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ext_Price_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2329,7 +2329,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ext_Price_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2353,34 +2353,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Price_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Price_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2391,15 +2391,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2411,7 +2411,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ref_Price_CD"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2438,7 +2438,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
              Not String.IsNullOrEmpty(value.Trim) AndAlso _
              IsDate(value) Then
-            m_DataQuery.AddCriteria("Trans_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_DT", CType(value, DateTime), "DateTime", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2462,14 +2462,14 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
                     .colname = "Trans_DT"
                     .value = CType(StartValue, DateTime)
                     .Endvalue = CType(EndValue, DateTime)
-                    .op = GalriVik.DataqueryOps.BetweenRange
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Trans_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -2487,7 +2487,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Trans_DT"
                 .value = CType(value, DateTime)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2526,34 +2526,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Void_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Void_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Void_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2564,15 +2564,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2584,7 +2584,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Void_YN"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2608,34 +2608,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_InvoiceNo_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2646,15 +2646,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2666,7 +2666,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "InvoiceNo_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2693,7 +2693,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2715,7 +2715,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Cust_ID"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2741,7 +2741,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
             Not String.IsNullOrEmpty(value.Trim) AndAlso _
             IsNumeric(value) AndAlso _
             CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Total_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Total_NR", CType(value, Decimal), "Decimal", Global.GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2763,7 +2763,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Total_NR"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2787,34 +2787,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_FullName_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_FullName_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_FullName_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2825,15 +2825,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2845,7 +2845,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "FullName"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2869,34 +2869,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_First_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_First_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_First_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_First_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_First_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("First_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2907,15 +2907,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("First_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2927,7 +2927,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "First_Name_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -2951,34 +2951,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Last_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Last_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Last_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Last_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Last_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Last_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2989,15 +2989,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Last_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3009,7 +3009,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Last_Name_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3033,34 +3033,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_MI_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_MI_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_MI_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_MI_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_MI_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("MI_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3071,15 +3071,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("MI_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3091,7 +3091,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "MI_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3115,34 +3115,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Address_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Address_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Address_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3153,15 +3153,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3173,7 +3173,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Address_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3197,34 +3197,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_City_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_City_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_City_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3235,15 +3235,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3255,7 +3255,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "City_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3280,34 +3280,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_state_tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_state_tx_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_state_tx_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_state_tx_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_state_tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("state_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3318,15 +3318,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("state_tx", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3338,7 +3338,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "state_tx"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3363,34 +3363,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Zip_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Zip_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Zip_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3401,15 +3401,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3421,7 +3421,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Zip_TX"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3445,34 +3445,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_CityStateZip_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_CityStateZip_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_CityStateZip_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_CityStateZip_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_CityStateZip_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CityStateZip", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3483,15 +3483,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("CityStateZip", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3503,7 +3503,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "CityStateZip"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3528,34 +3528,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Home_Phone_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Home_Phone_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Home_Phone_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Home_Phone_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Home_Phone_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3566,15 +3566,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Home_Phone", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3586,7 +3586,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Home_Phone"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3610,34 +3610,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Cell_Phone_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Cell_Phone_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Cell_Phone_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Cell_Phone_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Cell_Phone_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3648,15 +3648,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cell_Phone", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3668,7 +3668,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Cell_Phone"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -3692,34 +3692,34 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
     Public Sub SetWhere_Fax_Phone_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Fax_Phone_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso _
             Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.LikeAnywhere, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Contains, True)
         End If
     End Sub
     Public Sub SetWhere_Fax_Phone_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.LikeLeadingEdge, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Fax_Phone_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.LikeTrailingEdge, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Fax_Phone_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso _
            Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3730,15 +3730,15 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If value IsNot Nothing AndAlso _
               Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeAnywhere, True)
+                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeLeadingEdge, True)
+                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.LikeTrailingEdge, True)
+                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fax_Phone", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3750,7 +3750,7 @@ Public Class V_SaleDtlAccountStatementReportQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Fax_Phone"
-                .op = GalriVik.DataqueryOps.INList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -20,7 +20,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' CDbl only runs on text IsNumeric accepted. Numeric text that Double can hold but Decimal
         ' cannot makes CDec throw instead of being skipped.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -29,7 +29,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' not a converted Decimal, with only the "Decimal" tag beside it. IsNumeric accepts
         ' surrounding spaces, and those are not trimmed off.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Sale_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -41,7 +41,7 @@ Public Class V_SaleDtlSuspendQueryHelper
             ' Entries are not checked for being numeric, and no DataType is set on this criterion.
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sale_Dtl_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -50,10 +50,10 @@ Public Class V_SaleDtlSuspendQueryHelper
     Public Sub SetWhere_Sale_Dtl_ID_IsNull()
         ' String.Empty only fills the value argument; the test itself comes from NULL_DATA. There
         ' is no input to check, so every call adds the criterion.
-        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sale_Dtl_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -63,14 +63,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so this cannot filter for Sale_ID
         ' zero.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Sale_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -79,17 +79,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sale_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Sale_ID_IsNull()
-        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sale_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -99,14 +99,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so this cannot filter for Item_ID
         ' zero.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -115,17 +115,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Item_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -136,7 +136,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' leading or trailing spaces become part of the match. No True flag is passed, unlike
         ' EqualsNoCase.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -150,20 +150,20 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Sku_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sku_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Sku_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
             ' Differs from Equals only by the trailing True flag.
-            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -181,15 +181,15 @@ Public Class V_SaleDtlSuspendQueryHelper
                 ' here before the "ENC" branch. VB string equality treats Nothing as equal to
                 ' String.Empty, so a Nothing option lands here too. The result is EQ without the
                 ' True flag.
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" ever gets here, since String.Empty is already taken by the "E" test
                 ' above. This adds EQ with the True flag, the same criterion EqualsNoCase builds.
-                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Sku_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -200,17 +200,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sku_TX"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Sku_TX_IsNull()
-        m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sku_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Sku_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -218,7 +218,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -230,19 +230,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -252,14 +252,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -269,17 +269,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Name_TX"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -289,7 +289,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a quantity of zero cannot be
         ' matched through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -297,7 +297,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero is accepted here, so "0" filters for positive quantities; the text is passed
         ' unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Qty_Sold_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Qty_Sold_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -306,17 +306,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Qty_Sold_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Qty_Sold_NR_IsNull()
-        m_DataQuery.AddCriteria("Qty_Sold_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Qty_Sold_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Qty_Sold_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Qty_Sold_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Qty_Sold_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -326,14 +326,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero unit price cannot be
         ' matched through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Price_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -342,17 +342,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Unit_Price_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Price_NR_IsNull()
-        m_DataQuery.AddCriteria("Unit_Price_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Unit_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Unit_Price_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Unit_Price_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Unit_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -360,7 +360,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -372,19 +372,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Tax_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -394,14 +394,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -411,17 +411,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Tax_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_IsNull()
-        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Tax_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -431,14 +431,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero percent cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Percent_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Percent_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Percent_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Percent_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Percent_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -447,17 +447,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Percent_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Percent_NR_IsNull()
-        m_DataQuery.AddCriteria("Percent_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Percent_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Percent_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Percent_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Percent_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -465,7 +465,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Scan_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -477,19 +477,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Scan_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Scan_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -499,14 +499,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -516,17 +516,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Scan_TX"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Scan_TX_IsNull()
-        m_DataQuery.AddCriteria("Scan_TX", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Scan_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Scan_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Scan_TX", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Scan_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -534,7 +534,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -546,19 +546,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -568,14 +568,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -585,17 +585,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ref_Sale_Dtl_CD"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Sale_Dtl_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -603,7 +603,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_ERRCRCT_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -615,19 +615,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_ERRCRCT_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ERRCRCT_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ERRCRCT_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -637,14 +637,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("ERRCRCT_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -654,17 +654,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "ERRCRCT_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_ERRCRCT_YN_IsNull()
-        m_DataQuery.AddCriteria("ERRCRCT_YN", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("ERRCRCT_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_ERRCRCT_YN_IsNotNull()
-        m_DataQuery.AddCriteria("ERRCRCT_YN", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("ERRCRCT_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -674,14 +674,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero value cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Calc_Qty_Sold", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Calc_Qty_Sold_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Calc_Qty_Sold", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Calc_Qty_Sold", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -690,17 +690,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Calc_Qty_Sold"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Calc_Qty_Sold_IsNull()
-        m_DataQuery.AddCriteria("Calc_Qty_Sold", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Calc_Qty_Sold", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Calc_Qty_Sold_IsNotNull()
-        m_DataQuery.AddCriteria("Calc_Qty_Sold", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Calc_Qty_Sold", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -711,7 +711,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' machine's regional settings. No TruncDate setting is passed;
         ' SetWhere_Sale_Dtl_DT_DateTrunc is the variant that sets it to True.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -735,7 +735,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                     .colname = "Sale_Dtl_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.RANGE
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -744,7 +744,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_Dtl_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EQ
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -760,7 +760,7 @@ Public Class V_SaleDtlSuspendQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_Dtl_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQ
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -771,7 +771,7 @@ Public Class V_SaleDtlSuspendQueryHelper
     ''' criterion. A default DateTime value is added as is. GT is strict.
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -779,14 +779,14 @@ Public Class V_SaleDtlSuspendQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Sale_Dtl_DT_IsNull()
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", String.Empty, "DateTime", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sale_Dtl_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", String.Empty, "DateTime", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -795,14 +795,14 @@ Public Class V_SaleDtlSuspendQueryHelper
     Public Sub SetWhere_POS_Sale_Dtl_ID_Equals(ByVal value As String)
         ' Zero, blank and non-numeric text add no criterion, so this cannot filter for a zero ID.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -811,17 +811,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "POS_Sale_Dtl_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_POS_Sale_Dtl_ID_IsNull()
-        m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_POS_Sale_Dtl_ID_IsNotNull()
-        m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -831,14 +831,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero old price cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Old_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Old_Price_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Old_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Old_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -847,17 +847,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Old_Price_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Old_Price_NR_IsNull()
-        m_DataQuery.AddCriteria("Old_Price_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Old_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Old_Price_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Old_Price_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Old_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -867,14 +867,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion; a zero parent ID cannot be matched
         ' here. Use IsNull for rows without a parent value.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -883,17 +883,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Parent_POS_Sale_Dtl_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_IsNull()
-        m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -903,14 +903,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion; a zero Return_ID cannot be matched
         ' here.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Return_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Return_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Return_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Return_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -919,17 +919,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Return_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Return_ID_IsNull()
-        m_DataQuery.AddCriteria("Return_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Return_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Return_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Return_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Return_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -937,7 +937,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Modifiers_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -949,19 +949,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Modifiers_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Modifiers_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Modifiers_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -971,14 +971,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -988,17 +988,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Modifiers_TX"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Modifiers_TX_IsNull()
-        m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Modifiers_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1006,7 +1006,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1018,19 +1018,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_POS_Discountable_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1040,14 +1040,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1057,17 +1057,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "POS_Discountable_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_IsNull()
-        m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1075,7 +1075,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1087,19 +1087,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Food_Stamps_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1109,14 +1109,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1126,17 +1126,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Food_Stamps_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_IsNull()
-        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1146,14 +1146,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so this cannot filter for a zero
         ' Dept_ID.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1162,17 +1162,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Dept_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Dept_ID_IsNull()
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Dept_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1182,14 +1182,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so this cannot filter for a zero
         ' Category_ID.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1198,17 +1198,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Category_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Category_ID_IsNull()
-        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Category_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1218,14 +1218,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so this cannot filter for a zero
         ' Sub_Category_ID.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1234,17 +1234,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Sub_Category_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_IsNull()
-        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Sub_Category_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1254,14 +1254,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero cost cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Cost_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1270,17 +1270,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Cost_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Cost_NR_IsNull()
-        m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Cost_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1290,14 +1290,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero price cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Reg_Sell_Price_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1306,17 +1306,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Reg_Sell_Price_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Reg_Sell_Price_NR_IsNull()
-        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Reg_Sell_Price_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1326,14 +1326,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero value cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_POS_Sale_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("POS_Sale_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("POS_Sale_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1342,17 +1342,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "POS_Sale_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_POS_Sale_NR_IsNull()
-        m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_POS_Sale_NR_IsNotNull()
-        m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1362,14 +1362,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero amount cannot be matched
         ' through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Dol_Sold_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Dol_Sold_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1378,17 +1378,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Dol_Sold_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Dol_Sold_NR_IsNull()
-        m_DataQuery.AddCriteria("Dol_Sold_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Dol_Sold_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Dol_Sold_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Dol_Sold_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Dol_Sold_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1396,7 +1396,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1408,19 +1408,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Account_Tx_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Account_Tx_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1430,14 +1430,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1447,17 +1447,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Account_Tx"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Account_Tx_IsNull()
-        m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Account_Tx_IsNotNull()
-        m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1465,7 +1465,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1477,19 +1477,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1499,14 +1499,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1516,17 +1516,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1536,7 +1536,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
             ' Parses with the current culture and passes no TruncDate setting;
             ' SetWhere_Creat_DT_DateTrunc is the truncating variant.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1557,7 +1557,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.RANGE
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -1565,7 +1565,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EQ
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1577,7 +1577,7 @@ Public Class V_SaleDtlSuspendQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQ
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1588,18 +1588,18 @@ Public Class V_SaleDtlSuspendQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1607,7 +1607,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1619,19 +1619,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1641,14 +1641,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1658,17 +1658,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Mod_BY"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1678,7 +1678,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
             ' Parses with the current culture and passes no TruncDate setting;
             ' SetWhere_Mod_DT_DateTrunc is the truncating variant.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1699,7 +1699,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.RANGE
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -1707,7 +1707,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EQ
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -1719,7 +1719,7 @@ Public Class V_SaleDtlSuspendQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQ
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1730,18 +1730,18 @@ Public Class V_SaleDtlSuspendQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1749,7 +1749,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1761,19 +1761,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1783,14 +1783,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1800,17 +1800,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1820,14 +1820,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so this cannot filter for a zero
         ' Store_ID.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1836,17 +1836,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Store_ID"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1856,14 +1856,14 @@ Public Class V_SaleDtlSuspendQueryHelper
         ' Zero, blank and non-numeric text add no criterion, so a zero extended price cannot be
         ' matched through this method.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ext_Price_NR_GreaterThan(ByVal value As String)
         ' Zero is accepted here, unlike Equals, and the text is passed unconverted.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+            m_DataQuery.AddCriteria("Ext_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -1872,17 +1872,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ext_Price_NR"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Ext_Price_NR_IsNull()
-        m_DataQuery.AddCriteria("Ext_Price_NR", String.Empty, "Decimal", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Ext_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ext_Price_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Ext_Price_NR", String.Empty, "Decimal", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Ext_Price_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1890,7 +1890,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1902,19 +1902,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Ref_Price_CD_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Price_CD_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1924,14 +1924,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1941,17 +1941,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Ref_Price_CD"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Price_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Ref_Price_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Ref_Price_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -1961,7 +1961,7 @@ Public Class V_SaleDtlSuspendQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value)) Then
             ' Parses with the current culture and passes no TruncDate setting;
             ' SetWhere_Trans_DT_DateTrunc is the truncating variant.
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1982,7 +1982,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.RANGE
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -1990,7 +1990,7 @@ Public Class V_SaleDtlSuspendQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.EQ
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -2002,7 +2002,7 @@ Public Class V_SaleDtlSuspendQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Trans_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.EQ
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2013,18 +2013,18 @@ Public Class V_SaleDtlSuspendQueryHelper
     ''' criterion.
     ''' </summary>
     Public Sub SetWhere_Trans_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Trans_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Trans_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Trans_DT_IsNull()
-        m_DataQuery.AddCriteria("Trans_DT", String.Empty, "DateTime", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Trans_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Trans_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Trans_DT", String.Empty, "DateTime", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Trans_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region
@@ -2032,7 +2032,7 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2044,19 +2044,19 @@ Public Class V_SaleDtlSuspendQueryHelper
 
     Public Sub SetWhere_Void_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Void_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2066,14 +2066,14 @@ Public Class V_SaleDtlSuspendQueryHelper
                 m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.CONTAINS, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing QueryOption also lands here, ahead of the "ENC" branch.
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EQ)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch, because String.Empty is caught by the "E" test.
-                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2083,17 +2083,17 @@ Public Class V_SaleDtlSuspendQueryHelper
         If values.Count > 0 Then
             With MyBase.DataQuery.NewQueryCriteria
                 .colname = "Void_YN"
-                .op = DataqueryOps.IN_LIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Void_YN_IsNull()
-        m_DataQuery.AddCriteria("Void_YN", String.Empty, "String", DataqueryOps.NULL_DATA)
+        m_DataQuery.AddCriteria("Void_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Void_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Void_YN", String.Empty, "String", DataqueryOps.NOT_NULL_DATA)
+        m_DataQuery.AddCriteria("Void_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region

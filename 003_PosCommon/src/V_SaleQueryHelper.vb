@@ -30,7 +30,7 @@ Public Class V_SaleQueryHelper
             ' subquery. The subquery criteria added below form that subquery's where clause.
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Sale_Dtl inner join upc on upc.item_id = sale_dtl.item_id"
@@ -40,7 +40,7 @@ Public Class V_SaleQueryHelper
             ' lines is for an item that carries this UPC.
             subQuerydqc1.colname = "UPC_TX"
             subQuerydqc1.value = value
-            subQuerydqc1.op = DataqueryOps.Equals
+            subQuerydqc1.op = DataqueryOps._Equals
 
             ' The criterion goes on the subquery's own list, not on m_DataQuery, so it narrows the
             ' inner select rather than the view.
@@ -60,7 +60,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Sale_Dtl"
@@ -70,7 +70,7 @@ Public Class V_SaleQueryHelper
             ' an IN on Sale_ID.
             subQuerydqc1.colname = "Item_ID"
             subQuerydqc1.value = value
-            subQuerydqc1.op = DataqueryOps.Equals
+            subQuerydqc1.op = DataqueryOps._Equals
 
             dqc1.NameSubQueryCriteria.Add(subQuerydqc1) 'Add subquery to current daq object
         End If
@@ -85,7 +85,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Sale_Dtl"
@@ -94,7 +94,7 @@ Public Class V_SaleQueryHelper
             ' One detail line at this unit price is enough for the whole sale to match.
             subQuerydqc1.colname = "Unit_Price_NR"
             subQuerydqc1.value = value
-            subQuerydqc1.op = DataqueryOps.Equals
+            subQuerydqc1.op = DataqueryOps._Equals
 
             dqc1.NameSubQueryCriteria.Add(subQuerydqc1) 'Add subquery to current daq object
         End If
@@ -110,7 +110,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Sale_Dtl"
@@ -121,7 +121,7 @@ Public Class V_SaleQueryHelper
             ' line and "0.999" does not.
             subQuerydqc1.colname = "ROUND((Qty_Sold_NR * Unit_Price_NR), 2)"
             subQuerydqc1.value = value
-            subQuerydqc1.op = DataqueryOps.Equals
+            subQuerydqc1.op = DataqueryOps._Equals
 
             dqc1.NameSubQueryCriteria.Add(subQuerydqc1) 'Add subquery to current daq object
         End If
@@ -141,7 +141,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Pymt"
@@ -151,7 +151,7 @@ Public Class V_SaleQueryHelper
             ' rounded or summed figure.
             subQuerydqc1.colname = "Amnt_NR"
             subQuerydqc1.value = value
-            subQuerydqc1.op = DataqueryOps.Equals
+            subQuerydqc1.op = DataqueryOps._Equals
 
             dqc1.NameSubQueryCriteria.Add(subQuerydqc1) 'Add subquery to current daq object
         End If
@@ -167,7 +167,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Pymt"
@@ -193,7 +193,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Pymt"
@@ -219,14 +219,14 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Pymt"
             'Start Query
             dqc1.StartParen = True
             ' The outer IN criterion opens a parenthesis and carries the OR condition.
-            dqc1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrDQCC
+            dqc1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
             Dim subQuerydqc1 As New DataQueryCriteria
             ' The document number is matched with Contains, so part of a document number is
@@ -238,10 +238,10 @@ Public Class V_SaleQueryHelper
 
             Dim subQuerydqc2 As DataQueryCriteria = DataQuery.NewQueryCriteria
             subQuerydqc2.colname = "Card_No_TX"
-            subQuerydqc2.op = DataqueryOps.Equals
+            subQuerydqc2.op = DataqueryOps._Equals
             subQuerydqc2.value = value
             subQuerydqc2.EndParen = True
-            subQuerydqc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AndDQCC
+            subQuerydqc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
     End Sub
     ''-------------------------------------------------------------------
@@ -258,7 +258,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select Sale_ID from Pymt"
@@ -285,7 +285,7 @@ Public Class V_SaleQueryHelper
 
                 Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
                 dqc1.colname = "Sale_ID"
-                dqc1.op = DataqueryOps.IN_List
+                dqc1.op = DataqueryOps.InQuery
 
                 'Create named subquery
                 dqc1.NamedSubQuery = "Select Sale_ID from Sale_Dtl"
@@ -315,7 +315,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "Select sale_dtl.sale_id from sale_dtl"
@@ -343,7 +343,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "select sale_id FROM Sale_Dtl"
@@ -352,7 +352,7 @@ Public Class V_SaleQueryHelper
             ' The department ID is compared as text with Equals and no numeric test.
             subQuerydqc1.colname = "Dept_ID"
             subQuerydqc1.value = value
-            subQuerydqc1.op = DataqueryOps.Equals
+            subQuerydqc1.op = DataqueryOps._Equals
 
             dqc1.NameSubQueryCriteria.Add(subQuerydqc1) 'Add subquery to current daq object
         End If
@@ -367,7 +367,7 @@ Public Class V_SaleQueryHelper
 
             Dim dqc1 As DataQueryCriteria = DataQuery.NewQueryCriteria  'IN list with subquery
             dqc1.colname = "Sale_ID"
-            dqc1.op = DataqueryOps.IN_List
+            dqc1.op = DataqueryOps.InQuery
 
             'Create named subquery
             dqc1.NamedSubQuery = "select sale_id FROM Sale_Dtl"
@@ -376,7 +376,7 @@ Public Class V_SaleQueryHelper
             ' Category_ID is compared with Equals on the text as given, with no numeric test.
             subQuerydqc1.colname = "Category_ID"
             subQuerydqc1.value = value
-            subQuerydqc1.op = DataqueryOps.Equals
+            subQuerydqc1.op = DataqueryOps._Equals
 
             dqc1.NameSubQueryCriteria.Add(subQuerydqc1) 'Add subquery to current daq object
 
@@ -400,7 +400,7 @@ Public Class V_SaleQueryHelper
             If CDbl(value) <> 0 Then
                 ' A numeric string outside Decimal's range, such as "1E30", passes IsNumeric and
                 ' CDbl but makes CDec throw OverflowException.
-                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -425,7 +425,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Sale_ID"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -441,7 +441,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Sale_ID, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Sale_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -455,7 +455,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' A store ID of zero is read as no filter, so "0" adds nothing.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -478,7 +478,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Store_ID"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -494,7 +494,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Store_ID, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -508,7 +508,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' A zero register number adds nothing, so register 0 cannot be searched with Equals.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -531,7 +531,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Reg_Num_NR"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -547,7 +547,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Reg_Num_NR, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Reg_Num_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Reg_Num_NR", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Reg_Num_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -561,7 +561,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' User ID zero is read as no filter.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -584,7 +584,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "User_ID"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -600,7 +600,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: User_ID, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_User_ID_IsNotNull()
-        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("User_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -614,7 +614,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' Zero adds nothing, so "0" cannot find invoice ID zero.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -637,7 +637,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Invoice_ID"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -653,7 +653,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Invoice_ID, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Invoice_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -667,7 +667,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' A POS sale number of zero adds nothing.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -690,7 +690,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "POS_Sale_NR"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -706,7 +706,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: POS_Sale_NR, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_POS_Sale_NR_IsNotNull()
-        m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("POS_Sale_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -720,7 +720,7 @@ Public Class V_SaleQueryHelper
         ' time becomes midnight, so Equals then matches only rows stored at exactly midnight. Use
         ' the DateTrunc setter for a whole day.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) = True Then
-            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''-------------------------------------------------------------------
@@ -744,7 +744,7 @@ Public Class V_SaleQueryHelper
                 daq.colname = "Trans_DT"
                 daq.value = CDate(StartValue)
                 daq.Endvalue = CDate(EndValue)
-                daq.op = DataqueryOps.InRange
+                daq.op = DataqueryOps.Between
                 ' TruncDate is passed through as given; it is True when called through the
                 ' two-argument form.
                 daq.TruncDate = TruncDateField
@@ -755,7 +755,7 @@ Public Class V_SaleQueryHelper
                     Dim daq As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     daq.colname = "Trans_DT"
                     daq.value = CDate(StartValue)
-                    daq.op = DataqueryOps.Equals
+                    daq.op = DataqueryOps._Equals
                     daq.TruncDate = TruncDateField
                     daq.DataType = "DateTime"
                 End If
@@ -773,7 +773,7 @@ Public Class V_SaleQueryHelper
             daq = m_DataQuery.NewQueryCriteria
             daq.colname = "Trans_DT"
             daq.value = CDate(value)
-            daq.op = DataqueryOps.Equals
+            daq.op = DataqueryOps._Equals
             daq.TruncDate = True
             daq.DataType = "DateTime"
         End If
@@ -808,7 +808,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column datetime: NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Trans_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Trans_DT", String.Empty, "DateTime", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Trans_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -821,7 +821,7 @@ Public Class V_SaleQueryHelper
         ' The date is parsed by the current culture, and a date with no time part compares as
         ' midnight.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) = True Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''-------------------------------------------------------------------
@@ -843,7 +843,7 @@ Public Class V_SaleQueryHelper
                 daq.colname = "Sale_DT"
                 daq.value = CDate(StartValue)
                 daq.Endvalue = CDate(EndValue)
-                daq.op = DataqueryOps.InRange
+                daq.op = DataqueryOps.Between
                 daq.TruncDate = TruncDateField
             Else
                 ' This branch is the start-only fallback when the end fails IsDate.
@@ -851,7 +851,7 @@ Public Class V_SaleQueryHelper
                     Dim daq As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     daq.colname = "Sale_DT"
                     daq.value = CDate(StartValue)
-                    daq.op = DataqueryOps.Equals
+                    daq.op = DataqueryOps._Equals
                     daq.TruncDate = TruncDateField
                     daq.DataType = "DateTime"
                 End If
@@ -870,7 +870,7 @@ Public Class V_SaleQueryHelper
             daq = m_DataQuery.NewQueryCriteria
             daq.colname = "Sale_DT"
             daq.value = CDate(value)
-            daq.op = DataqueryOps.Equals
+            daq.op = DataqueryOps._Equals
             daq.TruncDate = True
             daq.DataType = "DateTime"
         End If
@@ -903,7 +903,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column datetime: NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Sale_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -915,7 +915,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Void_YN_Equals(value As String)
         ' No True flag is passed, unlike EqualsNoCase, so this is the plain Equals form.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -957,7 +957,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is the same Equals op as SetWhere_Void_YN_Equals but with the case-insensitive
             ' flag.
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -977,13 +977,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -996,7 +996,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Void_YN"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1012,7 +1012,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Void_YN, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Void_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Void_YN", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Void_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1027,7 +1027,7 @@ Public Class V_SaleQueryHelper
             ' A zero total adds nothing, so zero-total sales cannot be found through Equals. A
             ' numeric string beyond Decimal's range makes CDec throw.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Total_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1050,7 +1050,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Total_NR"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1066,7 +1066,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Total_NR, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Total_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Total_NR", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Total_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1079,7 +1079,7 @@ Public Class V_SaleQueryHelper
         ' The date is parsed by the current culture; the time part, or midnight if none is given,
         ' is kept.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) = True Then
-            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_Complete_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''-------------------------------------------------------------------
@@ -1101,7 +1101,7 @@ Public Class V_SaleQueryHelper
                 daq.colname = "Trans_Complete_DT"
                 daq.value = CDate(StartValue)
                 daq.Endvalue = CDate(EndValue)
-                daq.op = DataqueryOps.InRange
+                daq.op = DataqueryOps.Between
                 daq.TruncDate = TruncDateField
             Else
                 ' This is the start-only fallback, with TruncDate as passed in.
@@ -1109,7 +1109,7 @@ Public Class V_SaleQueryHelper
                     Dim daq As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     daq.colname = "Trans_Complete_DT"
                     daq.value = CDate(StartValue)
-                    daq.op = DataqueryOps.Equals
+                    daq.op = DataqueryOps._Equals
                     daq.TruncDate = TruncDateField
                     daq.DataType = "DateTime"
                 End If
@@ -1127,7 +1127,7 @@ Public Class V_SaleQueryHelper
             daq = m_DataQuery.NewQueryCriteria
             daq.colname = "Trans_Complete_DT"
             daq.value = CDate(value)
-            daq.op = DataqueryOps.Equals
+            daq.op = DataqueryOps._Equals
             daq.TruncDate = True
             daq.DataType = "DateTime"
         End If
@@ -1161,7 +1161,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column datetime: NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Trans_Complete_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Trans_Complete_DT", String.Empty, "DateTime", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Trans_Complete_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1173,7 +1173,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Trans_UID_Equals(value As String)
         ' The case-sensitive form, since no True flag is passed.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1214,7 +1214,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Trans_UID_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1232,13 +1232,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Trans_UID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1251,7 +1251,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Trans_UID"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1267,7 +1267,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Trans_UID, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Trans_UID_IsNotNull()
-        m_DataQuery.AddCriteria("Trans_UID", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Trans_UID", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1279,7 +1279,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         ' Case-sensitive Equals; no True flag is passed.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1320,7 +1320,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1339,13 +1339,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1358,7 +1358,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Creat_BY"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1374,7 +1374,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Creat_BY, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1386,7 +1386,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         ' The date is parsed by the current culture, with midnight when no time is given.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) = True Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''-------------------------------------------------------------------
@@ -1407,7 +1407,7 @@ Public Class V_SaleQueryHelper
                 daq.colname = "Creat_DT"
                 daq.value = CDate(StartValue)
                 daq.Endvalue = CDate(EndValue)
-                daq.op = DataqueryOps.InRange
+                daq.op = DataqueryOps.Between
                 daq.TruncDate = TruncDateField
             Else
                 ' This is the start-only fallback, with TruncDate as passed in.
@@ -1415,7 +1415,7 @@ Public Class V_SaleQueryHelper
                     Dim daq As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     daq.colname = "Creat_DT"
                     daq.value = CDate(StartValue)
-                    daq.op = DataqueryOps.Equals
+                    daq.op = DataqueryOps._Equals
                     daq.TruncDate = TruncDateField
                     daq.DataType = "DateTime"
                 End If
@@ -1433,7 +1433,7 @@ Public Class V_SaleQueryHelper
             daq = m_DataQuery.NewQueryCriteria
             daq.colname = "Creat_DT"
             daq.value = CDate(value)
-            daq.op = DataqueryOps.Equals
+            daq.op = DataqueryOps._Equals
             daq.TruncDate = True
             daq.DataType = "DateTime"
         End If
@@ -1466,7 +1466,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column datetime: NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1478,7 +1478,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         ' Case-sensitive Equals; no True flag is passed.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1519,7 +1519,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1537,13 +1537,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1556,7 +1556,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Mod_BY"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1572,7 +1572,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Mod_BY, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1584,7 +1584,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         ' The date is parsed by the current culture; text with no time compares as midnight.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsDate(value) = True Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''-------------------------------------------------------------------
@@ -1605,7 +1605,7 @@ Public Class V_SaleQueryHelper
                 daq.colname = "Mod_DT"
                 daq.value = CDate(StartValue)
                 daq.Endvalue = CDate(EndValue)
-                daq.op = DataqueryOps.InRange
+                daq.op = DataqueryOps.Between
                 daq.TruncDate = TruncDateField
             Else
                 ' This is the start-only fallback when the end fails IsDate.
@@ -1613,7 +1613,7 @@ Public Class V_SaleQueryHelper
                     Dim daq As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     daq.colname = "Mod_DT"
                     daq.value = CDate(StartValue)
-                    daq.op = DataqueryOps.Equals
+                    daq.op = DataqueryOps._Equals
                     daq.TruncDate = TruncDateField
                     daq.DataType = "DateTime"
                 End If
@@ -1631,7 +1631,7 @@ Public Class V_SaleQueryHelper
             daq = m_DataQuery.NewQueryCriteria
             daq.colname = "Mod_DT"
             daq.value = CDate(value)
-            daq.op = DataqueryOps.Equals
+            daq.op = DataqueryOps._Equals
             daq.TruncDate = True
             daq.DataType = "DateTime"
         End If
@@ -1664,7 +1664,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column datetime: NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1676,7 +1676,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         ' Case-sensitive Equals, so the stored flag must match exactly.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1717,7 +1717,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1735,13 +1735,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1754,7 +1754,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Activ_YN"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1770,7 +1770,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Activ_YN, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1782,7 +1782,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Cust_Info_TX_Equals(value As String)
         ' Case-sensitive Equals on the whole customer text.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1823,7 +1823,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Cust_Info_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1841,13 +1841,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1860,7 +1860,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Cust_Info_TX"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1876,7 +1876,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Cust_Info_TX, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Cust_Info_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_Info_TX", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Cust_Info_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1890,7 +1890,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' Zero adds nothing, so ItemNum zero cannot be searched with Equals.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("ItemNum", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemNum", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1913,7 +1913,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "ItemNum"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1929,7 +1929,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: ItemNum, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_ItemNum_IsNotNull()
-        m_DataQuery.AddCriteria("ItemNum", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("ItemNum", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1943,7 +1943,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' A zero item total adds nothing, and a value beyond Decimal's range makes CDec throw.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("ItemTotal", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemTotal", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1966,7 +1966,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "ItemTotal"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -1982,7 +1982,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: ItemTotal, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_ItemTotal_IsNotNull()
-        m_DataQuery.AddCriteria("ItemTotal", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("ItemTotal", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -1996,7 +1996,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' A zero sale total adds nothing, so zero-total sales cannot be found through Equals.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("SaleTotal", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SaleTotal", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2019,7 +2019,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "SaleTotal"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2035,7 +2035,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: SaleTotal, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_SaleTotal_IsNotNull()
-        m_DataQuery.AddCriteria("SaleTotal", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("SaleTotal", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -2049,7 +2049,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' A user ID of zero is read as no filter.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2072,7 +2072,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Users_UserID"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2088,7 +2088,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Users_UserID, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Users_UserID_IsNotNull()
-        m_DataQuery.AddCriteria("Users_UserID", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Users_UserID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -2102,7 +2102,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' A customer ID of zero adds nothing, so "0" never narrows the search.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2125,7 +2125,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Cust_ID"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2141,7 +2141,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Cust_ID, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -2153,7 +2153,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Card_No_TX_Equals(value As String)
         ' Case-sensitive Equals on the full card text.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2194,7 +2194,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Card_No_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2212,13 +2212,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2231,7 +2231,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Card_No_TX"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2247,7 +2247,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Card_No_TX, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Card_No_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Card_No_TX", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Card_No_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -2259,7 +2259,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_FullName_Equals(value As String)
         ' Case-sensitive Equals on the whole name.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2300,7 +2300,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_FullName_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2318,13 +2318,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2337,7 +2337,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "FullName"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2353,7 +2353,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: FullName, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_FullName_IsNotNull()
-        m_DataQuery.AddCriteria("FullName", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("FullName", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -2365,7 +2365,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Sale_Sts_CD_Equals(value As String)
         ' Case-sensitive Equals on the status code.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2407,7 +2407,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Sale_Sts_CD_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2425,13 +2425,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sale_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2444,7 +2444,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Sale_Sts_CD"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2460,7 +2460,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Sale_Sts_CD, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Sale_Sts_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_Sts_CD", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Sale_Sts_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -2475,7 +2475,7 @@ Public Class V_SaleQueryHelper
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso IsNumeric(value) Then
             ' Zero adds nothing, and a value beyond Decimal's range makes CDec throw.
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("StoreName", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("StoreName", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2498,7 +2498,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "StoreName"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2514,7 +2514,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: StoreName, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_StoreName_IsNotNull()
-        m_DataQuery.AddCriteria("StoreName", String.Empty, "Decimal", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("StoreName", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 
@@ -2526,7 +2526,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Store_Number_TX_Equals(value As String)
         ' Case-sensitive Equals on the store number text, with no numeric test.
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2567,7 +2567,7 @@ Public Class V_SaleQueryHelper
     Public Sub SetWhere_Store_Number_TX_EqualsNoCase(value As String)
         If Not value Is Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
             ' This is Equals with the case-insensitive flag.
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2585,13 +2585,13 @@ Public Class V_SaleQueryHelper
             If QueryOption = "C" Then 'CONTAINS
                 m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then 'EQUALS
-                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then 'STARTS WITH
                 m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then 'ENDS WITH
                 m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then 'EQUALS No Case
-                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Store_Number_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2604,7 +2604,7 @@ Public Class V_SaleQueryHelper
         If values.Count > 0 Then
             Dim sdqc As DataQueryCriteria = DataQuery.NewQueryCriteria
             sdqc.colname = "Store_Number_TX"
-            sdqc.op = DataqueryOps.IN_List
+            sdqc.op = DataqueryOps.InQuery
             sdqc.StaticInValues = values
         End If
     End Sub
@@ -2620,7 +2620,7 @@ Public Class V_SaleQueryHelper
     ''-- Description: Sets the where criteria for the column: Store_Number_TX, the corresponding OP is NotNull
     ''-------------------------------------------------------------------
     Public Sub SetWhere_Store_Number_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Number_TX", String.Empty, "String", DataqueryOps.NotNull)
+        m_DataQuery.AddCriteria("Store_Number_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 

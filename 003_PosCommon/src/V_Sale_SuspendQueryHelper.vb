@@ -27,7 +27,7 @@ Public Class V_Sale_SuspendQueryHelper
             ' found here, though IN_List accepts "0". "12.0" becomes 12D. IsNumeric also
             ' accepts text such as "1E30", which passes the zero test and then throws
             ' OverflowException in CDec because Decimal cannot hold it.
-            m_DataQuery.AddCriteria(ColumnAlias_Sale_ID, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Sale_ID, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -57,7 +57,7 @@ Public Class V_Sale_SuspendQueryHelper
             ' This criterion comes from DataQuery.NewQueryCriteria rather than AddCriteria.
             ' Only column, operator and list are set on it, with no DataType.
             qc.colname = ColumnAlias_Sale_ID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' List entries are not trimmed or checked: blanks, zeros and non-numeric text go
             ' in as given. A Nothing list throws NullReferenceException at the Count test; an
             ' empty list adds nothing.
@@ -102,7 +102,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero counts as blank, so Store_ID 0 is reachable only through IN_List. An
             ' IsNumeric value too large for Decimal throws OverflowException in CDec.
-            m_DataQuery.AddCriteria(ColumnAlias_Store_ID, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Store_ID, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -130,7 +130,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Built through NewQueryCriteria with only column, operator and list set.
             qc.colname = ColumnAlias_Store_ID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries go in unchecked; a Nothing list throws at the Count test, an empty one
             ' adds nothing.
             qc.StaticInValues = values
@@ -173,7 +173,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A zero register number is treated as blank and adds nothing; CDec can throw
             ' OverflowException for IsNumeric text beyond the Decimal range.
-            m_DataQuery.AddCriteria(ColumnAlias_Reg_Num_NR, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Reg_Num_NR, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -200,7 +200,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set on this criterion.
             qc.colname = ColumnAlias_Reg_Num_NR
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' No checks on entries; a Nothing list throws, an empty list adds nothing.
             qc.StaticInValues = values
         End If
@@ -241,7 +241,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero is dropped as blank, so User_ID 0 cannot be matched through Equals; IN_List
             ' accepts it.
-            m_DataQuery.AddCriteria(ColumnAlias_User_ID, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_User_ID, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -268,7 +268,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Criterion from NewQueryCriteria, with no DataType set.
             qc.colname = ColumnAlias_User_ID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws at the Count test.
             qc.StaticInValues = values
         End If
@@ -309,7 +309,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero is dropped as blank. "7.0" becomes 7D, and IsNumeric text beyond the
             ' Decimal range throws in CDec.
-            m_DataQuery.AddCriteria(ColumnAlias_POS_Sale_NR, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_POS_Sale_NR, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -336,7 +336,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set.
             qc.colname = ColumnAlias_POS_Sale_NR
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws, an empty list adds nothing.
             qc.StaticInValues = values
         End If
@@ -378,7 +378,7 @@ Public Class V_Sale_SuspendQueryHelper
             ' IsDate and CDate read the text by the current culture, so day/month text can
             ' resolve to a different date on another locale. TruncDate is not set here, unlike
             ' DateTrunc and the Range overloads.
-            m_DataQuery.AddCriteria(ColumnAlias_Trans_DT, CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Trans_DT, CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -425,7 +425,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Trans_DT
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -445,7 +445,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Trans_DT
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             ' TruncDate is forced on here, whatever the Range overloads would pass, so this
             ' asks for a date-only comparison.
             qc.TruncDate = True
@@ -508,7 +508,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' The text is read by the current culture; TruncDate is not set here, unlike
             ' DateTrunc.
-            m_DataQuery.AddCriteria(ColumnAlias_Sale_DT, CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Sale_DT, CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -549,7 +549,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Sale_DT
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -569,7 +569,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Sale_DT
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -624,7 +624,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -666,7 +666,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -690,7 +690,7 @@ Public Class V_Sale_SuspendQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact match without the trailing case flag, the same call
                 ' SetWhere_Void_YN_Equals makes.
-                m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' Only upper-case codes are compared here; "SW" and "EW" each differ from "E"
                 ' by a prefix letter, so the full string must match.
@@ -700,7 +700,7 @@ Public Class V_Sale_SuspendQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' An empty QueryOption is already caught by the "E" test above, so only "ENC"
                 ' reaches this branch.
-                m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Void_YN, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -717,7 +717,7 @@ Public Class V_Sale_SuspendQueryHelper
             ' The string list is sent as given, with no DataType and no ignore-case flag, so
             ' entries must match the stored case and spacing.
             qc.colname = ColumnAlias_Void_YN
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' A Nothing list throws NullReferenceException at the Count test; an empty list
             ' adds nothing.
             qc.StaticInValues = values
@@ -760,7 +760,7 @@ Public Class V_Sale_SuspendQueryHelper
             ' A total of exactly 0 counts as blank and adds nothing; IN_List with "0" reaches
             ' those rows. "-3" is kept because only zero is dropped, and "12.50" becomes
             ' 12.5D.
-            m_DataQuery.AddCriteria(ColumnAlias_Total_NR, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Total_NR, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -789,7 +789,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Criterion built through NewQueryCriteria with column, operator and list only.
             qc.colname = ColumnAlias_Total_NR
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are not checked, so "0" and non-numeric text are passed as given; a
             ' Nothing list throws at the Count test.
             qc.StaticInValues = values
@@ -831,7 +831,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Parsed by the current culture; TruncDate is not set, so this is not the
             ' date-only match DateTrunc asks for.
-            m_DataQuery.AddCriteria(ColumnAlias_Trans_Complete_DT, CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Trans_Complete_DT, CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -871,7 +871,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Trans_Complete_DT
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -890,7 +890,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Trans_Complete_DT
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -946,7 +946,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Trans_UID_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -988,7 +988,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Trans_UID_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1006,7 +1006,7 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The "E" path is the only one without the trailing case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -1014,7 +1014,7 @@ Public Class V_Sale_SuspendQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Empty QueryOption never gets here because the "E" test above takes it; only
                 ' "ENC" does.
-                m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Trans_UID, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1030,7 +1030,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Built through NewQueryCriteria without DataType or case flag.
             qc.colname = ColumnAlias_Trans_UID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are not trimmed; a Nothing list throws at the Count test, an empty list
             ' adds nothing.
             qc.StaticInValues = values
@@ -1069,7 +1069,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1111,7 +1111,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1129,14 +1129,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact match without the case flag, like SetWhere_Creat_BY_Equals.
-                m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Empty is taken by the "E" test first, so this branch runs only for "ENC".
-                m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Creat_BY, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1152,7 +1152,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set; no case flag.
             qc.colname = ColumnAlias_Creat_BY
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Unchecked entries; a Nothing list throws, an empty one adds nothing.
             qc.StaticInValues = values
         End If
@@ -1191,7 +1191,7 @@ Public Class V_Sale_SuspendQueryHelper
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Culture-dependent parse; no TruncDate, unlike DateTrunc.
-            m_DataQuery.AddCriteria(ColumnAlias_Creat_DT, CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Creat_DT, CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1231,7 +1231,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Creat_DT
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -1250,7 +1250,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Creat_DT
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -1305,7 +1305,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1347,7 +1347,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1365,14 +1365,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The only branch without the trailing case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC"; empty was already taken by the "E" test.
-                m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Mod_BY, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1388,7 +1388,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Criterion has no DataType or case flag set.
             qc.colname = ColumnAlias_Mod_BY
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are not trimmed or checked; a Nothing list throws.
             qc.StaticInValues = values
         End If
@@ -1427,7 +1427,7 @@ Public Class V_Sale_SuspendQueryHelper
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Parsed by the current culture; TruncDate is not set here.
-            m_DataQuery.AddCriteria(ColumnAlias_Mod_DT, CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Mod_DT, CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1466,7 +1466,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Mod_DT
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -1485,7 +1485,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Mod_DT
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -1541,7 +1541,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1583,7 +1583,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1601,14 +1601,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact match without the case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Runs only for "ENC"; empty is already handled by the "E" test.
-                m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Activ_YN, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1624,7 +1624,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' No DataType or case flag is set on this criterion.
             qc.colname = ColumnAlias_Activ_YN
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws at the Count test, an empty list adds
             ' nothing.
             qc.StaticInValues = values
@@ -1665,7 +1665,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero counts as blank, so Invoice_ID 0 is reachable only through IN_List. CDec
             ' throws OverflowException for IsNumeric text beyond the Decimal range.
-            m_DataQuery.AddCriteria(ColumnAlias_Invoice_ID, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Invoice_ID, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1692,7 +1692,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set.
             qc.colname = ColumnAlias_Invoice_ID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws, an empty list adds nothing.
             qc.StaticInValues = values
         End If
@@ -1731,7 +1731,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Cust_Info_TX_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1773,7 +1773,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Cust_Info_TX_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1791,14 +1791,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact match without the case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches here because empty is caught by the "E" test.
-                m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Cust_Info_TX, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1814,7 +1814,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' No DataType or case flag is set.
             qc.colname = ColumnAlias_Cust_Info_TX
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are used as given; a Nothing list throws.
             qc.StaticInValues = values
         End If
@@ -1854,7 +1854,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero is dropped as blank; "5.0" becomes 5D. IsNumeric text beyond the Decimal
             ' range throws in CDec.
-            m_DataQuery.AddCriteria(ColumnAlias_ItemNum, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_ItemNum, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1881,7 +1881,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set.
             qc.colname = ColumnAlias_ItemNum
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws at the Count test.
             qc.StaticInValues = values
         End If
@@ -1920,7 +1920,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Order_No_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1962,7 +1962,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Order_No_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -1980,14 +1980,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The only branch sent without the trailing case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches here; empty is handled by "E".
-                m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Order_No, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2003,7 +2003,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Criterion carries no DataType or case flag.
             qc.colname = ColumnAlias_Order_No
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are not trimmed; a Nothing list throws, an empty list adds nothing.
             qc.StaticInValues = values
         End If
@@ -2043,7 +2043,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' An item total of exactly 0 is treated as blank and adds nothing; "-2.5" is kept
             ' and becomes -2.5D.
-            m_DataQuery.AddCriteria(ColumnAlias_ItemTotal, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_ItemTotal, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2071,7 +2071,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set.
             qc.colname = ColumnAlias_ItemTotal
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked, so "0" works here though Equals drops it; a Nothing list
             ' throws.
             qc.StaticInValues = values
@@ -2113,7 +2113,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A sale total of 0 adds no condition through Equals, so IN_List with "0" is the
             ' way to reach it. "19.90" becomes 19.9D.
-            m_DataQuery.AddCriteria(ColumnAlias_SaleTotal, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_SaleTotal, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2140,7 +2140,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Built with column, operator and list only.
             qc.colname = ColumnAlias_SaleTotal
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws at the Count test.
             qc.StaticInValues = values
         End If
@@ -2181,7 +2181,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero is dropped as blank; CDec throws for IsNumeric text beyond the Decimal
             ' range.
-            m_DataQuery.AddCriteria(ColumnAlias_Users_UserID, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Users_UserID, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2208,7 +2208,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set.
             qc.colname = ColumnAlias_Users_UserID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws, an empty list adds nothing.
             qc.StaticInValues = values
         End If
@@ -2248,7 +2248,7 @@ Public Class V_Sale_SuspendQueryHelper
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero is dropped as blank, so Cust_ID 0 is reachable only through IN_List.
-            m_DataQuery.AddCriteria(Vschema_ColumnAlias_Cust_ID, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(Vschema_ColumnAlias_Cust_ID, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2275,7 +2275,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' No DataType is set on this criterion.
             qc.colname = Vschema_ColumnAlias_Cust_ID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws.
             qc.StaticInValues = values
         End If
@@ -2314,7 +2314,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Card_No_TX_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -2356,7 +2356,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -2374,14 +2374,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact match without the trailing case flag.
-                m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Reached only for "ENC"; empty was taken by the "E" test.
-                m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(Vschema_ColumnAlias_Card_No_TX, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2397,7 +2397,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' No DataType or case flag is set.
             qc.colname = Vschema_ColumnAlias_Card_No_TX
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are used as given; a Nothing list throws at the Count test.
             qc.StaticInValues = values
         End If
@@ -2435,7 +2435,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -2477,7 +2477,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -2495,14 +2495,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The only branch without the case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" gets here; empty is handled by "E".
-                m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_FullName, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2518,7 +2518,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Criterion has no DataType or case flag.
             qc.colname = ColumnAlias_FullName
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are not trimmed or checked; a Nothing list throws.
             qc.StaticInValues = values
         End If
@@ -2556,7 +2556,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Sale_Sts_CD_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -2598,7 +2598,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Sale_Sts_CD_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -2616,14 +2616,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact match without the case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches here because empty is caught by "E".
-                m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Sale_Sts_CD, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2639,7 +2639,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set.
             qc.colname = ColumnAlias_Sale_Sts_CD
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws, an empty list adds nothing.
             qc.StaticInValues = values
         End If
@@ -2678,7 +2678,7 @@ Public Class V_Sale_SuspendQueryHelper
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' Parsed by the current culture; no TruncDate is set here.
-            m_DataQuery.AddCriteria(ColumnAlias_Paid_DT, CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Paid_DT, CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2718,7 +2718,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Paid_DT
             qc.value = CDate(StartValue)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -2737,7 +2737,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = ColumnAlias_Paid_DT
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -2796,7 +2796,7 @@ Public Class V_Sale_SuspendQueryHelper
             ' StoreName is filtered as a Decimal with the same numeric checks as the ID
             ' columns. Text that fails IsNumeric, such as a letter-based name, adds nothing,
             ' and zero is dropped as blank.
-            m_DataQuery.AddCriteria(ColumnAlias_StoreName, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_StoreName, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2825,7 +2825,7 @@ Public Class V_Sale_SuspendQueryHelper
             ' List entries for StoreName are not checked against the numeric rule the Equals
             ' and GreaterThan methods apply.
             qc.colname = ColumnAlias_StoreName
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' A Nothing list throws at the Count test; an empty list adds nothing.
             qc.StaticInValues = values
         End If
@@ -2866,7 +2866,7 @@ Public Class V_Sale_SuspendQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero counts as blank, so ResumeSale_ID 0 cannot be matched through Equals;
             ' IN_List accepts it.
-            m_DataQuery.AddCriteria(ColumnAlias_ResumeSale_ID, CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_ResumeSale_ID, CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2893,7 +2893,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' Only column, operator and list are set.
             qc.colname = ColumnAlias_ResumeSale_ID
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries unchecked; a Nothing list throws at the Count test.
             qc.StaticInValues = values
         End If
@@ -2932,7 +2932,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Store_Number_TX_Equals(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -2974,7 +2974,7 @@ Public Class V_Sale_SuspendQueryHelper
     Public Sub SetWhere_Store_Number_TX_EqualsNoCase(ByVal value As String)
         'Make sure Value is present
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then _
-            m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -2992,14 +2992,14 @@ Public Class V_Sale_SuspendQueryHelper
                 m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Exact match without the case flag.
-                m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only "ENC" reaches this branch; empty is taken by "E".
-                m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria(ColumnAlias_Store_Number_TX, value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -3015,7 +3015,7 @@ Public Class V_Sale_SuspendQueryHelper
             Dim qc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             ' No DataType or case flag is set.
             qc.colname = ColumnAlias_Store_Number_TX
-            qc.op = GalriVik.DataqueryOps.InList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' Entries are used as given; a Nothing list throws, an empty list adds nothing.
             qc.StaticInValues = values
         End If

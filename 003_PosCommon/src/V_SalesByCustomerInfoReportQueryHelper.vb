@@ -17,7 +17,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Cust_Info_TX_Equals(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Cust_Info_TX_Contains(value As String)
@@ -44,7 +44,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Cust_Info_TX_EqualsNoCase(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -58,13 +58,13 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_Info_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -77,7 +77,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Cust_Info_TX"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -99,7 +99,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         ' cannot be used to find rows equal to zero. The zero test uses CDbl, but the stored value
         ' is CDec.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(value As String)
@@ -116,7 +116,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Store_ID"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -133,7 +133,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
 
         ' As with Store_ID, zero adds nothing, so a zero amount cannot be matched with Equals.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dol_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Dol_Sold_NR_GreaterThan(value As String)
@@ -148,7 +148,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Dol_Sold_NR"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -168,7 +168,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Name_TX_Equals(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -192,7 +192,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -205,13 +205,13 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -220,7 +220,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Name_TX"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -238,7 +238,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         ' IsDate and CDate parse using the current culture, so a day-month string can mean a
         ' different date on a machine with other settings. Text that does not parse adds nothing.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsDate(value) = False Then Exit Sub
-        m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
     ''' <summary>
@@ -261,7 +261,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
                 .colname = "Sale_Dtl_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.Range
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
@@ -269,7 +269,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_Dtl_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -287,7 +287,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Sale_Dtl_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -323,7 +323,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
 
         ' Zero adds nothing, so Sale_ID 0 cannot be matched with Equals.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Sale_ID_GreaterThan(value As String)
@@ -338,7 +338,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Sale_ID"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -357,7 +357,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(value As String)
@@ -381,7 +381,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -393,13 +393,13 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -408,7 +408,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Ref_Sale_Dtl_CD"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -425,7 +425,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
 
         ' Zero adds nothing, so rows with a zero quantity cannot be found through Equals.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Qty_Sold_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Qty_Sold_NR_GreaterThan(value As String)
@@ -440,7 +440,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Qty_Sold_NR"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -457,7 +457,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
 
         ' Zero adds nothing, so a zero extended price cannot be matched here.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ext_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Ext_Price_NR_GreaterThan(value As String)
@@ -472,7 +472,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Ext_Price_NR"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -489,7 +489,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
 
         ' Zero adds nothing, so Dept_ID 0 cannot be matched with Equals.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(value As String)
@@ -504,7 +504,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Dept_ID"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 
@@ -523,7 +523,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Weight_Status_CD_Equals(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals)
 
     End Sub
     Public Sub SetWhere_Weight_Status_CD_Contains(value As String)
@@ -547,7 +547,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
     Public Sub SetWhere_Weight_Status_CD_EqualsNoCase(value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals, True)
 
     End Sub
     ''' <summary>
@@ -559,13 +559,13 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Weight_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -574,7 +574,7 @@ Public Class V_SalesByCustomerInfoReportQueryHelper
         If values.Count > 0 Then
             Dim q = Me.DataQuery.NewQueryCriteria
             q.colname = "Weight_Status_CD"
-            q.op = DataqueryOps.InList
+            q.op = DataqueryOps.InQuery
             q.StaticInValues = values
         End If
 

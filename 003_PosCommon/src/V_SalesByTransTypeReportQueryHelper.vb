@@ -18,7 +18,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         ' Trim.
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Trans_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -35,7 +35,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Trans_ID"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -47,7 +47,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     End Sub
     Public Sub SetWhere_Trans_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Trans_Name_TX_Contains(ByVal value As String)
@@ -73,7 +73,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Trans_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -85,13 +85,13 @@ Public Class V_SalesByTransTypeReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Trans_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -99,7 +99,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Trans_Name_TX"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -111,7 +111,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     End Sub
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Name_TX_Contains(ByVal value As String)
@@ -131,7 +131,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     End Sub
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -142,13 +142,13 @@ Public Class V_SalesByTransTypeReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -156,7 +156,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Dept_Name_TX"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -172,7 +172,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     Public Sub SetWhere_Dol_Sold_NR_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dol_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dol_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dol_Sold_NR_GreaterThan(ByVal value As String)
@@ -185,7 +185,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Dol_Sold_NR"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -197,7 +197,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -217,7 +217,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -228,13 +228,13 @@ Public Class V_SalesByTransTypeReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -242,7 +242,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Name_TX"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -260,7 +260,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     Public Sub SetWhere_Sale_Dtl_DT_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -284,14 +284,14 @@ Public Class V_SalesByTransTypeReportQueryHelper
                 obj.colname = "Sale_Dtl_DT"
                 obj.value = CDate(StartValue)
                 obj.Endvalue = CDate(EndValue)
-                obj.op = DataqueryOps.BetweenTwoValue
+                obj.op = DataqueryOps.Between
                 obj.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
                 Dim obj As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 obj.colname = "Sale_Dtl_DT"
                 obj.value = CDate(StartValue)
-                obj.op = DataqueryOps.Equals
+                obj.op = DataqueryOps._Equals
                 obj.TruncDate = TruncDateField
                 obj.DataType = "DateTime"
             End If
@@ -306,7 +306,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
             Dim obj As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             obj.colname = "Sale_Dtl_DT"
             obj.value = CDate(value)
-            obj.op = DataqueryOps.Equals
+            obj.op = DataqueryOps._Equals
             obj.TruncDate = True
             obj.DataType = "DateTime"
         End If
@@ -338,7 +338,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sale_ID_GreaterThan(ByVal value As String)
@@ -351,7 +351,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Sale_ID"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -367,7 +367,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -380,7 +380,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Store_ID"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -392,7 +392,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(ByVal value As String)
@@ -412,7 +412,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -423,13 +423,13 @@ Public Class V_SalesByTransTypeReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -437,7 +437,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Ref_Sale_Dtl_CD"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -454,7 +454,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     Public Sub SetWhere_Qty_Sold_NR_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_Sold_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Qty_Sold_NR_GreaterThan(ByVal value As String)
@@ -467,7 +467,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Qty_Sold_NR"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -483,7 +483,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     Public Sub SetWhere_Ext_Price_NR_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ext_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ext_Price_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ext_Price_NR_GreaterThan(ByVal value As String)
@@ -496,7 +496,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Ext_Price_NR"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub
@@ -512,7 +512,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim)) _
         AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -525,7 +525,7 @@ Public Class V_SalesByTransTypeReportQueryHelper
         If values.Count > 0 Then
             Dim obj As DataQueryCriteria = DataQuery.NewQueryCriteria()
             obj.colname = "Dept_ID"
-            obj.op = DataqueryOps.ContainedIn
+            obj.op = DataqueryOps.InQuery
             obj.StaticInValues = values
         End If
     End Sub

@@ -20,7 +20,7 @@ Partial Public Class V_SalesQueryHelper
         'Exclude from Report YN is Or Is Null
         Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         DQC1.colname = "exclude_from_report_yn"
-        DQC1.op = DataqueryOps.Equals
+        DQC1.op = DataqueryOps._Equals
         ' value is not checked for Nothing or blank here, unlike the single-criterion methods.
         ' Whatever is passed goes into the Equals criterion as given.
         DQC1.value = value
@@ -28,7 +28,7 @@ Partial Public Class V_SalesQueryHelper
         ' Or so it does not combine with the other conditions of the query, and neither can be
         ' dropped alone.
         DQC1.StartParen = True
-        DQC1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrElse
+        DQC1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         Dim DQC2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         DQC2.colname = "exclude_from_report_yn"
         ' IsNull compares no value, so none is set on this criterion. It also closes the group.
@@ -46,32 +46,32 @@ Partial Public Class V_SalesQueryHelper
     Public Sub SetWhere_Ref_Item_CD_IN_List(ByVal value1 As String, Optional ByVal value2 As String = Nothing, Optional ByVal value3 As String = Nothing)
         Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         DQC1.colname = "Ref_Item_CD"
-        DQC1.op = DataqueryOps.Equals
+        DQC1.op = DataqueryOps._Equals
         ' value1 is not checked. Nothing or a blank string still adds an Equals criterion.
         DQC1.value = value1
         ' The group opens only when a second code exists. A single code therefore never leaves a
         ' StartParen without a matching EndParen.
         If value2 IsNot Nothing Then
             DQC1.StartParen = True
-            DQC1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrElse
+            DQC1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End If
         ' Two codes: the second criterion closes the group and carries no OrElse, because nothing
         ' follows it inside the group.
         If value2 IsNot Nothing AndAlso value3 Is Nothing Then
             Dim DQC2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC2.colname = "Ref_Item_CD"
-            DQC2.op = DataqueryOps.Equals
+            DQC2.op = DataqueryOps._Equals
             DQC2.value = value2
             DQC2.EndParen = True
         ElseIf value2 IsNot Nothing AndAlso value3 IsNot Nothing Then
             Dim DQC2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC2.colname = "Ref_Item_CD"
-            DQC2.op = DataqueryOps.Equals
+            DQC2.op = DataqueryOps._Equals
             DQC2.value = value2
-            DQC2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OrElse
+            DQC2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             Dim DQC3 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC3.colname = "Ref_Item_CD"
-            DQC3.op = DataqueryOps.Equals
+            DQC3.op = DataqueryOps._Equals
             DQC3.value = value3
             DQC3.EndParen = True
         End If
@@ -90,7 +90,7 @@ Partial Public Class V_SalesQueryHelper
         ' separators follow the machine settings. A numeric string beyond the Decimal range, such
         ' as "1E30", passes these tests and then makes CDec throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -112,7 +112,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Item_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -137,7 +137,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -185,13 +185,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -204,7 +204,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "SKU_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -229,7 +229,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_ExtPrice_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -250,7 +250,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "ExtPrice"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -272,7 +272,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Sell_Price_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -289,7 +289,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Reg_Sell_Price_NR"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -311,7 +311,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -335,7 +335,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -348,13 +348,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -363,7 +363,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Tax_YN"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -384,7 +384,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -401,7 +401,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Dept_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -422,7 +422,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -439,7 +439,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Category_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -460,7 +460,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -477,7 +477,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Sub_Category_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -495,7 +495,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Account Tx GetWhere Methods"
     Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -519,7 +519,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -531,13 +531,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -546,7 +546,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Account_Tx"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -564,7 +564,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Dept GetWhere Methods"
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -588,7 +588,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -600,13 +600,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -615,7 +615,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Dept"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -633,7 +633,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Category GetWhere Methods"
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -657,7 +657,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -669,13 +669,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -684,7 +684,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Category"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -702,7 +702,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "SubCategory GetWhere Methods"
     Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -726,7 +726,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -738,13 +738,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -753,7 +753,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "SubCategory"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -774,7 +774,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -791,7 +791,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Store_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -813,7 +813,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -837,7 +837,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -849,13 +849,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -864,7 +864,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Void_YN"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -885,7 +885,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -899,7 +899,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Vendor_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -917,7 +917,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Vendor_Name_TX GetWhere Methods"
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -941,7 +941,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -953,13 +953,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -968,7 +968,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Vendor_Name_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -986,7 +986,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Style_TX GetWhere Methods"
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1010,7 +1010,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1022,13 +1022,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1037,7 +1037,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Style_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1055,7 +1055,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Size_TX GetWhere Methods"
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1079,7 +1079,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1091,13 +1091,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1106,7 +1106,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Size_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1124,7 +1124,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Unit_Name_TX GetWhere Methods"
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1148,7 +1148,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1160,13 +1160,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1175,7 +1175,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Unit_Name_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1193,7 +1193,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Name_TX GetWhere Methods"
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1217,7 +1217,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1229,13 +1229,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1244,7 +1244,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Name_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1265,7 +1265,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1279,7 +1279,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Color_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1300,7 +1300,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1314,7 +1314,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Mfg_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1332,7 +1332,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "ColorName GetWhere Methods"
     Public Sub SetWhere_ColorName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1356,7 +1356,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_ColorName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1368,13 +1368,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ColorName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1383,7 +1383,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "ColorName"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1405,7 +1405,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1426,7 +1426,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Qty"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1449,7 +1449,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1478,7 +1478,7 @@ Partial Public Class V_SalesQueryHelper
                 Dim DQC2 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 DQC2.colname = "Sale_DT"
                 DQC2.value = CDate(StartValue)
-                DQC2.op = DataqueryOps.Equals
+                DQC2.op = DataqueryOps._Equals
                 DQC2.TruncDate = TruncDateField
                 DQC2.DataType = "DateTime"
             End If
@@ -1494,7 +1494,7 @@ Partial Public Class V_SalesQueryHelper
             Dim DQC1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DQC1.colname = "Sale_DT"
             DQC1.value = CDate(value)
-            DQC1.op = DataqueryOps.Equals
+            DQC1.op = DataqueryOps._Equals
             DQC1.TruncDate = True
             DQC1.DataType = "DateTime"
         End If
@@ -1528,7 +1528,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Custom GetWhere Methods"
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1552,7 +1552,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1564,13 +1564,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1579,7 +1579,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Custom"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1600,7 +1600,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_Nr_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1614,7 +1614,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Cost_Nr"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1632,7 +1632,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Ref Item CD GetWhere Methods"
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1656,7 +1656,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1668,13 +1668,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1688,7 +1688,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Ref_Item_CD"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1710,7 +1710,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_exclude_from_report_yn_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1734,7 +1734,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_exclude_from_report_yn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1747,13 +1747,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1766,7 +1766,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "exclude_from_report_yn"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1788,7 +1788,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1814,7 +1814,7 @@ Partial Public Class V_SalesQueryHelper
                 Dim DQC2 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 DQC2.colname = "Sale_Dtl_DT"
                 DQC2.value = CDate(StartValue)
-                DQC2.op = DataqueryOps.Equals
+                DQC2.op = DataqueryOps._Equals
                 DQC2.TruncDate = TruncDateField
                 DQC2.DataType = "DateTime"
             End If
@@ -1826,7 +1826,7 @@ Partial Public Class V_SalesQueryHelper
             Dim DQC1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             DQC1.colname = "Sale_Dtl_DT"
             DQC1.value = CDate(value)
-            DQC1.op = DataqueryOps.Equals
+            DQC1.op = DataqueryOps._Equals
             DQC1.TruncDate = True
             DQC1.DataType = "DateTime"
         End If
@@ -1859,7 +1859,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1876,7 +1876,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Inventory_Qty_NR"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1897,7 +1897,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1911,7 +1911,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Reg_Num_NR"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1932,7 +1932,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Cust_Group_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1946,7 +1946,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Ref_Cust_Group_ID"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -1964,7 +1964,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Cust_Group_Name_TX GetWhere Methods"
     Public Sub SetWhere_Cust_Group_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1988,7 +1988,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Cust_Group_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2000,13 +2000,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2015,7 +2015,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Cust_Group_Name_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -2036,7 +2036,7 @@ Partial Public Class V_SalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Lines_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Lines", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Lines", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2050,7 +2050,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Lines"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub
@@ -2068,7 +2068,7 @@ Partial Public Class V_SalesQueryHelper
 #Region "Modifiers_TX GetWhere Methods"
     Public Sub SetWhere_Modifiers_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2092,7 +2092,7 @@ Partial Public Class V_SalesQueryHelper
 
     Public Sub SetWhere_Modifiers_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2104,13 +2104,13 @@ Partial Public Class V_SalesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2119,7 +2119,7 @@ Partial Public Class V_SalesQueryHelper
         If values.Count > 0 Then
             Dim DQC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             DQC1.colname = "Modifiers_TX"
-            DQC1.op = DataqueryOps.IN
+            DQC1.op = DataqueryOps.InQuery
             DQC1.StaticInValues = values
         End If
     End Sub

@@ -26,7 +26,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			' accepts but that lies outside Decimal range makes CDec throw OverflowException
 			' instead of being skipped.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -50,7 +50,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "ExtPrice"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -70,7 +70,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -91,7 +91,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Dept_ID"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -107,7 +107,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -125,7 +125,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Category_ID"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -141,7 +141,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -156,7 +156,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Sub_Category_ID"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -173,7 +173,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Dept_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -197,7 +197,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	End Sub
 	Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -213,13 +213,13 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -230,7 +230,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Dept"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -246,7 +246,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Category_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Category_Contains(ByVal value As String)
@@ -266,7 +266,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	End Sub
 	Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -277,13 +277,13 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -291,7 +291,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Category"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -306,7 +306,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	''' </summary>
 	Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_SubCategory_Contains(ByVal value As String)
@@ -326,7 +326,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	End Sub
 	Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -337,13 +337,13 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -351,7 +351,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "SubCategory"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -367,7 +367,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -385,7 +385,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Store_ID"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -402,7 +402,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsDate(value) Then
-				m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -436,7 +436,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				crit.colname = "Sale_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -452,7 +452,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				crit.colname = "Sale_DT"
 				crit.value = CDate(value)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = True
 				crit.DataType = "DateTime"
 			End If
@@ -482,7 +482,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	''' </summary>
 	Public Sub SetWhere_StoreName_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_StoreName_Contains(ByVal value As String)
@@ -502,7 +502,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	End Sub
 	Public Sub SetWhere_StoreName_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -513,13 +513,13 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("StoreName", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -527,7 +527,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "StoreName"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -543,7 +543,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -563,7 +563,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	End Sub
 	Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -574,13 +574,13 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -588,7 +588,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Tax_YN"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -604,7 +604,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Account_Set_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -622,7 +622,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Account_Set_ID"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -638,7 +638,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_TaxableSales_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("TaxableSales", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("TaxableSales", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -656,7 +656,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "TaxableSales"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -672,7 +672,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_NonTaxableSales_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("NonTaxableSales", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("NonTaxableSales", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -690,7 +690,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "NonTaxableSales"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -706,7 +706,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Tax_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -721,7 +721,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Tax_NR"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -737,7 +737,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -752,7 +752,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Reg_Num_NR"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -768,7 +768,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -789,7 +789,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Cust_ID"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -805,7 +805,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	Public Sub SetWhere_Cust_Group_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Cust_Group_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Cust_Group_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -820,7 +820,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Cust_Group_ID"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -836,7 +836,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cust_Group_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Cust_Group_Name_TX_Contains(ByVal value As String)
@@ -856,7 +856,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	End Sub
 	Public Sub SetWhere_Cust_Group_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -867,13 +867,13 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -881,7 +881,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Cust_Group_Name_TX"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -896,7 +896,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Account_Set_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Account_Set_Name_TX_Contains(ByVal value As String)
@@ -916,7 +916,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 	End Sub
 	Public Sub SetWhere_Account_Set_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -927,13 +927,13 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -944,7 +944,7 @@ Public Class V_SalesSummaryWithTaxAndCustGroupQueryHelper
 		If values.Count > 0 Then
 			Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 			crit.colname = "Account_Set_Name_TX"
-			crit.op = DataqueryOps.inlist
+			crit.op = DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub

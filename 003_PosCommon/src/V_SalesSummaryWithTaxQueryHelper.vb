@@ -13,7 +13,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
             ' Only values that passed the checks above reach this line. They are converted to
             ' Decimal using the current culture, so "12.50" becomes 12.5D.
-            m_DataQuery.AddCriteria("ExtPrice", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ExtPrice_GreaterThan(ByVal value As String)
@@ -29,7 +29,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "ExtPrice"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             ' The list is assigned as given, without a copy, so later changes the caller makes to
             ' it are visible here. Items stay strings and are not checked as numbers. No DataType
             ' is set on this criterion.
@@ -48,7 +48,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         ' The rules match ExtPrice Equals: blank, non-numeric and zero values add nothing. An ID
         ' of 0 can never be filtered this way.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -63,7 +63,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Dept_ID"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -78,7 +78,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         ' Blank, non-numeric or zero input adds no filter. An accepted value is passed on as a
         ' Decimal.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -92,7 +92,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Category_ID"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -106,7 +106,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         ' Blank, non-numeric or zero input adds no filter.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -120,7 +120,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Sub_Category_ID"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -134,7 +134,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         ' Whitespace is only checked, never removed. A value of " Deli " is matched with its
         ' spaces.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
@@ -158,7 +158,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
             ' This is identical to SetWhere_Dept_Equals except for the True flag passed to
             ' AddCriteria.
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -171,13 +171,13 @@ Public Class V_SalesSummaryWithTaxQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -186,7 +186,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Dept"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -199,7 +199,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         ' Whitespace-only text adds nothing. Other text is passed untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(ByVal value As String)
@@ -220,7 +220,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         ' This differs from Category_Equals only by the True flag.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -232,13 +232,13 @@ Public Class V_SalesSummaryWithTaxQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -247,7 +247,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Category"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -259,7 +259,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     End Sub
     Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_SubCategory_Contains(ByVal value As String)
@@ -280,7 +280,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
         ' This differs from SubCategory_Equals only by the True flag.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -292,13 +292,13 @@ Public Class V_SalesSummaryWithTaxQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -307,7 +307,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SubCategory"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -322,7 +322,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         ' Blank, non-numeric or zero input adds no filter, so Store_ID 0 cannot be selected with
         ' Equals.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -336,7 +336,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Store_ID"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -352,7 +352,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         ' day-month or month-day depending on the thread culture. No date truncation is requested
         ' here, unlike SetWhere_Sale_DT_DateTrunc.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -375,13 +375,13 @@ Public Class V_SalesSummaryWithTaxQueryHelper
                 crit.Endvalue = CType(EndValue, Date)
                 ' The range branch sets no DataType, while the single-date branch below sets
                 ' "DateTime".
-                crit.op = GalriVik.DataqueryOps.RANGE
+                crit.op = GalriVik.DataqueryOps.Between
                 crit.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 crit.colname = "Sale_DT"
                 crit.value = CType(StartValue, Date)
-                crit.op = GalriVik.DataqueryOps.Equals
+                crit.op = GalriVik.DataqueryOps._Equals
                 ' This follows the caller's flag. It is not forced to True, as it is in
                 ' SetWhere_Sale_DT_DateTrunc.
                 crit.TruncDate = TruncDateField
@@ -398,7 +398,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
             Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             crit.colname = "Sale_DT"
             crit.value = CType(value, Date)
-            crit.op = GalriVik.DataqueryOps.Equals
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = True
             crit.DataType = "DateTime"
         End If
@@ -425,7 +425,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_StoreName_Equals(ByVal value As String)
         ' Whitespace-only text adds nothing. Other text is passed untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_StoreName_Contains(ByVal value As String)
@@ -446,7 +446,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_StoreName_EqualsNoCase(ByVal value As String)
         ' This differs from StoreName_Equals only by the True flag.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -458,13 +458,13 @@ Public Class V_SalesSummaryWithTaxQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("StoreName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -473,7 +473,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "StoreName"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -487,7 +487,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         ' The value is not limited to any fixed set of letters. Any non-blank text is compared as
         ' given.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -508,7 +508,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         ' This differs from Tax_YN_Equals only by the True flag.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -520,13 +520,13 @@ Public Class V_SalesSummaryWithTaxQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -535,7 +535,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Tax_YN"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -548,7 +548,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_TaxableSales_Equals(ByVal value As String)
         ' A zero amount is skipped, so TaxableSales = 0 cannot be requested through Equals.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("TaxableSales", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("TaxableSales", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_TaxableSales_GreaterThan(ByVal value As String)
@@ -562,7 +562,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "TaxableSales"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -575,7 +575,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_NonTaxableSales_Equals(ByVal value As String)
         ' A zero amount is skipped, so NonTaxableSales = 0 cannot be requested through Equals.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("NonTaxableSales", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("NonTaxableSales", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_NonTaxableSales_GreaterThan(ByVal value As String)
@@ -589,7 +589,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "NonTaxableSales"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -602,7 +602,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Tax_NR_Equals(ByVal value As String)
         ' Blank, non-numeric or zero input adds no filter.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Tax_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_NR_GreaterThan(ByVal value As String)
@@ -616,7 +616,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Tax_NR"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -629,7 +629,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Reg_Num_NR_Equals(ByVal value As String)
         ' Blank, non-numeric or zero input adds no filter.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_Num_NR_GreaterThan(ByVal value As String)
@@ -643,7 +643,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Reg_Num_NR"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -658,7 +658,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         ' Blank, non-numeric or zero input adds no filter, so Account_Set_ID 0 cannot be selected
         ' this way.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CType(value, Double) <> 0 Then
-            m_DataQuery.AddCriteria("Account_Set_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Set_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Account_Set_ID_GreaterThan(ByVal value As String)
@@ -672,7 +672,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Account_Set_ID"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -685,7 +685,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Account_Set_Name_TX_Equals(ByVal value As String)
         ' Whitespace-only text adds nothing. Other text is passed untrimmed.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Account_Set_Name_TX_Contains(ByVal value As String)
@@ -706,7 +706,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
     Public Sub SetWhere_Account_Set_Name_TX_EqualsNoCase(ByVal value As String)
         ' This differs from Account_Set_Name_TX_Equals only by the True flag.
         If value IsNot Nothing AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -718,13 +718,13 @@ Public Class V_SalesSummaryWithTaxQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_Set_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -733,7 +733,7 @@ Public Class V_SalesSummaryWithTaxQueryHelper
         If values.Count > 0 Then
             Dim crit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Account_Set_Name_TX"
-            crit.op = GalriVik.DataqueryOps.INLIST
+            crit.op = GalriVik.DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

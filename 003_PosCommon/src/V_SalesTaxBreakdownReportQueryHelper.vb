@@ -23,7 +23,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
       ' A numeric zero such as "0" or "0.00" is treated as no filter. The GreaterThan setter has
       ' no such check, so "0" there still adds a condition.
       If CDbl(value) = 0 Then Exit Sub
-      m_DataQuery.AddCriteria("Tax_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Tax_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Tax_Nr_GreaterThan(value As String)
@@ -40,7 +40,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
 
       Dim QueryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
       QueryCrit.colname = "Tax_Nr"
-      QueryCrit.op = DataqueryOps.In
+      QueryCrit.op = DataqueryOps.InQuery
       QueryCrit.StaticInValues = values
    End Sub
 
@@ -55,7 +55,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
    Public Sub SetWhere_Tax_Name_TX_Equals(value As String)
       If value Is Nothing Then Exit Sub
       If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-      m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Tax_Name_TX_Contains(value As String)
@@ -79,7 +79,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
    Public Sub SetWhere_Tax_Name_TX_EqualsNoCase(value As String)
       If value Is Nothing Then Exit Sub
       If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-      m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps._Equals, True)
    End Sub
 
    Public Sub SetWhere_Tax_Name_TX(value As String, QueryOption As String)
@@ -90,13 +90,13 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
       If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
    End Sub
 
@@ -105,7 +105,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
 
       Dim QueryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
       QueryCrit.colname = "Tax_Name_TX"
-      QueryCrit.op = DataqueryOps.In
+      QueryCrit.op = DataqueryOps.InQuery
       QueryCrit.StaticInValues = values
    End Sub
 
@@ -123,7 +123,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
       If Not IsNumeric(value) Then Exit Sub
       ' As with Tax_Nr, a zero store number adds no condition.
       If CDbl(value) = 0 Then Exit Sub
-      m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Store_ID_GreaterThan(value As String)
@@ -138,7 +138,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
 
       Dim QueryCrit As DataQueryCriteria = DataQuery.NewQueryCriteria()
       QueryCrit.colname = "Store_ID"
-      QueryCrit.op = DataqueryOps.In
+      QueryCrit.op = DataqueryOps.InQuery
       QueryCrit.StaticInValues = values
    End Sub
 
@@ -156,7 +156,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
       ' IsDate guards CDate. Both parse with the current culture, so the same text can give
       ' different dates on differently configured machines.
       If Not IsDate(value) Then Exit Sub
-      m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
    End Sub
 
    Public Sub SetWhere_Sale_DT_Range(StartValue As String, EndValue As String)
@@ -183,7 +183,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
          With m_DataQuery.NewQueryCriteria
             .colname = "Sale_DT"
             .value = CDate(StartValue)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             .TruncDate = TruncDateField
             .DataType = "DateTime"
          End With
@@ -197,7 +197,7 @@ Public Class V_SalesTaxBreakdownReportQueryHelper
       With m_DataQuery.NewQueryCriteria
          .colname = "Sale_DT"
          .value = CDate(value)
-         .op = DataqueryOps.Equals
+         .op = DataqueryOps._Equals
          ' Unlike the range setter, this always truncates and offers no option to turn that off.
          .TruncDate = True
          .DataType = "DateTime"

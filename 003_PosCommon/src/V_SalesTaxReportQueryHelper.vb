@@ -28,7 +28,7 @@ Public Class V_SalesTaxReportQueryHelper
             If Not IsDate(value) Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
 	End Sub
 
@@ -71,7 +71,7 @@ End Sub
             Dim c As DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
             c.colname = "Sale_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
             Exit Sub
@@ -97,7 +97,7 @@ End Sub
             Dim c As DataQueryCriteria = MyBase.m_DataQuery.NewQueryCriteria
             c.colname = "Sale_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -166,7 +166,7 @@ End Sub
         ' IsNumeric accepts text that CDbl can hold but CDec cannot, such as "1E30". CDec then
         ' throws OverflowException instead of skipping. Ordinary input converts directly, e.g.
         ' "12.50" becomes 12.5D.
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -198,7 +198,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Store_ID"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     ' Entries go in as strings with no IsNumeric check and no DataType, unlike the equals and
     ' greater-than methods for this column.
     c.StaticInValues = values
@@ -235,7 +235,7 @@ End Sub
         ' Whitespace-only text adds nothing. Otherwise the value is passed untrimmed, so leading
         ' or trailing spaces take part in the match.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-	m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
 
 	End Sub
 
@@ -282,7 +282,7 @@ End Sub
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 	' The only difference from SetWhere_Store_Name_TX_Equals is the trailing True.
-	m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+	m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -305,7 +305,7 @@ End Sub
         ' Nothing as equal to String.Empty. This is the only branch without the trailing True,
         ' which is all that separates it from "ENC".
         If QueryOption = "E" Or QueryOption = String.Empty Then   ' Equals
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -321,7 +321,7 @@ End Sub
 
         ' An empty option is taken by the Equals branch above, so only "ENC" reaches this branch.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals without case
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
 
@@ -339,7 +339,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Store_Name_TX"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -376,7 +376,7 @@ End Sub
             ' Same zero rule as Store_ID: any value equal to zero adds nothing, so a zero register
             ' number cannot be matched here.
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -405,7 +405,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Reg_Num_NR"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -441,7 +441,7 @@ End Sub
             If Not IsNumeric(value) Then Exit Sub
             ' Any value equal to zero adds nothing, so a zero sale number cannot be matched here.
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("POS_Sale_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -469,7 +469,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "POS_Sale_NR"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -502,7 +502,7 @@ End Sub
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
-	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
 	End Sub
 
@@ -547,7 +547,7 @@ End Sub
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Exit Sub
 	' The only difference from SetWhere_Activ_YN_Equals is the trailing True.
-	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+	m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
 	End Sub
 
@@ -569,7 +569,7 @@ End Sub
         ' A Nothing QueryOption also lands here, since the = operator treats Nothing as equal to
         ' String.Empty. The missing trailing True is the only difference from "ENC".
         If QueryOption = "E" Or QueryOption = String.Empty Then   ' Equals
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
 
@@ -585,7 +585,7 @@ End Sub
 
         ' An empty option is taken by the Equals branch above, so only "ENC" reaches this branch.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then   ' Equals without case
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
 
@@ -603,7 +603,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Activ_YN"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -639,7 +639,7 @@ End Sub
             If Not IsNumeric(value) Then Exit Sub
             ' Any value equal to zero adds nothing, so a zero Sale_ID cannot be matched here.
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -667,7 +667,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Sale_ID"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -704,7 +704,7 @@ End Sub
             ' Zero means no filter, so sales with zero gross cannot be selected here; use the IN
             ' list with "0".
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("Gross_Sales", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("Gross_Sales", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -734,7 +734,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Gross_Sales"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -771,7 +771,7 @@ End Sub
             ' Zero means no filter, so sales with no taxable amount cannot be selected here; use
             ' the IN list with "0".
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("Taxable_Sales", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("Taxable_Sales", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -799,7 +799,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Taxable_Sales"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -836,7 +836,7 @@ End Sub
             ' Zero means no filter, so sales that charged no tax cannot be selected here; use the
             ' IN list with "0".
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("Tax", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("Tax", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -866,7 +866,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Tax"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -903,7 +903,7 @@ End Sub
             ' Zero means no filter, so rows without a manufacturer discount cannot be selected
             ' here.
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("MfgDisc", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("MfgDisc", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -931,7 +931,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "MfgDisc"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -967,7 +967,7 @@ End Sub
             If Not IsNumeric(value) Then Exit Sub
             ' Zero means no filter, as for MfgDisc.
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("TaxableMfgDisc", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("TaxableMfgDisc", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -995,7 +995,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "TaxableMfgDisc"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -1032,7 +1032,7 @@ End Sub
             ' Zero means no filter, so sales with no EbtTotal cannot be selected here; use the IN
             ' list with "0".
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("EbtTotal", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("EbtTotal", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -1060,7 +1060,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "EbtTotal"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub
@@ -1097,7 +1097,7 @@ End Sub
             ' Zero means no filter, so sales with no non-taxable amount cannot be selected here;
             ' use the IN list with "0".
             If CDbl(value) = 0 Then Exit Sub
-	m_DataQuery.AddCriteria("Non_Taxable_Sales", CDec(value), "Decimal")
+	m_DataQuery.AddCriteria("Non_Taxable_Sales", CDec(value), "Decimal", DataqueryOps._Equals)
 
 	End Sub
 
@@ -1125,7 +1125,7 @@ End Sub
     	' Create criteria 
     Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
     c.colname = "Non_Taxable_Sales"
-    c.op = DataqueryOps.[In]
+    c.op = DataqueryOps.InQuery
     c.StaticInValues = values
 
 	End Sub

@@ -11,7 +11,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				' exactly 0. CDec throws OverflowException for numeric text beyond the Decimal
 				' range, such as "1E300", which IsNumeric accepts.
 				If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-					m_DataQuery.AddCriteria("Amnt_Taxable_NR", CDec(value), "Decimal")
+					m_DataQuery.AddCriteria("Amnt_Taxable_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 				End If
 			End Sub
 			Public Sub SetWhere_Amnt_Taxable_NR_GreaterThan(ByVal value As String)
@@ -31,7 +31,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				qcrit = Me.DataQuery.NewQueryCriteria
 
 				qcrit.colname = "Amnt_Taxable_NR"
-				qcrit.op = GalriVik.DataqueryOps.INCollection
+				qcrit.op = GalriVik.DataqueryOps.InQuery
 				qcrit.StaticInValues = values
 			End If
 		End Sub
@@ -48,7 +48,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				' As with the taxable amount, zero is skipped and values beyond the Decimal range
 				' throw in CDec.
 				If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-					m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal")
+					m_DataQuery.AddCriteria("Tax_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 				End If
 			End Sub
 			Public Sub SetWhere_Tax_NR_GreaterThan(ByVal value As String)
@@ -64,7 +64,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				qcrit = Me.DataQuery.NewQueryCriteria
 
 				qcrit.colname = "Tax_NR"
-				qcrit.op = GalriVik.DataqueryOps.INCollection
+				qcrit.op = GalriVik.DataqueryOps.InQuery
 				qcrit.StaticInValues = values
 			End If
 		End Sub
@@ -80,7 +80,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 			Public Sub SetWhere_Tax_Rate_NR_Equals(ByVal value As String)
 				' Zero is skipped, so a rate of exactly 0 cannot be matched through this method.
 				If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-					m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal")
+					m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 				End If
 			End Sub
 			Public Sub SetWhere_Tax_Rate_NR_GreaterThan(ByVal value As String)
@@ -95,7 +95,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				qcrit = Me.DataQuery.NewQueryCriteria
 
 				qcrit.colname = "Tax_Rate_NR"
-				qcrit.op = GalriVik.DataqueryOps.INCollection
+				qcrit.op = GalriVik.DataqueryOps.InQuery
 				qcrit.StaticInValues = values
 			End If
 		End Sub
@@ -112,7 +112,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				' This calls AddCriteria without an operator or trailing flag. EqualsNoCase below
 				' passes Equals with True.
 				If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-					m_DataQuery.AddCriteria("name_tx", value, "String")
+					m_DataQuery.AddCriteria("name_tx", value, "String", DataqueryOps._Equals)
 				End If
 			End Sub
 			Public Sub SetWhere_name_tx_Contains(ByVal value As String)
@@ -133,7 +133,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 			End Sub
 			Public Sub SetWhere_name_tx_EqualsNoCase(ByVal value As String)
 				If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-					m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+					m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 				End If
 			End Sub
 			Public Sub SetWhere_name_tx(ByVal value As String, ByVal QueryOption As String)
@@ -145,13 +145,13 @@ Public Class V_SalesTaxTotalReportQueryHelper
 					If QueryOption = "C" Then
 						m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
 					ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-						m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+						m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps._Equals)
 					ElseIf QueryOption = "SW" Then
 						m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 					ElseIf QueryOption = "EW" Then
 						m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 					ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-						m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+						m_DataQuery.AddCriteria("name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 					End If
 				End If
 			End Sub
@@ -164,7 +164,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				qcrit = Me.DataQuery.NewQueryCriteria
 
 				qcrit.colname = "name_tx"
-				qcrit.op = GalriVik.DataqueryOps.INCollection
+				qcrit.op = GalriVik.DataqueryOps.InQuery
 				qcrit.StaticInValues = values
 			End If
 		End Sub
@@ -181,7 +181,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				' IsDate and CDate parse using the current culture, so text such as "03/04/2024"
 				' can give different dates on different machines.
 				If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value)) Then
-					m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime")
+					m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 				End If
 			End Sub
 
@@ -202,14 +202,14 @@ Public Class V_SalesTaxTotalReportQueryHelper
 						dq.colname = "Sale_DT"
 						dq.value = CDate(StartValue)
 						dq.Endvalue = CDate(EndValue)
-						dq.op = GalriVik.DataqueryOps.BetweenThes
+						dq.op = GalriVik.DataqueryOps.Between
 						dq.TruncDate = TruncDateField
 					ElseIf IsDate(StartValue) Then
 						Dim dq As GalriVik.DataQueryCriteria
 						dq = m_DataQuery.NewQueryCriteria
 						dq.colname = "Sale_DT"
 						dq.value = CDate(StartValue)
-						dq.op = GalriVik.DataqueryOps.Equals '=
+						dq.op = GalriVik.DataqueryOps._Equals '=
 						dq.TruncDate = TruncDateField
 						dq.DataType = "DateTime"
 					End If
@@ -221,7 +221,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 					dq = m_DataQuery.NewQueryCriteria
 					dq.colname = "Sale_DT"
 					dq.value = CDate(value)
-					dq.op = GalriVik.DataqueryOps.Equals '=
+					dq.op = GalriVik.DataqueryOps._Equals '=
 					' TruncDate is always True here, unlike the Range overload, which takes it
 					' from the caller.
 					dq.TruncDate = True
@@ -248,7 +248,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				' A store ID of 0 adds no criterion. The value is passed to the query as a
 				' Decimal.
 				If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-					m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+					m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 				End If
 			End Sub
 			Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -264,7 +264,7 @@ Public Class V_SalesTaxTotalReportQueryHelper
 				qcrit = Me.DataQuery.NewQueryCriteria
 
 				qcrit.colname = "Store_ID"
-				qcrit.op = GalriVik.DataqueryOps.INCollection
+				qcrit.op = GalriVik.DataqueryOps.InQuery
 				qcrit.StaticInValues = values
 			End If
 		End Sub

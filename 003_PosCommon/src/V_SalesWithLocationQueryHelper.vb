@@ -24,7 +24,7 @@ Public Class V_SalesWithLocationQueryHelper
             ' CDec runs only after the checks above. A numeric string beyond Decimal's range
             ' (about 7.9E+28, for example "1E30") passes IsNumeric and CDbl, then throws
             ' OverflowException here instead of being dropped.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -35,7 +35,7 @@ Public Class V_SalesWithLocationQueryHelper
         ' IsNullOrWhiteSpace rejects the same null, empty and whitespace-only inputs as the
         ' Trim-based test used in the other methods.
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -53,7 +53,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' including one for 0.
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Item_ID_LessThan(ByVal value As Decimal)
@@ -61,7 +61,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Item_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -74,7 +74,7 @@ Public Class V_SalesWithLocationQueryHelper
             ' AddCriteria call in this class passes.
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Item_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             ' Entries are handed over as given. They are not checked for blanks, duplicates or
             ' numeric form.
             criteria1.StaticInValues = values
@@ -99,7 +99,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -109,7 +109,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -148,7 +148,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -176,7 +176,7 @@ Public Class V_SalesWithLocationQueryHelper
                 ' the plain Equals without the True flag.
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -188,7 +188,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -203,7 +203,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "SKU_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -229,7 +229,7 @@ Public Class V_SalesWithLocationQueryHelper
             If CDbl(value) = Nothing Then Exit Sub
             ' A value above Decimal's range passes the checks above and throws OverflowException
             ' in CDec.
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -238,7 +238,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_ExtPrice_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -252,7 +252,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' The Decimal overloads add their bound unconditionally, 0 included.
     ''' </summary>
     Public Sub SetWhere_ExtPrice_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_ExtPrice_LessThan(ByVal value As Decimal)
@@ -260,7 +260,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_ExtPrice_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -271,7 +271,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "ExtPrice"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -291,7 +291,7 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' A price of zero is skipped by this check. Use the Decimal overloads to bound on 0.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -300,7 +300,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_Sell_Price_NR_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Reg_Sell_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -311,7 +311,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Reg_Sell_Price_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Reg_Sell_Price_NR_LessThan(ByVal value As Decimal)
@@ -319,7 +319,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Reg_Sell_Price_NR_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Reg_Sell_Price_NR", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -329,7 +329,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Reg_Sell_Price_NR"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -348,13 +348,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Tax_YN_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -368,14 +368,14 @@ Public Class V_SalesWithLocationQueryHelper
     ''' SetWhere_Tax_YN_Equals("Y").
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Is_Y()
-        m_DataQuery.AddCriteria("Tax_YN", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Tax_YN", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
     ''' The same as SetWhere_Tax_YN_Equals("N"), a case-sensitive-style call with no True flag.
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Is_N()
-        m_DataQuery.AddCriteria("Tax_YN", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Tax_YN", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Tax_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
@@ -391,7 +391,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -412,7 +412,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -424,7 +424,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -438,7 +438,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Tax_YN"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -458,7 +458,7 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Dept_ID = 0 is not reachable through this method.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -467,7 +467,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -478,7 +478,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Dept_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Dept_ID_LessThan(ByVal value As Decimal)
@@ -486,7 +486,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Dept_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -497,7 +497,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Dept_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -517,13 +517,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Category_ID = 0 is skipped because 0 equals the Double default.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Category_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -534,7 +534,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Category_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Category_ID_LessThan(ByVal value As Decimal)
@@ -542,7 +542,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Category_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -552,7 +552,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Category_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -572,13 +572,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Sub_Category_ID = 0 returns early here.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -589,7 +589,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_LessThan(ByVal value As Decimal)
@@ -597,7 +597,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Sub_Category_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -607,7 +607,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Sub_Category_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -625,13 +625,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Account_Tx_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -656,7 +656,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -677,7 +677,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -689,7 +689,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Account_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -703,7 +703,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Account_Tx"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -725,13 +725,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -755,7 +755,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -775,7 +775,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -787,7 +787,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -801,7 +801,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Dept"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -819,13 +819,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Category_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -849,7 +849,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -869,7 +869,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -881,7 +881,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -895,7 +895,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Category"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -913,13 +913,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_SubCategory_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -943,7 +943,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -963,7 +963,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -975,7 +975,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -989,7 +989,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "SubCategory"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1009,7 +1009,7 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Store_ID = 0 is skipped because it equals the Double default.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1018,7 +1018,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1029,7 +1029,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Store_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Store_ID_LessThan(ByVal value As Decimal)
@@ -1037,7 +1037,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Store_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -1047,7 +1047,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Store_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1065,13 +1065,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Void_YN_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1084,14 +1084,14 @@ Public Class V_SalesWithLocationQueryHelper
     ''' The literal "Y" is compared with plain Equals, the same as SetWhere_Void_YN_Equals("Y").
     ''' </summary>
     Public Sub SetWhere_Void_YN_Is_Y()
-        m_DataQuery.AddCriteria("Void_YN", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Void_YN", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
     ''' The same as SetWhere_Void_YN_Equals("N").
     ''' </summary>
     Public Sub SetWhere_Void_YN_Is_N()
-        m_DataQuery.AddCriteria("Void_YN", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Void_YN", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Void_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
@@ -1107,7 +1107,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1127,7 +1127,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -1139,7 +1139,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Void_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -1153,7 +1153,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Void_YN"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1173,13 +1173,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Vendor_ID = 0 returns early here.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1190,7 +1190,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Vendor_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Vendor_ID_LessThan(ByVal value As Decimal)
@@ -1198,7 +1198,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Vendor_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -1208,7 +1208,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Vendor_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1226,13 +1226,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Name_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1256,7 +1256,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1276,7 +1276,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -1288,7 +1288,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -1302,7 +1302,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Vendor_Name_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1320,13 +1320,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Style_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1350,7 +1350,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1370,7 +1370,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -1382,7 +1382,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -1396,7 +1396,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Style_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1414,13 +1414,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Size_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1444,7 +1444,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1464,7 +1464,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -1476,7 +1476,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -1490,7 +1490,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Size_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1508,13 +1508,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Unit_Name_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1538,7 +1538,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1558,7 +1558,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -1570,7 +1570,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -1584,7 +1584,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Unit_Name_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1602,13 +1602,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1632,7 +1632,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1652,7 +1652,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -1664,7 +1664,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -1678,7 +1678,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Name_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1698,13 +1698,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Color_ID = 0 is skipped because it equals the Double default.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Color_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1715,7 +1715,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Color_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Color_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Color_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Color_ID_LessThan(ByVal value As Decimal)
@@ -1723,7 +1723,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Color_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Color_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Color_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -1733,7 +1733,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Color_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1753,13 +1753,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Mfg_ID = 0 returns early here.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Mfg_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1770,7 +1770,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Mfg_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Mfg_ID_LessThan(ByVal value As Decimal)
@@ -1778,7 +1778,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Mfg_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -1788,7 +1788,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Mfg_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1806,13 +1806,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_ColorName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_ColorName_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1836,7 +1836,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_ColorName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1856,7 +1856,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -1868,7 +1868,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("ColorName", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -1882,7 +1882,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "ColorName"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1902,7 +1902,7 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' A quantity of zero cannot be matched here. Negative quantities such as "-1" pass.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1911,7 +1911,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -1925,7 +1925,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' No zero check, so Qty &gt;= 0 can be added.
     ''' </summary>
     Public Sub SetWhere_Qty_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Qty", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Qty", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Qty_LessThan(ByVal value As Decimal)
@@ -1933,7 +1933,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Qty_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Qty", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Qty", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -1943,7 +1943,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Qty"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -1963,7 +1963,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1972,7 +1972,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_DT_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2015,7 +2015,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 criteria3.colname = "Sale_DT"
                 criteria3.value = CDate(StartValue)
-                criteria3.op = GalriVik.DataqueryOps.Equals
+                criteria3.op = GalriVik.DataqueryOps._Equals
                 criteria3.TruncDate = TruncDateField
                 criteria3.DataType = "DateTime"
 
@@ -2036,7 +2036,7 @@ Public Class V_SalesWithLocationQueryHelper
 
             criteria1.colname = "Sale_DT"
             criteria1.value = CDate(value)
-            criteria1.op = GalriVik.DataqueryOps.Equals
+            criteria1.op = GalriVik.DataqueryOps._Equals
             criteria1.TruncDate = True
             criteria1.DataType = "DateTime"
 
@@ -2075,13 +2075,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Custom_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2105,7 +2105,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2125,7 +2125,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -2137,7 +2137,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Custom", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -2151,7 +2151,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Custom"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2171,7 +2171,7 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' A cost of zero returns early here. Use the Decimal overloads to bound on 0.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2180,7 +2180,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cost_Nr_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Cost_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2191,7 +2191,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Cost_Nr_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Cost_Nr", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Cost_Nr", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Cost_Nr_LessThan(ByVal value As Decimal)
@@ -2199,7 +2199,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Cost_Nr_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Cost_Nr", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Cost_Nr", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -2209,7 +2209,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Cost_Nr"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2227,13 +2227,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Item_CD_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2257,7 +2257,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2277,7 +2277,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -2289,7 +2289,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -2303,7 +2303,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Ref_Item_CD"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2321,13 +2321,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_exclude_from_report_yn_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_exclude_from_report_yn_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2340,14 +2340,14 @@ Public Class V_SalesWithLocationQueryHelper
     ''' The same as SetWhere_exclude_from_report_yn_Equals("Y").
     ''' </summary>
     Public Sub SetWhere_exclude_from_report_yn_Is_Y()
-        m_DataQuery.AddCriteria("exclude_from_report_yn", "Y", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("exclude_from_report_yn", "Y", "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
     ''' The same as SetWhere_exclude_from_report_yn_Equals("N").
     ''' </summary>
     Public Sub SetWhere_exclude_from_report_yn_Is_N()
-        m_DataQuery.AddCriteria("exclude_from_report_yn", "N", "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("exclude_from_report_yn", "N", "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_exclude_from_report_yn_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
@@ -2363,7 +2363,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_exclude_from_report_yn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2383,7 +2383,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -2395,7 +2395,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -2409,7 +2409,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "exclude_from_report_yn"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2427,13 +2427,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_Dtl_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Sale_Dtl_DT_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Sale_Dtl_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2473,7 +2473,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 criteria3.colname = "Sale_Dtl_DT"
                 criteria3.value = CDate(StartValue)
-                criteria3.op = GalriVik.DataqueryOps.Equals
+                criteria3.op = GalriVik.DataqueryOps._Equals
                 criteria3.TruncDate = TruncDateField
                 criteria3.DataType = "DateTime"
 
@@ -2494,7 +2494,7 @@ Public Class V_SalesWithLocationQueryHelper
 
             criteria1.colname = "Sale_Dtl_DT"
             criteria1.value = CDate(value)
-            criteria1.op = GalriVik.DataqueryOps.Equals
+            criteria1.op = GalriVik.DataqueryOps._Equals
             criteria1.TruncDate = True
             criteria1.DataType = "DateTime"
 
@@ -2529,7 +2529,7 @@ Public Class V_SalesWithLocationQueryHelper
             ' Inventory_Qty_NR = 0 cannot be requested here, so a zero-stock filter needs the
             ' Decimal overloads.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2538,7 +2538,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Inventory_Qty_NR_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2552,7 +2552,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' No zero check, so the bound 0 is added like any other.
     ''' </summary>
     Public Sub SetWhere_Inventory_Qty_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Inventory_Qty_NR_LessThan(ByVal value As Decimal)
@@ -2560,7 +2560,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Inventory_Qty_NR_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Inventory_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -2570,7 +2570,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Inventory_Qty_NR"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2590,13 +2590,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Reg_Num_NR = 0 returns early here.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Reg_Num_NR_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Reg_Num_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2607,7 +2607,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Reg_Num_NR_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Reg_Num_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Reg_Num_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Reg_Num_NR_LessThan(ByVal value As Decimal)
@@ -2615,7 +2615,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Reg_Num_NR_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Reg_Num_NR", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Reg_Num_NR", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -2625,7 +2625,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Reg_Num_NR"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2645,13 +2645,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Ref_Cust_Group_ID = 0 is skipped because it equals the Double default.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_Cust_Group_ID_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Ref_Cust_Group_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2662,7 +2662,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Ref_Cust_Group_ID_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Ref_Cust_Group_ID_LessThan(ByVal value As Decimal)
@@ -2670,7 +2670,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Ref_Cust_Group_ID_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Ref_Cust_Group_ID", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -2680,7 +2680,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Ref_Cust_Group_ID"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2698,13 +2698,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_Group_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Cust_Group_Name_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2728,7 +2728,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Cust_Group_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2748,7 +2748,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -2760,7 +2760,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Cust_Group_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -2774,7 +2774,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Cust_Group_Name_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2794,13 +2794,13 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Lines = 0 returns early here.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Lines", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Lines", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Lines_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Lines", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Lines", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2811,7 +2811,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Lines_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Lines", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Lines", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Lines_LessThan(ByVal value As Decimal)
@@ -2819,7 +2819,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Lines_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Lines", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Lines", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -2829,7 +2829,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Lines"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2847,13 +2847,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Modifiers_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Modifiers_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2877,7 +2877,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Modifiers_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2897,7 +2897,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -2909,7 +2909,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Modifiers_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -2923,7 +2923,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Modifiers_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2943,7 +2943,7 @@ Public Class V_SalesWithLocationQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' Warehouse_Location = 0 is skipped because it equals the Double default.
             If CDbl(value) = Nothing Then Exit Sub
-            m_DataQuery.AddCriteria("Warehouse_Location", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Location", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2952,7 +2952,7 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Location_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Warehouse_Location", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Warehouse_Location", CDec(value), "Decimal", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -2963,7 +2963,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Warehouse_Location_GreaterThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Warehouse_Location", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEquals)
+        m_DataQuery.AddCriteria("Warehouse_Location", value, "Decimal", GalriVik.DataqueryOps.GreaterThanOrEqualTo)
     End Sub
 
     Public Sub SetWhere_Warehouse_Location_LessThan(ByVal value As Decimal)
@@ -2971,7 +2971,7 @@ Public Class V_SalesWithLocationQueryHelper
     End Sub
 
     Public Sub SetWhere_Warehouse_Location_LessThanOrEqualTo(ByVal value As Decimal)
-        m_DataQuery.AddCriteria("Warehouse_Location", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEquals)
+        m_DataQuery.AddCriteria("Warehouse_Location", value, "Decimal", GalriVik.DataqueryOps.LessThanOrEqualTo)
     End Sub
 
     ''' <summary>
@@ -2981,7 +2981,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Warehouse_Location"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -2999,13 +2999,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Location_Name_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -3029,7 +3029,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3049,7 +3049,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -3061,7 +3061,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -3075,7 +3075,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Location_Name_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub
@@ -3093,13 +3093,13 @@ Public Class V_SalesWithLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
     Public Sub SetWhere_Warehouse_Name_TX_NotEquals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(value) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.NotEquals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.NotEqual)
         End If
     End Sub
 
@@ -3123,7 +3123,7 @@ Public Class V_SalesWithLocationQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3143,7 +3143,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "E", String.Empty
 
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 
                 Case "SW"
 
@@ -3155,7 +3155,7 @@ Public Class V_SalesWithLocationQueryHelper
 
                 Case "ENC", String.Empty
 
-                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 
             End Select
 
@@ -3169,7 +3169,7 @@ Public Class V_SalesWithLocationQueryHelper
         If values.Count > 0 Then ' Make sure there is none empty set
             Dim criteria1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             criteria1.colname = "Warehouse_Name_TX"
-            criteria1.op = GalriVik.DataqueryOps.InsetList
+            criteria1.op = GalriVik.DataqueryOps.InQuery
             criteria1.StaticInValues = values
         End If
     End Sub

@@ -17,7 +17,7 @@ End Sub
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 		' The value is sent as a Decimal, so text such as "12.50" becomes 12.5D. The IsNumeric
 		' check above guards the CDbl and CDec conversions.
-		m_DataQuery.AddCriteria("Scale_Batch_Dtl_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Scale_Batch_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -43,7 +43,7 @@ Public Sub SetWhere_Scale_Batch_Dtl_ID_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Scale_Batch_Dtl_ID"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -63,7 +63,7 @@ End Sub
 Public Sub SetWhere_Scale_Batch_ID_Equals(ByVal value As String)
 	' Zero and blank are both treated as "no filter" for Scale_Batch_ID.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Scale_Batch_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Scale_Batch_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -79,7 +79,7 @@ Public Sub SetWhere_Scale_Batch_ID_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Scale_Batch_ID"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -98,7 +98,7 @@ Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
 	' An Item_ID of zero or blank adds no criterion. Any other numeric text is converted with
 	' CDec.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -114,7 +114,7 @@ Public Sub SetWhere_Item_ID_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Item_ID"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -132,7 +132,7 @@ Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 	' IsDate and CDate use the current culture. CDate of a date-only string gives midnight, and no
 	' TruncDate is set, so the time part is compared as parsed.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -168,7 +168,7 @@ Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Creat_DT"
 				.value = CType(StartValue, Date)
-				.op = GalriVik.DataqueryOps.Equal
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = TruncDateField
 				.DataType = "DateTime"
 			End With
@@ -188,7 +188,7 @@ Public Sub SetWhere_Creat_DT_DateTrunc(ByVal value As String)
 		With m_DataQuery.NewQueryCriteria
 			.colname = "Creat_DT"
 			.value = CType(value, Date)
-			.op = GalriVik.DataqueryOps.Equal
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With
@@ -226,7 +226,7 @@ Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 	' "  abc " is searched with its spaces.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -261,7 +261,7 @@ End Sub
 Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -279,7 +279,7 @@ Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
 
 			' An empty QueryOption lands here first, as does Nothing, because VB string "=" treats
 			' Nothing as "". So the default is the plain Equal without the trailing True.
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -289,7 +289,7 @@ Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line. The empty-string test in this ElseIf can never match,
 			' since the "E" branch above already took that case.
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -300,7 +300,7 @@ Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Creat_BY"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -318,7 +318,7 @@ End Sub
 Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 	' There is no TruncDate here, so a date-only string compares as midnight of that day.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -346,7 +346,7 @@ Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As S
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Mod_DT"
 				.value = CType(StartValue, Date)
-				.op = GalriVik.DataqueryOps.Equal
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = TruncDateField
 				.DataType = "DateTime"
 			End With
@@ -364,7 +364,7 @@ Public Sub SetWhere_Mod_DT_DateTrunc(ByVal value As String)
 		With m_DataQuery.NewQueryCriteria
 			.colname = "Mod_DT"
 			.value = CType(value, Date)
-			.op = GalriVik.DataqueryOps.Equal
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With
@@ -398,7 +398,7 @@ Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 	' The untrimmed value is compared with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -429,7 +429,7 @@ End Sub
 Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -443,7 +443,7 @@ Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -452,7 +452,7 @@ Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches here, because "E" already matched an empty code.
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -463,7 +463,7 @@ Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Mod_BY"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -481,7 +481,7 @@ Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 	' The untrimmed value is compared, and no trailing True is passed.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -512,7 +512,7 @@ End Sub
 Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -526,7 +526,7 @@ Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -535,7 +535,7 @@ Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only for "ENC", since an empty code stops at "E".
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -546,7 +546,7 @@ Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Activ_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -564,7 +564,7 @@ Public Sub SetWhere_Log_TX_Equals(ByVal value As String)
 	' The value keeps any surrounding spaces, because Trim only guards the emptiness test.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -595,7 +595,7 @@ End Sub
 Public Sub SetWhere_Log_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -609,7 +609,7 @@ Public Sub SetWhere_Log_TX(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -618,7 +618,7 @@ Public Sub SetWhere_Log_TX(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" gets here.
-			m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -629,7 +629,7 @@ Public Sub SetWhere_Log_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Log_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -647,7 +647,7 @@ Public Sub SetWhere_Ref_Batch_Status_CD_Equals(ByVal value As String)
 	' The untrimmed value is compared with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -678,7 +678,7 @@ End Sub
 Public Sub SetWhere_Ref_Batch_Status_CD_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -692,7 +692,7 @@ Public Sub SetWhere_Ref_Batch_Status_CD(ByVal value As String, ByVal QueryOption
 			m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -701,7 +701,7 @@ Public Sub SetWhere_Ref_Batch_Status_CD(ByVal value As String, ByVal QueryOption
 			m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -712,7 +712,7 @@ Public Sub SetWhere_Ref_Batch_Status_CD_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Ref_Batch_Status_CD"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -730,7 +730,7 @@ Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
 	' PLU_TX is compared as text and untrimmed, so " 123" does not equal "123".
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -764,7 +764,7 @@ End Sub
 Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -778,7 +778,7 @@ Public Sub SetWhere_PLU_TX(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -787,7 +787,7 @@ Public Sub SetWhere_PLU_TX(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -798,7 +798,7 @@ Public Sub SetWhere_PLU_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "PLU_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -816,7 +816,7 @@ Public Sub SetWhere_Unit_Of_Measure_TX_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -847,7 +847,7 @@ End Sub
 Public Sub SetWhere_Unit_Of_Measure_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -861,7 +861,7 @@ Public Sub SetWhere_Unit_Of_Measure_TX(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -870,7 +870,7 @@ Public Sub SetWhere_Unit_Of_Measure_TX(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -881,7 +881,7 @@ Public Sub SetWhere_Unit_Of_Measure_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Unit_Of_Measure_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -899,7 +899,7 @@ Public Sub SetWhere_Item_Action_TX_Equals(ByVal value As String)
 	' Surrounding spaces stay in the compared value.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -930,7 +930,7 @@ End Sub
 Public Sub SetWhere_Item_Action_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -944,7 +944,7 @@ Public Sub SetWhere_Item_Action_TX(ByVal value As String, ByVal QueryOption As S
 			m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -953,7 +953,7 @@ Public Sub SetWhere_Item_Action_TX(ByVal value As String, ByVal QueryOption As S
 			m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Item_Action_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -964,7 +964,7 @@ Public Sub SetWhere_Item_Action_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Item_Action_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -982,7 +982,7 @@ Public Sub SetWhere_Price_NR_Equals(ByVal value As String)
 	' A Price_NR of zero cannot be searched here, because "0" adds nothing. Numeric text such as
 	' "3.99" is sent as 3.99D.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -998,7 +998,7 @@ Public Sub SetWhere_Price_NR_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Price_NR"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1017,7 +1017,7 @@ Public Sub SetWhere_Department_Number_TX_Equals(ByVal value As String)
 	' Department_Number_TX is handled as text, so "7" and "07" are different values.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1048,7 +1048,7 @@ End Sub
 Public Sub SetWhere_Department_Number_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1062,7 +1062,7 @@ Public Sub SetWhere_Department_Number_TX(ByVal value As String, ByVal QueryOptio
 			m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1071,7 +1071,7 @@ Public Sub SetWhere_Department_Number_TX(ByVal value As String, ByVal QueryOptio
 			m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Department_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1082,7 +1082,7 @@ Public Sub SetWhere_Department_Number_TX_IN_List(ByVal values As List(Of String)
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Department_Number_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1099,7 +1099,7 @@ End Sub
 Public Sub SetWhere_Wrapped_Tare_NR_Equals(ByVal value As String)
 	' A Wrapped_Tare_NR of zero adds no criterion, so it is not a way to find untared items.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Wrapped_Tare_NR", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Wrapped_Tare_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1115,7 +1115,7 @@ Public Sub SetWhere_Wrapped_Tare_NR_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Wrapped_Tare_NR"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1134,7 +1134,7 @@ Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1165,7 +1165,7 @@ End Sub
 Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1179,7 +1179,7 @@ Public Sub SetWhere_Shelf_Life_TX(ByVal value As String, ByVal QueryOption As St
 			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1188,7 +1188,7 @@ Public Sub SetWhere_Shelf_Life_TX(ByVal value As String, ByVal QueryOption As St
 			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1199,7 +1199,7 @@ Public Sub SetWhere_Shelf_Life_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Shelf_Life_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1217,7 +1217,7 @@ Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
 	' Surrounding spaces are kept in the compared text.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1248,7 +1248,7 @@ End Sub
 Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1262,7 +1262,7 @@ Public Sub SetWhere_Product_Life_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1271,7 +1271,7 @@ Public Sub SetWhere_Product_Life_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches here.
-			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1282,7 +1282,7 @@ Public Sub SetWhere_Product_Life_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Product_Life_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1300,7 +1300,7 @@ Public Sub SetWhere_Label_Format_TX_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1331,7 +1331,7 @@ End Sub
 Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1345,7 +1345,7 @@ Public Sub SetWhere_Label_Format_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1354,7 +1354,7 @@ Public Sub SetWhere_Label_Format_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1365,7 +1365,7 @@ Public Sub SetWhere_Label_Format_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Label_Format_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1384,7 +1384,7 @@ Public Sub SetWhere_Label_Format2_TX_Equals(ByVal value As String)
 	' criterion.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1415,7 +1415,7 @@ End Sub
 Public Sub SetWhere_Label_Format2_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1429,7 +1429,7 @@ Public Sub SetWhere_Label_Format2_TX(ByVal value As String, ByVal QueryOption As
 			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1438,7 +1438,7 @@ Public Sub SetWhere_Label_Format2_TX(ByVal value As String, ByVal QueryOption As
 			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1449,7 +1449,7 @@ Public Sub SetWhere_Label_Format2_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Label_Format2_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1467,7 +1467,7 @@ Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
 	' UPC_TX is compared as untrimmed text, so leading zeros and spaces must match exactly.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1501,7 +1501,7 @@ End Sub
 Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1515,7 +1515,7 @@ Public Sub SetWhere_UPC_TX(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1524,7 +1524,7 @@ Public Sub SetWhere_UPC_TX(ByVal value As String, ByVal QueryOption As String)
 			m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1535,7 +1535,7 @@ Public Sub SetWhere_UPC_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "UPC_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1553,7 +1553,7 @@ Public Sub SetWhere_Serving_Size_TX_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1584,7 +1584,7 @@ End Sub
 Public Sub SetWhere_Serving_Size_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1598,7 +1598,7 @@ Public Sub SetWhere_Serving_Size_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1607,7 +1607,7 @@ Public Sub SetWhere_Serving_Size_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches here.
-			m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Serving_Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1618,7 +1618,7 @@ Public Sub SetWhere_Serving_Size_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Serving_Size_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1636,7 +1636,7 @@ Public Sub SetWhere_Servings_Per_Container_TX_Equals(ByVal value As String)
 	' Servings_Per_Container_TX is text, so "2" and "2.0" do not match each other.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1667,7 +1667,7 @@ End Sub
 Public Sub SetWhere_Servings_Per_Container_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1681,7 +1681,7 @@ Public Sub SetWhere_Servings_Per_Container_TX(ByVal value As String, ByVal Query
 			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1690,7 +1690,7 @@ Public Sub SetWhere_Servings_Per_Container_TX(ByVal value As String, ByVal Query
 			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1701,7 +1701,7 @@ Public Sub SetWhere_Servings_Per_Container_TX_IN_List(ByVal values As List(Of St
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Servings_Per_Container_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1719,7 +1719,7 @@ Public Sub SetWhere_Ingredient_ID_TX_Equals(ByVal value As String)
 	' Ingredient_ID_TX is compared as text and untrimmed.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1750,7 +1750,7 @@ End Sub
 Public Sub SetWhere_Ingredient_ID_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1764,7 +1764,7 @@ Public Sub SetWhere_Ingredient_ID_TX(ByVal value As String, ByVal QueryOption As
 			m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1773,7 +1773,7 @@ Public Sub SetWhere_Ingredient_ID_TX(ByVal value As String, ByVal QueryOption As
 			m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Ingredient_ID_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1784,7 +1784,7 @@ Public Sub SetWhere_Ingredient_ID_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Ingredient_ID_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1802,7 +1802,7 @@ Public Sub SetWhere_Item_Name_TX_Equals(ByVal value As String)
 	' The untrimmed name is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1834,7 +1834,7 @@ End Sub
 Public Sub SetWhere_Item_Name_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1848,7 +1848,7 @@ Public Sub SetWhere_Item_Name_TX(ByVal value As String, ByVal QueryOption As Str
 			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1857,7 +1857,7 @@ Public Sub SetWhere_Item_Name_TX(ByVal value As String, ByVal QueryOption As Str
 			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1868,7 +1868,7 @@ Public Sub SetWhere_Item_Name_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Item_Name_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1886,7 +1886,7 @@ Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
 	' The value is compared exactly as given, surrounding spaces included.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -1917,7 +1917,7 @@ End Sub
 Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -1931,7 +1931,7 @@ Public Sub SetWhere_TransmitToScale_YN(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -1940,7 +1940,7 @@ Public Sub SetWhere_TransmitToScale_YN(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches here.
-			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -1951,7 +1951,7 @@ Public Sub SetWhere_TransmitToScale_YN_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "TransmitToScale_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -1969,7 +1969,7 @@ Public Sub SetWhere_Scale_Unit_Of_Measure_TX_Equals(ByVal value As String)
 	' Scale_Unit_Of_Measure_TX is a separate column from Unit_Of_Measure_TX.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2000,7 +2000,7 @@ End Sub
 Public Sub SetWhere_Scale_Unit_Of_Measure_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2014,7 +2014,7 @@ Public Sub SetWhere_Scale_Unit_Of_Measure_TX(ByVal value As String, ByVal QueryO
 			m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2023,7 +2023,7 @@ Public Sub SetWhere_Scale_Unit_Of_Measure_TX(ByVal value As String, ByVal QueryO
 			m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Scale_Unit_Of_Measure_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2034,7 +2034,7 @@ Public Sub SetWhere_Scale_Unit_Of_Measure_TX_IN_List(ByVal values As List(Of Str
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Scale_Unit_Of_Measure_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2051,7 +2051,7 @@ End Sub
 Public Sub SetWhere_Reg_Price_NR_Equals(ByVal value As String)
 	' A Reg_Price_NR of zero adds no criterion, and other numeric text is converted with CDec.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2067,7 +2067,7 @@ Public Sub SetWhere_Reg_Price_NR_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Reg_Price_NR"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2086,7 +2086,7 @@ Public Sub SetWhere_Price_Type_TX_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2117,7 +2117,7 @@ End Sub
 Public Sub SetWhere_Price_Type_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2131,7 +2131,7 @@ Public Sub SetWhere_Price_Type_TX(ByVal value As String, ByVal QueryOption As St
 			m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2140,7 +2140,7 @@ Public Sub SetWhere_Price_Type_TX(ByVal value As String, ByVal QueryOption As St
 			m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Price_Type_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2151,7 +2151,7 @@ Public Sub SetWhere_Price_Type_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Price_Type_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2169,7 +2169,7 @@ Public Sub SetWhere_Item_Size_TX_Equals(ByVal value As String)
 	' Item_Size_TX is text, so "1 LB" and "1LB" are different values.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2200,7 +2200,7 @@ End Sub
 Public Sub SetWhere_Item_Size_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2214,7 +2214,7 @@ Public Sub SetWhere_Item_Size_TX(ByVal value As String, ByVal QueryOption As Str
 			m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2223,7 +2223,7 @@ Public Sub SetWhere_Item_Size_TX(ByVal value As String, ByVal QueryOption As Str
 			m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Item_Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2234,7 +2234,7 @@ Public Sub SetWhere_Item_Size_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Item_Size_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2252,7 +2252,7 @@ Public Sub SetWhere_Product_Group_TX_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2283,7 +2283,7 @@ End Sub
 Public Sub SetWhere_Product_Group_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2297,7 +2297,7 @@ Public Sub SetWhere_Product_Group_TX(ByVal value As String, ByVal QueryOption As
 			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2306,7 +2306,7 @@ Public Sub SetWhere_Product_Group_TX(ByVal value As String, ByVal QueryOption As
 			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches here.
-			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2317,7 +2317,7 @@ Public Sub SetWhere_Product_Group_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Product_Group_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2335,7 +2335,7 @@ Public Sub SetWhere_Force_Tare_YN_Equals(ByVal value As String)
 	' The value is compared as given, spaces included.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2366,7 +2366,7 @@ End Sub
 Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2380,7 +2380,7 @@ Public Sub SetWhere_Force_Tare_YN(ByVal value As String, ByVal QueryOption As St
 			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2389,7 +2389,7 @@ Public Sub SetWhere_Force_Tare_YN(ByVal value As String, ByVal QueryOption As St
 			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2400,7 +2400,7 @@ Public Sub SetWhere_Force_Tare_YN_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Force_Tare_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2418,7 +2418,7 @@ Public Sub SetWhere_Nutrifact_ID_TX_Equals(ByVal value As String)
 	' Nutrifact_ID_TX is compared as untrimmed text.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2449,7 +2449,7 @@ End Sub
 Public Sub SetWhere_Nutrifact_ID_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2463,7 +2463,7 @@ Public Sub SetWhere_Nutrifact_ID_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2472,7 +2472,7 @@ Public Sub SetWhere_Nutrifact_ID_TX(ByVal value As String, ByVal QueryOption As 
 			m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Nutrifact_ID_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2483,7 +2483,7 @@ Public Sub SetWhere_Nutrifact_ID_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Nutrifact_ID_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2500,7 +2500,7 @@ End Sub
 Public Sub SetWhere_Scale_Batch_DT_Equals(ByVal value As String)
 	' No TruncDate is set, so a date-only string compares as midnight of that day.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-		m_DataQuery.AddCriteria("Scale_Batch_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Scale_Batch_DT", CDate(value), "DateTime", Global.GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2528,7 +2528,7 @@ Public Sub SetWhere_Scale_Batch_DT_Range(ByVal StartValue As String, ByVal EndVa
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Scale_Batch_DT"
 				.value = CType(StartValue, Date)
-				.op = GalriVik.DataqueryOps.Equal
+				.op = GalriVik.DataqueryOps._Equals
 				.TruncDate = TruncDateField
 				.DataType = "DateTime"
 			End With
@@ -2546,7 +2546,7 @@ Public Sub SetWhere_Scale_Batch_DT_DateTrunc(ByVal value As String)
 		With m_DataQuery.NewQueryCriteria
 			.colname = "Scale_Batch_DT"
 			.value = CType(value, Date)
-			.op = GalriVik.DataqueryOps.Equal
+			.op = GalriVik.DataqueryOps._Equals
 			.TruncDate = True
 			.DataType = "DateTime"
 		End With
@@ -2579,7 +2579,7 @@ End Sub
 Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
 	' A Store_ID of zero or blank adds no criterion, and other numeric text is sent as Decimal.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2595,7 +2595,7 @@ Public Sub SetWhere_Store_ID_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Store_ID"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2613,7 +2613,7 @@ End Sub
 Public Sub SetWhere_Desc_Font_Size_NR_Equals(ByVal value As String)
 	' A font size of zero cannot be searched with Equals, because it adds nothing.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Desc_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2629,7 +2629,7 @@ Public Sub SetWhere_Desc_Font_Size_NR_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Desc_Font_Size_NR"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2646,7 +2646,7 @@ End Sub
 Public Sub SetWhere_Ingredient_Font_Size_NR_Equals(ByVal value As String)
 	' Zero and blank add no criterion.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Ingredient_Font_Size_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2662,7 +2662,7 @@ Public Sub SetWhere_Ingredient_Font_Size_NR_IN_List(ByVal values As List(Of Stri
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Ingredient_Font_Size_NR"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2680,7 +2680,7 @@ Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
 	' The untrimmed text is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2715,7 +2715,7 @@ End Sub
 Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2729,7 +2729,7 @@ Public Sub SetWhere_Ingredients_TX(ByVal value As String, ByVal QueryOption As S
 			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2738,7 +2738,7 @@ Public Sub SetWhere_Ingredients_TX(ByVal value As String, ByVal QueryOption As S
 			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2749,7 +2749,7 @@ Public Sub SetWhere_Ingredients_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Ingredients_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2767,7 +2767,7 @@ Public Sub SetWhere_Store_Ingredients_TX_Equals(ByVal value As String)
 	' Store_Ingredients_TX is a separate column from Ingredients_TX.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2798,7 +2798,7 @@ End Sub
 Public Sub SetWhere_Store_Ingredients_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2812,7 +2812,7 @@ Public Sub SetWhere_Store_Ingredients_TX(ByVal value As String, ByVal QueryOptio
 			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2821,7 +2821,7 @@ Public Sub SetWhere_Store_Ingredients_TX(ByVal value As String, ByVal QueryOptio
 			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Store_Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2832,7 +2832,7 @@ Public Sub SetWhere_Store_Ingredients_TX_IN_List(ByVal values As List(Of String)
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Store_Ingredients_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2850,7 +2850,7 @@ Public Sub SetWhere_Store_Item_Name_TX_Equals(ByVal value As String)
 	' Store_Item_Name_TX is separate from Item_Name_TX, and the value is compared untrimmed.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2881,7 +2881,7 @@ End Sub
 Public Sub SetWhere_Store_Item_Name_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2895,7 +2895,7 @@ Public Sub SetWhere_Store_Item_Name_TX(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2904,7 +2904,7 @@ Public Sub SetWhere_Store_Item_Name_TX(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Store_Item_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2915,7 +2915,7 @@ Public Sub SetWhere_Store_Item_Name_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Store_Item_Name_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -2933,7 +2933,7 @@ Public Sub SetWhere_Force_Product_Life_YN_Equals(ByVal value As String)
 	' The value is compared as given, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -2964,7 +2964,7 @@ End Sub
 Public Sub SetWhere_Force_Product_Life_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -2978,7 +2978,7 @@ Public Sub SetWhere_Force_Product_Life_YN(ByVal value As String, ByVal QueryOpti
 			m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -2987,7 +2987,7 @@ Public Sub SetWhere_Force_Product_Life_YN(ByVal value As String, ByVal QueryOpti
 			m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches here.
-			m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -2998,7 +2998,7 @@ Public Sub SetWhere_Force_Product_Life_YN_IN_List(ByVal values As List(Of String
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Force_Product_Life_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -3016,7 +3016,7 @@ Public Sub SetWhere_Force_Shelf_Life_YN_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -3047,7 +3047,7 @@ End Sub
 Public Sub SetWhere_Force_Shelf_Life_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -3061,7 +3061,7 @@ Public Sub SetWhere_Force_Shelf_Life_YN(ByVal value As String, ByVal QueryOption
 			m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -3070,7 +3070,7 @@ Public Sub SetWhere_Force_Shelf_Life_YN(ByVal value As String, ByVal QueryOption
 			m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -3081,7 +3081,7 @@ Public Sub SetWhere_Force_Shelf_Life_YN_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Force_Shelf_Life_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -3099,7 +3099,7 @@ Public Sub SetWhere_Unwrapped_Tare_NR_Equals(ByVal value As String)
 	' An Unwrapped_Tare_NR of zero adds no criterion, and other numeric text is converted with
 	' CDec.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-		m_DataQuery.AddCriteria("Unwrapped_Tare_NR", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Unwrapped_Tare_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -3115,7 +3115,7 @@ Public Sub SetWhere_Unwrapped_Tare_NR_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Unwrapped_Tare_NR"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -3134,7 +3134,7 @@ Public Sub SetWhere_Successfully_Transmitted_YN_Equals(ByVal value As String)
 	' The value is compared as given, spaces included.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -3165,7 +3165,7 @@ End Sub
 Public Sub SetWhere_Successfully_Transmitted_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -3179,7 +3179,7 @@ Public Sub SetWhere_Successfully_Transmitted_YN(ByVal value As String, ByVal Que
 			m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -3188,7 +3188,7 @@ Public Sub SetWhere_Successfully_Transmitted_YN(ByVal value As String, ByVal Que
 			m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -3199,7 +3199,7 @@ Public Sub SetWhere_Successfully_Transmitted_YN_IN_List(ByVal values As List(Of 
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Successfully_Transmitted_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -3217,7 +3217,7 @@ Public Sub SetWhere_deleteFromScale_YN_Equals(ByVal value As String)
 	' The column name is lower-case first as written, and the value is compared untrimmed.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -3248,7 +3248,7 @@ End Sub
 Public Sub SetWhere_deleteFromScale_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -3262,7 +3262,7 @@ Public Sub SetWhere_deleteFromScale_YN(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -3271,7 +3271,7 @@ Public Sub SetWhere_deleteFromScale_YN(ByVal value As String, ByVal QueryOption 
 			m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("deleteFromScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -3282,7 +3282,7 @@ Public Sub SetWhere_deleteFromScale_YN_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "deleteFromScale_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -3300,7 +3300,7 @@ Public Sub SetWhere_Dont_Send_Nutrifacts_YN_Equals(ByVal value As String)
 	' The untrimmed value is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -3331,7 +3331,7 @@ End Sub
 Public Sub SetWhere_Dont_Send_Nutrifacts_YN_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -3345,7 +3345,7 @@ Public Sub SetWhere_Dont_Send_Nutrifacts_YN(ByVal value As String, ByVal QueryOp
 			m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -3354,7 +3354,7 @@ Public Sub SetWhere_Dont_Send_Nutrifacts_YN(ByVal value As String, ByVal QueryOp
 			m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches here.
-			m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Dont_Send_Nutrifacts_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -3365,7 +3365,7 @@ Public Sub SetWhere_Dont_Send_Nutrifacts_YN_IN_List(ByVal values As List(Of Stri
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Dont_Send_Nutrifacts_YN"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -3383,7 +3383,7 @@ Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
 	' VendorPartNo has no type suffix, but it is still compared as untrimmed text.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -3414,7 +3414,7 @@ End Sub
 Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -3428,7 +3428,7 @@ Public Sub SetWhere_VendorPartNo(ByVal value As String, ByVal QueryOption As Str
 			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -3437,7 +3437,7 @@ Public Sub SetWhere_VendorPartNo(ByVal value As String, ByVal QueryOption As Str
 			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' This is reached only by "ENC".
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -3448,7 +3448,7 @@ Public Sub SetWhere_VendorPartNo_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "VendorPartNo"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If
@@ -3466,7 +3466,7 @@ Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
 	' The untrimmed name is compared, with no trailing True.
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+		m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 	End If
 End Sub
 
@@ -3497,7 +3497,7 @@ End Sub
 Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 
-		m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+		m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End If
 End Sub
 
@@ -3511,7 +3511,7 @@ Public Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As S
 			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equal)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 
 			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.startswith, True)
@@ -3520,7 +3520,7 @@ Public Sub SetWhere_Vendor_Name_TX(ByVal value As String, ByVal QueryOption As S
 			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
 			' Only "ENC" reaches this line.
-			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equal, True)
+			m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End If
 End Sub
@@ -3531,7 +3531,7 @@ Public Sub SetWhere_Vendor_Name_TX_IN_List(ByVal values As List(Of String))
 	If values.Count > 0 Then
 		With MyBase.DataQuery.NewQueryCriteria
 			.colname = "Vendor_Name_TX"
-			.op = GalriVik.DataqueryOps.IN
+			.op = GalriVik.DataqueryOps.InQuery
 			.StaticInValues = values
 		End With
 	End If

@@ -14,14 +14,14 @@ Partial Public Class V_ScaleBatchQueryHelper
     Dim q1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
     q1.StartParen = True
     q1.colname = "Ref_Batch_Status_CD"
-    q1.op = GalriVik.DataqueryOps.Equals
+    q1.op = GalriVik.DataqueryOps._Equals
     q1.value = "OPEN"
     ' The OR condition is set on the first of the pair, not the second.
-    q1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.orCondition
+    q1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
     Dim q2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
     q2.colname = "Ref_Batch_Status_CD"
-    q2.op = GalriVik.DataqueryOps.Equals
+    q2.op = GalriVik.DataqueryOps._Equals
     q2.value = "ERROR"
     q2.EndParen = True
   End Sub
@@ -34,7 +34,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If CollectionHelper.NotEmpty(scaleBatchIds) Then
       Dim q1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q1.colname = "Scale_Batch_ID"
-      q1.op = GalriVik.DataqueryOps.InList
+      q1.op = GalriVik.DataqueryOps.InQuery
 
       ' The separator is added before every id except the first. For example, {3, 7, 12} becomes
       ' "3, 7, 12", with no leading or trailing comma.
@@ -51,7 +51,7 @@ Partial Public Class V_ScaleBatchQueryHelper
       ' this stores the joined text in NamedSubQuery.
       q1.NamedSubQuery = vals
 
-      q1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.andCondition
+      q1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
     End If
   End Sub
 #End Region
@@ -68,7 +68,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     ' The zero test converts to Double, while the criterion converts to Decimal. Both
     ' conversions read the text with the current culture's number format.
     If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) AndAlso (IsNumeric(value) AndAlso CType(value, Double) <> 0) Then
-      m_DataQuery.AddCriteria("Scale_Batch_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Scale_Batch_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -90,7 +90,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Scale_Batch_ID"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -115,7 +115,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Scale_Location_ID_Equals(ByVal value As String)
     If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) AndAlso (IsNumeric(value) AndAlso CType(value, Double) <> 0) Then
-      m_DataQuery.AddCriteria("Scale_Location_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Scale_Location_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Scale_Location_ID"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -154,7 +154,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Scale_ID_Equals(ByVal value As String)
     If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) AndAlso (IsNumeric(value) AndAlso CType(value, Double) <> 0) Then
-      m_DataQuery.AddCriteria("Scale_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Scale_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -174,7 +174,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Scale_ID"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -193,7 +193,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_IP_TX_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_IP_TX_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -238,13 +238,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("IP_TX", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("IP_TX", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("IP_TX", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("IP_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -257,7 +257,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "IP_TX"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -278,7 +278,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -305,7 +305,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -318,13 +318,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Name_TX", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -336,7 +336,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Name_TX"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -357,7 +357,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     ' IsDate and CType(..., Date) both parse with the current culture. So the day/month order in
     ' the text depends on the machine's settings.
     If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) AndAlso (IsDate(value)) Then
-      m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -387,7 +387,7 @@ Partial Public Class V_ScaleBatchQueryHelper
         Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         QC.colname = "Creat_DT"
         QC.value = CType(StartValue, Date)
-        QC.op = GalriVik.DataqueryOps.Equals
+        QC.op = GalriVik.DataqueryOps._Equals
         QC.TruncDate = TruncDateField
         QC.DataType = "DateTime"
       End If
@@ -403,7 +403,7 @@ Partial Public Class V_ScaleBatchQueryHelper
       Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
       QC.colname = "Creat_DT"
       QC.value = CType(value, Date)
-      QC.op = GalriVik.DataqueryOps.Equals
+      QC.op = GalriVik.DataqueryOps._Equals
       QC.TruncDate = True
       QC.DataType = "DateTime"
     End If
@@ -440,7 +440,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -467,7 +467,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -480,13 +480,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -498,7 +498,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Creat_BY"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -518,7 +518,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
     ' Parsing follows the current culture, as with the Creat_DT setters.
     If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) AndAlso (IsDate(value)) Then
-      m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -546,7 +546,7 @@ Partial Public Class V_ScaleBatchQueryHelper
         Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         QC.colname = "Mod_DT"
         QC.value = CType(StartValue, Date)
-        QC.op = GalriVik.DataqueryOps.Equals
+        QC.op = GalriVik.DataqueryOps._Equals
         QC.TruncDate = TruncDateField
         QC.DataType = "DateTime"
       End If
@@ -561,7 +561,7 @@ Partial Public Class V_ScaleBatchQueryHelper
       Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
       QC.colname = "Mod_DT"
       QC.value = CType(value, Date)
-      QC.op = GalriVik.DataqueryOps.Equals
+      QC.op = GalriVik.DataqueryOps._Equals
       QC.TruncDate = True
       QC.DataType = "DateTime"
     End If
@@ -594,7 +594,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -621,7 +621,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -633,13 +633,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -651,7 +651,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Mod_BY"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -670,7 +670,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -697,7 +697,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -709,13 +709,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -727,7 +727,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Activ_YN"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -745,7 +745,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Log_TX_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -772,7 +772,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Log_TX_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -784,13 +784,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Log_TX", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Log_TX", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Log_TX", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Log_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -802,7 +802,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Log_TX"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -821,7 +821,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Ref_Batch_Status_CD_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -848,7 +848,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Ref_Batch_Status_CD_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -860,13 +860,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -879,7 +879,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Ref_Batch_Status_CD"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -898,7 +898,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   Public Sub SetWhere_Scale_Batch_DT_Equals(ByVal value As String)
     ' IsDate and the Date conversion both follow the current culture.
     If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) AndAlso (IsDate(value)) Then
-      m_DataQuery.AddCriteria("Scale_Batch_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Scale_Batch_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -926,7 +926,7 @@ Partial Public Class V_ScaleBatchQueryHelper
         Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         QC.colname = "Scale_Batch_DT"
         QC.value = CType(StartValue, Date)
-        QC.op = GalriVik.DataqueryOps.Equals
+        QC.op = GalriVik.DataqueryOps._Equals
         QC.TruncDate = TruncDateField
         QC.DataType = "DateTime"
       End If
@@ -941,7 +941,7 @@ Partial Public Class V_ScaleBatchQueryHelper
       Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
       QC.colname = "Scale_Batch_DT"
       QC.value = CType(value, Date)
-      QC.op = GalriVik.DataqueryOps.Equals
+      QC.op = GalriVik.DataqueryOps._Equals
       QC.TruncDate = True
       QC.DataType = "DateTime"
     End If
@@ -977,7 +977,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Location_Value_TX_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1004,7 +1004,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Location_Value_TX_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1016,13 +1016,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Location_Value_TX", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Location_Value_TX", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Location_Value_TX", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Location_Value_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1034,7 +1034,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Location_Value_TX"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -1052,7 +1052,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Type_CD_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1079,7 +1079,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Type_CD_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1091,13 +1091,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Type_CD", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Type_CD", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Type_CD", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1109,7 +1109,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Type_CD"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -1128,7 +1128,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
     If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) AndAlso (IsNumeric(value) AndAlso CType(value, Double) <> 0) Then
-      m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1149,7 +1149,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Store_ID"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -1170,7 +1170,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Path_TX_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1197,7 +1197,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Path_TX_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1209,13 +1209,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Path_TX", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Path_TX", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Path_TX", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Path_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1227,7 +1227,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Path_TX"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -1245,7 +1245,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Price_Change_CD_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1272,7 +1272,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Price_Change_CD_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1284,13 +1284,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Price_Change_CD", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Price_Change_CD", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Price_Change_CD", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Price_Change_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1302,7 +1302,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Price_Change_CD"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -1320,7 +1320,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1347,7 +1347,7 @@ Partial Public Class V_ScaleBatchQueryHelper
   ''' </summary>
   Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
     If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1360,13 +1360,13 @@ Partial Public Class V_ScaleBatchQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Location_Name_TX", value, "String", Contains, True)
       ElseIf ((QueryOption = "E") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Location_Name_TX", value, "String", StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Location_Name_TX", value, "String", EndsWith, True)
       ElseIf ((QueryOption = "ENC") Or (QueryOption = String.Empty)) Then
-        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1378,7 +1378,7 @@ Partial Public Class V_ScaleBatchQueryHelper
     If values.Count > 0 Then
       Dim q As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Location_Name_TX"
-      q.op = GalriVik.DataqueryOps.InList
+      q.op = GalriVik.DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub

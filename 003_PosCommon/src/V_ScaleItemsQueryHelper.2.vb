@@ -16,7 +16,7 @@ Partial Public Class V_ScaleItemsQueryHelper
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' The first matching ElseIf wins, so an empty QueryOption always ends here as a plain Equals. It
  ' never reaches the ENC branch below. Moving this branch would change what an empty option does.
- m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
             m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
@@ -25,7 +25,7 @@ Partial Public Class V_ScaleItemsQueryHelper
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
             ' Only "ENC" reaches this line, because the empty option was already taken by the E
             ' branch. It differs from E only by the trailing True argument.
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
       End If
         End Sub
@@ -41,7 +41,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         ' other setters use.
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "Image_Url_TX"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -51,14 +51,14 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Takes no input, so unlike the value setters it always adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_IsNull()
-          m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' The opposite test to SetWhere_Image_Url_TX_IsNull. It also always adds a criterion.
     ''' </summary>
     Public Sub SetWhere_Image_Url_TX_IsNotNull()
-          m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -67,7 +67,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub
@@ -108,7 +108,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
                 End If
         End Sub
@@ -124,7 +124,7 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' An empty option stops here, before the ENC test below can see it.
- m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
  m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
@@ -132,7 +132,7 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals Not Case-sensitive
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
           ' Only "ENC" gets here, because the empty option is caught by the E branch above.
-          m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Tax_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If 
       End If 
         End Sub
@@ -144,7 +144,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "Tax_YN"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -154,11 +154,11 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Always adds a criterion, because there is no value to reject.
     ''' </summary>
     Public Sub SetWhere_Tax_YN_IsNull()
-          m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Tax_YN_IsNotNull()
-          m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -166,7 +166,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub
@@ -206,7 +206,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
                 End If
         End Sub
@@ -222,14 +222,14 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' Branch order matters: an empty option is handled here, so the ENC test below only sees "ENC".
- m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
  m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
  m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
    'Equals Not Case-sensitive
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
-          m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Fract_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If 
       End If 
         End Sub
@@ -241,7 +241,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "Fract_YN"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -251,11 +251,11 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Always adds a criterion, whatever the state of the query.
     ''' </summary>
     Public Sub SetWhere_Fract_YN_IsNull()
-          m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Fract_YN_IsNotNull()
-          m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -263,7 +263,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub
@@ -303,7 +303,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
                 End If
         End Sub
@@ -319,14 +319,14 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' An empty option resolves here, never to the ENC branch.
- m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
  m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
  m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
    'Equals Not Case-sensitive
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
-          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If 
       End If 
         End Sub
@@ -338,7 +338,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "Prompt_For_Price_YN"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -348,11 +348,11 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Adds a criterion unconditionally.
     ''' </summary>
     Public Sub SetWhere_Prompt_For_Price_YN_IsNull()
-          m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Prompt_For_Price_YN_IsNotNull()
-          m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -360,7 +360,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub
@@ -400,7 +400,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
                 End If
         End Sub
@@ -415,14 +415,14 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' This branch takes the empty option first, ahead of the ENC test.
- m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
  m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
  m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
    'Equals Not Case-sensitive
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
-          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If 
       End If 
         End Sub
@@ -434,7 +434,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "POS_Discountable_YN"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -444,11 +444,11 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Adds a criterion unconditionally.
     ''' </summary>
     Public Sub SetWhere_POS_Discountable_YN_IsNull()
-          m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_POS_Discountable_YN_IsNotNull()
-          m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -456,7 +456,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub
@@ -496,7 +496,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
                 End If
         End Sub
@@ -511,14 +511,14 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' An empty option ends here, so the ENC branch below only handles "ENC".
- m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
  m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
  m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
    'Equals Not Case-sensitive
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
-          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If 
       End If 
         End Sub
@@ -530,7 +530,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "Variable_Weight_YN"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -540,11 +540,11 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Adds a criterion unconditionally.
     ''' </summary>
     Public Sub SetWhere_Variable_Weight_YN_IsNull()
-          m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Variable_Weight_YN_IsNotNull()
-          m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -552,7 +552,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub
@@ -592,7 +592,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
                 End If
         End Sub
@@ -607,14 +607,14 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' An empty option is caught here, before the ENC test.
- m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
  m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
  m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
    'Equals Not Case-sensitive
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
-          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If 
       End If 
         End Sub
@@ -626,7 +626,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "Food_Stamps_YN"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -636,11 +636,11 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Adds a criterion unconditionally.
     ''' </summary>
     Public Sub SetWhere_Food_Stamps_YN_IsNull()
-          m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Food_Stamps_YN_IsNotNull()
-          m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -648,7 +648,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub
@@ -688,7 +688,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 
                 End If
         End Sub
@@ -703,14 +703,14 @@ Partial Public Class V_ScaleItemsQueryHelper
    'Equals
   ElseIf (QueryOption = "E" Or QueryOption = String.Empty)  Then
  ' An empty option resolves here, not to ENC.
- m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals)
+ m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
   ElseIf (QueryOption = "SW")  Then
  m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
   ElseIf (QueryOption = "EW")  Then
  m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
    'Equals Not Case-sensitive
   ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty)  Then
-          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If 
       End If 
         End Sub
@@ -722,7 +722,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
         Dim newCrit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
         newCrit.colname= "Rain_Check_YN"
-        newCrit.op = GalriVik.DataqueryOps.In_List
+        newCrit.op = GalriVik.DataqueryOps.InQuery
         newCrit.StaticInValues = values
         End If
     End Sub
@@ -732,11 +732,11 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Adds a criterion unconditionally.
     ''' </summary>
     Public Sub SetWhere_Rain_Check_YN_IsNull()
-          m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull_Eval)
+          m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Rain_Check_YN_IsNotNull()
-          m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull_Eval)
+          m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -745,7 +745,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
      If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()))	
-          m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 
                 End If
         End Sub

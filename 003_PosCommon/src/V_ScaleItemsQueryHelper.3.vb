@@ -15,7 +15,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.End_With, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -25,7 +25,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -38,15 +38,15 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contain, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Start_With, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.End_With, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -62,7 +62,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_BY"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -71,14 +71,14 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' Takes no input, so it always adds the criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     ''' <summary>
     ''' Takes no input, so it always adds the criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -87,7 +87,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -120,7 +120,7 @@ Partial Public Class V_ScaleItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Creat_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQ
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -136,7 +136,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim criteria = Me.m_DataQuery.NewQueryCriteria()
             criteria.colname = "Creat_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.EQ
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -148,22 +148,22 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' still added as a criterion.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Greater_than)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Same as GreaterThan: no validation of the Date passed in.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.Less_than)
+        Me.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -172,35 +172,35 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contain, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Start_With, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.End_With, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -211,15 +211,15 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contain, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Start_With, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.End_With, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -235,17 +235,17 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_BY"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -253,7 +253,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -282,7 +282,7 @@ Partial Public Class V_ScaleItemsQueryHelper
                 Dim criteria = Me.m_DataQuery.NewQueryCriteria()
                 criteria.colname = "Mod_DT"
                 criteria.value = CDate(StartValue)
-                criteria.op = DataqueryOps.EQ
+                criteria.op = DataqueryOps._Equals
                 criteria.TruncDate = TruncDateField
                 criteria.DataType = "DateTime"
             End If
@@ -298,7 +298,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim criteria = Me.m_DataQuery.NewQueryCriteria()
             criteria.colname = "Mod_DT"
             criteria.value = CDate(value)
-            criteria.op = DataqueryOps.EQ
+            criteria.op = DataqueryOps._Equals
             criteria.TruncDate = True
             criteria.DataType = "DateTime"
         End If
@@ -309,22 +309,22 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' No validation, so an unset Date is still added.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Greater_than)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' No validation, so an unset Date is still added.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.Less_than)
+        Me.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -333,35 +333,35 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contain, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Start_With, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.End_With, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -372,15 +372,15 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contain, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Start_With, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.End_With, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -396,17 +396,17 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Activ_YN"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -415,35 +415,35 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contain, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Start_With, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.End_With, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -454,15 +454,15 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_UPC_TX(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contain, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Start_With, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.End_With, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -478,17 +478,17 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "UPC_TX"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNull()
-        Me.m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNotNull()
-        Me.m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -497,35 +497,35 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Contain, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Start_With, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.End_With, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_UPC_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -536,15 +536,15 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_UPC(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Contain, True)
+                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Start_With, True)
+                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.End_With, True)
+                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("UPC", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -560,17 +560,17 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "UPC"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_UPC_IsNull()
-        Me.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_UPC_IsNotNull()
-        Me.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("UPC", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -578,35 +578,35 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_Color_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contain, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Color_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Start_With, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Color_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.End_With, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -617,15 +617,15 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Color(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contain, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Start_With, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.End_With, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -641,17 +641,17 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim criteria = DataQuery.NewQueryCriteria()
             criteria.colname = "Color"
-            criteria.op = DataqueryOps.IN
+            criteria.op = DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Color_IsNull()
-        Me.m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.Is_Null)
+        Me.m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Color_IsNotNull()
-        Me.m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.Is_Not_Null)
+        Me.m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -660,35 +660,35 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemType_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EQ)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
 
     Public Sub SetWhere_ItemType_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contain, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_ItemType_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Start_With, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_ItemType_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.End_With, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
 
     Public Sub SetWhere_ItemType_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EQ, True)
+            Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -699,15 +699,15 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_ItemType(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contain, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EQ)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Start_With, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.End_With, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EQ, True)
+                Me.m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If

@@ -15,7 +15,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "ItemType"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -46,7 +46,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If Not String.IsNullOrEmpty(value.Trim) Then
             ' Equals and EqualsNoCase differ only by the trailing True argument. The contains,
             ' starts-with and ends-with filters pass that same True.
-            Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.equal)
+            Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Override_Desc_YN_Contains(ByVal value As String)
@@ -70,7 +70,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.equal, True)
+            Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -86,13 +86,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.equal)
+                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.equal, True)
+                Me.m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -101,7 +101,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Override_Desc_YN"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -126,7 +126,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Scale_Desc_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.equal)
+            Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Scale_Desc_TX_Contains(ByVal value As String)
@@ -150,7 +150,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.equal, True)
+            Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -163,13 +163,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.equal)
+                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.equal, True)
+                Me.m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Scale_Desc_TX"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -207,7 +207,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         ' throws OverflowException.
         If CDbl(value) = 0 Then Exit Sub
         ' Equals passes a converted Decimal. For example, "2.50" arrives as 2.5D.
-        Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.equal)
+        Me.m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' GreaterThan has no zero guard, so "0" adds a "&gt; 0" condition where Equals would add
@@ -227,7 +227,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Wrapped_Tare_Wght_NR"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -250,7 +250,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) = False Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.equal)
+        Me.m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' As with the wrapped weight, "0" is accepted here and becomes a "&gt; 0" condition.
@@ -266,7 +266,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Unwrapped_Tare_Wght_NR"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -287,7 +287,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.equal)
+            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ingredients_TX_Contains(ByVal value As String)
@@ -311,7 +311,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.equal, True)
+            Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -324,13 +324,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.equal)
+                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.equal, True)
+                Me.m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -339,7 +339,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Ingredients_TX"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -364,7 +364,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         ' The comparison is on the Double, so "0.0", "-0" and "0E5" are all treated as zero and
         ' skipped.
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps.equal)
+        Me.m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Dept_Num_ID_GreaterThan(ByVal value As String)
         If value Is Nothing Then Exit Sub
@@ -377,7 +377,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Dept_Num_ID"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -400,7 +400,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) = False Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps.equal)
+        Me.m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' GreaterThan keeps any numeric text, including decimals like "3.7", even though the column
@@ -417,7 +417,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Ingredients_ID"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -438,7 +438,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.equal)
+            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_Contains(ByVal value As String)
@@ -462,7 +462,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.equal, True)
+            Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -474,13 +474,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.equal)
+                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.equal, True)
+                Me.m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -489,7 +489,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Shelf_Life_TX"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -510,7 +510,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.equal)
+            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_Contains(ByVal value As String)
@@ -534,7 +534,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.equal, True)
+            Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -547,13 +547,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.equal)
+                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.equal, True)
+                Me.m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -562,7 +562,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim c As DataQueryCriteria = DataQuery.NewQueryCriteria
             With c
                 .colname = "Product_Life_TX"
-                .op = DataqueryOps.in
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -583,7 +583,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Invatron_Code_TX_Equals(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.equal)
+            Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Invatron_Code_TX_Contains(ByVal value As String)
@@ -607,7 +607,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Invatron_Code_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing Then Exit Sub
         If Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.equal, True)
+            Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -620,13 +620,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.equal)
+                Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.startswith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.endswith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps.equal, True)
+                Me.m_DataQuery.AddCriteria("Invatron_Code_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

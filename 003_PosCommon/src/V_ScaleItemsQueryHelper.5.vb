@@ -15,7 +15,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Zenviria_Code_TX"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -43,7 +43,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
         ' AndAlso short-circuits, so Trim is never called on Nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -75,7 +75,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -91,13 +91,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -109,7 +109,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Discontinued_YN"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -134,7 +134,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -158,7 +158,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -171,13 +171,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -185,7 +185,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "TransmitToScale_YN"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -206,7 +206,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -230,7 +230,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -243,13 +243,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -257,7 +257,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "CalculateQtyFromPrice_YN"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -278,7 +278,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -302,7 +302,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -315,13 +315,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -329,7 +329,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "SendSpecialPrices_YN"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -351,7 +351,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -375,7 +375,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -388,13 +388,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -402,7 +402,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Custom"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -423,7 +423,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -447,7 +447,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -459,13 +459,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -473,7 +473,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Unit_Name_TX"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -497,7 +497,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Deposit_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -519,7 +519,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Deposit_Item_ID"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -545,7 +545,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax1_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -562,7 +562,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Tax1_ID"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -583,7 +583,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax2_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -600,7 +600,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Tax2_ID"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub
@@ -621,7 +621,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax3_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -641,7 +641,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim InQC As DataQueryCriteria = DataQuery.NewQueryCriteria()
             InQC.colname = "Tax3_ID"
-            InQC.op = DataqueryOps.IN
+            InQC.op = DataqueryOps.InQuery
             InQC.StaticInValues = values
         End If
     End Sub

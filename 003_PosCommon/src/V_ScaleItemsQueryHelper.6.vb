@@ -31,7 +31,7 @@ Partial Public Class V_ScaleItemsQueryHelper
                 ' CDbl accepts values far beyond the Decimal range, so input such as "1E30" passes
                 ' the checks above and then makes CDec throw an OverflowException instead of being
                 ' skipped.
-                m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -53,7 +53,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Ref_Custom_ID"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -75,7 +75,7 @@ Partial Public Class V_ScaleItemsQueryHelper
                 If CDbl(value) = 0 Then
                     Return
                 End If
-                m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Reg_Price_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -111,7 +111,7 @@ Partial Public Class V_ScaleItemsQueryHelper
                 If CDbl(value) = 0 Then
                     Return
                 End If
-                m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Inventory_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -127,7 +127,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Inventory_Qty_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -145,7 +145,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         ' Only Nothing, empty and whitespace-only text are rejected. The value itself is passed
         ' untrimmed, so leading or trailing spaces take part in the comparison.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
@@ -168,7 +168,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_PLU_TX_Equals only by the True argument.
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -184,13 +184,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -201,7 +201,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "PLU_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -223,7 +223,7 @@ Partial Public Class V_ScaleItemsQueryHelper
                 End If
                 ' Amounts follow the same rule as prices: zero or blank adds nothing, and values
                 ' outside the Decimal range throw in CDec.
-                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -239,7 +239,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Amnt_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -262,7 +262,7 @@ Partial Public Class V_ScaleItemsQueryHelper
                 If CDbl(value) = 0 Then
                     Return
                 End If
-                m_DataQuery.AddCriteria("DupPluCount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("DupPluCount_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -279,7 +279,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "DupPluCount_NR"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -295,7 +295,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     'Label_Format_TX
     Public Sub SetWhere_Label_Format_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Label_Format_TX_Contains(ByVal value As String)
@@ -315,7 +315,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     End Sub
     Public Sub SetWhere_Label_Format_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Label_Format_TX(ByVal value As String, ByVal QueryOption As String)
@@ -325,13 +325,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -340,7 +340,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Label_Format_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -358,7 +358,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' No check limits the value to Y or N. Any non-blank text, such as "y" or "Yes", is
             ' compared as given.
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Force_Tare_YN_Contains(ByVal value As String)
@@ -381,7 +381,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     End Sub
     Public Sub SetWhere_Force_Tare_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Force_Tare_YN(ByVal value As String, ByVal QueryOption As String)
@@ -391,13 +391,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -406,7 +406,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Force_Tare_YN"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -422,7 +422,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     'Product_Group_TX
     Public Sub SetWhere_Product_Group_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Group_TX_Contains(ByVal value As String)
@@ -442,7 +442,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     End Sub
     Public Sub SetWhere_Product_Group_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Product_Group_TX(ByVal value As String, ByVal QueryOption As String)
@@ -452,13 +452,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Product_Group_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -468,7 +468,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Product_Group_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -484,7 +484,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     'Label_Format2_TX
     Public Sub SetWhere_Label_Format2_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Label_Format2_TX_Contains(ByVal value As String)
@@ -504,7 +504,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     End Sub
     Public Sub SetWhere_Label_Format2_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Label_Format2_TX(ByVal value As String, ByVal QueryOption As String)
@@ -513,13 +513,13 @@ Partial Public Class V_ScaleItemsQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -529,7 +529,7 @@ Partial Public Class V_ScaleItemsQueryHelper
             Dim aQCOUT As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             With aQCOUT
                 .colname = "Label_Format2_TX"
-                .op = GalriVik.DataqueryOps.InList
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -547,7 +547,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Serving_Size_Name_TX offers the Equals, Contains, StartsWith, EndsWith and
             ' EqualsNoCase forms only. It has no option-code, list or null-check variant.
-            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_Contains(ByVal value As String)
@@ -568,7 +568,7 @@ Partial Public Class V_ScaleItemsQueryHelper
     Public Sub SetWhere_Serving_Size_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from SetWhere_Serving_Size_Name_TX_Equals only by the True argument.
-            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 

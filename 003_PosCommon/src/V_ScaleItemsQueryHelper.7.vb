@@ -22,7 +22,7 @@ m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.CO
     ' An empty QueryOption lands here, and so does Nothing, because VB's = treats Nothing as equal
     ' to String.Empty. The default is therefore the exact match without the True argument.
     If(QueryOption = "E" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.STRINGEQUALS)
+m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals)
 		Return
     End If
     If(QueryOption = "SW") Then
@@ -36,7 +36,7 @@ m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.EN
     ' Only "ENC" reaches this branch, since the empty option was already taken by the E branch
     ' above.
     If(QueryOption = "ENC" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.STRINGEQUALS, True)
+m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
     End Sub
     ''' <summary>
@@ -46,17 +46,17 @@ m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.ST
 		If values.Count <= 0 Then Return
 		Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		dq.colname = "Serving_Size_Name_TX"
-		dq.op = DataqueryOps.IN_LIST
+		dq.op = DataqueryOps.InQuery
 		dq.StaticInValues = values
 	End Sub
     ''' <summary>
     ''' Unlike the value filters, this one has no input to check, so it is added on every call.
     ''' </summary>
     Public Sub SetWhere_Serving_Size_Name_TX_IsNull()
-   m_DataQuery.AddCriteria("Serving_Size_Name_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+   m_DataQuery.AddCriteria("Serving_Size_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Serving_Size_Name_TX_IsNotNull()
-   m_DataQuery.AddCriteria("Serving_Size_Name_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+   m_DataQuery.AddCriteria("Serving_Size_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region "Query Methods For Serving_Size_Per_Container_TX"
@@ -70,7 +70,7 @@ m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.ST
 	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.STRINGEQUALS)
+        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
     End Sub
     
     Public Sub SetWhere_Serving_Size_Per_Container_TX_Contains(value As String)
@@ -106,7 +106,7 @@ m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.ST
 	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.STRINGEQUALS, True)
+        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     
     ''' <summary>
@@ -122,7 +122,7 @@ m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Dataqu
 		Return
     End If
     If(QueryOption = "E" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.STRINGEQUALS)
+m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
 		Return
     End If
     If(QueryOption = "SW") Then
@@ -134,7 +134,7 @@ m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Dataqu
 		Return
     End If
     If(QueryOption = "ENC" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.STRINGEQUALS, True)
+m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
     End If
     End Sub
     ''' <summary>
@@ -144,17 +144,17 @@ m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Dataqu
 		If values.Count <= 0 Then Return
 		Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		dq.colname = "Serving_Size_Per_Container_TX"
-		dq.op = DataqueryOps.IN_LIST
+		dq.op = DataqueryOps.InQuery
 		dq.StaticInValues = values
 	End Sub
     ''' <summary>
     ''' It is added unconditionally because there is no value to check.
     ''' </summary>
     Public Sub SetWhere_Serving_Size_Per_Container_TX_IsNull()
-   m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+   m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Serving_Size_Per_Container_TX_IsNotNull()
-   m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+   m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region "Query Methods For Force_Product_Life_YN"
@@ -168,7 +168,7 @@ m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Dataqu
 	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.STRINGEQUALS)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
     End Sub
     
     Public Sub SetWhere_Force_Product_Life_YN_Contains(value As String)
@@ -203,7 +203,7 @@ m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", Dataqu
 	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.STRINGEQUALS, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     
     ''' <summary>
@@ -219,7 +219,7 @@ m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.C
 		Return
     End If
     If(QueryOption = "E" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.STRINGEQUALS)
+m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
 		Return
     End If
     If(QueryOption = "SW") Then
@@ -231,7 +231,7 @@ m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.E
 		Return
     End If
     If(QueryOption = "ENC" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.STRINGEQUALS, True)
+m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
     End If
     End Sub
     ''' <summary>
@@ -241,14 +241,14 @@ m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.S
 		If values.Count <= 0 Then Return
 		Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		dq.colname = "Force_Product_Life_YN"
-		dq.op = DataqueryOps.IN_LIST
+		dq.op = DataqueryOps.InQuery
 		dq.StaticInValues = values
 	End Sub
     Public Sub SetWhere_Force_Product_Life_YN_IsNull()
-   m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+   m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Force_Product_Life_YN_IsNotNull()
-   m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+   m_DataQuery.AddCriteria("Force_Product_Life_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #Region "Query Methods For Force_Shelf_Life_YN"
@@ -261,7 +261,7 @@ m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.S
 	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.STRINGEQUALS)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
     End Sub
     
     Public Sub SetWhere_Force_Shelf_Life_YN_Contains(value As String)
@@ -296,7 +296,7 @@ m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.S
 	If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.STRINGEQUALS, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     
     ''' <summary>
@@ -312,7 +312,7 @@ m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.CON
 		Return
     End If
     If(QueryOption = "E" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.STRINGEQUALS)
+m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
 		Return
     End If
     If(QueryOption = "SW") Then
@@ -324,7 +324,7 @@ m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.END
 		Return
     End If
     If(QueryOption = "ENC" Or QueryOption = String.Empty) Then
-m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.STRINGEQUALS, True)
+m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
     End If
     End Sub
     ''' <summary>
@@ -334,17 +334,17 @@ m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.STR
 		If values.Count <= 0 Then Return
 		Dim dq As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
 		dq.colname = "Force_Shelf_Life_YN"
-		dq.op = DataqueryOps.IN_LIST
+		dq.op = DataqueryOps.InQuery
 		dq.StaticInValues = values
 	End Sub
     ''' <summary>
     ''' It is added unconditionally because there is no value to check.
     ''' </summary>
     Public Sub SetWhere_Force_Shelf_Life_YN_IsNull()
-   m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+   m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Force_Shelf_Life_YN_IsNotNull()
-   m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+   m_DataQuery.AddCriteria("Force_Shelf_Life_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 End Class

@@ -28,7 +28,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
         ' The value goes in as a Decimal. A numeric string outside the Decimal range, such as a
         ' 32-digit number, passes IsNumeric and CDbl but makes CDec throw OverflowException.
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -63,7 +63,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -109,7 +109,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
         ' This Equals call omits the fifth True argument that EqualsNoCase passes; the two methods
         ' differ only in that flag.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -164,7 +164,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
 
         ' The only difference from SetWhere_Name_TX_Equals is the True argument.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -184,13 +184,13 @@ Partial Public Class V_ScaleItemsQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -204,7 +204,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -246,7 +246,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
 
         ' No True argument here, unlike SetWhere_Desc_TX_EqualsNoCase.
-        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -299,7 +299,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         End If
 
 
-        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -319,13 +319,13 @@ Partial Public Class V_ScaleItemsQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -339,7 +339,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Desc_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -387,7 +387,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
         ' CDec throws OverflowException for numeric strings beyond the Decimal range, even though
         ' IsNumeric and CDbl accept them.
-        m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -418,7 +418,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Category_ID"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -463,7 +463,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If CDbl(value) = 0 Then Return
 
         ' CDec overflows on numeric strings beyond the Decimal range.
-        m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -493,7 +493,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Sub_Category_ID"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -534,7 +534,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
 
         ' No True argument, unlike SetWhere_Style_TX_EqualsNoCase.
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -586,7 +586,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         End If
 
 
-        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -605,13 +605,13 @@ Partial Public Class V_ScaleItemsQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -625,7 +625,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Style_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -666,7 +666,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
 
         ' No True argument, unlike SetWhere_Size_TX_EqualsNoCase.
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -718,7 +718,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         End If
 
 
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -737,13 +737,13 @@ Partial Public Class V_ScaleItemsQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -757,7 +757,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Size_TX"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -804,7 +804,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If CDbl(value) = 0 Then Return
 
         ' CDec overflows on numeric strings beyond the Decimal range.
-        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -834,7 +834,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Ref_Unit_CD"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -879,7 +879,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If CDbl(value) = 0 Then Return
 
         ' CDec overflows on numeric strings beyond the Decimal range.
-        m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -909,7 +909,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Color_ID"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -954,7 +954,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If CDbl(value) = 0 Then Return
 
         ' CDec overflows on numeric strings beyond the Decimal range.
-        m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -984,7 +984,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Mfg_ID"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1026,7 +1026,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
 
         ' No True argument, unlike SetWhere_Ref_Item_CD_EqualsNoCase.
-        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1078,7 +1078,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         End If
 
 
-        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1097,13 +1097,13 @@ Partial Public Class V_ScaleItemsQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1117,7 +1117,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Ref_Item_CD"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1159,7 +1159,7 @@ Partial Public Class V_ScaleItemsQueryHelper
 
 
         ' No True argument, unlike SetWhere_Image_Url_TX_EqualsNoCase.
-        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1212,7 +1212,7 @@ Partial Public Class V_ScaleItemsQueryHelper
         End If
 
 
-        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 

@@ -23,13 +23,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             ' In Visual Basic a Nothing string compares equal to String.Empty with "=", so a
             ' caller that passes no QueryOption lands here as an exact match. This is the only
             ' branch that leaves off the trailing True.
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.equals_)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then                       '"SW"
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.startsWith, True)
         ElseIf (QueryOption = "EW") Then                         '"EW"
             m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.endsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  '"ENC", Stops confusion if they also used SPACE in the QueryOption
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps.equals_, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -50,7 +50,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' The column, operator and values are filled in on the object NewQueryCriteria returned,
         ' and no AddCriteria call follows.
         dataQueryCriteria.colname = "Rain_Check_YN"
-        dataQueryCriteria.op = GalriVik.DataqueryOps.in_ ' IN
+        dataQueryCriteria.op = GalriVik.DataqueryOps.InQuery ' IN
         dataQueryCriteria.StaticInValues = values ' this will create the IN list from the other wise complicated array
     End Sub
 
@@ -62,7 +62,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_Rain_Check_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -73,7 +73,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -104,7 +104,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals_, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -118,13 +118,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (QueryOption = "C") Then                             '"C"
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then  '"E", Stops confusion if they also used SPACE in the QueryOption 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals_)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then                       '"SW"
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.startsWith, True)
         ElseIf (QueryOption = "EW") Then                         '"EW"
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.endsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  '"ENC", Stops confusion if they also used SPACE in the QueryOption
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.equals_, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -143,7 +143,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' this is a condition or query criteria object. 
         dataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         dataQueryCriteria.colname = "Creat_BY"
-        dataQueryCriteria.op = GalriVik.DataqueryOps.in_ ' IN
+        dataQueryCriteria.op = GalriVik.DataqueryOps.InQuery ' IN
         dataQueryCriteria.StaticInValues = values ' this will create the IN list from the other wise complicated array
     End Sub
 
@@ -152,7 +152,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -169,7 +169,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (Not IsDate(value)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -195,7 +195,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             Criteria.colname = "Creat_DT"
             Criteria.value = CDate(StartValue)
             Criteria.Endvalue = CDate(EndValue)
-            Criteria.op = GalriVik.DataqueryOps.between_
+            Criteria.op = GalriVik.DataqueryOps.Between
             ' The caller's flag decides truncation, so the two-argument overload always truncates
             ' here.
             Criteria.TruncDate = TruncDateField
@@ -205,7 +205,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             ' Fallback when no usable end date arrived; the start date alone is matched.
             Criteria.colname = "Creat_DT"
             Criteria.value = CDate(StartValue)
-            Criteria.op = GalriVik.DataqueryOps.equals_
+            Criteria.op = GalriVik.DataqueryOps._Equals
             Criteria.TruncDate = TruncDateField
             Criteria.DataType = "DateTime"
         End If
@@ -231,7 +231,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         Dim Criteria = m_DataQuery.NewQueryCriteria()
         Criteria.colname = "Creat_DT"
         Criteria.value = CDate(value)
-        Criteria.op = GalriVik.DataqueryOps.equals_
+        Criteria.op = GalriVik.DataqueryOps._Equals
         Criteria.TruncDate = True
         Criteria.DataType = "DateTime"
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -267,7 +267,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -295,7 +295,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals_, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -308,13 +308,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (QueryOption = "C") Then                             '"C"
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then  '"E", Stops confusion if they also used SPACE in the QueryOption 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals_)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then                       '"SW"
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.startsWith, True)
         ElseIf (QueryOption = "EW") Then                         '"EW"
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.endsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  '"ENC", Stops confusion if they also used SPACE in the QueryOption
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.equals_, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -332,7 +332,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' this is a condition or query criteria object. 
         dataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         dataQueryCriteria.colname = "Mod_BY"
-        dataQueryCriteria.op = GalriVik.DataqueryOps.in_ ' IN
+        dataQueryCriteria.op = GalriVik.DataqueryOps.InQuery ' IN
         dataQueryCriteria.StaticInValues = values ' this will create the IN list from the other wise complicated array
     End Sub
 
@@ -341,7 +341,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -356,7 +356,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (Not IsDate(value)) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -380,14 +380,14 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             Criteria.colname = "Mod_DT"
             Criteria.value = CDate(StartValue)
             Criteria.Endvalue = CDate(EndValue)
-            Criteria.op = GalriVik.DataqueryOps.between_
+            Criteria.op = GalriVik.DataqueryOps.Between
             Criteria.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             ' they did not  send a end date
             Dim Criteria = m_DataQuery.NewQueryCriteria()
             Criteria.colname = "Mod_DT"
             Criteria.value = CDate(StartValue)
-            Criteria.op = GalriVik.DataqueryOps.equals_
+            Criteria.op = GalriVik.DataqueryOps._Equals
             Criteria.TruncDate = TruncDateField
             Criteria.DataType = "DateTime"
         End If
@@ -410,7 +410,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         Dim Criteria = m_DataQuery.NewQueryCriteria()
         Criteria.colname = "Mod_DT"
         Criteria.value = CDate(value)
-        Criteria.op = GalriVik.DataqueryOps.equals_
+        Criteria.op = GalriVik.DataqueryOps._Equals
         Criteria.TruncDate = True
         Criteria.DataType = "DateTime"
     End Sub
@@ -431,7 +431,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -441,7 +441,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -469,7 +469,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals_, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -482,13 +482,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (QueryOption = "C") Then                             '"C"
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then  '"E", Stops confusion if they also used SPACE in the QueryOption 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals_)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then                       '"SW"
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.startsWith, True)
         ElseIf (QueryOption = "EW") Then                         '"EW"
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.endsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  '"ENC", Stops confusion if they also used SPACE in the QueryOption
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.equals_, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -506,7 +506,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' this is a condition or query criteria object. 
         dataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         dataQueryCriteria.colname = "Activ_YN"
-        dataQueryCriteria.op = GalriVik.DataqueryOps.in_ ' IN
+        dataQueryCriteria.op = GalriVik.DataqueryOps.InQuery ' IN
         dataQueryCriteria.StaticInValues = values ' this will create the IN list from the other wise complicated array
     End Sub
 
@@ -515,7 +515,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -525,7 +525,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
@@ -553,7 +553,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.equals_, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -566,13 +566,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (QueryOption = "C") Then                             '"C"
             m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then  '"E", Stops confusion if they also used SPACE in the QueryOption 
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.equals_)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then                       '"SW"
             m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.startsWith, True)
         ElseIf (QueryOption = "EW") Then                         '"EW"
             m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.endsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  '"ENC", Stops confusion if they also used SPACE in the QueryOption
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.equals_, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -590,7 +590,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' this is a condition or query criteria object. 
         dataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         dataQueryCriteria.colname = "UPC_TX"
-        dataQueryCriteria.op = GalriVik.DataqueryOps.in_ ' IN
+        dataQueryCriteria.op = GalriVik.DataqueryOps.InQuery ' IN
         dataQueryCriteria.StaticInValues = values ' this will create the IN list from the other wise complicated array
     End Sub
 
@@ -599,7 +599,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNotNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -610,7 +610,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UPC_Contains(ByVal value As String)
@@ -638,7 +638,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.equals_, True)
+        m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -651,13 +651,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (QueryOption = "C") Then                             '"C"
             m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then  '"E", Stops confusion if they also used SPACE in the QueryOption 
-            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.equals_)
+            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then                       '"SW"
             m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.startsWith, True)
         ElseIf (QueryOption = "EW") Then                         '"EW"
             m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.endsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  '"ENC", Stops confusion if they also used SPACE in the QueryOption
-            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps.equals_, True)
+            m_DataQuery.AddCriteria("UPC", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -675,7 +675,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' this is a condition or query criteria object. 
         dataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         dataQueryCriteria.colname = "UPC"
-        dataQueryCriteria.op = GalriVik.DataqueryOps.in_ ' IN
+        dataQueryCriteria.op = GalriVik.DataqueryOps.InQuery ' IN
         dataQueryCriteria.StaticInValues = values ' this will create the IN list from the other wise complicated array
     End Sub
 
@@ -684,7 +684,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
 
     Public Sub SetWhere_UPC_IsNotNull()
-        m_DataQuery.AddCriteria("UPC", String.Empty, "String", GalriVik.DataqueryOps.notNull)
+        m_DataQuery.AddCriteria("UPC", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -694,7 +694,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.equals_)
+        m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Color_Contains(ByVal value As String)
@@ -722,7 +722,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim())) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.equals_, True)
+        m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -735,13 +735,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If (QueryOption = "C") Then                             '"C"
             m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then  '"E", Stops confusion if they also used SPACE in the QueryOption 
-            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.equals_)
+            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then                       '"SW"
             m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.startsWith, True)
         ElseIf (QueryOption = "EW") Then                         '"EW"
             m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.endsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then  '"ENC", Stops confusion if they also used SPACE in the QueryOption
-            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps.equals_, True)
+            m_DataQuery.AddCriteria("Color", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -760,7 +760,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' this is a condition or query criteria object. 
         dataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         dataQueryCriteria.colname = "Color"
-        dataQueryCriteria.op = GalriVik.DataqueryOps.in_ ' IN
+        dataQueryCriteria.op = GalriVik.DataqueryOps.InQuery ' IN
         dataQueryCriteria.StaticInValues = values ' this will create the IN list from the other wise complicated array
     End Sub
 

@@ -28,7 +28,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemType_Equals(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_ItemType_Contains(ByVal [value] As String)
@@ -49,7 +49,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     Public Sub SetWhere_ItemType_EqualsNoCase(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
         ' Same operator as SetWhere_ItemType_Equals. The trailing True is the only difference.
-        m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -64,13 +64,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemType", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_ItemType_IN_List(ByVal values As List(Of String))
@@ -80,7 +80,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "ItemType"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -99,7 +99,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Override_Desc_YN_Equals(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Override_Desc_YN_Contains(ByVal [value] As String)
@@ -119,7 +119,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
     Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -134,13 +134,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
             ' An empty or Nothing option falls here, so exact match is the default.
-            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Override_Desc_YN_IN_List(ByVal values As List(Of String))
@@ -149,7 +149,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Override_Desc_YN"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -168,7 +168,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scale_Desc_TX_Equals(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Scale_Desc_TX_Contains(ByVal [value] As String)
@@ -188,7 +188,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -202,13 +202,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
             ' An empty or Nothing option falls here, so exact match is the default.
-            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Scale_Desc_TX_IN_List(ByVal values As List(Of String))
@@ -216,7 +216,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Scale_Desc_TX"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -236,7 +236,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' "0.00", adds no criterion, so a zero wrapped tare weight cannot be selected through this
         ' method.
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) OrElse (Not IsNumeric([value])) OrElse (CDbl([value]) = 0) Then Exit Sub
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec([value]), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec([value]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Wrapped_Tare_Wght_NR_GreaterThan(ByVal [value] As String)
@@ -252,7 +252,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Wrapped_Tare_Wght_NR"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -272,7 +272,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' Same rule as the wrapped tare Equals: any value equal to zero, like "0.0", adds no
         ' criterion.
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) OrElse (Not IsNumeric([value])) OrElse (CDbl([value]) = 0) Then Exit Sub
-        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec([value]), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec([value]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Unwrapped_Tare_Wght_NR_GreaterThan(ByVal [value] As String)
@@ -286,7 +286,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Unwrapped_Tare_Wght_NR"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -305,7 +305,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ingredients_TX_Contains(ByVal [value] As String)
@@ -325,7 +325,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -339,13 +339,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
             ' An empty or Nothing option falls here, so exact match is the default.
-            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Ingredients_TX_IN_List(ByVal values As List(Of String))
@@ -353,7 +353,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Ingredients_TX"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -371,7 +371,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' A department number of zero adds no criterion. Other values are converted with CDec, so
         ' "12" is sent as the decimal 12.
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) OrElse (Not IsNumeric([value])) OrElse (CDbl([value]) = 0) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept_Num_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dept_Num_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Dept_Num_ID_GreaterThan(ByVal [value] As String)
@@ -386,7 +386,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Dept_Num_ID"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -404,7 +404,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' An ingredients ID of zero adds no criterion, the same rule as the other numeric Equals
         ' methods.
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) OrElse (Not IsNumeric([value])) OrElse (CDbl([value]) = 0) Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ingredients_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ingredients_ID_GreaterThan(ByVal [value] As String)
@@ -418,7 +418,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Ingredients_ID"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -437,7 +437,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Shelf_Life_TX_Contains(ByVal [value] As String)
@@ -457,7 +457,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -471,13 +471,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
             ' An empty or Nothing option falls here, so exact match is the default.
-            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_IN_List(ByVal values As List(Of String))
@@ -485,7 +485,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Shelf_Life_TX"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -504,7 +504,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Product_Life_TX_Contains(ByVal [value] As String)
@@ -524,7 +524,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal [value] As String)
         If ([value] Is Nothing) OrElse (String.IsNullOrEmpty([value].Trim())) Then Exit Sub
-        m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -538,13 +538,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Contains, True)
         ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
             ' An empty or Nothing option falls here, so exact match is the default.
-            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.EndsWith, True)
         ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", [value], "String", DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_IN_List(ByVal values As List(Of String))
@@ -552,7 +552,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 
         With DataQuery.NewQueryCriteria
             .colname = "Product_Life_TX"
-            .op = DataqueryOps.InEnum
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub

@@ -13,7 +13,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' the column unfiltered instead of matching blank rows. The value itself is passed on
         ' untrimmed, so "  ab " keeps its spaces.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.EQUALS)
+        MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Zenviria_Code_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -33,7 +33,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zenviria_Code_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.EQUALS, True)
+        MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes: "C" is contains, "E" or empty is exact, "SW" is starts-with, "EW" is
@@ -46,13 +46,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Zenviria_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -63,7 +63,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Zenviria_Code_TX"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -82,7 +82,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS)
+        MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Discontinued_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -98,7 +98,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS, True)
+        MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The same option codes as SetWhere_Zenviria_Code_TX apply. Unknown codes add nothing, and
@@ -109,13 +109,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -125,7 +125,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Discontinued_YN"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -141,7 +141,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS)
+        MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -157,7 +157,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS, True)
+        MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The same option codes as SetWhere_Zenviria_Code_TX apply. Unknown codes add nothing, and
@@ -168,13 +168,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -184,7 +184,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "TransmitToScale_YN"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -200,7 +200,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUALS)
+        MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -216,7 +216,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUALS, True)
+        MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The same option codes as SetWhere_Zenviria_Code_TX apply. Unknown codes add nothing, and
@@ -227,13 +227,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -243,7 +243,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "CalculateQtyFromPrice_YN"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -259,7 +259,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUALS)
+        MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -275,7 +275,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUALS, True)
+        MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The same option codes as SetWhere_Zenviria_Code_TX apply. Unknown codes add nothing, and
@@ -286,13 +286,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -302,7 +302,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "SendSpecialPrices_YN"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -318,7 +318,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQUALS)
+        MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Custom_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -334,7 +334,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQUALS, True)
+        MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The same option codes as SetWhere_Zenviria_Code_TX apply. Unknown codes add nothing, and
@@ -345,13 +345,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -361,7 +361,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Custom"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -377,7 +377,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS)
+        MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -393,7 +393,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The same option codes as SetWhere_Zenviria_Code_TX apply. Unknown codes add nothing, and
@@ -404,13 +404,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If QueryOption = "C" Then
             MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.CONTAINS, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS)
+            MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
         ElseIf QueryOption = "EW" Then
             MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            MyBase.m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -420,7 +420,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Unit_Name_TX"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -441,7 +441,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             ' method cannot select ID 0. "12" adds Deposit_Item_ID = 12D. A number beyond the
             ' Decimal range, such as "1e30", passes IsNumeric and CDbl, but CDec then throws
             ' OverflowException.
-            If CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            If CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -451,7 +451,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     Public Sub SetWhere_Deposit_Item_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) Then
-            MyBase.m_DataQuery.AddCriteria("Deposit_Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            MyBase.m_DataQuery.AddCriteria("Deposit_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -462,7 +462,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Deposit_Item_ID"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -482,7 +482,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     Public Sub SetWhere_Tax1_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) Then
-            If CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+            If CDbl(value) <> 0 Then MyBase.m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -492,7 +492,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     Public Sub SetWhere_Tax1_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If IsNumeric(value) Then
-            MyBase.m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+            MyBase.m_DataQuery.AddCriteria("Tax1_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
     ''' <summary>
@@ -503,7 +503,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Tax1_ID"
-            crit.op = DataqueryOps.IN_LIST
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             AndAlso value <> 0 Then
             ' The text is converted to Decimal before it is passed, unlike GreaterThan, which
             ' passes the original string.
-            m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax2_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax2_ID_GreaterThan(ByVal value As String)
@@ -45,7 +45,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Tax2_ID"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -64,7 +64,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tax3_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax3_ID_GreaterThan(ByVal value As String)
@@ -78,7 +78,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Tax3_ID"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -93,7 +93,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Custom_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Custom_ID_GreaterThan(ByVal value As String)
@@ -107,7 +107,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Ref_Custom_ID"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -122,7 +122,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Reg_Price_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Reg_Price_NR_GreaterThan(ByVal value As String)
@@ -136,7 +136,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Reg_Price_NR"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -155,7 +155,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Qty_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -172,7 +172,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Inventory_Qty_NR"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -187,7 +187,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         ' String guard: blank or whitespace-only text adds nothing. Non-blank text is passed
         ' untrimmed, so " AB" is searched with its leading space.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
@@ -213,7 +213,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -226,13 +226,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -244,7 +244,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "PLU_TX"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -263,7 +263,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("DupPluCount_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("DupPluCount_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_DupPluCount_NR_GreaterThan(ByVal value As String)
@@ -277,7 +277,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "DupPluCount_NR"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -292,7 +292,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Price_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Price_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Price_ID_GreaterThan(ByVal value As String)
@@ -306,7 +306,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Price_ID"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -325,7 +325,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -339,7 +339,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Store_ID"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -358,7 +358,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             If IsDate(value) Then
                 ' CType reads the string using the current culture, so the day/month order of the
                 ' input depends on the machine's regional settings.
-                m_DataQuery.AddCriteria("Start_Time_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Start_Time_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -390,7 +390,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
                 Dim datetimeCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datetimeCriteria.colname = "Start_Time_DT"
                 datetimeCriteria.value = CDate(StartValue)
-                datetimeCriteria.op = GalriVik.DataqueryOps.Equals
+                datetimeCriteria.op = GalriVik.DataqueryOps._Equals
                 datetimeCriteria.TruncDate = TruncDateField
                 datetimeCriteria.DataType = "DateTime"
             End If
@@ -405,7 +405,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
                 Dim dateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dateCriteria.colname = "Start_Time_DT"
                 dateCriteria.value = CDate(value)
-                dateCriteria.op = GalriVik.DataqueryOps.Equals
+                dateCriteria.op = GalriVik.DataqueryOps._Equals
                 dateCriteria.TruncDate = True
                 dateCriteria.DataType = "DateTime"
             End If
@@ -438,7 +438,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     Public Sub SetWhere_End_Time_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("End_Time_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("End_Time_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -461,7 +461,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
                 Dim datetimeCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datetimeCriteria.colname = "End_Time_DT"
                 datetimeCriteria.value = CDate(StartValue)
-                datetimeCriteria.op = GalriVik.DataqueryOps.Equals
+                datetimeCriteria.op = GalriVik.DataqueryOps._Equals
                 datetimeCriteria.TruncDate = TruncDateField
                 datetimeCriteria.DataType = "DateTime"
             End If
@@ -473,7 +473,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
                 Dim dateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dateCriteria.colname = "End_Time_DT"
                 dateCriteria.value = CDate(value)
-                dateCriteria.op = GalriVik.DataqueryOps.Equals
+                dateCriteria.op = GalriVik.DataqueryOps._Equals
                 dateCriteria.TruncDate = True
                 dateCriteria.DataType = "DateTime"
             End If
@@ -500,7 +500,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) _
             AndAlso IsNumeric(value) _
             AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
@@ -514,7 +514,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Amnt_NR"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -531,7 +531,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Price_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Price_CD_Contains(ByVal value As String)
@@ -552,7 +552,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Price_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -564,13 +564,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Price_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -582,7 +582,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         If values.Count > 0 Then
             Dim CritInList As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             CritInList.colname = "Ref_Price_CD"
-            CritInList.op = GalriVik.DataqueryOps.IN_List
+            CritInList.op = GalriVik.DataqueryOps.InQuery
             CritInList.StaticInValues = values
         End If
     End Sub
@@ -598,7 +598,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Label_Format_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Label_Format_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Label_Format_TX_Contains(ByVal value As String)

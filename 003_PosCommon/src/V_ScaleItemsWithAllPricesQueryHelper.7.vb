@@ -29,7 +29,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ' EqualsNoCase passes DataqueryOps.Equals with the trailing True flag. That flag is the only
     ' difference from a plain Equals call.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -58,13 +58,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
         m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
         ' Plain Equals is the only match here sent without the trailing True flag.
-        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Label_Format_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -81,7 +81,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Label_Format_TX"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -109,7 +109,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ' trailing space.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       ' This is the only single-purpose method for this column that omits the trailing True flag.
-      m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ' Same operator as SetWhere_Force_Tare_YN_Equals, but with the True flag, which makes it the
     ' ENC form.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -181,13 +181,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Force_Tare_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -203,7 +203,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Force_Tare_YN"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -231,7 +231,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       ' Equals is sent without the trailing True flag. SetWhere_Product_Group_TX_EqualsNoCase
       ' differs only by adding it.
-      m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -275,7 +275,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
   ''' <remarks></remarks>
   Public Sub SetWhere_Product_Group_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -301,13 +301,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Product_Group_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -323,7 +323,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Product_Group_TX"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -349,7 +349,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ' Trims only for the emptiness test. The original value, spaces included, is what reaches
     ' AddCriteria.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -395,7 +395,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       ' EqualsNoCase maps to DataqueryOps.Equals plus the True flag. DataqueryOps has no separate
       ' no-case member in use here.
-      m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -420,13 +420,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Serving_Size_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -442,7 +442,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Serving_Size_Name_TX"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -468,7 +468,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ' Skips Nothing and blank input. " 2 " passes and is sent with its spaces.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       ' Unflagged Equals. The EqualsNoCase method for this column differs only in passing True.
-      m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -512,7 +512,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
   ''' <remarks></remarks>
   Public Sub SetWhere_Serving_Size_Per_Container_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -538,13 +538,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Serving_Size_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -560,7 +560,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Serving_Size_Per_Container_TX"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -587,7 +587,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       ' Plain Equals without the True flag, unlike the Contains, StartsWith, EndsWith and
       ' EqualsNoCase methods below.
-      m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -631,7 +631,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
   ''' <remarks></remarks>
   Public Sub SetWhere_Label_Format2_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -656,13 +656,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Label_Format2_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -678,7 +678,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Label_Format2_TX"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -705,7 +705,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       ' Equals without the trailing flag. SetWhere_Force_Product_Life_YN_EqualsNoCase adds True to
       ' the same call.
-      m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -749,7 +749,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
   ''' <remarks></remarks>
   Public Sub SetWhere_Force_Product_Life_YN_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -774,13 +774,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Force_Product_Life_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -796,7 +796,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Force_Product_Life_YN"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub
@@ -822,7 +822,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     ' Ignores Nothing and whitespace-only input. Padded values are passed as given.
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       ' Unflagged Equals. The other match kinds for this column all pass True.
-      m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -866,7 +866,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
   ''' <remarks></remarks>
   Public Sub SetWhere_Force_Shelf_Life_YN_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -891,13 +891,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Force_Shelf_Life_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End If
 
@@ -913,7 +913,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
     If values.Count > 0 Then
       Dim q As DataQueryCriteria = DataQuery.NewQueryCriteria
       q.colname = "Force_Shelf_Life_YN"
-      q.op = DataqueryOps.InList
+      q.op = DataqueryOps.InQuery
       q.StaticInValues = values
     End If
   End Sub

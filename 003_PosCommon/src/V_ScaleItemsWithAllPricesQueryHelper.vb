@@ -17,32 +17,32 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			' A row whose own Store_ID matches is taken at once. The OR lets the group after it
 			' admit further rows for this store.
 			c0.colname = "Store_ID"
-			c0.op = GalriVik.DataqueryOps.EqualTo
+			c0.op = GalriVik.DataqueryOps._Equals
 			c0.value = Store_ID
 			c0.StartParen = True
-			c0.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+			c0.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
 			Dim c1 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			' This "(" plus the StartParen on c0 and c1 make three opens. The EndParen on c2, c3
 			' and c5 makes three closes. Changing one of these without a matching change elsewhere
 			' leaves the SQL unbalanced.
 			c1.colname = "(Store_ID" ' needs an open paren added with operator is equal or does not exist
-			c1.op = GalriVik.DataqueryOps.EqualTo
+			c1.op = GalriVik.DataqueryOps._Equals
 			c1.value = 0 'With -1 or any store will exist!
 			c1.StartParen = True
-			c1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+			c1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
 
 			Dim c2 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c2.colname = "Store_ID"
 			' Closes the inner pair around the two Store_ID tests. Its AND then joins that pair to
 			' the Price_ID test.
-			c2.op = GalriVik.DataqueryOps.DataElementExists
+			c2.op = GalriVik.DataqueryOps.IsNotNull
 			c2.EndParen = True  ' needs a close paren added with isequal
-			c2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+			c2.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
 			Dim c3 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c3.colname = "Price_ID"
-			c3.op = GalriVik.DataqueryOps.ListdoesNotContain
+			c3.op = GalriVik.DataqueryOps.NotInQuery
 			' The subquery lists the price ids this store has. Rows whose Price_ID is in that list
 			' are left out.
 			c3.NamedSubQuery = "Select Price_ID from Price"
@@ -52,13 +52,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			' a subquery over Price limited to Store_ID = 5 and Activ_YN = "Y".
 			Dim c4 As New GalriVik.DataQueryCriteria
 			c4.colname = "Store_ID"
-			c4.op = GalriVik.DataqueryOps.EqualTo
+			c4.op = GalriVik.DataqueryOps._Equals
 			c4.value = Store_ID
 			c3.NameSubQueryCriteria.Add(c4)
 
 			Dim c8 As New GalriVik.DataQueryCriteria
 			c8.colname = "Activ_YN"
-			c8.op = GalriVik.DataqueryOps.EqualTo
+			c8.op = GalriVik.DataqueryOps._Equals
 			c8.value = "Y"
 			c3.NameSubQueryCriteria.Add(c8)
 
@@ -66,10 +66,10 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			' "1 = 1" is always true. It carries the last EndParen, closing the group opened at
 			' c0, without changing which rows match.
 			c5.colname = "1"
-			c5.op = GalriVik.DataqueryOps.EqualTo
+			c5.op = GalriVik.DataqueryOps._Equals
 			c5.value = 1
 			c5.EndParen = True  ' needs a close paren added with does not exist
-			c5.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+			c5.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 		End If
 	End Sub
 	''' <summary>
@@ -80,7 +80,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso _
 		 CType(value, Double) <> 0 Then
-			m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -101,7 +101,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Item_ID"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
@@ -109,10 +109,10 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	''' No input is checked here, so every call adds this criterion.
 	''' </summary>
 	Public Sub SetWhere_Item_ID_IsNull()
-		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Item_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Whitespace-only text is skipped, but a value that passes is sent untrimmed, so " abc" keeps
@@ -121,7 +121,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -141,7 +141,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
  		End If
 	End Sub
 	''' <summary>
@@ -154,13 +154,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			If QueryOption = "C" Then
  				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
  			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+ 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
  			ElseIf QueryOption = "SW" Then
  				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
  			ElseIf QueryOption = "EW" Then
  				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
  			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+ 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
  			End If
 		End If
 	End Sub
@@ -171,15 +171,15 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Name_TX"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Name_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same rules as SetWhere_Name_TX_Equals: blank text is skipped, and other text is sent
@@ -187,7 +187,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)
@@ -207,7 +207,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	End Sub
 	Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
  		End If
 	End Sub
 	''' <summary>
@@ -219,13 +219,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			If QueryOption = "C" Then
  				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
  			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo)
+ 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
  			ElseIf QueryOption = "SW" Then
  				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
  			ElseIf QueryOption = "EW" Then
  				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
  			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+ 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
  			End If
 		End If
 	End Sub
@@ -233,15 +233,15 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Desc_TX"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Desc_TX_IsNull()
-		m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Desc_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same gate as SetWhere_Item_ID_Equals. Zero and non-numeric text add nothing, and values
@@ -250,7 +250,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso _
 		 CType(value, Double) <> 0 Then
-			m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -265,15 +265,15 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Category_ID"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Category_ID_IsNull()
-		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Category_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same gate as SetWhere_Item_ID_Equals. A Sub_Category_ID of zero can never be matched through
@@ -282,7 +282,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso _
 		 CType(value, Double) <> 0 Then
-			m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -294,19 +294,19 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Sub_Category_ID"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Sub_Category_ID_IsNull()
-		m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Sub_Category_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -326,7 +326,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	End Sub
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
  		End If
 	End Sub
 	''' <summary>
@@ -337,13 +337,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			If QueryOption = "C" Then
  				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
  			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+ 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
  			ElseIf QueryOption = "SW" Then
  				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
  			ElseIf QueryOption = "EW" Then
  				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
  			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+ 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
  			End If
 		End If
 	End Sub
@@ -351,19 +351,19 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Style_TX"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Style_TX_IsNull()
-		m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Style_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -383,7 +383,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	End Sub
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
  		End If
 	End Sub
 	''' <summary>
@@ -394,13 +394,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			If QueryOption = "C" Then
  				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
  			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+ 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
  			ElseIf QueryOption = "SW" Then
  				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
  			ElseIf QueryOption = "EW" Then
  				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
  			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+ 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
  			End If
 		End If
 	End Sub
@@ -408,15 +408,15 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Size_TX"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Size_TX_IsNull()
-		m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Size_TX_IsNotNull()
-		m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Ref_Unit_CD is handled as a number here, so a code such as "KG" fails IsNumeric and adds no
@@ -425,7 +425,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	Public Sub SetWhere_Ref_Unit_CD_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso _
 		 CType(value, Double) <> 0 Then
-			m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -440,15 +440,15 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Ref_Unit_CD"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Unit_CD_IsNull()
-		m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Ref_Unit_CD_IsNotNull()
-		m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same gate as SetWhere_Item_ID_Equals. Zero and non-numeric text add nothing.
@@ -456,7 +456,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	Public Sub SetWhere_Color_ID_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso _
 		 CType(value, Double) <> 0 Then
-			m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Color_ID_GreaterThan(ByVal value As String)
@@ -468,15 +468,15 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Color_ID"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Color_ID_IsNull()
-		m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Color_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Same gate as SetWhere_Item_ID_Equals. A Mfg_ID of zero can never be matched through this
@@ -485,7 +485,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso _
 		 CType(value, Double) <> 0 Then
-			m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -497,15 +497,15 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Mfg_ID"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub
 	Public Sub SetWhere_Mfg_ID_IsNull()
-		m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.DataElementExists)
+		m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 	Public Sub SetWhere_Mfg_ID_IsNotNull()
-		m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.DataElementDoesNotExist)
+		m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 	End Sub
 	''' <summary>
 	''' Ref_Item_CD is treated as text, unlike Ref_Unit_CD, so any non-blank code is accepted,
@@ -513,7 +513,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
 	If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -533,7 +533,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 	End Sub
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
  		End If
 	End Sub
 	''' <summary>
@@ -545,13 +545,13 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 			If QueryOption = "C" Then
  				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
  			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+ 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
  			ElseIf QueryOption = "SW" Then
  				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
  			ElseIf QueryOption = "EW" Then
  				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
  			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
- 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+ 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
  			End If
 		End If
 	End Sub
@@ -563,7 +563,7 @@ Partial Public Class V_ScaleItemsWithAllPricesQueryHelper
 		If values.Count > 0 Then
 			Dim c0 As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			c0.colname = "Ref_Item_CD"
-			c0.op = GalriVik.DataqueryOps.ListContains
+			c0.op = GalriVik.DataqueryOps.InQuery
 			c0.StaticInValues = values
 		End If
 	End Sub

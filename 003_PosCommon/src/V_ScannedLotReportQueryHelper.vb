@@ -20,7 +20,7 @@ Public Class V_ScannedLotReportQueryHelper
         ' CDbl = 0 and add nothing.
         If CDbl(value) = 0 Then Exit Sub
         ' The text becomes a Decimal before it is stored, so "12.50" is stored as 12.5.
-        m_DataQuery.AddCriteria("Lot_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Lot_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Unlike the Equals setter, zero is not skipped here, so "0" filters Lot_ID &gt; 0. The
@@ -40,7 +40,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Lot_ID"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     ''' <summary>
@@ -59,7 +59,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Lot_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here, unlike Lot_Dtl_ID_Equals.
@@ -76,7 +76,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Lot_Dtl_ID"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Lot_Dtl_ID_IsNull()
@@ -92,7 +92,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted, giving Item_ID &gt; 0.
@@ -109,7 +109,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Item_ID"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Item_ID_IsNull()
@@ -124,7 +124,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scan_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith and EndsWith pass True as the last AddCriteria argument, as
@@ -136,7 +136,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Scan_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Scan_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -147,7 +147,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Scan_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' One entry point for all text match kinds. QueryOption picks the kind: "C" contains, "E" or
@@ -162,13 +162,13 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Scan_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     ''' <summary>
@@ -178,7 +178,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Scan_TX"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Scan_TX_IsNull()
@@ -195,7 +195,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Amount_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Amount_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here, so "0" means Amount_NR &gt; 0.
@@ -212,7 +212,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Amount_NR"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Amount_NR_IsNull()
@@ -228,7 +228,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted and gives Qty_NR &gt; 0.
@@ -245,7 +245,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Qty_NR"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Qty_NR_IsNull()
@@ -261,7 +261,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("ExtPrice", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("ExtPrice", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is allowed as the lower bound, giving ExtPrice &gt; 0.
@@ -275,7 +275,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "ExtPrice"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_ExtPrice_IsNull()
@@ -289,7 +289,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -297,7 +297,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -308,7 +308,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes are the same as SetWhere_Scan_TX. Empty or Nothing QueryOption gives a plain
@@ -320,20 +320,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Creat_BY"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -350,7 +350,7 @@ Public Class V_ScannedLotReportQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Two-argument form always passes TruncDateField = True.
@@ -370,14 +370,14 @@ Public Class V_ScannedLotReportQueryHelper
             qcrit.colname = "Creat_DT"
             qcrit.value = CType(StartValue, Date)
             qcrit.Endvalue = CType(EndValue, Date)
-            qcrit.op = DataqueryOps.Range
+            qcrit.op = DataqueryOps.Between
             ' TruncDateField is passed straight through to the criterion.
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qCrit.colname = "Creat_DT"
             qCrit.value = CType(StartValue, Date)
-            qCrit.op = DataqueryOps.Equals
+            qCrit.op = DataqueryOps._Equals
             qCrit.TruncDate = TruncDateField
             qCrit.DataType = "DateTime"
         Else
@@ -393,7 +393,7 @@ Public Class V_ScannedLotReportQueryHelper
         Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit.colname = "Creat_DT"
         qcrit.value = CType(value, Date)
-        qcrit.op = DataqueryOps.Equals
+        qcrit.op = DataqueryOps._Equals
         qcrit.TruncDate = True
         qcrit.DataType = "DateTime"
     End Sub
@@ -420,7 +420,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -428,7 +428,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -439,7 +439,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes are as in SetWhere_Scan_TX. "ENC" is the only code that reaches the last
@@ -451,20 +451,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Mod_BY"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -479,7 +479,7 @@ Public Class V_ScannedLotReportQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Defaults TruncDateField to True.
@@ -498,13 +498,13 @@ Public Class V_ScannedLotReportQueryHelper
             qcrit.colname = "Mod_DT"
             qcrit.value = CType(StartValue, Date)
             qcrit.Endvalue = CType(EndValue, Date)
-            qcrit.op = DataqueryOps.Range
+            qcrit.op = DataqueryOps.Between
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qCrit.colname = "Mod_DT"
             qCrit.value = CType(StartValue, Date)
-            qCrit.op = DataqueryOps.Equals
+            qCrit.op = DataqueryOps._Equals
             qCrit.TruncDate = TruncDateField
             qCrit.DataType = "DateTime"
         Else
@@ -520,7 +520,7 @@ Public Class V_ScannedLotReportQueryHelper
         Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit.colname = "Mod_DT"
         qcrit.value = CType(value, Date)
-        qcrit.op = DataqueryOps.Equals
+        qcrit.op = DataqueryOps._Equals
         qcrit.TruncDate = True
         qcrit.DataType = "DateTime"
     End Sub
@@ -544,7 +544,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -552,7 +552,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -560,7 +560,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Any QueryOption outside "C", "E", "SW", "EW", "ENC" or empty leaves Activ_YN unfiltered.
@@ -571,20 +571,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Activ_YN"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
@@ -598,7 +598,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Lot_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Lot_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -606,7 +606,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Lot_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Lot_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -614,7 +614,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Lot_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes are as in SetWhere_Scan_TX.
@@ -625,20 +625,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Lot_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Lot_Name_TX_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Lot_Name_TX"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Lot_Name_TX_IsNull()
@@ -654,7 +654,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero accepted, giving Vendor_ID &gt; 0.
@@ -671,7 +671,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Vendor_ID"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Vendor_ID_IsNull()
@@ -686,7 +686,7 @@ Public Class V_ScannedLotReportQueryHelper
     Public Sub SetWhere_Receipt_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
-        m_DataQuery.AddCriteria("Receipt_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Receipt_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Two-argument form truncates.
@@ -705,13 +705,13 @@ Public Class V_ScannedLotReportQueryHelper
             qcrit.colname = "Receipt_DT"
             qcrit.value = CType(StartValue, Date)
             qcrit.Endvalue = CType(EndValue, Date)
-            qcrit.op = DataqueryOps.Range
+            qcrit.op = DataqueryOps.Between
             qcrit.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qCrit.colname = "Receipt_DT"
             qCrit.value = CType(StartValue, Date)
-            qCrit.op = DataqueryOps.Equals
+            qCrit.op = DataqueryOps._Equals
             qCrit.TruncDate = TruncDateField
             qCrit.DataType = "DateTime"
         Else
@@ -727,7 +727,7 @@ Public Class V_ScannedLotReportQueryHelper
         Dim qcrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         qcrit.colname = "Receipt_DT"
         qcrit.value = CType(value, Date)
-        qcrit.op = DataqueryOps.Equals
+        qcrit.op = DataqueryOps._Equals
         qcrit.TruncDate = True
         qcrit.DataType = "DateTime"
     End Sub
@@ -753,7 +753,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Lot_Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero accepted as the lower bound.
@@ -767,7 +767,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Lot_Cost_NR"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Lot_Cost_NR_IsNull()
@@ -781,7 +781,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Lot_Completed_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Lot_Completed_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -789,7 +789,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Lot_Completed_YN_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Lot_Completed_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -797,7 +797,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Lot_Completed_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes are as in SetWhere_Scan_TX.
@@ -808,20 +808,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Lot_Completed_YN", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Lot_Completed_YN_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Lot_Completed_YN"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Lot_Completed_YN_IsNull()
@@ -837,7 +837,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted and gives Store_ID &gt; 0.
@@ -854,7 +854,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Store_ID"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Store_ID_IsNull()
@@ -869,7 +869,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -877,7 +877,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -885,7 +885,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes are as in SetWhere_Scan_TX.
@@ -896,20 +896,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Vendor_Name_TX"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
@@ -923,7 +923,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -931,7 +931,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -939,7 +939,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes are as in SetWhere_Scan_TX.
@@ -950,20 +950,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Name_TX_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Name_TX"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
@@ -979,7 +979,7 @@ Public Class V_ScannedLotReportQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero accepted, giving Category_ID &gt; 0.
@@ -996,7 +996,7 @@ Public Class V_ScannedLotReportQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Category_ID"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Category_ID_IsNull()
@@ -1010,7 +1010,7 @@ Public Class V_ScannedLotReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Category_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -1018,7 +1018,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Category_Name_TX_StartsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Category_Name_TX_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -1026,7 +1026,7 @@ Public Class V_ScannedLotReportQueryHelper
     End Sub
     Public Sub SetWhere_Category_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes are as in SetWhere_Scan_TX. Nothing or empty QueryOption selects plain Equals.
@@ -1037,20 +1037,20 @@ Public Class V_ScannedLotReportQueryHelper
             Case "C"
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End Select
     End Sub
     Public Sub SetWhere_Category_Name_TX_IN_List(ByVal values As List(Of String))
         If values.Count <= 0 Then Exit Sub
         Dim qCrit As DataQueryCriteria = DataQuery.NewQueryCriteria
         qCrit.colname = "Category_Name_TX"
-        qCrit.op = DataqueryOps.INList
+        qCrit.op = DataqueryOps.InQuery
         qCrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Category_Name_TX_IsNull()

@@ -29,7 +29,7 @@ Public Class V_SecurityLogQueryHelper
                 ' CDec tolerates surrounding spaces, so "  42 " is stored as 42D. Text beyond
                 ' Decimal's range still passes IsNumeric, which accepts Double values, and then
                 ' makes CDec throw OverflowException.
-                m_DataQuery.AddCriteria("Security_Log_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Security_Log_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -54,9 +54,9 @@ Public Class V_SecurityLogQueryHelper
         ' values must not be Nothing. Count is read without a null check, so Nothing throws
         ' NullReferenceException.
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Security_Log_ID"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             ' The criterion takes the caller's List, not a new list built here.
             QC.StaticInValues = values
 
@@ -85,7 +85,7 @@ Public Class V_SecurityLogQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -105,9 +105,9 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Store_ID"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -127,7 +127,7 @@ Public Class V_SecurityLogQueryHelper
     Public Sub SetWhere_User_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -143,9 +143,9 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_User_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "User_ID"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -166,7 +166,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserName_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -182,7 +182,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_UserName_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -198,7 +198,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserName_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -217,15 +217,15 @@ Public Class V_SecurityLogQueryHelper
                 ' Select Case runs the first matching Case, so an empty option always ends here as
                 ' a plain Equals.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 ' String.Empty is already taken by the "E" case above, so only the literal "ENC"
                 ' reaches this branch.
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("UserName_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -236,9 +236,9 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserName_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "UserName_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -262,7 +262,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Log_Date_Time_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Log_Date_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Log_Date_Time_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -288,13 +288,13 @@ Public Class V_SecurityLogQueryHelper
                 ' No order check is made, so an end earlier than the start is kept as given.
                 QC.value = CDate(StartValue)
                 QC.Endvalue = CDate(EndValue)
-                QC.op = GalriVik.DataqueryOps.BetweenAndIncl
+                QC.op = GalriVik.DataqueryOps.Between
                 QC.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 QC.colname = "Log_Date_Time_DT"
                 QC.value = CDate(StartValue)
-                QC.op = GalriVik.DataqueryOps.Equals
+                QC.op = GalriVik.DataqueryOps._Equals
                 QC.TruncDate = TruncDateField
                 QC.DataType = "DateTime"
             End If
@@ -310,7 +310,7 @@ Public Class V_SecurityLogQueryHelper
             Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             QC.colname = "Log_Date_Time_DT"
             QC.value = CDate(value)
-            QC.op = GalriVik.DataqueryOps.Equals
+            QC.op = GalriVik.DataqueryOps._Equals
             QC.TruncDate = True
             QC.DataType = "DateTime"
         End If
@@ -348,7 +348,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Event_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -363,7 +363,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Event_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -375,7 +375,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Event_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -389,13 +389,13 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Event_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -405,9 +405,9 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Event_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Event_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -426,7 +426,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Description_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -438,7 +438,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Description_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -450,7 +450,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Description_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -463,22 +463,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Description_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Description_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -497,7 +497,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Result_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -509,7 +509,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Result_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -521,7 +521,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Result_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -534,22 +534,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Result_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Result_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Result_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -569,7 +569,7 @@ Public Class V_SecurityLogQueryHelper
     Public Sub SetWhere_Reg_NR_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Reg_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Reg_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -589,9 +589,9 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Reg_NR_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Reg_NR"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -611,7 +611,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_IP_Address_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -626,7 +626,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_IP_Address_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -638,7 +638,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_IP_Address_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -651,22 +651,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("IP_Address_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_IP_Address_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "IP_Address_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -686,7 +686,7 @@ Public Class V_SecurityLogQueryHelper
     Public Sub SetWhere_Cashier_Time_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Cashier_Time_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cashier_Time_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -702,9 +702,9 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Cashier_Time_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Cashier_Time_ID"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -724,7 +724,7 @@ Public Class V_SecurityLogQueryHelper
     Public Sub SetWhere_Log_ID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Log_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Log_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -740,9 +740,9 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Log_ID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Log_ID"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -762,7 +762,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -784,13 +784,13 @@ Public Class V_SecurityLogQueryHelper
                 QC.colname = "Creat_DT"
                 QC.value = CDate(StartValue)
                 QC.Endvalue = CDate(EndValue)
-                QC.op = GalriVik.DataqueryOps.BetweenAndIncl
+                QC.op = GalriVik.DataqueryOps.Between
                 QC.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 QC.colname = "Creat_DT"
                 QC.value = CDate(StartValue)
-                QC.op = GalriVik.DataqueryOps.Equals
+                QC.op = GalriVik.DataqueryOps._Equals
                 QC.TruncDate = TruncDateField
                 QC.DataType = "DateTime"
             End If
@@ -805,7 +805,7 @@ Public Class V_SecurityLogQueryHelper
             Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             QC.colname = "Creat_DT"
             QC.value = CDate(value)
-            QC.op = GalriVik.DataqueryOps.Equals
+            QC.op = GalriVik.DataqueryOps._Equals
             QC.TruncDate = True
             QC.DataType = "DateTime"
         End If
@@ -835,7 +835,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -847,7 +847,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -859,7 +859,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -872,22 +872,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Creat_BY"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -906,7 +906,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -928,13 +928,13 @@ Public Class V_SecurityLogQueryHelper
                 QC.colname = "Mod_DT"
                 QC.value = CDate(StartValue)
                 QC.Endvalue = CDate(EndValue)
-                QC.op = GalriVik.DataqueryOps.BetweenAndIncl
+                QC.op = GalriVik.DataqueryOps.Between
                 QC.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 QC.colname = "Mod_DT"
                 QC.value = CDate(StartValue)
-                QC.op = GalriVik.DataqueryOps.Equals
+                QC.op = GalriVik.DataqueryOps._Equals
                 QC.TruncDate = TruncDateField
                 QC.DataType = "DateTime"
             End If
@@ -949,7 +949,7 @@ Public Class V_SecurityLogQueryHelper
             Dim QC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             QC.colname = "Mod_DT"
             QC.value = CDate(value)
-            QC.op = GalriVik.DataqueryOps.Equals
+            QC.op = GalriVik.DataqueryOps._Equals
             QC.TruncDate = True
             QC.DataType = "DateTime"
         End If
@@ -979,7 +979,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -991,7 +991,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1003,7 +1003,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1016,22 +1016,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Mod_BY"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -1051,7 +1051,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1063,7 +1063,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1075,7 +1075,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1088,22 +1088,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Activ_YN"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -1122,7 +1122,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1134,7 +1134,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Store_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1146,7 +1146,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1159,22 +1159,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Store_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Store_Name_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Store_Name_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -1194,7 +1194,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Number_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1206,7 +1206,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Store_Number_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1218,7 +1218,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Store_Number_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1231,22 +1231,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Store_Number_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Store_Number_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Store_Number_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -1266,7 +1266,7 @@ Public Class V_SecurityLogQueryHelper
     Public Sub SetWhere_Users_UserID_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso value <> 0 Then
-                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Users_UserID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1282,9 +1282,9 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Users_UserID_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Users_UserID"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -1303,7 +1303,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Users_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1315,7 +1315,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Users_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1327,7 +1327,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Users_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1340,22 +1340,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Users_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Users_Name_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Users_Name_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -1374,7 +1374,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Users_UserName_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1386,7 +1386,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Users_UserName_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1398,7 +1398,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Users_UserName_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1411,22 +1411,22 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Users_UserName_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
 
     Public Sub SetWhere_Users_UserName_TX_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Users_UserName_TX"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If
@@ -1446,7 +1446,7 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Users_UserNum_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1458,7 +1458,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Users_UserNum_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1470,7 +1470,7 @@ Public Class V_SecurityLogQueryHelper
 
     Public Sub SetWhere_Users_UserNum_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1483,13 +1483,13 @@ Public Class V_SecurityLogQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps._Equals)
                 Case "SW"
-                    m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                    m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.Startswith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Users_UserNum", value, "String", GalriVik.DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1499,9 +1499,9 @@ Public Class V_SecurityLogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Users_UserNum_IN_List(ByVal values As List(Of String))
         If values.Count > 0 Then
-            Dim QC As GalriVik.DataQueryCriteria = GalriVik.BaseQueryHelper.DataQuery.NewQueryCriteria
+            Dim QC As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC.colname = "Users_UserNum"
-            QC.op = GalriVik.DataqueryOps.StaticIn
+            QC.op = GalriVik.DataqueryOps.InQuery
             QC.StaticInValues = values
 
         End If

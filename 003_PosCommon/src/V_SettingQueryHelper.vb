@@ -18,12 +18,12 @@ Public Class V_SettingQueryHelper
         DQC1 = DataQuery.NewQueryCriteria
         With DQC1
             .colname = "Store_ID"
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             ' value is used as given. Unlike SetWhere_Store_ID_Equals, it is not checked for
             ' Nothing, trimmed, tested as numeric or skipped when zero.
             .value = value
             .StartParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         DQC2 = DataQuery.NewQueryCriteria
         With DQC2
@@ -45,12 +45,12 @@ Public Class V_SettingQueryHelper
         DQC1 = DataQuery.NewQueryCriteria
         With DQC1
             .colname = "User_ID"
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             ' value is used as given, with none of the checks that SetWhere_User_ID_Equals
             ' applies.
             .value = value
             .StartParen = True
-            .DataQueryCriteriaCondition = DataQueryCriteriaCondition.Or
+            .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
         End With
         DQC2 = DataQuery.NewQueryCriteria
         With DQC2
@@ -70,7 +70,7 @@ Public Class V_SettingQueryHelper
             ' The preset is a fixed list of setting codes. Adding or removing a code here changes
             ' what every caller of this preset reads. The criterion carries no parentheses or Or,
             ' so it combines with other criteria like any single test.
-            .op = DataqueryOps.StaticIn
+            .op = DataqueryOps.InQuery
             .StaticInValues = New Generic.List(Of String)({"EXPORTSCALEFILEPATH", "EXPORTSCALELOGFILEPATH",
                                                             "PLUMSTOREFILEPATH", "PLUMSTORESWITCHES",
                                                             "EXPORTSCALEPROCESSEDFILEPATH", "INGREDIENTSLABELLENGTH",
@@ -88,7 +88,7 @@ Public Class V_SettingQueryHelper
             ' for Decimal, such as 1e30, but CDec then throws OverflowException, because Decimal
             ' tops out near 7.9e28.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Setting_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Setting_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -116,7 +116,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Setting_ID"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -142,7 +142,7 @@ Public Class V_SettingQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Trim is used only to reject blank input. The value itself goes in untrimmed, so "
             ' ABC" is compared with its leading space. Whitespace-only input adds no criterion.
-            m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -177,7 +177,7 @@ Public Class V_SettingQueryHelper
     Public Sub SetWhere_Ref_Setting_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This call matches SetWhere_Ref_Setting_CD_Equals except for the trailing True.
-            m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -196,13 +196,13 @@ Public Class V_SettingQueryHelper
                 ' compares equal to String.Empty, so it lands here too. A code not listed here,
                 ' such as "X", adds no criterion and raises no error.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Setting_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -215,7 +215,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Ref_Setting_CD"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -240,7 +240,7 @@ Public Class V_SettingQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The value goes in untrimmed. Only Nothing, empty or whitespace-only input is
             ' skipped.
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -272,7 +272,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Value_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -287,13 +287,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Value_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -305,7 +305,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Value_TX"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -332,7 +332,7 @@ Public Class V_SettingQueryHelper
             ' unfiltered. A number beyond the Decimal range passes IsNumeric but makes CDec throw
             ' OverflowException.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -359,7 +359,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Store_ID"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -388,7 +388,7 @@ Public Class V_SettingQueryHelper
             ' unfiltered. A number beyond the Decimal range passes IsNumeric but makes CDec throw
             ' OverflowException.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -415,7 +415,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "User_ID"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -442,7 +442,7 @@ Public Class V_SettingQueryHelper
             ' A string that IsDate rejects adds no criterion. An accepted one is parsed by CDate
             ' with the current culture.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -472,14 +472,14 @@ Public Class V_SettingQueryHelper
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -497,7 +497,7 @@ Public Class V_SettingQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -536,7 +536,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_creat_by_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -568,7 +568,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_creat_by_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -583,13 +583,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("creat_by", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -601,7 +601,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "creat_by"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -627,7 +627,7 @@ Public Class V_SettingQueryHelper
             ' A string that IsDate rejects adds no criterion. An accepted one is parsed by CDate
             ' with the current culture.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("MOD_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("MOD_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -658,14 +658,14 @@ Public Class V_SettingQueryHelper
                     .colname = "MOD_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "MOD_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -684,7 +684,7 @@ Public Class V_SettingQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "MOD_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -723,7 +723,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_mod_by_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -755,7 +755,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_mod_by_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -770,13 +770,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("mod_by", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -788,7 +788,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "mod_by"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -812,7 +812,7 @@ Public Class V_SettingQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The value is passed as given. Nothing here limits it to particular flag letters or
             ' their case.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -844,7 +844,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -859,13 +859,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -877,7 +877,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -901,7 +901,7 @@ Public Class V_SettingQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The value is passed as given. Nothing here limits it to particular flag letters or
             ' their case.
-            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -933,7 +933,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Encrypt_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -948,13 +948,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Encrypt_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -966,7 +966,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Encrypt_YN"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1007,7 +1007,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Setting_Group_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1039,7 +1039,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Setting_Group_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1054,13 +1054,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Setting_Group_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1072,7 +1072,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Setting_Group_CD"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1094,7 +1094,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Settings_Type_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1126,7 +1126,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Settings_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1141,13 +1141,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Settings_Type_CD", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1159,7 +1159,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Ref_Settings_Type_CD"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1181,7 +1181,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Value_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1213,7 +1213,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Value_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1228,13 +1228,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Default_Value_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1246,7 +1246,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Default_Value_TX"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1268,7 +1268,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Acceptable_Values_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1300,7 +1300,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Acceptable_Values_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1315,13 +1315,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Acceptable_Values_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1333,7 +1333,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Acceptable_Values_TX"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1355,7 +1355,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Explanation_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1387,7 +1387,7 @@ Public Class V_SettingQueryHelper
     ''' </summary>
     Public Sub SetWhere_Explanation_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1402,13 +1402,13 @@ Public Class V_SettingQueryHelper
                 ' As with SetWhere_Ref_Setting_CD, an empty or Nothing QueryOption takes this
                 ' first matching branch, and an unlisted code adds no criterion.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Explanation_TX", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -1420,7 +1420,7 @@ Public Class V_SettingQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Explanation_TX"
-                .op = DataqueryOps.StaticIn
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

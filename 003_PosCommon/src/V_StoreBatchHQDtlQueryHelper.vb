@@ -20,7 +20,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' The value goes out converted to Decimal, unlike GreaterThan, which hands on the
             ' text.
-            m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", CDec(value), "Decimal", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -30,7 +30,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Batch_HQ_Dtl_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", value, "Decimal", DataqueryOps.opGT)
+            m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -43,17 +43,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Store_Batch_HQ_Dtl_ID"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Store_Batch_HQ_Dtl_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", String.Empty, "Decimal", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_Batch_HQ_Dtl_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", String.Empty, "Decimal", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_Dtl_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -62,7 +62,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Batch_HQ_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_Batch_HQ_ID", CDec(value), "Decimal", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Store_Batch_HQ_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -72,7 +72,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Batch_HQ_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_Batch_HQ_ID", value, "Decimal", DataqueryOps.opGT)
+            m_DataQuery.AddCriteria("Store_Batch_HQ_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -84,17 +84,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Store_Batch_HQ_ID"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Store_Batch_HQ_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_Batch_HQ_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -103,7 +103,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -113,7 +113,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.opGT)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -125,7 +125,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -134,11 +134,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Takes no input and always adds the test.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -149,7 +149,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -160,19 +160,19 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -182,7 +182,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -197,17 +197,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
                 ' Only "ENC" reaches this call; an empty option has already taken the
                 ' exact-match branch.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -219,7 +219,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Name_TX"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -228,11 +228,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Takes no input. It matches null names only, not empty strings.
     ''' </summary>
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -242,7 +242,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Name_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -253,25 +253,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Name_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_Name_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_Name_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Dept_Name_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -285,15 +285,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Dept_Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -305,17 +305,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Dept_Name"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Dept_Name_IsNull()
-        m_DataQuery.AddCriteria("Dept_Name", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Dept_Name", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Dept_Name_IsNotNull()
-        m_DataQuery.AddCriteria("Dept_Name", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Dept_Name", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -325,7 +325,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Catalog_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -335,7 +335,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_Catalog_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", DataqueryOps.opGT)
+            m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -347,17 +347,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Store_Catalog_ID"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Store_Catalog_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_Catalog_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -367,7 +367,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -378,7 +378,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -387,19 +387,19 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_PLU_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_PLU_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -413,15 +413,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -434,17 +434,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "PLU_TX"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_PLU_TX_IsNull()
-        m_DataQuery.AddCriteria("PLU_TX", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("PLU_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_PLU_TX_IsNotNull()
-        m_DataQuery.AddCriteria("PLU_TX", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("PLU_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -454,7 +454,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Modified_UPC_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -465,25 +465,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Modified_UPC_TX_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Modified_UPC_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Modified_UPC_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Modified_UPC_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -497,15 +497,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Modified_UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -518,17 +518,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Modified_UPC_TX"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Modified_UPC_TX_IsNull()
-        m_DataQuery.AddCriteria("Modified_UPC_TX", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Modified_UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Modified_UPC_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Modified_UPC_TX", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Modified_UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -538,7 +538,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -549,13 +549,13 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -565,13 +565,13 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -585,15 +585,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -606,17 +606,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "UPC_TX"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_UPC_TX_IsNotNull()
-        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -626,7 +626,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Batch_Dtl_Status_CD_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -636,25 +636,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Batch_Dtl_Status_CD_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Batch_Dtl_Status_CD_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Batch_Dtl_Status_CD_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Batch_Dtl_Status_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -668,15 +668,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -688,17 +688,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Batch_Dtl_Status_CD"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Batch_Dtl_Status_CD_IsNull()
-        m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Batch_Dtl_Status_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Batch_Dtl_Status_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -708,7 +708,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Log_TX_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -718,25 +718,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Log_TX_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Log_TX_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Log_TX_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Log_TX_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -750,15 +750,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -770,7 +770,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Log_TX"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -779,11 +779,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Takes no input. It matches null only, not empty text.
     ''' </summary>
     Public Sub SetWhere_Log_TX_IsNull()
-        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Log_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -795,7 +795,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -824,7 +824,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
                 ' The end is used as given. Nothing checks that it falls on or after the
                 ' start.
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.opBETWEEN
+                qc.op = DataqueryOps.Between
                 ' Typically, this field is a DateTime,  and query against the date (the time portion is zeroed out.)
                 qc.TruncDate = TruncDateField
             Else
@@ -835,7 +835,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
                     Dim qc = m_DataQuery.NewQueryCriteria()
                     qc.colname = "Creat_DT"
                     qc.value = CDate(StartValue)
-                    qc.op = DataqueryOps.opEQ
+                    qc.op = DataqueryOps._Equals
                     ' Typically, this field is a DateTime,  and query against the date (the time portion is zeroed out.)
                     qc.TruncDate = TruncDateField
                     qc.DataType = "DateTime"
@@ -853,7 +853,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
             Dim qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Creat_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.opEQ
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -864,7 +864,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' The comparison is strict, so a row stamped exactly at value is left out.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.opGT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -872,7 +872,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' is left out. Pair it with GreaterThan for an open range that uses the time of day.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.opLT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
 
@@ -880,11 +880,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Takes no input and always adds the test.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -894,7 +894,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -904,25 +904,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -936,15 +936,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -956,17 +956,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -976,7 +976,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1002,7 +1002,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
                 qc.value = CDate(StartValue)
                 ' The end is used as given. A start later than the end is passed on unchanged.
                 qc.Endvalue = CDate(EndValue)
-                qc.op = DataqueryOps.opBETWEEN
+                qc.op = DataqueryOps.Between
                 ' Typically, this field is a DateTime,  and query against the date (the time portion is zeroed out.)
                 qc.TruncDate = TruncDateField
             Else
@@ -1013,7 +1013,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
                     Dim qc = m_DataQuery.NewQueryCriteria()
                     qc.colname = "Mod_DT"
                     qc.value = CDate(StartValue)
-                    qc.op = DataqueryOps.opEQ
+                    qc.op = DataqueryOps._Equals
                     ' Typically, this field is a DateTime,  and query against the date (the time portion is zeroed out.)
                     qc.TruncDate = TruncDateField
                     qc.DataType = "DateTime"
@@ -1031,7 +1031,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
             Dim qc = m_DataQuery.NewQueryCriteria()
             qc.colname = "Mod_DT"
             qc.value = CDate(value)
-            qc.op = DataqueryOps.opEQ
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -1042,14 +1042,14 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' left out.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.opGT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
     ''' Every call adds a criterion. The comparison is strict, so value itself is left out.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.opLT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
 
@@ -1057,11 +1057,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Takes no input and always adds the test.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1070,7 +1070,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1080,25 +1080,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1112,15 +1112,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1132,17 +1132,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1152,7 +1152,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1163,25 +1163,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1195,15 +1195,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1216,7 +1216,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1225,11 +1225,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Matches null flags only. They match neither "Y" nor "N" through Equals.
     ''' </summary>
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1239,32 +1239,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Successfully_Transmitted_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_Successfully_Transmitted_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Successfully_Transmitted_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Successfully_Transmitted_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Successfully_Transmitted_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1278,15 +1278,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Successfully_Transmitted_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1298,7 +1298,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Successfully_Transmitted_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1307,11 +1307,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Matches null flags only. They are not caught by an Equals test on either flag value.
     ''' </summary>
     Public Sub SetWhere_Successfully_Transmitted_YN_IsNull()
-        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Successfully_Transmitted_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Successfully_Transmitted_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1320,32 +1320,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_AllFields_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_AllFields_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_AllFields_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_AllFields_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_AllFields_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1359,15 +1359,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1379,17 +1379,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "AllFields_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_AllFields_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_AllFields_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1398,32 +1398,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Costs_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_Costs_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Costs_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Costs_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Costs_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1436,15 +1436,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1456,17 +1456,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Costs_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Costs_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("Costs_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Costs_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Costs_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1475,32 +1475,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_Ingredients_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ingredients_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ingredients_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ingredients_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1513,15 +1513,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1533,17 +1533,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Ingredients_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Ingredients_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ingredients_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1552,32 +1552,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemName_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_ItemName_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemName_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemName_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemName_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1590,15 +1590,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1610,17 +1610,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "ItemName_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_ItemName_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_ItemName_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1629,32 +1629,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prices_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_Prices_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Prices_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Prices_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Prices_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1667,15 +1667,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1687,17 +1687,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Prices_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Prices_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("Prices_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Prices_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Prices_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1707,32 +1707,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_TargetMargin_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_TargetMargin_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_TargetMargin_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_TargetMargin_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_TargetMargin_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1745,15 +1745,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1765,17 +1765,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "TargetMargin_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_TargetMargin_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_TargetMargin_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1784,32 +1784,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNumbers_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_ItemNumbers_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemNumbers_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemNumbers_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ItemNumbers_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1822,15 +1822,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1842,17 +1842,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "ItemNumbers_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_ItemNumbers_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_ItemNumbers_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1861,32 +1861,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ScaleOptions_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_ScaleOptions_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_ScaleOptions_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ScaleOptions_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_ScaleOptions_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1899,15 +1899,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1919,17 +1919,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "ScaleOptions_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_ScaleOptions_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_ScaleOptions_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1938,32 +1938,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Units_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_Units_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Units_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Units_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Units_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1976,15 +1976,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1996,17 +1996,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Units_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Units_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("Units_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Units_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Units_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Units_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Units_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -2015,32 +2015,32 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Editable_YN_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
 
     Public Sub SetWhere_VendorPartNo_Editable_YN_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_Editable_YN_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_Editable_YN_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_Editable_YN_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2053,15 +2053,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2073,17 +2073,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "VendorPartNo_Editable_YN"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_VendorPartNo_Editable_YN_IsNull()
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_VendorPartNo_Editable_YN_IsNotNull()
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -2093,7 +2093,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Target_Margin_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2102,7 +2102,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Target_Margin_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Target_Margin_NR", value, "Decimal", DataqueryOps.opGT)
+            m_DataQuery.AddCriteria("Target_Margin_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2114,7 +2114,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Target_Margin_NR"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2123,11 +2123,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Takes no input. It matches rows with no margin, which differs from a margin of zero.
     ''' </summary>
     Public Sub SetWhere_Target_Margin_NR_IsNull()
-        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Target_Margin_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Target_Margin_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -2137,7 +2137,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -2147,25 +2147,25 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_Contains(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opLIKE, True)
+            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_StartsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_EndsWith(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opENDSWITH, True)
+            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_EqualsNoCase(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opEQ, True)
+            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2179,15 +2179,15 @@ Public Class V_StoreBatchHQDtlQueryHelper
         ' C = Contains, SW - Starts with, EW - Ends with
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             If QueryOption = "C" Then  ' Contains
-                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opLIKE, True)
+                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then    ' Exctact match
-                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opEQ)
+                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then   ' Starts With
-                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opSTARTSWITH, True)
+                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then   'Ends with
-                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opENDSWITH, True)
+                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then   'Exact match no case
-                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.opEQ, True)
+                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2199,17 +2199,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Ref_HQ_Store_Batch_Type_CD"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -2219,7 +2219,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2229,7 +2229,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Amnt_NR_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.opGT)
+            m_DataQuery.AddCriteria("Amnt_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2240,17 +2240,17 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Amnt_NR"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Amnt_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -2260,7 +2260,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_Equals(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.opEQ)
+            m_DataQuery.AddCriteria("Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2269,7 +2269,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_GreaterThan(ByVal value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", DataqueryOps.opGT)
+            m_DataQuery.AddCriteria("Parent_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -2280,7 +2280,7 @@ Public Class V_StoreBatchHQDtlQueryHelper
         If values.Count() > 0 Then
             Dim qc = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Parent_Item_ID"
-            qc.op = DataqueryOps.opINList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2289,11 +2289,11 @@ Public Class V_StoreBatchHQDtlQueryHelper
     ''' Takes no input and always adds the test.
     ''' </summary>
     Public Sub SetWhere_Parent_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.opISNULL)
+        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Parent_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.opISNOTNULL)
+        m_DataQuery.AddCriteria("Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
 #End Region

@@ -23,15 +23,15 @@ Public Class V_StoreBatchHQQueryHelper
         Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
         newQueryCriteria.StartParen = True
         newQueryCriteria.colname = "Ref_Batch_Status_CD"
-        newQueryCriteria.op = GalriVik.DataqueryOps.Equal
+        newQueryCriteria.op = GalriVik.DataqueryOps._Equals
         newQueryCriteria.value = "OPEN"
         ' OR_ on this criterion joins it to the ERROR test built next, making the two status
         ' values alternatives rather than both required.
-        newQueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+        newQueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         Dim newQueryCriteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
         newQueryCriteria2.colname = "Ref_Batch_Status_CD"
-        newQueryCriteria2.op = GalriVik.DataqueryOps.Equal
+        newQueryCriteria2.op = GalriVik.DataqueryOps._Equals
         newQueryCriteria2.value = "ERROR"
         newQueryCriteria2.EndParen = True
 
@@ -49,29 +49,29 @@ Public Class V_StoreBatchHQQueryHelper
         Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
         newQueryCriteria.StartParen = True
         newQueryCriteria.colname = "Ref_Batch_Status_CD"
-        newQueryCriteria.op = GalriVik.DataqueryOps.Equal
+        newQueryCriteria.op = GalriVik.DataqueryOps._Equals
         newQueryCriteria.value = "OPEN"
-        newQueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+        newQueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         Dim newQueryCriteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
         newQueryCriteria2.colname = "Ref_Batch_Status_CD"
-        newQueryCriteria2.op = GalriVik.DataqueryOps.Equal
+        newQueryCriteria2.op = GalriVik.DataqueryOps._Equals
         newQueryCriteria2.value = "ERROR"
         ' OR_ here carries the group on to the id test, so ERROR is not the last alternative as it
         ' is in SetWhere_Ref_Batch_Status_CD_ErrorOrOpen.
-        newQueryCriteria2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+        newQueryCriteria2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
 
         Dim newQueryCriteria3 As DataQueryCriteria = DataQuery.NewQueryCriteria
         newQueryCriteria3.colname = "Store_Batch_HQ_ID"
         ' The ids are handed over as static IN values, as the IN_List methods do. They are not
         ' joined into a subquery string as in SetWhere_Item_ID_IN_List2.
-        newQueryCriteria3.op = GalriVik.DataqueryOps.InSubQuery
+        newQueryCriteria3.op = GalriVik.DataqueryOps.InQuery
         newQueryCriteria3.StaticInValues = IncludBatchIds
         ' The group opened on the OPEN test closes here, after the third alternative rather than
         ' after ERROR.
         newQueryCriteria3.EndParen = True
-        newQueryCriteria3.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+        newQueryCriteria3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
     End Sub
 
     ''' <summary>
@@ -84,13 +84,13 @@ Public Class V_StoreBatchHQQueryHelper
         ' The column is Ref_HQ_Store_Batch_Type_CD, the same one the type filters below use,
         ' although the method name says Store_Batch_Type_CD.
         newQueryCriteria.colname = "Ref_HQ_Store_Batch_Type_CD"
-        newQueryCriteria.op = GalriVik.DataqueryOps.Equal
+        newQueryCriteria.op = GalriVik.DataqueryOps._Equals
         newQueryCriteria.value = "STANDARDTRANSMIT"
-        newQueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR_
+        newQueryCriteria.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         Dim newQueryCriteria2 As DataQueryCriteria = DataQuery.NewQueryCriteria
         newQueryCriteria2.colname = "Ref_HQ_Store_Batch_Type_CD"
-        newQueryCriteria2.op = GalriVik.DataqueryOps.IsNull_
+        newQueryCriteria2.op = GalriVik.DataqueryOps.IsNull
         ' The null test needs no value; only the column, operator and closing paren are set.
         newQueryCriteria2.EndParen = True
 
@@ -111,7 +111,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Item_ID"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
 
             'Build the SubQuery
             Dim SubQuery As String = String.Empty
@@ -154,7 +154,7 @@ Public Class V_StoreBatchHQQueryHelper
                 Else
                     ' CDec runs only after IsNumeric has passed, so the criterion carries a
                     ' Decimal to match the "Decimal" type name given with it.
-                    m_DataQuery.AddCriteria("Store_Batch_HQ_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Store_Batch_HQ_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
 
             End If
@@ -182,7 +182,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Store_Batch_HQ_ID"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -193,7 +193,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_Batch_HQ_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -203,7 +203,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_Batch_HQ_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Name_TX field
@@ -214,7 +214,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' This call leaves out the trailing True that EqualsNoCase passes; that flag is the only
         ' difference between the two methods.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -262,7 +262,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -284,13 +284,13 @@ Public Class V_StoreBatchHQQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Name_TX"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -312,7 +312,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -321,7 +321,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Store_Catalog_ID field
@@ -335,7 +335,7 @@ Public Class V_StoreBatchHQQueryHelper
                 ' criterion. Non-numeric text is dropped without error.
                 If CDbl(value) = 0 Then 'This is a primary key...do not alow criteria for where Store_Catalog_ID = 0
                 Else
-                    m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
 
             End If
@@ -361,7 +361,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Store_Catalog_ID"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -372,7 +372,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_Catalog_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
 
@@ -382,7 +382,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_Catalog_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Ref_Batch_Status_CD field
@@ -393,7 +393,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' This is case-sensitive in the same sense as Name_TX Equals, because it has no trailing
         ' True. SetWhere_Ref_Batch_Status_CD_EqualsNoCase is the variant with the flag.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -439,7 +439,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Batch_Status_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -460,13 +460,13 @@ Public Class V_StoreBatchHQQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_Batch_Status_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -477,7 +477,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Ref_Batch_Status_CD"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -488,7 +488,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Batch_Status_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", String.Empty, "String", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -497,7 +497,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_Batch_Status_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", String.Empty, "String", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Ref_Batch_Status_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Store_Batch_HQ_DT field
@@ -509,7 +509,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' a different date, or fail IsDate, on a machine with other regional settings. No
         ' TruncDate is set here, unlike DateTrunc.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Store_Batch_HQ_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Store_Batch_HQ_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -542,13 +542,13 @@ Public Class V_StoreBatchHQQueryHelper
                 rangeQuery.Endvalue = CDate(EndValue)
                 ' Range takes value as the start and Endvalue as the end. Nothing here checks that
                 ' the start is not after the end.
-                rangeQuery.op = DataqueryOps.Range
+                rangeQuery.op = DataqueryOps.Between
                 rangeQuery.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then 'End value Not Range, equals only
                 Dim datequery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datequery.colname = "Store_Batch_HQ_DT"
                 datequery.value = CDate(StartValue)
-                datequery.op = DataqueryOps.Equal
+                datequery.op = DataqueryOps._Equals
                 ' This uses the same TruncDateField as the range branch, so both paths treat the
                 ' time part alike.
                 datequery.TruncDate = TruncDateField
@@ -569,7 +569,7 @@ Public Class V_StoreBatchHQQueryHelper
             Dim newQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Store_Batch_HQ_DT"
             newQueryCriteria.value = CDate(value)
-            newQueryCriteria.op = DataqueryOps.Equal
+            newQueryCriteria.op = DataqueryOps._Equals
             newQueryCriteria.TruncDate = True
             newQueryCriteria.DataType = "DateTime"
         End If
@@ -601,7 +601,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_Batch_HQ_DT_IsNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_DT", String.Empty, "DateTime", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -610,7 +610,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Store_Batch_HQ_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Store_Batch_HQ_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Store_Batch_HQ_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Log_TX field
@@ -621,7 +621,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' Nothing, empty or whitespace adds no criterion. Without the trailing True, this is the
         ' counterpart of SetWhere_Log_TX_EqualsNoCase.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -667,7 +667,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Log_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -688,13 +688,13 @@ Public Class V_StoreBatchHQQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Log_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -705,7 +705,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Log_TX"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -716,7 +716,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Log_TX_IsNull()
-        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -725,7 +725,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Log_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Log_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Creat_DT field
@@ -736,7 +736,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' The input is parsed with the current culture. This is an exact match including the time
         ' part, because TruncDate is not set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -765,13 +765,13 @@ Public Class V_StoreBatchHQQueryHelper
                 rangeQuery.colname = "Creat_DT"
                 rangeQuery.value = CDate(StartValue)
                 rangeQuery.Endvalue = CDate(EndValue)
-                rangeQuery.op = DataqueryOps.Range
+                rangeQuery.op = DataqueryOps.Between
                 rangeQuery.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then 'End value Not Range, equals only
                 Dim datequery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datequery.colname = "Creat_DT"
                 datequery.value = CDate(StartValue)
-                datequery.op = DataqueryOps.Equal
+                datequery.op = DataqueryOps._Equals
                 ' Truncation follows the same flag as the range branch.
                 datequery.TruncDate = TruncDateField
                 datequery.DataType = "DateTime"
@@ -790,7 +790,7 @@ Public Class V_StoreBatchHQQueryHelper
             Dim newQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Creat_DT"
             newQueryCriteria.value = CDate(value)
-            newQueryCriteria.op = DataqueryOps.Equal
+            newQueryCriteria.op = DataqueryOps._Equals
             newQueryCriteria.TruncDate = True
             newQueryCriteria.DataType = "DateTime"
         End If
@@ -820,7 +820,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -829,7 +829,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Creat_BY field
@@ -839,7 +839,7 @@ Public Class V_StoreBatchHQQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' This leaves out the trailing True that SetWhere_Creat_BY_EqualsNoCase passes.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -885,7 +885,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -906,13 +906,13 @@ Public Class V_StoreBatchHQQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -923,7 +923,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Creat_BY"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -934,7 +934,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -943,7 +943,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Mod_DT field
@@ -954,7 +954,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' The input is parsed with the current culture, and the time part is kept because
         ' TruncDate is not set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -983,13 +983,13 @@ Public Class V_StoreBatchHQQueryHelper
                 rangeQuery.colname = "Mod_DT"
                 rangeQuery.value = CDate(StartValue)
                 rangeQuery.Endvalue = CDate(EndValue)
-                rangeQuery.op = DataqueryOps.Range
+                rangeQuery.op = DataqueryOps.Between
                 rangeQuery.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then 'End value Not Range, equals only
                 Dim datequery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datequery.colname = "Mod_DT"
                 datequery.value = CDate(StartValue)
-                datequery.op = DataqueryOps.Equal
+                datequery.op = DataqueryOps._Equals
                 datequery.TruncDate = TruncDateField
                 datequery.DataType = "DateTime"
             End If
@@ -1007,7 +1007,7 @@ Public Class V_StoreBatchHQQueryHelper
             Dim newQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Mod_DT"
             newQueryCriteria.value = CDate(value)
-            newQueryCriteria.op = DataqueryOps.Equal
+            newQueryCriteria.op = DataqueryOps._Equals
             newQueryCriteria.TruncDate = True
             newQueryCriteria.DataType = "DateTime"
         End If
@@ -1037,7 +1037,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1046,7 +1046,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Mod_BY field
@@ -1056,7 +1056,7 @@ Public Class V_StoreBatchHQQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         ' This leaves out the trailing True that SetWhere_Mod_BY_EqualsNoCase passes.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1102,7 +1102,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1123,13 +1123,13 @@ Public Class V_StoreBatchHQQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1140,7 +1140,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Mod_BY"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -1151,7 +1151,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1160,7 +1160,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Activ_YN field
@@ -1171,7 +1171,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' The value is compared as text. This leaves out the trailing True that
         ' SetWhere_Activ_YN_EqualsNoCase passes.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1217,7 +1217,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1238,13 +1238,13 @@ Public Class V_StoreBatchHQQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1255,7 +1255,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Activ_YN"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -1266,7 +1266,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1275,7 +1275,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Ref_HQ_Store_Batch_Type_CD field
@@ -1287,7 +1287,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' SetWhere_Store_Batch_Type_CD_NULLOrStandard also matches rows whose type is NULL, but
         ' this method does not.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1333,7 +1333,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1354,13 +1354,13 @@ Public Class V_StoreBatchHQQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1371,7 +1371,7 @@ Public Class V_StoreBatchHQQueryHelper
         If values.Count > 0 Then
             Dim newQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Ref_HQ_Store_Batch_Type_CD"
-            newQueryCriteria.op = DataqueryOps.InSubQuery
+            newQueryCriteria.op = DataqueryOps.InQuery
             newQueryCriteria.StaticInValues = values
         End If
 
@@ -1382,7 +1382,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1391,7 +1391,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Ref_HQ_Store_Batch_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Ref_HQ_Store_Batch_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     ''' <summary>
     ''' Sets criterias for Equal operator on the Transmit_DT field
@@ -1402,7 +1402,7 @@ Public Class V_StoreBatchHQQueryHelper
         ' The input is parsed with the current culture, and the time part is kept because
         ' TruncDate is not set.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Transmit_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Transmit_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1431,13 +1431,13 @@ Public Class V_StoreBatchHQQueryHelper
                 rangeQuery.colname = "Transmit_DT"
                 rangeQuery.value = CDate(StartValue)
                 rangeQuery.Endvalue = CDate(EndValue)
-                rangeQuery.op = DataqueryOps.Range
+                rangeQuery.op = DataqueryOps.Between
                 rangeQuery.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then 'End value Not Range, equals only
                 Dim datequery As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 datequery.colname = "Transmit_DT"
                 datequery.value = CDate(StartValue)
-                datequery.op = DataqueryOps.Equal
+                datequery.op = DataqueryOps._Equals
                 datequery.TruncDate = TruncDateField
                 datequery.DataType = "DateTime"
             End If
@@ -1455,7 +1455,7 @@ Public Class V_StoreBatchHQQueryHelper
             Dim newQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             newQueryCriteria.colname = "Transmit_DT"
             newQueryCriteria.value = CDate(value)
-            newQueryCriteria.op = DataqueryOps.Equal
+            newQueryCriteria.op = DataqueryOps._Equals
             newQueryCriteria.TruncDate = True
             newQueryCriteria.DataType = "DateTime"
         End If
@@ -1485,7 +1485,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Transmit_DT_IsNull()
-        m_DataQuery.AddCriteria("Transmit_DT", String.Empty, "DateTime", DataqueryOps.IsNull_)
+        m_DataQuery.AddCriteria("Transmit_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
 
@@ -1494,7 +1494,7 @@ Public Class V_StoreBatchHQQueryHelper
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub SetWhere_Transmit_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Transmit_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull_)
+        m_DataQuery.AddCriteria("Transmit_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 

@@ -24,7 +24,7 @@ Public Class V_StoreCatalogQueryHelper
         ' A string can pass IsNumeric and the zero test and still fail this Decimal conversion.
         ' For example, a 30-digit ID is about 1.2E+29, above Decimal's maximum of about 7.9E+28,
         ' so CType throws OverflowException instead of returning.
-        m_DataQuery.AddCriteria("Store_Catalog_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -51,7 +51,7 @@ Public Class V_StoreCatalogQueryHelper
         ' as the caller supplied it.
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Store_Catalog_ID"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -82,7 +82,7 @@ Public Class V_StoreCatalogQueryHelper
         ' This is the two-argument AddCriteria form: no type name, operator or trailing flag is
         ' passed, so those come from AddCriteria's own defaults. EqualsNoCase and the "E"
         ' QueryOption code differ from it on exactly those arguments.
-        m_DataQuery.AddCriteria("Name_TX", value)
+        m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -119,7 +119,7 @@ Public Class V_StoreCatalogQueryHelper
         ' Same column and operator as Equals, but with an explicit "String" type, the Equals
         ' operator and True as the last argument, the same flag the Contains, StartsWith and
         ' EndsWith setters pass.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -138,13 +138,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value)
+            m_DataQuery.AddCriteria("Name_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -157,7 +157,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Name_TX"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -185,7 +185,7 @@ Public Class V_StoreCatalogQueryHelper
         ' Same rule as Store_Catalog_ID: null, blank, non-numeric or zero adds nothing. A value
         ' beyond Decimal's range passes this guard and then throws in the conversion below.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not Microsoft.VisualBasic.IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Parent_Store_Catalog_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Parent_Store_Catalog_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -207,7 +207,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Parent_Store_Catalog_ID"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -239,7 +239,7 @@ Public Class V_StoreCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Return
         ' This goes through AddCriteria without a TruncDate setting, unlike DateTrunc, which marks
         ' the criterion for truncation explicitly.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -277,7 +277,7 @@ Public Class V_StoreCatalogQueryHelper
             Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Creat_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
 
@@ -295,7 +295,7 @@ Public Class V_StoreCatalogQueryHelper
         Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         c.colname = "Creat_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         c.DataType = "DateTime"
 
@@ -343,7 +343,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value)
+        m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -375,7 +375,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -390,13 +390,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value)
+            m_DataQuery.AddCriteria("Creat_BY", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -409,7 +409,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Creat_BY"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -436,7 +436,7 @@ Public Class V_StoreCatalogQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         ' The date text is read by the current culture; text that does not parse adds nothing.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -469,7 +469,7 @@ Public Class V_StoreCatalogQueryHelper
             Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             c.colname = "Mod_DT"
             c.value = CDate(StartValue)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = TruncDateField
             c.DataType = "DateTime"
 
@@ -486,7 +486,7 @@ Public Class V_StoreCatalogQueryHelper
         Dim c As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         c.colname = "Mod_DT"
         c.value = CDate(value)
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         c.TruncDate = True
         c.DataType = "DateTime"
 
@@ -531,7 +531,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value)
+        m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -563,7 +563,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -578,13 +578,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value)
+            m_DataQuery.AddCriteria("Mod_BY", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -596,7 +596,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Mod_BY"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -622,7 +622,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value)
+        m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -654,7 +654,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -669,13 +669,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value)
+            m_DataQuery.AddCriteria("Activ_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -688,7 +688,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Activ_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -714,7 +714,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_URL_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("URL_TX", value)
+        m_DataQuery.AddCriteria("URL_TX", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -746,7 +746,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_URL_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -760,13 +760,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("URL_TX", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("URL_TX", value)
+            m_DataQuery.AddCriteria("URL_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("URL_TX", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("URL_TX", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -778,7 +778,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "URL_TX"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -804,7 +804,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserName_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("UserName_TX", value)
+        m_DataQuery.AddCriteria("UserName_TX", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -836,7 +836,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_UserName_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -850,13 +850,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("UserName_TX", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UserName_TX", value)
+            m_DataQuery.AddCriteria("UserName_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("UserName_TX", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("UserName_TX", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UserName_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -868,7 +868,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "UserName_TX"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -894,7 +894,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Password_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Password_TX", value)
+        m_DataQuery.AddCriteria("Password_TX", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -926,7 +926,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Password_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -941,13 +941,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Password_TX", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Password_TX", value)
+            m_DataQuery.AddCriteria("Password_TX", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Password_TX", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Password_TX", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Password_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -959,7 +959,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Password_TX"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -985,7 +985,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemName_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", value)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1017,7 +1017,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemName_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1031,13 +1031,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemName_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1049,7 +1049,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "ItemName_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1075,7 +1075,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prices_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Prices_Editable_YN", value)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1107,7 +1107,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Prices_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1122,13 +1122,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Prices_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1140,7 +1140,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Prices_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1166,7 +1166,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Costs_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Costs_Editable_YN", value)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1198,7 +1198,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Costs_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1212,13 +1212,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Costs_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1230,7 +1230,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Costs_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1256,7 +1256,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_TargetMargin_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1288,7 +1288,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_TargetMargin_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1302,13 +1302,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("TargetMargin_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1320,7 +1320,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "TargetMargin_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1346,7 +1346,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1378,7 +1378,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ingredients_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1392,13 +1392,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ingredients_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1410,7 +1410,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Ingredients_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1436,7 +1436,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_AllFields_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", value)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1468,7 +1468,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_AllFields_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1483,13 +1483,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("AllFields_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1501,7 +1501,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "AllFields_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1527,7 +1527,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNumbers_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1559,7 +1559,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNumbers_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1573,13 +1573,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNumbers_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1591,7 +1591,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "ItemNumbers_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1617,7 +1617,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_ScaleOptions_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1649,7 +1649,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_ScaleOptions_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1664,13 +1664,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ScaleOptions_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1682,7 +1682,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "ScaleOptions_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1708,7 +1708,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Units_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Units_Editable_YN", value)
+        m_DataQuery.AddCriteria("Units_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1740,7 +1740,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_Units_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1754,13 +1754,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Units_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1772,7 +1772,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "Units_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 
@@ -1798,7 +1798,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Editable_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -1830,7 +1830,7 @@ Public Class V_StoreCatalogQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Editable_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -1844,13 +1844,13 @@ Public Class V_StoreCatalogQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo_Editable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1862,7 +1862,7 @@ Public Class V_StoreCatalogQueryHelper
         If values.Count <= 0 Then Exit Sub
         Dim c As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
         c.colname = "VendorPartNo_Editable_YN"
-        c.op = InList
+        c.op = InQuery
         c.StaticInValues = values
     End Sub
 

@@ -35,7 +35,7 @@ Public Class V_SubMenuDtlQueryHelper
                         ' A string such as "1E30" passes IsNumeric and the zero test, then
                         ' makes CDec throw OverflowException here. Fractions survive: "12.50"
                         ' becomes 12.5.
-                        m_DataQuery.AddCriteria("SubMenu_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("SubMenu_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -71,7 +71,7 @@ Public Class V_SubMenuDtlQueryHelper
             ' NewQueryCriteria on m_DataQuery.
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "SubMenu_ID"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             ' The caller's list object is handed to the criterion as it is. Duplicates and
             ' non-numeric strings pass through.
             thiscrit.StaticInValues = values
@@ -119,7 +119,7 @@ Public Class V_SubMenuDtlQueryHelper
                     If CDbl(value) <> 0 Then
                         ' CDec throws OverflowException for numeric strings outside the
                         ' Decimal range, such as "1E30", which the earlier checks let through.
-                        m_DataQuery.AddCriteria("Detail_Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Detail_Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -150,7 +150,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Detail_Store_ID"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             ' The list is assigned as supplied, so non-numeric text reaches the criterion
             ' unchanged.
             thiscrit.StaticInValues = values
@@ -195,7 +195,7 @@ Public Class V_SubMenuDtlQueryHelper
                     If CDbl(value) <> 0 Then
                         ' A numeric string too large for Decimal, such as "1E30", makes CDec
                         ' throw OverflowException at this point.
-                        m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -226,7 +226,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Menu_ID"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             ' Duplicates and blank entries in the list are kept as they are.
             thiscrit.StaticInValues = values
         End If
@@ -270,7 +270,7 @@ Public Class V_SubMenuDtlQueryHelper
                     If CDbl(value) <> 0 Then
                         ' Strings beyond the Decimal range pass the checks above and then
                         ' throw OverflowException in CDec.
-                        m_DataQuery.AddCriteria("MenuItem_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("MenuItem_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -301,7 +301,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "MenuItem_ID"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
         End If
 
@@ -342,7 +342,7 @@ Public Class V_SubMenuDtlQueryHelper
                     If CDbl(value) <> 0 Then
                         ' "42.0" becomes 42. An out-of-range value like "1E30" throws
                         ' OverflowException here.
-                        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -373,7 +373,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Item_ID"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
         End If
 
@@ -410,7 +410,7 @@ Public Class V_SubMenuDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' No fifth argument is passed, so this Equals does not take the no-case path
                 ' that SetWhere_Name_TX_EqualsNoCase uses.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -464,7 +464,7 @@ Public Class V_SubMenuDtlQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Same criterion as option "ENC" of SetWhere_Name_TX.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -489,7 +489,7 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
@@ -497,7 +497,7 @@ Public Class V_SubMenuDtlQueryHelper
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                     ' "ENC" reaches the no-case Equals, the same call as
                     ' SetWhere_Name_TX_EqualsNoCase.
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -513,7 +513,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Name_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             ' The list is assigned as passed, so blank entries stay in it.
             thiscrit.StaticInValues = values
 
@@ -555,7 +555,7 @@ Public Class V_SubMenuDtlQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Case-sensitive Equals, since no no-case flag is passed.
-                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -605,7 +605,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_ImageUrl_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -626,13 +626,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -647,7 +647,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "ImageUrl_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -686,7 +686,7 @@ Public Class V_SubMenuDtlQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' No no-case flag is passed, so this Equals is case-sensitive.
-                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -734,7 +734,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Color_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -755,13 +755,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -776,7 +776,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Color_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -818,7 +818,7 @@ Public Class V_SubMenuDtlQueryHelper
                     ' No truncation is requested here, so the parsed time part (midnight when
                     ' the string has none) takes part in the comparison. For a whole-day match
                     ' use SetWhere_Creat_DT_DateTrunc.
-                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -868,7 +868,7 @@ Public Class V_SubMenuDtlQueryHelper
                     Dim thiscrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     thiscrit.colname = "Creat_DT"
                     thiscrit.value = CDate(StartValue)
-                    thiscrit.op = DataqueryOps.Equals
+                    thiscrit.op = DataqueryOps._Equals
                     thiscrit.TruncDate = TruncDateField
                     ' DataType is set on this branch only. The Between branch above leaves
                     ' DataType at whatever NewQueryCriteria gave it.
@@ -896,7 +896,7 @@ Public Class V_SubMenuDtlQueryHelper
                     ' A time part in the string is still parsed. The match ignores it because
                     ' TruncDate is True.
                     thiscrit.value = CDate(value)
-                    thiscrit.op = DataqueryOps.Equals
+                    thiscrit.op = DataqueryOps._Equals
                     thiscrit.TruncDate = True
                     thiscrit.DataType = "DateTime"
                 End If
@@ -954,7 +954,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' The null test guards Trim. The untrimmed value is what gets compared.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1002,7 +1002,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1023,13 +1023,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1044,7 +1044,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Creat_BY"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -1083,7 +1083,7 @@ Public Class V_SubMenuDtlQueryHelper
                 If IsDate(value) Then
                     ' Without truncation the full parsed timestamp is compared. A string with
                     ' no time part parses to midnight.
-                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -1127,7 +1127,7 @@ Public Class V_SubMenuDtlQueryHelper
                     Dim thiscrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     thiscrit.colname = "Mod_DT"
                     thiscrit.value = CDate(StartValue)
-                    thiscrit.op = DataqueryOps.Equals
+                    thiscrit.op = DataqueryOps._Equals
                     thiscrit.TruncDate = TruncDateField
                     ' DataType is set here but not in the Between branch above.
                     thiscrit.DataType = "DateTime"
@@ -1150,7 +1150,7 @@ Public Class V_SubMenuDtlQueryHelper
                     Dim thiscrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     thiscrit.colname = "Mod_DT"
                     thiscrit.value = CDate(value)
-                    thiscrit.op = DataqueryOps.Equals
+                    thiscrit.op = DataqueryOps._Equals
                     ' Truncation is forced on, so two timestamps on the same day both match.
                     thiscrit.TruncDate = True
                     thiscrit.DataType = "DateTime"
@@ -1207,7 +1207,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' Nothing must be caught before Trim. Surrounding spaces in other values are kept.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1255,7 +1255,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1276,13 +1276,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1297,7 +1297,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Mod_BY"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -1336,7 +1336,7 @@ Public Class V_SubMenuDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Case-sensitive, so "y" and "Y" are different values here. Use EqualsNoCase
                 ' to treat them alike.
-                m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1384,7 +1384,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Detail_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1405,13 +1405,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Detail_Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1427,7 +1427,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Detail_Activ_YN"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -1464,7 +1464,7 @@ Public Class V_SubMenuDtlQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Case-sensitive Equals. "y" does not match "Y".
-                m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1512,7 +1512,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Header_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1533,13 +1533,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Header_Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1554,7 +1554,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Header_Activ_YN"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -1592,7 +1592,7 @@ Public Class V_SubMenuDtlQueryHelper
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' Case-sensitive Equals with no no-case flag.
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1640,7 +1640,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1661,13 +1661,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1682,7 +1682,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "SKU_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -1718,7 +1718,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' Nothing is tested before Trim. Other values keep their spaces.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1766,7 +1766,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Control_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1787,13 +1787,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1808,7 +1808,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Control_Name_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -1852,7 +1852,7 @@ Public Class V_SubMenuDtlQueryHelper
                     If CDbl(value) <> 0 Then
                         ' CDec throws OverflowException for numeric strings outside the
                         ' Decimal range, such as "1E30".
-                        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1881,7 +1881,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Sub_Menu_Header_ID"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
         End If
 
@@ -1914,7 +1914,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' Nothing is tested before Trim. Values are compared untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1962,7 +1962,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Header_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1983,13 +1983,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Header_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -2004,7 +2004,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Header_Name_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -2041,7 +2041,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' letter case must match exactly.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2093,7 +2093,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Layout_FilePath_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2114,13 +2114,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Layout_FilePath_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -2135,7 +2135,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Layout_FilePath_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -2172,7 +2172,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' or key order differences prevent an Equals match.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2221,7 +2221,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Layout_Json_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2242,13 +2242,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Layout_Json_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -2263,7 +2263,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Layout_Json_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -2300,7 +2300,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2348,7 +2348,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Ref_Sub_Menu_Type_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2369,13 +2369,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Ref_Sub_Menu_Type_CD", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -2390,7 +2390,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Ref_Sub_Menu_Type_CD"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -2427,7 +2427,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' takes place.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2475,7 +2475,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_Sub_Menu_No_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2496,13 +2496,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Sub_Menu_No_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -2517,7 +2517,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Sub_Menu_No_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If
@@ -2560,7 +2560,7 @@ Public Class V_SubMenuDtlQueryHelper
                     If CDbl(value) <> 0 Then
                         ' An out-of-range numeric string such as "1E30" throws
                         ' OverflowException in CDec.
-                        m_DataQuery.AddCriteria("Header_Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                        m_DataQuery.AddCriteria("Header_Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -2589,7 +2589,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "Header_Store_ID"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
         End If
 
@@ -2622,7 +2622,7 @@ Public Class V_SubMenuDtlQueryHelper
         ' Nothing is tested before Trim. Other values are compared untrimmed.
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2670,7 +2670,7 @@ Public Class V_SubMenuDtlQueryHelper
     Public Sub SetWhere_SLAction_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2691,13 +2691,13 @@ Public Class V_SubMenuDtlQueryHelper
                     m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Contains, True)
 
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("SLAction_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -2712,7 +2712,7 @@ Public Class V_SubMenuDtlQueryHelper
         If values.Count > 0 Then
             Dim thiscrit As DataQueryCriteria = DataQuery.NewQueryCriteria
             thiscrit.colname = "SLAction_TX"
-            thiscrit.op = DataqueryOps.IN_List
+            thiscrit.op = DataqueryOps.InQuery
             thiscrit.StaticInValues = values
 
         End If

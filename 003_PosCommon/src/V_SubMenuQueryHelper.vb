@@ -23,7 +23,7 @@ Public Class V_SubMenuQueryHelper
             If value <> 0 Then
                 ' CDec converts the text so the criterion value matches its "Decimal" label, e.g.
                 ' "42" becomes 42D.
-                m_DataQuery.AddCriteria("SubMenu_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("SubMenu_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -47,7 +47,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "SubMenu_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             ' The strings are neither trimmed nor checked as numbers here, unlike the Equals
             ' filter.
             crit.StaticInValues = values
@@ -78,7 +78,7 @@ Public Class V_SubMenuQueryHelper
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -99,7 +99,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Store_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -120,7 +120,7 @@ Public Class V_SubMenuQueryHelper
     Public Sub SetWhere_Menu_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Menu_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -141,7 +141,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Menu_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -162,7 +162,7 @@ Public Class V_SubMenuQueryHelper
     Public Sub SetWhere_MenuItem_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("MenuItem_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("MenuItem_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -183,7 +183,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "MenuItem_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -204,7 +204,7 @@ Public Class V_SubMenuQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -225,7 +225,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -246,7 +246,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -265,7 +265,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -283,7 +283,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -299,13 +299,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -317,7 +317,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -340,7 +340,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_ImageUrl_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -355,7 +355,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_ImageUrl_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -370,7 +370,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_ImageUrl_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -383,13 +383,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("ImageUrl_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -401,7 +401,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "ImageUrl_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -421,7 +421,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -433,7 +433,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_Color_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -448,7 +448,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -461,13 +461,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Color_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -479,7 +479,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Color_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -500,7 +500,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -534,7 +534,7 @@ Public Class V_SubMenuQueryHelper
                 crit.value = CDate(StartValue)
                 ' With no usable end, the range becomes a single-value match on StartValue, typed
                 ' as DateTime below.
-                crit.op = DataqueryOps.EqualsTo
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -551,7 +551,7 @@ Public Class V_SubMenuQueryHelper
             Dim d As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             d.colname = "Creat_DT"
             d.value = CDate(value)
-            d.op = DataqueryOps.EqualsTo
+            d.op = DataqueryOps._Equals
             d.TruncDate = True
             d.DataType = "DateTime"
         End If
@@ -591,7 +591,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -603,7 +603,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -618,7 +618,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -631,13 +631,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -649,7 +649,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Creat_BY"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -669,7 +669,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -697,7 +697,7 @@ Public Class V_SubMenuQueryHelper
                 Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 crit.colname = "Mod_DT"
                 crit.value = CDate(StartValue)
-                crit.op = DataqueryOps.EqualsTo
+                crit.op = DataqueryOps._Equals
                 crit.TruncDate = TruncDateField
                 crit.DataType = "DateTime"
             End If
@@ -712,7 +712,7 @@ Public Class V_SubMenuQueryHelper
             Dim d As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             d.colname = "Mod_DT"
             d.value = CDate(value)
-            d.op = DataqueryOps.EqualsTo
+            d.op = DataqueryOps._Equals
             d.TruncDate = True
             d.DataType = "DateTime"
         End If
@@ -748,7 +748,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -760,7 +760,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -775,7 +775,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -788,13 +788,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -806,7 +806,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Mod_BY"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -827,7 +827,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -843,7 +843,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -855,7 +855,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -868,13 +868,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -886,7 +886,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Activ_YN"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -906,7 +906,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -918,7 +918,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_SKU_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -930,7 +930,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -943,13 +943,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -961,7 +961,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "SKU_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -981,7 +981,7 @@ Public Class V_SubMenuQueryHelper
     ''' </summary>
     Public Sub SetWhere_Control_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.EqualsTo)
+            m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -993,7 +993,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_Control_Name_TX_StartsWith(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -1005,7 +1005,7 @@ Public Class V_SubMenuQueryHelper
 
     Public Sub SetWhere_Control_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+            m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1018,13 +1018,13 @@ Public Class V_SubMenuQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps.EqualsTo, True)
+                m_DataQuery.AddCriteria("Control_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1036,7 +1036,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Control_Name_TX"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1057,7 +1057,7 @@ Public Class V_SubMenuQueryHelper
     Public Sub SetWhere_Sub_Menu_Header_ID_Equals(ByVal value As String)
         If (Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value)) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps.EqualsTo)
+                m_DataQuery.AddCriteria("Sub_Menu_Header_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1078,7 +1078,7 @@ Public Class V_SubMenuQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Sub_Menu_Header_ID"
-            crit.op = DataqueryOps.IN_List
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

@@ -21,7 +21,7 @@ Public Class V_TopHundredReportQueryHelper
         If IsNumeric(value) Then
           ' Zero stands for "no filter" in this method.
           If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
           End If
         End If
       End If
@@ -49,7 +49,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "Item_ID"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -71,7 +71,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_SKU_TX_Equals(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -110,7 +110,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -129,13 +129,13 @@ Public Class V_TopHundredReportQueryHelper
         If QueryOption = "C" Then
           m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
           m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
           m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
       End If
     End If
@@ -147,7 +147,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "SKU_TX"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -167,7 +167,7 @@ Public Class V_TopHundredReportQueryHelper
       If Not String.IsNullOrEmpty(value.Trim()) Then
         If IsNumeric(value) Then
           If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
           End If
         End If
       End If
@@ -195,7 +195,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "Qty"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -216,7 +216,7 @@ Public Class V_TopHundredReportQueryHelper
       If Not String.IsNullOrEmpty(value.Trim()) Then
         If IsNumeric(value) Then
           If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
           End If
         End If
       End If
@@ -243,7 +243,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "ExtPrice"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -261,7 +261,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Dept_Equals(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -296,7 +296,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -311,13 +311,13 @@ Public Class V_TopHundredReportQueryHelper
         If QueryOption = "C" Then
           m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
           m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
           m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
       End If
     End If
@@ -329,7 +329,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "Dept"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -347,7 +347,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -382,7 +382,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -397,13 +397,13 @@ Public Class V_TopHundredReportQueryHelper
         If QueryOption = "C" Then
           m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
           m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
           m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
       End If
     End If
@@ -415,7 +415,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "Name_TX"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -436,7 +436,7 @@ Public Class V_TopHundredReportQueryHelper
       If Not String.IsNullOrEmpty(value.Trim()) Then
         If IsNumeric(value) Then
           If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("cost", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("cost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
           End If
         End If
       End If
@@ -463,7 +463,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "cost"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -483,7 +483,7 @@ Public Class V_TopHundredReportQueryHelper
       If Not String.IsNullOrEmpty(value.Trim()) Then
         If IsNumeric(value) Then
           If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("grossprofit", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("grossprofit", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
           End If
         End If
       End If
@@ -511,7 +511,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "grossprofit"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -531,7 +531,7 @@ Public Class V_TopHundredReportQueryHelper
       If Not String.IsNullOrEmpty(value.Trim()) Then
         If IsNumeric(value) Then
           If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
           End If
         End If
       End If
@@ -558,7 +558,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "Store_ID"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -576,7 +576,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -611,7 +611,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -626,13 +626,13 @@ Public Class V_TopHundredReportQueryHelper
         If QueryOption = "C" Then
           m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
           m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
           m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
       End If
     End If
@@ -644,7 +644,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "Vendor_Name_TX"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub
@@ -663,7 +663,7 @@ Public Class V_TopHundredReportQueryHelper
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
         If IsDate(value) Then
-          m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
       End If
     End If
@@ -698,7 +698,7 @@ Public Class V_TopHundredReportQueryHelper
           Dim qcrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
           qcrit.colname = "Sale_DT"
           qcrit.value = CDate(StartValue)
-          qcrit.op = GalriVik.DataqueryOps.Equals
+          qcrit.op = GalriVik.DataqueryOps._Equals
           qcrit.TruncDate = TruncDateField
           qcrit.DataType = "DateTime"
         End If
@@ -715,7 +715,7 @@ Public Class V_TopHundredReportQueryHelper
           Dim qcrit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
           qcrit.colname = "Sale_DT"
           qcrit.value = CDate(value)
-          qcrit.op = GalriVik.DataqueryOps.Equals
+          qcrit.op = GalriVik.DataqueryOps._Equals
           qcrit.TruncDate = True
           qcrit.DataType = "DateTime"
         End If
@@ -753,7 +753,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Exclude_From_Report_YN_Equals(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -788,7 +788,7 @@ Public Class V_TopHundredReportQueryHelper
   Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing Then
       If Not String.IsNullOrEmpty(value.Trim()) Then
-        m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -803,13 +803,13 @@ Public Class V_TopHundredReportQueryHelper
         If QueryOption = "C" Then
           m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals)
+          m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
           m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
           m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-          m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+          m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
       End If
     End If
@@ -821,7 +821,7 @@ Public Class V_TopHundredReportQueryHelper
     If values.Count > 0 Then
       Dim dqcrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
       dqcrit.colname = "Exclude_From_Report_YN"
-      dqcrit.op = GalriVik.DataqueryOps.IN_List
+      dqcrit.op = GalriVik.DataqueryOps.InQuery
       dqcrit.StaticInValues = values
     End If
   End Sub

@@ -17,7 +17,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             ' CDec runs only after CDbl has accepted the text. A number inside Double's range but
             ' beyond Decimal's (about 7.9E+28, for example "1E30") passes the guard and then
             ' throws OverflowException here.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
@@ -40,7 +40,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             ' m_DataQuery.AddCriteria directly.
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -57,7 +57,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         ' Only Nothing and whitespace-only input are rejected. The untrimmed text is passed on, so
         ' leading or trailing spaces become part of the compared value.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_SKU_TX_Contains(ByVal value As String)
@@ -81,7 +81,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
             ' Uses the same operator as SetWhere_SKU_TX_Equals; only the trailing True argument
             ' separates the two.
-            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -96,13 +96,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SKU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -114,7 +114,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "SKU_TX"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -130,7 +130,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Throws OverflowException for values past Decimal's range, as in
             ' SetWhere_Item_ID_Equals.
-            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Qty_GreaterThan(ByVal value As String)
@@ -147,7 +147,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Qty"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -161,7 +161,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         ' A price of exactly zero cannot be matched here, because any text equal to zero adds no
         ' criterion. Values such as "12.50" pass through IsNumeric and CDec unchanged.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ExtPrice_GreaterThan(ByVal value As String)
@@ -177,7 +177,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "ExtPrice"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -191,7 +191,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         ' As with the other numeric Equals methods, zero adds no criterion, so a zero-cost filter
         ' needs the IN_List variant.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cost", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cost_GreaterThan(ByVal value As String)
@@ -207,7 +207,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Cost"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -221,7 +221,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         ' Zero adds no criterion, so break-even rows cannot be selected here. A negative value
         ' such as "-3.25" passes the guard and is matched as given.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("GrossProfit", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("GrossProfit", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_GrossProfit_GreaterThan(ByVal value As String)
@@ -238,7 +238,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "GrossProfit"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -251,7 +251,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         ' Zero adds no criterion, and values past Decimal's range throw in CDec.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -267,7 +267,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Dept_ID"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -280,7 +280,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         ' Zero adds no criterion, and values past Decimal's range throw in CDec.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -296,7 +296,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Category_ID"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -309,7 +309,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         ' Zero adds no criterion, and values past Decimal's range throw in CDec.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -325,7 +325,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Sub_Category_ID"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -340,7 +340,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
@@ -360,7 +360,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -372,13 +372,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -389,7 +389,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Dept"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -404,7 +404,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_Contains(ByVal value As String)
@@ -424,7 +424,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -435,13 +435,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -452,7 +452,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Category"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -467,7 +467,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_SubCategory_Contains(ByVal value As String)
@@ -487,7 +487,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -498,13 +498,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SubCategory", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -515,7 +515,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "SubCategory"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -528,7 +528,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         ' Zero adds no criterion, and values past Decimal's range throw in CDec.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
@@ -544,7 +544,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Store_ID"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -559,7 +559,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_mfgname_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_mfgname_Contains(ByVal value As String)
@@ -579,7 +579,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_mfgname_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -590,13 +590,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("mfgname", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -607,7 +607,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "mfgname"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -619,7 +619,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -639,7 +639,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -650,13 +650,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -667,7 +667,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Style_TX"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -679,7 +679,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -699,7 +699,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -710,13 +710,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -727,7 +727,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Size_TX"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -739,7 +739,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -759,7 +759,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -770,13 +770,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -787,7 +787,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -800,7 +800,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         ' Zero adds no criterion, and values past Decimal's range throw in CDec.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
@@ -816,7 +816,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Mfg_ID"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -831,7 +831,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
@@ -851,7 +851,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -862,13 +862,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -879,7 +879,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "VendorPartNo"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -892,7 +892,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
         ' Zero adds no criterion, and values past Decimal's range throw in CDec.
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
@@ -908,7 +908,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Vendor_ID"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -920,7 +920,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -940,7 +940,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -951,13 +951,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -968,7 +968,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Vendor_Name_TX"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -984,7 +984,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_exclude_from_report_yn_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_exclude_from_report_yn_Contains(ByVal value As String)
@@ -1004,7 +1004,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_exclude_from_report_yn_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1015,13 +1015,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1032,7 +1032,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "exclude_from_report_yn"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1048,7 +1048,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_Default_Vendor_YN_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Default_Vendor_YN_Contains(ByVal value As String)
@@ -1068,7 +1068,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     End Sub
     Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1079,13 +1079,13 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1096,7 +1096,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
         If (values.Count > 0) Then
             Dim qc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname = "Default_Vendor_YN"
-            qc.op = GalriVik.DataqueryOps.IN_LIST
+            qc.op = GalriVik.DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1112,7 +1112,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
     ''' </summary>
     Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso Not (String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1148,7 +1148,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
                 Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Sale_DT"
                 qc.value = CDate(StartValue)
-                qc.op = GalriVik.DataqueryOps.Equals
+                qc.op = GalriVik.DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -1163,7 +1163,7 @@ Public Class V_TopSixVendorItemReportQueryHelper : Inherits GalriVik.BaseQueryHe
             Dim qc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             qc.colname = "Sale_DT"
             qc.value = CDate(value)
-            qc.op = GalriVik.DataqueryOps.Equals
+            qc.op = GalriVik.DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If

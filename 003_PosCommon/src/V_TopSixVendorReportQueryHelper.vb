@@ -20,7 +20,7 @@ Public Class V_TopSixVendorReportQueryHelper
         ' " add no condition. Zero means "no filter" here, and an exact match on zero cannot be
         ' requested through this method. Example: "12.50" adds ExtPrice = 12.5D.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -51,7 +51,7 @@ Public Class V_TopSixVendorReportQueryHelper
                 ' no AddCriteria call follows, unlike the single-value methods.
                 Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 qc.colname = "ExtPrice"
-                qc.op = DataqueryOps.IN_List
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End If
         End Sub
@@ -75,7 +75,7 @@ Public Class V_TopSixVendorReportQueryHelper
         ' Zero input such as "0" adds no condition, so vendorid = 0 cannot be requested here; any
         ' other numeric text is converted with CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("vendorid", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("vendorid", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -100,7 +100,7 @@ Public Class V_TopSixVendorReportQueryHelper
             If values.Count > 0 Then
                 Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 qc.colname = "vendorid"
-                qc.op = DataqueryOps.IN_List
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End If
         End Sub
@@ -128,7 +128,7 @@ Public Class V_TopSixVendorReportQueryHelper
         ' Whitespace-only input adds no condition. Any other value is passed untrimmed, so
         ' surrounding spaces take part in the match.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("vendorname", value, "String")
+            m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -175,7 +175,7 @@ Public Class V_TopSixVendorReportQueryHelper
     Public Sub SetWhere_vendorname_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from the plain equals method only by the trailing True argument.
-            m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -192,13 +192,13 @@ Public Class V_TopSixVendorReportQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                    m_DataQuery.AddCriteria("vendorname", value, "String")
+                    m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then 'StartsWith
                     m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then 'EndsWith
                     m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'EqualsNoCase
-                    m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("vendorname", value, "String", DataqueryOps._Equals, True)
                 End If
         End If
     End Sub
@@ -214,7 +214,7 @@ Public Class V_TopSixVendorReportQueryHelper
             If values.Count > 0 Then
                 Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 qc.colname = "vendorname"
-                qc.op = DataqueryOps.IN_List
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End If
         End Sub
@@ -242,7 +242,7 @@ Public Class V_TopSixVendorReportQueryHelper
         ' date, or fail, on machines with other regional settings. This form sets no TruncDate
         ' flag, unlike the DateTrunc method below.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -281,7 +281,7 @@ Public Class V_TopSixVendorReportQueryHelper
                     Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                     qc.colname = "Sale_DT"
                     qc.value = CDate(StartValue)
-                    qc.op = DataqueryOps.Equals
+                    qc.op = DataqueryOps._Equals
                     qc.TruncDate = TruncDateField
                     qc.DataType = "DateTime"
                 End If
@@ -300,7 +300,7 @@ Public Class V_TopSixVendorReportQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc.colname = "Sale_DT"
                 qc.value = CDate(value)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -351,7 +351,7 @@ Public Class V_TopSixVendorReportQueryHelper
         ' Zero input such as "0" adds no condition, so Store_ID = 0 cannot be requested here; any
         ' other numeric text is converted with CDec.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -376,7 +376,7 @@ Public Class V_TopSixVendorReportQueryHelper
             If values.Count > 0 Then
                 Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 qc.colname = "Store_ID"
-                qc.op = DataqueryOps.IN_List
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End If
         End Sub
@@ -404,7 +404,7 @@ Public Class V_TopSixVendorReportQueryHelper
         ' Whitespace-only input adds no condition. Any other value is passed untrimmed, with no
         ' check that it is a single Y or N.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String")
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -448,7 +448,7 @@ Public Class V_TopSixVendorReportQueryHelper
     ''' <remarks>This method is used to set the where clause for field: Default_Vendor_YN</remarks>
     Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -462,13 +462,13 @@ Public Class V_TopSixVendorReportQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                    m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String")
+                    m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then 'StartsWith
                     m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then 'EndsWith
                     m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'EqualsNoCase
-                    m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
                 End If
         End If
     End Sub
@@ -484,7 +484,7 @@ Public Class V_TopSixVendorReportQueryHelper
             If values.Count > 0 Then
                 Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 qc.colname = "Default_Vendor_YN"
-                qc.op = DataqueryOps.IN_List
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End If
         End Sub
@@ -506,7 +506,7 @@ Public Class V_TopSixVendorReportQueryHelper
         ' Whitespace-only input adds no condition. Any other value is passed untrimmed, with no
         ' check on its length or letters.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String")
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -550,7 +550,7 @@ Public Class V_TopSixVendorReportQueryHelper
     ''' <remarks>This method is used to set the where clause for field: exclude_from_report_yn</remarks>
     Public Sub SetWhere_exclude_from_report_yn_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -564,13 +564,13 @@ Public Class V_TopSixVendorReportQueryHelper
             If QueryOption = "C" Then 'Contains
                 m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String")
+                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then 'StartsWith
                     m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then 'EndsWith
                     m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'EqualsNoCase
-                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("exclude_from_report_yn", value, "String", DataqueryOps._Equals, True)
                 End If
         End If
     End Sub
@@ -586,7 +586,7 @@ Public Class V_TopSixVendorReportQueryHelper
             If values.Count > 0 Then
                 Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 qc.colname = "exclude_from_report_yn"
-                qc.op = DataqueryOps.IN_List
+                qc.op = DataqueryOps.InQuery
                 qc.StaticInValues = values
             End If
         End Sub

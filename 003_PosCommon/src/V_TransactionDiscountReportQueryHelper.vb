@@ -36,7 +36,7 @@ Public Class V_TransactionDiscountReportQueryHelper
 
         ' The value is converted to Decimal only after the zero test. Equals is the only
         ' Store_ID filter that converts its input.
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -68,7 +68,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             mCriteria.colname = "Store_ID"
-            mCriteria.op = DataqueryOps.IN
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -96,7 +96,7 @@ Public Class V_TransactionDiscountReportQueryHelper
 
         ' This is the case-sensitive exact match. The partial-text and NoCase forms pass a
         ' trailing True, which the EqualsNoCase summary ties to matching without case.
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Store_Name_TX_Contains(ByVal value As String)
@@ -133,7 +133,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         End If
 
         ' This differs from SetWhere_Store_Name_TX_Equals only by the trailing True.
-        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -150,13 +150,13 @@ Public Class V_TransactionDiscountReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -170,7 +170,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             mCriteria.colname = "Store_Name_TX"
-            mCriteria.op = DataqueryOps.IN
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -192,7 +192,7 @@ Public Class V_TransactionDiscountReportQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Discount_Name_TX_Contains(ByVal value As String)
@@ -228,7 +228,7 @@ Public Class V_TransactionDiscountReportQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+        m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -243,13 +243,13 @@ Public Class V_TransactionDiscountReportQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Discount_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -261,7 +261,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             mCriteria.colname = "Discount_Name_TX"
-            mCriteria.op = DataqueryOps.IN
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -295,7 +295,7 @@ Public Class V_TransactionDiscountReportQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -325,7 +325,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             mCriteria.colname = "Amnt_Nr"
-            mCriteria.op = DataqueryOps.IN
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -359,7 +359,7 @@ Public Class V_TransactionDiscountReportQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -388,7 +388,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria()
             mCriteria.colname = "Qty"
-            mCriteria.op = DataqueryOps.IN
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -418,7 +418,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         End If
 
         'This column is defined as allowing the utilization of the DATETRUNC() function.
-        m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+        m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -450,7 +450,7 @@ Public Class V_TransactionDiscountReportQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Sale_DT"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.EqualTo
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -477,7 +477,7 @@ Public Class V_TransactionDiscountReportQueryHelper
         ' with TruncDateField True.
         crit.colname = "Sale_DT"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.EqualTo
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub

@@ -20,7 +20,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If ids.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Transfer_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = ids
         End If
     End Sub
@@ -34,7 +34,7 @@ Public Class V_TransferAdminDtlQueryHelper
         ' Transfer_Dtl_ID = 15, while "0", "0.00", "   " and "abc" add nothing.
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
             ' CType converts to Decimal here because the comparison is tagged "Decimal".
-            m_DataQuery.AddCriteria("Transfer_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Transfer_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -56,7 +56,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Transfer_Dtl_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -82,7 +82,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Transfer_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Transfer_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Transfer_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -102,7 +102,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Transfer_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -145,7 +145,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Item_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -166,7 +166,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_NR_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -186,7 +186,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Qty_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -206,7 +206,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Source_Location_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Source_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Source_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -225,7 +225,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Source_Location_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -242,7 +242,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Destination_Location_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Destination_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Destination_Location_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -261,7 +261,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Destination_Location_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -284,7 +284,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
             ' TruncDate is not set here, unlike _DateTrunc. Whether a time of day takes part in
             ' the comparison is up to AddCriteria's default.
-            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -314,7 +314,7 @@ Public Class V_TransferAdminDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     ' The caller's TruncDateField is used here as well, not forced to True.
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
@@ -331,7 +331,7 @@ Public Class V_TransferAdminDtlQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -372,7 +372,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' No fifth argument here. The trailing True is the only difference between _Equals and
             ' _EqualsNoCase.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -401,7 +401,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -416,13 +416,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -433,7 +433,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Creat_BY"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -455,7 +455,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -485,7 +485,7 @@ Public Class V_TransferAdminDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Mod_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -500,7 +500,7 @@ Public Class V_TransferAdminDtlQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -534,7 +534,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -562,7 +562,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -574,13 +574,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -591,7 +591,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Mod_BY"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -611,7 +611,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -636,7 +636,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -647,13 +647,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -664,7 +664,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Activ_YN"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -683,7 +683,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -708,7 +708,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -719,13 +719,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -736,7 +736,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Style_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -755,7 +755,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -780,7 +780,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -791,13 +791,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -808,7 +808,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Size_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -826,7 +826,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -845,7 +845,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Mfg_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -862,7 +862,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -881,7 +881,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Color_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -899,7 +899,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -924,7 +924,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -935,13 +935,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -952,7 +952,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Vendor_Name_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -971,7 +971,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -996,7 +996,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1007,13 +1007,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1024,7 +1024,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Color_Name_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1044,7 +1044,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1069,7 +1069,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_ItemNum_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1080,13 +1080,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1097,7 +1097,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "ItemNum"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1116,7 +1116,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Unit_CD_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1135,7 +1135,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Ref_Unit_CD"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1153,7 +1153,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1178,7 +1178,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1189,13 +1189,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1206,7 +1206,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Name_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1226,7 +1226,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SourceLocation_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1251,7 +1251,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SourceLocation_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1262,13 +1262,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SourceLocation", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1279,7 +1279,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SourceLocation"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1299,7 +1299,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_DestinationLocation_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1324,7 +1324,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_DestinationLocation_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1335,13 +1335,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("DestinationLocation", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1352,7 +1352,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "DestinationLocation"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1371,7 +1371,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Picked_NR_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Picked_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Picked_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1390,7 +1390,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Picked_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1408,7 +1408,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Wholesale_YN_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1433,7 +1433,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Wholesale_YN_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1444,13 +1444,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Wholesale_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1461,7 +1461,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Wholesale_YN"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1480,7 +1480,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Finished_YN_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1505,7 +1505,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Finished_YN_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1516,13 +1516,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Finished_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1533,7 +1533,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Finished_YN"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1552,7 +1552,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_category_id_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("category_id", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("category_id", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1571,7 +1571,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "category_id"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1589,7 +1589,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Name_Tx_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1614,7 +1614,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Name_Tx_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1625,13 +1625,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1642,7 +1642,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Category_Name_Tx"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1660,7 +1660,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1679,7 +1679,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Dept_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1697,7 +1697,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Name_Tx_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1722,7 +1722,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Name_Tx_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1733,13 +1733,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1750,7 +1750,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Dept_Name_Tx"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1769,7 +1769,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Transfer_Sts_CD_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1794,7 +1794,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Transfer_Sts_CD_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1805,13 +1805,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Transfer_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1822,7 +1822,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Ref_Transfer_Sts_CD"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1840,7 +1840,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tranfer_Name_TX_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1865,7 +1865,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tranfer_Name_TX_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1876,13 +1876,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Tranfer_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1893,7 +1893,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Tranfer_Name_TX"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -1911,7 +1911,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Source_Warehouse_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Source_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Source_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1930,7 +1930,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Source_Warehouse_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1947,7 +1947,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Destination_Warehouse_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Destination_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Destination_Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1966,7 +1966,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Destination_Warehouse_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1983,7 +1983,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SourceWarehouseQty_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("SourceWarehouseQty", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SourceWarehouseQty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2002,7 +2002,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SourceWarehouseQty"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2020,7 +2020,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SourceWarehouseOrderMuliple_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("SourceWarehouseOrderMuliple", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SourceWarehouseOrderMuliple", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2039,7 +2039,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SourceWarehouseOrderMuliple"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2056,7 +2056,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SourceWarehouseMinOrder_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("SourceWarehouseMinOrder", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SourceWarehouseMinOrder", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2075,7 +2075,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SourceWarehouseMinOrder"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2092,7 +2092,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_DestWarehouseQty_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("DestWarehouseQty", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("DestWarehouseQty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2111,7 +2111,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "DestWarehouseQty"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2128,7 +2128,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Case_Qty_NR_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Case_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Case_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2147,7 +2147,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Case_Qty_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2164,7 +2164,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_Multiple_NR_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Order_Multiple_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Multiple_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2183,7 +2183,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Order_Multiple_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2200,7 +2200,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Skid_NR_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Skid_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Skid_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2219,7 +2219,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Skid_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2236,7 +2236,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ordered_NR_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Ordered_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ordered_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2255,7 +2255,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Ordered_NR"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2273,7 +2273,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Oldest_Received_DT_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Oldest_Received_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Oldest_Received_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2301,7 +2301,7 @@ Public Class V_TransferAdminDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Oldest_Received_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -2316,7 +2316,7 @@ Public Class V_TransferAdminDtlQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Oldest_Received_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2348,7 +2348,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Min_Order_Qty_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Min_Order_Qty", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Min_Order_Qty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2367,7 +2367,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Min_Order_Qty"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2385,7 +2385,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Received_DT_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Last_Received_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Received_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2413,7 +2413,7 @@ Public Class V_TransferAdminDtlQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Last_Received_DT"
                     .value = CType(StartValue, Date)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -2428,7 +2428,7 @@ Public Class V_TransferAdminDtlQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Last_Received_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -2462,7 +2462,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SubCategory_Name_Tx_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2487,7 +2487,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_SubCategory_Name_Tx_EqualsNoCase(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2498,13 +2498,13 @@ Public Class V_TransferAdminDtlQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -2515,7 +2515,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "SubCategory_Name_Tx"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
 
         End If
@@ -2533,7 +2533,7 @@ Public Class V_TransferAdminDtlQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_Equals(value As String)
         If (Not value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso (CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2552,7 +2552,7 @@ Public Class V_TransferAdminDtlQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Sub_Category_ID"
-            crit.op = DataqueryOps.In
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

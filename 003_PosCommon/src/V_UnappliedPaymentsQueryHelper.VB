@@ -5,7 +5,7 @@ Imports GalriVik
 Public Class V_UnappliedPaymentsQueryHelper
     Inherits BaseQueryHelper
     Public Sub SetWhere_Sale_DTl_ID_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Sale_DTl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Sale_DTl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Sale_DTl_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Sale_DTl_ID", value, "Decimal", DataqueryOps.GreaterThan)
@@ -14,7 +14,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Sale_DTl_ID"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -26,7 +26,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Sale_DTl_ID", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Sale_ID_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Sale_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.GreaterThan)
@@ -35,7 +35,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Sale_ID"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -47,7 +47,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Sale_ID", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Unit_Price_NR_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Unit_Price_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
@@ -56,7 +56,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Unit_Price_NR"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -68,7 +68,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Unit_Price_NR", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
@@ -80,20 +80,20 @@ Public Class V_UnappliedPaymentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Ref_Sale_Dtl_CD(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -101,7 +101,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Ref_Sale_Dtl_CD"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -113,7 +113,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", "", "String", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_ERRCRT_YN_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_ERRCRT_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Contains, True)
@@ -125,20 +125,20 @@ Public Class V_UnappliedPaymentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_ERRCRT_YN_EqualsNoCase(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_ERRCRT_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -146,7 +146,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "ERRCRT_YN"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -158,7 +158,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("ERRCRT_YN", "", "String", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Sale_DTL_DT_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Sale_DTL_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Sale_DTL_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Sale_DTL_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Sale_DTL_DT_Range(StartValue, EndValue, True)
@@ -177,7 +177,7 @@ Public Class V_UnappliedPaymentsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Sale_DTL_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -189,7 +189,7 @@ Public Class V_UnappliedPaymentsQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Sale_DTL_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -208,7 +208,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Sale_DTL_DT", "", "DateTime", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_POS_Sale_Dtl_ID_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
@@ -217,7 +217,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "POS_Sale_Dtl_ID"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -229,7 +229,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
@@ -238,7 +238,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Parent_POS_Sale_Dtl_ID"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -250,7 +250,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_POS_Sale_NR_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Contains, True)
@@ -262,20 +262,20 @@ Public Class V_UnappliedPaymentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_POS_Sale_NR_EqualsNoCase(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_POS_Sale_NR(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -283,7 +283,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "POS_Sale_NR"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -295,7 +295,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("POS_Sale_NR", "", "String", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
@@ -307,20 +307,20 @@ Public Class V_UnappliedPaymentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -328,7 +328,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Creat_BY"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -340,7 +340,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Creat_BY", "", "String", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Creat_DT_Range(StartValue, EndValue, True)
@@ -359,7 +359,7 @@ Public Class V_UnappliedPaymentsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -371,7 +371,7 @@ Public Class V_UnappliedPaymentsQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -390,7 +390,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Creat_DT", "", "DateTime", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
@@ -402,20 +402,20 @@ Public Class V_UnappliedPaymentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -423,7 +423,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Mod_BY"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -435,7 +435,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Mod_BY", "", "String", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Mod_DT_Range(StartValue, EndValue, True)
@@ -454,7 +454,7 @@ Public Class V_UnappliedPaymentsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -466,7 +466,7 @@ Public Class V_UnappliedPaymentsQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -485,7 +485,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Mod_DT", "", "DateTime", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
@@ -497,20 +497,20 @@ Public Class V_UnappliedPaymentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -518,7 +518,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Activ_YN"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -530,7 +530,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Activ_YN", "", "String", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
@@ -539,7 +539,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Store_ID"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -551,7 +551,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Store_ID", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Trans_DT_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Trans_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Trans_DT_Range(StartValue, EndValue, True)
@@ -570,7 +570,7 @@ Public Class V_UnappliedPaymentsQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Trans_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -582,7 +582,7 @@ Public Class V_UnappliedPaymentsQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Trans_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -601,7 +601,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Trans_DT", "", "DateTime", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Void_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Contains, True)
@@ -613,20 +613,20 @@ Public Class V_UnappliedPaymentsQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Void_YN(ByVal value As String, ByVal QueryOption As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -634,7 +634,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Void_YN"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -646,7 +646,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Void_YN", "", "String", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cust_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
@@ -655,7 +655,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Cust_ID"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -667,7 +667,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Cust_ID", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Payment_Dtls_NR_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Payment_Dtls_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Payment_Dtls_NR", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Payment_Dtls_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Payment_Dtls_NR", value, "Decimal", DataqueryOps.GreaterThan)
@@ -676,7 +676,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Payment_Dtls_NR"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -688,7 +688,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         m_DataQuery.AddCriteria("Payment_Dtls_NR", "", "Decimal", DataqueryOps.IsNotNULL)
     End Sub
     Public Sub SetWhere_Pymt_ID_Equals(ByVal value As String)
-        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Pymt_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then m_DataQuery.AddCriteria("Pymt_ID", value, "Decimal", DataqueryOps.GreaterThan)
@@ -697,7 +697,7 @@ Public Class V_UnappliedPaymentsQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Pymt_ID"
-                .op = DataqueryOps.INList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -21,7 +21,7 @@ Public Class V_UnappliedPymntQueryHelper
 		If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsNumeric([value]) AndAlso [value] <> 0 Then
 			' CDec turns the text into a Decimal, e.g. "12.50" becomes 12.5, so the condition
 			' compares numbers rather than text.
-			m_DataQuery.AddCriteria("Sale_DTl_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sale_DTl_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -41,7 +41,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Sale_DTl_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -59,7 +59,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_ID_Equals(ByVal [value] As String)
 		If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsNumeric([value]) AndAlso [value] <> 0 Then
-			m_DataQuery.AddCriteria("Sale_ID", CDec([value]), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sale_ID", CDec([value]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -77,7 +77,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Sale_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -93,7 +93,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Unit_Price_NR_Equals(ByVal [value] As String)
 		If [value] IsNot Nothing AndAlso Not String.IsNullOrEmpty([value].Trim()) AndAlso IsNumeric([value]) AndAlso [value] <> 0 Then
-			m_DataQuery.AddCriteria("Unit_Price_NR", CDec([value]), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Unit_Price_NR", CDec([value]), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -111,7 +111,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Unit_Price_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -131,7 +131,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Ref_Sale_Dtl_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Sale_Dtl_CD_Contains(ByVal value As String)
@@ -151,7 +151,7 @@ Public Class V_UnappliedPymntQueryHelper
 	End Sub
 	Public Sub SetWhere_Ref_Sale_Dtl_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -167,13 +167,13 @@ Public Class V_UnappliedPymntQueryHelper
 				' An empty QueryOption lands here, and so does Nothing, because VB string
 				' comparison treats Nothing as equal to String.Empty. Only "ENC" itself reaches
 				' the last branch.
-				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW"
 				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.startswith, True)
 			ElseIf QueryOption = "EW"
 				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.endswith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty
-				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Sale_Dtl_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -184,7 +184,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Ref_Sale_Dtl_CD"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -201,7 +201,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_ERRCRT_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_ERRCRT_YN_Contains(ByVal value As String)
@@ -221,7 +221,7 @@ Public Class V_UnappliedPymntQueryHelper
 	End Sub
 	Public Sub SetWhere_ERRCRT_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -233,13 +233,13 @@ Public Class V_UnappliedPymntQueryHelper
 				m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				' Empty and Nothing options both take this plain Equals branch.
-				m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW"
 				m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.startswith, True)
 			ElseIf QueryOption = "EW"
 				m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.endswith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty
-				m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("ERRCRT_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -247,7 +247,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "ERRCRT_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -263,7 +263,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Sale_DTL_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Sale_DTL_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sale_DTL_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -290,7 +290,7 @@ Public Class V_UnappliedPymntQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				crit.colname = "Sale_DTL_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				' TruncDateField applies the same way to this single-date fallback as to the
 				' Between form.
 				crit.TruncDate = TruncDateField
@@ -306,7 +306,7 @@ Public Class V_UnappliedPymntQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			crit.colname = "Sale_DTL_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -335,7 +335,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_POS_Sale_Dtl_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -353,7 +353,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "POS_Sale_Dtl_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -369,7 +369,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Parent_POS_Sale_Dtl_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Parent_POS_Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -387,7 +387,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Parent_POS_Sale_Dtl_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -402,7 +402,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_POS_Sale_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_POS_Sale_NR_Contains(ByVal value As String)
@@ -422,7 +422,7 @@ Public Class V_UnappliedPymntQueryHelper
 	End Sub
 	Public Sub SetWhere_POS_Sale_NR_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -433,13 +433,13 @@ Public Class V_UnappliedPymntQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW"
 				m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.startswith, True)
 			ElseIf QueryOption = "EW"
 				m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.endswith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty
-				m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("POS_Sale_NR", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -450,7 +450,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "POS_Sale_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -465,7 +465,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -485,7 +485,7 @@ Public Class V_UnappliedPymntQueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -496,13 +496,13 @@ Public Class V_UnappliedPymntQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW"
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.startswith, True)
 			ElseIf QueryOption = "EW"
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.endswith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -513,7 +513,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Creat_BY"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -528,7 +528,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -554,7 +554,7 @@ Public Class V_UnappliedPymntQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				crit.colname = "Creat_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -568,7 +568,7 @@ Public Class V_UnappliedPymntQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			crit.colname = "Creat_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -593,7 +593,7 @@ Public Class V_UnappliedPymntQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -613,7 +613,7 @@ Public Class V_UnappliedPymntQueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -624,13 +624,13 @@ Public Class V_UnappliedPymntQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW"
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.startswith, True)
 			ElseIf QueryOption = "EW"
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.endswith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -641,7 +641,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Mod_BY"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -656,7 +656,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -682,7 +682,7 @@ Public Class V_UnappliedPymntQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				crit.colname = "Mod_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -696,7 +696,7 @@ Public Class V_UnappliedPymntQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			crit.colname = "Mod_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -722,7 +722,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -742,7 +742,7 @@ Public Class V_UnappliedPymntQueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -753,13 +753,13 @@ Public Class V_UnappliedPymntQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW"
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.startswith, True)
 			ElseIf QueryOption = "EW"
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.endswith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -770,7 +770,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Activ_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -785,7 +785,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -803,7 +803,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Store_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -818,7 +818,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Trans_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Trans_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -844,7 +844,7 @@ Public Class V_UnappliedPymntQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 				crit.colname = "Trans_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.Equals
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -858,7 +858,7 @@ Public Class V_UnappliedPymntQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 			crit.colname = "Trans_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.Equals
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -884,7 +884,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Void_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Void_YN_Contains(ByVal value As String)
@@ -904,7 +904,7 @@ Public Class V_UnappliedPymntQueryHelper
 	End Sub
 	Public Sub SetWhere_Void_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -915,13 +915,13 @@ Public Class V_UnappliedPymntQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW"
 				m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.startswith, True)
 			ElseIf QueryOption = "EW"
 				m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.endswith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty
-				m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Void_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -932,7 +932,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Void_YN"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -947,7 +947,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -965,7 +965,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Cust_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -980,7 +980,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Payment_Dtls_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Payment_Dtls_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Payment_Dtls_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -998,7 +998,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Payment_Dtls_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1013,7 +1013,7 @@ Public Class V_UnappliedPymntQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Pymt_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -1031,7 +1031,7 @@ Public Class V_UnappliedPymntQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria()
             crit.colname = "Pymt_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

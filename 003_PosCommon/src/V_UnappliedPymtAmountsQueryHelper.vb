@@ -21,7 +21,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
                 If fldValue <> 0 Then
                     ' CDec throws OverflowException for numbers that pass IsNumeric and CDbl but
                     ' exceed the Decimal range, for example "1E30".
-                    m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Sale_Dtl_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -38,7 +38,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Sale_Dtl_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             ' The strings are passed in as given and are not checked with IsNumeric or converted
             ' to Decimal.
             crit.StaticInValues = values
@@ -57,7 +57,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
             If IsNumeric(value) Then
                 Dim fldValue As Double = CDbl(value)
                 If fldValue <> 0 Then
-                    m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -71,7 +71,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Sale_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -86,7 +86,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
             If IsNumeric(value) Then
                 Dim fldValue As Double = CDbl(value)
                 If fldValue <> 0 Then
-                    m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -100,7 +100,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Cust_ID"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -118,7 +118,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
             If IsNumeric(value) Then
                 Dim fldValue As Double = CDbl(value)
                 If fldValue <> 0 Then
-                    m_DataQuery.AddCriteria("Pymt_Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Pymt_Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -132,7 +132,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Pymt_Amnt_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -150,7 +150,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
             If IsNumeric(value) Then
                 Dim fldValue As Double = CDbl(value)
                 If fldValue <> 0 Then
-                    m_DataQuery.AddCriteria("Applied_Amnt_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                    m_DataQuery.AddCriteria("Applied_Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -164,7 +164,7 @@ Public Class V_UnappliedPymtAmountsQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             crit.colname = "Applied_Amnt_NR"
-            crit.op = DataqueryOps.InList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

@@ -31,14 +31,14 @@ Public Class V_UnpaidInvoiceQueryHelper
         If InvoiceIDs.Count > 0 Then
             With DataQuery.NewQueryCriteria()
                 .colname = "Invoice_ID"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = InvoiceIDs
                 ' The OR condition and the opening paren go on the first criterion only when a
                 ' second criterion will follow. With invoice IDs alone the criterion stays a
                 ' plain term.
                 If SaleIDs.Count > 0 Then
                     .StartParen = True
-                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+                    .DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
                 End If
             End With
         End If
@@ -47,7 +47,7 @@ Public Class V_UnpaidInvoiceQueryHelper
                 ' This filters Sale_Sale_ID, which is a different column from Sale_ID with its
                 ' own methods further down.
                 .colname = "Sale_Sale_ID"
-                .op = DataqueryOps.INLIST
+                .op = DataqueryOps.InQuery
                 .StaticInValues = SaleIDs
                 ' The closing paren is added only when the first block opened one. This test
                 ' must mirror the one above or the parens will not balance.
@@ -71,7 +71,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
         ' IsNumeric accepts text that Decimal cannot hold, for example "1E30". That text
         ' passes both checks, and the CType here then throws OverflowException.
-        m_DataQuery.AddCriteria("Pymt_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Pymt_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Blank or non-numeric text adds no filter.
@@ -92,7 +92,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Pymt_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             ' List elements are neither checked as numeric nor converted here, unlike Equals,
             ' and no DataType is set on this criterion.
             .StaticInValues = values
@@ -114,7 +114,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' Zero reads as no filter here, so a Cust_ID of 0 cannot be selected by equality.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Cust_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Raw text with the "Decimal" type name; unlike Equals, zero is accepted, so "0" means
@@ -132,7 +132,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Cust_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -151,7 +151,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' "0" and "0.0" both read as zero and are skipped.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Invoice_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Invoice_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Strictly greater; the text is not converted to Decimal before it is handed over.
@@ -168,7 +168,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Invoice_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -187,26 +187,26 @@ Public Class V_UnpaidInvoiceQueryHelper
         ' The blank test trims, but the untrimmed value is what gets passed. So " A" only
         ' matches stored text with that leading space, and whitespace-only input adds no
         ' filter.
-        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_Invoice_Sts_CD_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' Contains, StartsWith, EndsWith and EqualsNoCase all pass the trailing True; Equals
         ' is the only string match that leaves it off.
-        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ref_Invoice_Sts_CD_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ref_Invoice_Sts_CD_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ref_Invoice_Sts_CD_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' Same operator as Equals; the trailing True is the only difference between the two.
-        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Maps a short option code to one match on this column: C contains, E or blank equals, SW
@@ -216,15 +216,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ref_Invoice_Sts_CD(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -234,7 +234,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ref_Invoice_Sts_CD"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -250,23 +250,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Ship_CD_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_Ship_CD_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ref_Ship_CD_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ref_Ship_CD_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ref_Ship_CD_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option codes: C, E or blank, SW, EW, ENC; an unknown code adds no filter.
@@ -274,15 +274,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ref_Ship_CD(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Ship_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -292,7 +292,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ref_Ship_CD"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -311,7 +311,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         ' Because zero is skipped, a Ref_Terms_ID of 0 can only be reached through GreaterThan
         ' or the list.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Ref_Terms_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Ref_Terms_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Text is passed unconverted, and "0" is accepted here, giving Ref_Terms_ID &gt; 0.
@@ -328,7 +328,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ref_Terms_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -344,23 +344,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Terms_Name_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Terms_Name_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Terms_Name_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Terms_Name_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Terms_Name_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' A blank option acts as E, and Nothing does too; codes are compared to the exact literals
@@ -369,15 +369,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Terms_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Terms_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -387,7 +387,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Terms_Name_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -403,23 +403,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_PO_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cust_PO_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Cust_PO_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Cust_PO_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Cust_PO_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Chooses one of the five string matches by code; any other code returns without a
@@ -428,15 +428,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Cust_PO_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Cust_PO_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -446,7 +446,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Cust_PO_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -464,7 +464,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' A Store_ID of 0 cannot be matched by equality because zero means no filter here.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Accepts zero and passes the text unconverted; "0" keeps every positive Store_ID.
@@ -481,7 +481,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Store_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -497,23 +497,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_InvoiceNo_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' C, E or blank, SW, EW and ENC pick the match; a Nothing option behaves like E.
@@ -521,15 +521,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_InvoiceNo_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -539,7 +539,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "InvoiceNo_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -560,7 +560,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If Not Information.IsDate(value) Then Return
         ' Unlike DateTrunc, this sets no TruncDate flag. Text that carries only a date
         ' converts to midnight of that day.
-        m_DataQuery.AddCriteria("Invoice_DT", CType(value, DateTime), "DateTime")
+        m_DataQuery.AddCriteria("Invoice_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Forwards with TruncDateField True.
@@ -592,7 +592,7 @@ Public Class V_UnpaidInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Invoice_DT"
                 .value = CType(StartValue, DateTime)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 ' DataType is set on this single-date branch only; the BETWEEN branch above
                 ' leaves it as NewQueryCriteria returned it.
@@ -610,7 +610,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Invoice_DT"
             .value = CType(value, DateTime)
-            .op = DataqueryOps.EQUALS
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -643,7 +643,7 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ship_DT_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If Not Information.IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Ship_DT", CType(value, DateTime), "DateTime")
+        m_DataQuery.AddCriteria("Ship_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Forwards with TruncDateField True.
@@ -670,7 +670,7 @@ Public Class V_UnpaidInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Ship_DT"
                 .value = CType(StartValue, DateTime)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -685,7 +685,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Ship_DT"
             .value = CType(value, DateTime)
-            .op = DataqueryOps.EQUALS
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -712,7 +712,7 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Due_DT_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If Not Information.IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Due_DT", CType(value, DateTime), "DateTime")
+        m_DataQuery.AddCriteria("Due_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Same as the three-argument overload with TruncDateField True.
@@ -738,7 +738,7 @@ Public Class V_UnpaidInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Due_DT"
                 .value = CType(StartValue, DateTime)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -753,7 +753,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Due_DT"
             .value = CType(value, DateTime)
-            .op = DataqueryOps.EQUALS
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -781,7 +781,7 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If Not Information.IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime")
+        m_DataQuery.AddCriteria("Creat_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Passes TruncDateField True.
@@ -807,7 +807,7 @@ Public Class V_UnpaidInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CType(StartValue, DateTime)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -822,7 +822,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Creat_DT"
             .value = CType(value, DateTime)
-            .op = DataqueryOps.EQUALS
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -848,23 +848,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Creat_BY_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Creat_BY_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An unknown code adds no criterion; blank or Nothing means E.
@@ -872,15 +872,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -890,7 +890,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Creat_BY"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -907,7 +907,7 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If Not Information.IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime")
+        m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Forwards with TruncDateField True.
@@ -933,7 +933,7 @@ Public Class V_UnpaidInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CType(StartValue, DateTime)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -948,7 +948,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         With m_DataQuery.NewQueryCriteria()
             .colname = "Mod_DT"
             .value = CType(value, DateTime)
-            .op = DataqueryOps.EQUALS
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
         End With
@@ -974,23 +974,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Mod_BY_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Mod_BY_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Picks contains, equals, starts with, ends with or equals with True from the code; other
@@ -999,15 +999,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1017,7 +1017,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Mod_BY"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1033,23 +1033,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Blank and Nothing options resolve to E, before the ENC branch is tested.
@@ -1057,15 +1057,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1075,7 +1075,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Activ_YN"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1091,23 +1091,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Bill_To_Name_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Bill_To_Name_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Bill_To_Name_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Name_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Name_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' C, E or blank, SW, EW and ENC are the only codes that add a filter.
@@ -1115,15 +1115,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1133,7 +1133,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Bill_To_Name_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1152,7 +1152,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         ' A zero Bill_To_Address_ID cannot be selected by equality; IsNull and GreaterThan
         ' still apply.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Bill_To_Address_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Raw text with the "Decimal" type name; "0" is accepted.
@@ -1169,7 +1169,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Bill_To_Address_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1185,23 +1185,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Name_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ship_To_Name_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ship_To_Name_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Name_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Name_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An unknown option code silently adds nothing.
@@ -1209,15 +1209,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ship_To_Name_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1227,7 +1227,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ship_To_Name_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1245,7 +1245,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' Text that reads as zero, such as "0.00", is skipped like "0".
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Address_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Ship_To_Address_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Strictly greater; the text is not converted first.
@@ -1262,7 +1262,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ship_To_Address_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1278,23 +1278,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Status_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Status_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Status_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Status_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Status_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The blank option is handled by the E branch; ENC must be given explicitly to get EQUALS
@@ -1303,15 +1303,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Status(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1321,7 +1321,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Status"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1337,23 +1337,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Address_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ship_To_Address_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ship_To_Address_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Address_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Address_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Five recognised codes; anything else returns without a criterion.
@@ -1361,15 +1361,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ship_To_Address_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1379,7 +1379,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ship_To_Address_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1395,23 +1395,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_City_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ship_To_City_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ship_To_City_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ship_To_City_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ship_To_City_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Blank or Nothing option means E.
@@ -1419,15 +1419,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ship_To_City_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1437,7 +1437,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ship_To_City_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1453,23 +1453,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_State_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ship_To_State_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ship_To_State_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ship_To_State_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ship_To_State_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' C, E or blank, SW, EW and ENC select the match; other codes add nothing.
@@ -1477,15 +1477,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ship_To_State_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1495,7 +1495,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ship_To_State_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1512,23 +1512,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Zip_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ship_To_Zip_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ship_To_Zip_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Zip_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Zip_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Unknown option codes add no filter.
@@ -1536,15 +1536,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ship_To_Zip_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1554,7 +1554,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ship_To_Zip_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1570,23 +1570,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ship_To_Country_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ship_To_Country_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Ship_To_Country_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Country_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Ship_To_Country_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' A blank option maps to E, not ENC.
@@ -1594,15 +1594,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Ship_To_Country_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ship_To_Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1612,7 +1612,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Ship_To_Country_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1628,23 +1628,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Bill_To_Address_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Bill_To_Address_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Bill_To_Address_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Address_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Address_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The five codes map to the five string matches; other codes are ignored.
@@ -1652,15 +1652,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Address_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1670,7 +1670,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Bill_To_Address_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1686,23 +1686,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Bill_To_City_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Bill_To_City_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Bill_To_City_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Bill_To_City_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Bill_To_City_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Blank or Nothing option behaves as E.
@@ -1710,15 +1710,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Bill_To_City_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1728,7 +1728,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Bill_To_City_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1744,23 +1744,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Bill_To_State_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Bill_To_State_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Bill_To_State_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Bill_To_State_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Bill_To_State_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Only C, E, blank, SW, EW and ENC add a criterion.
@@ -1768,15 +1768,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Bill_To_State_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1786,7 +1786,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Bill_To_State_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1802,23 +1802,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Bill_To_Zip_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Bill_To_Zip_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Bill_To_Zip_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Zip_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Zip_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An unrecognised code returns with no criterion added.
@@ -1826,15 +1826,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Zip_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1844,7 +1844,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Bill_To_Zip_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1860,23 +1860,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_Bill_To_Country_TX_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Bill_To_Country_TX_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_Bill_To_Country_TX_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Country_TX_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_Bill_To_Country_TX_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Blank maps to E; ENC must be named to get EQUALS with True.
@@ -1884,15 +1884,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_Bill_To_Country_TX(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Bill_To_Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1902,7 +1902,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Bill_To_Country_TX"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1918,23 +1918,23 @@ Public Class V_UnpaidInvoiceQueryHelper
     ''' </summary>
     Public Sub SetWhere_FullName_Equals(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_FullName_Contains(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STRINGCONTAINS, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
     End Sub
     Public Sub SetWhere_FullName_StartsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
     End Sub
     Public Sub SetWhere_FullName_EndsWith(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STRINGENDSWITH, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
     End Sub
     Public Sub SetWhere_FullName_EqualsNoCase(ByVal value As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
-        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Codes C, E or blank, SW, EW and ENC; other codes add nothing.
@@ -1942,15 +1942,15 @@ Public Class V_UnpaidInvoiceQueryHelper
     Public Sub SetWhere_FullName(ByVal value As String, ByVal QueryOption As String)
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         If (QueryOption = "C") Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STRINGCONTAINS, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
         ElseIf (((QueryOption = "E") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
         ElseIf (QueryOption = "SW") Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STRINGSTARTSWITH, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
         ElseIf (QueryOption = "EW") Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.STRINGENDSWITH, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
         ElseIf (((QueryOption = "ENC") OrElse (QueryOption = String.Empty))) Then
-            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1960,7 +1960,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "FullName"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -1978,7 +1978,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' A zero Sale_ID cannot be matched by equality.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Accepts zero and passes the raw text.
@@ -1995,7 +1995,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Sale_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -2015,7 +2015,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' "0" and "0.00" are both skipped.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Sale_Sale_ID", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Sale_Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Strictly greater, with the text passed unconverted.
@@ -2032,7 +2032,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Sale_Sale_ID"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -2052,7 +2052,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         ' A total beyond Decimal range, such as "1E30", passes this check and throws at the
         ' conversion below.
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("invoice_total_nr", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("invoice_total_nr", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted and gives invoice_total_nr &gt; 0, which excludes zero-total rows.
@@ -2069,7 +2069,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "invoice_total_nr"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub
@@ -2087,7 +2087,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If ((value Is Nothing) OrElse String.IsNullOrEmpty(value.Trim)) Then Return
         ' Text that reads as zero, such as "0.00", is skipped along with "0".
         If (Not IsNumeric(value) OrElse CDbl(value) = 0) Then Return
-        m_DataQuery.AddCriteria("Payments_NR", CType(value, Decimal), "Decimal")
+        m_DataQuery.AddCriteria("Payments_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" gives Payments_NR &gt; 0, which leaves out rows with no payment amount above zero.
@@ -2104,7 +2104,7 @@ Public Class V_UnpaidInvoiceQueryHelper
         If (values.Count <= 0) Then Return
         With DataQuery.NewQueryCriteria()
             .colname = "Payments_NR"
-            .op = DataqueryOps.INLIST
+            .op = DataqueryOps.InQuery
             .StaticInValues = values
         End With
     End Sub

@@ -19,7 +19,7 @@ Public Class V_Unpaid_ChargesQueryHelper
             ' A value of zero means "no filter" and adds nothing. The text is compared as a
             ' number, so "0" and "0.00" are both skipped.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Pymt_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -28,7 +28,7 @@ Public Class V_Unpaid_ChargesQueryHelper
         If IsNumeric(value) Then
             ' Zero is not excluded here, so "0" is a valid lower bound. The text is passed
             ' unconverted, with "Decimal" naming its type.
-            m_DataQuery.AddCriteria("Pymt_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Pymt_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -42,7 +42,7 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Pymt_ID"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 ' The list is the only input; no value or data type is set on this criterion, and
                 ' the entries are passed without checking that they are numeric.
                 .StaticInValues = values
@@ -55,11 +55,11 @@ Public Class V_Unpaid_ChargesQueryHelper
     ''' alongside code 4; the matching IsNotNull methods use code 5.
     ''' </summary>
     Public Sub SetWhere_Pymt_ID_IsNull()
-        m_DataQuery.AddCriteria("Pymt_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Pymt_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Pymt_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Pymt_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Pymt_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Cust_ID_Equals(value As String)
@@ -67,14 +67,14 @@ Public Class V_Unpaid_ChargesQueryHelper
 
         If IsNumeric(value) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Cust_ID_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Cust_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -83,18 +83,18 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Cust_ID"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Cust_ID_IsNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Cust_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Cust_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Sale_Sale_ID_Equals(value As String)
@@ -102,14 +102,14 @@ Public Class V_Unpaid_ChargesQueryHelper
 
         If IsNumeric(value) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Sale_Sale_ID", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Sale_Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Sale_Sale_ID_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sale_Sale_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Sale_Sale_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -118,48 +118,48 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Sale_Sale_ID"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Sale_Sale_ID_IsNull()
-        m_DataQuery.AddCriteria("Sale_Sale_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Sale_Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Sale_Sale_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_Sale_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Sale_Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_Equals(value As String)
         ' Whitespace-only text counts as empty and adds nothing. Non-blank text is passed on
         ' untrimmed, so surrounding spaces are part of the match value.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 0)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 2, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_StartsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 1, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
 
     Public Sub SetWhere_InvoiceNo_TX_EndsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 3, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' Differs from Equals only by the trailing True. Contains, StartsWith and EndsWith pass
         ' the same flag.
-        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 0, True)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -171,18 +171,18 @@ Public Class V_Unpaid_ChargesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         Select Case QueryOption
             Case "C"
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 2, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Contains, True)
             ' An empty QueryOption lands here as a plain exact match. A QueryOption of Nothing
             ' does too, because Visual Basic compares Nothing equal to an empty string. Select
             ' Case runs only the first Case that matches.
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 0)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 1, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 3, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", 0, True)
+                m_DataQuery.AddCriteria("InvoiceNo_TX", value, "String", DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -191,18 +191,18 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "InvoiceNo_TX"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_IsNull()
-        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_InvoiceNo_TX_IsNotNull()
-        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("InvoiceNo_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -212,7 +212,7 @@ Public Class V_Unpaid_ChargesQueryHelper
     Public Sub SetWhere_Invoice_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", 0)
+            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -239,7 +239,7 @@ Public Class V_Unpaid_ChargesQueryHelper
                 .colname = "Invoice_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.BetweenStartValueAndEndValue
+                .op = DataqueryOps.Between
                 ' TruncDateField is passed through unchanged. Only the two-argument overload fixes
                 ' it to True.
                 .TruncDate = TruncDateField
@@ -248,7 +248,7 @@ Public Class V_Unpaid_ChargesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Invoice_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -265,7 +265,7 @@ Public Class V_Unpaid_ChargesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Invoice_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -278,19 +278,19 @@ Public Class V_Unpaid_ChargesQueryHelper
     ''' criterion, including one for a Date left at its default value.
     ''' </summary>
     Public Sub SetWhere_Invoice_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Invoice_DT_LessThan(value As Date)
-        m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Invoice_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Invoice_DT_IsNull()
-        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Invoice_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Invoice_ID_Equals(value As String)
@@ -298,14 +298,14 @@ Public Class V_Unpaid_ChargesQueryHelper
 
         If IsNumeric(value) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Invoice_ID_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Invoice_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Invoice_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -314,18 +314,18 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Invoice_ID"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Invoice_ID_IsNull()
-        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Invoice_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Invoice_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Store_ID_Equals(value As String)
@@ -333,14 +333,14 @@ Public Class V_Unpaid_ChargesQueryHelper
 
         If IsNumeric(value) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Store_ID_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -349,24 +349,24 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Store_ID"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Store_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", 0)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -384,14 +384,14 @@ Public Class V_Unpaid_ChargesQueryHelper
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.BetweenStartValueAndEndValue
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -403,7 +403,7 @@ Public Class V_Unpaid_ChargesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -411,44 +411,44 @@ Public Class V_Unpaid_ChargesQueryHelper
     End Sub
 
     Public Sub SetWhere_Creat_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_LessThan(value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", 0)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_StartsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_EndsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -460,15 +460,15 @@ Public Class V_Unpaid_ChargesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         Select Case QueryOption
             Case "C"
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 0)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -477,24 +477,24 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Creat_BY"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", 0)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -509,14 +509,14 @@ Public Class V_Unpaid_ChargesQueryHelper
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.BetweenStartValueAndEndValue
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -529,7 +529,7 @@ Public Class V_Unpaid_ChargesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -537,44 +537,44 @@ Public Class V_Unpaid_ChargesQueryHelper
     End Sub
 
     Public Sub SetWhere_Mod_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_LessThan(value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Mod_By_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_By", value, "String", 0)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_By_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_By", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Mod_By_StartsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_By", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Mod_By_EndsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_By", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Mod_By_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Mod_By", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -582,15 +582,15 @@ Public Class V_Unpaid_ChargesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         Select Case QueryOption
             Case "C"
-                m_DataQuery.AddCriteria("Mod_By", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Mod_By", value, "String", 0)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Mod_By", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
-                m_DataQuery.AddCriteria("Mod_By", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Mod_By", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Mod_By", value, "String", DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -599,43 +599,43 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Mod_By"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Mod_By_IsNull()
-        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Mod_By_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Mod_By", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 0)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_StartsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_EndsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", 0, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -647,15 +647,15 @@ Public Class V_Unpaid_ChargesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         Select Case QueryOption
             Case "C"
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 2, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 0)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 1, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 3, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", 0, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -664,18 +664,18 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Activ_YN"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Sale_ID_Equals(value As String)
@@ -683,14 +683,14 @@ Public Class V_Unpaid_ChargesQueryHelper
 
         If IsNumeric(value) Then
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Sale_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Sale_ID_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Sale_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -699,18 +699,18 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Sale_ID"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Sale_ID_IsNull()
-        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Sale_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Sale_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Invoice_Total_NR_Equals(value As String)
@@ -721,14 +721,14 @@ Public Class V_Unpaid_ChargesQueryHelper
             ' nothing. IsNull, IsNotNull or GreaterThan are the remaining ways to narrow on this
             ' column.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Invoice_Total_NR", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Invoice_Total_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Invoice_Total_NR_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Invoice_Total_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Invoice_Total_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -737,18 +737,18 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Invoice_Total_NR"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Invoice_Total_NR_IsNull()
-        m_DataQuery.AddCriteria("Invoice_Total_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Invoice_Total_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Invoice_Total_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Invoice_Total_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Invoice_Total_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Payments_NR_Equals(value As String)
@@ -758,14 +758,14 @@ Public Class V_Unpaid_ChargesQueryHelper
             ' A payments figure of zero is treated as no filter and adds nothing. GreaterThan with
             ' "0" is the shown way to require that some payment exists.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Payments_NR", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Payments_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Payments_NR_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Payments_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Payments_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -774,24 +774,24 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Payments_NR"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Payments_NR_IsNull()
-        m_DataQuery.AddCriteria("Payments_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Payments_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Payments_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Payments_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Payments_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Due_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", 0)
+            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -811,14 +811,14 @@ Public Class V_Unpaid_ChargesQueryHelper
                 .colname = "Due_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.BetweenStartValueAndEndValue
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "Due_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -831,7 +831,7 @@ Public Class V_Unpaid_ChargesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Due_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -840,19 +840,19 @@ Public Class V_Unpaid_ChargesQueryHelper
 
 
     Public Sub SetWhere_Due_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Due_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Due_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Due_DT_LessThan(value As Date)
-        m_DataQuery.AddCriteria("Due_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Due_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Due_DT_IsNull()
-        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Due_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Term_Days_NR_Equals(value As String)
@@ -861,14 +861,14 @@ Public Class V_Unpaid_ChargesQueryHelper
         If IsNumeric(value) Then
             ' Zero term days adds nothing, the same as a blank value.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Term_Days_NR", CDec(value), "Decimal", 0)
+                m_DataQuery.AddCriteria("Term_Days_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
     Public Sub SetWhere_Term_Days_NR_GreaterThan(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsNumeric(value) Then
-            m_DataQuery.AddCriteria("Term_Days_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Term_Days_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -877,43 +877,43 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "Term_Days_NR"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_Term_Days_NR_IsNull()
-        m_DataQuery.AddCriteria("Term_Days_NR", String.Empty, "Decimal", 4)
+        m_DataQuery.AddCriteria("Term_Days_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Term_Days_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Term_Days_NR", String.Empty, "Decimal", 5)
+        m_DataQuery.AddCriteria("Term_Days_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_FullName_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("FullName", value, "String", 0)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_FullName_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("FullName", value, "String", 2, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
     End Sub
 
     Public Sub SetWhere_FullName_StartsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("FullName", value, "String", 1, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_FullName_EndsWith(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("FullName", value, "String", 3, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_FullName_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("FullName", value, "String", 0, True)
+        m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
     End Sub
 
 
@@ -924,15 +924,15 @@ Public Class V_Unpaid_ChargesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         Select Case QueryOption
             Case "C"
-                m_DataQuery.AddCriteria("FullName", value, "String", 2, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Contains, True)
             Case "E", String.Empty
-                m_DataQuery.AddCriteria("FullName", value, "String", 0)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals)
             Case "SW"
-                m_DataQuery.AddCriteria("FullName", value, "String", 1, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.Startswith, True)
             Case "EW"
-                m_DataQuery.AddCriteria("FullName", value, "String", 3, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps.EndsWith, True)
             Case "ENC", String.Empty
-                m_DataQuery.AddCriteria("FullName", value, "String", 0, True)
+                m_DataQuery.AddCriteria("FullName", value, "String", DataqueryOps._Equals, True)
         End Select
 
     End Sub
@@ -941,24 +941,24 @@ Public Class V_Unpaid_ChargesQueryHelper
         If values.Count > 0 Then
             With DataQuery.NewQueryCriteria
                 .colname = "FullName"
-                .op = DataqueryOps.IsInList
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
     End Sub
 
     Public Sub SetWhere_FullName_IsNull()
-        m_DataQuery.AddCriteria("FullName", String.Empty, "String", 4)
+        m_DataQuery.AddCriteria("FullName", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_FullName_IsNotNull()
-        m_DataQuery.AddCriteria("FullName", String.Empty, "String", 5)
+        m_DataQuery.AddCriteria("FullName", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 
     Public Sub SetWhere_Finance_Charge_DT_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If IsDate(value) Then
-            m_DataQuery.AddCriteria("Finance_Charge_DT", CDate(value), "DateTime", 0)
+            m_DataQuery.AddCriteria("Finance_Charge_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -977,14 +977,14 @@ Public Class V_Unpaid_ChargesQueryHelper
                 .colname = "Finance_Charge_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.BetweenStartValueAndEndValue
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
         ElseIf IsDate(StartValue) Then
             With m_DataQuery.NewQueryCriteria
                 .colname = "Finance_Charge_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -997,7 +997,7 @@ Public Class V_Unpaid_ChargesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Finance_Charge_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -1006,19 +1006,19 @@ Public Class V_Unpaid_ChargesQueryHelper
 
 
     Public Sub SetWhere_Finance_Charge_DT_GreaterThan(value As Date)
-        m_DataQuery.AddCriteria("Finance_Charge_DT", value, "DateTime", 7)
+        m_DataQuery.AddCriteria("Finance_Charge_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Finance_Charge_DT_LessThan(value As Date)
-        m_DataQuery.AddCriteria("Finance_Charge_DT", value, "DateTime", 8)
+        m_DataQuery.AddCriteria("Finance_Charge_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 
     Public Sub SetWhere_Finance_Charge_DT_IsNull()
-        m_DataQuery.AddCriteria("Finance_Charge_DT", String.Empty, "DateTime", 4)
+        m_DataQuery.AddCriteria("Finance_Charge_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 
     Public Sub SetWhere_Finance_Charge_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Finance_Charge_DT", String.Empty, "DateTime", 5)
+        m_DataQuery.AddCriteria("Finance_Charge_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1032,7 +1032,7 @@ Public Class V_Unpaid_ChargesQueryHelper
         If IsNumeric(value) Then
             ' Zero is not skipped here, unlike the Equals methods, so "0" is a usable threshold.
             ' The text is passed on as given rather than converted with CDec.
-            m_DataQuery.AddCriteria("Invoice_Total_NR - Payments_NR", value, "Decimal", 7)
+            m_DataQuery.AddCriteria("Invoice_Total_NR - Payments_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 

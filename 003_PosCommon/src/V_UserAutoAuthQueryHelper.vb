@@ -25,7 +25,7 @@ Public Class V_UserAutoAuthQueryHelper
         ' CDbl runs before CDec, so a numeric string beyond Decimal range, such as "1E30", passes
         ' this test and then CDec throws OverflowException.
         If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("User_Auto_Auth_Id", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("User_Auto_Auth_Id", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -52,7 +52,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "User_Auto_Auth_Id"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 
@@ -87,7 +87,7 @@ Public Class V_UserAutoAuthQueryHelper
         End If
 
         If CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -112,7 +112,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "UserId"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 
@@ -136,7 +136,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Hash_TX_Contains(ByVal value As String)
@@ -169,7 +169,7 @@ Public Class V_UserAutoAuthQueryHelper
         End If
 
         ' The trailing True is the only difference from SetWhere_Hash_TX_Equals.
-        m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -187,13 +187,13 @@ Public Class V_UserAutoAuthQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Hash_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -208,7 +208,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "Hash_TX"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 
@@ -228,7 +228,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Windows_SID_TX_Contains(ByVal value As String)
@@ -260,7 +260,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -275,13 +275,13 @@ Public Class V_UserAutoAuthQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Windows_SID_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -296,7 +296,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "Windows_SID_TX"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 
@@ -316,7 +316,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Machine_Name_TX_Contains(ByVal value As String)
@@ -348,7 +348,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -363,13 +363,13 @@ Public Class V_UserAutoAuthQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -384,7 +384,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "Machine_Name_TX"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 
@@ -412,7 +412,7 @@ Public Class V_UserAutoAuthQueryHelper
         If Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -443,7 +443,7 @@ Public Class V_UserAutoAuthQueryHelper
             Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Creat_DT"
             crit.value = CDate(StartValue)
-            crit.op = GalriVik.DataqueryOps.Equals
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -465,7 +465,7 @@ Public Class V_UserAutoAuthQueryHelper
         Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "Creat_DT"
         crit.value = CDate(value)
-        crit.op = GalriVik.DataqueryOps.Equals
+        crit.op = GalriVik.DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
 
@@ -503,7 +503,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -535,7 +535,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -550,13 +550,13 @@ Public Class V_UserAutoAuthQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -571,7 +571,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "Activ_YN"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 
@@ -598,7 +598,7 @@ Public Class V_UserAutoAuthQueryHelper
         If Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Last_Login_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Login_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -628,7 +628,7 @@ Public Class V_UserAutoAuthQueryHelper
             Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Last_Login_DT"
             crit.value = CDate(StartValue)
-            crit.op = GalriVik.DataqueryOps.Equals
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -649,7 +649,7 @@ Public Class V_UserAutoAuthQueryHelper
         Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "Last_Login_DT"
         crit.value = CDate(value)
-        crit.op = GalriVik.DataqueryOps.Equals
+        crit.op = GalriVik.DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
 
@@ -688,7 +688,7 @@ Public Class V_UserAutoAuthQueryHelper
         If Not IsDate(value) Then
             Return
         End If
-        m_DataQuery.AddCriteria("Last_Fail_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Fail_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -718,7 +718,7 @@ Public Class V_UserAutoAuthQueryHelper
             Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Last_Fail_DT"
             crit.value = CDate(StartValue)
-            crit.op = GalriVik.DataqueryOps.Equals
+            crit.op = GalriVik.DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -739,7 +739,7 @@ Public Class V_UserAutoAuthQueryHelper
         Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "Last_Fail_DT"
         crit.value = CDate(value)
-        crit.op = GalriVik.DataqueryOps.Equals
+        crit.op = GalriVik.DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
 
@@ -772,7 +772,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Last_Fail_Machine_Name_TX_Contains(ByVal value As String)
@@ -804,7 +804,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -819,13 +819,13 @@ Public Class V_UserAutoAuthQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Last_Fail_Machine_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -840,7 +840,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "Last_Fail_Machine_Name_TX"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 
@@ -860,7 +860,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Last_Fail_Windows_Username_TX_Contains(ByVal value As String)
@@ -892,7 +892,7 @@ Public Class V_UserAutoAuthQueryHelper
             Return
         End If
 
-        m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -907,13 +907,13 @@ Public Class V_UserAutoAuthQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Last_Fail_Windows_Username_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -928,7 +928,7 @@ Public Class V_UserAutoAuthQueryHelper
 
         Dim inCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         inCriteria.colname = "Last_Fail_Windows_Username_TX"
-        inCriteria.op = GalriVik.DataqueryOps.IsInList
+        inCriteria.op = GalriVik.DataqueryOps.InQuery
         inCriteria.StaticInValues = values
     End Sub
 

@@ -19,7 +19,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -59,7 +59,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -82,7 +82,7 @@ Partial Public Class V_UserQueryHelper
         ' without the True argument. So does a Nothing option, because VB string equality treats
         ' Nothing as empty.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -96,7 +96,7 @@ Partial Public Class V_UserQueryHelper
         ' Only "ENC" reaches this branch, since an empty option has already left at the E test
         ' above.
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -112,7 +112,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "Email_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -140,7 +140,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -180,7 +180,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -201,7 +201,7 @@ Partial Public Class V_UserQueryHelper
         ' Must precede the ENC test, because empty and Nothing options are taken here as plain
         ' Equals.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -213,7 +213,7 @@ Partial Public Class V_UserQueryHelper
             Exit Sub
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_Password_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -228,7 +228,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "Email_Password_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -252,7 +252,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Address_TX_Contains(ByVal value As String)
@@ -287,7 +287,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -304,7 +304,7 @@ Partial Public Class V_UserQueryHelper
         End If
         ' Keep ahead of ENC, because empty and Nothing options resolve here to plain Equals.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -316,7 +316,7 @@ Partial Public Class V_UserQueryHelper
             Exit Sub
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -330,7 +330,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "Address_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -356,7 +356,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_City_TX_Contains(ByVal value As String)
@@ -391,7 +391,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -408,7 +408,7 @@ Partial Public Class V_UserQueryHelper
         End If
         ' Keep ahead of ENC, because empty and Nothing options resolve here to plain Equals.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -420,7 +420,7 @@ Partial Public Class V_UserQueryHelper
             Exit Sub
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "City_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -460,7 +460,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_State_TX_Contains(ByVal value As String)
@@ -495,7 +495,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -512,7 +512,7 @@ Partial Public Class V_UserQueryHelper
         End If
         ' Keep ahead of ENC, because empty and Nothing options resolve here to plain Equals.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -524,7 +524,7 @@ Partial Public Class V_UserQueryHelper
             Exit Sub
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -538,7 +538,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "State_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -565,7 +565,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Zip_TX_Contains(ByVal value As String)
@@ -600,7 +600,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -617,7 +617,7 @@ Partial Public Class V_UserQueryHelper
         End If
         ' Keep ahead of ENC, because empty and Nothing options resolve here to plain Equals.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -629,7 +629,7 @@ Partial Public Class V_UserQueryHelper
             Exit Sub
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -643,7 +643,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "Zip_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -669,7 +669,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Country_TX_Contains(ByVal value As String)
@@ -704,7 +704,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -721,7 +721,7 @@ Partial Public Class V_UserQueryHelper
         End If
         ' Keep ahead of ENC, because empty and Nothing options resolve here to plain Equals.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -733,7 +733,7 @@ Partial Public Class V_UserQueryHelper
             Exit Sub
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -747,7 +747,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "Country_TX"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -776,7 +776,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Hash_Tx_Contains(ByVal value As String)
@@ -811,7 +811,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -828,7 +828,7 @@ Partial Public Class V_UserQueryHelper
         End If
         ' Keep ahead of ENC, because empty and Nothing options resolve here to plain Equals.
         If QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps._Equals)
             Exit Sub
         End If
         If QueryOption = "SW" Then
@@ -840,7 +840,7 @@ Partial Public Class V_UserQueryHelper
             Exit Sub
         End If
         If QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Hash_Tx", value, "String", DataqueryOps._Equals, True)
             Exit Sub
         End If
     End Sub
@@ -854,7 +854,7 @@ Partial Public Class V_UserQueryHelper
             Dim tdc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             With tdc
                 .colname = "Hash_Tx"
-                .op = DataqueryOps.IN
+                .op = DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -882,7 +882,7 @@ Partial Public Class V_UserQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>

@@ -14,14 +14,14 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Sw, True)
+        Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Salt_Tx_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Ew, True)
+        Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     ''' <summary>
@@ -31,7 +31,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -47,13 +47,13 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Sw, True)
+            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Ew, True)
+            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Salt_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -66,7 +66,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="Salt_Tx"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -93,7 +93,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         ' CDec turns the text into a Decimal for the criterion, so "3" becomes 3D. CDec parses
         ' with the current culture, so "2,5" and "2.5" can read differently depending on that
         ' setting.
-        Me.m_DataQuery.AddCriteria("Fails_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Fails_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Fails_Nr_GreaterThan(ByVal value As String)
@@ -114,7 +114,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="Fails_Nr"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -136,7 +136,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_ChangeLoginPw_YN_Contains(ByVal value As String)
@@ -150,21 +150,21 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Sw, True)
+        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_ChangeLoginPw_YN_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Ew, True)
+        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_ChangeLoginPw_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -179,13 +179,13 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Sw, True)
+            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Ew, True)
+            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("ChangeLoginPw_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -193,7 +193,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="ChangeLoginPw_YN"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_UserNum_Contains(ByVal value As String)
@@ -228,21 +228,21 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Sw, True)
+        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_UserNum_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Ew, True)
+        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_UserNum_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -257,13 +257,13 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Sw, True)
+            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Ew, True)
+            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -271,7 +271,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="UserNum"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -288,7 +288,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Ref_Password_CD_Contains(ByVal value As String)
@@ -302,21 +302,21 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Sw, True)
+        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_Ref_Password_CD_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Ew, True)
+        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_Ref_Password_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -331,13 +331,13 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Sw, True)
+            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Ew, True)
+            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Ref_Password_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -345,7 +345,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="Ref_Password_CD"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -362,7 +362,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_AdminHash_Tx_Contains(ByVal value As String)
@@ -376,21 +376,21 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Sw, True)
+        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_AdminHash_Tx_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Ew, True)
+        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_AdminHash_Tx_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -405,13 +405,13 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Sw, True)
+            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Ew, True)
+            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("AdminHash_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -419,7 +419,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="AdminHash_Tx"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -436,7 +436,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_AdminSalt_Tx_Contains(ByVal value As String)
@@ -450,21 +450,21 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Sw, True)
+        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_AdminSalt_Tx_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Ew, True)
+        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_AdminSalt_Tx_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -479,13 +479,13 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Sw, True)
+            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Ew, True)
+            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("AdminSalt_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -493,7 +493,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="AdminSalt_Tx"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -514,7 +514,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0  Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminFails_Nr", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("AdminFails_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -535,7 +535,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="AdminFails_Nr"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -551,7 +551,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_AdminRef_Password_CD_Contains(ByVal value As String)
@@ -565,21 +565,21 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Sw, True)
+        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Startswith, True)
     End Sub
 
     Public Sub SetWhere_AdminRef_Password_CD_EndsWith(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Ew, True)
+        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.EndsWith, True)
     End Sub
 
     Public Sub SetWhere_AdminRef_Password_CD_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -594,13 +594,13 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Sw, True)
+            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Startswith, True)
         ElseIf QueryOption = "EW" Then
-            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Ew, True)
+            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("AdminRef_Password_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -608,7 +608,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         if values.Count > 0
             Dim qc As DataqueryCriteria = Me.DataQuery.NewQueryCriteria()
             qc.colname ="AdminRef_Password_CD"
-            qc.op = DataqueryOps.InList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -629,7 +629,7 @@ Partial Public Class V_UserQueryHelper : Inherits BaseQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0  Then
             Exit Sub
         End If
-        Me.m_DataQuery.AddCriteria("AdminUserPwId", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("AdminUserPwId", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
 
 

@@ -28,7 +28,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "AdminUserPwId"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -49,7 +49,7 @@ Partial Public Class V_UserQueryHelper
     ''' </summary>
     Public Sub SetWhere_ChangeAdminPw_YN_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -75,7 +75,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_ChangeAdminPw_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -92,13 +92,13 @@ Partial Public Class V_UserQueryHelper
                 ' An empty option selects this exact match, because Select Case runs the first
                 ' Case that matches.
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("ChangeAdminPw_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -110,7 +110,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "ChangeAdminPw_YN"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -131,7 +131,7 @@ Partial Public Class V_UserQueryHelper
     ''' </summary>
     Public Sub SetWhere_Home_Phone_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Home_Phone_Contains(ByVal value As String)
@@ -153,7 +153,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Home_Phone_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -166,13 +166,13 @@ Partial Public Class V_UserQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -184,7 +184,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "Home_Phone"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -198,7 +198,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Home_Extension_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Home_Extension_Contains(ByVal value As String)
@@ -220,7 +220,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Home_Extension_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -233,13 +233,13 @@ Partial Public Class V_UserQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Home_Extension", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -248,7 +248,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "Home_Extension"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -262,7 +262,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Cell_Phone_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cell_Phone_Contains(ByVal value As String)
@@ -284,7 +284,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Cell_Phone_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -297,13 +297,13 @@ Partial Public Class V_UserQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -312,7 +312,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "Cell_Phone"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Cell_Extension_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cell_Extension_Contains(ByVal value As String)
@@ -348,7 +348,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Cell_Extension_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -361,13 +361,13 @@ Partial Public Class V_UserQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Cell_Extension", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -376,7 +376,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "Cell_Extension"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -398,7 +398,7 @@ Partial Public Class V_UserQueryHelper
                 ' CDbl is only used for the zero test. The value added is converted with CDec, so
                 ' "12.0" is passed as the Decimal 12.
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -423,7 +423,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "Store_ID"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -441,7 +441,7 @@ Partial Public Class V_UserQueryHelper
     ''' </summary>
     Public Sub SetWhere_Locked_YN_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Locked_YN_Contains(ByVal value As String)
@@ -463,7 +463,7 @@ Partial Public Class V_UserQueryHelper
 
     Public Sub SetWhere_Locked_YN_EqualsNoCase(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
-            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -476,13 +476,13 @@ Partial Public Class V_UserQueryHelper
                 Case "C"
                     m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Contains, True)
                 Case "E", String.Empty
-                    m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals)
                 Case "SW"
                     m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.StartsWith, True)
                 Case "EW"
                     m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.EndsWith, True)
                 Case "ENC", String.Empty
-                    m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps.Equals, True)
+                    m_DataQuery.AddCriteria("Locked_YN", value, "String", DataqueryOps._Equals, True)
             End Select
         End If
     End Sub
@@ -494,7 +494,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "Locked_YN"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub
@@ -513,7 +513,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Locked_DT_Equals(ByVal value As String)
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Locked_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Locked_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -538,7 +538,7 @@ Partial Public Class V_UserQueryHelper
                 Dim oQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 oQueryCriteria.colname = "Locked_DT"
                 oQueryCriteria.value = CDate(StartValue)
-                oQueryCriteria.op = DataqueryOps.Equals
+                oQueryCriteria.op = DataqueryOps._Equals
                 oQueryCriteria.TruncDate = TruncDateField
                 oQueryCriteria.DataType = "DateTime"
             End If
@@ -554,7 +554,7 @@ Partial Public Class V_UserQueryHelper
                 Dim oQueryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 oQueryCriteria.colname = "Locked_DT"
                 oQueryCriteria.value = CDate(value)
-                oQueryCriteria.op = DataqueryOps.Equals
+                oQueryCriteria.op = DataqueryOps._Equals
                 oQueryCriteria.TruncDate = True
                 oQueryCriteria.DataType = "DateTime"
             End If
@@ -593,7 +593,7 @@ Partial Public Class V_UserQueryHelper
         If (Not value Is Nothing) AndAlso (value.Trim <> String.Empty) Then
             If IsNumeric(value) Then
                 If CDbl(value) <> 0 Then
-                    m_DataQuery.AddCriteria("UserPwId", CDec(value), "Decimal", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("UserPwId", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -618,7 +618,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim oQueryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
             oQueryCriteria.colname = "UserPwId"
-            oQueryCriteria.op = DataqueryOps.InList
+            oQueryCriteria.op = DataqueryOps.InQuery
             oQueryCriteria.StaticInValues = values
         End If
     End Sub

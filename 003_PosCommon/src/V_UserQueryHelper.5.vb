@@ -22,7 +22,7 @@ Partial Public Class V_UserQueryHelper
             End If
             ' The criterion carries a Decimal, so "12" is stored as 12D and matched against the
             ' column as a number.
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -49,7 +49,7 @@ Partial Public Class V_UserQueryHelper
             ' set on it directly, without going through AddCriteria.
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "Warehouse_ID"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             ' The values are handed over as given, with no trimming or blank removal.
             myCriteria.StaticInValues = values
@@ -74,7 +74,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown1_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals)
     End Sub
 
     ''' <summary>
@@ -107,7 +107,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown1_EqualsNoCase(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -124,13 +124,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown1", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -142,7 +142,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "lblCustomDropdown1"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             myCriteria.StaticInValues = values
         End If
@@ -162,7 +162,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown2_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown2_Contains(ByVal value As String)
@@ -186,7 +186,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown2_EqualsNoCase(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -199,13 +199,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown2", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -216,7 +216,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "lblCustomDropdown2"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             myCriteria.StaticInValues = values
         End If
@@ -233,7 +233,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown3_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown3_Contains(ByVal value As String)
@@ -257,7 +257,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown3_EqualsNoCase(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -270,13 +270,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown3", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -287,7 +287,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "lblCustomDropdown3"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             myCriteria.StaticInValues = values
         End If
@@ -304,7 +304,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown4_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown4_Contains(ByVal value As String)
@@ -328,7 +328,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown4_EqualsNoCase(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -341,13 +341,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown4", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -358,7 +358,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "lblCustomDropdown4"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             myCriteria.StaticInValues = values
         End If
@@ -375,7 +375,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown5_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown5_Contains(ByVal value As String)
@@ -399,7 +399,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown5_EqualsNoCase(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -412,13 +412,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown5", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -429,7 +429,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "lblCustomDropdown5"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             myCriteria.StaticInValues = values
         End If
@@ -446,7 +446,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown6_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown6_Contains(ByVal value As String)
@@ -470,7 +470,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown6_EqualsNoCase(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -483,13 +483,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown6", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -500,7 +500,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "lblCustomDropdown6"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             myCriteria.StaticInValues = values
         End If
@@ -517,7 +517,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown7_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown7_Contains(ByVal value As String)
@@ -541,7 +541,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown7_EqualsNoCase(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     ''' <summary>
@@ -554,13 +554,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown7", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -571,7 +571,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim myCriteria As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             myCriteria.colname = "lblCustomDropdown7"
-            myCriteria.op = DataqueryOps.INList
+            myCriteria.op = DataqueryOps.InQuery
 
             myCriteria.StaticInValues = values
         End If
@@ -592,7 +592,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_lblCustomDropdown8_Equals(ByVal value As String)
         If IsNothing(value) Then Exit Sub
         If String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_lblCustomDropdown8_Contains(ByVal value As String)

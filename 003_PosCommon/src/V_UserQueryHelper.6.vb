@@ -10,7 +10,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_lblCustomDropdown8_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -32,7 +32,7 @@ Partial Public Class V_UserQueryHelper
       ' This test runs before the "ENC" test, so an empty option always stops here and gets the
       ' call without the True flag.
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals)
         Return
       End If
       If QueryOption = "SW" Then
@@ -47,7 +47,7 @@ Partial Public Class V_UserQueryHelper
       ' Only "ENC" can reach this call, because an empty option was already taken by the "E" test
       ' above.
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown8", value, "String", DataqueryOps._Equals, True)
         Return
       End If
     End If
@@ -91,7 +91,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_lblCustomText9_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -115,7 +115,7 @@ Partial Public Class V_UserQueryHelper
 
   Public Sub SetWhere_lblCustomText9_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -134,7 +134,7 @@ Partial Public Class V_UserQueryHelper
       End If
 
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals)
         Return
       End If
       If QueryOption = "SW" Then
@@ -147,7 +147,7 @@ Partial Public Class V_UserQueryHelper
         Return
       End If
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomText9", value, "String", DataqueryOps._Equals, True)
         Return
       End If
     End If
@@ -181,7 +181,7 @@ Partial Public Class V_UserQueryHelper
 
   Public Sub SetWhere_lblCustomText10_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -205,7 +205,7 @@ Partial Public Class V_UserQueryHelper
 
   Public Sub SetWhere_lblCustomText10_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class V_UserQueryHelper
       End If
 
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals)
         Return
       End If
       If QueryOption = "SW" Then
@@ -237,7 +237,7 @@ Partial Public Class V_UserQueryHelper
         Return
       End If
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomText10", value, "String", DataqueryOps._Equals, True)
         Return
       End If
     End If
@@ -277,7 +277,7 @@ Partial Public Class V_UserQueryHelper
   Public Sub SetWhere_lblCustomDate11_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("lblCustomDate11", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDate11", CDate(value), "DateTime", DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -305,14 +305,14 @@ Partial Public Class V_UserQueryHelper
         q.colname = "lblCustomDate11"
         q.value = CDate(StartValue)
         q.Endvalue = CDate(EndValue)
-        q.op = DataqueryOps.Range
+        q.op = DataqueryOps.Between
         q.TruncDate = TruncDateField
       ElseIf IsDate(StartValue) Then
         Dim q As DataQueryCriteria
         q = m_DataQuery.NewQueryCriteria
         q.colname = "lblCustomDate11"
         q.value = CDate(StartValue)
-        q.op = DataqueryOps.Equals
+        q.op = DataqueryOps._Equals
         q.TruncDate = TruncDateField
         q.DataType = "DateTime"
 
@@ -332,7 +332,7 @@ Partial Public Class V_UserQueryHelper
         q = m_DataQuery.NewQueryCriteria
         q.colname = "lblCustomDate11"
         q.value = CDate(value)
-        q.op = DataqueryOps.Equals
+        q.op = DataqueryOps._Equals
         q.TruncDate = True
         q.DataType = "DateTime"
       End If
@@ -370,7 +370,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_lblCustomText12_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -394,7 +394,7 @@ Partial Public Class V_UserQueryHelper
 
   Public Sub SetWhere_lblCustomText12_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -413,7 +413,7 @@ Partial Public Class V_UserQueryHelper
       End If
 
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals)
         Return
       End If
       If QueryOption = "SW" Then
@@ -426,7 +426,7 @@ Partial Public Class V_UserQueryHelper
         Return
       End If
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomText12", value, "String", DataqueryOps._Equals, True)
         Return
       End If
     End If
@@ -464,7 +464,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_Card_No_TX_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -488,7 +488,7 @@ Partial Public Class V_UserQueryHelper
 
   Public Sub SetWhere_Card_No_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -507,7 +507,7 @@ Partial Public Class V_UserQueryHelper
       End If
 
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals)
         Return
       End If
       If QueryOption = "SW" Then
@@ -520,7 +520,7 @@ Partial Public Class V_UserQueryHelper
         Return
       End If
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Card_No_TX", value, "String", DataqueryOps._Equals, True)
         Return
       End If
     End If
@@ -558,7 +558,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -582,7 +582,7 @@ Partial Public Class V_UserQueryHelper
 
   Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -601,7 +601,7 @@ Partial Public Class V_UserQueryHelper
       End If
 
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         Return
       End If
       If QueryOption = "SW" Then
@@ -614,7 +614,7 @@ Partial Public Class V_UserQueryHelper
         Return
       End If
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         Return
       End If
     End If
@@ -651,7 +651,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -675,7 +675,7 @@ Partial Public Class V_UserQueryHelper
 
   Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -694,7 +694,7 @@ Partial Public Class V_UserQueryHelper
       End If
 
       If QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         Return
       End If
       If QueryOption = "SW" Then
@@ -707,7 +707,7 @@ Partial Public Class V_UserQueryHelper
         Return
       End If
       If QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         Return
       End If
     End If
@@ -744,7 +744,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_Store_Name_TX_Equals(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals)
+      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -771,7 +771,7 @@ Partial Public Class V_UserQueryHelper
   ''' </summary>
   Public Sub SetWhere_Store_Name_TX_EqualsNoCase(ByVal value As String)
     If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Store_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 

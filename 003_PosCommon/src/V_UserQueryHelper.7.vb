@@ -24,7 +24,7 @@ Partial Public Class V_UserQueryHelper
 			If QueryOption = "E" Or QueryOption = "" Then '' equals
 				' This is the only branch that calls AddCriteria without the trailing True. The
 				' partial matches and "ENC" all pass it.
-				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then '' StartsWith
@@ -38,7 +38,7 @@ Partial Public Class V_UserQueryHelper
 			If QueryOption = "ENC" Or QueryOption = "" Then '' EqualsNoCase
 				' This branch uses the same operator as the equals branch above, and the trailing
 				' True is the only difference.
-				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Store_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				Exit Sub
 			End If
 		End If
@@ -51,7 +51,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Store_Name_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			' The caller's list object is assigned to StaticInValues as it is.
 			criteria.StaticInValues = values
 		End If
@@ -78,7 +78,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Email_Username_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -110,7 +110,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Email_Username_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -126,7 +126,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "E" Or QueryOption = "" Then '' equals
-				m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then '' StartsWith
@@ -138,7 +138,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = "" Then '' EqualsNoCase
-				m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Email_Username_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				Exit Sub
 			End If
 		End If
@@ -151,7 +151,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Email_Username_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -174,7 +174,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Server_Port_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -208,7 +208,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Server_Port_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "E" Or QueryOption = "" Then '' equals
-				m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then '' StartsWith
@@ -236,7 +236,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = "" Then '' EqualsNoCase
-				m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Server_Port_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				Exit Sub
 			End If
 		End If
@@ -249,7 +249,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Server_Port_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -269,7 +269,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Server_URL_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Server_URL_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -313,7 +313,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "E" Or QueryOption = "" Then '' equals
-				m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then '' StartsWith
@@ -325,7 +325,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = "" Then '' EqualsNoCase
-				m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Server_URL_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				Exit Sub
 			End If
 		End If
@@ -335,7 +335,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Server_URL_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -359,7 +359,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Use_SSL_YN_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -387,7 +387,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Use_SSL_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -403,7 +403,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "E" Or QueryOption = "" Then '' equals
-				m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then '' StartsWith
@@ -415,7 +415,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = "" Then '' EqualsNoCase
-				m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Use_SSL_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				Exit Sub
 			End If
 		End If
@@ -428,7 +428,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Use_SSL_YN"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -448,7 +448,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Email_From_Display_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -476,7 +476,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Email_From_Display_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -492,7 +492,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "E" Or QueryOption = "" Then '' equals
-				m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then '' StartsWith
@@ -504,7 +504,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = "" Then '' EqualsNoCase
-				m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Email_From_Display_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				Exit Sub
 			End If
 		End If
@@ -514,7 +514,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Email_From_Display_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -534,7 +534,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Email_From_Name_TX_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -562,7 +562,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_Email_From_Name_TX_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -578,7 +578,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "E" Or QueryOption = "" Then '' equals
-				m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals)
 				Exit Sub
 			End If
 			If QueryOption = "SW" Then '' StartsWith
@@ -590,7 +590,7 @@ Partial Public Class V_UserQueryHelper
 				Exit Sub
 			End If
 			If QueryOption = "ENC" Or QueryOption = "" Then '' EqualsNoCase
-				m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Email_From_Name_TX", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 				Exit Sub
 			End If
 		End If
@@ -600,7 +600,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Email_From_Name_TX"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -627,7 +627,7 @@ Partial Public Class V_UserQueryHelper
 			' CDbl serves only the zero test. The stored value comes from CDec, so "12.50" is sent
 			' as 12.5.
 			If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Web_User_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_User_ID", CDec(value), "Decimal", Global.GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -653,7 +653,7 @@ Partial Public Class V_UserQueryHelper
 		If values.Count > 0
 			Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 			criteria.colname = "Web_User_ID"
-			criteria.op = DataqueryOps.InList
+			criteria.op = DataqueryOps.InQuery
 			criteria.StaticInValues = values
 		End If
 	End Sub
@@ -680,7 +680,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_RemoteMobileOrCloudUser_YN_Equals(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", Global.GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", Global.GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -711,7 +711,7 @@ Partial Public Class V_UserQueryHelper
 	Public Sub SetWhere_RemoteMobileOrCloudUser_YN_EqualsNoCase(ByVal value As String)
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
 			Else
-			m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", Global.GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", Global.GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 

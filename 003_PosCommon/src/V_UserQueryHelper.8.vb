@@ -18,7 +18,7 @@ Partial Public Class V_UserQueryHelper
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
             ' An empty QueryOption lands here, so the default is the Equals call without the
             ' trailing True that "ENC" passes.
-            Me.m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
@@ -26,7 +26,7 @@ Partial Public Class V_UserQueryHelper
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
             ' Only "ENC" reaches this branch, because an empty QueryOption is already taken by
             ' the "E" test above.
-            Me.m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("RemoteMobileOrCloudUser_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -37,7 +37,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "RemoteMobileOrCloudUser_YN"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -57,7 +57,7 @@ Partial Public Class V_UserQueryHelper
     ''' </summary>
     Public Sub SetWhere_RequireLotTracking_YN_Equals(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_RequireLotTracking_YN_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
@@ -77,7 +77,7 @@ Partial Public Class V_UserQueryHelper
     ''' </summary>
     Public Sub SetWhere_RequireLotTracking_YN_EqualsNoCase(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals, True)
+        Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option rules as SetWhere_RemoteMobileOrCloudUser_YN, applied to
@@ -88,13 +88,13 @@ Partial Public Class V_UserQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("RequireLotTracking_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -105,7 +105,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim crit = Me.DataQuery.NewQueryCriteria
             crit.colname = "RequireLotTracking_YN"
-            crit.op = DataqueryOps.IN
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

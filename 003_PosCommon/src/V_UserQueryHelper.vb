@@ -20,40 +20,40 @@ Partial Public Class V_UserQueryHelper
             ' of creating them would move a condition to the wrong level.
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "UserId"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.NamedSubQuery = "select distinct users_userid from sale "
-            InSQLCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+            InSQLCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             Dim sqlcriteria As GalriVik.DataQueryCriteria = New GalriVik.DataQueryCriteria
             ' Sale_Dt is compared with its time of day intact, unlike the reg_bal subquery below,
             ' which writes only the date part.
             sqlcriteria.colname = "Sale_DT"
             sqlcriteria.value = Sale_Dt
-            sqlcriteria.op = GalriVik.DataqueryOps.Equals
+            sqlcriteria.op = GalriVik.DataqueryOps._Equals
             InSQLCriteria.NameSubQueryCriteria.Add(sqlcriteria)
 
             sqlcriteria = New GalriVik.DataQueryCriteria
             sqlcriteria.colname = "Store_ID"
             sqlcriteria.value = Store_ID
-            sqlcriteria.op = GalriVik.DataqueryOps.Equals
+            sqlcriteria.op = GalriVik.DataqueryOps._Equals
             InSQLCriteria.NameSubQueryCriteria.Add(sqlcriteria)
 
             sqlcriteria = New GalriVik.DataQueryCriteria
             ' Only sale rows whose Void_YN is "N" count.
             sqlcriteria.colname = "Void_YN"
             sqlcriteria.value = "N"
-            sqlcriteria.op = GalriVik.DataqueryOps.Equals
+            sqlcriteria.op = GalriVik.DataqueryOps._Equals
             InSQLCriteria.NameSubQueryCriteria.Add(sqlcriteria)
 
             ' Reassigning the variable does not drop the sale criterion, because DataQuery created
             ' that one.
             InSQLCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "UserId"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             ' This subquery is one literal string with no NameSubQueryCriteria. The date is
             ' embedded via ToShortDateString, which drops the time and follows the current
             ' culture's short date pattern. The store id is embedded as its integer text.
             InSQLCriteria.NamedSubQuery = "select distinct user_id from reg_bal where reg_bal.Reg_Bal_Summary_ID in (select reg_bal_summary_id from reg_bal_summary where trans_dt =  '" & Sale_Dt.ToShortDateString & "' and store_id = " & Store_ID & ") "
-            InSQLCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+            InSQLCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
         End If
     End Sub
@@ -70,15 +70,15 @@ Partial Public Class V_UserQueryHelper
             Dim sqlcriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             sqlcriteria.colname = "UserName"
             sqlcriteria.value = value
-            sqlcriteria.op = GalriVik.DataqueryOps.Equals
-            sqlcriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR
+            sqlcriteria.op = GalriVik.DataqueryOps._Equals
+            sqlcriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
             sqlcriteria.StartParen = True
 
             sqlcriteria = Me.DataQuery.NewQueryCriteria
             sqlcriteria.colname = "UserNum"
             sqlcriteria.value = value
-            sqlcriteria.op = GalriVik.DataqueryOps.Equals
-            sqlcriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AND
+            sqlcriteria.op = GalriVik.DataqueryOps._Equals
+            sqlcriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
 
             sqlcriteria.EndParen = True
 
@@ -91,7 +91,7 @@ Partial Public Class V_UserQueryHelper
         ' IsNumeric has passed. A non-numeric string compared to 0 would raise an
         ' InvalidCastException. Any text equal to zero, such as "0" or "0.00", adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "UserId"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.StaticInValues = values
         End If
     End Sub
@@ -134,7 +134,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Name_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -164,7 +164,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Name_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -179,13 +179,13 @@ Partial Public Class V_UserQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -193,7 +193,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "Name"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.StaticInValues = values
         End If
     End Sub
@@ -216,7 +216,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_POS_Security_GP_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-            Me.m_DataQuery.AddCriteria("POS_Security_GP", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("POS_Security_GP", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -236,7 +236,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "POS_Security_GP"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.StaticInValues = values
         End If
     End Sub
@@ -255,7 +255,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_UserName_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -283,7 +283,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_UserName_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -297,13 +297,13 @@ Partial Public Class V_UserQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("UserName", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -311,7 +311,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "UserName"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.StaticInValues = values
         End If
     End Sub
@@ -334,7 +334,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Change_Dt_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Change_Dt", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Change_Dt", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -360,7 +360,7 @@ Partial Public Class V_UserQueryHelper
                 sqlcriteria.colname = "Change_Dt"
                 sqlcriteria.value = CDate(StartValue)
                 sqlcriteria.Endvalue = CDate(EndValue)
-                sqlcriteria.op = GalriVik.DataqueryOps.Range
+                sqlcriteria.op = GalriVik.DataqueryOps.Between
 
                 sqlcriteria.TruncDate = TruncDateField
 
@@ -369,7 +369,7 @@ Partial Public Class V_UserQueryHelper
                 Dim sqlcriteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 sqlcriteria.colname = "Change_Dt"
                 sqlcriteria.value = CDate(StartValue)
-                sqlcriteria.op = GalriVik.DataqueryOps.Equals
+                sqlcriteria.op = GalriVik.DataqueryOps._Equals
 
 
                 sqlcriteria.TruncDate = TruncDateField
@@ -391,7 +391,7 @@ Partial Public Class V_UserQueryHelper
             Dim sqlcriteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             sqlcriteria.colname = "Change_Dt"
             sqlcriteria.value = CDate(value)
-            sqlcriteria.op = GalriVik.DataqueryOps.Equals
+            sqlcriteria.op = GalriVik.DataqueryOps._Equals
 
 
             sqlcriteria.TruncDate = True
@@ -435,7 +435,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -463,7 +463,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -477,13 +477,13 @@ Partial Public Class V_UserQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -494,7 +494,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "Creat_BY"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.StaticInValues = values
         End If
     End Sub
@@ -513,7 +513,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -541,7 +541,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -555,13 +555,13 @@ Partial Public Class V_UserQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -572,7 +572,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "Mod_BY"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.StaticInValues = values
         End If
     End Sub
@@ -591,7 +591,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -614,7 +614,7 @@ Partial Public Class V_UserQueryHelper
                 sqlcriteria.colname = "Creat_DT"
                 sqlcriteria.value = CDate(StartValue)
                 sqlcriteria.Endvalue = CDate(EndValue)
-                sqlcriteria.op = GalriVik.DataqueryOps.Range
+                sqlcriteria.op = GalriVik.DataqueryOps.Between
 
                 sqlcriteria.TruncDate = TruncDateField
 
@@ -622,7 +622,7 @@ Partial Public Class V_UserQueryHelper
                 Dim sqlcriteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 sqlcriteria.colname = "Creat_DT"
                 sqlcriteria.value = CDate(StartValue)
-                sqlcriteria.op = GalriVik.DataqueryOps.Equals
+                sqlcriteria.op = GalriVik.DataqueryOps._Equals
 
 
                 sqlcriteria.TruncDate = TruncDateField
@@ -643,7 +643,7 @@ Partial Public Class V_UserQueryHelper
             Dim sqlcriteria As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             sqlcriteria.colname = "Creat_DT"
             sqlcriteria.value = CDate(value)
-            sqlcriteria.op = GalriVik.DataqueryOps.Equals
+            sqlcriteria.op = GalriVik.DataqueryOps._Equals
 
 
             sqlcriteria.TruncDate = True
@@ -683,7 +683,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
 
     End Sub
@@ -711,7 +711,7 @@ Partial Public Class V_UserQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -725,13 +725,13 @@ Partial Public Class V_UserQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -742,7 +742,7 @@ Partial Public Class V_UserQueryHelper
         If values.Count > 0 Then
             Dim InSQLCriteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             InSQLCriteria.colname = "Activ_YN"
-            InSQLCriteria.op = GalriVik.DataqueryOps.IN
+            InSQLCriteria.op = GalriVik.DataqueryOps.InQuery
             InSQLCriteria.StaticInValues = values
         End If
     End Sub

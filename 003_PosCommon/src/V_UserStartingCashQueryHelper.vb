@@ -23,7 +23,7 @@ Public Class V_UserStartingCashQueryHelper
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
                 ' Decimal has a smaller range than Double. Text such as "1E30" passes IsNumeric
                 ' and CDbl but makes CDec throw OverflowException.
-                m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("UserId", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -56,7 +56,7 @@ Public Class V_UserStartingCashQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     'QueryOption C = Contains - translates to LIKE %...%
@@ -97,7 +97,7 @@ Public Class V_UserStartingCashQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Equals variant only by the trailing True, which gives the
             ' case-insensitive = described for ENC above.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -116,7 +116,7 @@ Public Class V_UserStartingCashQueryHelper
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
                 ' VB's = treats a Nothing string as equal to String.Empty, so a missing
                 ' QueryOption also reaches this branch.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
@@ -124,7 +124,7 @@ Public Class V_UserStartingCashQueryHelper
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
                 ' Same call as SetWhere_Creat_BY_EqualsNoCase. Keep the two in step if either
                 ' changes.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -148,7 +148,7 @@ Public Class V_UserStartingCashQueryHelper
             ' with other regional settings.
             If (IsDate(value)) Then
                 ' No TruncDate is set here, unlike SetWhere_Creat_DT_DateTrunc.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -189,7 +189,7 @@ Public Class V_UserStartingCashQueryHelper
                 ' start date, not an open-ended range from it.
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -207,7 +207,7 @@ Public Class V_UserStartingCashQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Creat_DT"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -239,7 +239,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same rules as SetWhere_Creat_BY_Equals, applied to Mod_BY.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -269,7 +269,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Mod_BY Equals variant only by the trailing True.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -283,13 +283,13 @@ Public Class V_UserStartingCashQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -310,7 +310,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsDate(value)) Then
-                m_DataQuery.AddCriteria("Change_Dt", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Change_Dt", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -346,7 +346,7 @@ Public Class V_UserStartingCashQueryHelper
                 ' the start date, not an open-ended range.
                 .colname = "Change_Dt"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.EQUALS
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -364,7 +364,7 @@ Public Class V_UserStartingCashQueryHelper
                 With m_DataQuery.NewQueryCriteria()
                     .colname = "Change_Dt"
                     .value = CDate(value)
-                    .op = DataqueryOps.EQUALS
+                    .op = DataqueryOps._Equals
                     .TruncDate = True
                     .DataType = "DateTime"
                 End With
@@ -396,7 +396,7 @@ Public Class V_UserStartingCashQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same rules as SetWhere_Creat_BY_Equals, applied to Activ_YN. The value is passed
             ' untrimmed.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -426,7 +426,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Activ_YN Equals variant only by the trailing True.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -440,13 +440,13 @@ Public Class V_UserStartingCashQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -467,7 +467,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Bill_Breakdown_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -498,7 +498,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("One_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("One_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -525,7 +525,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Two_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Two_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -549,7 +549,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Five_Nr", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Five_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -573,7 +573,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Ten_Nr", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ten_Nr", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -597,7 +597,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Twenty_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Twenty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -621,7 +621,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Fifty_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Fifty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -645,7 +645,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Hundred_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Hundred_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -670,7 +670,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Loose_Coins_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Loose_Coins_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -697,7 +697,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Rolled_Coins_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Rolled_Coins_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -721,7 +721,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Other_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Other_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -745,7 +745,7 @@ Public Class V_UserStartingCashQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     'QueryOption C = Contains - translates to LIKE %...%
@@ -781,7 +781,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Name_TX Equals variant only by the trailing True.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -795,13 +795,13 @@ Public Class V_UserStartingCashQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -824,7 +824,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same rules as SetWhere_Creat_BY_Equals, applied to Use_Default_Starting_Cash_YN.
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -853,7 +853,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Equals variant only by the trailing True.
-            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -867,13 +867,13 @@ Public Class V_UserStartingCashQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
-                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
-                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Use_Default_Starting_Cash_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -896,7 +896,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Filters the column named "Name", not Name_TX.
-            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -925,7 +925,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from SetWhere_Name_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -938,13 +938,13 @@ Public Class V_UserStartingCashQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
-                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
-                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Name", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -965,7 +965,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("UserNum", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("UserNum", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -993,7 +993,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("POS_Security_GP", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("POS_Security_GP", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1026,7 +1026,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same rules as SetWhere_Creat_BY_Equals, applied to UserName.
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1055,7 +1055,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the UserName Equals variant only by the trailing True.
-            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1069,13 +1069,13 @@ Public Class V_UserStartingCashQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
-                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("UserName", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1097,7 +1097,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Same rules as SetWhere_Creat_BY_Equals, applied to Email_TX.
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1126,7 +1126,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             ' Differs from the Email_TX Equals variant only by the trailing True.
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1140,13 +1140,13 @@ Public Class V_UserStartingCashQueryHelper
             If (QueryOption = "C") Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.CONTAINS, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then       'Equals (default)
-                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then                                                '(* wildcard not included)
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.STARTSWITH, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.ENDSWITH, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then     'case insensitive ' = ' (* wildcard not included)
-                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1166,7 +1166,7 @@ Public Class V_UserStartingCashQueryHelper
         'We only add a criterion if a user has entered something.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim())) Then
             If (IsNumeric(value) AndAlso CDbl(value) <> 0) Then    'prevent query error on empty number field
-                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub

@@ -29,7 +29,7 @@ Public Class V_User_ContactQueryHelper
         ' Double, but it is above the Decimal limit of about 7.9E28, so the conversion overflows.
         ' "7.0" becomes 7D. IsNumeric and CDec both read the text with the current culture, so
         ' group and decimal separators depend on the user's regional settings.
-        m_DataQuery.AddCriteria("Contact_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Contact_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Same guards as Equals except the zero test.
@@ -51,7 +51,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Contact_ID"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             ' Entries are strings even though the column is Decimal. Unlike Equals, no IsNumeric
             ' test, no trimming and no zero filter is applied to them.
             crit.StaticInValues = values
@@ -82,7 +82,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero passes this guard, and the untrimmed string is forwarded rather than a Decimal.
@@ -101,7 +101,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Vendor_ID"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -123,7 +123,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero passes this guard, and the untrimmed string is forwarded rather than a Decimal.
@@ -142,7 +142,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Cust_ID"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -164,7 +164,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero passes this guard, and the untrimmed string is forwarded rather than a Decimal.
@@ -183,7 +183,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "User_ID"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -204,7 +204,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Contains, StartsWith and EndsWith share the same blank guard, and the value is forwarded
@@ -237,7 +237,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches on QueryOption codes: "C" Contains, "E" or empty Equals, "SW" StartsWith, "EW"
@@ -252,13 +252,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -268,7 +268,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Contact_Name_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -292,7 +292,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Notes_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -316,7 +316,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -329,13 +329,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -345,7 +345,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Notes_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -366,7 +366,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Email_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -390,7 +390,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -403,13 +403,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -419,7 +419,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Email_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -440,7 +440,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Web_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -464,7 +464,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -477,13 +477,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -493,7 +493,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Web_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -515,7 +515,7 @@ Public Class V_User_ContactQueryHelper
         End If
         ' No TruncDate is set here, unlike SetWhere_Creat_DT_DateTrunc, so the value goes on
         ' exactly as CDate produced it, including any time part in the text.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_DT_Range(StartValue As String, EndValue As String)
         ' The two-argument overload always passes True for TruncDateField, so callers who want the
@@ -545,7 +545,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Creat_DT"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -561,7 +561,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "Creat_DT"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -599,7 +599,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -623,7 +623,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -636,13 +636,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -652,7 +652,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Creat_BY"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -673,7 +673,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_DT_Range(StartValue As String, EndValue As String)
         ' The two-argument form always asks for TruncDate = True.
@@ -699,7 +699,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "Mod_DT"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -714,7 +714,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "Mod_DT"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -748,7 +748,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -772,7 +772,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -785,13 +785,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -801,7 +801,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Mod_BY"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -822,7 +822,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -846,7 +846,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -859,13 +859,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -875,7 +875,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Activ_YN"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -896,7 +896,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDropdown13_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -920,7 +920,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -933,13 +933,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -949,7 +949,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomDropdown13"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -970,7 +970,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDropdown14_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -994,7 +994,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1007,13 +1007,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1023,7 +1023,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomDropdown14"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1044,7 +1044,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDate15", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDate15", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDate15_Range(StartValue As String, EndValue As String)
         ' The two-argument form always asks for TruncDate = True.
@@ -1069,7 +1069,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "lblCustomDate15"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1084,7 +1084,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "lblCustomDate15"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -1115,7 +1115,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDate16", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDate16", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDate16_Range(StartValue As String, EndValue As String)
         ' The two-argument form always asks for TruncDate = True.
@@ -1140,7 +1140,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "lblCustomDate16"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1155,7 +1155,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "lblCustomDate16"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -1186,7 +1186,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDropdown17_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -1210,7 +1210,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1223,13 +1223,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1239,7 +1239,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomDropdown17"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1260,7 +1260,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDate18", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDate18", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDate18_Range(StartValue As String, EndValue As String)
         ' The two-argument form always asks for TruncDate = True.
@@ -1285,7 +1285,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "lblCustomDate18"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1300,7 +1300,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "lblCustomDate18"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -1331,7 +1331,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDate19", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDate19", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDate19_Range(StartValue As String, EndValue As String)
         ' The two-argument form always asks for TruncDate = True.
@@ -1356,7 +1356,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "lblCustomDate19"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1371,7 +1371,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "lblCustomDate19"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -1402,7 +1402,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDate20", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDate20", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDate20_Range(StartValue As String, EndValue As String)
         ' The two-argument form always asks for TruncDate = True.
@@ -1427,7 +1427,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "lblCustomDate20"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1442,7 +1442,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "lblCustomDate20"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -1473,7 +1473,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomText21_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -1497,7 +1497,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1510,13 +1510,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1526,7 +1526,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomText21"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1547,7 +1547,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsDate(value) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDate22", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDate22", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDate22_Range(StartValue As String, EndValue As String)
         ' The two-argument form always asks for TruncDate = True.
@@ -1572,7 +1572,7 @@ Public Class V_User_ContactQueryHelper
             Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
             crit.colname = "lblCustomDate22"
             crit.value = CDate(StartValue)
-            crit.op = DataqueryOps.Equals
+            crit.op = DataqueryOps._Equals
             crit.TruncDate = TruncDateField
             crit.DataType = "DateTime"
         End If
@@ -1587,7 +1587,7 @@ Public Class V_User_ContactQueryHelper
         Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
         crit.colname = "lblCustomDate22"
         crit.value = CDate(value)
-        crit.op = DataqueryOps.Equals
+        crit.op = DataqueryOps._Equals
         crit.TruncDate = True
         crit.DataType = "DateTime"
     End Sub
@@ -1618,7 +1618,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomText23_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -1642,7 +1642,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1655,13 +1655,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1671,7 +1671,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomText23"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1692,7 +1692,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomBool24_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -1716,7 +1716,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1729,13 +1729,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1745,7 +1745,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomBool24"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1765,7 +1765,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomBool25_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -1789,7 +1789,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1802,13 +1802,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1818,7 +1818,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomBool25"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1838,7 +1838,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomBool26_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -1862,7 +1862,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1875,13 +1875,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1891,7 +1891,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomBool26"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1912,7 +1912,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDropdown27_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -1936,7 +1936,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -1949,13 +1949,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1965,7 +1965,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomDropdown27"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -1986,7 +1986,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_lblCustomDropdown28_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2010,7 +2010,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2023,13 +2023,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2039,7 +2039,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "lblCustomDropdown28"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2060,7 +2060,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Address_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2084,7 +2084,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2097,13 +2097,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2113,7 +2113,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Address_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2134,7 +2134,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_City_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2158,7 +2158,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2171,13 +2171,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2187,7 +2187,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "City_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2208,7 +2208,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_State_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2232,7 +2232,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2245,13 +2245,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2261,7 +2261,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "State_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2282,7 +2282,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Zip_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2306,7 +2306,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2319,13 +2319,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2335,7 +2335,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Zip_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2356,7 +2356,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Country_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2380,7 +2380,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2393,13 +2393,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2409,7 +2409,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Country_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2429,7 +2429,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Ref_Address_CD_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2453,7 +2453,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2466,13 +2466,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2482,7 +2482,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Ref_Address_CD"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2503,7 +2503,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) OrElse Not IsNumeric(value) OrElse CDbl(value) = 0 Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero passes this guard, and the untrimmed string is forwarded rather than a Decimal.
@@ -2522,7 +2522,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Address_ID"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2544,7 +2544,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Home_Phone_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2568,7 +2568,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2581,13 +2581,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2597,7 +2597,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Home_Phone"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2618,7 +2618,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Home_Extension_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2642,7 +2642,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2655,13 +2655,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2671,7 +2671,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Home_Extension_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2691,7 +2691,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cell_Phone_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2715,7 +2715,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2728,13 +2728,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2744,7 +2744,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Cell_Phone"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2765,7 +2765,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Cell_Extension_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2789,7 +2789,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2802,13 +2802,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2818,7 +2818,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Cell_Extension_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2838,7 +2838,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Fax_Phone_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2862,7 +2862,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2875,13 +2875,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2891,7 +2891,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Fax_Phone"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub
@@ -2912,7 +2912,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Fax_Extension_TX_Contains(value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
@@ -2936,7 +2936,7 @@ Public Class V_User_ContactQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             Exit Sub
         End If
-        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Uses the same option table as SetWhere_Contact_Name_TX. An empty or Nothing option means
@@ -2949,13 +2949,13 @@ Public Class V_User_ContactQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2965,7 +2965,7 @@ Public Class V_User_ContactQueryHelper
         If values.Count > 0 Then
             Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
             crit.colname = "Fax_Extension_TX"
-            crit.op = DataqueryOps.INList
+            crit.op = DataqueryOps.InQuery
             crit.StaticInValues = values
         End If
     End Sub

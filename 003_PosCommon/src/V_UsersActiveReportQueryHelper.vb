@@ -33,7 +33,7 @@ Public Class V_UsersActiveReportQueryHelper
                    If CDbl(value) <> 0 Then
                        ' The value that was tested is also the value converted. The untrimmed
                        ' string is used, not the trimmed copy.
-                       Me.m_DataQuery.AddCriteria("users_userid", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                       Me.m_DataQuery.AddCriteria("users_userid", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -63,7 +63,7 @@ Public Class V_UsersActiveReportQueryHelper
            If Not values.Count = 0 Then
                Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
                crit.colname = "users_userid"
-               crit.op = DataqueryOps.In
+               crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -95,7 +95,7 @@ Public Class V_UsersActiveReportQueryHelper
 			If Not String.IsNullOrEmpty(value.Trim) Then
                    ' This differs from EqualsNoCase only in the last argument: False here, True
                    ' there. The text matchers (Contains, StartsWith, EndsWith) also pass True.
-                   Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps.EqualTo, False)
+                   Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps._Equals, False)
                End If
 
 		End If
@@ -132,7 +132,7 @@ Public Class V_UsersActiveReportQueryHelper
 	Public Sub SetWhere_User_Name_TX_EqualsNoCase(ByVal value As String)
 		If Not String.IsNullOrEmpty(value) Then
 			If Not String.IsNullOrEmpty(value.Trim) Then
-				Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+				Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 
@@ -152,13 +152,13 @@ Public Class V_UsersActiveReportQueryHelper
 				If QueryOption = "C" Then
 					Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps.Contains, True)
 				ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-					Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps.EqualTo, False)
+					Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps._Equals, False)
 				ElseIf QueryOption = "SW" Then
 					Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 				ElseIf QueryOption = "EW" Then
 					Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 				ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-					Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+					Me.m_DataQuery.AddCriteria("User_Name_TX", value, "String", DataqueryOps._Equals, True)
 				End If
 			End If
 		End If
@@ -171,7 +171,7 @@ Public Class V_UsersActiveReportQueryHelper
            If Not values.Count = 0 Then
                Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
                crit.colname = "User_Name_TX"
-               crit.op = DataqueryOps.In
+               crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -206,7 +206,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Exit Sub                                'A numeric data type is required
                    End If
                    If CDbl(value) <> 0 Then
-                       Me.m_DataQuery.AddCriteria("Total_NR", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                       Me.m_DataQuery.AddCriteria("Total_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -233,7 +233,7 @@ Public Class V_UsersActiveReportQueryHelper
            If Not values.Count = 0 Then
                Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
                crit.colname = "Total_NR"
-               crit.op = DataqueryOps.In
+               crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -268,7 +268,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Exit Sub                                'A numeric data type is required
                    End If
                    If CDbl(value) <> 0 Then
-                       Me.m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                       Me.m_DataQuery.AddCriteria("Store_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -294,7 +294,7 @@ Public Class V_UsersActiveReportQueryHelper
            If Not values.Count = 0 Then
                Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
                crit.colname = "Store_ID"
-               crit.op = DataqueryOps.In
+               crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -330,7 +330,7 @@ Public Class V_UsersActiveReportQueryHelper
                    End If
                    ' This compares the full date and time. For a whole-day match use
                    ' SetWhere_Sale_DT_DateTrunc, or Range with the truncation flag.
-                   Me.m_DataQuery.AddCriteria("Sale_DT", CType(value, Date), "DateTime", DataqueryOps.EqualTo)
+                   Me.m_DataQuery.AddCriteria("Sale_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                End If
            End If
 
@@ -377,7 +377,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Dim dc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                        dc.colname = "Sale_DT"
                        dc.value = CType(StartValue, Date)
-                       dc.op = DataqueryOps.EqualTo
+                       dc.op = DataqueryOps._Equals
                        dc.TruncDate = TruncDateField
                        dc.DataType = "DateTime"
                    End If
@@ -398,7 +398,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Dim dc As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                        dc.colname = "Sale_DT"
                        dc.value = CType(value, Date)
-                       dc.op = DataqueryOps.EqualTo
+                       dc.op = DataqueryOps._Equals
                        dc.TruncDate = True
                        dc.DataType = "DateTime"
                    End If
@@ -456,7 +456,7 @@ Public Class V_UsersActiveReportQueryHelper
 			If Not String.IsNullOrEmpty(value.Trim) Then
                    ' UserNum is a "String" column, so there is no numeric check or zero skip: "0"
                    ' adds UserNum = "0".
-                   Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EqualTo, False)
+                   Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, False)
                End If
 
 		End If
@@ -493,7 +493,7 @@ Public Class V_UsersActiveReportQueryHelper
 	Public Sub SetWhere_UserNum_EqualsNoCase(ByVal value As String)
 		If Not String.IsNullOrEmpty(value) Then
 			If Not String.IsNullOrEmpty(value.Trim) Then
-				Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EqualTo, True)
+				Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 
@@ -511,13 +511,13 @@ Public Class V_UsersActiveReportQueryHelper
 				If QueryOption = "C" Then
 					Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.Contains, True)
 				ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-					Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EqualTo, False)
+					Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, False)
 				ElseIf QueryOption = "SW" Then
 					Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.StartsWith, True)
 				ElseIf QueryOption = "EW" Then
 					Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EndsWith, True)
 				ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-					Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps.EqualTo, True)
+					Me.m_DataQuery.AddCriteria("UserNum", value, "String", DataqueryOps._Equals, True)
 				End If
 			End If
 		End If
@@ -529,7 +529,7 @@ Public Class V_UsersActiveReportQueryHelper
            If Not values.Count = 0 Then
                Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
                crit.colname = "UserNum"
-               crit.op = DataqueryOps.In
+               crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub
@@ -564,7 +564,7 @@ Public Class V_UsersActiveReportQueryHelper
                        Exit Sub                                'A numeric data type is required
                    End If
                    If CDbl(value) <> 0 Then
-                       Me.m_DataQuery.AddCriteria("Sale_Count", CType(value, Decimal), "Decimal", DataqueryOps.EqualTo)
+                       Me.m_DataQuery.AddCriteria("Sale_Count", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                    End If
                End If
            End If
@@ -594,7 +594,7 @@ Public Class V_UsersActiveReportQueryHelper
            If Not values.Count = 0 Then
                Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
                crit.colname = "Sale_Count"
-               crit.op = DataqueryOps.In
+               crit.op = DataqueryOps.InQuery
                crit.StaticInValues = values
            End If
        End Sub

@@ -15,7 +15,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         ' CDec can still throw on input that passed both checks. "1E30" is numeric and non-zero
         ' but exceeds Decimal's maximum of about 7.9E28, so an OverflowException reaches the
         ' caller.
-        m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Vendor_Catalog_Header_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -33,7 +33,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         ' returns, and no DataType is set on it here.
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Vendor_Catalog_Header_ID"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Vendor_Catalog_Header_ID_IsNull()
@@ -48,7 +48,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         ' Zero and blank add no filter, and values beyond Decimal's range throw on CDec, as in
         ' Vendor_Catalog_Header_ID_Equals.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -62,7 +62,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Vendor_ID"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Vendor_ID_IsNull()
@@ -75,7 +75,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         ' Only the blank check applies. The untrimmed value is passed, so leading or trailing
         ' spaces stay part of the match.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -94,7 +94,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         ' Differs from Equals only in the trailing True argument.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Maps a short option code to one text filter: "C" contains, "E" or empty exact, "SW"
@@ -106,20 +106,20 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Name_TX"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Name_TX_IsNull()
@@ -133,7 +133,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If Not IsDate(value) Then Return
         ' Equality on the full converted value; TruncDate is not set, unlike the DateTrunc and
         ' Range methods.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Two-argument overload; TruncDateField defaults to True.
@@ -165,7 +165,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -180,7 +180,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -208,7 +208,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -224,27 +224,27 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Creat_BY"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -256,7 +256,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Mod_DT_Range(StartValue, EndValue, True)
@@ -277,7 +277,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -290,7 +290,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -313,7 +313,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -329,27 +329,27 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Mod_BY"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -361,7 +361,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' Any non-blank text is accepted; nothing restricts this column to particular values.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -377,27 +377,27 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Activ_YN"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Activ_YN_IsNull()
@@ -408,7 +408,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Import_Username_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Import_Username_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -424,27 +424,27 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Import_Username_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Import_Username_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Import_Username_TX_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Import_Username_TX"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Import_Username_TX_IsNull()
@@ -455,7 +455,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Import_Password_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Import_Password_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -471,27 +471,27 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Import_Password_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Import_Password_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Import_Password_TX_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Import_Password_TX"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Import_Password_TX_IsNull()
@@ -502,7 +502,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Import_Code_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Import_Code_TX_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -518,27 +518,27 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Import_Code_TX_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Import_Code_TX(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Import_Code_TX_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Import_Code_TX"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Import_Code_TX_IsNull()
@@ -552,7 +552,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         ' Zero and blank add no filter, and values beyond Decimal's range throw on CDec, as in
         ' Vendor_Catalog_Header_ID_Equals.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Store_Catalog_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -564,7 +564,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Store_Catalog_ID"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Store_Catalog_ID_IsNull()
@@ -575,7 +575,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Vendor_Name_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Vendor_Name_Contains(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -591,27 +591,27 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     End Sub
     Public Sub SetWhere_Vendor_Name_EqualsNoCase(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
-        m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps.Equality, True)
+        m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     Public Sub SetWhere_Vendor_Name(ByVal value As String, ByVal QueryOption As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps.Equality)
+            m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps.Equality, True)
+            m_DataQuery.AddCriteria("Vendor_Name", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_IN_List(ByVal values As List(Of String))
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Vendor_Name"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Vendor_Name_IsNull()
@@ -624,7 +624,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         ' Zero and blank add no filter, and values beyond Decimal's range throw on CDec.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Items_Last_Request_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Items_Last_Request_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Items_Last_Request_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -636,7 +636,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Items_Last_Request_ID"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Items_Last_Request_ID_IsNull()
@@ -648,7 +648,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     Public Sub SetWhere_Items_LastUpdate_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Items_LastUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Items_LastUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Items_LastUpdate_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Items_LastUpdate_DT_Range(StartValue, EndValue, True)
@@ -669,7 +669,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Items_LastUpdate_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -681,7 +681,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Items_LastUpdate_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -703,7 +703,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         ' Zero and blank add no filter, and values beyond Decimal's range throw on CDec.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Category_Last_Request_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Category_Last_Request_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Category_Last_Request_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -715,7 +715,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Category_Last_Request_ID"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Category_Last_Request_ID_IsNull()
@@ -727,7 +727,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     Public Sub SetWhere_Category_LastUpdate_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Category_LastUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Category_LastUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Category_LastUpdate_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Category_LastUpdate_DT_Range(StartValue, EndValue, True)
@@ -748,7 +748,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Category_LastUpdate_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -760,7 +760,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Category_LastUpdate_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -782,7 +782,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         ' Zero and blank add no filter, and values beyond Decimal's range throw on CDec.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Nutrifacts_Last_Request_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Nutrifacts_Last_Request_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Nutrifacts_Last_Request_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -794,7 +794,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Nutrifacts_Last_Request_ID"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Nutrifacts_Last_Request_ID_IsNull()
@@ -806,7 +806,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
     Public Sub SetWhere_Nutrifacts_LastUpdate_DT_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         If Not IsDate(value) Then Return
-        m_DataQuery.AddCriteria("Nutrifacts_LastUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Nutrifacts_LastUpdate_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Nutrifacts_LastUpdate_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
         SetWhere_Nutrifacts_LastUpdate_DT_Range(StartValue, EndValue, True)
@@ -827,7 +827,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Nutrifacts_LastUpdate_DT"
                 .value = CDate(StartValue)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -839,7 +839,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
             With m_DataQuery.NewQueryCriteria()
                 .colname = "Nutrifacts_LastUpdate_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equality
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -861,7 +861,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
         ' Zero and blank add no filter, and values beyond Decimal's range throw on CDec.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Parent_Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equality)
+        m_DataQuery.AddCriteria("Parent_Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     Public Sub SetWhere_Parent_Store_Catalog_ID_GreaterThan(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then Return
@@ -874,7 +874,7 @@ Public Class V_VendorCatalogHeaderQueryHelper : Inherits GalriVik.BaseQueryHelpe
         If values.Count = 0 Then Return
         Dim newhecrit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         newhecrit.colname = "Parent_Store_Catalog_ID"
-        newhecrit.op = GalriVik.DataqueryOps.InList
+        newhecrit.op = GalriVik.DataqueryOps.InQuery
         newhecrit.StaticInValues = values
     End Sub
     Public Sub SetWhere_Parent_Store_Catalog_ID_IsNull()

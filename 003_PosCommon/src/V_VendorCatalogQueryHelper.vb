@@ -29,7 +29,7 @@ Public Class V_VendorCatalogQueryHelper
         qCriteria.StartParen = True
         ' AndOp on the opening criterion is what keeps this group an AND filter next to the
         ' caller's other criteria rather than an alternative to them.
-        qCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.AndOp
+        qCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
         ' Reassigning qCriteria only changes the local reference. The first criterion was created
         ' through NewQueryCriteria, and no separate add call follows for either criterion.
         qCriteria = MyBase.DataQuery.NewQueryCriteria
@@ -44,7 +44,7 @@ Public Class V_VendorCatalogQueryHelper
         qCriteria.EndParen = True
         ' OrOp makes the null test an alternative to the <> "M" test inside the group, not to the
         ' filters outside it.
-        qCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OrOp
+        qCriteria.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
     End Sub
  
 #End Region
@@ -59,7 +59,7 @@ Public Class V_VendorCatalogQueryHelper
         Dim qCriteria As GalriVik.DataQueryCriteria
         qCriteria = MyBase.DataQuery.NewQueryCriteria
         qCriteria.colname = "Vendor_Num_TX"
-        qCriteria.op = GalriVik.DataqueryOps.IN
+        qCriteria.op = GalriVik.DataqueryOps.InQuery
         qCriteria.NamedSubQuery = InSearch
     End Sub
     ''' <summary>
@@ -73,7 +73,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Vendor_Num_TX"
-            qCriteria.op = GalriVik.DataqueryOps.In
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             ' Example: {"A1", "B2", "C3"} gives "A1, B2, C3". Each element is appended exactly as
             ' given; the only characters added are the ", " separators.
             Dim sList As String = String.Empty
@@ -101,7 +101,7 @@ Public Class V_VendorCatalogQueryHelper
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
         ' IsNumeric, CDbl and CDec all read the string with the current culture's separators. The
         ' same text can therefore give different numbers on differently configured machines.
-        m_DataQuery.AddCriteria("Vendor_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Vendor_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Adds Vendor_Catalog_ID &gt; value for any numeric string, including zero, which the Equals
@@ -113,7 +113,7 @@ Public Class V_VendorCatalogQueryHelper
         If Not IsNumeric(value) Then Return
         ' No conversion is done here. The original string is passed with the "Decimal" type tag,
         ' whereas Equals passes a converted Decimal.
-        m_DataQuery.AddCriteria("Vendor_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Vendor_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Hands the list to StaticInValues without checking that its entries are numeric. An empty
@@ -125,7 +125,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Vendor_Catalog_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -145,7 +145,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' value.Trim is used only to test for blank input. The untrimmed value is what gets
         ' matched, so " abc" and "abc" are different filters.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Name_TX_Contains(value As String)
         'Where Name_TX contains ?
@@ -168,7 +168,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Name_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Differs from SetWhere_Name_TX_Equals only by the trailing True.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Maps QueryOption to one operator: "C" contains, "E" or empty equals, "SW" starts with, "EW"
@@ -183,13 +183,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -203,7 +203,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Name_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -221,7 +221,7 @@ Public Class V_VendorCatalogQueryHelper
         ' A Dept_ID of zero cannot be selected through Equals; zero input is treated as no filter,
         ' like blank input.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here, so "0" gives Dept_ID &gt; 0, which leaves out rows whose Dept_ID is
@@ -231,7 +231,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Dept_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' List entries are not checked for being numeric before going to StaticInValues. An empty list
@@ -243,7 +243,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Dept_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -261,7 +261,7 @@ Public Class V_VendorCatalogQueryHelper
         ' Returns for blank, non-numeric or zero input. Only a nonzero number reaches CDec and
         ' becomes a Category_ID equality.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Accepts any numeric string, zero included, and passes the string itself rather than a
@@ -271,7 +271,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Category_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds no criterion. The list goes to StaticInValues without a numeric check on
@@ -283,7 +283,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Category_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -300,7 +300,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' The blank test uses a trimmed copy, but the untrimmed value is matched, so trailing
         ' spaces in the input become part of the filter.
-        m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Vendor_Category_Name_TX_Contains(value As String)
         'Where Vendor_Category_Name_TX contains ?
@@ -320,7 +320,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Vendor_Category_Name_TX_EqualsNoCase(value As String)
         'Where Vendor_Category_Name_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as the other dispatchers: "C", "E" or empty, "SW", "EW", "ENC". An
@@ -332,13 +332,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Vendor_Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -352,7 +352,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Vendor_Category_Name_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -370,7 +370,7 @@ Public Class V_VendorCatalogQueryHelper
         ' Zero, like blank or non-numeric text, returns without a criterion, so Sub_Category_ID =
         ' 0 is not reachable through this setter.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Unlike Equals, zero passes the guard here, and the string is handed on without conversion.
@@ -379,7 +379,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Sub_Category_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' No check that entries are numbers. The list count is tested first because an IN with no
@@ -391,7 +391,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Sub_Category_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -410,7 +410,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Size_TX_Equals(value As String)
         'Where Size_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Size_TX_Contains(value As String)
         'Where Size_TX contains ?
@@ -430,7 +430,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Size_TX_EqualsNoCase(value As String)
         'Where Size_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches on QueryOption like the other text columns. "C", "SW" and "EW" all pass the
@@ -442,13 +442,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -462,7 +462,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Size_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -479,7 +479,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero, blank and non-numeric input all return here; only nonzero values reach CDec.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is a valid input here and yields Ref_Unit_CD &gt; 0.
@@ -488,7 +488,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Ref_Unit_CD > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries are not validated as numbers; an empty list adds nothing.
@@ -499,7 +499,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Ref_Unit_CD"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -514,7 +514,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Mfg_TX_Equals(value As String)
         'Where Mfg_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Mfg_TX_Contains(value As String)
         'Where Mfg_TX contains ?
@@ -534,7 +534,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Mfg_TX_EqualsNoCase(value As String)
         'Where Mfg_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option "C", "SW" or "EW" passes the ignore-case flag; "E" and an empty option give
@@ -546,13 +546,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Mfg_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -565,7 +565,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Mfg_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -580,7 +580,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Image_Url_TX_Equals(value As String)
         'Where Image_Url_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Image_Url_TX_Contains(value As String)
         'Where Image_Url_TX contains ?
@@ -600,7 +600,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Image_Url_TX_EqualsNoCase(value As String)
         'Where Image_Url_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An unrecognised QueryOption leaves Image_Url_TX unfiltered without any signal, so callers
@@ -612,13 +612,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -631,7 +631,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Image_Url_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -646,7 +646,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Creat_BY_Equals(value As String)
         'Where Creat_BY = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Creat_BY_Contains(value As String)
         'Where Creat_BY contains ?
@@ -666,7 +666,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         'Where Creat_BY = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Empty or Nothing QueryOption gives case-sensitive equality. Only "ENC" gives equality with
@@ -678,13 +678,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -697,7 +697,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Creat_BY"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -721,7 +721,7 @@ Public Class V_VendorCatalogQueryHelper
         If Not IsDate(value) Then Return
         ' A date-only string converts to 00:00 of that day, so only rows stamped at exactly that
         ' instant can match.
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' The two-argument form always truncates both sides to the date part.
@@ -746,7 +746,7 @@ Public Class V_VendorCatalogQueryHelper
             ' There is no check that EndValue is on or after StartValue; a reversed pair is passed
             ' on as given.
             DateCriteria.Endvalue = CDate(EndValue)
-            DateCriteria.op = GalriVik.DataqueryOps.Range
+            DateCriteria.op = GalriVik.DataqueryOps.Between
             DateCriteria.TruncDate = TruncDateField
         Else
             ' With no usable end, the start becomes an exact match, not an open "from this point
@@ -756,7 +756,7 @@ Public Class V_VendorCatalogQueryHelper
                 Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 DateCriteria.colname = "Creat_DT"
                 DateCriteria.value = CDate(StartValue)
-                DateCriteria.op = GalriVik.DataqueryOps.EQ
+                DateCriteria.op = GalriVik.DataqueryOps._Equals
                 DateCriteria.TruncDate = TruncDateField
                 DateCriteria.DataType = "DateTime"
             End If
@@ -773,7 +773,7 @@ Public Class V_VendorCatalogQueryHelper
         Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DateCriteria.colname = "Creat_DT"
         DateCriteria.value = CDate(value)
-        DateCriteria.op = GalriVik.DataqueryOps.EQ
+        DateCriteria.op = GalriVik.DataqueryOps._Equals
         ' Forcing TruncDate to True is what separates this from SetWhere_Creat_DT_Equals, which
         ' compares the time part too.
         DateCriteria.TruncDate = True
@@ -785,7 +785,7 @@ Public Class V_VendorCatalogQueryHelper
     ''' </summary>
     Overloads Sub SetWhere_Creat_DT_GreaterThan(value As Date)
         'Where Creat_DT > ?
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Strict less-than on the full value; a caller wanting "on or before a day" has to pass the
@@ -793,7 +793,7 @@ Public Class V_VendorCatalogQueryHelper
     ''' </summary>
     Overloads Sub SetWhere_Creat_DT_LessThan(value As Date)
         'Where Creat_DT < ?
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Overloads Sub SetWhere_Creat_DT_IsNull()
         'Where Creat_DT is null
@@ -806,7 +806,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Mod_BY_Equals(value As String)
         'Where Mod_BY = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Mod_BY_Contains(value As String)
         'Where Mod_BY contains ?
@@ -826,7 +826,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         'Where Mod_BY = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same option codes as the other dispatchers. Empty or Nothing gives case-sensitive equality,
@@ -838,13 +838,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -857,7 +857,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Mod_BY"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -876,7 +876,7 @@ Public Class V_VendorCatalogQueryHelper
         If Not IsDate(value) Then Return
         ' No truncation here, so the stored time must match exactly. SetWhere_Mod_DT_DateTrunc
         ' matches by day.
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Delegates with TruncDateField True, so both ends are compared by date only.
@@ -895,7 +895,7 @@ Public Class V_VendorCatalogQueryHelper
             DateCriteria.colname = "Mod_DT"
             DateCriteria.value = CDate(StartValue)
             DateCriteria.Endvalue = CDate(EndValue)
-            DateCriteria.op = GalriVik.DataqueryOps.Range
+            DateCriteria.op = GalriVik.DataqueryOps.Between
             DateCriteria.TruncDate = TruncDateField
         Else
             ' A lone start date gives an equality, not a lower bound, so a half-filled date range
@@ -904,7 +904,7 @@ Public Class V_VendorCatalogQueryHelper
                 Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 DateCriteria.colname = "Mod_DT"
                 DateCriteria.value = CDate(StartValue)
-                DateCriteria.op = GalriVik.DataqueryOps.EQ
+                DateCriteria.op = GalriVik.DataqueryOps._Equals
                 DateCriteria.TruncDate = TruncDateField
                 DateCriteria.DataType = "DateTime"
             End If
@@ -923,7 +923,7 @@ Public Class V_VendorCatalogQueryHelper
         Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DateCriteria.colname = "Mod_DT"
         DateCriteria.value = CDate(value)
-        DateCriteria.op = GalriVik.DataqueryOps.EQ
+        DateCriteria.op = GalriVik.DataqueryOps._Equals
         DateCriteria.TruncDate = True
         DateCriteria.DataType = "DateTime"
     End Sub
@@ -933,14 +933,14 @@ Public Class V_VendorCatalogQueryHelper
     ''' </summary>
     Overloads Sub SetWhere_Mod_DT_GreaterThan(value As Date)
         'Where Mod_DT > ?
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Strict less-than, time part included.
     ''' </summary>
     Overloads Sub SetWhere_Mod_DT_LessThan(value As Date)
         'Where Mod_DT < ?
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Overloads Sub SetWhere_Mod_DT_IsNull()
         'Where Mod_DT is null
@@ -953,7 +953,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Activ_YN_Equals(value As String)
         'Where Activ_YN = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Activ_YN_Contains(value As String)
         'Where Activ_YN contains ?
@@ -973,7 +973,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         'Where Activ_YN = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Any option other than "C", "E", "SW", "EW", "ENC" or empty adds no criterion; the tests are
@@ -985,13 +985,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1005,7 +1005,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Activ_YN"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1020,7 +1020,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Dept_Equals(value As String)
         'Where Dept = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Dept_Contains(value As String)
         'Where Dept contains ?
@@ -1040,7 +1040,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Dept_EqualsNoCase(value As String)
         'Where Dept = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Empty option means case-sensitive equality; "ENC" is the only way to get case-insensitive
@@ -1052,13 +1052,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Dept", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1071,7 +1071,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Dept"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1086,7 +1086,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Category_Equals(value As String)
         'Where Category = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Category_Contains(value As String)
         'Where Category contains ?
@@ -1106,7 +1106,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Category_EqualsNoCase(value As String)
         'Where Category = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Unknown option codes, including lower-case forms, leave Category unfiltered without any
@@ -1118,13 +1118,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1137,7 +1137,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Category"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1152,7 +1152,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Sub_Category_Equals(value As String)
         'Where Sub_Category = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Sub_Category_Contains(value As String)
         'Where Sub_Category contains ?
@@ -1172,7 +1172,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Sub_Category_EqualsNoCase(value As String)
         'Where Sub_Category = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' "C", "SW" and "EW" pass the ignore-case flag; "E" and empty do not; "ENC" passes it for
@@ -1184,13 +1184,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Sub_Category", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1203,7 +1203,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Sub_Category"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1218,7 +1218,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Unit_Name_TX_Equals(value As String)
         'Where Unit_Name_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Unit_Name_TX_Contains(value As String)
         'Where Unit_Name_TX contains ?
@@ -1238,7 +1238,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Unit_Name_TX_EqualsNoCase(value As String)
         'Where Unit_Name_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches on QueryOption; an unknown code adds nothing.
@@ -1249,13 +1249,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1268,7 +1268,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Unit_Name_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1283,7 +1283,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_TransmitToScale_YN_Equals(value As String)
         'Where TransmitToScale_YN = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_TransmitToScale_YN_Contains(value As String)
         'Where TransmitToScale_YN contains ?
@@ -1303,7 +1303,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_TransmitToScale_YN_EqualsNoCase(value As String)
         'Where TransmitToScale_YN = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Same dispatch as the other text columns: any code outside the listed five, other than empty,
@@ -1315,13 +1315,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1334,7 +1334,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "TransmitToScale_YN"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1349,7 +1349,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_PLU_TX_Equals(value As String)
         'Where PLU_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_PLU_TX_Contains(value As String)
         'Where PLU_TX contains ?
@@ -1369,7 +1369,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_PLU_TX_EqualsNoCase(value As String)
         'Where PLU_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' "E" or empty gives case-sensitive equality, "ENC" equality with the ignore-case flag, and
@@ -1381,13 +1381,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("PLU_TX", value.ToString, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1400,7 +1400,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "PLU_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1418,7 +1418,7 @@ Public Class V_VendorCatalogQueryHelper
         ' A zero tare weight cannot be selected through Equals, because zero input is treated as
         ' no filter.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here, so "0" selects weights strictly above zero.
@@ -1427,7 +1427,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Wrapped_Tare_Wght_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries are not checked for being numbers; an empty list adds nothing.
@@ -1438,7 +1438,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Wrapped_Tare_Wght_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1455,7 +1455,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero, blank and non-numeric input return without adding a criterion.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Accepts zero, unlike Equals, and passes the string unconverted.
@@ -1464,7 +1464,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Unwrapped_Tare_Wght_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds no criterion; entries are not validated.
@@ -1475,7 +1475,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Unwrapped_Tare_Wght_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1490,7 +1490,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Ingredients_TX_Equals(value As String)
         'Where Ingredients_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Ingredients_TX_Contains(value As String)
         'Where Ingredients_TX contains ?
@@ -1510,7 +1510,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Ingredients_TX_EqualsNoCase(value As String)
         'Where Ingredients_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Unknown option codes leave Ingredients_TX unfiltered; empty or Nothing gives case-sensitive
@@ -1522,13 +1522,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1541,7 +1541,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Ingredients_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1558,7 +1558,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Returns for zero as well as for blank or non-numeric input.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" passes and becomes Ingredients_ID &gt; 0.
@@ -1567,7 +1567,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Ingredients_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Ingredients_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' No numeric check on entries; an empty list is skipped.
@@ -1578,7 +1578,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Ingredients_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1593,7 +1593,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Shelf_Life_TX_Equals(value As String)
         'Where Shelf_Life_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Shelf_Life_TX_Contains(value As String)
         'Where Shelf_Life_TX contains ?
@@ -1613,7 +1613,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Shelf_Life_TX_EqualsNoCase(value As String)
         'Where Shelf_Life_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Option "ENC" is the only route to case-insensitive equality; "E" and empty stay
@@ -1625,13 +1625,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1644,7 +1644,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Shelf_Life_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1659,7 +1659,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Product_Life_TX_Equals(value As String)
         'Where Product_Life_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Product_Life_TX_Contains(value As String)
         'Where Product_Life_TX contains ?
@@ -1679,7 +1679,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Product_Life_TX_EqualsNoCase(value As String)
         'Where Product_Life_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An unrecognised QueryOption adds no criterion and gives no sign of it.
@@ -1690,13 +1690,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1709,7 +1709,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Product_Life_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1724,7 +1724,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_UPC_TX_Equals(value As String)
         'Where UPC_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_UPC_TX_Contains(value As String)
         'Where UPC_TX contains ?
@@ -1744,7 +1744,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_UPC_TX_EqualsNoCase(value As String)
         'Where UPC_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' "C", "SW" and "EW" pass the ignore-case flag; equality is case-sensitive unless "ENC" is
@@ -1756,13 +1756,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1775,7 +1775,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "UPC_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1790,7 +1790,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Origin_TX_Equals(value As String)
         'Where Origin_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Origin_TX_Contains(value As String)
         'Where Origin_TX contains ?
@@ -1810,7 +1810,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Origin_TX_EqualsNoCase(value As String)
         'Where Origin_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Unknown or lower-case option codes leave Origin_TX unfiltered.
@@ -1821,13 +1821,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1840,7 +1840,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Origin_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1858,7 +1858,7 @@ Public Class V_VendorCatalogQueryHelper
         ' A zero minimum order quantity cannot be matched with Equals; "0" is treated as no
         ' filter.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is a valid bound here: "0" selects quantities above zero.
@@ -1867,7 +1867,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Min_Order_Qty_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Min_Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Min_Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries go to StaticInValues unchecked; an empty list adds nothing.
@@ -1878,7 +1878,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Min_Order_Qty_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1895,7 +1895,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero, blank and non-numeric input all return without a criterion.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Accepts zero and passes the original string.
@@ -1904,7 +1904,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Order_Qty_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Order_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds nothing; entries are not validated as numbers.
@@ -1915,7 +1915,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Order_Qty_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1932,7 +1932,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Case_Qty_NR = 0 cannot be requested here, since zero input returns early.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" passes the guard and gives Case_Qty_NR &gt; 0.
@@ -1941,7 +1941,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Case_Qty_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Case_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' No numeric check on list entries; an empty list is skipped.
@@ -1952,7 +1952,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Case_Qty_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -1970,7 +1970,7 @@ Public Class V_VendorCatalogQueryHelper
         ' A zero price is treated as no filter, so free items cannot be found with Equals;
         ' GreaterThan and IsNull still apply to zero.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted here, so "0" finds every price above zero.
@@ -1979,7 +1979,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Price_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries reach StaticInValues as strings without a numeric check; an empty list adds nothing.
@@ -1990,7 +1990,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Price_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2007,7 +2007,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero cost returns without a criterion, like blank or non-numeric text.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted and becomes Cost_NR &gt; 0.
@@ -2016,7 +2016,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Cost_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds nothing; entries are not validated.
@@ -2027,7 +2027,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Cost_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2044,7 +2044,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' A zero markup cannot be matched through Equals.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("SuggestedMarkup_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("SuggestedMarkup_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is a valid bound here, unlike in Equals.
@@ -2053,7 +2053,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where SuggestedMarkup_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("SuggestedMarkup_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("SuggestedMarkup_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries are not checked for being numbers.
@@ -2064,7 +2064,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "SuggestedMarkup_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2079,7 +2079,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_CaseUPC_Equals(value As String)
         'Where CaseUPC = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_CaseUPC_Contains(value As String)
         'Where CaseUPC contains ?
@@ -2099,7 +2099,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_CaseUPC_EqualsNoCase(value As String)
         'Where CaseUPC = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An unknown option code leaves CaseUPC unfiltered; "E" or empty gives case-sensitive
@@ -2111,13 +2111,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("CaseUPC", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2130,7 +2130,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "CaseUPC"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2148,7 +2148,7 @@ Public Class V_VendorCatalogQueryHelper
         ' Zero, blank and non-numeric input return early, so a zero unit price cannot be matched
         ' here.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" passes and selects unit prices above zero.
@@ -2157,7 +2157,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Unit_Price_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds nothing; entries are not validated.
@@ -2168,7 +2168,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Unit_Price_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2185,7 +2185,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero unit cost is treated as no filter.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Unit_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Unit_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted as a bound and the string is passed unconverted.
@@ -2194,7 +2194,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Unit_Cost_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Unit_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Unit_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries go to StaticInValues unchecked.
@@ -2205,7 +2205,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Unit_Cost_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2220,7 +2220,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Vendor_Num_TX_Equals(value As String)
         'Where Vendor_Num_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Vendor_Num_TX_Contains(value As String)
         'Where Vendor_Num_TX contains ?
@@ -2240,7 +2240,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Vendor_Num_TX_EqualsNoCase(value As String)
         'Where Vendor_Num_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Dispatches like the other text columns; unknown codes add nothing.
@@ -2253,13 +2253,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2273,7 +2273,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Vendor_Num_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2290,7 +2290,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero, blank and non-numeric input return without a criterion.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted and yields Vendor_ID &gt; 0.
@@ -2299,7 +2299,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Vendor_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Vendor_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds nothing; entries are not validated as numbers.
@@ -2310,7 +2310,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Vendor_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2328,7 +2328,7 @@ Public Class V_VendorCatalogQueryHelper
         ' The string is parsed with the current culture; text IsDate rejects adds nothing.
         If Not IsDate(value) Then Return
         ' The full value, time included, is compared because TruncDate is not set.
-        m_DataQuery.AddCriteria("Last_Puchase_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Last_Puchase_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Delegates with TruncDateField True, so both ends compare by date only.
@@ -2347,7 +2347,7 @@ Public Class V_VendorCatalogQueryHelper
             DateCriteria.colname = "Last_Puchase_DT"
             DateCriteria.value = CDate(StartValue)
             DateCriteria.Endvalue = CDate(EndValue)
-            DateCriteria.op = GalriVik.DataqueryOps.Range
+            DateCriteria.op = GalriVik.DataqueryOps.Between
             DateCriteria.TruncDate = TruncDateField
         Else
             ' A single start date gives an exact match, one day when truncated, not a lower bound.
@@ -2355,7 +2355,7 @@ Public Class V_VendorCatalogQueryHelper
                 Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 DateCriteria.colname = "Last_Puchase_DT"
                 DateCriteria.value = CDate(StartValue)
-                DateCriteria.op = GalriVik.DataqueryOps.EQ
+                DateCriteria.op = GalriVik.DataqueryOps._Equals
                 DateCriteria.TruncDate = TruncDateField
                 DateCriteria.DataType = "DateTime"
             End If
@@ -2373,7 +2373,7 @@ Public Class V_VendorCatalogQueryHelper
         Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DateCriteria.colname = "Last_Puchase_DT"
         DateCriteria.value = CDate(value)
-        DateCriteria.op = GalriVik.DataqueryOps.EQ
+        DateCriteria.op = GalriVik.DataqueryOps._Equals
         DateCriteria.TruncDate = True
         DateCriteria.DataType = "DateTime"
     End Sub
@@ -2383,14 +2383,14 @@ Public Class V_VendorCatalogQueryHelper
     ''' </summary>
     Overloads Sub SetWhere_Last_Puchase_DT_GreaterThan(value As Date)
         'Where Last_Puchase_DT > ?
-        m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Strict less-than, time part included.
     ''' </summary>
     Overloads Sub SetWhere_Last_Puchase_DT_LessThan(value As Date)
         'Where Last_Puchase_DT < ?
-        m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Last_Puchase_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Overloads Sub SetWhere_Last_Puchase_DT_IsNull()
         'Where Last_Puchase_DT is null
@@ -2405,7 +2405,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero quantity returns early, so Equals cannot select a zero last purchase quantity.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is a valid bound here.
@@ -2414,7 +2414,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Last_Puchase_Qty_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Puchase_Qty_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds nothing; entries are not validated.
@@ -2425,7 +2425,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Last_Puchase_Qty_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2442,7 +2442,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' A zero last purchase price is treated as no filter.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Last_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Last_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Zero is accepted and becomes Last_Puchase_Price_NR &gt; 0.
@@ -2451,7 +2451,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Last_Puchase_Price_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Last_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' No numeric check on list entries.
@@ -2462,7 +2462,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Last_Puchase_Price_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2479,7 +2479,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero, blank and non-numeric input return without a criterion.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Accepts zero, unlike Equals.
@@ -2488,7 +2488,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Prev_Puchase_Price_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Prev_Puchase_Price_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list is skipped; entries are not validated.
@@ -2499,7 +2499,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Prev_Puchase_Price_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2517,7 +2517,7 @@ Public Class V_VendorCatalogQueryHelper
         ' A culture-dependent parse; text IsDate rejects adds no criterion.
         If Not IsDate(value) Then Return
         ' Compares the full value; a date-only string means 00:00 of that day.
-        m_DataQuery.AddCriteria("Puchase_Price_Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Puchase_Price_Start_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' The two-argument form truncates both sides to the date part.
@@ -2535,7 +2535,7 @@ Public Class V_VendorCatalogQueryHelper
             DateCriteria.colname = "Puchase_Price_Start_DT"
             DateCriteria.value = CDate(StartValue)
             DateCriteria.Endvalue = CDate(EndValue)
-            DateCriteria.op = GalriVik.DataqueryOps.Range
+            DateCriteria.op = GalriVik.DataqueryOps.Between
             DateCriteria.TruncDate = TruncDateField
         Else
             ' A start date without a usable end gives an equality on that date, not an open-ended
@@ -2544,7 +2544,7 @@ Public Class V_VendorCatalogQueryHelper
                 Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 DateCriteria.colname = "Puchase_Price_Start_DT"
                 DateCriteria.value = CDate(StartValue)
-                DateCriteria.op = GalriVik.DataqueryOps.EQ
+                DateCriteria.op = GalriVik.DataqueryOps._Equals
                 DateCriteria.TruncDate = TruncDateField
                 DateCriteria.DataType = "DateTime"
             End If
@@ -2562,7 +2562,7 @@ Public Class V_VendorCatalogQueryHelper
         Dim DateCriteria As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DateCriteria.colname = "Puchase_Price_Start_DT"
         DateCriteria.value = CDate(value)
-        DateCriteria.op = GalriVik.DataqueryOps.EQ
+        DateCriteria.op = GalriVik.DataqueryOps._Equals
         DateCriteria.TruncDate = True
         DateCriteria.DataType = "DateTime"
     End Sub
@@ -2571,14 +2571,14 @@ Public Class V_VendorCatalogQueryHelper
     ''' </summary>
     Overloads Sub SetWhere_Puchase_Price_Start_DT_GreaterThan(value As Date)
         'Where Puchase_Price_Start_DT > ?
-        m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Strict less-than, time part included.
     ''' </summary>
     Overloads Sub SetWhere_Puchase_Price_Start_DT_LessThan(value As Date)
         'Where Puchase_Price_Start_DT < ?
-        m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.LT)
+        m_DataQuery.AddCriteria("Puchase_Price_Start_DT", value, "DateTime", GalriVik.DataqueryOps.LessThan)
     End Sub
     Overloads Sub SetWhere_Puchase_Price_Start_DT_IsNull()
         'Where Puchase_Price_Start_DT is null
@@ -2593,7 +2593,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero freight cost is treated as no filter, so Equals cannot match zero.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Last_Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Last_Freight_Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" passes and selects freight costs above zero.
@@ -2602,7 +2602,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Last_Freight_Cost_NR > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Last_Freight_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Last_Freight_Cost_NR", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds nothing; entries are not validated.
@@ -2613,7 +2613,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Last_Freight_Cost_NR"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2632,7 +2632,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Last_Price_Origin_TX_Equals(value As String)
         'Where Last_Price_Origin_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Last_Price_Origin_TX_Contains(value As String)
         'Where Last_Price_Origin_TX contains ?
@@ -2652,7 +2652,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Last_Price_Origin_TX_EqualsNoCase(value As String)
         'Where Last_Price_Origin_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' The same option codes as the other text columns. For the monthly-special exclusion including
@@ -2664,13 +2664,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Last_Price_Origin_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2683,7 +2683,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Last_Price_Origin_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2698,7 +2698,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_On_Sale_YN_Equals(value As String)
         'Where On_Sale_YN = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_On_Sale_YN_Contains(value As String)
         'Where On_Sale_YN contains ?
@@ -2718,7 +2718,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_On_Sale_YN_EqualsNoCase(value As String)
         'Where On_Sale_YN = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Unknown or lower-case option codes leave On_Sale_YN unfiltered.
@@ -2729,13 +2729,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2748,7 +2748,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "On_Sale_YN"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2763,7 +2763,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Servings_Per_Container_TX_Equals(value As String)
         'Where Servings_Per_Container_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Servings_Per_Container_TX_Contains(value As String)
         'Where Servings_Per_Container_TX contains ?
@@ -2783,7 +2783,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Servings_Per_Container_TX_EqualsNoCase(value As String)
         'Where Servings_Per_Container_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' "C", "SW" and "EW" pass the ignore-case flag; "E" and empty stay case-sensitive.
@@ -2794,13 +2794,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2813,7 +2813,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Servings_Per_Container_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2828,7 +2828,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Serving_Size_Description_TX_Equals(value As String)
         'Where Serving_Size_Description_TX = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Serving_Size_Description_TX_Contains(value As String)
         'Where Serving_Size_Description_TX contains ?
@@ -2848,7 +2848,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Serving_Size_Description_TX_EqualsNoCase(value As String)
         'Where Serving_Size_Description_TX = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' An unrecognised QueryOption adds nothing and gives no sign of it.
@@ -2859,13 +2859,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2878,7 +2878,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Serving_Size_Description_TX"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2895,7 +2895,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero, blank and non-numeric input return early.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" is accepted and gives Item_ID &gt; 0.
@@ -2904,7 +2904,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Item_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries are not checked for being numbers; an empty list adds nothing.
@@ -2915,7 +2915,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Item_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2930,7 +2930,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Vendor_Category_CD_Equals(value As String)
         'Where Vendor_Category_CD = ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
     Overloads Sub SetWhere_Vendor_Category_CD_Contains(value As String)
         'Where Vendor_Category_CD contains ?
@@ -2950,7 +2950,7 @@ Public Class V_VendorCatalogQueryHelper
     Overloads Sub SetWhere_Vendor_Category_CD_EqualsNoCase(value As String)
         'Where Vendor_Category_CD = ? ignoring Case
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-        m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EQ, True)
+        m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
     End Sub
     ''' <summary>
     ''' Empty or Nothing option gives case-sensitive equality; only "ENC" gives case-insensitive
@@ -2962,13 +2962,13 @@ Public Class V_VendorCatalogQueryHelper
         If QueryOption = "C" Then 'Contains
             m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-            m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EQ)
+            m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then 'Starts With
             m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then 'Ends With
             m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals No Case
-            m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps.[EQ], True)
+            m_DataQuery.AddCriteria("Vendor_Category_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2981,7 +2981,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Vendor_Category_CD"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -2998,7 +2998,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero header IDs are treated as no filter, along with blank and non-numeric input.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' Accepts zero and passes the original string.
@@ -3007,7 +3007,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Vendor_Catalog_Header_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' An empty list adds nothing; entries are not validated.
@@ -3018,7 +3018,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Vendor_Catalog_Header_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub
@@ -3035,7 +3035,7 @@ Public Class V_VendorCatalogQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         ' Zero, blank and non-numeric input return without a criterion.
         If Not IsNumeric(value) OrElse CDbl(value) = 0 Then Return
-        m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EQ)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End Sub
     ''' <summary>
     ''' "0" passes the guard and becomes Store_Catalog_ID &gt; 0.
@@ -3044,7 +3044,7 @@ Public Class V_VendorCatalogQueryHelper
         'Where Store_Catalog_ID > ?
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
         If Not IsNumeric(value) Then Return
-        m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GT)
+        m_DataQuery.AddCriteria("Store_Catalog_ID", value, "Decimal", GalriVik.DataqueryOps.GreaterThan)
     End Sub
     ''' <summary>
     ''' Entries go to StaticInValues unchecked; an empty list adds no criterion.
@@ -3055,7 +3055,7 @@ Public Class V_VendorCatalogQueryHelper
             Dim qCriteria As GalriVik.DataQueryCriteria
             qCriteria = MyBase.DataQuery.NewQueryCriteria
             qCriteria.colname = "Store_Catalog_ID"
-            qCriteria.op = GalriVik.DataqueryOps.IN
+            qCriteria.op = GalriVik.DataqueryOps.InQuery
             qCriteria.StaticInValues = values
         End If
     End Sub

@@ -26,7 +26,7 @@ Public Class V_VendorInvoiceReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
             ' Plain Equals passes no fifth argument to AddCriteria. The Contains, StartsWith,
             ' EndsWith and NoCase setters pass True there.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_Contains(ByVal value As String)
@@ -58,7 +58,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -75,13 +75,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -96,7 +96,7 @@ Public Class V_VendorInvoiceReportQueryHelper
             ' other setters call AddCriteria instead.
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Vendor_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -106,10 +106,10 @@ Public Class V_VendorInvoiceReportQueryHelper
     ''' is passed as the value argument.
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Vendor_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -119,7 +119,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Vendor_Invoice_No_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Invoice_No_TX_Contains(ByVal value As String)
@@ -146,7 +146,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Vendor_Invoice_No_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -160,13 +160,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -178,16 +178,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Vendor_Invoice_No_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Invoice_No_TX_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_Invoice_No_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -200,7 +200,7 @@ Public Class V_VendorInvoiceReportQueryHelper
         ' value is then sent as a Decimal through CDec.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -223,7 +223,7 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Vendor_Invoice_ID"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
@@ -233,10 +233,10 @@ Public Class V_VendorInvoiceReportQueryHelper
     ''' every call.
     ''' </summary>
     Public Sub SetWhere_Vendor_Invoice_ID_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_Invoice_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Vendor_Invoice_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -248,7 +248,7 @@ Public Class V_VendorInvoiceReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -267,16 +267,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Vendor_Invoice_Total_NR"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_Invoice_Total_NR_IsNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_Invoice_Total_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -285,7 +285,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Vendor_PO_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_PO_TX_Contains(ByVal value As String)
@@ -312,7 +312,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Vendor_PO_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -325,13 +325,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -343,16 +343,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Vendor_PO_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Vendor_PO_TX_IsNull()
-        m_DataQuery.AddCriteria("Vendor_PO_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Vendor_PO_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Vendor_PO_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Vendor_PO_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Vendor_PO_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -361,7 +361,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Invoice_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-           m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+           m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If      
     End Sub
     ''' <summary>
@@ -391,14 +391,14 @@ Public Class V_VendorInvoiceReportQueryHelper
                 ' The order of the two dates is not checked, so a StartValue later than EndValue
                 ' is added as given.
                 Criteria.Endvalue = CDate(EndValue)
-                Criteria.op = GalriVik.DataqueryOps.between_dt
+                Criteria.op = GalriVik.DataqueryOps.Between
                 Criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 'produce equals 
                 Criteria = m_DataQuery.NewQueryCriteria()
                 Criteria.colname = "Invoice_DT"
                 Criteria.value = CDate(StartValue)
-                Criteria.op = DataqueryOps.Equals
+                Criteria.op = DataqueryOps._Equals
                 Criteria.TruncDate = TruncDateField
                 Criteria.DataType = "DateTime"                    
             End If
@@ -419,7 +419,7 @@ Public Class V_VendorInvoiceReportQueryHelper
             Criteria = m_DataQuery.NewQueryCriteria()
             Criteria.colname = "Invoice_DT"
             Criteria.value = CDate(value)
-            Criteria.op = GalriVik.DataqueryOps.Equals
+            Criteria.op = GalriVik.DataqueryOps._Equals
             Criteria.TruncDate = True
             Criteria.DataType = "DateTime"
         End If
@@ -447,10 +447,10 @@ Public Class V_VendorInvoiceReportQueryHelper
     ''' Takes no input and adds a condition on every call.
     ''' </summary>
     Public Sub SetWhere_Invoice_DT_IsNull()
-        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Invoice_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Invoice_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -459,7 +459,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Due_DT_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-           m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+           m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If      
     End Sub
     ''' <summary>
@@ -484,14 +484,14 @@ Public Class V_VendorInvoiceReportQueryHelper
                 Criteria.colname = "Due_DT"
                 Criteria.value = CDate(StartValue)
                 Criteria.Endvalue = CDate(EndValue)
-                Criteria.op = GalriVik.DataqueryOps.between_dt
+                Criteria.op = GalriVik.DataqueryOps.Between
                 Criteria.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 'produce equals 
                 Criteria = m_DataQuery.NewQueryCriteria()
                 Criteria.colname = "Due_DT"
                 Criteria.value = CDate(StartValue)
-                Criteria.op = DataqueryOps.Equals
+                Criteria.op = DataqueryOps._Equals
                 Criteria.TruncDate = TruncDateField
                 Criteria.DataType = "DateTime"                    
             End If
@@ -510,7 +510,7 @@ Public Class V_VendorInvoiceReportQueryHelper
             Criteria = m_DataQuery.NewQueryCriteria()
             Criteria.colname = "Due_DT"
             Criteria.value = CDate(value)
-            Criteria.op = GalriVik.DataqueryOps.Equals
+            Criteria.op = GalriVik.DataqueryOps._Equals
             Criteria.TruncDate = True
             Criteria.DataType = "DateTime"
         End If
@@ -531,10 +531,10 @@ Public Class V_VendorInvoiceReportQueryHelper
     End Sub
 
     Public Sub SetWhere_Due_DT_IsNull()
-        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Due_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Due_DT", String.Empty, "DateTime", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -543,7 +543,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Comments_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Comments_TX_Contains(ByVal value As String)
@@ -570,7 +570,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Comments_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -584,13 +584,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Comments_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -602,16 +602,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Comments_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Comments_TX_IsNull()
-        m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Comments_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Comments_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -621,7 +621,7 @@ Public Class V_VendorInvoiceReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory_Amount_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory_Amount_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -640,16 +640,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Inventory_Amount_Nr"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Inventory_Amount_Nr_IsNull()
-        m_DataQuery.AddCriteria("Inventory_Amount_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Inventory_Amount_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Inventory_Amount_Nr_IsNotNull()
-        m_DataQuery.AddCriteria("Inventory_Amount_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Inventory_Amount_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -661,7 +661,7 @@ Public Class V_VendorInvoiceReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Cogs_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cogs_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -680,16 +680,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Cogs_Nr"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Cogs_Nr_IsNull()
-        m_DataQuery.AddCriteria("Cogs_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Cogs_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Cogs_Nr_IsNotNull()
-        m_DataQuery.AddCriteria("Cogs_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Cogs_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -698,7 +698,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As String)
@@ -725,7 +725,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -738,13 +738,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -756,16 +756,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Warehouse_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Warehouse_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -776,7 +776,7 @@ Public Class V_VendorInvoiceReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -795,16 +795,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Account_Set_ID"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Account_Set_ID_IsNull()
-        m_DataQuery.AddCriteria("Account_Set_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Account_Set_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Account_Set_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Account_Set_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Account_Set_ID", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -814,7 +814,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_account_set_name_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_account_set_name_Contains(ByVal value As String)
@@ -841,7 +841,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_account_set_name_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -854,13 +854,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("account_set_name", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -872,16 +872,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "account_set_name"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_account_set_name_IsNull()
-        m_DataQuery.AddCriteria("account_set_name", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("account_set_name", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_account_set_name_IsNotNull()
-        m_DataQuery.AddCriteria("account_set_name", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("account_set_name", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -890,7 +890,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Remit_To_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Remit_To_Name_TX_Contains(ByVal value As String)
@@ -917,7 +917,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Remit_To_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -930,13 +930,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -945,16 +945,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Remit_To_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Remit_To_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Remit_To_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Remit_To_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Remit_To_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Remit_To_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Remit_To_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -963,7 +963,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_terms_name_tx_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_terms_name_tx_Contains(ByVal value As String)
@@ -990,7 +990,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_terms_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1003,13 +1003,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("terms_name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -1018,16 +1018,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "terms_name_tx"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_terms_name_tx_IsNull()
-        m_DataQuery.AddCriteria("terms_name_tx", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("terms_name_tx", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_terms_name_tx_IsNotNull()
-        m_DataQuery.AddCriteria("terms_name_tx", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("terms_name_tx", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1036,7 +1036,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_status_name_tx_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_status_name_tx_Contains(ByVal value As String)
@@ -1063,7 +1063,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_status_name_tx_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1076,13 +1076,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("status_name_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -1091,16 +1091,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "status_name_tx"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_status_name_tx_IsNull()
-        m_DataQuery.AddCriteria("status_name_tx", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("status_name_tx", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_status_name_tx_IsNotNull()
-        m_DataQuery.AddCriteria("status_name_tx", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("status_name_tx", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 
@@ -1112,7 +1112,7 @@ Public Class V_VendorInvoiceReportQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso _
             IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1131,16 +1131,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Amnt_Nr"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Amnt_Nr_IsNull()
-        m_DataQuery.AddCriteria("Amnt_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Amnt_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Amnt_Nr_IsNotNull()
-        m_DataQuery.AddCriteria("Amnt_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Amnt_Nr", String.Empty, "Decimal", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1149,7 +1149,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Account_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Account_Name_TX_Contains(ByVal value As String)
@@ -1176,7 +1176,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Account_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1189,13 +1189,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Account_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -1204,16 +1204,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Account_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Account_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Account_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Account_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Account_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Account_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Account_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -1222,7 +1222,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Accounting_Dept_Name_TX_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Accounting_Dept_Name_TX_Contains(ByVal value As String)
@@ -1249,7 +1249,7 @@ Public Class V_VendorInvoiceReportQueryHelper
     Public Sub SetWhere_Accounting_Dept_Name_TX_EqualsNoCase(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1262,13 +1262,13 @@ Public Class V_VendorInvoiceReportQueryHelper
             If QueryOption ="C" Then
                 m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption ="E" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption ="SW" Then
                  m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption ="EW" Then
                 m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption ="ENC" Or QueryOption =String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
            End If
         End If
     End Sub
@@ -1280,16 +1280,16 @@ Public Class V_VendorInvoiceReportQueryHelper
         If values.Count > 0 Then
             Dim criteria As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             criteria.colname = "Accounting_Dept_Name_TX"
-            criteria.op = GalriVik.DataqueryOps.in_List
+            criteria.op = GalriVik.DataqueryOps.InQuery
             criteria.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Accounting_Dept_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.is_null)
+        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Accounting_Dept_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.NOT_null)
+        m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", String.Empty, "String", GalriVik.DataqueryOps.IsNotNull)
     End Sub
 
 End Class

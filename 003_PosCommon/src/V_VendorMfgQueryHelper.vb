@@ -34,12 +34,12 @@ Public Class V_VendorMfgQueryHelper
             qc_1.StartParen = True
             qc_1.value = value
             ' QC_Or on the first two members links each one to the next test in the group.
-            qc_1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.QC_Or
+            qc_1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             Dim qc_2 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc_2.colname = "REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(Cell_Phone, '(', ''), ')', ''), '-', ''), ' ', ''), '.', '')"
             qc_2.value = value
             qc_2.op = DataqueryOps.Contains
-            qc_2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.QC_Or
+            qc_2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             Dim qc_3 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc_3.colname = "REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(Fax_Phone, '(', ''), ')', ''), '-', ''), ' ', ''), '.', '')"
             qc_3.op = DataqueryOps.Contains
@@ -48,7 +48,7 @@ Public Class V_VendorMfgQueryHelper
             ' EndParen leaves the expression unbalanced.
             qc_3.EndParen = True
             ' QC_NONE on the last member, because no further phone test follows inside the group.
-            qc_3.DataQueryCriteriaCondition = DataQueryCriteriaCondition.QC_NONE
+            qc_3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
     End Sub
 
@@ -62,7 +62,7 @@ Public Class V_VendorMfgQueryHelper
             ' CDbl is used only for the zero test. The value actually sent is converted with CDec,
             ' so "42" becomes 42D.
             If IsNumeric(value) AndAlso CDbl(value) <> 0.0R Then
-                m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -86,7 +86,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Vendor_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             ' Entries go in as strings even though Vendor_ID is declared "Decimal" elsewhere.
             ' Nothing here runs IsNumeric on them.
             qc.StaticInValues = values
@@ -108,7 +108,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -135,7 +135,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -151,7 +151,7 @@ Public Class V_VendorMfgQueryHelper
                 ' VB's = treats a Nothing string as equal to String.Empty, so a Nothing
                 ' QueryOption also takes this exact-match branch.
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -162,7 +162,7 @@ Public Class V_VendorMfgQueryHelper
                             ' Only "ENC" reaches this call, because an empty option has already
                             ' matched the "E" branch above.
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -177,7 +177,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Vendor_Name_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -196,7 +196,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_YN_Contains(ByVal value As String)
@@ -216,7 +216,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -231,7 +231,7 @@ Public Class V_VendorMfgQueryHelper
                 ' A Nothing or empty QueryOption lands here because VB's = treats Nothing as
                 ' String.Empty.
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -240,7 +240,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Vendor_YN", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -252,7 +252,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Vendor_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -267,7 +267,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mfg_YN_Contains(ByVal value As String)
@@ -287,7 +287,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Mfg_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -299,7 +299,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -308,7 +308,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Mfg_YN", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -320,7 +320,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Mfg_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -335,7 +335,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Notes_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Notes_TX_Contains(ByVal value As String)
@@ -355,7 +355,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -368,7 +368,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -377,7 +377,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -389,7 +389,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Notes_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -404,7 +404,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -424,7 +424,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -436,7 +436,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -445,7 +445,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -457,7 +457,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -475,7 +475,7 @@ Public Class V_VendorMfgQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' No TruncDate is set here, unlike SetWhere_Creat_DT_DateTrunc, which requests
             ' date-only comparison.
-            If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            If IsDate(value) Then m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -506,7 +506,7 @@ Public Class V_VendorMfgQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT" 'ColumnName
                 qc.value = CDate(StartValue)  'Value
-                qc.op = DataqueryOps.Equals 'Criteria Type
+                qc.op = DataqueryOps._Equals 'Criteria Type
                 qc.TruncDate = TruncDateField 'Trunc the Date Field for only the date without the time part
                 qc.DataType = "DateTime"
             End If
@@ -522,7 +522,7 @@ Public Class V_VendorMfgQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT" 'ColumnName
                 qc.value = CDate(value)  'Value
-                qc.op = DataqueryOps.Equals 'Criteria Type
+                qc.op = DataqueryOps._Equals 'Criteria Type
                 qc.TruncDate = True 'Trunc the Date Field for only the date without the time part
                 qc.DataType = "DateTime"
             End If
@@ -555,7 +555,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -575,7 +575,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -587,7 +587,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -596,7 +596,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -608,7 +608,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -623,7 +623,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            If IsDate(value) Then m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -653,7 +653,7 @@ Public Class V_VendorMfgQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT" 'ColumnName
                 qc.value = CDate(StartValue)  'Value
-                qc.op = DataqueryOps.Equals 'Criteria Type
+                qc.op = DataqueryOps._Equals 'Criteria Type
                 qc.TruncDate = TruncDateField 'Trunc the Date Field for only the date without the time part
                 qc.DataType = "DateTime"
             End If
@@ -668,7 +668,7 @@ Public Class V_VendorMfgQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT" 'ColumnName
                 qc.value = CDate(value)  'Value
-                qc.op = DataqueryOps.Equals 'Criteria Type
+                qc.op = DataqueryOps._Equals 'Criteria Type
                 qc.TruncDate = True 'Trunc the Date Field for only the date without the time part
                 qc.DataType = "DateTime"
             End If
@@ -694,7 +694,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -714,7 +714,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -726,7 +726,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -735,7 +735,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -747,7 +747,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -762,7 +762,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_CreateName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_CreateName_Contains(ByVal value As String)
@@ -782,7 +782,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_CreateName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -794,7 +794,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.StartsWith, True)
@@ -803,7 +803,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("CreateName", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -815,7 +815,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "CreateName"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -830,7 +830,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_ModName_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ModName_Contains(ByVal value As String)
@@ -850,7 +850,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_ModName_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -862,7 +862,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.StartsWith, True)
@@ -871,7 +871,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("ModName", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -883,7 +883,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "ModName"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -898,7 +898,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Address_TX_Contains(ByVal value As String)
@@ -918,7 +918,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -931,7 +931,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -940,7 +940,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -952,7 +952,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Address_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -967,7 +967,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_City_TX_Contains(ByVal value As String)
@@ -987,7 +987,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -999,7 +999,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1008,7 +1008,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1020,7 +1020,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "City_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1035,7 +1035,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_State_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_State_TX_Contains(ByVal value As String)
@@ -1055,7 +1055,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1067,7 +1067,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1076,7 +1076,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1088,7 +1088,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "State_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1103,7 +1103,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Zip_TX_Contains(ByVal value As String)
@@ -1123,7 +1123,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1135,7 +1135,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1144,7 +1144,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1156,7 +1156,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Zip_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1171,7 +1171,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Country_TX_Contains(ByVal value As String)
@@ -1191,7 +1191,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1203,7 +1203,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1212,7 +1212,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1224,7 +1224,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Country_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1239,7 +1239,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Address_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Address_CD_Contains(ByVal value As String)
@@ -1259,7 +1259,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Address_CD_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1271,7 +1271,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -1280,7 +1280,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1292,7 +1292,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Ref_Address_CD"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1307,7 +1307,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Home_Phone_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1331,7 +1331,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Home_Phone_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1343,7 +1343,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.StartsWith, True)
@@ -1352,7 +1352,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1364,7 +1364,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Home_Phone"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1379,7 +1379,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Home_Extension_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Home_Extension_TX_Contains(ByVal value As String)
@@ -1399,7 +1399,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Home_Extension_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1411,7 +1411,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1420,7 +1420,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1432,7 +1432,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Home_Extension_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1447,7 +1447,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cell_Phone_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1471,7 +1471,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Cell_Phone_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1483,7 +1483,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.StartsWith, True)
@@ -1492,7 +1492,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1504,7 +1504,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Cell_Phone"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1519,7 +1519,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cell_Extension_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Cell_Extension_TX_Contains(ByVal value As String)
@@ -1539,7 +1539,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Cell_Extension_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1551,7 +1551,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1560,7 +1560,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1572,7 +1572,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Cell_Extension_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1587,7 +1587,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fax_Phone_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1611,7 +1611,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Fax_Phone_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1623,7 +1623,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.StartsWith, True)
@@ -1632,7 +1632,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1644,7 +1644,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Fax_Phone"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1659,7 +1659,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fax_Extension_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Fax_Extension_TX_Contains(ByVal value As String)
@@ -1679,7 +1679,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Fax_Extension_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1691,7 +1691,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1700,7 +1700,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1712,7 +1712,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Fax_Extension_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1728,7 +1728,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Email_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Email_TX_Contains(ByVal value As String)
@@ -1748,7 +1748,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Email_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1761,7 +1761,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1770,7 +1770,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1782,7 +1782,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Email_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1797,7 +1797,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_TX_Contains(ByVal value As String)
@@ -1817,7 +1817,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Web_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1829,7 +1829,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1838,7 +1838,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1850,7 +1850,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Web_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1867,7 +1867,7 @@ Public Class V_VendorMfgQueryHelper
     Public Sub SetWhere_Mfg_Type_CD_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0.0R Then
-                m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1889,7 +1889,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Mfg_Type_CD"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1907,7 +1907,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -1927,7 +1927,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1939,7 +1939,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1948,7 +1948,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -1960,7 +1960,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Name_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1977,7 +1977,7 @@ Public Class V_VendorMfgQueryHelper
     Public Sub SetWhere_Default_Terms_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0.0R Then
-                m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1998,7 +1998,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Default_Terms_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2014,7 +2014,7 @@ Public Class V_VendorMfgQueryHelper
     Public Sub SetWhere_Address_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0.0R Then
-                m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2035,7 +2035,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Address_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2050,7 +2050,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Vendor_Account_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Vendor_Account_TX_Contains(ByVal value As String)
@@ -2070,7 +2070,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Vendor_Account_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2082,7 +2082,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2091,7 +2091,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -2103,7 +2103,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Vendor_Account_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2119,7 +2119,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Accounting_Link_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Accounting_Link_ID_Contains(ByVal value As String)
@@ -2139,7 +2139,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Accounting_Link_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2152,7 +2152,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.StartsWith, True)
@@ -2161,7 +2161,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Accounting_Link_ID", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -2173,7 +2173,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Accounting_Link_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2188,7 +2188,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Sync_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            If IsDate(value) Then m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            If IsDate(value) Then m_DataQuery.AddCriteria("Last_Sync_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -2215,7 +2215,7 @@ Public Class V_VendorMfgQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Last_Sync_DT" 'ColumnName
                 qc.value = CDate(StartValue)  'Value
-                qc.op = DataqueryOps.Equals 'Criteria Type
+                qc.op = DataqueryOps._Equals 'Criteria Type
                 qc.TruncDate = TruncDateField 'Trunc the Date Field for only the date without the time part
                 qc.DataType = "DateTime"
             End If
@@ -2230,7 +2230,7 @@ Public Class V_VendorMfgQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Last_Sync_DT" 'ColumnName
                 qc.value = CDate(value)  'Value
-                qc.op = DataqueryOps.Equals 'Criteria Type
+                qc.op = DataqueryOps._Equals 'Criteria Type
                 qc.TruncDate = True 'Trunc the Date Field for only the date without the time part
                 qc.DataType = "DateTime"
             End If
@@ -2256,7 +2256,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Import_Username_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_Username_TX_Contains(ByVal value As String)
@@ -2276,7 +2276,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Import_Username_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2288,7 +2288,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2297,7 +2297,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -2309,7 +2309,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Import_Username_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2324,7 +2324,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Import_Password_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_Password_TX_Contains(ByVal value As String)
@@ -2344,7 +2344,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Import_Password_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2356,7 +2356,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2365,7 +2365,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -2380,7 +2380,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Import_Password_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2395,7 +2395,7 @@ Public Class V_VendorMfgQueryHelper
     ''' </summary>
     Public Sub SetWhere_Import_Code_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_Code_TX_Contains(ByVal value As String)
@@ -2415,7 +2415,7 @@ Public Class V_VendorMfgQueryHelper
     End Sub
     Public Sub SetWhere_Import_Code_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2427,7 +2427,7 @@ Public Class V_VendorMfgQueryHelper
                 m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Contains, True)
             Else
                 If QueryOption = "E" Or QueryOption = String.Empty Then
-                    m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals)
+                    m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
                 Else
                     If QueryOption = "SW" Then
                         m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2436,7 +2436,7 @@ Public Class V_VendorMfgQueryHelper
                             m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.EndsWith, True)
                         Else
                             If QueryOption = "ENC" Or QueryOption = String.Empty Then
-                                m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals, True)
+                                m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
                             End If
                         End If
                     End If
@@ -2448,7 +2448,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Import_Code_TX"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -2465,7 +2465,7 @@ Public Class V_VendorMfgQueryHelper
     Public Sub SetWhere_Default_PayTo_Vendor_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             If IsNumeric(value) AndAlso CDbl(value) <> 0.0R Then
-                m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_PayTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -2486,7 +2486,7 @@ Public Class V_VendorMfgQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
             qc.colname = "Default_PayTo_Vendor_ID"
-            qc.op = DataqueryOps.IN_List
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -15,7 +15,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' skipped instead of throwing InvalidCastException. A zero value adds nothing: "0" or
         ' "0.00" leaves Dept_ID unfiltered, while "-3" adds Dept_ID = -3.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -36,7 +36,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Dept_ID"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             ' The entries are not trimmed or checked for being numeric here, even though the other
             ' Dept_ID methods treat the column as Decimal. No type name is given for the IN test.
             .StaticInValues = values 
@@ -60,7 +60,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' Trim is used only for the emptiness test, and the untrimmed value is what gets matched.
         ' " Bakery" keeps its leading space, and whitespace-only input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Department_Name", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Department_Name", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -92,7 +92,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This uses the same Equals op as SetWhere_Department_Name_Equals. The trailing True
             ' argument is the only difference.
-            m_DataQuery.AddCriteria("Department_Name", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Department_Name", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -112,14 +112,14 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' Select Case takes the first case that matches. An empty QueryOption lands here and
             ' adds a case-sensitive Equals with no trailing True argument.
             Case "E", ""
-                m_DataQuery.AddCriteria("Department_Name",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Department_Name",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Department_Name",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Department_Name",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ' ENC adds the same criterion as SetWhere_Department_Name_EqualsNoCase.
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Department_Name",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Department_Name",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -128,7 +128,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Department_Name"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -148,7 +148,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     
         ' These are the same guards as Dept_ID: blank, non-numeric or zero input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -166,7 +166,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Category_ID"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -185,7 +185,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     
         ' These are the same guards as Dept_ID: blank, non-numeric or zero input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -203,7 +203,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Item_ID"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -222,7 +222,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     
         ' These are the same guards as Dept_ID: blank, non-numeric or zero input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Part_ID",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Part_ID",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -240,7 +240,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Part_ID"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -260,7 +260,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' These are the same guards as Dept_ID: blank, non-numeric or zero input adds nothing.
         ' Vendor_ID 0 cannot be selected through Equals.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_ID",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -278,7 +278,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Vendor_ID"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -298,7 +298,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' The value is matched as the caller typed it, spaces included. Only whitespace-only or
         ' Nothing input is dropped.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -326,7 +326,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -340,13 +340,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("VendorPartNo",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("VendorPartNo",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("VendorPartNo",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("VendorPartNo",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -359,7 +359,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "VendorPartNo"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -377,7 +377,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -405,7 +405,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -418,13 +418,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Vendor_Name_TX",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Vendor_Name_TX",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Vendor_Name_TX",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Vendor_Name_TX",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -433,7 +433,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Vendor_Name_TX"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -451,7 +451,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Category_Name_Equals(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -479,7 +479,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Category_Name_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -492,13 +492,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Category_Name",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Category_Name",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Category_Name",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Category_Name",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -507,7 +507,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Category_Name"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -525,7 +525,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Mfg_Equals(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -553,7 +553,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Mfg_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -566,13 +566,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Mfg",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Mfg",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Mfg",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Mfg",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -581,7 +581,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Mfg"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -599,7 +599,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_TX", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -627,7 +627,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_TX", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -640,13 +640,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Size_TX",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_TX",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Size_TX",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Size_TX",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Size_TX",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_TX",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -655,7 +655,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Size_TX"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -675,7 +675,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' Ref_Unit_CD goes through the same numeric guards as the ID columns. A non-numeric code
         ' is skipped silently, and a code of zero can never be matched by Equals.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Ref_Unit_CD",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Unit_CD",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -693,7 +693,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Ref_Unit_CD"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -714,7 +714,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' with no sales. GreaterThan "0" does add a criterion and keeps items that sold at least
         ' something.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("QuantitySold",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("QuantitySold",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -734,7 +734,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "QuantitySold"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -752,7 +752,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -780,7 +780,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -793,13 +793,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Unit_Name_TX",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_Name_TX",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Unit_Name_TX",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Unit_Name_TX",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Unit_Name_TX",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -808,7 +808,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Unit_Name_TX"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -826,7 +826,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Item_Name_TX_Equals(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Name_TX", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -854,7 +854,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Item_Name_TX_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Name_TX", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Item_Name_TX", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -867,13 +867,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Item_Name_TX",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Name_TX",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Item_Name_TX",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Item_Name_TX",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Item_Name_TX",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Name_TX",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -882,7 +882,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Item_Name_TX"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -900,7 +900,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -928,7 +928,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -941,13 +941,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Style_TX",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Style_TX",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Style_TX",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Style_TX",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Style_TX",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Style_TX",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -956,7 +956,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Style_TX"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -976,7 +976,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' Barcodes are passed with the String type name and no numeric check, so leading zeros in
         ' the input are kept as typed.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Upc_TX", value , "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Upc_TX", value , "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1004,7 +1004,7 @@ Public Class V_VendorOrderFormReportQueryHelper
     Public Sub SetWhere_Upc_TX_EqualsNoCase(ByVal value As String)
     
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Upc_TX", value , "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Upc_TX", value , "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1017,13 +1017,13 @@ Public Class V_VendorOrderFormReportQueryHelper
             ' An empty option takes this case-sensitive Equals branch, as in
             ' SetWhere_Department_Name.
             Case "E", ""
-                m_DataQuery.AddCriteria("Upc_TX",  value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Upc_TX",  value, "String", GalriVik.DataqueryOps._Equals)
             Case "SW"
                 m_DataQuery.AddCriteria("Upc_TX",  value, "String", GalriVik.DataqueryOps.StartsWith, True)
             Case "EW"
                 m_DataQuery.AddCriteria("Upc_TX",  value, "String", GalriVik.DataqueryOps.EndsWith, True)
             Case "ENC", ""
-                m_DataQuery.AddCriteria("Upc_TX",  value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Upc_TX",  value, "String", GalriVik.DataqueryOps._Equals, True)
         End Select
        End If
     End Sub
@@ -1036,7 +1036,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Upc_TX"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If
@@ -1057,7 +1057,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         ' The same zero rule applies: "0" adds nothing, so this cannot select items with nothing
         ' on hand. "2.5" passes IsNumeric and adds Inven_Qty = 2.5.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inven_Qty",CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inven_Qty",CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1077,7 +1077,7 @@ Public Class V_VendorOrderFormReportQueryHelper
         If values.Count > 0 Then
             With Me.DataQuery.NewQueryCriteria
             .colname = "Inven_Qty"
-            .op = GalriVik.DataqueryOps.IN
+            .op = GalriVik.DataqueryOps.InQuery
             .StaticInValues = values 
    End With 
         End If

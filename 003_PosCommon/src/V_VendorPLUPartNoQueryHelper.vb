@@ -19,7 +19,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             qc = MyBase.DataQuery.NewQueryCriteria
             qc.colname = "VendorPartNo"
-            qc.op = GalriVik.DataqueryOps.IN_StaticList
+            qc.op = GalriVik.DataqueryOps.InQuery
             ' While the text is still just this opening quote, no separator is added. Example:
             ' {"A12", "O'Neil"} gives 'A12','O''Neil'.
             tmpStr = "'"
@@ -44,7 +44,7 @@ Inherits GalriVik.BaseQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
 			' CDec turns the text into a Decimal, which matches the "Decimal" type name passed
 			' with it.
-			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -65,7 +65,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			qc = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Item_ID"
-			qc.op = GalriVik.DataqueryOps.IN_StaticList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -83,19 +83,19 @@ Inherits GalriVik.BaseQueryHelper
 		' The blank check uses the trimmed text, but the value is passed untrimmed, so " abc " is
 		' matched with its spaces.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.LikeStart_LikeEnd, True)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_PLU_TX_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' Starts-with matching uses LikeEnd, the same operator the "SW" option uses in
 			' SetWhere_PLU_TX.
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.LikeEnd , True)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Startswith , True)
 		End If
 	End Sub
 	Public Sub SetWhere_PLU_TX_EndsWith(ByVal value As String)
@@ -106,7 +106,7 @@ Inherits GalriVik.BaseQueryHelper
 	Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' This differs from SetWhere_PLU_TX_Equals only by the trailing True argument.
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -116,15 +116,15 @@ Inherits GalriVik.BaseQueryHelper
 	Public Sub SetWhere_PLU_TX(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.LikeStart_LikeEnd, True)
+				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualsTo)
+				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.LikeEnd, True)
+				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+				m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -133,7 +133,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			qc = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "PLU_TX"
-			qc.op = GalriVik.DataqueryOps.IN_StaticList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -145,7 +145,7 @@ Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Part_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+			m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Part_ID_GreaterThan(ByVal value As String)
@@ -158,7 +158,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			qc = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Part_ID"
-			qc.op = GalriVik.DataqueryOps.IN_StaticList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -170,17 +170,17 @@ Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EqualsTo)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.LikeStart_LikeEnd, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_VendorPartNo_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.LikeEnd , True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Startswith , True)
 		End If
 	End Sub
 	Public Sub SetWhere_VendorPartNo_EndsWith(ByVal value As String)
@@ -190,7 +190,7 @@ Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -200,15 +200,15 @@ Inherits GalriVik.BaseQueryHelper
 	Public Sub SetWhere_VendorPartNo(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.LikeStart_LikeEnd, True)
+				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EqualsTo)
+				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.LikeEnd, True)
+				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+				m_DataQuery.AddCriteria("VendorPartNo", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -217,7 +217,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			qc = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "VendorPartNo"
-			qc.op = GalriVik.DataqueryOps.IN_StaticList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -229,7 +229,7 @@ Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Vendor_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+			m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Vendor_ID_GreaterThan(ByVal value As String)
@@ -242,7 +242,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			qc = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Vendor_ID"
-			qc.op = GalriVik.DataqueryOps.IN_StaticList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -254,7 +254,7 @@ Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Store_Catalog_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso value <> 0 Then
-			m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+			m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Store_Catalog_ID_GreaterThan(ByVal value As String)
@@ -267,7 +267,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			qc = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Store_Catalog_ID"
-			qc.op = GalriVik.DataqueryOps.IN_StaticList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub
@@ -279,17 +279,17 @@ Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LikeStart_LikeEnd, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_StartsWith(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LikeEnd , True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith , True)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_EndsWith(ByVal value As String)
@@ -299,7 +299,7 @@ Inherits GalriVik.BaseQueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -308,15 +308,15 @@ Inherits GalriVik.BaseQueryHelper
 	Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			If QueryOption = "C" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LikeStart_LikeEnd, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.LikeEnd, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Startswith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -325,7 +325,7 @@ Inherits GalriVik.BaseQueryHelper
 		If values.Count > 0 Then
 			qc = MyBase.DataQuery.NewQueryCriteria
 			qc.colname = "Activ_YN"
-			qc.op = GalriVik.DataqueryOps.IN_StaticList
+			qc.op = GalriVik.DataqueryOps.InQuery
 			qc.StaticInValues = values
 		End If
 	End Sub

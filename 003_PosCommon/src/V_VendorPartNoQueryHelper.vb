@@ -24,14 +24,14 @@ Public Class V_VendorPartNoQueryHelper
         ' with New and reach the query only through this criterion's NameSubQueryCriteria.
         Dim QueryCriteriaItem As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         QueryCriteriaItem.colname = "Item_ID"
-        QueryCriteriaItem.op = DataqueryOps.In
+        QueryCriteriaItem.op = DataqueryOps.InQuery
         ' Item_ID is matched against the Item_ID column of V_Warehouse_Inventory. The sub-criteria
         ' added below narrow which inventory rows the subquery returns.
         QueryCriteriaItem.NamedSubQuery = "Select Item_ID from V_Warehouse_Inventory"
 
         Dim QueryCriteriaWarehouse As New DataQueryCriteria
         QueryCriteriaWarehouse.colname = "Warehouse_ID"
-        QueryCriteriaWarehouse.op = DataqueryOps.Equal
+        QueryCriteriaWarehouse.op = DataqueryOps._Equals
         ' Only inventory rows for the requested warehouse are counted.
         QueryCriteriaWarehouse.value = Warehouse_ID
         QueryCriteriaItem.NameSubQueryCriteria.Add(QueryCriteriaWarehouse)
@@ -61,7 +61,7 @@ Public Class V_VendorPartNoQueryHelper
 
         Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
         mCriteria.colname = "Item_ID"
-        mCriteria.op = DataqueryOps.In
+        mCriteria.op = DataqueryOps.InQuery
 
         Dim strIDlist As String = String.Empty
         For Each strID As String In values
@@ -97,7 +97,7 @@ Public Class V_VendorPartNoQueryHelper
                     If value <> 0 Then
                         ' The value is passed as a converted Decimal. The GreaterThan methods pass
                         ' the string unconverted.
-                        Me.m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -125,7 +125,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Part_ID"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -146,7 +146,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_VendorPartNo_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -182,7 +182,7 @@ Public Class V_VendorPartNoQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 ' This method differs from SetWhere_VendorPartNo_Equals only by the True passed as
                 ' the last argument.
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -196,13 +196,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -211,7 +211,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "VendorPartNo"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -233,7 +233,7 @@ Public Class V_VendorPartNoQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -261,7 +261,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Item_ID"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -282,7 +282,7 @@ Public Class V_VendorPartNoQueryHelper
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsNumeric(value) Then
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -303,7 +303,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Vendor_ID"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -323,7 +323,7 @@ Public Class V_VendorPartNoQueryHelper
                     ' A quantity of zero is skipped here, so Equals cannot find rows whose
                     ' Min_Qty_NR is exactly 0.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -345,7 +345,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Min_Qty_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -364,7 +364,7 @@ Public Class V_VendorPartNoQueryHelper
                 If IsNumeric(value) Then
                     ' As with Min_Qty_NR, a zero order quantity cannot be matched through Equals.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -385,7 +385,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Order_Qty_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -404,7 +404,7 @@ Public Class V_VendorPartNoQueryHelper
                 If IsDate(value) Then
                     ' TruncDate is not set here, unlike SetWhere_Creat_DT_DateTrunc, so the parsed
                     ' value, including any time part, is the comparison value.
-                    Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -444,7 +444,7 @@ Public Class V_VendorPartNoQueryHelper
                 Dim CriteriaDate As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                 CriteriaDate.colname = "Creat_DT"
                 CriteriaDate.value = CDate(StartValue)
-                CriteriaDate.op = DataqueryOps.Equal
+                CriteriaDate.op = DataqueryOps._Equals
                 ' The single-date fallback honours TruncDateField in the same way as the Between
                 ' branch.
                 CriteriaDate.TruncDate = TruncDateField
@@ -466,7 +466,7 @@ Public Class V_VendorPartNoQueryHelper
                     Dim mCriteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     mCriteria.colname = "Creat_DT"
                     mCriteria.value = CDate(value)
-                    mCriteria.op = DataqueryOps.Equal
+                    mCriteria.op = DataqueryOps._Equals
                     mCriteria.TruncDate = True
                     mCriteria.DataType = "DateTime"
                 End If
@@ -507,7 +507,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -539,7 +539,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -553,13 +553,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -571,7 +571,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Creat_BY"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -592,7 +592,7 @@ Public Class V_VendorPartNoQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
                 If IsDate(value) Then
-                    Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -625,7 +625,7 @@ Public Class V_VendorPartNoQueryHelper
                 Dim CriteriaDate As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                 CriteriaDate.colname = "Mod_DT"
                 CriteriaDate.value = CDate(StartValue)
-                CriteriaDate.op = DataqueryOps.Equal
+                CriteriaDate.op = DataqueryOps._Equals
                 CriteriaDate.TruncDate = TruncDateField
                 CriteriaDate.DataType = "DateTime"
             End If
@@ -644,7 +644,7 @@ Public Class V_VendorPartNoQueryHelper
                     Dim mCriteria As DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria()
                     mCriteria.colname = "Mod_DT"
                     mCriteria.value = CDate(value)
-                    mCriteria.op = DataqueryOps.Equal
+                    mCriteria.op = DataqueryOps._Equals
                     mCriteria.TruncDate = True
                     mCriteria.DataType = "DateTime"
                 End If
@@ -674,7 +674,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -706,7 +706,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -720,13 +720,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -735,7 +735,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Mod_BY"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -755,7 +755,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -787,7 +787,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -801,13 +801,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -816,7 +816,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Activ_YN"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -832,7 +832,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Order_YN_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -864,7 +864,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Order_YN_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -877,13 +877,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -892,7 +892,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Order_YN"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -908,7 +908,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -940,7 +940,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -953,13 +953,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -968,7 +968,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Vendor_Name_TX"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -984,7 +984,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_PO_Description_TX_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1016,7 +1016,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_PO_Description_TX_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1029,13 +1029,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1044,7 +1044,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Vendor_PO_Description_TX"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1064,7 +1064,7 @@ Public Class V_VendorPartNoQueryHelper
                     ' Zero is skipped as in the other numeric Equals methods, so a cost of exactly
                     ' 0 cannot be matched here.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1087,7 +1087,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Cost_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1107,7 +1107,7 @@ Public Class V_VendorPartNoQueryHelper
                     If value <> 0 Then
                         ' Same zero rule as SetWhere_Part_ID_Equals: "0" adds no Order_Item_ID
                         ' criterion.
-                        Me.m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1128,7 +1128,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Order_Item_ID"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1148,7 +1148,7 @@ Public Class V_VendorPartNoQueryHelper
                     ' A zero extra cost is skipped, so this method cannot match rows whose
                     ' Extra_Cost_NR is 0.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1169,7 +1169,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Extra_Cost_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1189,7 +1189,7 @@ Public Class V_VendorPartNoQueryHelper
                     ' A zero freight cost is skipped, so this method cannot match rows whose
                     ' Freight_Cost_NR is 0.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1210,7 +1210,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Freight_Cost_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1230,7 +1230,7 @@ Public Class V_VendorPartNoQueryHelper
                     ' A zero discount is skipped, so rows without a discount cannot be matched
                     ' through Equals.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1251,7 +1251,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Cost_Discount_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1270,7 +1270,7 @@ Public Class V_VendorPartNoQueryHelper
                 If IsNumeric(value) Then
                     ' Same zero rule: a suggested price of 0 adds no criterion.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1291,7 +1291,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Sugg_Price_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1311,7 +1311,7 @@ Public Class V_VendorPartNoQueryHelper
                     ' Same zero rule: a suggested margin of 0 adds no criterion, so only a
                     ' non-zero margin can be matched exactly.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1333,7 +1333,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Sugg_Margin_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1349,7 +1349,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Default_Vendor_YN_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1381,7 +1381,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1394,13 +1394,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1409,7 +1409,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Default_Vendor_YN"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1428,7 +1428,7 @@ Public Class V_VendorPartNoQueryHelper
                 If IsNumeric(value) Then
                     ' A zero case cost is skipped, as with the other cost fields.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Case_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1449,7 +1449,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Case_Cost_NR"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1465,7 +1465,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_Unit_TX_Equals(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps.Equal)
+                Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1497,7 +1497,7 @@ Public Class V_VendorPartNoQueryHelper
     Public Sub SetWhere_Vendor_Unit_TX_EqualsNoCase(value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim()) Then
-                Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps.Equal, True)
+                Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1510,13 +1510,13 @@ Public Class V_VendorPartNoQueryHelper
                 If QueryOption = "C" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps.Contains, True)
                 ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps.Equal)
+                    Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps._Equals)
                 ElseIf QueryOption = "SW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps.StartsWith, True)
                 ElseIf QueryOption = "EW" Then
                     Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps.EndsWith, True)
                 ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                    Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps.Equal, True)
+                    Me.m_DataQuery.AddCriteria("Vendor_Unit_TX", value, "String", DataqueryOps._Equals, True)
                 End If
             End If
         End If
@@ -1525,7 +1525,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Vendor_Unit_TX"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub
@@ -1545,7 +1545,7 @@ Public Class V_VendorPartNoQueryHelper
                     ' Same zero rule as SetWhere_Part_ID_Equals: "0" adds no Store_Catalog_ID
                     ' criterion.
                     If value <> 0 Then
-                        Me.m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.Equal)
+                        Me.m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1570,7 +1570,7 @@ Public Class V_VendorPartNoQueryHelper
         If values.Count > 0 Then
             Dim mCriteria As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
             mCriteria.colname = "Store_Catalog_ID"
-            mCriteria.op = DataqueryOps.In
+            mCriteria.op = DataqueryOps.InQuery
             mCriteria.StaticInValues = values
         End If
     End Sub

@@ -24,7 +24,7 @@ Public Class V_Vendor_ContactQueryHelper
             ' IsNumeric and CDbl accept numbers larger than Decimal can hold, such as "1E+30", and
             ' CDec throws OverflowException on them, so callers must keep the input within Decimal
             ' range.
-            m_DataQuery.AddCriteria("Contact_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Contact_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -52,7 +52,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Contact_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             ' The list entries stay strings even though the column is numeric. They are not
             ' checked with IsNumeric, and zero is not dropped as it is in Equals.
             c.StaticInValues = values
@@ -83,7 +83,7 @@ Public Class V_Vendor_ContactQueryHelper
         ' Nothing is tested before Trim, and IsNumeric before CDbl, so bad text is skipped instead
         ' of throwing.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -105,7 +105,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "Vendor_ID"
             ' The entries are passed as strings with no numeric check and no DataType set.
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -131,7 +131,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cust_ID_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cust_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -153,7 +153,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Cust_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -179,7 +179,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_User_ID_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("User_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -201,7 +201,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "User_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -229,7 +229,7 @@ Public Class V_Vendor_ContactQueryHelper
         ' Whitespace-only input adds nothing. Any other input is passed untrimmed, so " abc" is
         ' compared with its leading space.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -267,7 +267,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Contact_Name_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Contact_Name_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -288,7 +288,7 @@ Public Class V_Vendor_ContactQueryHelper
                 ' This branch is reached for "E", for an empty QueryOption and for Nothing,
                 ' because the VB string "=" treats Nothing as equal to an empty string. With no
                 ' fifth argument the match keeps the default case rule.
-                m_DataQuery.AddCriteria("Contact_Name_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Contact_Name_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' "SW" selects starts with.
                 m_DataQuery.AddCriteria("Contact_Name_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
@@ -297,7 +297,7 @@ Public Class V_Vendor_ContactQueryHelper
                 m_DataQuery.AddCriteria("Contact_Name_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
                 ' "ENC" picks this equals with the case-insensitive flag.
-                m_DataQuery.AddCriteria("Contact_Name_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Contact_Name_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -314,7 +314,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Contact_Name_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -340,7 +340,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Notes_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -377,7 +377,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -392,13 +392,13 @@ Public Class V_Vendor_ContactQueryHelper
                 m_DataQuery.AddCriteria("Notes_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", empty or Nothing. No fifth argument is passed.
-                m_DataQuery.AddCriteria("Notes_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Notes_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Notes_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Notes_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Notes_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Notes_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -414,7 +414,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Notes_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -442,7 +442,7 @@ Public Class V_Vendor_ContactQueryHelper
         ' Whitespace-only input adds nothing. Other input is passed untrimmed, so a pasted address
         ' with a trailing space keeps it.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -479,7 +479,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Email_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Email_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -493,13 +493,13 @@ Public Class V_Vendor_ContactQueryHelper
                 m_DataQuery.AddCriteria("Email_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
                 ' Reached for "E", empty or Nothing, with the default case rule.
-                m_DataQuery.AddCriteria("Email_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Email_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Email_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Email_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Email_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Email_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -515,7 +515,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Email_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -540,7 +540,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -577,7 +577,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Web_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -590,13 +590,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Web_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Web_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Web_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Web_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -612,7 +612,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Web_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -642,7 +642,7 @@ Public Class V_Vendor_ContactQueryHelper
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
             ' A date-only string converts to midnight of that day. No TruncDate is set here,
             ' unlike in DateTrunc.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -671,7 +671,7 @@ Public Class V_Vendor_ContactQueryHelper
                 ' start is later than the end.
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 ' In this overload the caller chooses TruncDate. The two-argument overload always
                 ' passes True.
                 c.TruncDate = TruncDateField
@@ -683,7 +683,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "Creat_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -701,7 +701,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "Creat_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             ' Set to True whatever the input, which is what separates this helper from Equals.
             c.TruncDate = True
             c.DataType = "DateTime"
@@ -744,7 +744,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -780,7 +780,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -793,13 +793,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Creat_BY", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -815,7 +815,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Creat_BY"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -841,7 +841,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -865,7 +865,7 @@ Public Class V_Vendor_ContactQueryHelper
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 ' In this overload the caller chooses TruncDate.
                 c.TruncDate = TruncDateField
 
@@ -875,7 +875,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "Mod_DT"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -891,7 +891,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "Mod_DT"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -932,7 +932,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -968,7 +968,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -980,13 +980,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Mod_BY", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -1002,7 +1002,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Mod_BY"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -1028,7 +1028,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1065,7 +1065,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -1078,13 +1078,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Activ_YN", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -1100,7 +1100,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Activ_YN"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -1127,7 +1127,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown13_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1163,7 +1163,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown13_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomDropdown13", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -1176,13 +1176,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown13", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown13", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown13", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown13", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown13", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown13", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomDropdown13", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -1199,7 +1199,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomDropdown13"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -1224,7 +1224,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown14_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1251,7 +1251,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown14_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomDropdown14", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -1263,13 +1263,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown14", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown14", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown14", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown14", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown14", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown14", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomDropdown14", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -1285,7 +1285,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomDropdown14"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -1304,7 +1304,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDate15_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("lblCustomDate15", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDate15", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1328,7 +1328,7 @@ Public Class V_Vendor_ContactQueryHelper
                 c.colname = "lblCustomDate15"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
 
             ElseIf (IsDate(StartValue)) Then
@@ -1336,7 +1336,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "lblCustomDate15"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -1352,7 +1352,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "lblCustomDate15"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -1386,7 +1386,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDate16_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("lblCustomDate16", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDate16", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1408,7 +1408,7 @@ Public Class V_Vendor_ContactQueryHelper
                 c.colname = "lblCustomDate16"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
 
             ElseIf (IsDate(StartValue)) Then
@@ -1416,7 +1416,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "lblCustomDate16"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -1432,7 +1432,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "lblCustomDate16"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -1463,7 +1463,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown17_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1487,7 +1487,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown17_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomDropdown17", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -1500,13 +1500,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown17", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown17", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown17", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown17", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown17", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown17", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomDropdown17", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -1522,7 +1522,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomDropdown17"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -1541,7 +1541,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDate18_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("lblCustomDate18", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDate18", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1563,7 +1563,7 @@ Public Class V_Vendor_ContactQueryHelper
                 c.colname = "lblCustomDate18"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
 
             ElseIf (IsDate(StartValue)) Then
@@ -1571,7 +1571,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "lblCustomDate18"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -1587,7 +1587,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "lblCustomDate18"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -1615,7 +1615,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDate19_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("lblCustomDate19", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDate19", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1638,7 +1638,7 @@ Public Class V_Vendor_ContactQueryHelper
                 c.colname = "lblCustomDate19"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
 
             ElseIf (IsDate(StartValue)) Then
@@ -1646,7 +1646,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "lblCustomDate19"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -1662,7 +1662,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "lblCustomDate19"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -1690,7 +1690,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDate20_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("lblCustomDate20", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDate20", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1712,7 +1712,7 @@ Public Class V_Vendor_ContactQueryHelper
                 c.colname = "lblCustomDate20"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
 
             ElseIf (IsDate(StartValue)) Then
@@ -1720,7 +1720,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "lblCustomDate20"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -1736,7 +1736,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "lblCustomDate20"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -1764,7 +1764,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomText21_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1788,7 +1788,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomText21_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomText21", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -1800,13 +1800,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomText21", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomText21", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomText21", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomText21", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomText21", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomText21", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomText21", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -1819,7 +1819,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomText21"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -1838,7 +1838,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDate22_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value)) Then
-            m_DataQuery.AddCriteria("lblCustomDate22", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDate22", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1860,7 +1860,7 @@ Public Class V_Vendor_ContactQueryHelper
                 c.colname = "lblCustomDate22"
                 c.value = CDate(StartValue)
                 c.Endvalue = CDate(EndValue)
-                c.op = DataqueryOps.BetweenTwoValues
+                c.op = DataqueryOps.Between
                 c.TruncDate = TruncDateField
 
             ElseIf (IsDate(StartValue)) Then
@@ -1868,7 +1868,7 @@ Public Class V_Vendor_ContactQueryHelper
 
                 c.colname = "lblCustomDate22"
                 c.value = CDate(StartValue)
-                c.op = DataqueryOps.Equals
+                c.op = DataqueryOps._Equals
                 c.TruncDate = TruncDateField
                 c.DataType = "DateTime"
             End If
@@ -1884,7 +1884,7 @@ Public Class V_Vendor_ContactQueryHelper
 
             c.colname = "lblCustomDate22"
             c.value = CDate(value)
-            c.op = DataqueryOps.Equals
+            c.op = DataqueryOps._Equals
             c.TruncDate = True
             c.DataType = "DateTime"
 
@@ -1912,7 +1912,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomText23_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1936,7 +1936,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomText23_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomText23", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -1948,13 +1948,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomText23", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomText23", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomText23", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomText23", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomText23", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomText23", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomText23", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -1967,7 +1967,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomText23"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -1987,7 +1987,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomBool24_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2015,7 +2015,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomBool24_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomBool24", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2028,13 +2028,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomBool24", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomBool24", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomBool24", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomBool24", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomBool24", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomBool24", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomBool24", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2050,7 +2050,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomBool24"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2069,7 +2069,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomBool25_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2093,7 +2093,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomBool25_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomBool25", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2105,13 +2105,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomBool25", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomBool25", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomBool25", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomBool25", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomBool25", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomBool25", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomBool25", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2124,7 +2124,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomBool25"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2143,7 +2143,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomBool26_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2167,7 +2167,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomBool26_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomBool26", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2179,13 +2179,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomBool26", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomBool26", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomBool26", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomBool26", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomBool26", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomBool26", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomBool26", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2198,7 +2198,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomBool26"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2217,7 +2217,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown27_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2241,7 +2241,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown27_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomDropdown27", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2253,13 +2253,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown27", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown27", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown27", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown27", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown27", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown27", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomDropdown27", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2272,7 +2272,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomDropdown27"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2291,7 +2291,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_lblCustomDropdown28_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2315,7 +2315,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_lblCustomDropdown28_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("lblCustomDropdown28", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2327,13 +2327,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown28", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown28", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("lblCustomDropdown28", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown28", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("lblCustomDropdown28", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("lblCustomDropdown28", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("lblCustomDropdown28", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2346,7 +2346,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "lblCustomDropdown28"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2366,7 +2366,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2394,7 +2394,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2406,13 +2406,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Address_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2425,7 +2425,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Address_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2445,7 +2445,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2469,7 +2469,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2481,13 +2481,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("City_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2500,7 +2500,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "City_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2520,7 +2520,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_State_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2544,7 +2544,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2556,13 +2556,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("State_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2575,7 +2575,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "State_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2595,7 +2595,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2622,7 +2622,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2634,13 +2634,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Zip_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2653,7 +2653,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Zip_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2672,7 +2672,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2696,7 +2696,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2708,13 +2708,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Country_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2727,7 +2727,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Country_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2746,7 +2746,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Address_CD_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2770,7 +2770,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Ref_Address_CD_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Ref_Address_CD", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2782,13 +2782,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Ref_Address_CD", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2801,7 +2801,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Ref_Address_CD"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2823,7 +2823,7 @@ Public Class V_Vendor_ContactQueryHelper
         ' Nothing is tested before Trim, and IsNumeric before CDbl, so bad text is skipped without
         ' an exception.
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0) Then
-            m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2845,7 +2845,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Address_ID"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2868,7 +2868,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Home_Phone_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2896,7 +2896,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Home_Phone_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Home_Phone", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2908,13 +2908,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Home_Phone", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Home_Phone", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Home_Phone", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Home_Phone", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Home_Phone", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Home_Phone", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Home_Phone", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -2927,7 +2927,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Home_Phone"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -2946,7 +2946,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Home_Extension_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2970,7 +2970,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Home_Extension_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Home_Extension_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -2982,13 +2982,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Home_Extension_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Home_Extension_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Home_Extension_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Home_Extension_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Home_Extension_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Home_Extension_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Home_Extension_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -3001,7 +3001,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Home_Extension_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -3020,7 +3020,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cell_Phone_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3047,7 +3047,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Cell_Phone_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Cell_Phone", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -3059,13 +3059,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cell_Phone", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Cell_Phone", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cell_Phone", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cell_Phone", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cell_Phone", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Cell_Phone", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Cell_Phone", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -3078,7 +3078,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Cell_Phone"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -3097,7 +3097,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Cell_Extension_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3121,7 +3121,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Cell_Extension_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Cell_Extension_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -3133,13 +3133,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Cell_Extension_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Cell_Extension_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Cell_Extension_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Cell_Extension_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Cell_Extension_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Cell_Extension_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Cell_Extension_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -3152,7 +3152,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Cell_Extension_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -3171,7 +3171,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fax_Phone_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3195,7 +3195,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Fax_Phone_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Fax_Phone", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -3207,13 +3207,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fax_Phone", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Fax_Phone", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fax_Phone", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fax_Phone", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fax_Phone", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Fax_Phone", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Fax_Phone", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -3226,7 +3226,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Fax_Phone"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 
@@ -3245,7 +3245,7 @@ Public Class V_Vendor_ContactQueryHelper
     ''' </summary>
     Public Sub SetWhere_Fax_Extension_TX_Equals(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -3269,7 +3269,7 @@ Public Class V_Vendor_ContactQueryHelper
 
     Public Sub SetWhere_Fax_Extension_TX_EqualsNoCase(ByVal value As String)
         If (value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim)) Then
-            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+            m_DataQuery.AddCriteria("Fax_Extension_TX", value, "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
         End If
     End Sub
 
@@ -3281,13 +3281,13 @@ Public Class V_Vendor_ContactQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fax_Extension_TX", [value], "String", DataqueryOps.Contains, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Fax_Extension_TX", [value], "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fax_Extension_TX", [value], "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fax_Extension_TX", [value], "String", DataqueryOps.StartsWith, True) 'use True to force case insensitive comparison
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fax_Extension_TX", [value], "String", DataqueryOps.EndsWith, True) 'use True to force case insensitive comparison
             ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Fax_Extension_TX", [value], "String", DataqueryOps.Equals, True) 'use True to force case insensitive comparison
+                m_DataQuery.AddCriteria("Fax_Extension_TX", [value], "String", DataqueryOps._Equals, True) 'use True to force case insensitive comparison
 
             End If
 
@@ -3304,7 +3304,7 @@ Public Class V_Vendor_ContactQueryHelper
             Dim c As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
 
             c.colname = "Fax_Extension_TX"
-            c.op = DataqueryOps.InList
+            c.op = DataqueryOps.InQuery
             c.StaticInValues = values
         End If
 

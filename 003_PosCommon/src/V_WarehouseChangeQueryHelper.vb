@@ -20,7 +20,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         Dim CritItem_ID As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         CritItem_ID.colname = "Item_ID"
-        CritItem_ID.op = DataqueryOps.In
+        CritItem_ID.op = DataqueryOps.InQuery
 
         ' The IN list comes from this sub-query. The criteria added to NameSubQueryCriteria below
         ' become its WHERE clause.
@@ -30,14 +30,14 @@ Public Class V_WarehouseChangeQueryHelper
         ' them out of the outer WHERE, which NewQueryCriteria criteria join.
         Dim Crit1 As New DataQueryCriteria
         Crit1.colname = "Vendor_ID"
-        Crit1.op = DataqueryOps.EqualTo
+        Crit1.op = DataqueryOps._Equals
         Crit1.value = Vendor_ID
         CritItem_ID.NameSubQueryCriteria.Add(Crit1)
 
         If Default_YN Then
             Dim Crit2 As New DataQueryCriteria
             Crit2.colname = "Default_Vendor_YN"
-            Crit2.op = DataqueryOps.EqualTo
+            Crit2.op = DataqueryOps._Equals
             Crit2.value = "Y"
             CritItem_ID.NameSubQueryCriteria.Add(Crit2)
         End If
@@ -47,7 +47,7 @@ Public Class V_WarehouseChangeQueryHelper
         ' qualifies an item.
         Dim activcrit As New DataQueryCriteria
         activcrit.colname = "Activ_YN"
-        activcrit.op = DataqueryOps.EqualTo
+        activcrit.op = DataqueryOps._Equals
         activcrit.value = "Y"
         CritItem_ID.NameSubQueryCriteria.Add(activcrit)
 
@@ -61,18 +61,18 @@ Public Class V_WarehouseChangeQueryHelper
         Dim Crit1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         Crit1.colname = "TransmitToScale_YN"
         Crit1.value = "Y"
-        Crit1.op = DataqueryOps.EqualTo
+        Crit1.op = DataqueryOps._Equals
         Crit1.StartParen = True
         ' The OR links this criterion to Crit2, and the AND on Crit2 links the bracketed pair to
         ' whatever follows.
-        Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+        Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         Dim Crit2 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         Crit2.colname = "TransmitToScale_YN"
         Crit2.value = "A"
-        Crit2.op = DataqueryOps.EqualTo
+        Crit2.op = DataqueryOps._Equals
         Crit2.EndParen = True
-        Crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+        Crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End Sub
     ''' <summary>
     ''' Keeps rows for the given warehouse plus rows with no warehouse at all. Unlike
@@ -84,9 +84,9 @@ Public Class V_WarehouseChangeQueryHelper
         Dim Crit1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         Crit1.colname = "Warehouse_ID"
         Crit1.value = value
-        Crit1.op = DataqueryOps.EqualTo
+        Crit1.op = DataqueryOps._Equals
         Crit1.StartParen = True
-        Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+        Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
         ' IsNull takes no value. Rows with a NULL Warehouse_ID are kept through this branch of the
         ' pair.
@@ -94,7 +94,7 @@ Public Class V_WarehouseChangeQueryHelper
         Crit2.colname = "Warehouse_ID"
         Crit2.op = DataqueryOps.IsNull
         Crit2.EndParen = True
-        Crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+        Crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
     End Sub
     ''' <summary>
     ''' Adds Style_TX criteria from free search text, and adds nothing when the text is Nothing or
@@ -113,7 +113,7 @@ Public Class V_WarehouseChangeQueryHelper
             ' term, and the percent sign stays in the text.
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 valuelist.Add(value.Substring(1, value.Length - 2))
-                DefaultOP = DataqueryOps.EqualTo
+                DefaultOP = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 valuelist.Add(value.Substring(1, value.Length - 1))
                 DefaultOP = DataqueryOps.EndsWith
@@ -153,7 +153,7 @@ Public Class V_WarehouseChangeQueryHelper
             Dim valuelist As List(Of String) = New List(Of String)
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 valuelist.Add(value.Substring(1, value.Length - 2))
-                DefaultOP = DataqueryOps.EqualTo
+                DefaultOP = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 valuelist.Add(value.Substring(1, value.Length - 1))
                 DefaultOP = DataqueryOps.EndsWith
@@ -170,14 +170,14 @@ Public Class V_WarehouseChangeQueryHelper
             For Each v As String In valuelist
                 Dim CritItem_ID1 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 CritItem_ID1.colname = "Item_ID"
-                CritItem_ID1.op = DataqueryOps.In
+                CritItem_ID1.op = DataqueryOps.InQuery
                 CritItem_ID1.NamedSubQuery = "Select Item_ID from UPC"
 
                 ' This StartParen and the EndParen on the VendorPartNo criterion must stay paired.
                 ' Without either one, the OR would bind to neighbouring criteria and return items
                 ' that match only part of the filter.
                 CritItem_ID1.StartParen = True
-                CritItem_ID1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+                CritItem_ID1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim Crit1 As New DataQueryCriteria
                 Crit1.colname = "UPC_TX"
@@ -193,18 +193,18 @@ Public Class V_WarehouseChangeQueryHelper
                 Dim activcrit1 As New DataQueryCriteria
                 activcrit1.colname = "Activ_YN"
                 activcrit1.value = "Y"
-                activcrit1.op = DataqueryOps.EqualTo
+                activcrit1.op = DataqueryOps._Equals
                 CritItem_ID1.NameSubQueryCriteria.Add(activcrit1)
 
                 Dim CritItem_ID As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 CritItem_ID.colname = "Item_ID"
-                CritItem_ID.op = DataqueryOps.In
+                CritItem_ID.op = DataqueryOps.InQuery
                 ' This is the second half of the pair. It has no StartParen of its own and closes
                 ' the group opened on CritItem_ID1.
                 CritItem_ID.NamedSubQuery = "Select Item_ID from VendorPartNo"
 
                 CritItem_ID.EndParen = True
-                CritItem_ID.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+                CritItem_ID.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
                 Dim Crit2 As New DataQueryCriteria
                 Crit2.colname = "VendorPartNo"
@@ -216,7 +216,7 @@ Public Class V_WarehouseChangeQueryHelper
                 Dim activcrit As New DataQueryCriteria
                 activcrit.colname = "Activ_YN"
                 activcrit.value = "Y"
-                activcrit.op = DataqueryOps.EqualTo
+                activcrit.op = DataqueryOps._Equals
                 CritItem_ID.NameSubQueryCriteria.Add(activcrit)
 
             Next
@@ -238,7 +238,7 @@ Public Class V_WarehouseChangeQueryHelper
             Dim valuelist As List(Of String) = New List(Of String)
             If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
                 valuelist.Add(value.Substring(1, value.Length - 2))
-                DefaultOP = DataqueryOps.EqualTo
+                DefaultOP = DataqueryOps._Equals
             ElseIf value.Trim.StartsWith("%") Then
                 valuelist.Add(value.Substring(1, value.Length - 1))
                 DefaultOP = DataqueryOps.EndsWith
@@ -260,13 +260,13 @@ Public Class V_WarehouseChangeQueryHelper
                 ' This opens the group for the term and crit3 closes it. The middle criterion
                 ' carries neither paren flag, only the OR that links it to crit3.
                 crit1.StartParen = True
-                crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+                crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim crit2 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 crit2.colname = "Style_TX"
                 crit2.value = v
                 crit2.op = DefaultOP
-                crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+                crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 
                 Dim crit3 As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
                 crit3.colname = "Desc_TX"
@@ -275,7 +275,7 @@ Public Class V_WarehouseChangeQueryHelper
                 ' The AND on the closing criterion joins this term's group to the next term's
                 ' group. With OR here instead, any single word would be enough to match.
                 crit3.EndParen = True
-                crit3.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+                crit3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
             Next
 
@@ -293,7 +293,7 @@ Public Class V_WarehouseChangeQueryHelper
 
             Dim CritItem_ID As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             CritItem_ID.colname = "Item_ID"
-            CritItem_ID.op = DataqueryOps.In
+            CritItem_ID.op = DataqueryOps.InQuery
 
             ' The IN list is built as text and placed in NamedSubQuery. Each entry is therefore
             ' parsed and written back out rather than copied, so only number text reaches the
@@ -315,7 +315,7 @@ Public Class V_WarehouseChangeQueryHelper
             CritItem_ID.NamedSubQuery = namedSubQuery
 
 
-            CritItem_ID.DataQueryCriteriaCondition = DataQueryCriteriaCondition.AND
+            CritItem_ID.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 
 
         End If
@@ -333,7 +333,7 @@ Public Class V_WarehouseChangeQueryHelper
             If CDbl(value) <> 0 Then
                 ' CDec keeps the compared value decimal. CDbl above is used only for the zero
                 ' test.
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -360,7 +360,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -384,7 +384,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -398,7 +398,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -407,7 +407,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -420,7 +420,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Desc_TX_Contains(ByVal value As String)
@@ -440,7 +440,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -453,7 +453,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -462,7 +462,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -475,7 +475,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
@@ -495,7 +495,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -508,7 +508,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -517,7 +517,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -527,7 +527,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Size_TX_Contains(ByVal value As String)
@@ -547,7 +547,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -560,7 +560,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -569,7 +569,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -585,7 +585,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -609,7 +609,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -625,7 +625,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ref_Item_CD_Contains(ByVal value As String)
@@ -645,7 +645,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -657,7 +657,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -666,7 +666,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -676,7 +676,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Image_Url_TX_Contains(ByVal value As String)
@@ -696,7 +696,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -708,7 +708,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -717,7 +717,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -731,7 +731,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Tax_YN_Contains(ByVal value As String)
@@ -751,7 +751,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -764,7 +764,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -773,7 +773,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -783,7 +783,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Fract_YN_Contains(ByVal value As String)
@@ -803,7 +803,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -815,7 +815,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -824,7 +824,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -834,7 +834,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_Contains(ByVal value As String)
@@ -854,7 +854,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -866,7 +866,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -875,7 +875,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -885,7 +885,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_Contains(ByVal value As String)
@@ -905,7 +905,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -917,7 +917,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -926,7 +926,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -936,7 +936,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_Contains(ByVal value As String)
@@ -956,7 +956,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -968,7 +968,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -977,7 +977,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -987,7 +987,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_Contains(ByVal value As String)
@@ -1007,7 +1007,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1019,7 +1019,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -1028,7 +1028,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1038,7 +1038,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Rain_Check_YN_Contains(ByVal value As String)
@@ -1058,7 +1058,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1070,7 +1070,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -1079,7 +1079,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1089,7 +1089,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -1109,7 +1109,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1121,7 +1121,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -1130,7 +1130,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1145,7 +1145,7 @@ Public Class V_WarehouseChangeQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1185,7 +1185,7 @@ Public Class V_WarehouseChangeQueryHelper
                 Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Crit.colname = "Creat_DT"
                 Crit.value = CDate(StartValue)
-                Crit.op = DataqueryOps.EqualTo
+                Crit.op = DataqueryOps._Equals
                 ' The fallback uses the same truncation flag as the range would have used.
                 Crit.TruncDate = TruncDateField
                 Crit.DataType = "DateTime"
@@ -1205,7 +1205,7 @@ Public Class V_WarehouseChangeQueryHelper
             Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Crit.colname = "Creat_DT"
             Crit.value = CDate(value)
-            Crit.op = DataqueryOps.EqualTo
+            Crit.op = DataqueryOps._Equals
             Crit.TruncDate = True
             Crit.DataType = "DateTime"
 
@@ -1226,7 +1226,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -1246,7 +1246,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1258,7 +1258,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
@@ -1267,7 +1267,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1281,7 +1281,7 @@ Public Class V_WarehouseChangeQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1315,7 +1315,7 @@ Public Class V_WarehouseChangeQueryHelper
                 Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Crit.colname = "Mod_DT"
                 Crit.value = CDate(StartValue)
-                Crit.op = DataqueryOps.EqualTo
+                Crit.op = DataqueryOps._Equals
                 Crit.TruncDate = TruncDateField
                 Crit.DataType = "DateTime"
 
@@ -1334,7 +1334,7 @@ Public Class V_WarehouseChangeQueryHelper
             Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Crit.colname = "Mod_DT"
             Crit.value = CDate(value)
-            Crit.op = DataqueryOps.EqualTo
+            Crit.op = DataqueryOps._Equals
             Crit.TruncDate = True
             Crit.DataType = "DateTime"
 
@@ -1356,7 +1356,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -1376,7 +1376,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1388,7 +1388,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -1397,7 +1397,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1411,7 +1411,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_UPC_TX_Contains(ByVal value As String)
@@ -1431,7 +1431,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1443,7 +1443,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1452,7 +1452,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1462,7 +1462,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Color_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Color_Contains(ByVal value As String)
@@ -1482,7 +1482,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1494,7 +1494,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.StartsWith, True)
@@ -1503,7 +1503,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1513,7 +1513,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_ItemType_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_ItemType_Contains(ByVal value As String)
@@ -1533,7 +1533,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_ItemType_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1545,7 +1545,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.StartsWith, True)
@@ -1554,7 +1554,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1568,7 +1568,7 @@ Public Class V_WarehouseChangeQueryHelper
     Public Sub SetWhere_Start_Time_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1601,7 +1601,7 @@ Public Class V_WarehouseChangeQueryHelper
                 Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Crit.colname = "Start_Time_DT"
                 Crit.value = CDate(StartValue)
-                Crit.op = DataqueryOps.EqualTo
+                Crit.op = DataqueryOps._Equals
                 Crit.TruncDate = TruncDateField
                 Crit.DataType = "DateTime"
 
@@ -1620,7 +1620,7 @@ Public Class V_WarehouseChangeQueryHelper
             Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Crit.colname = "Start_Time_DT"
             Crit.value = CDate(value)
-            Crit.op = DataqueryOps.EqualTo
+            Crit.op = DataqueryOps._Equals
             Crit.TruncDate = True
             Crit.DataType = "DateTime"
 
@@ -1644,7 +1644,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("NewPrice", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("NewPrice", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1668,7 +1668,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("PriceStore", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("PriceStore", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1684,7 +1684,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Custom_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Custom_Contains(ByVal value As String)
@@ -1704,7 +1704,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1716,7 +1716,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.StartsWith, True)
@@ -1725,7 +1725,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1741,7 +1741,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1762,7 +1762,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1778,7 +1778,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Unit_Name_TX_Contains(ByVal value As String)
@@ -1798,7 +1798,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1810,7 +1810,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -1819,7 +1819,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1834,7 +1834,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1856,7 +1856,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1874,7 +1874,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1892,7 +1892,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -1912,7 +1912,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_VendorPartNo_Contains(ByVal value As String)
@@ -1932,7 +1932,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -1944,7 +1944,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
@@ -1953,7 +1953,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -1967,7 +1967,7 @@ Public Class V_WarehouseChangeQueryHelper
     Public Sub SetWhere_Cost_Start_Time_DT_Equals(ByVal value As String)
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Cost_Start_Time_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Cost_Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -2000,7 +2000,7 @@ Public Class V_WarehouseChangeQueryHelper
                 Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Crit.colname = "Cost_Start_Time_DT"
                 Crit.value = CDate(StartValue)
-                Crit.op = DataqueryOps.EqualTo
+                Crit.op = DataqueryOps._Equals
                 Crit.TruncDate = TruncDateField
                 Crit.DataType = "DateTime"
 
@@ -2019,7 +2019,7 @@ Public Class V_WarehouseChangeQueryHelper
             Dim Crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Crit.colname = "Cost_Start_Time_DT"
             Crit.value = CDate(value)
-            Crit.op = DataqueryOps.EqualTo
+            Crit.op = DataqueryOps._Equals
             Crit.TruncDate = True
             Crit.DataType = "DateTime"
 
@@ -2043,7 +2043,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("NewCost", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("NewCost", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2064,7 +2064,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2085,7 +2085,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2106,7 +2106,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2122,7 +2122,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Discontinued_YN_Contains(ByVal value As String)
@@ -2142,7 +2142,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2154,7 +2154,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -2163,7 +2163,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2176,7 +2176,7 @@ Public Class V_WarehouseChangeQueryHelper
     ''' </summary>
     Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_Contains(ByVal value As String)
@@ -2196,7 +2196,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2208,7 +2208,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -2217,7 +2217,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2227,7 +2227,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(ByVal value As String)
@@ -2247,7 +2247,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2259,7 +2259,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -2268,7 +2268,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2278,7 +2278,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_Contains(ByVal value As String)
@@ -2298,7 +2298,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2310,7 +2310,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -2319,7 +2319,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2329,7 +2329,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
@@ -2349,7 +2349,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2361,7 +2361,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2370,7 +2370,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2380,7 +2380,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Override_Desc_YN_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Override_Desc_YN_Contains(ByVal value As String)
@@ -2400,7 +2400,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2412,7 +2412,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.StartsWith, True)
@@ -2421,7 +2421,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2431,7 +2431,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Scale_Desc_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Scale_Desc_TX_Contains(ByVal value As String)
@@ -2451,7 +2451,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2463,7 +2463,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2472,7 +2472,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2488,7 +2488,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2509,7 +2509,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2525,7 +2525,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Ingredients_TX_Contains(ByVal value As String)
@@ -2545,7 +2545,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2557,7 +2557,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2566,7 +2566,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2581,7 +2581,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2597,7 +2597,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_Contains(ByVal value As String)
@@ -2617,7 +2617,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2629,7 +2629,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2638,7 +2638,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2653,7 +2653,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2669,7 +2669,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Life_TX_Contains(ByVal value As String)
@@ -2689,7 +2689,7 @@ Public Class V_WarehouseChangeQueryHelper
     End Sub
     Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -2701,7 +2701,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Contains, True)
                 'SQL like '%value%'
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then 'Equals
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
                 'SQL = 'value'
             ElseIf QueryOption = "SW" Then 'StartsWith
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.StartsWith, True)
@@ -2710,7 +2710,7 @@ Public Class V_WarehouseChangeQueryHelper
                 m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EndsWith, True)
                 'SQL like '%value'
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then 'Equals NoCase
-                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
                 'SQL =* 'value'
             End If
         End If
@@ -2726,7 +2726,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Target_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2747,7 +2747,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2768,7 +2768,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Max_Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Max_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2790,7 +2790,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2811,7 +2811,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Min_Max_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Min_Max_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2833,7 +2833,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2857,7 +2857,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 
@@ -2878,7 +2878,7 @@ Public Class V_WarehouseChangeQueryHelper
 
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
 

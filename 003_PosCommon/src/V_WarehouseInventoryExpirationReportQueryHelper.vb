@@ -13,7 +13,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
         ' exact zero can't be searched this way. IsNumeric and CDec follow the current culture;
         ' with '.' as the decimal separator, "12.50" becomes 12.5D.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Amnt_Nr_GreaterThan(ByVal value As String)
@@ -32,7 +32,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcAmnt_Nr As GalriVik.DataQueryCriteria
             qcAmnt_Nr = DataQuery.NewQueryCriteria
             qcAmnt_Nr.colname = "Amnt_Nr"
-            qcAmnt_Nr.op = GalriVik.DataqueryOps.Inlist
+            qcAmnt_Nr.op = GalriVik.DataqueryOps.InQuery
             qcAmnt_Nr.StaticInValues = values
         End If
     End Sub
@@ -46,7 +46,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_amnt_available_Equals(ByVal value As String)
         ' Same rules as the Amnt_Nr methods above: zero or non-numeric input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("amnt_available", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("amnt_available", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_amnt_available_GreaterThan(ByVal value As String)
@@ -61,7 +61,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcamnt_available As GalriVik.DataQueryCriteria
             qcamnt_available = DataQuery.NewQueryCriteria
             qcamnt_available.colname = "amnt_available"
-            qcamnt_available.op = GalriVik.DataqueryOps.Inlist
+            qcamnt_available.op = GalriVik.DataqueryOps.InQuery
             qcamnt_available.StaticInValues = values
         End If
     End Sub
@@ -75,7 +75,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         ' Same rules as the Amnt_Nr methods: an ID of zero is treated as unset and adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
@@ -90,7 +90,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcDept_ID As GalriVik.DataQueryCriteria
             qcDept_ID = DataQuery.NewQueryCriteria
             qcDept_ID.colname = "Dept_ID"
-            qcDept_ID.op = GalriVik.DataqueryOps.Inlist
+            qcDept_ID.op = GalriVik.DataqueryOps.InQuery
             qcDept_ID.StaticInValues = values
         End If
     End Sub
@@ -105,7 +105,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
         ' Only the presence check trims. The untrimmed value is passed on, so " Bakery" is matched
         ' with its leading space.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Dept_Name_Tx_Contains(ByVal value As String)
@@ -127,7 +127,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
         ' Identical to _Equals except for the trailing True passed to AddCriteria. Contains,
         ' StartsWith and EndsWith always pass that flag.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Dept_Name_Tx(ByVal value As String, ByVal QueryOption As String)
@@ -139,13 +139,13 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -156,7 +156,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcDept_Name_Tx As GalriVik.DataQueryCriteria
             qcDept_Name_Tx = Me.DataQuery.NewQueryCriteria
             qcDept_Name_Tx.colname = "Dept_Name_Tx"
-            qcDept_Name_Tx.op = GalriVik.DataqueryOps.Inlist
+            qcDept_Name_Tx.op = GalriVik.DataqueryOps.InQuery
             qcDept_Name_Tx.StaticInValues = values
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
         ' Same rules as the Amnt_Nr methods: zero adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_ID_GreaterThan(ByVal value As String)
@@ -185,7 +185,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcWarehouse_ID As GalriVik.DataQueryCriteria
             qcWarehouse_ID = DataQuery.NewQueryCriteria
             qcWarehouse_ID.colname = "Warehouse_ID"
-            qcWarehouse_ID.op = GalriVik.DataqueryOps.Inlist
+            qcWarehouse_ID.op = GalriVik.DataqueryOps.InQuery
             qcWarehouse_ID.StaticInValues = values
         End If
     End Sub
@@ -199,7 +199,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         ' The value is passed untrimmed, and whitespace-only input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_Contains(ByVal value As String)
@@ -219,7 +219,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -229,13 +229,13 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -245,7 +245,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcWarehouse_Name_TX As GalriVik.DataQueryCriteria
             qcWarehouse_Name_TX = Me.DataQuery.NewQueryCriteria
             qcWarehouse_Name_TX.colname = "Warehouse_Name_TX"
-            qcWarehouse_Name_TX.op = GalriVik.DataqueryOps.Inlist
+            qcWarehouse_Name_TX.op = GalriVik.DataqueryOps.InQuery
             qcWarehouse_Name_TX.StaticInValues = values
         End If
     End Sub
@@ -259,7 +259,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         ' Same rules as the Amnt_Nr methods: zero adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
@@ -274,7 +274,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcCategory_ID As GalriVik.DataQueryCriteria
             qcCategory_ID = DataQuery.NewQueryCriteria
             qcCategory_ID.colname = "Category_ID"
-            qcCategory_ID.op = GalriVik.DataqueryOps.Inlist
+            qcCategory_ID.op = GalriVik.DataqueryOps.InQuery
             qcCategory_ID.StaticInValues = values
         End If
     End Sub
@@ -288,7 +288,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_catname_Equals(ByVal value As String)
         ' The value is passed untrimmed, and whitespace-only input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_catname_Contains(ByVal value As String)
@@ -308,7 +308,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     End Sub
     Public Sub SetWhere_catname_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_catname(ByVal value As String, ByVal QueryOption As String)
@@ -318,13 +318,13 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("catname", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -334,7 +334,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qccatname As GalriVik.DataQueryCriteria
             qccatname = Me.DataQuery.NewQueryCriteria
             qccatname.colname = "catname"
-            qccatname.op = GalriVik.DataqueryOps.Inlist
+            qccatname.op = GalriVik.DataqueryOps.InQuery
             qccatname.StaticInValues = values
         End If
     End Sub
@@ -348,7 +348,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         ' Same rules as the Amnt_Nr methods: zero adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
@@ -363,7 +363,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcSub_Category_ID As GalriVik.DataQueryCriteria
             qcSub_Category_ID = DataQuery.NewQueryCriteria
             qcSub_Category_ID.colname = "Sub_Category_ID"
-            qcSub_Category_ID.op = GalriVik.DataqueryOps.Inlist
+            qcSub_Category_ID.op = GalriVik.DataqueryOps.InQuery
             qcSub_Category_ID.StaticInValues = values
         End If
     End Sub
@@ -377,7 +377,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_subcatname_Equals(ByVal value As String)
         ' The value is passed untrimmed, and whitespace-only input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_subcatname_Contains(ByVal value As String)
@@ -397,7 +397,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     End Sub
     Public Sub SetWhere_subcatname_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_subcatname(ByVal value As String, ByVal QueryOption As String)
@@ -407,13 +407,13 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("subcatname", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -423,7 +423,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcsubcatname As GalriVik.DataQueryCriteria
             qcsubcatname = Me.DataQuery.NewQueryCriteria
             qcsubcatname.colname = "subcatname"
-            qcsubcatname.op = GalriVik.DataqueryOps.Inlist
+            qcsubcatname.op = GalriVik.DataqueryOps.InQuery
             qcsubcatname.StaticInValues = values
         End If
     End Sub
@@ -437,7 +437,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         ' Same rules as the Amnt_Nr methods: an Item_ID of zero is treated as unset.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
@@ -452,7 +452,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcItem_ID As GalriVik.DataQueryCriteria
             qcItem_ID = DataQuery.NewQueryCriteria
             qcItem_ID.colname = "Item_ID"
-            qcItem_ID.op = GalriVik.DataqueryOps.Inlist
+            qcItem_ID.op = GalriVik.DataqueryOps.InQuery
             qcItem_ID.StaticInValues = values
         End If
     End Sub
@@ -466,7 +466,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         ' The value is passed untrimmed, and whitespace-only input adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -486,7 +486,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     End Sub
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -496,13 +496,13 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -512,7 +512,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcName_TX As GalriVik.DataQueryCriteria
             qcName_TX = Me.DataQuery.NewQueryCriteria
             qcName_TX.colname = "Name_TX"
-            qcName_TX.op = GalriVik.DataqueryOps.Inlist
+            qcName_TX.op = GalriVik.DataqueryOps.InQuery
             qcName_TX.StaticInValues = values
         End If
     End Sub
@@ -527,7 +527,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
         ' IsDate and CDate parse with the current culture, so the same text can mean different
         ' days on machines with different regional settings. Text that isn't a date adds nothing.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Product_Exp_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -544,7 +544,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
                 qcProduct_Exp_DT.colname = "Product_Exp_DT"
                 qcProduct_Exp_DT.value = CDate(StartValue)
                 qcProduct_Exp_DT.Endvalue = CDate(EndValue)
-                qcProduct_Exp_DT.op = GalriVik.DataqueryOps.Range
+                qcProduct_Exp_DT.op = GalriVik.DataqueryOps.Between
                 qcProduct_Exp_DT.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 ' When there is no usable end date, the start date becomes an Equals match with
@@ -553,7 +553,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
                 Dim qcProduct_Exp_DT As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
                 qcProduct_Exp_DT.colname = "Product_Exp_DT"
                 qcProduct_Exp_DT.value = CDate(StartValue)
-                qcProduct_Exp_DT.op = GalriVik.DataqueryOps.Equals
+                qcProduct_Exp_DT.op = GalriVik.DataqueryOps._Equals
                 qcProduct_Exp_DT.TruncDate = TruncDateField
                 qcProduct_Exp_DT.DataType = "DateTime"
             End If
@@ -566,7 +566,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcProduct_Exp_DT As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
             qcProduct_Exp_DT.colname = "Product_Exp_DT"
             qcProduct_Exp_DT.value = CDate(value)
-            qcProduct_Exp_DT.op = GalriVik.DataqueryOps.Equals
+            qcProduct_Exp_DT.op = GalriVik.DataqueryOps._Equals
             qcProduct_Exp_DT.TruncDate = True
             qcProduct_Exp_DT.DataType = "DateTime"
         End If
@@ -591,7 +591,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
         ' The value is passed untrimmed, and whitespace-only input adds nothing. Codes with spaces
         ' must match them exactly.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_upc_tx_Contains(ByVal value As String)
@@ -611,7 +611,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
     End Sub
     Public Sub SetWhere_upc_tx_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     Public Sub SetWhere_upc_tx(ByVal value As String, ByVal QueryOption As String)
@@ -621,13 +621,13 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("upc_tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -638,7 +638,7 @@ Public Class V_WarehouseInventoryExpirationReportQueryHelper
             Dim qcupc_tx As GalriVik.DataQueryCriteria
             qcupc_tx = Me.DataQuery.NewQueryCriteria
             qcupc_tx.colname = "upc_tx"
-            qcupc_tx.op = GalriVik.DataqueryOps.Inlist
+            qcupc_tx.op = GalriVik.DataqueryOps.InQuery
             qcupc_tx.StaticInValues = values
         End If
     End Sub

@@ -25,7 +25,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
         Dim lcrt As DataQueryCriteria
         lcrt = DataQuery.NewQueryCriteria
         lcrt.colname = "Location_Qty_NR"
-        lcrt.op = DataqueryOps.NotEquals
+        lcrt.op = DataqueryOps.NotEqual
         lcrt.value = Qty
 
 
@@ -50,7 +50,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             ' CDec uses the current culture, as IsNumeric does, so a text with a comma or a dot as
             ' separator can read differently by locale. A numeric string outside the Decimal
             ' range, such as "1E30", passes IsNumeric but makes CDec throw OverflowException.
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -81,7 +81,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Item_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             ' Entries are stored as given, with no IsNumeric check, no trimming, and blank entries
             ' kept.
             lcrt.StaticInValues = values
@@ -110,7 +110,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -152,7 +152,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -169,13 +169,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -189,7 +189,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -213,7 +213,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -241,7 +241,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Dept_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -262,7 +262,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -298,7 +298,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -314,13 +314,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -334,7 +334,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Dept_Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -358,7 +358,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -385,7 +385,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Category_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -403,7 +403,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -439,7 +439,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -454,13 +454,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -474,7 +474,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Category_Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -498,7 +498,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -525,7 +525,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Mfg_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -543,7 +543,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -579,7 +579,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -594,13 +594,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -614,7 +614,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Mfg_Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -638,7 +638,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -665,7 +665,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Vendor_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -683,7 +683,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -719,7 +719,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -734,13 +734,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -754,7 +754,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Vendor_Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -776,7 +776,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -812,7 +812,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -827,13 +827,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -847,7 +847,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Default_Vendor_YN"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -869,7 +869,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -905,7 +905,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -920,13 +920,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -940,7 +940,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "VendorPartNo"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -967,7 +967,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             ' CDate follows the current culture, so day-first and month-first texts parse
             ' differently by locale. Any time part in the text is kept, and TruncDate is not set
             ' here, unlike SetWhere_Product_Exp_DT_DateTrunc.
-            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1004,7 +1004,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
                 lcrt = m_DataQuery.NewQueryCriteria
                 lcrt.colname = "Product_Exp_DT"
                 lcrt.value = CDate(StartValue)
-                lcrt.op = DataqueryOps.Equals
+                lcrt.op = DataqueryOps._Equals
                 lcrt.TruncDate = TruncDateField
                 lcrt.DataType = "DateTime"
             End If
@@ -1025,7 +1025,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
                 lcrt = m_DataQuery.NewQueryCriteria
                 lcrt.colname = "Product_Exp_DT"
                 lcrt.value = CDate(value)
-                lcrt.op = DataqueryOps.Equals
+                lcrt.op = DataqueryOps._Equals
                 lcrt.TruncDate = True
                 lcrt.DataType = "DateTime"
             End If
@@ -1072,7 +1072,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1108,7 +1108,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1123,13 +1123,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1143,7 +1143,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Warehouse_Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1167,7 +1167,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1194,7 +1194,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Warehouse_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1219,7 +1219,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1246,7 +1246,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Warehouse_Location_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1264,7 +1264,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1300,7 +1300,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1315,13 +1315,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1335,7 +1335,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Location_Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1361,7 +1361,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1388,7 +1388,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Qty_NR"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1412,7 +1412,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Reg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1439,7 +1439,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Reg_Price_NR"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1463,7 +1463,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Current_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Current_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1490,7 +1490,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Current_Price_NR"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1512,7 +1512,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1548,7 +1548,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1563,13 +1563,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Shelf_Location_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1583,7 +1583,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Shelf_Location_ID"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1601,7 +1601,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1637,7 +1637,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1652,13 +1652,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Shelf_Location_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1672,7 +1672,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Shelf_Location_Name_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1696,7 +1696,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1723,7 +1723,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Inventory"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1747,7 +1747,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Value_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Value_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1774,7 +1774,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Value_NR"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1796,7 +1796,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                 Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1832,7 +1832,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
 
         If value IsNot Nothing AndAlso
                         Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1848,13 +1848,13 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -1868,7 +1868,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "UPC_TX"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1892,7 +1892,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1919,7 +1919,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Cost_NR"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1944,7 +1944,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Location_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1971,7 +1971,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Location_Qty_NR"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub
@@ -1995,7 +1995,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             If Not IsNumeric(value) OrElse value = 0 Then
                 Exit Sub
             End If
-            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Case_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -2022,7 +2022,7 @@ Public Class V_WarehouseItemsWithExpirationReportQueryHelper
             Dim lcrt As DataQueryCriteria
             lcrt = DataQuery.NewQueryCriteria
             lcrt.colname = "Case_Qty_NR"
-            lcrt.op = DataqueryOps.IsInStatic
+            lcrt.op = DataqueryOps.InQuery
             lcrt.StaticInValues = values
         End If
     End Sub

@@ -22,10 +22,10 @@ Public Class V_WarehouseLocationQueryHelper
         Dim DataQueryCriteriaT As GalriVik.DataQueryCriteria
         DataQueryCriteriaT = DataQuery.NewQueryCriteria
         DataQueryCriteriaT.colname = "Loc_Row_ID"
-        DataQueryCriteriaT.op = GalriVik.DataqueryOps.NotIsNull
+        DataQueryCriteriaT.op = GalriVik.DataqueryOps.IsNotNull
         ' Only the three IsNotNull setters assign DataQueryCriteriaCondition. Every other
         ' criterion keeps whatever condition it was given when created.
-        DataQueryCriteriaT.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.NOOP
+        DataQueryCriteriaT.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
     End Sub
 
     ''' <summary>
@@ -36,8 +36,8 @@ Public Class V_WarehouseLocationQueryHelper
         Dim DataQueryCriteriaT As GalriVik.DataQueryCriteria
         DataQueryCriteriaT = DataQuery.NewQueryCriteria
         DataQueryCriteriaT.colname = "Loc_Level_ID"
-        DataQueryCriteriaT.op = GalriVik.DataqueryOps.NotIsNull
-        DataQueryCriteriaT.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.NOOP
+        DataQueryCriteriaT.op = GalriVik.DataqueryOps.IsNotNull
+        DataQueryCriteriaT.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
     End Sub
 
     ''' <summary>
@@ -47,8 +47,8 @@ Public Class V_WarehouseLocationQueryHelper
         Dim DataQueryCriteriaT As GalriVik.DataQueryCriteria
         DataQueryCriteriaT = DataQuery.NewQueryCriteria
         DataQueryCriteriaT.colname = "Loc_Bin_ID"
-        DataQueryCriteriaT.op = GalriVik.DataqueryOps.NotIsNull
-        DataQueryCriteriaT.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.NOOP
+        DataQueryCriteriaT.op = GalriVik.DataqueryOps.IsNotNull
+        DataQueryCriteriaT.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._And
     End Sub
 
     ''' <summary>
@@ -59,7 +59,7 @@ Public Class V_WarehouseLocationQueryHelper
     Public Sub SetWhere_Warehouse_Location_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
 			' CDec stores the value as a Decimal to match the "Decimal" type tag.
-			m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -86,7 +86,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -114,7 +114,7 @@ Public Class V_WarehouseLocationQueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
 			' This call has no trailing True, unlike the Contains, StartsWith, EndsWith and
 			' EqualsNoCase setters.
-			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -151,7 +151,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -165,13 +165,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -188,7 +188,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_NR_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -214,7 +214,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -250,7 +250,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -262,13 +262,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -286,7 +286,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -314,7 +314,7 @@ Public Class V_WarehouseLocationQueryHelper
 				DataQueryCriteriaT.colname = "Creat_DT"
 				DataQueryCriteriaT.value = CDate(StartValue)
 				DataQueryCriteriaT.Endvalue = CDate(EndValue)
-				DataQueryCriteriaT.op = GalriVik.DataqueryOps.Range
+				DataQueryCriteriaT.op = GalriVik.DataqueryOps.Between
 				' TruncDate comes from the caller. The two-argument overload always supplies True.
 				DataQueryCriteriaT.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
@@ -322,7 +322,7 @@ Public Class V_WarehouseLocationQueryHelper
 				DataQueryCriteriaT = m_DataQuery.NewQueryCriteria
 				DataQueryCriteriaT.colname = "Creat_DT"
 				DataQueryCriteriaT.value = CDate(StartValue)
-				DataQueryCriteriaT.op = GalriVik.DataqueryOps.Equals
+				DataQueryCriteriaT.op = GalriVik.DataqueryOps._Equals
                 DataQueryCriteriaT.TruncDate = TruncDateField
                 ' Only this branch assigns DataType. The Range branch above leaves it as
                 ' NewQueryCriteria created it.
@@ -341,7 +341,7 @@ Public Class V_WarehouseLocationQueryHelper
 			DataQueryCriteriaT = m_DataQuery.NewQueryCriteria
 			DataQueryCriteriaT.colname = "Creat_DT"
 			DataQueryCriteriaT.value = CDate(value)
-			DataQueryCriteriaT.op = GalriVik.DataqueryOps.Equals
+			DataQueryCriteriaT.op = GalriVik.DataqueryOps._Equals
 			' Always truncates; there is no parameter to turn it off.
 			DataQueryCriteriaT.TruncDate = True
 			DataQueryCriteriaT.DataType = "DateTime"
@@ -368,7 +368,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -394,14 +394,14 @@ Public Class V_WarehouseLocationQueryHelper
 				DataQueryCriteriaT.colname = "Mod_DT"
 				DataQueryCriteriaT.value = CDate(StartValue)
 				DataQueryCriteriaT.Endvalue = CDate(EndValue)
-				DataQueryCriteriaT.op = GalriVik.DataqueryOps.Range
+				DataQueryCriteriaT.op = GalriVik.DataqueryOps.Between
 				DataQueryCriteriaT.TruncDate = TruncDateField
 			ElseIf IsDate(StartValue) Then
 				Dim DataQueryCriteriaT As GalriVik.DataQueryCriteria
 				DataQueryCriteriaT = m_DataQuery.NewQueryCriteria
 				DataQueryCriteriaT.colname = "Mod_DT"
 				DataQueryCriteriaT.value = CDate(StartValue)
-				DataQueryCriteriaT.op = GalriVik.DataqueryOps.Equals
+				DataQueryCriteriaT.op = GalriVik.DataqueryOps._Equals
                 DataQueryCriteriaT.TruncDate = TruncDateField
                 ' DataType is set only in this branch, not in the Range branch above.
                 DataQueryCriteriaT.DataType = "DateTime"
@@ -418,7 +418,7 @@ Public Class V_WarehouseLocationQueryHelper
 			DataQueryCriteriaT = m_DataQuery.NewQueryCriteria
 			DataQueryCriteriaT.colname = "Mod_DT"
 			DataQueryCriteriaT.value = CDate(value)
-			DataQueryCriteriaT.op = GalriVik.DataqueryOps.Equals
+			DataQueryCriteriaT.op = GalriVik.DataqueryOps._Equals
 			DataQueryCriteriaT.TruncDate = True
 			DataQueryCriteriaT.DataType = "DateTime"
 		End If
@@ -444,7 +444,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -480,7 +480,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -492,13 +492,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -516,7 +516,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -543,7 +543,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -554,13 +554,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -577,7 +577,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_YN_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -601,7 +601,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Sale_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -612,13 +612,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Sale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -636,7 +636,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Location_Barcode_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -660,7 +660,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Location_Barcode_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -672,13 +672,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -695,7 +695,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -719,7 +719,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -730,13 +730,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -754,7 +754,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Warehouse_Location_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -779,7 +779,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Loc_Bin_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -804,7 +804,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Loc_Bin_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -828,7 +828,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Loc_Bin_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -839,13 +839,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Loc_Bin_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -862,7 +862,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Bin_Type_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -886,7 +886,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Ref_Bin_Type_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -897,13 +897,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Bin_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -920,7 +920,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Loc_Row_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -945,7 +945,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Loc_Row_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -969,7 +969,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Loc_Row_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -980,13 +980,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Loc_Row_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1003,7 +1003,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Loc_Level_ID_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Loc_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Loc_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1028,7 +1028,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Loc_Level_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1052,7 +1052,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Loc_Level_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1063,13 +1063,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Loc_Level_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1086,7 +1086,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Warehouse_Loc_Type_CD_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1110,7 +1110,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Ref_Warehouse_Loc_Type_CD_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1121,13 +1121,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -1144,7 +1144,7 @@ Public Class V_WarehouseLocationQueryHelper
     ''' </summary>
     Public Sub SetWhere_Warehouse_Loc_Type_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1168,7 +1168,7 @@ Public Class V_WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Warehouse_Loc_Type_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -1179,13 +1179,13 @@ Public Class V_WarehouseLocationQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Warehouse_Loc_Type_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub

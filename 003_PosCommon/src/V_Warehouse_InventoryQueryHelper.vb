@@ -19,7 +19,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             ' The value is sent as a Decimal, so "12.50" becomes 12.5D. A numeric string beyond
             ' the Decimal range, such as thirty nines, passes IsNumeric and CDbl, but then CDec
             ' throws OverflowException.
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -44,7 +44,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Warehouse_ID"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -72,7 +72,7 @@ Public Class V_Warehouse_InventoryQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' No trailing True here. That argument is the only difference from
             ' SetWhere_Warehouse_Name_TX_EqualsNoCase.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -107,7 +107,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Identical to SetWhere_Warehouse_Name_TX_Equals except for the trailing True.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -127,13 +127,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -147,7 +147,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Warehouse_Name_TX"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -171,7 +171,7 @@ Public Class V_Warehouse_InventoryQueryHelper
         ' "0" or "0.00" adds nothing, so Equals can never select location zero. CDec throws
         ' OverflowException on numeric text beyond the Decimal range.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -193,7 +193,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Warehouse_Location_ID"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -216,7 +216,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         ' Blank text adds nothing. Padding on a non-blank value is kept.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -249,7 +249,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Location_Name_TX_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -263,13 +263,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -282,7 +282,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Location_Name_TX"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -305,7 +305,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Loc_Row_ID_Equals(ByVal value As String)
         ' A zero row ID is never matched through this method. "0" adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Loc_Row_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -327,7 +327,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Loc_Row_ID"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -350,7 +350,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Loc_Level_ID_Equals(ByVal value As String)
         ' Zero counts as "no filter", so "0" and "0.0" are skipped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Loc_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Loc_Level_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -370,7 +370,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Loc_Level_ID"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -393,7 +393,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Loc_Bin_ID_Equals(ByVal value As String)
         ' "0" adds no criterion, so bin zero cannot be selected with Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Loc_Bin_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -413,7 +413,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Loc_Bin_ID"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -436,7 +436,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         ' A zero Item_ID is skipped, as in the other numeric Equals methods.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -457,7 +457,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Item_ID"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -481,7 +481,7 @@ Public Class V_Warehouse_InventoryQueryHelper
         ' An inventory of exactly zero cannot be selected here, because "0" adds no criterion. Use
         ' GreaterThan or the null checks for other cases.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Inventory", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -503,7 +503,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Inventory"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -526,7 +526,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Invoice_Qty_Equals(ByVal value As String)
         ' A zero invoice quantity is treated as "no filter" and adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Invoice_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Invoice_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -547,7 +547,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Invoice_Qty"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -570,7 +570,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Order_Qty_Equals(ByVal value As String)
         ' Order_Qty = 0 cannot be requested, because zero input is dropped.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Order_Qty", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -591,7 +591,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Order_Qty"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -615,7 +615,7 @@ Public Class V_Warehouse_InventoryQueryHelper
         ' IsDate and CDate both parse with the current culture, so the same text can give a
         ' different date, or no date, under other regional settings.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ship_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -645,7 +645,7 @@ Public Class V_Warehouse_InventoryQueryHelper
                     .colname = "Ship_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     ' The two-argument overload always sets this to True.
                     .TruncDate = TruncDateField
                 End With
@@ -653,7 +653,7 @@ Public Class V_Warehouse_InventoryQueryHelper
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Ship_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -669,7 +669,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Ship_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -711,7 +711,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Product_Exp_DT_Equals(ByVal value As String)
         ' Parsing follows the current culture through IsDate and CDate.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Product_Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -734,14 +734,14 @@ Public Class V_Warehouse_InventoryQueryHelper
                     .colname = "Product_Exp_DT"
                     .value = CDate(StartValue)
                     .Endvalue = CDate(EndValue)
-                    .op = GalriVik.DataqueryOps.Range
+                    .op = GalriVik.DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
                 With m_DataQuery.NewQueryCriteria
                     .colname = "Product_Exp_DT"
                     .value = CDate(StartValue)
-                    .op = GalriVik.DataqueryOps.Equals
+                    .op = GalriVik.DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -757,7 +757,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Product_Exp_DT"
                 .value = CDate(value)
-                .op = GalriVik.DataqueryOps.Equals
+                .op = GalriVik.DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -796,7 +796,7 @@ Public Class V_Warehouse_InventoryQueryHelper
         ' A cost of "0.00" is skipped, so zero-cost rows are never matched through Equals. Beyond
         ' the Decimal range, CDec throws.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("AvgCost", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("AvgCost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -817,7 +817,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "AvgCost"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -840,7 +840,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Last_Cost_Equals(ByVal value As String)
         ' "0" and "0.00" add no criterion for Last_Cost.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Last_Cost", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Last_Cost", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -861,7 +861,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Last_Cost"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -884,7 +884,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Unit_TX_Equals(ByVal value As String)
         ' Whitespace-only unit text adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -917,7 +917,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Unit_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Adds the trailing True that SetWhere_Unit_TX_Equals leaves out.
-            m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -931,13 +931,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Unit_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -950,7 +950,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Unit_TX"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -973,7 +973,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         ' Blank input is skipped, and the untrimmed value is matched.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -1006,7 +1006,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Same call as SetWhere_Name_TX_Equals plus the trailing True.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1020,13 +1020,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1039,7 +1039,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Name_TX"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1062,7 +1062,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Mfg_Name_Tx_Equals(ByVal value As String)
         ' Nothing, empty or whitespace-only text leaves the query unchanged.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -1095,7 +1095,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Mfg_Name_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The trailing True is the only difference from SetWhere_Mfg_Name_Tx_Equals.
-            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1109,13 +1109,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mfg_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1127,7 +1127,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Mfg_Name_Tx"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1150,7 +1150,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Category_Name_Tx_Equals(ByVal value As String)
         ' Blank category text adds nothing.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -1183,7 +1183,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Category_Name_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Adds the trailing True that SetWhere_Category_Name_Tx_Equals omits.
-            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1197,13 +1197,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Category_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1216,7 +1216,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Category_Name_Tx"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1239,7 +1239,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Dept_Name_Tx_Equals(ByVal value As String)
         ' Blank department text is ignored.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -1272,7 +1272,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Dept_Name_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Identical to SetWhere_Dept_Name_Tx_Equals except for the trailing True.
-            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1286,13 +1286,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Dept_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1304,7 +1304,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Dept_Name_Tx"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1327,7 +1327,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Size_Tx_Equals(ByVal value As String)
         ' Whitespace-only size text adds no criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -1360,7 +1360,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Size_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Size_Tx_Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1374,13 +1374,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Size_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1393,7 +1393,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Size_Tx"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1416,7 +1416,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_Case_Qty_Nr_Equals(ByVal value As String)
         ' A case quantity of zero is treated as "no filter".
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Case_Qty_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Case_Qty_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -1437,7 +1437,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "Case_Qty_Nr"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If
@@ -1461,7 +1461,7 @@ Public Class V_Warehouse_InventoryQueryHelper
         ' ItemNum is a String column, unlike Item_ID. The text is not converted, so "007" stays
         ' "007" and does not become 7.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     '''<summary>
@@ -1494,7 +1494,7 @@ Public Class V_Warehouse_InventoryQueryHelper
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Adds the trailing True that SetWhere_ItemNum_Equals leaves out.
-            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1508,13 +1508,13 @@ Public Class V_Warehouse_InventoryQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1528,7 +1528,7 @@ Public Class V_Warehouse_InventoryQueryHelper
             Dim criteria As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             With criteria
                 .colname = "ItemNum"
-                .op = GalriVik.DataqueryOps.In
+                .op = GalriVik.DataqueryOps.InQuery
                 .StaticInValues = values
             End With
         End If

@@ -20,7 +20,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             Dim sv As String = String.Empty
             For Each sval As String In values
                 Dim num As Decimal
@@ -44,7 +44,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         Else
             ' CType converts the string to Decimal using the current culture, while GreaterThan
             ' passes the string unconverted.
-            m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps.DQ_INTOPS_EQ)
+            m_DataQuery.AddCriteria("Warehouse_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -54,7 +54,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.DQ_INTOPS_GT)
+            m_DataQuery.AddCriteria("Warehouse_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -66,17 +66,17 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Warehouse_ID"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Warehouse_ID_IsNull()
         ' String.Empty fills the value argument, because a null test compares no value.
-        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Warehouse_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Warehouse_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_Equals(ByVal value As String)
         ' A value made only of spaces is rejected, but a value that passes is sent untrimmed, so
@@ -86,7 +86,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         Else
             ' This is the only Warehouse_Name_TX text setter that omits the trailing True
             ' argument. EqualsNoCase passes the same operator with True.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", DataqueryOps.DQ_STRINGOPS_EQUALS)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", CStr(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -94,7 +94,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_CONTAINS, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -102,7 +102,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -110,7 +110,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -131,15 +131,15 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
             Return
         Else
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_CONTAINS, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -148,22 +148,22 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Warehouse_Name_TX"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Warehouse_Name_TX_IsNull()
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Warehouse_Name_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Warehouse_Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Web_Location_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Location_ID", CStr(value), "String", DataqueryOps.DQ_STRINGOPS_EQUALS)
+            m_DataQuery.AddCriteria("Web_Location_ID", CStr(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -171,7 +171,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_CONTAINS, True)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -179,7 +179,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -187,7 +187,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -195,7 +195,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -208,15 +208,15 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
             Return
         Else
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_CONTAINS, True)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -225,16 +225,16 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Web_Location_ID"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Web_Location_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Location_ID", String.Empty, "String", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Web_Location_ID", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Web_Location_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Location_ID", String.Empty, "String", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Web_Location_ID", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Item_ID_Equals(ByVal value As String)
         ' This follows the same rule as SetWhere_Warehouse_ID_Equals: IsNumeric must be checked
@@ -242,7 +242,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse value = 0 Then
             Return
         Else
-            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.DQ_INTOPS_EQ)
+            m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -250,7 +250,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.DQ_INTOPS_GT)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -262,16 +262,16 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Inventory_Equals(ByVal value As String)
         ' This follows the same rule as SetWhere_Warehouse_ID_Equals: IsNumeric must be checked
@@ -279,7 +279,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse value = 0 Then
             Return
         Else
-            m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", DataqueryOps.DQ_INTOPS_EQ)
+            m_DataQuery.AddCriteria("Inventory", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -287,7 +287,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Inventory", value, "Decimal", DataqueryOps.DQ_INTOPS_GT)
+            m_DataQuery.AddCriteria("Inventory", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -295,22 +295,22 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Inventory"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Inventory_IsNull()
-        m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Inventory_IsNotNull()
-        m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Inventory", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Web_Inventory_Item_ID_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", CStr(value), "String", DataqueryOps.DQ_STRINGOPS_EQUALS)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", CStr(value), "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -318,7 +318,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_CONTAINS, True)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 
@@ -326,7 +326,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Startswith, True)
         End If
     End Sub
 
@@ -334,7 +334,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 
@@ -342,7 +342,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -355,15 +355,15 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
             Return
         Else
             If QueryOption = "C" Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_CONTAINS, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = "" Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps.DQ_STRINGOPS_EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -372,16 +372,16 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Web_Inventory_Item_ID"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Web_Inventory_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Web_Inventory_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Web_Inventory_Item_ID", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Web_Link_ID_Equals(ByVal value As String)
         ' This follows the same rule as SetWhere_Warehouse_ID_Equals: IsNumeric must be checked
@@ -389,7 +389,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) OrElse value = 0 Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Link_ID", CType(value, Decimal), "Decimal", DataqueryOps.DQ_INTOPS_EQ)
+            m_DataQuery.AddCriteria("Web_Link_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -397,7 +397,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsNumeric(value) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Web_Link_ID", value, "Decimal", DataqueryOps.DQ_INTOPS_GT)
+            m_DataQuery.AddCriteria("Web_Link_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 
@@ -405,16 +405,16 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             qc.colname = "Web_Link_ID"
-            qc.op = DataqueryOps.DQ_INTOPS_IN
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
 
     Public Sub SetWhere_Web_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Web_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "Decimal", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Web_Link_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
     Public Sub SetWhere_Product_Exp_DT_Equals(ByVal value As String)
         ' IsDate and CType to Date both parse with the current culture, so a string such as
@@ -422,7 +422,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse Not IsDate(value) Then
             Return
         Else
-            m_DataQuery.AddCriteria("Product_Exp_DT", CType(value, Date), "DateTime", DataqueryOps.DQ_INTOPS_EQ)
+            m_DataQuery.AddCriteria("Product_Exp_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -444,14 +444,14 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
             qc.colname = "Product_Exp_DT"
             qc.value = CType(StartValue, Date)
             qc.Endvalue = CType(EndValue, Date)
-            qc.op = DataqueryOps.DQ_INTOPS_BETWEEN
+            qc.op = DataqueryOps.Between
             ' DataType is set only in the single-date branch below, not here.
             qc.TruncDate = TruncDateField
         ElseIf IsDate(StartValue) Then
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Product_Exp_DT"
             qc.value = CType(StartValue, Date)
-            qc.op = DataqueryOps.DQ_INTOPS_EQ
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = TruncDateField
             qc.DataType = "DateTime"
         End If
@@ -468,7 +468,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
             Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria
             qc.colname = "Product_Exp_DT"
             qc.value = CType(value, Date)
-            qc.op = DataqueryOps.DQ_INTOPS_EQ
+            qc.op = DataqueryOps._Equals
             qc.TruncDate = True
             qc.DataType = "DateTime"
         End If
@@ -478,7 +478,7 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
     ''' Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_GreaterThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.DQ_INTOPS_GT)
+        m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -486,13 +486,13 @@ Public Class V_WebInventoryAmountSummaryQueryHelper
     ''' Date.MinValue.
     ''' </summary>
     Public Sub SetWhere_Product_Exp_DT_LessThan(ByVal value As DateTime)
-        m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.DQ_INTOPS_LT)
+        m_DataQuery.AddCriteria("Product_Exp_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
     Public Sub SetWhere_Product_Exp_DT_IsNull()
-        m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.DQ_FIELDOPS_ISNULL)
+        m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
     Public Sub SetWhere_Product_Exp_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.DQ_FIELDOPS_ISNOTNULL)
+        m_DataQuery.AddCriteria("Product_Exp_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 
 End Class

@@ -24,7 +24,7 @@ Public Class V_WebItemImageLiteQueryHelper
         Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
         qryCriteria.colname = "Item_ID"
-        qryCriteria.op = DataqueryOps.IN_List
+        qryCriteria.op = DataqueryOps.InQuery
         qryCriteria.NamedSubQuery = "Select Item_ID from Item where Activ_YN = 'Y' and Web_Link_ID is not null and Web_Item_YN = 'Y'"
 
     End Sub
@@ -40,7 +40,7 @@ Public Class V_WebItemImageLiteQueryHelper
            IsNumeric(value) AndAlso
            CDbl(value) <> 0.0 Then
 
-            m_DataQuery.AddCriteria("Item_Image_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_Image_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -65,7 +65,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Item_Image_ID"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -92,7 +92,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -140,7 +140,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -160,7 +160,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -173,7 +173,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -185,7 +185,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Name_TX"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -210,7 +210,7 @@ Public Class V_WebItemImageLiteQueryHelper
            IsNumeric(value) AndAlso
            CDbl(value) <> 0.0 Then
 
-            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -237,7 +237,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Item_ID"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -260,7 +260,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -301,7 +301,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -319,7 +319,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -332,7 +332,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -347,7 +347,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Item_Path_TX"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -367,7 +367,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -408,7 +408,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -426,7 +426,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -439,7 +439,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -454,7 +454,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Image_Web_Link_ID"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -478,7 +478,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -519,7 +519,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -537,7 +537,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -550,7 +550,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -565,7 +565,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Primary_YN"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -585,7 +585,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -626,7 +626,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -644,7 +644,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -657,7 +657,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -672,7 +672,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Image_Dimensions_TX"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -698,7 +698,7 @@ Public Class V_WebItemImageLiteQueryHelper
            IsNumeric(value) AndAlso
            CDbl(value) <> 0.0 Then
 
-            m_DataQuery.AddCriteria("Image_FileSize_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Image_FileSize_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -725,7 +725,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Image_FileSize_NR"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -750,7 +750,7 @@ Public Class V_WebItemImageLiteQueryHelper
            Not String.IsNullOrEmpty(value.Trim) AndAlso
            IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -795,7 +795,7 @@ Public Class V_WebItemImageLiteQueryHelper
                 Dim qryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qryCriteria.colname = "Creat_DT"
                 qryCriteria.value = CDate(StartValue)
-                qryCriteria.op = DataqueryOps.EqualTo
+                qryCriteria.op = DataqueryOps._Equals
                 qryCriteria.TruncDate = TruncDateField
                 qryCriteria.DataType = "DateTime"
 
@@ -819,7 +819,7 @@ Public Class V_WebItemImageLiteQueryHelper
 
             qryCriteria.colname = "Creat_DT"
             qryCriteria.value = CDate(value)
-            qryCriteria.op = DataqueryOps.EqualTo
+            qryCriteria.op = DataqueryOps._Equals
             qryCriteria.TruncDate = True
             qryCriteria.DataType = "DateTime"
 
@@ -860,7 +860,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -901,7 +901,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -919,7 +919,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -932,7 +932,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -947,7 +947,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Creat_BY"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -967,7 +967,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1008,7 +1008,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1026,7 +1026,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -1039,7 +1039,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1054,7 +1054,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Mod_BY"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -1078,7 +1078,7 @@ Public Class V_WebItemImageLiteQueryHelper
            Not String.IsNullOrEmpty(value.Trim) AndAlso
            IsDate(value) Then
 
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1118,7 +1118,7 @@ Public Class V_WebItemImageLiteQueryHelper
                 Dim qryCriteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qryCriteria.colname = "Mod_DT"
                 qryCriteria.value = CDate(StartValue)
-                qryCriteria.op = DataqueryOps.EqualTo
+                qryCriteria.op = DataqueryOps._Equals
                 qryCriteria.TruncDate = TruncDateField
                 qryCriteria.DataType = "DateTime"
 
@@ -1141,7 +1141,7 @@ Public Class V_WebItemImageLiteQueryHelper
 
             qryCriteria.colname = "Mod_DT"
             qryCriteria.value = CDate(value)
-            qryCriteria.op = DataqueryOps.EqualTo
+            qryCriteria.op = DataqueryOps._Equals
             qryCriteria.TruncDate = True
             qryCriteria.DataType = "DateTime"
 
@@ -1178,7 +1178,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1219,7 +1219,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1237,7 +1237,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -1250,7 +1250,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1265,7 +1265,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Activ_YN"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -1290,7 +1290,7 @@ Public Class V_WebItemImageLiteQueryHelper
            IsNumeric(value) AndAlso
            CDbl(value) <> 0.0 Then
 
-            m_DataQuery.AddCriteria("Item_Web_Link_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Item_Web_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1317,7 +1317,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Item_Web_Link_ID"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -1343,7 +1343,7 @@ Public Class V_WebItemImageLiteQueryHelper
            IsNumeric(value) AndAlso
            CDbl(value) <> 0.0 Then
 
-            m_DataQuery.AddCriteria("Position_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Position_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1370,7 +1370,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Position_NR"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 
@@ -1393,7 +1393,7 @@ Public Class V_WebItemImageLiteQueryHelper
         If Not value Is Nothing AndAlso
            Not String.IsNullOrEmpty(value.Trim) Then
 
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps.EqualTo)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps._Equals)
 
         End If
     End Sub
@@ -1434,7 +1434,7 @@ Public Class V_WebItemImageLiteQueryHelper
           Not String.IsNullOrEmpty(value.Trim) Then
 
 
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps.EqualTo, True)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps._Equals, True)
 
         End If
     End Sub
@@ -1452,7 +1452,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "E" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps.EqualTo)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
 
@@ -1465,7 +1465,7 @@ Public Class V_WebItemImageLiteQueryHelper
             ElseIf QueryOption = "ENC" Or
                    QueryOption = String.Empty Then
 
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps.EqualTo, True)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps._Equals, True)
             End If
 
         End If
@@ -1480,7 +1480,7 @@ Public Class V_WebItemImageLiteQueryHelper
             Dim qryCriteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 
             qryCriteria.colname = "Alt_Text_TX"
-            qryCriteria.op = DataqueryOps.IN_List
+            qryCriteria.op = DataqueryOps.InQuery
             qryCriteria.StaticInValues = values
         End If
 

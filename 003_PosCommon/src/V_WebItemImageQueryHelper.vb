@@ -19,7 +19,7 @@ Public Class V_WebItemImageQueryHelper
         ' criterion.
         Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
         qc.colname = "Item_ID"
-        qc.op = DataqueryOps.InStaticList
+        qc.op = DataqueryOps.InQuery
         qc.NamedSubQuery = "Select Item_ID from Item where Activ_YN = 'Y' and Web_Link_ID is not null and Web_Item_YN = 'Y'"
     End Sub
 
@@ -35,7 +35,7 @@ Public Class V_WebItemImageQueryHelper
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
                 ' CDec throws OverflowException for numbers beyond Decimal's range, such as one
                 ' with more than 29 integer digits, even after IsNumeric and CDbl accepted it.
-                m_DataQuery.AddCriteria("Item_Image_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Image_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -58,7 +58,7 @@ Public Class V_WebItemImageQueryHelper
             ' checked for being numeric, blank or duplicated.
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Item_Image_ID"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -80,7 +80,7 @@ Public Class V_WebItemImageQueryHelper
     Public Sub SetWhere_Name_TX_Equals(value As String)
         ' Plain Equals passes no trailing flag. EqualsNoCase differs from it only by passing True.
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -109,7 +109,7 @@ Public Class V_WebItemImageQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Same column, value and operator as Equals. The trailing True is the only difference.
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -129,13 +129,13 @@ Public Class V_WebItemImageQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' The empty option is tested in this branch before the later ones, so it always
                 ' yields plain Equals without the True flag.
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -147,7 +147,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Name_TX"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class V_WebItemImageQueryHelper
             ' Zero adds no criterion here either, and CDec throws for values beyond Decimal's
             ' range.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -189,7 +189,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Item_ID"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -208,7 +208,7 @@ Public Class V_WebItemImageQueryHelper
     '
     Public Sub SetWhere_Item_Path_TX_Equals(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -234,7 +234,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Item_Path_TX_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -250,13 +250,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Item_Path_TX", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -267,7 +267,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Item_Path_TX"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -287,7 +287,7 @@ Public Class V_WebItemImageQueryHelper
     '
     Public Sub SetWhere_Image_Web_Link_ID_Equals(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -313,7 +313,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Image_Web_Link_ID_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -329,13 +329,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Image_Web_Link_ID", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -346,7 +346,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Image_Web_Link_ID"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -384,7 +384,7 @@ Public Class V_WebItemImageQueryHelper
     '
     Public Sub SetWhere_Primary_YN_Equals(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -410,7 +410,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Primary_YN_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Primary_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -426,13 +426,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Primary_YN", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Primary_YN", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Primary_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Primary_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -443,7 +443,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Primary_YN"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -463,7 +463,7 @@ Public Class V_WebItemImageQueryHelper
     '
     Public Sub SetWhere_Image_Dimensions_TX_Equals(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -489,7 +489,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Image_Dimensions_TX_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -505,13 +505,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Image_Dimensions_TX", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -522,7 +522,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Image_Dimensions_TX"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -546,7 +546,7 @@ Public Class V_WebItemImageQueryHelper
             ' Equals. The IsNull setter or GreaterThan("0") are the ways to filter on size around
             ' zero.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Image_FileSize_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Image_FileSize_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -566,7 +566,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Image_FileSize_NR"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -590,7 +590,7 @@ Public Class V_WebItemImageQueryHelper
             ' converts the same way. Text that is not a date adds no criterion.
             If IsDate(value) Then
                 ' No TruncDate is set here, unlike DateTrunc and Range.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
 
@@ -622,7 +622,7 @@ Public Class V_WebItemImageQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -638,7 +638,7 @@ Public Class V_WebItemImageQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Creat_DT"
                 qc.value = CDate(value)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -673,7 +673,7 @@ Public Class V_WebItemImageQueryHelper
         ' Blank text adds no criterion, so an empty user field never matches rows with a blank
         ' Creat_BY. SetWhere_Creat_BY_IsNull is the way to filter on a missing creator.
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -699,7 +699,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -715,13 +715,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -732,7 +732,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Creat_BY"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -752,7 +752,7 @@ Public Class V_WebItemImageQueryHelper
     '
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -778,7 +778,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -794,13 +794,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -811,7 +811,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Mod_BY"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -835,7 +835,7 @@ Public Class V_WebItemImageQueryHelper
             ' IsDate and CDate both use the current culture. Unparsable text adds no criterion,
             ' and no TruncDate is set.
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
 
@@ -865,7 +865,7 @@ Public Class V_WebItemImageQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT"
                 qc.value = CDate(StartValue)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = TruncDateField
                 qc.DataType = "DateTime"
             End If
@@ -881,7 +881,7 @@ Public Class V_WebItemImageQueryHelper
                 Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 qc.colname = "Mod_DT"
                 qc.value = CDate(value)
-                qc.op = DataqueryOps.Equals
+                qc.op = DataqueryOps._Equals
                 qc.TruncDate = True
                 qc.DataType = "DateTime"
             End If
@@ -914,7 +914,7 @@ Public Class V_WebItemImageQueryHelper
     '
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -940,7 +940,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -955,13 +955,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -972,7 +972,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Activ_YN"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -994,7 +994,7 @@ Public Class V_WebItemImageQueryHelper
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Zero adds no criterion, and CDec throws for values beyond Decimal's range.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Item_Web_Link_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Item_Web_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1013,7 +1013,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Item_Web_Link_ID"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1035,7 +1035,7 @@ Public Class V_WebItemImageQueryHelper
             ' A position of zero adds no criterion. Position zero can only be reached by
             ' GreaterThan or a list.
             If IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-                m_DataQuery.AddCriteria("Position_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Position_NR", CDec(value), "Decimal", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -1055,7 +1055,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Position_NR"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub
@@ -1074,7 +1074,7 @@ Public Class V_WebItemImageQueryHelper
     '
     Public Sub SetWhere_Alt_Text_TX_Equals(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1100,7 +1100,7 @@ Public Class V_WebItemImageQueryHelper
 
     Public Sub SetWhere_Alt_Text_TX_EqualsNoCase(value As String)
         If Not (value Is Nothing) AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1116,13 +1116,13 @@ Public Class V_WebItemImageQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Alt_Text_TX", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1133,7 +1133,7 @@ Public Class V_WebItemImageQueryHelper
         If values.Count > 0 Then
             Dim qc As DataQueryCriteria = DataQuery.NewQueryCriteria()
             qc.colname = "Alt_Text_TX"
-            qc.op = DataqueryOps.InStaticList
+            qc.op = DataqueryOps.InQuery
             qc.StaticInValues = values
         End If
     End Sub

@@ -17,7 +17,7 @@ Public Class V_WebItemsLiteQueryHelper
 		' cannot be used to search for Item_ID. Whitespace-only input is also skipped. A numeric
 		' value is then converted to Decimal before it is stored.
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso (Not CType(value, Double) = 0) Then
-		    m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+		    m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -39,7 +39,7 @@ Public Class V_WebItemsLiteQueryHelper
 		If (values.Count > 0) Then	
 			Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			crit.colname = "Item_ID"
-			crit.op = GalriVik.DataqueryOps.InList
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -60,7 +60,7 @@ Public Class V_WebItemsLiteQueryHelper
 	Public Sub SetWhere_Web_Link_ID_Equals(ByVal value As String)
 	    ' The same zero rule as Item_ID applies: "0" or "0.0" adds no criterion.
 	    If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsNumeric(value) AndAlso (Not CType(value, Double) = 0) Then
-	        m_DataQuery.AddCriteria("Web_Link_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps.Equals)
+	        m_DataQuery.AddCriteria("Web_Link_ID", CType(value, Decimal), "Decimal", GalriVik.DataqueryOps._Equals)
 	    End If
 	End Sub
 
@@ -80,7 +80,7 @@ Public Class V_WebItemsLiteQueryHelper
 		If (values.Count > 0) Then	
 			Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			crit.colname = "Web_Link_ID"
-			crit.op = GalriVik.DataqueryOps.InList
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -98,7 +98,7 @@ Public Class V_WebItemsLiteQueryHelper
 		' Whitespace-only input is skipped, but a value that passes is stored untrimmed, so " Y"
 		' is kept with its leading space.
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -125,7 +125,7 @@ Public Class V_WebItemsLiteQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Web_Item_YN_EqualsNoCase(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -140,13 +140,13 @@ Public Class V_WebItemsLiteQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Contains,True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("Web_Item_YN", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -158,7 +158,7 @@ Public Class V_WebItemsLiteQueryHelper
 		If (values.Count > 0) Then	
 			Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			crit.colname = "Web_Item_YN"
-			crit.op = GalriVik.DataqueryOps.InList
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -175,7 +175,7 @@ Public Class V_WebItemsLiteQueryHelper
 	Public Sub SetWhere_Web_Inventory_Item_ID_Equals(ByVal value As String)
 		' The value is not checked to be numeric, because this column is typed as String.
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -199,7 +199,7 @@ Public Class V_WebItemsLiteQueryHelper
 
 	Public Sub SetWhere_Web_Inventory_Item_ID_EqualsNoCase(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -212,13 +212,13 @@ Public Class V_WebItemsLiteQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Contains,True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -230,7 +230,7 @@ Public Class V_WebItemsLiteQueryHelper
 		If (values.Count > 0) Then	
 			Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			crit.colname = "Web_Inventory_Item_ID"
-			crit.op = GalriVik.DataqueryOps.InList
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -246,7 +246,7 @@ Public Class V_WebItemsLiteQueryHelper
 
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -270,7 +270,7 @@ Public Class V_WebItemsLiteQueryHelper
 
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -282,13 +282,13 @@ Public Class V_WebItemsLiteQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains,True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -300,7 +300,7 @@ Public Class V_WebItemsLiteQueryHelper
 		If (values.Count > 0) Then	
 			Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			crit.colname = "Activ_YN"
-			crit.op = GalriVik.DataqueryOps.InList
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -320,7 +320,7 @@ Public Class V_WebItemsLiteQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -351,7 +351,7 @@ Public Class V_WebItemsLiteQueryHelper
 	            Dim critDT As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 	            critDT.colname = "Creat_DT"
 	            critDT.value = CDate(StartValue)
-	            critDT.op = GalriVik.DataqueryOps.Equals
+	            critDT.op = GalriVik.DataqueryOps._Equals
 	            critDT.TruncDate = TruncDateField
 	            critDT.DataType = "DateTime"
 	        End If
@@ -368,7 +368,7 @@ Public Class V_WebItemsLiteQueryHelper
 	        Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 	        crit.colname = "Creat_DT"
 	        crit.value = CDate(value)
-	        crit.op = GalriVik.DataqueryOps.Equals
+	        crit.op = GalriVik.DataqueryOps._Equals
 	        crit.TruncDate = True
 	        crit.DataType = "DateTime"
 	    End If
@@ -401,7 +401,7 @@ Public Class V_WebItemsLiteQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -425,7 +425,7 @@ Public Class V_WebItemsLiteQueryHelper
 
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -437,13 +437,13 @@ Public Class V_WebItemsLiteQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains,True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -455,7 +455,7 @@ Public Class V_WebItemsLiteQueryHelper
 		If (values.Count > 0) Then	
 			Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			crit.colname = "Creat_BY"
-			crit.op = GalriVik.DataqueryOps.InList
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -471,7 +471,7 @@ Public Class V_WebItemsLiteQueryHelper
 
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -495,7 +495,7 @@ Public Class V_WebItemsLiteQueryHelper
 
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals,True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals,True)
 		End If
 	End Sub
 
@@ -507,13 +507,13 @@ Public Class V_WebItemsLiteQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains,True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith,True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith,True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals,True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals,True)
 			End If
 		End If
 	End Sub
@@ -525,7 +525,7 @@ Public Class V_WebItemsLiteQueryHelper
 		If (values.Count > 0) Then	
 			Dim crit As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria()
 			crit.colname = "Mod_BY"
-			crit.op = GalriVik.DataqueryOps.InList
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -544,7 +544,7 @@ Public Class V_WebItemsLiteQueryHelper
 	''' </summary>
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If (Not (value Is Nothing)) AndAlso (Not String.IsNullOrEmpty(value.Trim())) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -574,7 +574,7 @@ Public Class V_WebItemsLiteQueryHelper
 	            Dim critDT As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 	            critDT.colname = "Mod_DT"
 	            critDT.value = CDate(StartValue)
-	            critDT.op = GalriVik.DataqueryOps.Equals
+	            critDT.op = GalriVik.DataqueryOps._Equals
 	            critDT.TruncDate = TruncDateField
 	            critDT.DataType = "DateTime"
 	        End If
@@ -590,7 +590,7 @@ Public Class V_WebItemsLiteQueryHelper
 	        Dim crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria()
 	        crit.colname = "Mod_DT"
 	        crit.value = CDate(value)
-	        crit.op = GalriVik.DataqueryOps.Equals
+	        crit.op = GalriVik.DataqueryOps._Equals
 	        crit.TruncDate = True
 	        crit.DataType = "DateTime"
 	    End If

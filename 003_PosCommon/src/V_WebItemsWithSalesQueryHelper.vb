@@ -22,7 +22,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If CDbl(value) = 0 Then Exit Sub
         ' A value outside the Decimal range, about 7.9E28, passes IsNumeric and CDbl but makes
         ' CDec throw OverflowException.
-        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -32,7 +32,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed with type "Decimal", where Equals converts it with CDec first.
         ' Zero is not skipped here, so "0" gives Item_ID > 0.
-        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -43,7 +43,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Item_ID"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -66,7 +66,7 @@ Public Class V_WebItemsWithSalesQueryHelper
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         ' The value is passed untrimmed, so " 123" is matched with its leading space.
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -98,7 +98,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -114,13 +114,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -131,7 +131,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "UPC_TX"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -151,7 +151,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -179,7 +179,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -193,13 +193,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -210,7 +210,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Name_TX"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -230,7 +230,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -258,7 +258,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -272,13 +272,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -289,7 +289,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Tax_YN"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -309,7 +309,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Dept_Name_TX_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -337,7 +337,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -351,13 +351,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -368,7 +368,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Dept_Name_TX"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -388,7 +388,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -416,7 +416,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -430,13 +430,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -447,7 +447,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Size_TX"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -467,7 +467,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -495,7 +495,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -509,13 +509,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -526,7 +526,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Unit_Name_TX"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -550,7 +550,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         ' Zero is skipped as no input, so "0" or "0.00" adds nothing. CDec throws
         ' OverflowException beyond the Decimal range.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -559,7 +559,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed, and zero is kept, so "0" gives Store_ID > 0.
-        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -570,7 +570,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Store_ID"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -594,7 +594,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         ' A zero deposit price cannot be matched here, since "0" and "0.00" are skipped. IN_List
         ' with "0" can match it.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Deposit_Item_Price_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Deposit_Item_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -603,7 +603,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed. "0" is kept and gives Deposit_Item_Price_NR > 0.
-        m_DataQuery.AddCriteria("Deposit_Item_Price_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Deposit_Item_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -613,7 +613,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Deposit_Item_Price_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -637,7 +637,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         ' A zero tax rate is skipped like blank input, so Equals "0" does not find zero-rate
         ' items. IN_List with "0" does.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Tax_Rate_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -646,7 +646,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed, so "0" gives Tax_Rate_NR > 0, which leaves out zero-rate rows.
-        m_DataQuery.AddCriteria("Tax_Rate_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Tax_Rate_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -656,7 +656,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Tax_Rate_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -679,7 +679,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' "0" and "0.00" are skipped, so a zero unit price cannot be matched through Equals.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Unit_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -688,7 +688,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed. "0" is kept and gives Unit_Price_NR > 0.
-        m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Unit_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -698,7 +698,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Unit_Price_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -721,7 +721,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' "0" and "0.00" are skipped, so a zero sale price cannot be matched through Equals.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Sale_Price_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Sale_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -730,7 +730,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed. "0" is kept and gives Sale_Price_NR > 0.
-        m_DataQuery.AddCriteria("Sale_Price_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Sale_Price_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -740,7 +740,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Sale_Price_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -762,7 +762,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
         ' Unlike DateTrunc, this goes through AddCriteria and sets no TruncDate flag.
-        m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Last_Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
 
@@ -797,7 +797,7 @@ Public Class V_WebItemsWithSalesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Last_Sale_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -816,7 +816,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Last_Sale_DT"
             .value = CDate(value)
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
 
@@ -830,7 +830,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Sale_DT_GreaterThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -840,7 +840,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Sale_DT_LessThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Last_Sale_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
@@ -863,7 +863,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         ' Zero sales are skipped as no input, so Equals "0" adds no criterion. IN_List with "0" or
         ' IsNull can still filter.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Past_1_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Past_1_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -873,7 +873,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed. "0" gives Past_1_Day_Sales_NR > 0, which keeps only rows with
         ' sales.
-        m_DataQuery.AddCriteria("Past_1_Day_Sales_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Past_1_Day_Sales_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -883,7 +883,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Past_1_Day_Sales_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -906,7 +906,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' Zero sales are skipped as no input, so Equals "0" adds nothing.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Past_7_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Past_7_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -915,7 +915,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed. "0" gives Past_7_Day_Sales_NR > 0.
-        m_DataQuery.AddCriteria("Past_7_Day_Sales_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Past_7_Day_Sales_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -925,7 +925,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Past_7_Day_Sales_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -948,7 +948,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' Zero sales are skipped as no input, so Equals "0" adds nothing.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Past_30_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Past_30_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -957,7 +957,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed. "0" gives Past_30_Day_Sales_NR > 0.
-        m_DataQuery.AddCriteria("Past_30_Day_Sales_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Past_30_Day_Sales_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -967,7 +967,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Past_30_Day_Sales_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -990,7 +990,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' Zero sales are skipped as no input, so Equals "0" adds nothing.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Past_60_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Past_60_Day_Sales_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -999,7 +999,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed. "0" gives Past_60_Day_Sales_NR > 0.
-        m_DataQuery.AddCriteria("Past_60_Day_Sales_NR", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Past_60_Day_Sales_NR", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -1009,7 +1009,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Past_60_Day_Sales_NR"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -1029,7 +1029,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_On_Sale_YN_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -1057,7 +1057,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_On_Sale_YN_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1071,13 +1071,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("On_Sale_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1088,7 +1088,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "On_Sale_YN"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -1110,7 +1110,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
         ' Unlike DateTrunc, this goes through AddCriteria and sets no TruncDate flag.
-        m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
 
@@ -1142,7 +1142,7 @@ Public Class V_WebItemsWithSalesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Start_Time_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -1160,7 +1160,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Start_Time_DT"
             .value = CDate(value)
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
 
@@ -1173,13 +1173,13 @@ Public Class V_WebItemsWithSalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_Start_Time_DT_GreaterThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
 
     Public Sub SetWhere_Start_Time_DT_LessThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("Start_Time_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
@@ -1200,7 +1200,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsDate(value) Then Exit Sub
         ' Unlike DateTrunc, this goes through AddCriteria and sets no TruncDate flag.
-        m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("End_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 
     End Sub
 
@@ -1232,7 +1232,7 @@ Public Class V_WebItemsWithSalesQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "End_Time_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.eq
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -1250,7 +1250,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "End_Time_DT"
             .value = CDate(value)
-            .op = DataqueryOps.eq
+            .op = DataqueryOps._Equals
             .TruncDate = True
             .DataType = "DateTime"
 
@@ -1263,13 +1263,13 @@ Public Class V_WebItemsWithSalesQueryHelper
     ''' </summary>
     Public Sub SetWhere_End_Time_DT_GreaterThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("End_Time_DT", value, "DateTime", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("End_Time_DT", value, "DateTime", DataqueryOps.GreaterThan)
 
     End Sub
 
     Public Sub SetWhere_End_Time_DT_LessThan(ByVal value As Date)
 
-        m_DataQuery.AddCriteria("End_Time_DT", value, "DateTime", DataqueryOps.lt)
+        m_DataQuery.AddCriteria("End_Time_DT", value, "DateTime", DataqueryOps.LessThan)
 
     End Sub
 
@@ -1288,7 +1288,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Web_Item_YN_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -1316,7 +1316,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Web_Item_YN_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1330,13 +1330,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Web_Item_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1347,7 +1347,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Web_Item_YN"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -1367,7 +1367,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
 
     End Sub
 
@@ -1395,7 +1395,7 @@ Public Class V_WebItemsWithSalesQueryHelper
     Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
 
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
-        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.eq, True)
+        m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
 
     End Sub
 
@@ -1409,13 +1409,13 @@ Public Class V_WebItemsWithSalesQueryHelper
         If QueryOption = "C" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.eq)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.startswith, True)
         ElseIf QueryOption = "EW" Then
             m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.endswith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.eq, True)
+            m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1426,7 +1426,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Ingredients_TX"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub
@@ -1449,7 +1449,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If Not IsNumeric(value) Then Exit Sub
         ' Zero is skipped as no input. CDec throws OverflowException beyond the Decimal range.
         If CDbl(value) = 0 Then Exit Sub
-        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.eq)
+        m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 
     End Sub
 
@@ -1458,7 +1458,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Exit Sub
         If Not IsNumeric(value) Then Exit Sub
         ' The raw string is passed, and zero is kept, so "0" gives Dept_ID > 0.
-        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.gt)
+        m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
 
     End Sub
 
@@ -1468,7 +1468,7 @@ Public Class V_WebItemsWithSalesQueryHelper
         If values.Count = 0 Then Exit Sub
         Dim objDataQueryCriteria As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
         objDataQueryCriteria.colname = "Dept_ID"
-        objDataQueryCriteria.op = DataqueryOps.inList
+        objDataQueryCriteria.op = DataqueryOps.InQuery
         objDataQueryCriteria.StaticInValues = values
 
     End Sub

@@ -24,7 +24,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Web_Variant_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -35,7 +35,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_ID", value, "Decimal", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Web_Variant_ID", value, "Decimal", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -50,7 +50,7 @@ Public Class V_WebVariantsQueryHelper
 		' going through AddCriteria. The caller's list object is assigned as the IN values.
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_ID"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -75,7 +75,7 @@ Public Class V_WebVariantsQueryHelper
 			Return
 		End If
 		' Plain Equals omits the trailing flag that EqualsNoCase passes as True.
-		m_DataQuery.AddCriteria("UPC_TX", value, "String")
+		m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_UPC_TX_Contains(ByVal value As String)
@@ -104,7 +104,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -122,13 +122,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -142,7 +142,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "UPC_TX"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -165,7 +165,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -175,7 +175,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", value, "Decimal", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -187,7 +187,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Parent_Item_ID"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -206,7 +206,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Parent_Name_TX", value, "String")
+		m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Parent_Name_TX_Contains(ByVal value As String)
@@ -234,7 +234,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -249,13 +249,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Parent_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -268,7 +268,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Parent_Name_TX"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -288,7 +288,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String")
+		m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Ref_Variant_Type_CD_Contains(ByVal value As String)
@@ -316,7 +316,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -331,13 +331,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -350,7 +350,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Ref_Variant_Type_CD"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -370,7 +370,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Image_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Web_Variant_Image_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -380,7 +380,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Image_ID", value, "Decimal", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Web_Variant_Image_ID", value, "Decimal", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -392,7 +392,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Image_ID"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -411,7 +411,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String")
+		m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Web_Variant_Option_TX_Contains(ByVal value As String)
@@ -439,7 +439,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -454,13 +454,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -473,7 +473,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Option_TX"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -493,7 +493,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Order_NR", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Web_Variant_Order_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -503,7 +503,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Order_NR", value, "Decimal", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Web_Variant_Order_NR", value, "Decimal", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -515,7 +515,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Order_NR"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -536,7 +536,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsDate(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+		m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -571,7 +571,7 @@ Public Class V_WebVariantsQueryHelper
 			Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			criteria.colname = "Creat_DT"
 			criteria.value = CDate(StartValue)
-			criteria.op = DataqueryOps.EqualTo
+			criteria.op = DataqueryOps._Equals
 			criteria.TruncDate = TruncDateField
 			criteria.DataType = "DateTime"
 		End If
@@ -588,7 +588,7 @@ Public Class V_WebVariantsQueryHelper
 		Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 		criteria.colname = "Creat_DT"
 		criteria.value = CDate(value)
-		criteria.op = DataqueryOps.EqualTo
+		criteria.op = DataqueryOps._Equals
 		criteria.TruncDate = True
 		criteria.DataType = "DateTime"
 	End Sub
@@ -598,14 +598,14 @@ Public Class V_WebVariantsQueryHelper
 	''' for Date's default value.
 	''' </summary>
 	Public Overloads Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
 	''' No guard. The default Date value is sent like any other.
 	''' </summary>
 	Public Overloads Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LT)
+		m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
 	End Sub
 
 	''' <summary>
@@ -626,7 +626,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Creat_BY", value, "String")
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -654,7 +654,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -668,13 +668,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -687,7 +687,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Creat_BY"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -707,7 +707,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsDate(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+		m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -739,7 +739,7 @@ Public Class V_WebVariantsQueryHelper
 			Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			criteria.colname = "Mod_DT"
 			criteria.value = CDate(StartValue)
-			criteria.op = DataqueryOps.EqualTo
+			criteria.op = DataqueryOps._Equals
 			criteria.TruncDate = TruncDateField
 			criteria.DataType = "DateTime"
 		End If
@@ -755,7 +755,7 @@ Public Class V_WebVariantsQueryHelper
 		Dim criteria As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 		criteria.colname = "Mod_DT"
 		criteria.value = CDate(value)
-		criteria.op = DataqueryOps.EqualTo
+		criteria.op = DataqueryOps._Equals
 		criteria.TruncDate = True
 		criteria.DataType = "DateTime"
 	End Sub
@@ -764,14 +764,14 @@ Public Class V_WebVariantsQueryHelper
 	''' No guard, because the parameter is a Date. Every call adds a criterion.
 	''' </summary>
 	Public Overloads Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
 	''' No guard, because the parameter is a Date. Every call adds a criterion.
 	''' </summary>
 	Public Overloads Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LT)
+		m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
 	End Sub
 
 	Public Overloads Sub SetWhere_Mod_DT_IsNull()
@@ -789,7 +789,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Mod_BY", value, "String")
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -817,7 +817,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -832,13 +832,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -851,7 +851,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Mod_BY"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -871,7 +871,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Activ_YN", value, "String")
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -899,7 +899,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -913,13 +913,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -932,7 +932,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Activ_YN"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -952,7 +952,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -962,7 +962,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", value, "Decimal", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -974,7 +974,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Child_Item_ID"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -993,7 +993,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Child_Name_TX", value, "String")
+		m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Child_Name_TX_Contains(ByVal value As String)
@@ -1021,7 +1021,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1035,13 +1035,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Child_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1054,7 +1054,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Child_Name_TX"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -1073,7 +1073,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String")
+		m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Ref_Variant_Option2_Type_CD_Contains(ByVal value As String)
@@ -1101,7 +1101,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1115,13 +1115,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1134,7 +1134,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Ref_Variant_Option2_Type_CD"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -1153,7 +1153,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String")
+		m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Web_Variant_Option2_TX_Contains(ByVal value As String)
@@ -1181,7 +1181,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1195,13 +1195,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1214,7 +1214,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Option2_TX"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -1233,7 +1233,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String")
+		m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Ref_Variant_Option3_Type_CD_Contains(ByVal value As String)
@@ -1261,7 +1261,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1275,13 +1275,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1294,7 +1294,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Ref_Variant_Option3_Type_CD"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -1313,7 +1313,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String")
+		m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals)
 	End Sub
 
 	Public Overloads Sub SetWhere_Web_Variant_Option3_TX_Contains(ByVal value As String)
@@ -1341,7 +1341,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EqualTo, True)
+		m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1355,13 +1355,13 @@ Public Class V_WebVariantsQueryHelper
 		If QueryOption = "C" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.Contains, True)
 		ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals)
 		ElseIf QueryOption = "SW" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.StartsWith, True)
 		ElseIf QueryOption = "EW" Then
 			m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EndsWith, True)
 		ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-			m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1374,7 +1374,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Option3_TX"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 
@@ -1393,7 +1393,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False OrElse CDbl(value) = 0 Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Link_ID", CDec(value), "Decimal")
+		m_DataQuery.AddCriteria("Web_Variant_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1403,7 +1403,7 @@ Public Class V_WebVariantsQueryHelper
 		If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) OrElse IsNumeric(value) = False Then
 			Return
 		End If
-		m_DataQuery.AddCriteria("Web_Variant_Link_ID", value, "Decimal", DataqueryOps.GT)
+		m_DataQuery.AddCriteria("Web_Variant_Link_ID", value, "Decimal", DataqueryOps.GreaterThan)
 	End Sub
 
 	''' <summary>
@@ -1415,7 +1415,7 @@ Public Class V_WebVariantsQueryHelper
 		End If
 		Dim criteria As DataQueryCriteria = (Me.DataQuery.NewQueryCriteria)
 		criteria.colname = "Web_Variant_Link_ID"
-		criteria.op = DataqueryOps.IN_list
+		criteria.op = DataqueryOps.InQuery
 		criteria.StaticInValues = values
 	End Sub
 

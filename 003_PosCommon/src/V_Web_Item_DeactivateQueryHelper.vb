@@ -8,7 +8,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
         ' Null, empty and whitespace-only input adds no filter. Only this check uses Trim; the
         ' value itself is passed on untrimmed, so " A1 " is matched with its spaces.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Location_ID_Contains(ByVal value As String)
@@ -20,7 +20,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
     End Sub
     Public Sub SetWhere_Web_Location_ID_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Web_Location_ID_EndsWith(ByVal value As String)
@@ -30,7 +30,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
     End Sub
     Public Sub SetWhere_Web_Location_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -42,13 +42,13 @@ Public Class V_Web_Item_DeactivateQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -58,7 +58,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Web_Location_ID"
-            dqc.op = GalriVik.DataqueryOps.InValues
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -75,7 +75,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
             ' The string is compared to 0 as a number, so "0", "0.00" and " 0 " all mean no
             ' filter. The key is sent as a Decimal, so "12" and "12.0" give the same criterion.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -90,7 +90,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Item_ID"
-            dqc.op = GalriVik.DataqueryOps.InValues
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -102,7 +102,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
     End Sub
     Public Sub SetWhere_Web_Inventory_Item_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equal)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Web_Inventory_Item_ID_Contains(ByVal value As String)
@@ -112,7 +112,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
     End Sub
     Public Sub SetWhere_Web_Inventory_Item_ID_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
         End If
     End Sub
     Public Sub SetWhere_Web_Inventory_Item_ID_EndsWith(ByVal value As String)
@@ -122,7 +122,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
     End Sub
     Public Sub SetWhere_Web_Inventory_Item_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equal, True)
+            m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -134,13 +134,13 @@ Public Class V_Web_Item_DeactivateQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.BeginsWith, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Startswith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps.Equal, True)
+                m_DataQuery.AddCriteria("Web_Inventory_Item_ID", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -148,7 +148,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Web_Inventory_Item_ID"
-            dqc.op = GalriVik.DataqueryOps.InValues
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub
@@ -162,7 +162,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' As with Item_ID, any numeric zero means no filter rather than a match on key 0.
             If value <> 0 Then
-                m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equal)
+                m_DataQuery.AddCriteria("Web_Link_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -176,7 +176,7 @@ Public Class V_Web_Item_DeactivateQueryHelper
         If values.Count > 0 Then
             Dim dqc As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             dqc.colname = "Web_Link_ID"
-            dqc.op = GalriVik.DataqueryOps.InValues
+            dqc.op = GalriVik.DataqueryOps.InQuery
             dqc.StaticInValues = values
         End If
     End Sub

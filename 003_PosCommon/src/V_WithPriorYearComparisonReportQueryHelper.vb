@@ -19,7 +19,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         ' AndAlso short-circuits, so Trim is never called on Nothing and CDbl only runs once
         ' IsNumeric has accepted the string.
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -30,7 +30,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -45,7 +45,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             newCrit.colname = "Item_ID"
             ' The IN list needs no value or type tag. The caller's list is assigned as the static
             ' set of values.
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
@@ -55,7 +55,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' There is no input to check, so every call adds the condition.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Item_ID Is Not Null"
@@ -63,7 +63,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' There is no input to check, so every call adds the condition.
     ''' </summary>
     Public Sub SetWhere_Item_ID_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -75,7 +75,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -86,21 +86,21 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       SKU_TX Starts With"
     Public Sub SetWhere_SKU_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       SKU_TX Ends With"
     Public Sub SetWhere_SKU_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
@@ -111,7 +111,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_SKU_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -128,15 +128,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         ' The branches are tested top to bottom and the first match wins, so their order decides
         ' which operator a shared code gets.
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SKU_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -148,19 +148,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "SKU_TX"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       SKU_TX Is Null"
     Public Sub SetWhere_SKU_TX_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("SKU_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       SKU_TX Is Not Null"
     Public Sub SetWhere_SKU_TX_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("SKU_TX", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("SKU_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -171,35 +171,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Account_Tx_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       Account_Tx Contains"
     Public Sub SetWhere_Account_Tx_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       Account_Tx Starts With"
     Public Sub SetWhere_Account_Tx_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Account_Tx Ends With"
     Public Sub SetWhere_Account_Tx_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Account_Tx Equals No Case"
     Public Sub SetWhere_Account_Tx_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -213,15 +213,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Account_Tx", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -233,19 +233,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Account_Tx"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Account_Tx Is Null"
     Public Sub SetWhere_Account_Tx_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Account_Tx Is Not Null"
     Public Sub SetWhere_Account_Tx_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Account_Tx", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -257,7 +257,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -267,7 +267,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Dept_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -279,19 +279,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Dept_ID"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Dept_ID Is Null"
     Public Sub SetWhere_Dept_ID_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Dept_ID Is Not Null"
     Public Sub SetWhere_Dept_ID_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -303,7 +303,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_ExtPrice_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("ExtPrice", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -314,7 +314,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_ExtPrice_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("ExtPrice", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -326,19 +326,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "ExtPrice"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       ExtPrice Is Null"
     Public Sub SetWhere_ExtPrice_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       ExtPrice Is Not Null"
     Public Sub SetWhere_ExtPrice_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("ExtPrice", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -349,35 +349,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Dept_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       Dept Contains"
     Public Sub SetWhere_Dept_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       Dept Starts With"
     Public Sub SetWhere_Dept_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Dept Ends With"
     Public Sub SetWhere_Dept_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Dept Equals No Case"
     Public Sub SetWhere_Dept_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -391,15 +391,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Dept", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -411,19 +411,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Dept"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Dept Is Null"
     Public Sub SetWhere_Dept_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Dept", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Dept Is Not Null"
     Public Sub SetWhere_Dept_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Dept", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Dept", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -435,7 +435,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -445,7 +445,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -457,19 +457,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Category_ID"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Category_ID Is Null"
     Public Sub SetWhere_Category_ID_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Category_ID Is Not Null"
     Public Sub SetWhere_Category_ID_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -481,7 +481,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -491,7 +491,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sub_Category_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Sub_Category_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -503,19 +503,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Sub_Category_ID"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Sub_Category_ID Is Null"
     Public Sub SetWhere_Sub_Category_ID_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Sub_Category_ID Is Not Null"
     Public Sub SetWhere_Sub_Category_ID_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -526,35 +526,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Category_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       Category Contains"
     Public Sub SetWhere_Category_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       Category Starts With"
     Public Sub SetWhere_Category_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Category Ends With"
     Public Sub SetWhere_Category_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Category Equals No Case"
     Public Sub SetWhere_Category_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -568,15 +568,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Category", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -588,19 +588,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Category"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Category Is Null"
     Public Sub SetWhere_Category_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Category", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Category", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Category Is Not Null"
     Public Sub SetWhere_Category_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Category", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Category", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -611,35 +611,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_SubCategory_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       SubCategory Contains"
     Public Sub SetWhere_SubCategory_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       SubCategory Starts With"
     Public Sub SetWhere_SubCategory_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       SubCategory Ends With"
     Public Sub SetWhere_SubCategory_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       SubCategory Equals No Case"
     Public Sub SetWhere_SubCategory_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -653,15 +653,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("SubCategory", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -673,19 +673,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "SubCategory"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       SubCategory Is Null"
     Public Sub SetWhere_SubCategory_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("SubCategory", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       SubCategory Is Not Null"
     Public Sub SetWhere_SubCategory_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("SubCategory", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("SubCategory", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -696,35 +696,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       Style_TX Contains"
     Public Sub SetWhere_Style_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       Style_TX Starts With"
     Public Sub SetWhere_Style_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Style_TX Ends With"
     Public Sub SetWhere_Style_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Style_TX Equals No Case"
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -738,15 +738,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -758,19 +758,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Style_TX"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Style_TX Is Null"
     Public Sub SetWhere_Style_TX_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Style_TX Is Not Null"
     Public Sub SetWhere_Style_TX_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -781,35 +781,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       Name_TX Contains"
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       Name_TX Starts With"
     Public Sub SetWhere_Name_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Name_TX Ends With"
     Public Sub SetWhere_Name_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Name_TX Equals No Case"
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -823,15 +823,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -843,19 +843,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Name_TX"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Name_TX Is Null"
     Public Sub SetWhere_Name_TX_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Name_TX Is Not Null"
     Public Sub SetWhere_Name_TX_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -867,7 +867,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -877,7 +877,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Store_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Store_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -889,19 +889,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Store_ID"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Store_ID Is Null"
     Public Sub SetWhere_Store_ID_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Store_ID Is Not Null"
     Public Sub SetWhere_Store_ID_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Store_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -913,7 +913,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -923,7 +923,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mfg_ID_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -935,19 +935,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Mfg_ID"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Mfg_ID Is Null"
     Public Sub SetWhere_Mfg_ID_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Mfg_ID Is Not Null"
     Public Sub SetWhere_Mfg_ID_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -959,7 +959,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Qty", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -969,7 +969,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Qty_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Qty", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Qty", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -981,19 +981,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Qty"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Qty Is Null"
     Public Sub SetWhere_Qty_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Qty Is Not Null"
     Public Sub SetWhere_Qty_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Qty", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -1005,7 +1005,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Sale_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsDate(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -1040,7 +1040,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
                 Dim Crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 Crit.colname = "Sale_DT"
                 Crit.value = CDate(StartValue)
-                Crit.op = DataqueryOps.Equals
+                Crit.op = DataqueryOps._Equals
                 Crit.TruncDate = TruncDateField
                 Crit.DataType = "DateTime"
             End If
@@ -1057,7 +1057,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Dim Crit As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             Crit.colname = "Sale_DT"
             Crit.value = CDate(value)
-            Crit.op = DataqueryOps.Equals
+            Crit.op = DataqueryOps._Equals
             Crit.TruncDate = True
             Crit.DataType = "DateTime"
         End If
@@ -1069,7 +1069,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' condition. The comparison is strict, so rows equal to value are excluded.
     ''' </summary>
     Public Sub SetWhere_Sale_DT_GreaterThan(ByVal value As Date)
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.GreaterThan)
+        m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 #End Region
 #Region "       Sale_DT Less Than"
@@ -1078,7 +1078,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' excluded. Pair it with GreaterThan for an exclusive range.
     ''' </summary>
     Public Sub SetWhere_Sale_DT_LessThan(ByVal value As Date)
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.LessThan)
+        m_DataQuery.AddCriteria("Sale_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 #End Region
 #Region "       Sale_DT Is Null"
@@ -1086,12 +1086,12 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' There is no input to check, so every call adds the condition.
     ''' </summary>
     Public Sub SetWhere_Sale_DT_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Sale_DT Is Not Null"
     Public Sub SetWhere_Sale_DT_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Sale_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -1102,35 +1102,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Exclude_From_Report_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       Exclude_From_Report_YN Contains"
     Public Sub SetWhere_Exclude_From_Report_YN_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       Exclude_From_Report_YN Starts With"
     Public Sub SetWhere_Exclude_From_Report_YN_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Exclude_From_Report_YN Ends With"
     Public Sub SetWhere_Exclude_From_Report_YN_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Exclude_From_Report_YN Equals No Case"
     Public Sub SetWhere_Exclude_From_Report_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -1144,15 +1144,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Exclude_From_Report_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -1164,19 +1164,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Exclude_From_Report_YN"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Exclude_From_Report_YN Is Null"
     Public Sub SetWhere_Exclude_From_Report_YN_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Exclude_From_Report_YN Is Not Null"
     Public Sub SetWhere_Exclude_From_Report_YN_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Exclude_From_Report_YN", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -1188,7 +1188,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Count_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Item_Count_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Item_Count_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
@@ -1198,7 +1198,7 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Item_Count_NR_GreaterThan(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) AndAlso IsNumeric(value) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Item_Count_NR", value, "Decimal", DataqueryOps.GreaterThan)
+            m_DataQuery.AddCriteria("Item_Count_NR", value, "Decimal", DataqueryOps.GreaterThan)
         End If
     End Sub
 #End Region
@@ -1210,19 +1210,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Item_Count_NR"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Item_Count_NR Is Null"
     Public Sub SetWhere_Item_Count_NR_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Item_Count_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Item_Count_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Item_Count_NR Is Not Null"
     Public Sub SetWhere_Item_Count_NR_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Item_Count_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Item_Count_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -1233,35 +1233,35 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
     ''' </summary>
     Public Sub SetWhere_Modifiers_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 #End Region
 #Region "       Modifiers_TX Contains"
     Public Sub SetWhere_Modifiers_TX_Contains(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
         End If
     End Sub
 #End Region
 #Region "       Modifiers_TX Starts With"
     Public Sub SetWhere_Modifiers_TX_StartsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Modifiers_TX Ends With"
     Public Sub SetWhere_Modifiers_TX_EndsWith(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
     End Sub
 #End Region
 #Region "       Modifiers_TX Equals No Case"
     Public Sub SetWhere_Modifiers_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not (String.IsNullOrEmpty(value.Trim)) Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -1275,15 +1275,15 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
             Exit Sub
         End If
         If QueryOption = "C" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Modifiers_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 #End Region
@@ -1295,19 +1295,19 @@ Public Class V_WithPriorYearComparisonReportQueryHelper
         If values.Count > 0 Then
             Dim newCrit As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             newCrit.colname = "Modifiers_TX"
-            newCrit.op = DataqueryOps.inlist
+            newCrit.op = DataqueryOps.InQuery
             newCrit.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "       Modifiers_TX Is Null"
     Public Sub SetWhere_Modifiers_TX_IsNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNull)
+        m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNull)
     End Sub
 #End Region
 #Region "       Modifiers_TX Is Not Null"
     Public Sub SetWhere_Modifiers_TX_IsNotNull()
-        Dim Index As Int32 = m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNotNull)
+        m_DataQuery.AddCriteria("Modifiers_TX", String.Empty, "String", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region

@@ -16,7 +16,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsNumeric(value) OrElse CDbl(value) = 0 Then
         Else
-            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_Catalog_Header_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -41,7 +41,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Vendor_Catalog_Header_ID"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -66,7 +66,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsNumeric(value) OrElse CDbl(value) = 0 Then
         Else
-            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -88,7 +88,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Vendor_ID"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -108,7 +108,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -140,7 +140,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -154,13 +154,13 @@ Public Class VendorCatalogHeaderQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Name_TX", value, "String", EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -172,7 +172,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Name_TX"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -195,7 +195,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsDate(value) Then
         Else
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -226,7 +226,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Creat_DT"
             m.value = CDate(StartValue)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = TruncDateField
             m.DataType = "DateTime"
         End If
@@ -244,7 +244,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Creat_DT"
             m.value = CDate(value)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = True
             m.DataType = "DateTime"
         End If
@@ -272,7 +272,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -300,7 +300,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -314,13 +314,13 @@ Public Class VendorCatalogHeaderQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -332,7 +332,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Creat_BY"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -353,7 +353,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsDate(value) Then
         Else
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -379,7 +379,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Mod_DT"
             m.value = CDate(StartValue)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = TruncDateField
             m.DataType = "DateTime"
         End If
@@ -396,7 +396,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Mod_DT"
             m.value = CDate(value)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = True
             m.DataType = "DateTime"
         End If
@@ -423,7 +423,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -451,7 +451,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -465,13 +465,13 @@ Public Class VendorCatalogHeaderQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -480,7 +480,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Mod_BY"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -496,7 +496,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -524,7 +524,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -538,13 +538,13 @@ Public Class VendorCatalogHeaderQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -553,7 +553,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Activ_YN"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -569,7 +569,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_Username_TX_Contains(ByVal value As String)
@@ -597,7 +597,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -611,13 +611,13 @@ Public Class VendorCatalogHeaderQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Import_Username_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -626,7 +626,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Import_Username_TX"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -642,7 +642,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_Password_TX_Contains(ByVal value As String)
@@ -670,7 +670,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -684,13 +684,13 @@ Public Class VendorCatalogHeaderQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Import_Password_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -699,7 +699,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Import_Password_TX"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -715,7 +715,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
     Public Sub SetWhere_Import_Code_TX_Contains(ByVal value As String)
@@ -743,7 +743,7 @@ Public Class VendorCatalogHeaderQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()) Then
             'Do Nothing
         Else
-            Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
     ''' <summary>
@@ -757,13 +757,13 @@ Public Class VendorCatalogHeaderQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Import_Code_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -772,7 +772,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Import_Code_TX"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -792,7 +792,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsNumeric(value) OrElse CDbl(value) = 0 Then
         Else
-            Me.m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Store_Catalog_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -814,7 +814,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Store_Catalog_ID"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -834,7 +834,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsDate(value) Then
         Else
-            Me.m_DataQuery.AddCriteria("Items_LastUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Items_LastUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -860,7 +860,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Items_LastUpdate_DT"
             m.value = CDate(StartValue)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = TruncDateField
             m.DataType = "DateTime"
         End If
@@ -877,7 +877,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Items_LastUpdate_DT"
             m.value = CDate(value)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = True
             m.DataType = "DateTime"
         End If
@@ -905,7 +905,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsNumeric(value) OrElse CDbl(value) = 0 Then
         Else
-            Me.m_DataQuery.AddCriteria("Items_Last_Request_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Items_Last_Request_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -927,7 +927,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Items_Last_Request_ID"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -947,7 +947,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsDate(value) Then
         Else
-            Me.m_DataQuery.AddCriteria("Category_LastUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Category_LastUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -973,7 +973,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Category_LastUpdate_DT"
             m.value = CDate(StartValue)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = TruncDateField
             m.DataType = "DateTime"
         End If
@@ -990,7 +990,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Category_LastUpdate_DT"
             m.value = CDate(value)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = True
             m.DataType = "DateTime"
         End If
@@ -1018,7 +1018,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsNumeric(value) OrElse CDbl(value) = 0 Then
         Else
-            Me.m_DataQuery.AddCriteria("Category_Last_Request_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Category_Last_Request_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1040,7 +1040,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Category_Last_Request_ID"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub
@@ -1060,7 +1060,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsDate(value) Then
         Else
-            Me.m_DataQuery.AddCriteria("Nutrifacts_LastUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Nutrifacts_LastUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1086,7 +1086,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Nutrifacts_LastUpdate_DT"
             m.value = CDate(StartValue)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = TruncDateField
             m.DataType = "DateTime"
         End If
@@ -1103,7 +1103,7 @@ Public Class VendorCatalogHeaderQueryHelper
             m = Me.m_DataQuery.NewQueryCriteria()
             m.colname = "Nutrifacts_LastUpdate_DT"
             m.value = CDate(value)
-            m.op = GalriVik.DataqueryOps.Equals
+            m.op = GalriVik.DataqueryOps._Equals
             m.TruncDate = True
             m.DataType = "DateTime"
         End If
@@ -1131,7 +1131,7 @@ Public Class VendorCatalogHeaderQueryHelper
             'Do Nothing
         ElseIf Not IsNumeric(value) OrElse CDbl(value) = 0 Then
         Else
-            Me.m_DataQuery.AddCriteria("Nutrifacts_Last_Request_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Nutrifacts_Last_Request_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
     ''' <summary>
@@ -1153,7 +1153,7 @@ Public Class VendorCatalogHeaderQueryHelper
             Dim m As DataQueryCriteria
             m = Me.DataQuery.NewQueryCriteria()
             m.colname = "Nutrifacts_Last_Request_ID"
-            m.op = IN_List
+            m.op = InQuery
             m.StaticInValues = values
         End If
     End Sub

@@ -19,7 +19,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 			' CDec runs only after IsNumeric has passed, so text such as "abc" never reaches it. A
 			' numeric string beyond the Decimal range, such as "1E30", still passes both checks,
 			' and CDec then throws OverflowException.
-			m_DataQuery.AddCriteria("Vendor_Catalog_Nutrition_Facts_ID", CDec(value), "Decimal", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Vendor_Catalog_Nutrition_Facts_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -54,7 +54,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 			Then
 			' This call has no fifth argument. The Contains, StartsWith, EndsWith and EqualsNoCase
 			' setters pass True there.
-			m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -86,7 +86,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -105,7 +105,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
@@ -115,7 +115,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				' An empty QueryOption is always caught by the E branch above, so only "ENC"
 				' reaches this call. It is the same AddCriteria call that
 				' SetWhere_Vendor_Num_TX_EqualsNoCase makes.
-				m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Vendor_Num_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -128,7 +128,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -160,7 +160,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -175,14 +175,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Nutrition_Percentage_Value_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -195,7 +195,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -227,7 +227,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -242,14 +242,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Nutrition_Type_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -262,7 +262,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -294,7 +294,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -309,14 +309,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Nutrition_Value_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -329,7 +329,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -361,7 +361,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -376,14 +376,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Serving_Size_Description_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -396,7 +396,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -428,7 +428,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -443,14 +443,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Servings_Per_Container_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -470,7 +470,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 			AndAlso IsDate(value) Then
 			' TruncDate is not set on this criterion, unlike in SetWhere_Creat_DT_DateTrunc and
 			' the Range setters.
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -504,7 +504,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Creat_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.EQUAL
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -523,7 +523,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Creat_DT"
 				.value = CDate(value)
-				.op = DataqueryOps.EQUAL
+				.op = DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -545,7 +545,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -577,7 +577,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -592,14 +592,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -616,7 +616,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -646,7 +646,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				With m_DataQuery.NewQueryCriteria
 					.colname = "Mod_DT"
 					.value = CDate(StartValue)
-					.op = DataqueryOps.EQUAL
+					.op = DataqueryOps._Equals
 					.TruncDate = TruncDateField
 					.DataType = "DateTime"
 				End With
@@ -664,7 +664,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 			With m_DataQuery.NewQueryCriteria
 				.colname = "Mod_DT"
 				.value = CDate(value)
-				.op = DataqueryOps.EQUAL
+				.op = DataqueryOps._Equals
 				.TruncDate = True
 				.DataType = "DateTime"
 			End With
@@ -686,7 +686,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -718,7 +718,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -733,14 +733,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -756,7 +756,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -788,7 +788,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 		If Not value Is Nothing AndAlso _
 			Not String.IsNullOrEmpty(value.Trim) _
 			Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -803,14 +803,14 @@ Public Class VendorCatalogNutritionFactQueryHelper
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
 			ElseIf QueryOption = "E" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTSWITH, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDSWITH, True)
 			ElseIf QueryOption = "ENC" _
                 Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUAL, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -828,7 +828,7 @@ Public Class VendorCatalogNutritionFactQueryHelper
 			Not String.IsNullOrEmpty(value.Trim) _
 			AndAlso IsNumeric(value) _
 			AndAlso CDbl(value) <> 0 Then
-			m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.EQUAL)
+			m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 		End If
 	End Sub
 

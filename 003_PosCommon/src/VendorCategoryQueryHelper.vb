@@ -20,7 +20,7 @@ Public Class VendorCategoryQueryHelper
         ' criterion.
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Category_CD_Contains(ByVal value As String)
@@ -45,7 +45,7 @@ Public Class VendorCategoryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
         ' Differs from SetWhere_Category_CD_Equals only by the trailing True.
-        m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Category_CD(ByVal value As String, ByVal QueryOption As String)
@@ -56,10 +56,10 @@ Public Class VendorCategoryQueryHelper
         ' Nothing, since VB compares Nothing equal to an empty string. Any option code not listed
         ' adds nothing and raises no error.
         If QueryOption = "C" Then m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps.Contains, True) : Exit Sub
-        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps.Equals) : Exit Sub
+        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps._Equals) : Exit Sub
         If QueryOption = "SW" Then m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps.StartsWith, True) : Exit Sub
         If QueryOption = "EW" Then m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps.EndsWith, True) : Exit Sub
-        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps.Equals, True) : Exit Sub
+        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Category_CD", value, "String", DataqueryOps._Equals, True) : Exit Sub
     End Sub
 
     Public Sub SetWhere_Category_CD_IsNull()
@@ -70,7 +70,7 @@ Public Class VendorCategoryQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -95,7 +95,7 @@ Public Class VendorCategoryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
         ' Differs from SetWhere_Name_TX_Equals only by the trailing True.
-        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Name_TX(ByVal value As String, ByVal QueryOption As String)
@@ -104,10 +104,10 @@ Public Class VendorCategoryQueryHelper
         ' Same dispatch as SetWhere_Category_CD. An empty or Nothing option gives the plain
         ' Equals, and an unknown code adds nothing.
         If QueryOption = "C" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True) : Exit Sub
-        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals) : Exit Sub
+        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals) : Exit Sub
         If QueryOption = "SW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True) : Exit Sub
         If QueryOption = "EW" Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True) : Exit Sub
-        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True) : Exit Sub
+        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True) : Exit Sub
     End Sub
 
     Public Sub SetWhere_Name_TX_IsNull()
@@ -121,7 +121,7 @@ Public Class VendorCategoryQueryHelper
         ' text using the current culture's date settings.
         If Not IsDate(value) Then Return
 
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -144,7 +144,7 @@ Public Class VendorCategoryQueryHelper
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.ComparedRange
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
             Return
@@ -155,7 +155,7 @@ Public Class VendorCategoryQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -170,7 +170,7 @@ Public Class VendorCategoryQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Creat_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             ' TruncDate is always set here, whereas SetWhere_Creat_DT_Equals goes through
             ' AddCriteria and sets no TruncDate.
             .TruncDate = True
@@ -195,7 +195,7 @@ Public Class VendorCategoryQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -220,7 +220,7 @@ Public Class VendorCategoryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
         ' Differs from SetWhere_Creat_BY_Equals only by the trailing True.
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Creat_BY(ByVal value As String, ByVal QueryOption As String)
@@ -229,10 +229,10 @@ Public Class VendorCategoryQueryHelper
         ' Same dispatch as SetWhere_Category_CD. An empty or Nothing option gives the plain
         ' Equals, and an unknown code adds nothing.
         If QueryOption = "C" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True) : Exit Sub
-        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals) : Exit Sub
+        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals) : Exit Sub
         If QueryOption = "SW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True) : Exit Sub
         If QueryOption = "EW" Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True) : Exit Sub
-        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True) : Exit Sub
+        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True) : Exit Sub
     End Sub
 
     Public Sub SetWhere_Creat_BY_IsNull()
@@ -244,7 +244,7 @@ Public Class VendorCategoryQueryHelper
         ' Same guards as SetWhere_Creat_DT_Equals: blank or unparseable text adds nothing.
         If Not IsDate(value) Then Return
 
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_DT_Range(ByVal StartValue As String, ByVal EndValue As String)
@@ -261,7 +261,7 @@ Public Class VendorCategoryQueryHelper
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
                 .Endvalue = CDate(EndValue)
-                .op = DataqueryOps.ComparedRange
+                .op = DataqueryOps.Between
                 .TruncDate = TruncDateField
             End With
             Return
@@ -270,7 +270,7 @@ Public Class VendorCategoryQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(StartValue)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = TruncDateField
                 .DataType = "DateTime"
             End With
@@ -285,7 +285,7 @@ Public Class VendorCategoryQueryHelper
         With m_DataQuery.NewQueryCriteria
             .colname = "Mod_DT"
             .value = CDate(value)
-            .op = DataqueryOps.Equals
+            .op = DataqueryOps._Equals
             ' TruncDate is always set here, whereas SetWhere_Mod_DT_Equals goes through
             ' AddCriteria and sets no TruncDate.
             .TruncDate = True
@@ -308,7 +308,7 @@ Public Class VendorCategoryQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -333,7 +333,7 @@ Public Class VendorCategoryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
         ' Differs from SetWhere_Mod_BY_Equals only by the trailing True.
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Mod_BY(ByVal value As String, ByVal QueryOption As String)
@@ -342,10 +342,10 @@ Public Class VendorCategoryQueryHelper
         ' Same dispatch as SetWhere_Category_CD. An empty or Nothing option gives the plain
         ' Equals, and an unknown code adds nothing.
         If QueryOption = "C" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True) : Exit Sub
-        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals) : Exit Sub
+        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals) : Exit Sub
         If QueryOption = "SW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True) : Exit Sub
         If QueryOption = "EW" Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True) : Exit Sub
-        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True) : Exit Sub
+        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True) : Exit Sub
     End Sub
 
     Public Sub SetWhere_Mod_BY_IsNull()
@@ -355,7 +355,7 @@ Public Class VendorCategoryQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End Sub
 
     Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -380,7 +380,7 @@ Public Class VendorCategoryQueryHelper
         If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
 
         ' Differs from SetWhere_Activ_YN_Equals only by the trailing True.
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End Sub
 
     Public Sub SetWhere_Activ_YN(ByVal value As String, ByVal QueryOption As String)
@@ -389,10 +389,10 @@ Public Class VendorCategoryQueryHelper
         ' Same dispatch as SetWhere_Category_CD. An empty or Nothing option gives the plain
         ' Equals, and an unknown code adds nothing.
         If QueryOption = "C" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True) : Exit Sub
-        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals) : Exit Sub
+        If QueryOption = "E" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals) : Exit Sub
         If QueryOption = "SW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True) : Exit Sub
         If QueryOption = "EW" Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True) : Exit Sub
-        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True) : Exit Sub
+        If QueryOption = "ENC" Or QueryOption = String.Empty Then m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True) : Exit Sub
     End Sub
 
     Public Sub SetWhere_Activ_YN_IsNull()

@@ -18,13 +18,13 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Item_ID_IN_DefaultVendorPartNo(ByVal Vendor_ID As Integer, ByVal Default_YN As Boolean) ' custom query helper for getting inverntory management results
 		Dim criteria As DataQueryCriteria = DataQuery.NewQueryCriteria
 		criteria.colname = "Item_ID"
-		criteria.op = DataqueryOps.NamedSubQueryIN
+		criteria.op = DataqueryOps.InQuery
 		criteria.NamedSubQuery = "Select Item_ID from VendorPartNo"
 		' Sub-criteria go into NameSubQueryCriteria, so they filter VendorPartNo rows inside the
 		' inner select, not the outer rows.
 		Dim crit As DataQueryCriteria = New DataQueryCriteria
 		crit.colname = "Vendor_ID"
-		crit.op = DataqueryOps.EqualTo
+		crit.op = DataqueryOps._Equals
 		crit.value = Vendor_ID
 		criteria.NameSubQueryCriteria.Add(crit)
 		' The default-vendor test is added only on request. 'Y' is the yes value this file uses
@@ -32,14 +32,14 @@ Public Class VendorChangeQueryHelper
 		If Default_YN = True Then
 			Dim crit2 As DataQueryCriteria = New DataQueryCriteria
 			crit2.colname = "Default_Vendor_YN"
-			crit2.op = DataqueryOps.EqualTo
+			crit2.op = DataqueryOps._Equals
 			crit2.value = "Y"
 			criteria.NameSubQueryCriteria.Add(crit2)
 		End If
 		' Inactive vendor part links never count, whatever Default_YN says.
 		Dim crit3 As DataQueryCriteria = New DataQueryCriteria
 		crit3.colname = "Activ_YN"
-		crit3.op = DataqueryOps.EqualTo
+		crit3.op = DataqueryOps._Equals
 		crit3.value = "Y"
 		criteria.NameSubQueryCriteria.Add(crit3)
 	End Sub
@@ -54,18 +54,18 @@ Public Class VendorChangeQueryHelper
 		Dim crit As DataQueryCriteria = DataQuery.NewQueryCriteria
 		crit.colname = "TransmitToScale_YN"
 		crit.value = "Y"
-		crit.op = DataqueryOps.EqualTo
+		crit.op = DataqueryOps._Equals
 		crit.StartParen = True
 		' OR joins this criterion to the next one, which closes the group.
-		crit.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+		crit.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 		Dim critB As DataQueryCriteria = DataQuery.NewQueryCriteria
 		critB.colname = "TransmitToScale_YN"
 		critB.value = "A"
-		critB.op = DataqueryOps.EqualTo
+		critB.op = DataqueryOps._Equals
 		critB.EndParen = True
 		' None marks the end of the OR chain, so it does not join whatever condition is added
 		' after this group.
-		critB.DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+		critB.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 	End Sub
 
 	''' <summary>
@@ -86,7 +86,7 @@ Public Class VendorChangeQueryHelper
 			If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
 				' starts AndAlso ends with quotes, dont split include quotes
 				values.Add(value.Substring(1, value.Length - 2))
-				qop = DataqueryOps.EqualTo
+				qop = DataqueryOps._Equals
 			ElseIf value.Trim.StartsWith("%") Then
 				' A leading % means the column must end with the rest of the value. The % itself
 				' is dropped before the value is stored.
@@ -127,7 +127,7 @@ Public Class VendorChangeQueryHelper
 			If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
 				' starts AndAlso ends with quotes, dont split include quotes
 				values.Add(value.Substring(1, value.Length - 2))
-				qop = DataqueryOps.EqualTo
+				qop = DataqueryOps._Equals
 			ElseIf value.Trim.StartsWith("%") Then
 				values.Add(value.Substring(1, value.Length - 1))
 				qop = DataqueryOps.EndsWith
@@ -145,10 +145,10 @@ Public Class VendorChangeQueryHelper
 				' subquery that follows.
 				Dim critUpc As DataQueryCriteria = DataQuery.NewQueryCriteria
 				critUpc.colname = "Item_ID"
-				critUpc.op = DataqueryOps.NamedSubQueryIN
+				critUpc.op = DataqueryOps.InQuery
 				critUpc.NamedSubQuery = "Select Item_ID from UPC"
 				critUpc.StartParen = True
-				critUpc.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+				critUpc.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 				' This sub-criterion filters UPC rows. The operator chosen from the input syntax
 				' is applied to UPC_TX.
 				Dim critUpc1 As DataQueryCriteria = New DataQueryCriteria
@@ -160,17 +160,17 @@ Public Class VendorChangeQueryHelper
 				Dim critUpc2 As DataQueryCriteria = New DataQueryCriteria
 				critUpc2.colname = "Activ_YN"
 				critUpc2.value = "Y"
-				critUpc2.op = DataqueryOps.EqualTo
+				critUpc2.op = DataqueryOps._Equals
 				critUpc.NameSubQueryCriteria.Add(critUpc2)
 
 				' Second half of the group. EndParen closes it and None ends the OR chain, so the
 				' OR stays inside the parentheses.
 				Dim critVnd As DataQueryCriteria = DataQuery.NewQueryCriteria
 				critVnd.colname = "Item_ID"
-				critVnd.op = DataqueryOps.NamedSubQueryIN
+				critVnd.op = DataqueryOps.InQuery
 				critVnd.NamedSubQuery = "Select Item_ID from VendorPartNo"
 				critVnd.EndParen = True
-				critVnd.DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+				critVnd.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 				Dim critVnd1 As DataQueryCriteria = New DataQueryCriteria
 				critVnd1.colname = "VendorPartNo"
 				critVnd1.value = v
@@ -182,7 +182,7 @@ Public Class VendorChangeQueryHelper
 				Dim critVnd2 As DataQueryCriteria = New DataQueryCriteria
 				critVnd2.colname = "Activ_YN"
 				critVnd2.value = "Y"
-				critVnd2.op = DataqueryOps.EqualTo
+				critVnd2.op = DataqueryOps._Equals
 				critVnd.NameSubQueryCriteria.Add(critVnd2)
 
 			Next
@@ -202,7 +202,7 @@ Public Class VendorChangeQueryHelper
 			If value.Trim.StartsWith("""") AndAlso value.Trim.EndsWith("""") Then
 				' starts AndAlso ends with quotes, dont split include quotes
 				values.Add(value.Substring(1, value.Length - 2))
-				qop = DataqueryOps.EqualTo
+				qop = DataqueryOps._Equals
 			ElseIf value.Trim.StartsWith("%") Then
 				values.Add(value.Substring(1, value.Length - 1))
 				qop = DataqueryOps.EndsWith
@@ -221,21 +221,21 @@ Public Class VendorChangeQueryHelper
 				Crit1.op = qop
 				' Opens the group. OR joins Name_TX to the Style_TX test.
 				Crit1.StartParen = True
-				Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+				Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 				Dim Crit2 As DataQueryCriteria = DataQuery.NewQueryCriteria
 				Crit2.colname = "Style_TX"
 				Crit2.value = v
 				Crit2.op = qop
 				' Middle member of the group. It has no paren flags and OR carries on to the
 				' Desc_TX test.
-				Crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+				Crit2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
 				Dim Crit3 As DataQueryCriteria = DataQuery.NewQueryCriteria
 				Crit3.colname = "Desc_TX"
 				Crit3.value = v
 				Crit3.op = qop
 				' Closes the group. None ends the OR chain so it does not reach later conditions.
 				Crit3.EndParen = True
-				Crit3.DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+				Crit3.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 			Next
 		End If
 	End Sub
@@ -249,7 +249,7 @@ Public Class VendorChangeQueryHelper
 			'Item_ID In (list)
 			Dim Crit1 As DataQueryCriteria = DataQuery.NewQueryCriteria
 			Crit1.colname = "Item_ID"
-			Crit1.op = DataqueryOps.NamedSubQueryIN
+			Crit1.op = DataqueryOps.InQuery
 			' Builds the comma-separated id text. Entries that IsNumeric rejects are skipped
 			' without error. Example: "12", "abc", " 40 " gives "12, 40".
 			Dim idbuf As String = String.Empty
@@ -267,7 +267,7 @@ Public Class VendorChangeQueryHelper
 			' The id text goes into NamedSubQuery under the NamedSubQueryIN operator. If every
 			' entry was rejected, idbuf is still empty at this point.
 			Crit1.NamedSubQuery = idbuf
-			Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.None
+			Crit1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
 		End If
 	End Sub
 
@@ -281,7 +281,7 @@ Public Class VendorChangeQueryHelper
 			' IsNumeric runs first, so CDbl cannot fail here. A numeric string beyond the Decimal
 			' range, such as 1E30, passes both tests and makes CDec throw OverflowException.
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -300,7 +300,7 @@ Public Class VendorChangeQueryHelper
 	''' Takes no input and always adds the condition that Item_ID is null.
 	''' </summary>
 	Public Sub SetWhere_Item_ID_IsNull()
-		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -310,7 +310,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -342,7 +342,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -358,13 +358,13 @@ Public Class VendorChangeQueryHelper
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
 				' An empty option lands here. Nothing does too, because VB's = treats Nothing as
 				' an empty string. Either gives a case-sensitive exact match.
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -373,13 +373,13 @@ Public Class VendorChangeQueryHelper
 	''' Takes no input and always adds the condition that Name_TX is null.
 	''' </summary>
 	Public Sub SetWhere_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Desc_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -407,7 +407,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Desc_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -420,19 +420,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Desc_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Desc_TX_IsNull()
-		m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -442,7 +442,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -470,7 +470,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -482,25 +482,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Style_TX_IsNull()
-		m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Style_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -528,7 +528,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -540,19 +540,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Size_TX_IsNull()
-		m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Size_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -562,7 +562,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -577,7 +577,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Color_ID_IsNull()
-		m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Color_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -587,7 +587,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -599,13 +599,13 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Mfg_ID_IsNull()
-		m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Mfg_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Ref_Item_CD_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -633,7 +633,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Ref_Item_CD_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -645,25 +645,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Ref_Item_CD", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ref_Item_CD_IsNull()
-		m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Ref_Item_CD", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Image_Url_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -691,7 +691,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Image_Url_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -703,25 +703,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Image_Url_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Image_Url_TX_IsNull()
-		m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Image_Url_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Tax_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -749,7 +749,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Tax_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -762,25 +762,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Tax_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Tax_YN_IsNull()
-		m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Tax_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Fract_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -808,7 +808,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Fract_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -820,25 +820,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Fract_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Fract_YN_IsNull()
-		m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Fract_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Prompt_For_Price_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -866,7 +866,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Prompt_For_Price_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -878,25 +878,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Prompt_For_Price_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Prompt_For_Price_YN_IsNull()
-		m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Prompt_For_Price_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_POS_Discountable_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -924,7 +924,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_POS_Discountable_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -936,25 +936,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("POS_Discountable_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_POS_Discountable_YN_IsNull()
-		m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("POS_Discountable_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Variable_Weight_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -982,7 +982,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Variable_Weight_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -994,25 +994,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Variable_Weight_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Variable_Weight_YN_IsNull()
-		m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Variable_Weight_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Food_Stamps_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1040,7 +1040,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Food_Stamps_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1052,25 +1052,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Food_Stamps_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Food_Stamps_YN_IsNull()
-		m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Food_Stamps_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Rain_Check_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1098,7 +1098,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Rain_Check_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1110,25 +1110,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Rain_Check_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Rain_Check_YN_IsNull()
-		m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Rain_Check_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1156,7 +1156,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1168,19 +1168,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Creat_BY_IsNull()
-		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1190,7 +1190,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1224,7 +1224,7 @@ Public Class VendorChangeQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				crit.colname = "Creat_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.EqualTo
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -1241,7 +1241,7 @@ Public Class VendorChangeQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "Creat_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.EqualTo
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -1258,13 +1258,13 @@ Public Class VendorChangeQueryHelper
 	''' Takes no input and always adds the condition that Creat_DT is null.
 	''' </summary>
 	Public Sub SetWhere_Creat_DT_IsNull()
-		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1292,7 +1292,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1304,19 +1304,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Mod_BY_IsNull()
-		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1326,7 +1326,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1357,7 +1357,7 @@ Public Class VendorChangeQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				crit.colname = "Mod_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.EqualTo
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -1373,7 +1373,7 @@ Public Class VendorChangeQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "Mod_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.EqualTo
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -1387,7 +1387,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Mod_DT_IsNull()
-		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1397,7 +1397,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1425,7 +1425,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1437,19 +1437,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Activ_YN_IsNull()
-		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1459,7 +1459,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_UPC_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1487,7 +1487,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_UPC_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1499,19 +1499,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("UPC_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_UPC_TX_IsNull()
-		m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("UPC_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1522,7 +1522,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1537,13 +1537,13 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Amnt_NR_IsNull()
-		m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Amnt_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Color_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1571,7 +1571,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Color_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1583,25 +1583,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Color", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Color_IsNull()
-		m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Color", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_ItemType_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1629,7 +1629,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_ItemType_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1641,25 +1641,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("ItemType", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_ItemType_IsNull()
-		m_DataQuery.AddCriteria("ItemType", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("ItemType", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Custom_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1687,7 +1687,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Custom_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1699,19 +1699,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Custom", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Custom_IsNull()
-		m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Custom", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1721,7 +1721,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Ref_Custom_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1733,7 +1733,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Ref_Custom_ID_IsNull()
-		m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Ref_Custom_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1743,7 +1743,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1755,13 +1755,13 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Ref_Unit_CD_IsNull()
-		m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Ref_Unit_CD", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Unit_Name_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1789,7 +1789,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Unit_Name_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1801,19 +1801,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Unit_Name_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Unit_Name_TX_IsNull()
-		m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Unit_Name_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1823,7 +1823,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Deposit_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1835,7 +1835,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Deposit_Item_ID_IsNull()
-		m_DataQuery.AddCriteria("Deposit_Item_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Deposit_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1845,7 +1845,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Tax1_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1857,7 +1857,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Tax1_ID_IsNull()
-		m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Tax1_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1867,7 +1867,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Tax2_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1879,7 +1879,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Tax2_ID_IsNull()
-		m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Tax2_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1889,7 +1889,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Tax3_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1901,7 +1901,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Tax3_ID_IsNull()
-		m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Tax3_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1911,7 +1911,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_VendorPartNo_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -1939,7 +1939,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_VendorPartNo_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -1951,19 +1951,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_VendorPartNo_IsNull()
-		m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("VendorPartNo", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1974,7 +1974,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -1986,7 +1986,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Vendor_ID_IsNull()
-		m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Vendor_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -1996,7 +1996,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2008,7 +2008,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Min_Qty_NR_IsNull()
-		m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Min_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2018,7 +2018,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2030,7 +2030,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Order_Qty_NR_IsNull()
-		m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Order_Qty_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2040,7 +2040,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2052,13 +2052,13 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Part_ID_IsNull()
-		m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Part_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Order_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2086,7 +2086,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Order_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2098,19 +2098,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Order_YN_IsNull()
-		m_DataQuery.AddCriteria("Order_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Order_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2120,7 +2120,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2132,7 +2132,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Order_Item_ID_IsNull()
-		m_DataQuery.AddCriteria("Order_Item_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Order_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2142,7 +2142,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2154,7 +2154,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Category_ID_IsNull()
-		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2164,7 +2164,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2176,7 +2176,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Sub_Category_ID_IsNull()
-		m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Sub_Category_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2186,7 +2186,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2198,7 +2198,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Dept_ID_IsNull()
-		m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Dept_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2208,7 +2208,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Mfg_Type_CD", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2220,7 +2220,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Mfg_Type_CD_IsNull()
-		m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Mfg_Type_CD", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2230,7 +2230,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("NewCost", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("NewCost", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2245,7 +2245,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_NewCost_IsNull()
-		m_DataQuery.AddCriteria("NewCost", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("NewCost", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2255,7 +2255,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2267,7 +2267,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Cost_NR_IsNull()
-		m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Cost_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2276,7 +2276,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Cost_Start_Time_DT_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsDate(value) Then
-			m_DataQuery.AddCriteria("Cost_Start_Time_DT", CDate(value), "DateTime", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Cost_Start_Time_DT", CDate(value), "DateTime", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2305,7 +2305,7 @@ Public Class VendorChangeQueryHelper
 				Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				crit.colname = "Cost_Start_Time_DT"
 				crit.value = CDate(StartValue)
-				crit.op = DataqueryOps.EqualTo
+				crit.op = DataqueryOps._Equals
 				crit.TruncDate = TruncDateField
 				crit.DataType = "DateTime"
 			End If
@@ -2321,7 +2321,7 @@ Public Class VendorChangeQueryHelper
 			Dim crit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			crit.colname = "Cost_Start_Time_DT"
 			crit.value = CDate(value)
-			crit.op = DataqueryOps.EqualTo
+			crit.op = DataqueryOps._Equals
 			crit.TruncDate = True
 			crit.DataType = "DateTime"
 		End If
@@ -2335,13 +2335,13 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Cost_Start_Time_DT_IsNull()
-		m_DataQuery.AddCriteria("Cost_Start_Time_DT", String.Empty, "DateTime", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Cost_Start_Time_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2369,7 +2369,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2381,25 +2381,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Discontinued_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Discontinued_YN_IsNull()
-		m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Discontinued_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2427,7 +2427,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2440,25 +2440,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_TransmitToScale_YN_IsNull()
-		m_DataQuery.AddCriteria("TransmitToScale_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("TransmitToScale_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2486,7 +2486,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2498,25 +2498,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_IsNull()
-		m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2544,7 +2544,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2556,25 +2556,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_SendSpecialPrices_YN_IsNull()
-		m_DataQuery.AddCriteria("SendSpecialPrices_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("SendSpecialPrices_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2602,7 +2602,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2614,25 +2614,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("PLU_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_PLU_TX_IsNull()
-		m_DataQuery.AddCriteria("PLU_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("PLU_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Override_Desc_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2660,7 +2660,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2672,25 +2672,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Override_Desc_YN_IsNull()
-		m_DataQuery.AddCriteria("Override_Desc_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Override_Desc_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Scale_Desc_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2718,7 +2718,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Scale_Desc_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2730,19 +2730,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Scale_Desc_TX_IsNull()
-		m_DataQuery.AddCriteria("Scale_Desc_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Scale_Desc_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2752,7 +2752,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2764,7 +2764,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Wrapped_Tare_Wght_NR_IsNull()
-		m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Wrapped_Tare_Wght_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2774,7 +2774,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2786,13 +2786,13 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Unwrapped_Tare_Wght_NR_IsNull()
-		m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Unwrapped_Tare_Wght_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Ingredients_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2820,7 +2820,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Ingredients_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2832,19 +2832,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Ingredients_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Ingredients_TX_IsNull()
-		m_DataQuery.AddCriteria("Ingredients_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Ingredients_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2854,7 +2854,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Ingredients_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -2866,13 +2866,13 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Ingredients_ID_IsNull()
-		m_DataQuery.AddCriteria("Ingredients_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Ingredients_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Shelf_Life_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2900,7 +2900,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Shelf_Life_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2912,25 +2912,25 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Shelf_Life_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Shelf_Life_TX_IsNull()
-		m_DataQuery.AddCriteria("Shelf_Life_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Shelf_Life_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	Public Sub SetWhere_Product_Life_TX_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -2958,7 +2958,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Product_Life_TX_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -2970,19 +2970,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Product_Life_TX", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Product_Life_TX_IsNull()
-		m_DataQuery.AddCriteria("Product_Life_TX", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Product_Life_TX", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -2992,7 +2992,7 @@ Public Class VendorChangeQueryHelper
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) AndAlso IsNumeric(value) Then
 			If CDbl(value) <> 0 Then
-				m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Dept_Num_ID", CDec(value), "Decimal", DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -3004,7 +3004,7 @@ Public Class VendorChangeQueryHelper
 	End Sub
 
 	Public Sub SetWhere_Dept_Num_ID_IsNull()
-		m_DataQuery.AddCriteria("Dept_Num_ID", String.Empty, "Decimal", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Dept_Num_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 	End Sub
 
 	''' <summary>
@@ -3014,7 +3014,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Default_Vendor_YN_Equals(ByVal value As String)
 		' basic EqualTo query type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EqualTo)
+			m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -3042,7 +3042,7 @@ Public Class VendorChangeQueryHelper
 	Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(ByVal value As String)
 		' basic EqualTo query NOT case sensitive type setup
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim()) Then
-			m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EqualTo, True)
+			m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -3054,19 +3054,19 @@ Public Class VendorChangeQueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Contains, True)
 			ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EqualTo)
+				m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
 			ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-				m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EqualTo, True)
+				m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
 
 	Public Sub SetWhere_Default_Vendor_YN_IsNull()
-		m_DataQuery.AddCriteria("Default_Vendor_YN", String.Empty, "String", DataqueryOps.EqualNull)
+		m_DataQuery.AddCriteria("Default_Vendor_YN", String.Empty, "String", DataqueryOps.IsNull)
 	End Sub
 
 End Class

@@ -30,7 +30,7 @@ Public Class VendorInvoiceDtlQueryHelper
                         ' Unlike the GreaterThan variant, the text is converted to Decimal here. A
                         ' string that IsNumeric accepts but that is beyond Decimal's range, such
                         ' as "1E30", makes this conversion raise OverflowException.
-                        MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -46,7 +46,7 @@ Public Class VendorInvoiceDtlQueryHelper
                 If IsNumeric(value) Then
                     ' The original string is passed untrimmed and unconverted, with "Decimal" as
                     ' its data type.
-                    MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -68,7 +68,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -81,7 +81,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Vendor_Invoice_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -101,7 +101,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -114,7 +114,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Inventory_Receive_Dtl_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -132,7 +132,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -145,7 +145,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Qty_NR", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -163,7 +163,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Cost_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -176,7 +176,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Cost_NR", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -195,7 +195,7 @@ Public Class VendorInvoiceDtlQueryHelper
                 ' IsDate and the CType conversion below both parse with the current culture. The
                 ' same text therefore gives the same date in the check and in the conversion.
                 If IsDate(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -220,7 +220,7 @@ Public Class VendorInvoiceDtlQueryHelper
                         .colname = "Creat_DT"
                         .value = CType(StartValue, Date)
                         .Endvalue = CType(EndValue, Date)
-                        .op = DataqueryOps.Range
+                        .op = DataqueryOps.Between
                         ' The same TruncDateField flag is applied on both branches, so the range
                         ' and the fallback truncate alike.
                         .TruncDate = TruncDateField
@@ -229,7 +229,7 @@ Public Class VendorInvoiceDtlQueryHelper
                     With MyBase.m_DataQuery.NewQueryCriteria
                         .colname = "Creat_DT"
                         .value = CType(StartValue, Date)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -246,7 +246,7 @@ Public Class VendorInvoiceDtlQueryHelper
             With MyBase.m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -257,7 +257,7 @@ Public Class VendorInvoiceDtlQueryHelper
     ''' as Date's default value. The op is GreaterThanOrEqual, so the bound is inclusive.
     ''' </summary>
     Public Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        MyBase.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThanOrEqual)
+        MyBase.m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     ''' <summary>
@@ -275,7 +275,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -307,7 +307,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -341,7 +341,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsDate(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps.Equals)
+                    MyBase.m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataqueryOps._Equals)
                 End If
             End If
         End If
@@ -365,14 +365,14 @@ Public Class VendorInvoiceDtlQueryHelper
                         .colname = "Mod_DT"
                         .value = CType(StartValue, Date)
                         .Endvalue = CType(EndValue, Date)
-                        .op = DataqueryOps.Range
+                        .op = DataqueryOps.Between
                         .TruncDate = TruncDateField
                     End With
                 ElseIf IsDate(StartValue) Then
                     With MyBase.m_DataQuery.NewQueryCriteria
                         .colname = "Mod_DT"
                         .value = CType(StartValue, Date)
-                        .op = DataqueryOps.Equals
+                        .op = DataqueryOps._Equals
                         .TruncDate = TruncDateField
                         .DataType = "DateTime"
                     End With
@@ -389,7 +389,7 @@ Public Class VendorInvoiceDtlQueryHelper
             With MyBase.m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CType(value, Date)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -399,7 +399,7 @@ Public Class VendorInvoiceDtlQueryHelper
     ''' Inclusive lower bound. The typed Date is passed through without checks.
     ''' </summary>
     Public Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        MyBase.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThanOrEqual)
+        MyBase.m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 
     Public Sub SetWhere_Mod_DT_IsNull()
@@ -412,7 +412,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -440,7 +440,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -469,7 +469,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -497,7 +497,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -526,7 +526,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Style_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -554,7 +554,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Style_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Style_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -582,7 +582,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Size_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -610,7 +610,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Size_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Size_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -640,7 +640,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Mfg_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -653,7 +653,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Mfg_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -670,7 +670,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Color_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -683,7 +683,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Color_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -698,7 +698,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -726,7 +726,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -754,7 +754,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Color_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -782,7 +782,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Color_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -811,7 +811,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_ItemNum_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -839,7 +839,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_ItemNum_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("ItemNum", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -869,7 +869,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Ref_Unit_CD", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -882,7 +882,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Ref_Unit_CD", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -897,7 +897,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -925,7 +925,7 @@ Public Class VendorInvoiceDtlQueryHelper
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
-                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                MyBase.m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -956,7 +956,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("OpenInvoiceQty", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("OpenInvoiceQty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -969,7 +969,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("OpenInvoiceQty", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("OpenInvoiceQty", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -987,7 +987,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("AvailableInvoiceQty", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("AvailableInvoiceQty", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1000,7 +1000,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("AvailableInvoiceQty", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("AvailableInvoiceQty", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If
@@ -1017,7 +1017,7 @@ Public Class VendorInvoiceDtlQueryHelper
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
                     If CType(value, Double) <> 0 Then
-                        MyBase.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+                        MyBase.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
                     End If
                 End If
             End If
@@ -1030,7 +1030,7 @@ Public Class VendorInvoiceDtlQueryHelper
         If value IsNot Nothing Then
             If Not String.IsNullOrEmpty(value.Trim) Then
                 If IsNumeric(value) Then
-                    MyBase.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThanOrEqual)
+                    MyBase.m_DataQuery.AddCriteria("Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
                 End If
             End If
         End If

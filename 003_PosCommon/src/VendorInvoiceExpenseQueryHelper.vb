@@ -18,7 +18,7 @@ Inherits GalriVik.BaseQueryHelper
         ' range, such as "1E30", passes IsNumeric and CDbl, but CDec then throws
         ' OverflowException.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_Expense_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Invoice_Expense_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -38,7 +38,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Vendor_Invoice_Expense_ID"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -59,7 +59,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Zero is skipped here, as with the expense ID, and out-of-Decimal-range text makes CDec
         ' throw.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -75,7 +75,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Vendor_Invoice_ID"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -94,7 +94,7 @@ Inherits GalriVik.BaseQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The blank check trims, but the untrimmed value is what gets added, so " A1 " is
             ' compared with its spaces.
-            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Inherits GalriVik.BaseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Ref_Vendor_Invoice_Expense_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -136,13 +136,13 @@ Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Expense_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -151,7 +151,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Ref_Vendor_Invoice_Expense_CD"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -170,7 +170,7 @@ Inherits GalriVik.BaseQueryHelper
         ' A zero amount counts as no filter, so Equals cannot find amounts of zero. GreaterThan
         ' below does accept "0".
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Amnt_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -189,7 +189,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Amnt_NR"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -208,7 +208,7 @@ Inherits GalriVik.BaseQueryHelper
         ' IsDate and CDate parse with the current culture, so text such as "03/04" can mean
         ' different days on machines with different regional settings.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -235,7 +235,7 @@ Inherits GalriVik.BaseQueryHelper
                 Dim dcc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dcc.colname = "Creat_DT"
                 dcc.value = CDate(StartValue)
-                dcc.op = GalriVik.DataqueryOps.Equals
+                dcc.op = GalriVik.DataqueryOps._Equals
                 dcc.TruncDate = TruncDateField
                 dcc.DataType = "DateTime"
             End If
@@ -251,7 +251,7 @@ Inherits GalriVik.BaseQueryHelper
             Dim dcc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dcc.colname = "Creat_DT"
             dcc.value = CDate(value)
-            dcc.op = GalriVik.DataqueryOps.Equals
+            dcc.op = GalriVik.DataqueryOps._Equals
             dcc.TruncDate = True
             dcc.DataType = "DateTime"
         End If
@@ -286,7 +286,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         ' The value is added untrimmed once it passes the blank check.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -310,7 +310,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -323,13 +323,13 @@ Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -338,7 +338,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Creat_BY"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -356,7 +356,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         ' IsDate and CDate follow the current culture here too.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -381,7 +381,7 @@ Inherits GalriVik.BaseQueryHelper
                 Dim dcc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 dcc.colname = "Mod_DT"
                 dcc.value = CDate(StartValue)
-                dcc.op = GalriVik.DataqueryOps.Equals
+                dcc.op = GalriVik.DataqueryOps._Equals
                 dcc.TruncDate = TruncDateField
                 dcc.DataType = "DateTime"
             End If
@@ -396,7 +396,7 @@ Inherits GalriVik.BaseQueryHelper
             Dim dcc As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             dcc.colname = "Mod_DT"
             dcc.value = CDate(value)
-            dcc.op = GalriVik.DataqueryOps.Equals
+            dcc.op = GalriVik.DataqueryOps._Equals
             dcc.TruncDate = True
             dcc.DataType = "DateTime"
         End If
@@ -428,7 +428,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -452,7 +452,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -464,13 +464,13 @@ Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -479,7 +479,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Mod_BY"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -498,7 +498,7 @@ Inherits GalriVik.BaseQueryHelper
         ' Activ_YN is handled as free text: any non-blank value is accepted, with no check against
         ' a fixed set of letters.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -522,7 +522,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -535,13 +535,13 @@ Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -550,7 +550,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Activ_YN"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -568,7 +568,7 @@ Inherits GalriVik.BaseQueryHelper
     Public Sub SetWhere_Accounting_Dept_ID_Equals(ByVal value As String)
         ' A department ID of zero is skipped by Equals but accepted by GreaterThan.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -582,7 +582,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Accounting_Dept_ID"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -599,7 +599,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Accounting_Dept_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -623,7 +623,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Accounting_Dept_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -636,13 +636,13 @@ Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Accounting_Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -651,7 +651,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Accounting_Dept_Name_TX"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -668,7 +668,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Expense_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -692,7 +692,7 @@ Inherits GalriVik.BaseQueryHelper
 
     Public Sub SetWhere_Expense_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -704,13 +704,13 @@ Inherits GalriVik.BaseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Expense_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -719,7 +719,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Expense_Name_TX"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub
@@ -738,7 +738,7 @@ Inherits GalriVik.BaseQueryHelper
         ' An account ID of zero adds nothing, and CDec throws for numeric text beyond the Decimal
         ' range.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Account_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
         End If
     End Sub
 
@@ -755,7 +755,7 @@ Inherits GalriVik.BaseQueryHelper
         If values.Count > 0 Then
             Dim ff As GalriVik.DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
             ff.colname = "Accounting_Account_ID"
-            ff.op = GalriVik.DataqueryOps.IN
+            ff.op = GalriVik.DataqueryOps.InQuery
             ff.StaticInValues = values
         End If
     End Sub

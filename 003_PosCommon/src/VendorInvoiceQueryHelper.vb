@@ -16,7 +16,7 @@ Public Class VendorInvoiceQueryHelper
         ' no longer lines up with the outer column.
         Dim InClause As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         InClause.colname = "Vendor_Invoice_ID"
-        InClause.op = DataqueryOps.In
+        InClause.op = DataqueryOps.InQuery
         ' The inner joins keep only invoice lines that have a goods receipt line whose item has at
         ' least one UPC row. An invoice with several matching lines returns its ID more than once,
         ' and IN gives the same result with or without those repeats.
@@ -29,7 +29,7 @@ Public Class VendorInvoiceQueryHelper
         ' The column is qualified with its table because the subquery joins three tables. Item_ID,
         ' for example, exists in both Inventory_Receive_Dtl and UPC.
         c.colname = "UPC.UPC_TX"
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         ' Unlike the column filters below, there is no check for an empty or Nothing barcode here.
         ' A blank UPC still adds the IN criteria with that value.
         c.value = UPC
@@ -42,7 +42,7 @@ Public Class VendorInvoiceQueryHelper
         ' and its inner criteria differ.
         Dim InClause As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         InClause.colname = "Vendor_Invoice_ID"
-        InClause.op = DataqueryOps.In
+        InClause.op = DataqueryOps.InQuery
         ' Only two tables are joined here, so an invoice line matches by its receipt line's item
         ' even when that item has no UPC row.
         InClause.NamedSubQuery = "Select Vendor_Invoice_ID from Vendor_Invoice_Dtl INNER JOIN Inventory_Receive_Dtl ON Inventory_Receive_Dtl.Inventory_Receive_Dtl_ID =  Vendor_Invoice_Dtl.Inventory_Receive_Dtl_ID "
@@ -51,7 +51,7 @@ Public Class VendorInvoiceQueryHelper
         ' This must be qualified with Inventory_Receive_Dtl because Vendor_Invoice_Dtl is also in
         ' the join.
         c.colname = "Inventory_Receive_Dtl.Item_ID"
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         ' Item_ID is taken as a string with no empty or numeric check. Any value is passed through
         ' to the subquery criteria as given.
         c.value = Item_ID
@@ -62,7 +62,7 @@ Public Class VendorInvoiceQueryHelper
 
         Dim InClause As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
         InClause.colname = "Vendor_Invoice_ID"
-        InClause.op = DataqueryOps.In
+        InClause.op = DataqueryOps.InQuery
         ' This subquery also joins UPC. A receive line counts only when its item has at least one
         ' UPC row, and a receipt whose items have no UPC rows finds no invoices.
         InClause.NamedSubQuery = "Select Vendor_Invoice_ID from Vendor_Invoice_Dtl INNER JOIN Inventory_Receive_Dtl ON Inventory_Receive_Dtl.Inventory_Receive_Dtl_ID =  Vendor_Invoice_Dtl.Inventory_Receive_Dtl_ID INNER JOIN UPC ON UPC.Item_ID = Inventory_Receive_Dtl.Item_ID"
@@ -71,7 +71,7 @@ Public Class VendorInvoiceQueryHelper
         ' This filters on the receipt header ID carried by each receipt line, so every invoice
         ' linked to any line of that receipt matches.
         c.colname = "Inventory_Receive_Dtl.Inventory_Receive_ID"
-        c.op = DataqueryOps.Equals
+        c.op = DataqueryOps._Equals
         ' Recieve_ID is an Integer, so there is no empty case. A value of 0 still adds a criteria
         ' for receipt 0.
         c.value = Recieve_ID
@@ -89,7 +89,7 @@ Public Class VendorInvoiceQueryHelper
             ' The value is converted with CDec only after IsNumeric passes, so text such as "abc"
             ' adds nothing instead of throwing. Zero is treated like blank. "0" and "0.00" both
             ' give CDbl 0 and add no criteria, while "12" adds Vendor_Invoice_ID = 12.
-            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_Invoice_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -133,7 +133,7 @@ Public Class VendorInvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The non-blank check uses the trimmed text, but the untrimmed value is what gets
             ' stored. For example, " A " is kept with its spaces.
-            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String")
+            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -194,7 +194,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from the _Equals method only by the trailing True.
-            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -217,7 +217,7 @@ Public Class VendorInvoiceQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty or Nothing option lands here. This equals call has no trailing True,
                 ' the same as SetWhere_Ref_Vendor_Invoice_Sts_CD_Equals.
-                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 ' SW matches the StartsWith method, trailing True included.
                 m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps.StartsWith, True)
@@ -227,7 +227,7 @@ Public Class VendorInvoiceQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC adds the equals criteria with the trailing True, the same call as the
                 ' EqualsNoCase method.
-                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Vendor_Invoice_Sts_CD", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -255,7 +255,7 @@ Public Class VendorInvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero counts as no entry. "0" adds nothing, while "-1" is numeric and nonzero, so it
             ' adds Ref_Terms_ID = -1.
-            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Ref_Terms_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -299,7 +299,7 @@ Public Class VendorInvoiceQueryHelper
             ' IsDate and CDate read the string with the current culture, so the same text can give
             ' different days on machines with different date settings. Text that is not a date
             ' adds nothing, without an exception.
-            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Invoice_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -338,7 +338,7 @@ Public Class VendorInvoiceQueryHelper
                     ' The two ends are not compared or swapped. An EndValue earlier than
                     ' StartValue is stored as given.
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     ' True asks for day precision on both ends. False keeps the time of day that
                     ' CDate parsed, which is midnight when the text has no time.
                     .TruncDate = TruncDateField
@@ -350,7 +350,7 @@ Public Class VendorInvoiceQueryHelper
                     ' open-ended from-date search.
                     .colname = "Invoice_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     ' DataType is set explicitly here because this criteria does not come from
                     ' AddCriteria, which takes the type as an argument.
@@ -381,7 +381,7 @@ Public Class VendorInvoiceQueryHelper
                 ' start date to SetWhere_Invoice_DT_Range with True adds the same criteria.
                 .colname = "Invoice_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' This is always True here, whatever truncation the Range overloads were given.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -427,7 +427,7 @@ Public Class VendorInvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' This parses with the current culture, like the other date filters. Text that is not
             ' a date adds nothing.
-            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Due_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -463,7 +463,7 @@ Public Class VendorInvoiceQueryHelper
                     .value = CDate(StartValue)
                     ' The order of the ends is not checked. They are stored exactly as parsed.
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     ' TruncDateField is passed through from the caller.
                     .TruncDate = TruncDateField
                 End With
@@ -473,7 +473,7 @@ Public Class VendorInvoiceQueryHelper
                     ' With only a start date, this becomes an equals match on that date.
                     .colname = "Due_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     ' The type is set here because NewQueryCriteria, unlike AddCriteria, is not
                     ' given one.
@@ -503,7 +503,7 @@ Public Class VendorInvoiceQueryHelper
                 ' DateTrunc is the same as the Range fallback with truncation always on.
                 .colname = "Due_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' This is always True, unlike the three-argument Range overload.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -548,7 +548,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Whitespace-only names add nothing. Other values are stored untrimmed.
-            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -608,7 +608,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -629,14 +629,14 @@ Public Class VendorInvoiceQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch for an empty or Nothing option. It has no trailing
                 ' True.
-                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC gives the same call as the EqualsNoCase method.
-                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -663,7 +663,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' "0" is treated as no entry and adds nothing. "7" adds Remit_To_Address_ID = 7.
-            m_DataQuery.AddCriteria("Remit_To_Address_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Remit_To_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -704,7 +704,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A zero or non-numeric entry adds no criteria.
-            m_DataQuery.AddCriteria("Default_Address_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Default_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -746,7 +746,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Comments are matched against the full untrimmed text here.
-            m_DataQuery.AddCriteria("Comments_TX", value, "String")
+            m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -807,7 +807,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -827,14 +827,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This equals call has no trailing True, the same as SetWhere_Comments_TX_Equals.
-                m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Comments_TX", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -861,7 +861,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' This parses with the current culture. Text that is not a date adds nothing.
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -896,7 +896,7 @@ Public Class VendorInvoiceQueryHelper
                     .value = CDate(StartValue)
                     ' The ends are not reordered, so a reversed pair is stored as given.
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     ' This comes from the caller. The two-argument overload passes True.
                     .TruncDate = TruncDateField
                 End With
@@ -906,7 +906,7 @@ Public Class VendorInvoiceQueryHelper
                     ' With only a start date, this becomes a single equals match on Creat_DT.
                     .colname = "Creat_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     ' DataType is set explicitly on this path.
                     .DataType = "DateTime"
@@ -934,7 +934,7 @@ Public Class VendorInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Creat_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' Truncation is always on here.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -978,7 +978,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Blank input adds nothing. Otherwise the untrimmed text is matched.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String")
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1038,7 +1038,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1058,14 +1058,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC is the only code that gives the trailing-True equals here.
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -1092,7 +1092,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' A non-date string is skipped rather than converted.
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1127,7 +1127,7 @@ Public Class VendorInvoiceQueryHelper
                     .value = CDate(StartValue)
                     ' This is stored as parsed, with no order check against StartValue.
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     ' The caller decides truncation in this overload.
                     .TruncDate = TruncDateField
                 End With
@@ -1137,7 +1137,7 @@ Public Class VendorInvoiceQueryHelper
                     ' This one-sided case becomes equals, not greater-than.
                     .colname = "Mod_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     ' The type is set here because NewQueryCriteria is not given one.
                     .DataType = "DateTime"
@@ -1165,7 +1165,7 @@ Public Class VendorInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Mod_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' Truncation is always on for DateTrunc.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -1209,7 +1209,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The same non-blank rule applies. The value is stored untrimmed.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String")
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1269,7 +1269,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1289,14 +1289,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default equals, with no trailing True.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -1323,7 +1323,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Any non-blank text is accepted, and it is not limited to Y or N.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String")
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1383,7 +1383,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1402,14 +1402,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -1436,7 +1436,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A warehouse ID of 0 is treated as blank and adds nothing.
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -1477,7 +1477,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' Zero and non-numeric text add nothing. A nonzero number is converted with CDec.
-            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -1518,7 +1518,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Only whitespace-only or Nothing input is skipped.
-            m_DataQuery.AddCriteria("Status", value, "String")
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1578,7 +1578,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1598,14 +1598,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Status", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -1633,7 +1633,7 @@ Public Class VendorInvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This filters the Remit_To_Address text column, separate from Remit_To_Address_ID
             ' above.
-            m_DataQuery.AddCriteria("Remit_To_Address", value, "String")
+            m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1693,7 +1693,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1712,14 +1712,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default equals, with no trailing True.
-                m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_Address", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -1746,7 +1746,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Whitespace-only input adds nothing.
-            m_DataQuery.AddCriteria("Remit_To_City", value, "String")
+            m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1806,7 +1806,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1825,14 +1825,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_City", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -1859,7 +1859,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The value is stored untrimmed.
-            m_DataQuery.AddCriteria("Remit_To_State", value, "String")
+            m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1919,7 +1919,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -1938,14 +1938,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_State", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -1973,7 +1973,7 @@ Public Class VendorInvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This is a text column, so any non-blank string is accepted, including letters and
             ' dashes.
-            m_DataQuery.AddCriteria("Remit_To_Zip", value, "String")
+            m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2033,7 +2033,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2052,14 +2052,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_Zip", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -2086,7 +2086,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Only whitespace-only or Nothing input is skipped.
-            m_DataQuery.AddCriteria("Remit_To_Country", value, "String")
+            m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2146,7 +2146,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2165,14 +2165,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Remit_To_Country", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -2199,7 +2199,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This filters on the name text, separate from Vendor_ID.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2259,7 +2259,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2278,14 +2278,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch for an empty or Nothing option.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -2312,7 +2312,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This filters on the term name text, separate from Ref_Terms_ID.
-            m_DataQuery.AddCriteria("TermName", value, "String")
+            m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2372,7 +2372,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2391,14 +2391,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("TermName", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -2425,7 +2425,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This filters on the name text, separate from Warehouse_ID.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String")
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2485,7 +2485,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2504,14 +2504,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -2538,7 +2538,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The invoice number is text, so leading zeros and letters are kept as entered.
-            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2598,7 +2598,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2617,14 +2617,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Invoice_No_TX", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -2651,7 +2651,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The PO reference is text and is stored untrimmed.
-            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2711,7 +2711,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2730,14 +2730,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_PO_TX", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -2765,7 +2765,7 @@ Public Class VendorInvoiceQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A total of zero is treated as no entry. "0" and "0.00" add nothing, while "125.40"
             ' adds Vendor_Invoice_Total_NR = 125.40.
-            m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("Vendor_Invoice_Total_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -2807,7 +2807,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' This parses with the current culture. Text that is not a date adds nothing.
-            m_DataQuery.AddCriteria("Complete_DT", CDate(value), "DateTime")
+            m_DataQuery.AddCriteria("Complete_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2842,7 +2842,7 @@ Public Class VendorInvoiceQueryHelper
                     .value = CDate(StartValue)
                     ' There is no check that this is on or after StartValue.
                     .Endvalue = CDate(EndValue)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     ' The caller's choice is passed through. The two-argument overload passes
                     ' True.
                     .TruncDate = TruncDateField
@@ -2853,7 +2853,7 @@ Public Class VendorInvoiceQueryHelper
                     ' A start date alone becomes an equals match on Complete_DT.
                     .colname = "Complete_DT"
                     .value = CDate(StartValue)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     ' The type is set here because NewQueryCriteria is not given one.
                     .DataType = "DateTime"
@@ -2881,7 +2881,7 @@ Public Class VendorInvoiceQueryHelper
             With m_DataQuery.NewQueryCriteria
                 .colname = "Complete_DT"
                 .value = CDate(value)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' This is always True for DateTrunc.
                 .TruncDate = True
                 .DataType = "DateTime"
@@ -2925,7 +2925,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' The account text is stored untrimmed.
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String")
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -2985,7 +2985,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -3004,14 +3004,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Vendor_Account_TX", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria
@@ -3038,7 +3038,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A zero or non-numeric ID adds nothing. A nonzero number is converted with CDec.
-            m_DataQuery.AddCriteria("PayTo_Vendor_ID", CDec(value), "Decimal")
+            m_DataQuery.AddCriteria("PayTo_Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria 
         End If
@@ -3079,7 +3079,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Any non-blank text is accepted, and it is not limited to Y or N.
-            m_DataQuery.AddCriteria("Imported_YN", value, "String")
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
         Else
             ' No value entered don't add any criteria
         End If
@@ -3139,7 +3139,7 @@ Public Class VendorInvoiceQueryHelper
         ' Only add criteria if value is not empty
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' This differs from _Equals only by the trailing True.
-            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
         Else
             ' No value entered don't add any criteria
         End If
@@ -3159,14 +3159,14 @@ Public Class VendorInvoiceQueryHelper
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' This is the default branch, with no trailing True.
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' ENC passes the trailing True.
-                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Imported_YN", value, "String", DataqueryOps._Equals, True)
             End If
         Else
             '   No value entered don't add any criteria

@@ -70,7 +70,7 @@ Public Class VendorPartNoQueryHelper
     Public Sub SetWhere_Item_ID_IsNotNull()
         ' IsNull and NotNull take no operand, so String.Empty fills the value argument. The same
         ' holds for every IsNull method below.
-        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.NotNull)
+        Me.m_DataQuery.AddCriteria("Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
     End Sub
 
     ''' <summary>
@@ -82,7 +82,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Part_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -109,7 +109,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 Then
             ' check string is nothing, empty, has blanks, and no value passed
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -142,7 +142,7 @@ Public Class VendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_VendorPartNo_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -158,13 +158,13 @@ Public Class VendorPartNoQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("VendorPartNo", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -177,7 +177,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -197,7 +197,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -218,7 +218,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Min_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -238,7 +238,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Order_Qty_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -261,7 +261,7 @@ Public Class VendorPartNoQueryHelper
     Public Sub SetWhere_Creat_DT_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -298,7 +298,7 @@ Public Class VendorPartNoQueryHelper
                 Criteria = Me.m_DataQuery.NewQueryCriteria
                 Criteria.colname = "Creat_DT"
                 Criteria.value = CDate(StartValue)
-                Criteria.op = DataqueryOps.Equals
+                Criteria.op = DataqueryOps._Equals
                 Criteria.TruncDate = TruncDateField
                 Criteria.DataType = "DateTime"
             End If
@@ -315,7 +315,7 @@ Public Class VendorPartNoQueryHelper
             Criteria = Me.m_DataQuery.NewQueryCriteria
             Criteria.colname = "Creat_DT"
             Criteria.value = CDate(value)
-            Criteria.op = DataqueryOps.Equals
+            Criteria.op = DataqueryOps._Equals
             Criteria.TruncDate = True
             Criteria.DataType = "DateTime"
         End If
@@ -340,7 +340,7 @@ Public Class VendorPartNoQueryHelper
     Public Sub SetWhere_Creat_BY_Equals(value As String)
         ' Whitespace-only input adds nothing. Any other text is compared as given.
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -365,7 +365,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -378,13 +378,13 @@ Public Class VendorPartNoQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -399,7 +399,7 @@ Public Class VendorPartNoQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsDate(value) Then
-            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -430,7 +430,7 @@ Public Class VendorPartNoQueryHelper
                 Criteria = Me.m_DataQuery.NewQueryCriteria
                 Criteria.colname = "Mod_DT"
                 Criteria.value = CDate(StartValue)
-                Criteria.op = DataqueryOps.Equals
+                Criteria.op = DataqueryOps._Equals
                 Criteria.TruncDate = TruncDateField
                 Criteria.DataType = "DateTime"
             End If
@@ -447,7 +447,7 @@ Public Class VendorPartNoQueryHelper
             Criteria = Me.m_DataQuery.NewQueryCriteria
             Criteria.colname = "Mod_DT"
             Criteria.value = CDate(value)
-            Criteria.op = DataqueryOps.Equals
+            Criteria.op = DataqueryOps._Equals
             Criteria.TruncDate = True
             Criteria.DataType = "DateTime"
         End If
@@ -471,7 +471,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -496,7 +496,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -509,13 +509,13 @@ Public Class VendorPartNoQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -529,7 +529,7 @@ Public Class VendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -554,7 +554,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -566,13 +566,13 @@ Public Class VendorPartNoQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -586,7 +586,7 @@ Public Class VendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Order_YN_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -611,7 +611,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Order_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -623,13 +623,13 @@ Public Class VendorPartNoQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Order_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -645,7 +645,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Order_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -669,7 +669,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Extra_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -689,7 +689,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Freight_Cost_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -712,7 +712,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sugg_Price_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -735,7 +735,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sugg_Margin_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -758,7 +758,7 @@ Public Class VendorPartNoQueryHelper
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False _
                 AndAlso IsNumeric(value) AndAlso value <> 0 Then
             ' check string is nothing, empty, has blanks, is non-numeric, zero, and no value passed
-            Me.m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Cost_Discount_NR", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -779,7 +779,7 @@ Public Class VendorPartNoQueryHelper
     ''' </summary>
     Public Sub SetWhere_Default_Vendor_YN_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -804,7 +804,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Default_Vendor_YN_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -816,13 +816,13 @@ Public Class VendorPartNoQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Default_Vendor_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -833,7 +833,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Vendor_PO_Description_TX_Equals(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -858,7 +858,7 @@ Public Class VendorPartNoQueryHelper
 
     Public Sub SetWhere_Vendor_PO_Description_TX_EqualsNoCase(value As String)
         If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-            Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -870,13 +870,13 @@ Public Class VendorPartNoQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Vendor_PO_Description_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -12,7 +12,7 @@ Public Class WarehouseItemDetailQueryHelper
 		' text. A zero value adds no condition, so "0" or "0.00" can't be searched for here, while
 		' "12" becomes the Decimal 12.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-			m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_Item_Detail_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -34,7 +34,7 @@ Public Class WarehouseItemDetailQueryHelper
 			' operator and static list are set; value and DataType are left alone.
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Warehouse_Item_Detail_ID"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -51,7 +51,7 @@ Public Class WarehouseItemDetailQueryHelper
 		' Same rules as SetWhere_Warehouse_Item_Detail_ID_Equals: Nothing, blank, non-numeric or
 		' zero text adds nothing.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -71,7 +71,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Warehouse_ID"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -88,7 +88,7 @@ Public Class WarehouseItemDetailQueryHelper
 		' Nothing, blank, non-numeric or zero text adds nothing; other text is converted with
 		' CDec.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -108,7 +108,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Item_ID"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -125,7 +125,7 @@ Public Class WarehouseItemDetailQueryHelper
 		' IsDate is checked first so that CDate only sees text it can parse. Unlike the DateTrunc
 		' form, TruncDate is left unset here.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value))) Then
-			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -146,13 +146,13 @@ Public Class WarehouseItemDetailQueryHelper
 				q.colname = "Mod_DT"
 				q.value = CDate(StartValue)
 				q.Endvalue = CDate(EndValue)
-				q.op = GalriVik.DataqueryOps.BetweenRange
+				q.op = GalriVik.DataqueryOps.Between
 				q.TruncDate = TruncDateField
 			ElseIf (IsDate(StartValue)) Then
 				Dim q As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				q.colname = "Mod_DT"
 				q.value = CDate(StartValue)
-				q.op = GalriVik.DataqueryOps.Equals
+				q.op = GalriVik.DataqueryOps._Equals
 				q.TruncDate = TruncDateField
 				q.DataType = "DateTime"
 			End If
@@ -168,7 +168,7 @@ Public Class WarehouseItemDetailQueryHelper
 			Dim q As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			q.colname = "Mod_DT"
 			q.value = CDate(value)
-			q.op = GalriVik.DataqueryOps.Equals
+			q.op = GalriVik.DataqueryOps._Equals
 			q.TruncDate = True
 			q.DataType = "DateTime"
 		End If
@@ -197,7 +197,7 @@ Public Class WarehouseItemDetailQueryHelper
 		' Only Nothing and whitespace-only text are rejected. The value itself is passed
 		' untrimmed, so surrounding spaces stay in the match.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -223,7 +223,7 @@ Public Class WarehouseItemDetailQueryHelper
 
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -237,13 +237,13 @@ Public Class WarehouseItemDetailQueryHelper
 			If (QueryOption = "C") Then 'contains
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then  'Equals
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then 'starts with
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then 'ends with
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then 'Equals no case
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -255,7 +255,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Mod_BY"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -271,7 +271,7 @@ Public Class WarehouseItemDetailQueryHelper
 	Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
 		' IsDate guards CDate; TruncDate is left unset, unlike SetWhere_Creat_DT_DateTrunc.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsDate(value))) Then
-			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -289,13 +289,13 @@ Public Class WarehouseItemDetailQueryHelper
 				q.colname = "Creat_DT"
 				q.value = CDate(StartValue)
 				q.Endvalue = CDate(EndValue)
-				q.op = GalriVik.DataqueryOps.BetweenRange
+				q.op = GalriVik.DataqueryOps.Between
 				q.TruncDate = TruncDateField
 			ElseIf (IsDate(StartValue)) Then
 				Dim q As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 				q.colname = "Creat_DT"
 				q.value = CDate(StartValue)
-				q.op = GalriVik.DataqueryOps.Equals
+				q.op = GalriVik.DataqueryOps._Equals
 				q.TruncDate = TruncDateField
 				q.DataType = "DateTime"
 			End If
@@ -310,7 +310,7 @@ Public Class WarehouseItemDetailQueryHelper
 			Dim q As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
 			q.colname = "Creat_DT"
 			q.value = CDate(value)
-			q.op = GalriVik.DataqueryOps.Equals
+			q.op = GalriVik.DataqueryOps._Equals
 			q.TruncDate = True
 			q.DataType = "DateTime"
 		End If
@@ -337,7 +337,7 @@ Public Class WarehouseItemDetailQueryHelper
 
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -361,7 +361,7 @@ Public Class WarehouseItemDetailQueryHelper
 
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -374,13 +374,13 @@ Public Class WarehouseItemDetailQueryHelper
 			If (QueryOption = "C") Then 'contains
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then  'Equals
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then 'starts with
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then 'ends with
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then 'Equals no case
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -392,7 +392,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Creat_BY"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -408,7 +408,7 @@ Public Class WarehouseItemDetailQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		' Any non-blank text is accepted; nothing limits the value to Y or N.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -432,7 +432,7 @@ Public Class WarehouseItemDetailQueryHelper
 
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -445,13 +445,13 @@ Public Class WarehouseItemDetailQueryHelper
 			If (QueryOption = "C") Then 'contains
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then  'Equals
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then 'starts with
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then 'ends with
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then 'Equals no case
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -463,7 +463,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Activ_YN"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -480,7 +480,7 @@ Public Class WarehouseItemDetailQueryHelper
 		' Nothing, blank, non-numeric or zero text adds nothing, so skid number 0 can't be matched
 		' with this method.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-			m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -500,7 +500,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Skid_NR"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -517,7 +517,7 @@ Public Class WarehouseItemDetailQueryHelper
 		' Nothing, blank, non-numeric or zero text adds nothing, so a case quantity of 0 can't be
 		' matched here. Use GreaterThan or the IN list instead.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) AndAlso (IsNumeric(value)) AndAlso (CDbl(value) <> 0)) Then
-			m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Warehouse_Case_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -537,7 +537,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Warehouse_Case_Qty_NR"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub
@@ -553,7 +553,7 @@ Public Class WarehouseItemDetailQueryHelper
 	Public Sub SetWhere_Primary_Warehouse_YN_Equals(ByVal value As String)
 		' Any non-blank text is accepted; nothing limits the value to Y or N.
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 
@@ -577,7 +577,7 @@ Public Class WarehouseItemDetailQueryHelper
 
 	Public Sub SetWhere_Primary_Warehouse_YN_EqualsNoCase(ByVal value As String)
 		If ((value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim))) Then
-			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 
@@ -590,13 +590,13 @@ Public Class WarehouseItemDetailQueryHelper
 			If (QueryOption = "C") Then 'contains
 				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then  'Equals
-				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf (QueryOption = "SW") Then 'starts with
 				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf (QueryOption = "EW") Then 'ends with
 				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then 'Equals no case
-				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Primary_Warehouse_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -608,7 +608,7 @@ Public Class WarehouseItemDetailQueryHelper
 		If values.Count > 0 Then
 			Dim crit As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
 			crit.colname = "Primary_Warehouse_YN"
-			crit.op = GalriVik.DataqueryOps.IN
+			crit.op = GalriVik.DataqueryOps.InQuery
 			crit.StaticInValues = values
 		End If
 	End Sub

@@ -20,20 +20,20 @@ Public Class WarehouseLocationQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=NotEquals
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Ref_Warehouse_Loc_Type_CD"                    'This is the field name to query
-            qc1.op = DataQueryOps.NotEquals                                         'This is the query operation
+            qc1.op = DataQueryOps.NotEqual                                         'This is the query operation
             qc1.value = value                                               'This is the value to search for
             ' StartParen here and EndParen on qc2 keep the OR inside its own group. Criteria added
             ' before or after this method then combine with the whole pair, not with one half of
             ' it.
             qc1.StartParen = True
             ' OR links this criteria to qc2. qc2 carries NONE because it closes the pair.
-            qc1.DataQueryCriteriaCondition = DataQueryCriteriaCondition.OR
+            qc1.DataQueryCriteriaCondition = DataQueryCriteriaCondition._Or
             Dim qc2 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc2.colname = "Ref_Warehouse_Loc_Type_CD"                    'This is the field name to query
             ' IsNull takes no operand, so qc2.value is left unset.
             qc2.op = DataQueryOps.IsNull                                         'This is the query operation
             qc2.EndParen = True
-            qc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition.NONE
+            qc2.DataQueryCriteriaCondition = DataQueryCriteriaCondition._And
         End If
 
     End Sub
@@ -62,7 +62,7 @@ Public Class WarehouseLocationQueryHelper
                 ' IsNumeric and CDbl accept numbers beyond the Decimal range, such as "1e30". The
                 ' Decimal conversion then throws an OverflowException instead of skipping the
                 ' filter.
-                m_DataQuery.AddCriteria("Warehouse_Location_ID", CType(value, [Decimal]), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Location_ID", CType(value, [Decimal]), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -82,7 +82,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Warehouse_Location_ID"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -106,7 +106,7 @@ Public Class WarehouseLocationQueryHelper
                 If CDbl(value) = 0 Then Exit Sub
                 ' Values outside the Decimal range pass the IsNumeric gate but can throw at this
                 ' conversion.
-                m_DataQuery.AddCriteria("Warehouse_ID", CType(value, [Decimal]), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_ID", CType(value, [Decimal]), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -125,7 +125,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Warehouse_ID"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -143,7 +143,7 @@ Public Class WarehouseLocationQueryHelper
     '=========== All Criteria support ==================================
     Public Sub SetWhere_Location_Name_TX_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -169,7 +169,7 @@ Public Class WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Location_Name_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals No Case
-            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -180,13 +180,13 @@ Public Class WarehouseLocationQueryHelper
             If QueryOption = "C" Then                  'Criteria=Contains
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then              'Criteria=Equals
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Criteria=Starts With
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then             'Criteria=Ends With
                 m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Criteria=Equals No Case
-                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Name_TX", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -196,7 +196,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Location_Name_TX"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -218,7 +218,7 @@ Public Class WarehouseLocationQueryHelper
                 ' A zero Order_NR is treated as no filter, matching the other numeric Equals
                 ' methods.
                 If CDbl(value) = 0 Then Exit Sub
-                m_DataQuery.AddCriteria("Order_NR", CType(value, [Decimal]), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Order_NR", CType(value, [Decimal]), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -237,7 +237,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Order_NR"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -260,7 +260,7 @@ Public Class WarehouseLocationQueryHelper
             If IsDate(value) Then           'Check if value is in date format it is not then this query will error try again.
                 ' TruncDate is not set here, unlike DateTrunc. A date-only string becomes midnight
                 ' of that day.
-                m_DataQuery.AddCriteria("Creat_DT", CType(value, [Date]), "DateTime", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -282,15 +282,15 @@ Public Class WarehouseLocationQueryHelper
             If IsDate(StartValue) AndAlso IsDate(EndValue) Then      'Check if value is in date format it is not then this query will error try again.
                 Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc1.colname = "Creat_DT"
-                qc1.value = CType(StartValue, [Date])
-                qc1.Endvalue = CType(EndValue, [Date])
-                qc1.op = DataQueryOps.Betweens
+                qc1.value = CType(StartValue, Date)
+                qc1.Endvalue = CType(EndValue, Date)
+                qc1.op = DataQueryOps.Between
                 qc1.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc1.colname = "Creat_DT"
-                qc1.value = CType(StartValue, [Date])
-                qc1.op = DataQueryOps.Equals
+                qc1.value = CType(StartValue, Date)
+                qc1.op = DataQueryOps._Equals
                 qc1.TruncDate = TruncDateField
                 qc1.DataType = "DateTime"
             End If
@@ -307,8 +307,8 @@ Public Class WarehouseLocationQueryHelper
             If IsDate(value) Then           'Check if value is in date format it is not then this query will error try again.
                 Dim qc1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc1.colname = "Creat_DT"
-                qc1.value = CType(value, [Date])
-                qc1.op = DataQueryOps.Equals
+                qc1.value = CType(value, Date)
+                qc1.op = DataQueryOps._Equals
                 qc1.TruncDate = True
                 qc1.DataType = "DateTime"
             End If
@@ -342,7 +342,7 @@ Public Class WarehouseLocationQueryHelper
         ' Exact match with no trailing flag. Use EqualsNoCase or the "ENC" option for the flagged
         ' variant.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -366,7 +366,7 @@ Public Class WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals No Case
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -377,13 +377,13 @@ Public Class WarehouseLocationQueryHelper
             If QueryOption = "C" Then                  'Criteria=Contains
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then              'Criteria=Equals
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Criteria=Starts With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then             'Criteria=Ends With
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Criteria=Equals No Case
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -394,7 +394,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Creat_BY"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -415,7 +415,7 @@ Public Class WarehouseLocationQueryHelper
             ' Parsing follows the current culture. Unparseable text adds no filter.
             If IsDate(value) Then           'Check if value is in date format it is not then this query will error try again.
                 ' No TruncDate here, so a date-only string is taken as midnight.
-                m_DataQuery.AddCriteria("Mod_DT", CType(value, [Date]), "DateTime", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -432,15 +432,15 @@ Public Class WarehouseLocationQueryHelper
             If IsDate(StartValue) AndAlso IsDate(EndValue) Then      'Check if value is in date format it is not then this query will error try again.
                 Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc1.colname = "Mod_DT"
-                qc1.value = CType(StartValue, [Date])
-                qc1.Endvalue = CType(EndValue, [Date])
-                qc1.op = DataQueryOps.Betweens
+                qc1.value = CType(StartValue, Date)
+                qc1.Endvalue = CType(EndValue, Date)
+                qc1.op = DataQueryOps.Between
                 qc1.TruncDate = TruncDateField
             ElseIf IsDate(StartValue) Then
                 Dim qc1 As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc1.colname = "Mod_DT"
-                qc1.value = CType(StartValue, [Date])
-                qc1.op = DataQueryOps.Equals
+                qc1.value = CType(StartValue, Date)
+                qc1.op = DataQueryOps._Equals
                 qc1.TruncDate = TruncDateField
                 qc1.DataType = "DateTime"
             End If
@@ -456,8 +456,8 @@ Public Class WarehouseLocationQueryHelper
             If IsDate(value) Then           'Check if value is in date format it is not then this query will error try again.
                 Dim qc1 As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 qc1.colname = "Mod_DT"
-                qc1.value = CType(value, [Date])
-                qc1.op = DataQueryOps.Equals
+                qc1.value = CType(value, Date)
+                qc1.op = DataQueryOps._Equals
                 qc1.TruncDate = True
                 qc1.DataType = "DateTime"
             End If
@@ -485,7 +485,7 @@ Public Class WarehouseLocationQueryHelper
     '=========== All Criteria support ==================================
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -509,7 +509,7 @@ Public Class WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals No Case
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -519,13 +519,13 @@ Public Class WarehouseLocationQueryHelper
             If QueryOption = "C" Then                  'Criteria=Contains
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then              'Criteria=Equals
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Criteria=Starts With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then             'Criteria=Ends With
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Criteria=Equals No Case
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -536,7 +536,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Mod_BY"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -555,7 +555,7 @@ Public Class WarehouseLocationQueryHelper
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         ' The flag value is compared exactly as passed, with no case change or trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -579,7 +579,7 @@ Public Class WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals No Case
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -589,13 +589,13 @@ Public Class WarehouseLocationQueryHelper
             If QueryOption = "C" Then                  'Criteria=Contains
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then              'Criteria=Equals
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Criteria=Starts With
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then             'Criteria=Ends With
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Criteria=Equals No Case
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -606,7 +606,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Activ_YN"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -625,7 +625,7 @@ Public Class WarehouseLocationQueryHelper
     Public Sub SetWhere_Sale_YN_Equals(ByVal value As String)
         ' The flag value is compared exactly as passed, with no case change or trimming.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals
-            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -649,7 +649,7 @@ Public Class WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Sale_YN_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals No Case
-            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -659,13 +659,13 @@ Public Class WarehouseLocationQueryHelper
             If QueryOption = "C" Then                  'Criteria=Contains
                 m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then              'Criteria=Equals
-                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Criteria=Starts With
                 m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then             'Criteria=Ends With
                 m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Criteria=Equals No Case
-                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Sale_YN", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -676,7 +676,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Sale_YN"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -696,7 +696,7 @@ Public Class WarehouseLocationQueryHelper
         ' A scanned barcode is matched exactly as passed, including any surrounding spaces,
         ' because only the emptiness test trims.
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals
-            m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -720,7 +720,7 @@ Public Class WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Location_Barcode_TX_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals No Case
-            m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -730,13 +730,13 @@ Public Class WarehouseLocationQueryHelper
             If QueryOption = "C" Then                  'Criteria=Contains
                 m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then              'Criteria=Equals
-                m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Criteria=Starts With
                 m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then             'Criteria=Ends With
                 m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Criteria=Equals No Case
-                m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Location_Barcode_TX", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -747,7 +747,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Location_Barcode_TX"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -771,7 +771,7 @@ Public Class WarehouseLocationQueryHelper
                 If CDbl(value) = 0 Then Exit Sub
                 ' Values outside the Decimal range can throw here, even though they pass
                 ' IsNumeric.
-                m_DataQuery.AddCriteria("Loc_Row_ID", CType(value, [Decimal]), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Loc_Row_ID", CType(value, [Decimal]), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -790,7 +790,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Loc_Row_ID"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -814,7 +814,7 @@ Public Class WarehouseLocationQueryHelper
                 If CDbl(value) = 0 Then Exit Sub
                 ' Values outside the Decimal range can throw here, even though they pass
                 ' IsNumeric.
-                m_DataQuery.AddCriteria("Loc_Level_ID", CType(value, [Decimal]), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Loc_Level_ID", CType(value, [Decimal]), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -833,7 +833,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Loc_Level_ID"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -857,7 +857,7 @@ Public Class WarehouseLocationQueryHelper
                 If CDbl(value) = 0 Then Exit Sub
                 ' Values outside the Decimal range can throw here, even though they pass
                 ' IsNumeric.
-                m_DataQuery.AddCriteria("Loc_Bin_ID", CType(value, [Decimal]), "Decimal", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Loc_Bin_ID", CType(value, [Decimal]), "Decimal", DataQueryOps._Equals)
             End If
         End If
     End Sub
@@ -876,7 +876,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Loc_Bin_ID"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub
@@ -896,7 +896,7 @@ Public Class WarehouseLocationQueryHelper
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals
             ' Rows with a NULL type code never match this.
             ' SetWhere_Ref_Warehouse_Loc_Type_CD_NotEquals includes them on purpose.
-            m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps._Equals)
         End If
     End Sub
 
@@ -920,7 +920,7 @@ Public Class WarehouseLocationQueryHelper
 
     Public Sub SetWhere_Ref_Warehouse_Loc_Type_CD_EqualsNoCase(ByVal value As String)
         If Not value Is Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then                                         'Criteria=Equals No Case
-            m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps._Equals, True)
         End If
     End Sub
 
@@ -930,13 +930,13 @@ Public Class WarehouseLocationQueryHelper
             If QueryOption = "C" Then                  'Criteria=Contains
                 m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then              'Criteria=Equals
-                m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps._Equals)
             ElseIf QueryOption = "SW" Then             'Criteria=Starts With
                 m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then             'Criteria=Ends With
                 m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then           'Criteria=Equals No Case
-                m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Warehouse_Loc_Type_CD", value, "String", DataQueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -947,7 +947,7 @@ Public Class WarehouseLocationQueryHelper
         If values.Count > 0 Then
             Dim qc1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria'<------ Started a new query criteria
             qc1.colname = "Ref_Warehouse_Loc_Type_CD"                    'This is the field name to query
-            qc1.op = DataQueryOps.InList                                         'This is the query operation
+            qc1.op = DataQueryOps.InQuery                                         'This is the query operation
             qc1.StaticInValues = values
         End If
     End Sub

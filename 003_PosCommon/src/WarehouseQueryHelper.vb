@@ -19,7 +19,7 @@ Public Class WarehouseQueryHelper
             If CDbl(value) = 0 Then Return 'don't send 0 
             ' CDec passes the value on as a Decimal, which matches the "Decimal" type name given
             ' with it.
-            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -42,7 +42,7 @@ Public Class WarehouseQueryHelper
             ' value.
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Warehouse_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -62,7 +62,7 @@ Public Class WarehouseQueryHelper
         ' Blank input adds nothing. Non-blank input is passed untrimmed, so surrounding spaces in
         ' the value are kept in the criterion.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class WarehouseQueryHelper
     Public Sub SetWhere_Warehouse_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
             ' Differs from SetWhere_Warehouse_Name_TX_Equals only in the trailing True argument.
-            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -108,7 +108,7 @@ Public Class WarehouseQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' Empty or Nothing QueryOption ends here. The result is an Equals with no trailing
                 ' True, the same as SetWhere_Warehouse_Name_TX_Equals.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
@@ -116,7 +116,7 @@ Public Class WarehouseQueryHelper
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Matches SetWhere_Warehouse_Name_TX_EqualsNoCase, which differs from Equals only
                 ' in the trailing True argument.
-                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -129,7 +129,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Warehouse_Name_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -154,7 +154,7 @@ Public Class WarehouseQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             ' A zero value such as "0" or "0.0" adds no criterion.
             If CDbl(value) = 0 Then Return 'don't send 0 
-            m_DataQuery.AddCriteria("Warehouse_Address_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Address_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -173,7 +173,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Warehouse_Address_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -193,7 +193,7 @@ Public Class WarehouseQueryHelper
     Public Sub SetWhere_Warehouse_Phone_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then Return 'don't send 0 
-            m_DataQuery.AddCriteria("Warehouse_Phone_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Phone_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -214,7 +214,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Warehouse_Phone_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -234,7 +234,7 @@ Public Class WarehouseQueryHelper
     Public Sub SetWhere_Warehouse_Fax_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then Return 'don't send 0 
-            m_DataQuery.AddCriteria("Warehouse_Fax_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Fax_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -255,7 +255,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Warehouse_Fax_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -271,7 +271,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Directions_TX "
     Public Sub SetWhere_Directions_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -295,7 +295,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Directions_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -309,13 +309,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Directions_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -327,7 +327,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Directions_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -343,7 +343,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Notes_TX "
     Public Sub SetWhere_Notes_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -367,7 +367,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Notes_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -381,13 +381,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Notes_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -399,7 +399,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Notes_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -419,7 +419,7 @@ Public Class WarehouseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Creat_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -452,7 +452,7 @@ Public Class WarehouseQueryHelper
                 tempDQC.Endvalue = CDate(EndValue)
                 ' NumRange is used for this date range, with value as the lower bound and Endvalue
                 ' as the upper bound. DataType is not set in this branch.
-                tempDQC.op = DataqueryOps.NumRange
+                tempDQC.op = DataqueryOps.Between
                 tempDQC.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -461,7 +461,7 @@ Public Class WarehouseQueryHelper
                 tempDQC.value = CDate(StartValue)
                 ' With only a usable start date, the result is an Equals on that one date, not an
                 ' open-ended "on or after" range.
-                tempDQC.op = DataqueryOps.Equals
+                tempDQC.op = DataqueryOps._Equals
                 ' TruncDateField is True when the method is called through the two-argument
                 ' overload.
                 tempDQC.TruncDate = TruncDateField
@@ -479,7 +479,7 @@ Public Class WarehouseQueryHelper
             Dim tempDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             tempDQC.colname = "Creat_DT"
             tempDQC.value = CDate(value)
-            tempDQC.op = DataqueryOps.Equals
+            tempDQC.op = DataqueryOps._Equals
             tempDQC.TruncDate = True
             tempDQC.DataType = "DateTime"
         End If
@@ -515,7 +515,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Creat_BY "
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -539,7 +539,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -553,13 +553,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -571,7 +571,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Creat_BY"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -590,7 +590,7 @@ Public Class WarehouseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
-            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -616,7 +616,7 @@ Public Class WarehouseQueryHelper
                 tempDQC.Endvalue = CDate(EndValue)
                 ' NumRange carries the date range here as well. The upper bound goes in Endvalue
                 ' and DataType is left unset.
-                tempDQC.op = DataqueryOps.NumRange
+                tempDQC.op = DataqueryOps.Between
                 tempDQC.TruncDate = TruncDateField
 
             ElseIf IsDate(StartValue) Then
@@ -624,7 +624,7 @@ Public Class WarehouseQueryHelper
                 tempDQC.colname = "Mod_DT"
                 tempDQC.value = CDate(StartValue)
                 ' Start date only: this becomes an Equals on that date, not an open-ended range.
-                tempDQC.op = DataqueryOps.Equals
+                tempDQC.op = DataqueryOps._Equals
                 tempDQC.TruncDate = TruncDateField
                 tempDQC.DataType = "DateTime"
             End If
@@ -640,7 +640,7 @@ Public Class WarehouseQueryHelper
             Dim tempDQC As GalriVik.DataQueryCriteria = m_DataQuery.NewQueryCriteria
             tempDQC.colname = "Mod_DT"
             tempDQC.value = CDate(value)
-            tempDQC.op = DataqueryOps.Equals
+            tempDQC.op = DataqueryOps._Equals
             tempDQC.TruncDate = True
             tempDQC.DataType = "DateTime"
         End If
@@ -675,7 +675,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Mod_BY "
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -699,7 +699,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -713,13 +713,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -731,7 +731,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Mod_BY"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -750,7 +750,7 @@ Public Class WarehouseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -774,7 +774,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -788,13 +788,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -806,7 +806,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Activ_YN"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -822,7 +822,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Address_TX "
     Public Sub SetWhere_Address_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -846,7 +846,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Address_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -860,13 +860,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Address_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -878,7 +878,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Address_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -894,7 +894,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: City_TX "
     Public Sub SetWhere_City_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -918,7 +918,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_City_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -932,13 +932,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("City_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -950,7 +950,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "City_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -966,7 +966,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: State_TX "
     Public Sub SetWhere_State_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -990,7 +990,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_State_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1004,13 +1004,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("State_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1022,7 +1022,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "State_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1041,7 +1041,7 @@ Public Class WarehouseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Zip_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1065,7 +1065,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Zip_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1079,13 +1079,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Zip_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1097,7 +1097,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Zip_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1113,7 +1113,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Country_TX "
     Public Sub SetWhere_Country_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1137,7 +1137,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Country_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1151,13 +1151,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Country_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1169,7 +1169,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Country_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1185,7 +1185,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Phone_TX "
     Public Sub SetWhere_Phone_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1209,7 +1209,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Phone_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1223,13 +1223,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Phone_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1241,7 +1241,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Phone_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1257,7 +1257,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Fax "
     Public Sub SetWhere_Fax_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1281,7 +1281,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Fax_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1295,13 +1295,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Fax", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1313,7 +1313,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Fax"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1333,7 +1333,7 @@ Public Class WarehouseQueryHelper
     Public Sub SetWhere_Default_Warehouse_Location_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then Return 'don't send 0 
-            m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Default_Warehouse_Location_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1354,7 +1354,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Default_Warehouse_Location_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1374,7 +1374,7 @@ Public Class WarehouseQueryHelper
     Public Sub SetWhere_Accounting_Dept_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then Return 'don't send 0 
-            m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Accounting_Dept_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1395,7 +1395,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Accounting_Dept_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1415,7 +1415,7 @@ Public Class WarehouseQueryHelper
     Public Sub SetWhere_Account_Set_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) Then
             If CDbl(value) = 0 Then Return 'don't send 0 
-            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Account_Set_ID", CDec(value), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1436,7 +1436,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Account_Set_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1452,7 +1452,7 @@ Public Class WarehouseQueryHelper
 #Region " Col: Warehouse_Mailing_Name_TX "
     Public Sub SetWhere_Warehouse_Mailing_Name_TX_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1476,7 +1476,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Warehouse_Mailing_Name_TX_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1490,13 +1490,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Warehouse_Mailing_Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1508,7 +1508,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Warehouse_Mailing_Name_TX"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub
@@ -1528,7 +1528,7 @@ Public Class WarehouseQueryHelper
     ''' </summary>
     Public Sub SetWhere_Web_Location_ID_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -1552,7 +1552,7 @@ Public Class WarehouseQueryHelper
 
     Public Sub SetWhere_Web_Location_ID_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1566,13 +1566,13 @@ Public Class WarehouseQueryHelper
             If QueryOption = "C" Then
                 m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Web_Location_ID", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -1585,7 +1585,7 @@ Public Class WarehouseQueryHelper
         If values.Count > 0 Then
             Dim tempDQC As GalriVik.DataQueryCriteria = Me.DataQuery.NewQueryCriteria
             tempDQC.colname = "Web_Location_ID"
-            tempDQC.op = DataqueryOps.InList
+            tempDQC.op = DataqueryOps.InQuery
             tempDQC.StaticInValues = values
         End If
     End Sub

@@ -23,7 +23,7 @@ Public Class WebIntegrationQueryHelper
     ' throw OverflowException.
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso
       IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        m_DataQuery.AddCriteria("Web_Integration_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Web_Integration_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -46,7 +46,7 @@ Public Class WebIntegrationQueryHelper
       ' StaticInValues, and its entries are not checked or converted here.
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Web_Integration_ID"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -71,7 +71,7 @@ Public Class WebIntegrationQueryHelper
     ' Whitespace-only input counts as absent and adds no criterion. Non-blank input is passed
     ' untrimmed, so " abc " is matched with its spaces.
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("API_Key_TX", value, "String")
+        m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -102,7 +102,7 @@ Public Class WebIntegrationQueryHelper
   ''' </summary>
   Public Sub SetWhere_API_Key_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -118,13 +118,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("API_Key_TX", value, "String")
+        m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("API_Key_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -137,7 +137,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "API_Key_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -152,7 +152,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Type_CD_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Web_Type_CD", value, "String")
+        m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -176,7 +176,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Type_CD_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -189,13 +189,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Type_CD", value, "String")
+        m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Web_Type_CD", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -204,7 +204,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Web_Type_CD"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -219,7 +219,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_URL_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("URL_TX", value, "String")
+        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -243,7 +243,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_URL_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -256,13 +256,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("URL_TX", value, "String")
+        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("URL_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -271,7 +271,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "URL_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -286,7 +286,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Use_Last_Sync_Date_YN_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String")
+        m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -310,7 +310,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Use_Last_Sync_Date_YN_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -323,13 +323,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String")
+        m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Use_Last_Sync_Date_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -338,7 +338,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Use_Last_Sync_Date_YN"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -353,7 +353,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_User_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("User_TX", value, "String")
+        m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -377,7 +377,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_User_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -390,13 +390,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("User_TX", value, "String")
+        m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("User_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -405,7 +405,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "User_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -424,7 +424,7 @@ Public Class WebIntegrationQueryHelper
   ''' </summary>
   Public Sub SetWhere_Web_Image_Max_Size_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -448,7 +448,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Image_Max_Size_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -461,13 +461,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Web_Image_Max_Size_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -476,7 +476,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Web_Image_Max_Size_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -491,7 +491,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Image_Storage_Path_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -515,7 +515,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Image_Storage_Path_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -528,13 +528,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Web_Image_Storage_Path_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -543,7 +543,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Web_Image_Storage_Path_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -558,7 +558,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Order_Prefix_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -582,7 +582,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Order_Prefix_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -594,13 +594,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Web_Order_Prefix_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -609,7 +609,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Web_Order_Prefix_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -627,7 +627,7 @@ Public Class WebIntegrationQueryHelper
     ' throws at CDec.
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso
       IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        m_DataQuery.AddCriteria("Web_Store_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Web_Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -649,7 +649,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Web_Store_ID"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -664,7 +664,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Store_Status_Map_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -688,7 +688,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Web_Store_Status_Map_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -700,13 +700,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String")
+        m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Web_Store_Status_Map_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -715,7 +715,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Web_Store_Status_Map_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -730,7 +730,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Sync_File_Export_Path_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String")
+        m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -754,7 +754,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Sync_File_Export_Path_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -767,13 +767,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String")
+        m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Sync_File_Export_Path_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -782,7 +782,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Sync_File_Export_Path_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -797,7 +797,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Activ_YN_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String")
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -821,7 +821,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -833,13 +833,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String")
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -851,7 +851,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Activ_YN"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -869,7 +869,7 @@ Public Class WebIntegrationQueryHelper
       ' Unparseable text is skipped without error. CDate parses with the current culture, so the
       ' same text can give a different date on a machine with other regional settings.
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -901,7 +901,7 @@ Public Class WebIntegrationQueryHelper
         Dim DQCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DQCrit.colname = "Creat_DT"
         DQCrit.value = CDate(StartValue)
-        DQCrit.op = DataqueryOps.Equals
+        DQCrit.op = DataqueryOps._Equals
         DQCrit.TruncDate = TruncDateField
         DQCrit.DataType = "DateTime"
       End If
@@ -918,7 +918,7 @@ Public Class WebIntegrationQueryHelper
         Dim DQCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DQCrit.colname = "Creat_DT"
         DQCrit.value = CDate(value)
-        DQCrit.op = DataqueryOps.Equals
+        DQCrit.op = DataqueryOps._Equals
         ' Forced on, regardless of any caller setting.
         DQCrit.TruncDate = True
         DQCrit.DataType = "DateTime"
@@ -954,7 +954,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Creat_BY_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String")
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -978,7 +978,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -990,13 +990,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String")
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1005,7 +1005,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Creat_BY"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -1024,7 +1024,7 @@ Public Class WebIntegrationQueryHelper
   Public Sub SetWhere_Mod_DT_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
       If IsDate(value) Then
-        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime")
+        m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -1052,7 +1052,7 @@ Public Class WebIntegrationQueryHelper
         Dim DQCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DQCrit.colname = "Mod_DT"
         DQCrit.value = CDate(StartValue)
-        DQCrit.op = DataqueryOps.Equals
+        DQCrit.op = DataqueryOps._Equals
         DQCrit.TruncDate = TruncDateField
         DQCrit.DataType = "DateTime"
       End If
@@ -1069,7 +1069,7 @@ Public Class WebIntegrationQueryHelper
         Dim DQCrit As DataQueryCriteria = m_DataQuery.NewQueryCriteria
         DQCrit.colname = "Mod_DT"
         DQCrit.value = CDate(value)
-        DQCrit.op = DataqueryOps.Equals
+        DQCrit.op = DataqueryOps._Equals
         DQCrit.TruncDate = True
         DQCrit.DataType = "DateTime"
       End If
@@ -1100,7 +1100,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Mod_BY_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String")
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1124,7 +1124,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1136,13 +1136,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String")
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1154,7 +1154,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Mod_BY"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -1169,7 +1169,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Download_Order_Statuses_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String")
+        m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1193,7 +1193,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Download_Order_Statuses_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1206,13 +1206,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String")
+        m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Download_Order_Statuses_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1221,7 +1221,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Download_Order_Statuses_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -1236,7 +1236,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Integration_Name_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Integration_Name_TX", value, "String")
+        m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1260,7 +1260,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Integration_Name_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1272,13 +1272,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Integration_Name_TX", value, "String")
+        m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Integration_Name_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1287,7 +1287,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Integration_Name_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -1302,7 +1302,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Send_Product_Exp_Dates_YN_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String")
+        m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1326,7 +1326,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_Send_Product_Exp_Dates_YN_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1338,13 +1338,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String")
+        m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("Send_Product_Exp_Dates_YN", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1353,7 +1353,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Send_Product_Exp_Dates_YN"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -1368,7 +1368,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_API_Access_Token_TX_Equals(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-        m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String")
+        m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1392,7 +1392,7 @@ Public Class WebIntegrationQueryHelper
 
   Public Sub SetWhere_API_Access_Token_TX_EqualsNoCase(value As String)
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False Then
-      m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps.Equals, True)
+      m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
 
@@ -1405,13 +1405,13 @@ Public Class WebIntegrationQueryHelper
       If QueryOption = "C" Then
         m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps.Contains, True)
       ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String")
+        m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps._Equals)
       ElseIf QueryOption = "SW" Then
         m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps.StartsWith, True)
       ElseIf QueryOption = "EW" Then
         m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps.EndsWith, True)
       ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-        m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps.Equals, True)
+        m_DataQuery.AddCriteria("API_Access_Token_TX", value, "String", DataqueryOps._Equals, True)
       End If
     End If
   End Sub
@@ -1423,7 +1423,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "API_Access_Token_TX"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -1441,7 +1441,7 @@ Public Class WebIntegrationQueryHelper
     ' throws at CDec.
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso
       IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("Store_ID", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1462,7 +1462,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "Store_ID"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub
@@ -1480,7 +1480,7 @@ Public Class WebIntegrationQueryHelper
     ' Decimal.
     If value IsNot Nothing AndAlso String.IsNullOrEmpty(value.Trim) = False AndAlso
       IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-        m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal")
+        m_DataQuery.AddCriteria("UserID", CDec(value), "Decimal", DataqueryOps._Equals)
     End If
   End Sub
 
@@ -1501,7 +1501,7 @@ Public Class WebIntegrationQueryHelper
     If values.Count > 0 Then
       Dim DQCrit As DataQueryCriteria = MyBase.DataQuery.NewQueryCriteria
       DQCrit.colname = "UserID"
-      DQCrit.op = DataqueryOps.INList
+      DQCrit.op = DataqueryOps.InQuery
       DQCrit.StaticInValues = values
     End If
   End Sub

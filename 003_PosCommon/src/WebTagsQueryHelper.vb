@@ -20,7 +20,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
     ' this test and CDec for the query, so a numeric string beyond the Decimal range, such as
     ' "1E30", throws OverflowException there.
     If (CDbl(value) <> 0) Then
-     m_DataQuery.AddCriteria("Web_Tags_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+     m_DataQuery.AddCriteria("Web_Tags_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
    End If
   End If
@@ -41,7 +41,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
   If (values.Count > 0) Then
    Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
    qc.colname = "Web_Tags_ID"
-   qc.op = GalriVik.DataqueryOps.IN
+   qc.op = GalriVik.DataqueryOps.InQuery
    qc.StaticInValues = values
   End If
  End Sub
@@ -60,7 +60,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
    If (IsNumeric(value)) Then
     ' Zero counts as no filter. Out-of-range numbers throw when converted by CDec.
     If (CDbl(value) <> 0) Then
-     m_DataQuery.AddCriteria("Ref_Web_Tags_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+     m_DataQuery.AddCriteria("Ref_Web_Tags_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
    End If
   End If
@@ -80,7 +80,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
   If (values.Count > 0) Then
    Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
    qc.colname = "Ref_Web_Tags_ID"
-   qc.op = GalriVik.DataqueryOps.IN
+   qc.op = GalriVik.DataqueryOps.InQuery
    qc.StaticInValues = values
   End If
  End Sub
@@ -98,7 +98,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
    If (IsNumeric(value)) Then
     ' Zero counts as no filter. Out-of-range numbers throw when converted by CDec.
     If (CDbl(value) <> 0) Then
-     m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.EqualsTo)
+     m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
     End If
    End If
   End If
@@ -117,7 +117,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
   If (values.Count > 0) Then
    Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
    qc.colname = "Item_ID"
-   qc.op = GalriVik.DataqueryOps.IN
+   qc.op = GalriVik.DataqueryOps.InQuery
    qc.StaticInValues = values
   End If
  End Sub
@@ -135,7 +135,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
    If (IsDate(value)) Then
     ' This path goes through AddCriteria and sets no TruncDate, unlike
     ' SetWhere_Creat_DT_DateTrunc, which forces it.
-    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+    m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
    End If
   End If
  End Sub
@@ -156,14 +156,14 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
      qc.colname = "Creat_DT"
      qc.value = CDate(StartValue)
      qc.Endvalue = CDate(EndValue)
-     qc.op = GalriVik.DataqueryOps.Range
+     qc.op = GalriVik.DataqueryOps.Between
      qc.TruncDate = TruncDateField
     Else
    If (IsDate(StartValue)) Then
     Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
     qc.colname = "Creat_DT"
     qc.value = CDate(StartValue)
-    qc.op = GalriVik.DataqueryOps.EqualsTo
+    qc.op = GalriVik.DataqueryOps._Equals
     qc.TruncDate = TruncDateField
     qc.DataType = "DateTime"
    End If
@@ -180,7 +180,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
    Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
    qc.colname = "Creat_DT"
    qc.value = CDate(value)
-   qc.op = GalriVik.DataqueryOps.EqualsTo
+   qc.op = GalriVik.DataqueryOps._Equals
    qc.TruncDate = True
    qc.DataType = "DateTime"
   End If
@@ -211,7 +211,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
  Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
   ' Blank or whitespace-only names add no filter. The value itself is passed untrimmed.
   If (Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()))) Then
-    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
   End If
  End Sub
 
@@ -238,7 +238,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
  ''' </summary>
  Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
   If (Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()))) Then
-    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+    m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
   End If
  End Sub
 
@@ -251,13 +251,13 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
        'use Contains
        m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
     ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     ElseIf (QueryOption = "SW") Then
       m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
     ElseIf (QueryOption = "EW") Then
       m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+      m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End If
  End Sub
@@ -266,7 +266,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
   If (values.Count > 0) Then
    Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
    qc.colname = "Creat_BY"
-   qc.op = GalriVik.DataqueryOps.IN
+   qc.op = GalriVik.DataqueryOps.InQuery
    qc.StaticInValues = values
   End If
  End Sub
@@ -284,7 +284,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
   If (Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()))) Then
    If (IsDate(value)) Then
     ' No TruncDate is set here. SetWhere_Mod_DT_DateTrunc is the variant that forces it.
-    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.EqualsTo)
+    m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
    End If
   End If
  End Sub
@@ -304,14 +304,14 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
      qc.colname = "Mod_DT"
      qc.value = CDate(StartValue)
      qc.Endvalue = CDate(EndValue)
-     qc.op = GalriVik.DataqueryOps.Range
+     qc.op = GalriVik.DataqueryOps.Between
      qc.TruncDate = TruncDateField
     Else
    If (IsDate(StartValue)) Then
     Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
     qc.colname = "Mod_DT"
     qc.value = CDate(StartValue)
-    qc.op = GalriVik.DataqueryOps.EqualsTo
+    qc.op = GalriVik.DataqueryOps._Equals
     qc.TruncDate = TruncDateField
     qc.DataType = "DateTime"
    End If
@@ -328,7 +328,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
    Dim qc As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
    qc.colname = "Mod_DT"
    qc.value = CDate(value)
-   qc.op = GalriVik.DataqueryOps.EqualsTo
+   qc.op = GalriVik.DataqueryOps._Equals
    qc.TruncDate = True
    qc.DataType = "DateTime"
   End If
@@ -357,7 +357,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
 
  Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
   If (Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()))) Then
-    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
   End If
  End Sub
 
@@ -384,7 +384,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
  ''' </summary>
  Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
   If (Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()))) Then
-    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+    m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
   End If
  End Sub
 
@@ -396,13 +396,13 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
        'use Contains
        m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
     ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     ElseIf (QueryOption = "SW") Then
       m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
     ElseIf (QueryOption = "EW") Then
       m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+      m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End If
  End Sub
@@ -411,7 +411,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
   If (values.Count > 0) Then
    Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
    qc.colname = "Mod_BY"
-   qc.op = GalriVik.DataqueryOps.IN
+   qc.op = GalriVik.DataqueryOps.InQuery
    qc.StaticInValues = values
   End If
  End Sub
@@ -427,7 +427,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
 
  Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
   If (Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()))) Then
-    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
   End If
  End Sub
 
@@ -454,7 +454,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
  ''' </summary>
  Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
   If (Not (value Is Nothing OrElse String.IsNullOrEmpty(value.Trim()))) Then
-    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+    m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
   End If
  End Sub
 
@@ -466,13 +466,13 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
        'use Contains
        m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
     ElseIf (QueryOption = "E" Or QueryOption = String.Empty) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     ElseIf (QueryOption = "SW") Then
       m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
     ElseIf (QueryOption = "EW") Then
       m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
     ElseIf (QueryOption = "ENC" Or QueryOption = String.Empty) Then
-      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EqualsTo, True)
+      m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
     End If
   End If
  End Sub
@@ -481,7 +481,7 @@ Public Class WebTagsQueryHelper : Inherits BaseQueryHelper
   If (values.Count > 0) Then
    Dim qc As DataQueryCriteria = Me.DataQuery.NewQueryCriteria()
    qc.colname = "Activ_YN"
-   qc.op = GalriVik.DataqueryOps.IN
+   qc.op = GalriVik.DataqueryOps.InQuery
    qc.StaticInValues = values
   End If
  End Sub

@@ -31,7 +31,7 @@ Inherits BaseQueryHelper
                 If Not CDbl(value) = 0 Then
                     ' CDec converts the text, so a value like "12.50" is compared as the decimal
                     ' 12.5.
-                    m_DataQuery.AddCriteria("Web_Variant_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Web_Variant_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -53,7 +53,7 @@ Inherits BaseQueryHelper
                 ' IsNumeric only decides whether a criterion is added. The value argument is the
                 ' caller's text exactly as given, untrimmed and unconverted, with "Decimal" as the
                 ' data type.
-                m_DataQuery.AddCriteria("Web_Variant_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                m_DataQuery.AddCriteria("Web_Variant_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -73,7 +73,7 @@ Inherits BaseQueryHelper
             ' checks.
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_ID"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
@@ -84,7 +84,7 @@ Inherits BaseQueryHelper
      ''' </summary>
      Sub SetWhere_Web_Variant_ID_IsNull()
         ' A null test has no comparison value, so String.Empty fills the value argument.
-        m_DataQuery.AddCriteria("Web_Variant_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 
     End Sub
 #End Region
@@ -93,7 +93,7 @@ Inherits BaseQueryHelper
      ''' IS NOT NULL filter on Web_Variant_ID. It always adds the criterion.
      ''' </summary>
      Sub SetWhere_Web_Variant_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -112,7 +112,7 @@ Inherits BaseQueryHelper
             If IsNumeric(value) Then
                 ' A zero parent ID is read as "no filter" and is skipped.
                 If Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -131,7 +131,7 @@ Inherits BaseQueryHelper
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -147,7 +147,7 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Parent_Item_ID"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
@@ -157,13 +157,13 @@ Inherits BaseQueryHelper
      ''' IS NULL filter on Web_Variant_Parent_Item_ID.
      ''' </summary>
      Sub SetWhere_Web_Variant_Parent_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Parent_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Parent_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -181,7 +181,7 @@ Inherits BaseQueryHelper
         ' A blank or whitespace-only value adds nothing. A non-blank value is passed untrimmed, so
         ' " A" and "A" give different criteria.
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -209,7 +209,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -223,7 +223,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -238,7 +238,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -261,18 +261,18 @@ Inherits BaseQueryHelper
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
                 ' An empty code lands here. So does a QueryOption of Nothing, because the VB =
                 ' operator treats Nothing as equal to String.Empty.
-                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
                 ' Only the code "ENC" reaches this branch, because an empty code has already
                 ' matched the "E" branch above.
-                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Type_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -288,7 +288,7 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Ref_Variant_Type_CD"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
@@ -299,13 +299,13 @@ Inherits BaseQueryHelper
      ''' comparison value.
      ''' </summary>
      Sub SetWhere_Ref_Variant_Type_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Variant_Type_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Variant_Type_CD", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Ref_Variant_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Variant_Type_CD", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Variant_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -325,7 +325,7 @@ Inherits BaseQueryHelper
                 ' A zero image ID is skipped, so this method cannot select rows whose image ID is
                 ' 0.
                 If Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Web_Variant_Image_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Web_Variant_Image_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -343,7 +343,7 @@ Inherits BaseQueryHelper
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Web_Variant_Image_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                m_DataQuery.AddCriteria("Web_Variant_Image_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -359,20 +359,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Image_ID"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Web_Variant_Image_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Image_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Image_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Image_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Image_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Image_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -387,7 +387,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -412,7 +412,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -423,7 +423,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -437,7 +437,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -457,16 +457,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -482,20 +482,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Option_TX"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Web_Variant_Option_TX_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Option_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Option_TX", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Option_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Option_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Option_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -513,7 +513,7 @@ Inherits BaseQueryHelper
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
                 If Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Web_Variant_Order_NR", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Web_Variant_Order_NR", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -532,7 +532,7 @@ Inherits BaseQueryHelper
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Web_Variant_Order_NR", value, "Decimal", DataqueryOps.GREATER_THAN)
+                m_DataQuery.AddCriteria("Web_Variant_Order_NR", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -548,20 +548,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Order_NR"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Web_Variant_Order_NR_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Order_NR", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Order_NR", String.Empty, "Decimal", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Order_NR_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Order_NR", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Order_NR", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -582,7 +582,7 @@ Inherits BaseQueryHelper
             If IsDate(value) Then
                 ' No TruncDate setting is made here. For a day-level match, use
                 ' SetWhere_Creat_DT_DateTrunc.
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -627,7 +627,7 @@ Inherits BaseQueryHelper
                 ' start date.
                 cri.colname = "Creat_DT"
                 cri.value = CDate(StartValue)
-                cri.op = DataqueryOps.EQUALS
+                cri.op = DataqueryOps._Equals
                 cri.TruncDate = TruncDateField
                 cri.DataType = "DateTime"
             End If
@@ -649,7 +649,7 @@ Inherits BaseQueryHelper
                 Dim cri As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cri.colname = "Creat_DT"
                 cri.value = CDate(value)
-                cri.op = DataqueryOps.EQUALS
+                cri.op = DataqueryOps._Equals
                 cri.TruncDate = True
                 cri.DataType = "DateTime"
             End If
@@ -662,7 +662,7 @@ Inherits BaseQueryHelper
      ''' A Nothing argument arrives as Date.MinValue.
      ''' </summary>
      Sub SetWhere_Creat_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 #End Region
 #Region "LESSTHAN"
@@ -672,7 +672,7 @@ Inherits BaseQueryHelper
      ''' included.
      ''' </summary>
      Sub SetWhere_Creat_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        m_DataQuery.AddCriteria("Creat_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 #End Region
 #Region "IS NULL"
@@ -681,13 +681,13 @@ Inherits BaseQueryHelper
      ''' is "DateTime".
      ''' </summary>
      Sub SetWhere_Creat_DT_IsNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Creat_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Creat_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -701,7 +701,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -723,7 +723,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -734,7 +734,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -748,7 +748,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -768,16 +768,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -792,20 +792,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Creat_BY"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Creat_BY_IsNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Creat_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Creat_BY", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -821,7 +821,7 @@ Inherits BaseQueryHelper
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsDate(value) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -860,7 +860,7 @@ Inherits BaseQueryHelper
                 ' ("2024-02-01", Nothing).
                 cri.colname = "Mod_DT"
                 cri.value = CDate(StartValue)
-                cri.op = DataqueryOps.EQUALS
+                cri.op = DataqueryOps._Equals
                 cri.TruncDate = TruncDateField
                 cri.DataType = "DateTime"
             End If
@@ -881,7 +881,7 @@ Inherits BaseQueryHelper
                 Dim cri As DataQueryCriteria = m_DataQuery.NewQueryCriteria
                 cri.colname = "Mod_DT"
                 cri.value = CDate(value)
-                cri.op = DataqueryOps.EQUALS
+                cri.op = DataqueryOps._Equals
                 cri.TruncDate = True
                 cri.DataType = "DateTime"
             End If
@@ -893,7 +893,7 @@ Inherits BaseQueryHelper
      ''' Always adds a criterion. A Nothing argument arrives as Date.MinValue.
      ''' </summary>
      Sub SetWhere_Mod_DT_GreaterThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GREATER_THAN)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.GreaterThan)
     End Sub
 #End Region
 #Region "LESSTHAN"
@@ -901,18 +901,18 @@ Inherits BaseQueryHelper
      ''' Always adds a criterion, the same as SetWhere_Mod_DT_GreaterThan.
      ''' </summary>
      Sub SetWhere_Mod_DT_LessThan(ByVal value As Date)
-        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LESS_THAN)
+        m_DataQuery.AddCriteria("Mod_DT", value, "DateTime", DataqueryOps.LessThan)
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Mod_DT_IsNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Mod_DT_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mod_DT", String.Empty, "DateTime", DataqueryOps.IsNotNull)
     End Sub
 #End Region
 #End Region
@@ -926,7 +926,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -948,7 +948,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -959,7 +959,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -970,7 +970,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -989,16 +989,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1013,20 +1013,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Mod_BY"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Mod_BY_IsNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Mod_BY_IsNotNull()
-        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Mod_BY", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1042,7 +1042,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1064,7 +1064,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -1075,7 +1075,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -1086,7 +1086,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1105,16 +1105,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1129,20 +1129,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Activ_YN"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Activ_YN_IsNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Activ_YN_IsNotNull()
-        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Activ_YN", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1160,7 +1160,7 @@ Inherits BaseQueryHelper
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
                 If Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1178,7 +1178,7 @@ Inherits BaseQueryHelper
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -1194,20 +1194,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Child_Item_ID"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Web_Variant_Child_Item_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Child_Item_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Child_Item_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1222,7 +1222,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1244,7 +1244,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -1255,7 +1255,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -1266,7 +1266,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1285,16 +1285,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1310,20 +1310,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Ref_Variant_Option2_Type_CD"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Ref_Variant_Option2_Type_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Ref_Variant_Option2_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Variant_Option2_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1338,7 +1338,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1360,7 +1360,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -1371,7 +1371,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -1382,7 +1382,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1401,16 +1401,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option2_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1426,20 +1426,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Option2_TX"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Web_Variant_Option2_TX_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Option2_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Option2_TX", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Option2_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Option2_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Option2_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1454,7 +1454,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1476,7 +1476,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -1487,7 +1487,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -1498,7 +1498,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1517,16 +1517,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1542,20 +1542,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Ref_Variant_Option3_Type_CD"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Ref_Variant_Option3_Type_CD_IsNull()
-        m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Ref_Variant_Option3_Type_CD_IsNotNull()
-        m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Ref_Variant_Option3_Type_CD", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1570,7 +1570,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EQUALS)
+            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals)
         End If
 
     End Sub
@@ -1592,7 +1592,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.Startswith, True)
         End If
 
     End Sub
@@ -1603,7 +1603,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EndsWith, True)
         End If
 
     End Sub
@@ -1614,7 +1614,7 @@ Inherits BaseQueryHelper
             Exit Sub
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
-            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EQUALS, True)
+            m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals, True)
         End If
 
     End Sub
@@ -1633,16 +1633,16 @@ Inherits BaseQueryHelper
                 m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.CONTAINS, True)
 
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EQUALS)
+                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals)
 
             ElseIf QueryOption = "SW" Then
-                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.STARTS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.Startswith, True)
 
             ElseIf QueryOption = "EW" Then
-                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.ENDS_WITH, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EndsWith, True)
 
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps.EQUALS, True)
+                m_DataQuery.AddCriteria("Web_Variant_Option3_TX", value, "String", DataqueryOps._Equals, True)
 
             End If
         End If
@@ -1658,20 +1658,20 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Option3_TX"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
 #End Region
 #Region "IS NULL"
      Sub SetWhere_Web_Variant_Option3_TX_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Option3_TX", String.Empty, "String", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Option3_TX", String.Empty, "String", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Option3_TX_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Option3_TX", String.Empty, "String", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Option3_TX", String.Empty, "String", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region
@@ -1689,7 +1689,7 @@ Inherits BaseQueryHelper
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
                 If Not CDbl(value) = 0 Then
-                    m_DataQuery.AddCriteria("Web_Variant_Link_ID", CDec(value), "Decimal", DataqueryOps.EQUALS)
+                    m_DataQuery.AddCriteria("Web_Variant_Link_ID", CDec(value), "Decimal", DataqueryOps._Equals)
                 End If
             End If
 
@@ -1708,7 +1708,7 @@ Inherits BaseQueryHelper
         End If
         If Not String.IsNullOrEmpty(value.Trim()) Then
             If IsNumeric(value) Then
-                m_DataQuery.AddCriteria("Web_Variant_Link_ID", value, "Decimal", DataqueryOps.GREATER_THAN)
+                m_DataQuery.AddCriteria("Web_Variant_Link_ID", value, "Decimal", DataqueryOps.GreaterThan)
             End If
         End If
 
@@ -1724,7 +1724,7 @@ Inherits BaseQueryHelper
         If (values.Count > 0) Then
             Dim cri As DataQueryCriteria = DataQuery.NewQueryCriteria
             cri.colname = "Web_Variant_Link_ID"
-            cri.op = DataqueryOps.INLIST
+            cri.op = DataqueryOps.InQuery
             cri.StaticInValues = values
         End If
     End Sub
@@ -1735,13 +1735,13 @@ Inherits BaseQueryHelper
      ''' comparison value.
      ''' </summary>
      Sub SetWhere_Web_Variant_Link_ID_IsNull()
-        m_DataQuery.AddCriteria("Web_Variant_Link_ID", String.Empty, "Decimal", DataqueryOps.IS_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Link_ID", String.Empty, "Decimal", DataqueryOps.IsNull)
 
     End Sub
 #End Region
 #Region "IS NOT NULL"
      Sub SetWhere_Web_Variant_Link_ID_IsNotNull()
-        m_DataQuery.AddCriteria("Web_Variant_Link_ID", String.Empty, "Decimal", DataqueryOps.IS_NOT_NULL)
+        m_DataQuery.AddCriteria("Web_Variant_Link_ID", String.Empty, "Decimal", DataqueryOps.IsNotNull)
 
     End Sub
 #End Region

@@ -19,7 +19,7 @@ Partial Public Class CostChange2QueryHelper
 				' Zero is treated as "no filter", not as a value to match. For example, "0" or
 				' "0.00" adds nothing, while "7" adds Tax5_ID = 7 as a Decimal.
 				If CDbl(value) <> 0 Then
-					m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("Tax5_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End If
@@ -43,7 +43,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Tax5_ID"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -70,7 +70,7 @@ Partial Public Class CostChange2QueryHelper
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 			If IsNumeric(value) Then
 				If CDbl(value) <> 0 Then
-					m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("Tax6_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End If
@@ -89,7 +89,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Tax6_ID"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -111,7 +111,7 @@ Partial Public Class CostChange2QueryHelper
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 			If IsNumeric(value) Then
 				If CDbl(value) <> 0 Then
-					m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End If
@@ -131,7 +131,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Category_ID"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -153,7 +153,7 @@ Partial Public Class CostChange2QueryHelper
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
 			If IsNumeric(value) Then
 				If CDbl(value) <> 0 Then
-					m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 				End If
 			End If
 		End If
@@ -172,7 +172,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Sub_Category_ID"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -193,7 +193,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_Discontinued_YN_Equals(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	''' <summary>
@@ -221,7 +221,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_Discontinued_YN_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -238,13 +238,13 @@ Partial Public Class CostChange2QueryHelper
 				' QueryOption lands here. It gets the same exact match as Equals, without the
 				' trailing True.
 				Case "E", String.Empty	'EQUALS
-					m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals)
 				Case "SW"	'STARTS WITH
 					m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 				Case "EW"	'ENDS WITH
 					m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				Case "ENC", String.Empty	'EQUALS NO CASE
-					m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+					m_DataQuery.AddCriteria("Discontinued_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End Select
 		End If
 	End Sub
@@ -255,7 +255,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Discontinued_YN"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -276,7 +276,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_TransmitToScale_YN_Equals(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.equals)
+			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_TransmitToScale_YN_Contains(ByVal value As String)
@@ -296,7 +296,7 @@ Partial Public Class CostChange2QueryHelper
 	End Sub
 	Public Sub SetWhere_TransmitToScale_YN_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -309,13 +309,13 @@ Partial Public Class CostChange2QueryHelper
 				Case "C"	'CONTAINS
 					m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 				Case "E", String.Empty	'EQUALS
-					m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals)
 				Case "SW"	'STARTS WITH
 					m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 				Case "EW"	'ENDS WITH
 					m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				Case "ENC", String.Empty	'EQUALS NO CASE
-					m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+					m_DataQuery.AddCriteria("TransmitToScale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End Select
 		End If
 	End Sub
@@ -326,7 +326,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "TransmitToScale_YN"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -347,7 +347,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_Equals(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.equals)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_Contains(ByVal value As String)
@@ -367,7 +367,7 @@ Partial Public Class CostChange2QueryHelper
 	End Sub
 	Public Sub SetWhere_CalculateQtyFromPrice_YN_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -380,13 +380,13 @@ Partial Public Class CostChange2QueryHelper
 				Case "C"	'CONTAINS
 					m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 				Case "E", String.Empty	'EQUALS
-					m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals)
 				Case "SW"	'STARTS WITH
 					m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 				Case "EW"	'ENDS WITH
 					m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				Case "ENC", String.Empty	'EQUALS NO CASE
-					m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+					m_DataQuery.AddCriteria("CalculateQtyFromPrice_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End Select
 		End If
 	End Sub
@@ -397,7 +397,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "CalculateQtyFromPrice_YN"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -418,7 +418,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_SendSpecialPrices_YN_Equals(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.equals)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_SendSpecialPrices_YN_Contains(ByVal value As String)
@@ -438,7 +438,7 @@ Partial Public Class CostChange2QueryHelper
 	End Sub
 	Public Sub SetWhere_SendSpecialPrices_YN_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -451,13 +451,13 @@ Partial Public Class CostChange2QueryHelper
 				Case "C"	'CONTAINS
 					m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 				Case "E", String.Empty	'EQUALS
-					m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals)
 				Case "SW"	'STARTS WITH
 					m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 				Case "EW"	'ENDS WITH
 					m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				Case "ENC", String.Empty	'EQUALS NO CASE
-					m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+					m_DataQuery.AddCriteria("SendSpecialPrices_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End Select
 		End If
 	End Sub
@@ -468,7 +468,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "SendSpecialPrices_YN"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -489,7 +489,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_PLU_TX_Equals(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.equals)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_PLU_TX_Contains(ByVal value As String)
@@ -509,7 +509,7 @@ Partial Public Class CostChange2QueryHelper
 	End Sub
 	Public Sub SetWhere_PLU_TX_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -522,13 +522,13 @@ Partial Public Class CostChange2QueryHelper
 				Case "C"	'CONTAINS
 					m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 				Case "E", String.Empty	'EQUALS
-					m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals)
 				Case "SW"	'STARTS WITH
 					m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 				Case "EW"	'ENDS WITH
 					m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				Case "ENC", String.Empty	'EQUALS NO CASE
-					m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps.equals, True)
+					m_DataQuery.AddCriteria("PLU_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End Select
 		End If
 	End Sub
@@ -539,7 +539,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "PLU_TX"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -560,7 +560,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_Override_Desc_YN_Equals(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Override_Desc_YN_Contains(ByVal value As String)
@@ -580,7 +580,7 @@ Partial Public Class CostChange2QueryHelper
 	End Sub
 	Public Sub SetWhere_Override_Desc_YN_EqualsNoCase(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+			m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -593,13 +593,13 @@ Partial Public Class CostChange2QueryHelper
 				Case "C"	'CONTAINS
 					m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 				Case "E", String.Empty	'EQUALS
-					m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.equals)
+					m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals)
 				Case "SW"	'STARTS WITH
 					m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 				Case "EW"	'ENDS WITH
 					m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 				Case "ENC", String.Empty	'EQUALS NO CASE
-					m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps.equals, True)
+					m_DataQuery.AddCriteria("Override_Desc_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End Select
 		End If
 	End Sub
@@ -610,7 +610,7 @@ Partial Public Class CostChange2QueryHelper
 		If values.Count > 0 Then
 			Dim dqc As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria()
 			dqc.colname = "Override_Desc_YN"
-			dqc.op = GalriVik.DataqueryOps.In
+			dqc.op = GalriVik.DataqueryOps.InQuery
 			dqc.StaticInValues = values
 		End If
 	End Sub
@@ -631,7 +631,7 @@ Partial Public Class CostChange2QueryHelper
 	''' </summary>
 	Public Sub SetWhere_Scale_Desc_TX_Equals(ByVal value As String)
 		If (value IsNot Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim)) Then
-			m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps.equals)
+			m_DataQuery.AddCriteria("Scale_Desc_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 

@@ -13,7 +13,7 @@ Public Class refCustomUserDropdown17QueryHelper
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
             ' This is the only string call here without the trailing True. That flag is the only
             ' difference between this method and the EqualsNoCase method.
-            m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -39,7 +39,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Ref_Custom_User_Dropdown_17_CD_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -53,14 +53,14 @@ Public Class refCustomUserDropdown17QueryHelper
                 m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps.Contains, True)
             ElseIf (((QueryOption = "E") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (((QueryOption = "ENC") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_17_CD", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -76,7 +76,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -100,7 +100,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -113,14 +113,14 @@ Public Class refCustomUserDropdown17QueryHelper
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Contains, True)
             ElseIf (((QueryOption = "E") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (((QueryOption = "ENC") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Name_TX", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -136,7 +136,7 @@ Public Class refCustomUserDropdown17QueryHelper
             ' the current culture, so "03/04" can give a different day on machines with different
             ' regional settings.
             If (IsDate(value)) Then
-                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -170,7 +170,7 @@ Public Class refCustomUserDropdown17QueryHelper
                 Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 QC.colname = "Creat_DT"
                 QC.value = CDate(StartValue)
-                QC.op = DataqueryOps.Equals
+                QC.op = DataqueryOps._Equals
                 QC.TruncDate = TruncDateField
                 QC.DataType = "DateTime"
             End If
@@ -186,7 +186,7 @@ Public Class refCustomUserDropdown17QueryHelper
                 Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 QC.colname = "Creat_DT"
                 QC.value = CDate(value)
-                QC.op = DataqueryOps.Equals
+                QC.op = DataqueryOps._Equals
                 QC.TruncDate = True
                 QC.DataType = "DateTime"
             End If
@@ -214,7 +214,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -238,7 +238,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -251,14 +251,14 @@ Public Class refCustomUserDropdown17QueryHelper
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (((QueryOption = "E") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (((QueryOption = "ENC") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Creat_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -274,7 +274,7 @@ Public Class refCustomUserDropdown17QueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
             If (IsDate(value)) Then
-                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", DataqueryOps._Equals)
             End If
         End If
     End Sub
@@ -300,7 +300,7 @@ Public Class refCustomUserDropdown17QueryHelper
                 Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 QC.colname = "Mod_DT"
                 QC.value = CDate(StartValue)
-                QC.op = DataqueryOps.Equals
+                QC.op = DataqueryOps._Equals
                 QC.TruncDate = TruncDateField
                 QC.DataType = "DateTime"
             End If
@@ -316,7 +316,7 @@ Public Class refCustomUserDropdown17QueryHelper
                 Dim QC As DataQueryCriteria = m_DataQuery.NewQueryCriteria()
                 QC.colname = "Mod_DT"
                 QC.value = CDate(value)
-                QC.op = DataqueryOps.Equals
+                QC.op = DataqueryOps._Equals
                 QC.TruncDate = True
                 QC.DataType = "DateTime"
             End If
@@ -340,7 +340,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -364,7 +364,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -377,14 +377,14 @@ Public Class refCustomUserDropdown17QueryHelper
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Contains, True)
             ElseIf (((QueryOption = "E") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (((QueryOption = "ENC") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Mod_BY", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 
@@ -400,7 +400,7 @@ Public Class refCustomUserDropdown17QueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -424,7 +424,7 @@ Public Class refCustomUserDropdown17QueryHelper
 
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If ((Not value Is Nothing) AndAlso (Not String.IsNullOrEmpty(value.Trim()))) Then
-            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -437,14 +437,14 @@ Public Class refCustomUserDropdown17QueryHelper
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf (((QueryOption = "E") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf (QueryOption = "SW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf (QueryOption = "EW") Then
                 m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf (((QueryOption = "ENC") _
                         Or (QueryOption = String.Empty))) Then
-                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
 

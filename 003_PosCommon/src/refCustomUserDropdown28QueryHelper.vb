@@ -14,7 +14,7 @@ Public Class refCustomUserDropdown28QueryHelper
 		' leading and trailing spaces stay part of the match text.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' Case-sensitive match: unlike EqualsNoCase, no trailing True is passed.
-			m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Ref_Custom_User_Dropdown_28_CD_Contains(ByVal value As String)
@@ -36,7 +36,7 @@ Public Class refCustomUserDropdown28QueryHelper
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
 			' Differs from the Equals setter only by the trailing True argument, which every
 			' partial-match operator here also passes.
-			m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -49,13 +49,13 @@ Public Class refCustomUserDropdown28QueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Ref_Custom_User_Dropdown_28_CD", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -72,7 +72,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	''' Entry point to Set criteria for Name_TX	''' </summary>
 	Public Sub SetWhere_Name_TX_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Name_TX_Contains(ByVal value As String)
@@ -92,7 +92,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	End Sub
 	Public Sub SetWhere_Name_TX_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -104,13 +104,13 @@ Public Class refCustomUserDropdown28QueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -129,7 +129,7 @@ Public Class refCustomUserDropdown28QueryHelper
 			If IsDate(value) Then 
 				' No truncation is set here, so the time part takes part in the comparison. Use
 				' SetWhere_Creat_DT_DateTrunc to match a whole day.
-				m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -158,7 +158,7 @@ Public Class refCustomUserDropdown28QueryHelper
 					.colname = "Creat_DT"
 					.value = CType(StartValue, Date)
 					.Endvalue = CType(EndValue, Date)
-					.op = GalriVik.DataqueryOps.DataBetween
+					.op = GalriVik.DataqueryOps.Between
 					.TruncDate = TruncDateField
 				End With
 			Else
@@ -168,7 +168,7 @@ Public Class refCustomUserDropdown28QueryHelper
 					With MyBase.m_DataQuery.NewQueryCriteria
 						.colname = "Creat_DT"
 						.value = CType(StartValue, Date)
-						.op = GalriVik.DataqueryOps.Equals
+						.op = GalriVik.DataqueryOps._Equals
 						.TruncDate = TruncDateField
 						.DataType = "DateTime"
 					End With
@@ -186,7 +186,7 @@ Public Class refCustomUserDropdown28QueryHelper
 				With MyBase.m_DataQuery.NewQueryCriteria
 					.colname = "Creat_DT"
 					.value = CType(value, Date)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -212,7 +212,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	''' Entry point to Set criteria for Creat_BY	''' </summary>
 	Public Sub SetWhere_Creat_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Creat_BY_Contains(ByVal value As String)
@@ -232,7 +232,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	End Sub
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -243,13 +243,13 @@ Public Class refCustomUserDropdown28QueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -265,7 +265,7 @@ Public Class refCustomUserDropdown28QueryHelper
 			' Parsed with the current culture, like Creat_DT. The time part is compared because
 			' truncation is not set.
 			If IsDate(value) Then 
-				m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_DT", CType(value, Date), "DateTime", GalriVik.DataqueryOps._Equals)
 			End If
 		End If
 	End Sub
@@ -292,7 +292,7 @@ Public Class refCustomUserDropdown28QueryHelper
 					.colname = "Mod_DT"
 					.value = CType(StartValue, Date)
 					.Endvalue = CType(EndValue, Date)
-					.op = GalriVik.DataqueryOps.DataBetween
+					.op = GalriVik.DataqueryOps.Between
 					.TruncDate = TruncDateField
 				End With
 			Else
@@ -301,7 +301,7 @@ Public Class refCustomUserDropdown28QueryHelper
 					With MyBase.m_DataQuery.NewQueryCriteria
 						.colname = "Mod_DT"
 						.value = CType(StartValue, Date)
-						.op = GalriVik.DataqueryOps.Equals
+						.op = GalriVik.DataqueryOps._Equals
 						.TruncDate = TruncDateField
 						.DataType = "DateTime"
 					End With
@@ -319,7 +319,7 @@ Public Class refCustomUserDropdown28QueryHelper
 				With MyBase.m_DataQuery.NewQueryCriteria
 					.colname = "Mod_DT"
 					.value = CType(value, Date)
-					.op = GalriVik.DataqueryOps.Equals
+					.op = GalriVik.DataqueryOps._Equals
 					.TruncDate = True
 					.DataType = "DateTime"
 				End With
@@ -344,7 +344,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	''' Entry point to Set criteria for Mod_BY	''' </summary>
 	Public Sub SetWhere_Mod_BY_Equals(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Mod_BY_Contains(ByVal value As String)
@@ -364,7 +364,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	End Sub
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -375,13 +375,13 @@ Public Class refCustomUserDropdown28QueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub
@@ -395,7 +395,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
 		' The value is compared as a string. Nothing here limits it to any set of flag values.
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 		End If
 	End Sub
 	Public Sub SetWhere_Activ_YN_Contains(ByVal value As String)
@@ -415,7 +415,7 @@ Public Class refCustomUserDropdown28QueryHelper
 	End Sub
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
 		If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+			m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 		End If
 	End Sub
 	''' <summary>
@@ -426,13 +426,13 @@ Public Class refCustomUserDropdown28QueryHelper
 			If QueryOption = "C" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
 			ElseIf (QueryOption = "E") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
 			ElseIf QueryOption = "SW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
 			ElseIf QueryOption = "EW" Then
 				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
 			ElseIf (QueryOption = "ENC") Or (QueryOption = String.Empty) Then
-				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+				m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 			End If
 		End If
 	End Sub

@@ -8,13 +8,13 @@ Public Class syncQueryHelper
     ' A null SyncTable_TX is compared as an empty string, so an empty string in syncTypes also
     ' matches rows where the column is null.
     qc.colname = "isnull(SyncTable_TX, '')"
-    qc.op = DataqueryOps.InList
+    qc.op = DataqueryOps.InQuery
     qc.StaticInValues = syncTypes
   End Sub
   Public Sub SetWhere_SyncTable_TX_Equals(value As String)
     ' Whitespace-only input is skipped, but a non-blank value is passed untrimmed.
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-    Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps.Equals)
+    Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps._Equals)
   End Sub
   Public Sub SetWhere_SyncTable_TX_Contains(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -30,7 +30,7 @@ Public Class syncQueryHelper
   End Sub
   Public Sub SetWhere_SyncTable_TX_EqualsNoCase(value As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
-    Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps.Equals, True)
+    Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps._Equals, True)
   End Sub
   Public Sub SetWhere_SyncTable_TX(value As String, QueryOption As String)
     If value Is Nothing OrElse String.IsNullOrEmpty(value.Trim) Then Return
@@ -39,13 +39,13 @@ Public Class syncQueryHelper
     If QueryOption = "C" Then
       Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps.Contains, True)
     ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps.Equals)
+      Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps._Equals)
     ElseIf QueryOption = "SW" Then
       Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps.StartsWith, True)
     ElseIf QueryOption = "EW" Then
       Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps.EndsWith, True)
     ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-      Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps.Equals, True)
+      Me.m_DataQuery.AddCriteria("SyncTable_TX", value, "String", DataqueryOps._Equals, True)
     End If
   End Sub
   Public Sub SetWhere_SyncTable_TX_IN_List(values As List(Of String))
@@ -54,7 +54,7 @@ Public Class syncQueryHelper
       Dim qc As DataQueryCriteria
       qc = Me.DataQuery.NewQueryCriteria
       qc.colname = "SyncTable_TX"
-      qc.op = DataqueryOps.InList
+      qc.op = DataqueryOps.InQuery
       qc.StaticInValues = values
     End If
   End Sub
@@ -69,7 +69,7 @@ Public Class syncQueryHelper
     ' IsDate and CDate both parse with the current culture, so "05/04" can mean different days
     ' on different machines. Unparsable text is ignored without an error.
     If IsDate(value) Then
-      Me.m_DataQuery.AddCriteria("LastUpdate_DT", CDate(value), "DateTime", DataqueryOps.Equals)
+      Me.m_DataQuery.AddCriteria("LastUpdate_DT", CDate(value), "DateTime", DataqueryOps._Equals)
     End If
   End Sub
   Public Sub SetWhere_LastUpdate_DT_Range(StartValue As String, EndValue As String)
@@ -87,14 +87,14 @@ Public Class syncQueryHelper
       qc.colname = "LastUpdate_DT"
       qc.value = CDate(StartValue)
       qc.Endvalue = CDate(EndValue)
-      qc.op = DataqueryOps.InRange
+      qc.op = DataqueryOps.Between
       qc.TruncDate = TruncDateField
     ElseIf IsDate(StartValue) Then
       Dim qc As DataQueryCriteria
       qc = Me.m_DataQuery.NewQueryCriteria
       qc.colname = "LastUpdate_DT"
       qc.value = CDate(StartValue)
-      qc.op = DataqueryOps.Equals
+      qc.op = DataqueryOps._Equals
       qc.TruncDate = TruncDateField
       qc.DataType = "DateTime"
     End If
@@ -106,7 +106,7 @@ Public Class syncQueryHelper
       qc = Me.m_DataQuery.NewQueryCriteria
       qc.colname = "LastUpdate_DT"
       qc.value = CDate(value)
-      qc.op = DataqueryOps.Equals
+      qc.op = DataqueryOps._Equals
       qc.TruncDate = True
       qc.DataType = "DateTime"
     End If
@@ -133,7 +133,7 @@ Public Class syncQueryHelper
       ' Zero counts as no filter, so "0" or "0.00" adds no criterion and leaves the query
       ' unfiltered on this column.
       If CDbl(value) <> 0 Then
-        Me.m_DataQuery.AddCriteria("Last_Request_ID", CDec(value), "Decimal", DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Last_Request_ID", CDec(value), "Decimal", DataqueryOps._Equals)
       End If
     End If
   End Sub
@@ -150,7 +150,7 @@ Public Class syncQueryHelper
       Dim qc As DataQueryCriteria
       qc = Me.DataQuery.NewQueryCriteria
       qc.colname = "Last_Request_ID"
-      qc.op = DataqueryOps.InList
+      qc.op = DataqueryOps.InQuery
       ' These entries are not checked for being numeric.
       qc.StaticInValues = values
     End If

@@ -17,7 +17,7 @@ Public Class V_TabletItemTotalQueryHelper
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
             ' A number beyond Decimal's range, such as 29 nines, passes IsNumeric and CDbl but
             ' makes CType throw OverflowException.
-            Me.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Item_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -48,7 +48,7 @@ Public Class V_TabletItemTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -82,7 +82,7 @@ Public Class V_TabletItemTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Activ_YN_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -95,13 +95,13 @@ Public Class V_TabletItemTotalQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub
@@ -122,7 +122,7 @@ Public Class V_TabletItemTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Last_Ordered_Qty_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Last_Ordered_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Last_Ordered_Qty_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -151,7 +151,7 @@ Public Class V_TabletItemTotalQueryHelper
     Public Sub SetWhere_Mod_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' TruncDate is not set here, unlike SetWhere_Mod_DT_DateTrunc.
-            Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -178,7 +178,7 @@ Public Class V_TabletItemTotalQueryHelper
                     .colname = "Mod_DT"
                     .value = CType(StartValue, DateTime)
                     .Endvalue = CType(EndValue, DateTime)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -186,7 +186,7 @@ Public Class V_TabletItemTotalQueryHelper
                 With ThisCrit
                     .colname = "Mod_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -202,7 +202,7 @@ Public Class V_TabletItemTotalQueryHelper
             With ThisCrit
                 .colname = "Mod_DT"
                 .value = CType(value, DateTime)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 ' Always truncates. This matches the single-date branch of SetWhere_Mod_DT_Range
                 ' called with TruncDateField True.
                 .TruncDate = True
@@ -235,7 +235,7 @@ Public Class V_TabletItemTotalQueryHelper
     Public Sub SetWhere_PO_DT_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsDate(value) Then
             ' TruncDate is not set here, unlike SetWhere_PO_DT_DateTrunc.
-            Me.m_DataQuery.AddCriteria("PO_DT", CType(value, DateTime), "DateTime", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("PO_DT", CType(value, DateTime), "DateTime", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -260,7 +260,7 @@ Public Class V_TabletItemTotalQueryHelper
                     .colname = "PO_DT"
                     .value = CType(StartValue, DateTime)
                     .Endvalue = CType(EndValue, DateTime)
-                    .op = DataqueryOps.Range
+                    .op = DataqueryOps.Between
                     .TruncDate = TruncDateField
                 End With
             ElseIf IsDate(StartValue) Then
@@ -268,7 +268,7 @@ Public Class V_TabletItemTotalQueryHelper
                 With ThisCrit
                     .colname = "PO_DT"
                     .value = CType(StartValue, DateTime)
-                    .op = DataqueryOps.Equals
+                    .op = DataqueryOps._Equals
                     .TruncDate = TruncDateField
                     .DataType = "DateTime"
                 End With
@@ -284,7 +284,7 @@ Public Class V_TabletItemTotalQueryHelper
             With ThisCrit
                 .colname = "PO_DT"
                 .value = CType(value, DateTime)
-                .op = DataqueryOps.Equals
+                .op = DataqueryOps._Equals
                 .TruncDate = True
                 .DataType = "DateTime"
             End With
@@ -316,7 +316,7 @@ Public Class V_TabletItemTotalQueryHelper
         ' Same rules as SetWhere_Item_ID_Equals. Zero adds no criterion, and text beyond Decimal's
         ' range makes CType throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sales_History_NR", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sales_History_NR", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -345,7 +345,7 @@ Public Class V_TabletItemTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Histrory_Days_Setting_NR_Equals(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -377,7 +377,7 @@ Public Class V_TabletItemTotalQueryHelper
     ''' </summary>
     Public Sub SetWhere_Histrory_Days_Setting_NR_EqualsNoCase(ByVal value As String)
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) Then
-            Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -390,13 +390,13 @@ Public Class V_TabletItemTotalQueryHelper
             If QueryOption = "C" Then
                 Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps.Contains, True)
             ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps.Equals)
+                Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps._Equals)
             ElseIf QueryOption = "SW" Then
                 Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps.StartsWith, True)
             ElseIf QueryOption = "EW" Then
                 Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps.EndsWith, True)
             ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-                Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps.Equals, True)
+                Me.m_DataQuery.AddCriteria("Histrory_Days_Setting_NR", value, "String", DataqueryOps._Equals, True)
             End If
         End If
     End Sub

@@ -15,7 +15,7 @@ Public Class V_TaxQueryHelper
         ' Any input worth zero, such as "0.00", is skipped. A zero Sale_ID cannot be matched with
         ' Equals.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Sale_ID", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 
@@ -45,7 +45,7 @@ Public Class V_TaxQueryHelper
         ' A zero TaxTotal is treated as no input and adds no criterion. Text beyond Decimal's
         ' range makes CType throw.
         If value IsNot Nothing AndAlso Not String.IsNullOrEmpty(value.Trim) AndAlso IsNumeric(value) AndAlso CDbl(value) <> 0 Then
-            Me.m_DataQuery.AddCriteria("TaxTotal", CType(value, Decimal), "Decimal", DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("TaxTotal", CType(value, Decimal), "Decimal", DataqueryOps._Equals)
         End If
     End Sub
 

@@ -33,7 +33,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         QC_Cust_Name_1.op = GalriVik.DataqueryOps.IsNull
         ' The OR sits on the first criterion of the pair. Without it, the two tests would be
         ' joined like any other pair of criteria.
-        QC_Cust_Name_1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition.OR_CONDITION
+        QC_Cust_Name_1.DataQueryCriteriaCondition = GalriVik.DataQueryCriteriaCondition._Or
         ' StartParen here and EndParen on the second criterion bracket the OR. Without them, the
         ' OR could bind to neighbouring criteria added by other SetWhere calls.
         QC_Cust_Name_1.StartParen = True
@@ -41,7 +41,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         QC_Cust_Name_2.colname = "Wholesale_YN"
         ' Matches upper-case "N" only as given, since this Equals criterion carries no case flag.
         QC_Cust_Name_2.value = "N"
-        QC_Cust_Name_2.op = GalriVik.DataqueryOps.Equals
+        QC_Cust_Name_2.op = GalriVik.DataqueryOps._Equals
         QC_Cust_Name_2.EndParen = True
     End Sub
 #End Region
@@ -65,7 +65,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' IsNumeric and CDbl accept values up to the Double range, but CDec does not. "1E30"
 		' passes both checks above and then throws OverflowException here, because Decimal tops
 		' out near 7.9E28.
-		Me.m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Transfer_Dtl_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -90,7 +90,7 @@ Public Class V_TransferPickSheetReportQueryHelper
             ' returns it.
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Transfer_Dtl_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             ' The caller's list object is what gets assigned here.
             QC1.StaticInValues = values
         End If
@@ -124,7 +124,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		' A numeric string beyond the Decimal range, such as "1E30", throws OverflowException in
 		' CDec.
-		Me.m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Transfer_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -145,7 +145,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Transfer_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -174,7 +174,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If CDbl(value) = 0 Then Exit Sub
 		' CDec throws OverflowException for numeric text beyond about 7.9E28, even though
 		' IsNumeric accepted it.
-		Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Item_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -196,7 +196,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Item_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -224,7 +224,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' without a filter.
 		If CDbl(value) = 0 Then Exit Sub
 		' Text such as "2.5" becomes the Decimal 2.5. Values past the Decimal range throw here.
-		Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -244,7 +244,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Qty_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -272,7 +272,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' Zero stands for "no location chosen" in this guard and adds nothing.
 		If CDbl(value) = 0 Then Exit Sub
 		' CDec overflows with an exception on numeric text past the Decimal range.
-		Me.m_DataQuery.AddCriteria("Source_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Source_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -292,7 +292,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Source_Location_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -319,7 +319,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' "0" and "0.0" are skipped as "no filter".
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Destination_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Destination_Location_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -339,7 +339,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Destination_Location_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -366,7 +366,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' IsDate and CDate read the text with the current culture, so day/month order depends on
 		' the machine running this.
 		If IsDate(value) = False Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Creat_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -402,7 +402,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 				Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
 				QC1.colname = "Creat_DT"
 				QC1.value = CDate(StartValue)
-				QC1.op = GalriVik.DataqueryOps.Equals
+				QC1.op = GalriVik.DataqueryOps._Equals
 				QC1.TruncDate = TruncDateField
 				QC1.DataType = "DateTime"
 			End If
@@ -420,7 +420,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         QC1.colname = "Creat_DT"
         QC1.value = CDate(value)
-        QC1.op = GalriVik.DataqueryOps.Equals
+        QC1.op = GalriVik.DataqueryOps._Equals
         QC1.TruncDate = True
         QC1.DataType = "DateTime"
     End Sub
@@ -461,7 +461,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' Must precede the Trim on the next line, which throws on Nothing.
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	''' <summary>
@@ -492,7 +492,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Creat_BY_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -507,13 +507,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Creat_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -525,7 +525,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Creat_BY"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -552,7 +552,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' Parsing follows the current culture, so the same text can mean different dates on
 		' differently configured machines.
 		If IsDate(value) = False Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Mod_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -585,7 +585,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 				Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
 				QC1.colname = "Mod_DT"
 				QC1.value = CDate(StartValue)
-				QC1.op = GalriVik.DataqueryOps.Equals
+				QC1.op = GalriVik.DataqueryOps._Equals
 				QC1.TruncDate = TruncDateField
 				QC1.DataType = "DateTime"
 			End If
@@ -602,7 +602,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         QC1.colname = "Mod_DT"
         QC1.value = CDate(value)
-        QC1.op = GalriVik.DataqueryOps.Equals
+        QC1.op = GalriVik.DataqueryOps._Equals
         QC1.TruncDate = True
         QC1.DataType = "DateTime"
     End Sub
@@ -639,7 +639,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Mod_BY_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	''' <summary>
@@ -666,7 +666,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Mod_BY_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -679,13 +679,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Mod_BY", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -696,7 +696,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Mod_BY"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -719,7 +719,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Activ_YN_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Activ_YN_Contains(value As String)
@@ -746,7 +746,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Activ_YN_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -758,13 +758,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Activ_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -775,7 +775,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Activ_YN"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -798,7 +798,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Style_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	''' <summary>
@@ -825,7 +825,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Style_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -838,13 +838,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Style_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -855,7 +855,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Style_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -878,7 +878,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Size_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Size_TX_Contains(value As String)
@@ -905,7 +905,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Size_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -917,13 +917,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Size_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -934,7 +934,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Size_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -962,7 +962,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' Zero is the "not chosen" marker in this guard.
 		If CDbl(value) = 0 Then Exit Sub
 		' Throws OverflowException when the number exceeds the Decimal range, for example "1E30".
-		Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Mfg_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -982,7 +982,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Mfg_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1008,7 +1008,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' "0" is skipped rather than matched.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Color_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1028,7 +1028,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Color_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1051,7 +1051,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	''' <summary>
@@ -1078,7 +1078,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Vendor_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1090,13 +1090,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Vendor_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1107,7 +1107,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Vendor_Name_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1130,7 +1130,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Color_Name_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Color_Name_TX_Contains(value As String)
@@ -1157,7 +1157,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Color_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1169,13 +1169,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Color_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1186,7 +1186,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Color_Name_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1209,7 +1209,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_ItemNum_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_ItemNum_Contains(value As String)
@@ -1236,7 +1236,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_ItemNum_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1248,13 +1248,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("ItemNum", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1265,7 +1265,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "ItemNum"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1292,7 +1292,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' A code of zero cannot be selected through this method.
 		If CDbl(value) = 0 Then Exit Sub
 		' Numeric text larger than the Decimal range throws OverflowException here.
-		Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Ref_Unit_CD", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1312,7 +1312,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Ref_Unit_CD"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1335,7 +1335,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Name_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Name_TX_Contains(value As String)
@@ -1362,7 +1362,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1374,13 +1374,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1391,7 +1391,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Name_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1415,7 +1415,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_SourceLocation_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	''' <summary>
@@ -1442,7 +1442,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_SourceLocation_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1454,13 +1454,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("SourceLocation", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1471,7 +1471,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "SourceLocation"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1495,7 +1495,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_DestinationLocation_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_DestinationLocation_Contains(value As String)
@@ -1522,7 +1522,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_DestinationLocation_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1534,13 +1534,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("DestinationLocation", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1551,7 +1551,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "DestinationLocation"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1578,7 +1578,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' Zero is read as "no warehouse chosen" and adds nothing.
 		If CDbl(value) = 0 Then Exit Sub
 		' CDec throws on numeric text past the Decimal range.
-		Me.m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Source_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1598,7 +1598,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Source_Warehouse_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1624,7 +1624,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' "0" and "0.00" add no filter.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Destination_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Destination_Warehouse_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1644,7 +1644,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Destination_Warehouse_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1670,7 +1670,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' An order number of zero cannot be matched here.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Source_Location_Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Source_Location_Order_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1690,7 +1690,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Source_Location_Order_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1717,7 +1717,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' Zero available stock cannot be searched for with this method, because "0" returns here.
 		If CDbl(value) = 0 Then Exit Sub
 		' Quantities past the Decimal range, such as "1E30", throw OverflowException.
-		Me.m_DataQuery.AddCriteria("Qty_Available_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Qty_Available_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1737,7 +1737,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Qty_Available_Nr"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1764,7 +1764,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' Zero is skipped, so rows with nothing available at the destination cannot be matched
 		' here.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Dest_Current_Qty_Available_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Dest_Current_Qty_Available_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1784,7 +1784,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Dest_Current_Qty_Available_Nr"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1807,7 +1807,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Category_Name_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Category_Name_TX_Contains(value As String)
@@ -1834,7 +1834,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Category_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1846,13 +1846,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Category_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1863,7 +1863,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Category_Name_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1886,7 +1886,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Dept_Name_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Dept_Name_TX_Contains(value As String)
@@ -1913,7 +1913,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Dept_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -1925,13 +1925,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Dept_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -1942,7 +1942,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Dept_Name_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -1968,7 +1968,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' Category zero is treated as "no category chosen".
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -1988,7 +1988,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Category_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2014,7 +2014,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' "0" returns here without adding a filter.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Dept_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2034,7 +2034,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Dept_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2057,7 +2057,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_SubCategory_Name_Tx_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_SubCategory_Name_Tx_Contains(value As String)
@@ -2084,7 +2084,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_SubCategory_Name_Tx_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -2096,13 +2096,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("SubCategory_Name_Tx", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2113,7 +2113,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "SubCategory_Name_Tx"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2139,7 +2139,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' Zero is treated as "not chosen".
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Sub_Category_ID", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2159,7 +2159,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Sub_Category_ID"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2186,7 +2186,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' A price of zero cannot be matched with this method.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Sell_Price_Nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2206,7 +2206,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Sell_Price_Nr"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2232,7 +2232,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
 		' Culture-dependent parsing decides whether the text counts as a date.
 		If IsDate(value) = False Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Exp_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2264,7 +2264,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 				Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
 				QC1.colname = "Exp_DT"
 				QC1.value = CDate(StartValue)
-				QC1.op = GalriVik.DataqueryOps.Equals
+				QC1.op = GalriVik.DataqueryOps._Equals
 				QC1.TruncDate = TruncDateField
 				QC1.DataType = "DateTime"
 			End If
@@ -2281,7 +2281,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         QC1.colname = "Exp_DT"
         QC1.value = CDate(value)
-        QC1.op = GalriVik.DataqueryOps.Equals
+        QC1.op = GalriVik.DataqueryOps._Equals
         QC1.TruncDate = True
         QC1.DataType = "DateTime"
     End Sub
@@ -2320,7 +2320,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
 		' Current-culture parsing decides which strings are dates.
 		If IsDate(value) = False Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Discount_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2351,7 +2351,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 				Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
 				QC1.colname = "Discount_DT"
 				QC1.value = CDate(StartValue)
-				QC1.op = GalriVik.DataqueryOps.Equals
+				QC1.op = GalriVik.DataqueryOps._Equals
 				QC1.TruncDate = TruncDateField
 				QC1.DataType = "DateTime"
 			End If
@@ -2368,7 +2368,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         QC1.colname = "Discount_DT"
         QC1.value = CDate(value)
-        QC1.op = GalriVik.DataqueryOps.Equals
+        QC1.op = GalriVik.DataqueryOps._Equals
         QC1.TruncDate = True
         QC1.DataType = "DateTime"
     End Sub
@@ -2407,7 +2407,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
 		' Parsing follows the current culture.
 		If IsDate(value) = False Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Last_Sellable_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2437,7 +2437,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 				Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
 				QC1.colname = "Last_Sellable_DT"
 				QC1.value = CDate(StartValue)
-				QC1.op = GalriVik.DataqueryOps.Equals
+				QC1.op = GalriVik.DataqueryOps._Equals
 				QC1.TruncDate = TruncDateField
 				QC1.DataType = "DateTime"
 			End If
@@ -2454,7 +2454,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         QC1.colname = "Last_Sellable_DT"
         QC1.value = CDate(value)
-        QC1.op = GalriVik.DataqueryOps.Equals
+        QC1.op = GalriVik.DataqueryOps._Equals
         QC1.TruncDate = True
         QC1.DataType = "DateTime"
     End Sub
@@ -2492,7 +2492,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Source_Warehouse_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Source_Warehouse_Contains(value As String)
@@ -2519,7 +2519,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Source_Warehouse_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -2531,13 +2531,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Source_Warehouse", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2548,7 +2548,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Source_Warehouse"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2571,7 +2571,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Dest_Warehouse_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Dest_Warehouse_Contains(value As String)
@@ -2598,7 +2598,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Dest_Warehouse_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -2610,13 +2610,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Dest_Warehouse", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2627,7 +2627,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Dest_Warehouse"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2654,7 +2654,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		' A zero cost cannot be matched, because "0" adds no filter.
 		If CDbl(value) = 0 Then Exit Sub
 		' Overflows with an exception beyond the Decimal range.
-		Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Cost_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2674,7 +2674,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Cost_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2700,7 +2700,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' A zero order quantity is skipped rather than matched.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("order_qty_nr", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("order_qty_nr", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2720,7 +2720,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "order_qty_nr"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2746,7 +2746,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' "0" is treated as "no special price filter".
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Special_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Special_Price_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2766,7 +2766,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Special_Price_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2790,7 +2790,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Wholesale_YN_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Wholesale_YN_Contains(value As String)
@@ -2817,7 +2817,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Wholesale_YN_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -2829,13 +2829,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Wholesale_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2846,7 +2846,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Wholesale_YN"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2872,7 +2872,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' Zero cannot be matched here.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Ordered_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Ordered_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -2892,7 +2892,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Ordered_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2915,7 +2915,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Finished_YN_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Finished_YN_Contains(value As String)
@@ -2942,7 +2942,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Finished_YN_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -2954,13 +2954,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Finished_YN", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -2971,7 +2971,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Finished_YN"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -2996,7 +2996,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
 		' The current culture decides whether the text parses.
 		If IsDate(value) = False Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Last_Received_DT", CDate(value), "DateTime", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Last_Received_DT", CDate(value), "DateTime", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -3026,7 +3026,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 				Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
 				QC1.colname = "Last_Received_DT"
 				QC1.value = CDate(StartValue)
-				QC1.op = GalriVik.DataqueryOps.Equals
+				QC1.op = GalriVik.DataqueryOps._Equals
 				QC1.TruncDate = TruncDateField
 				QC1.DataType = "DateTime"
 			End If
@@ -3043,7 +3043,7 @@ Public Class V_TransferPickSheetReportQueryHelper
         Dim QC1 As GalriVik.DataQueryCriteria = Me.m_DataQuery.NewQueryCriteria
         QC1.colname = "Last_Received_DT"
         QC1.value = CDate(value)
-        QC1.op = GalriVik.DataqueryOps.Equals
+        QC1.op = GalriVik.DataqueryOps._Equals
         QC1.TruncDate = True
         QC1.DataType = "DateTime"
     End Sub
@@ -3083,7 +3083,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' A minimum of zero is skipped rather than matched.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Current_Min_Order_Qty_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -3103,7 +3103,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Current_Min_Order_Qty_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -3129,7 +3129,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' "0" adds no filter.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Order_Multiple_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Order_Multiple_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -3149,7 +3149,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Order_Multiple_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -3175,7 +3175,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If IsNumeric(value) = False Then Exit Sub
 		' Skid zero cannot be matched through this method.
 		If CDbl(value) = 0 Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", GalriVik.DataqueryOps.Equals)
+		Me.m_DataQuery.AddCriteria("Skid_NR", CDec(value), "Decimal", GalriVik.DataqueryOps._Equals)
 	End Sub
 
 	''' <summary>
@@ -3195,7 +3195,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Skid_NR"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
@@ -3218,7 +3218,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Transfer_Name_TX_Equals(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-        Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+        Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
     End Sub
 
 	Public Sub SetWhere_Transfer_Name_TX_Contains(value As String)
@@ -3245,7 +3245,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 	Public Sub SetWhere_Transfer_Name_TX_EqualsNoCase(value As String)
 		If value Is Nothing Then Exit Sub
 		If String.IsNullOrEmpty(value.Trim) = True Then Exit Sub
-		Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+		Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
 	End Sub
 
 	''' <summary>
@@ -3257,13 +3257,13 @@ Public Class V_TransferPickSheetReportQueryHelper
         If QueryOption = "C" Then
             Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps.Contains, True)
         ElseIf QueryOption = "E" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals)
+            Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals)
         ElseIf QueryOption = "SW" Then
             Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps.StartsWith, True)
         ElseIf QueryOption = "EW" Then
             Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps.EndsWith, True)
         ElseIf QueryOption = "ENC" Or QueryOption = String.Empty Then
-            Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps.Equals, True)
+            Me.m_DataQuery.AddCriteria("Transfer_Name_TX", value, "String", GalriVik.DataqueryOps._Equals, True)
         End If
     End Sub
 
@@ -3274,7 +3274,7 @@ Public Class V_TransferPickSheetReportQueryHelper
 		If values.Count > 0 Then
             Dim QC1 As GalriVik.DataQueryCriteria = DataQuery.NewQueryCriteria
             QC1.colname = "Transfer_Name_TX"
-            QC1.op = GalriVik.DataqueryOps.In_List
+            QC1.op = GalriVik.DataqueryOps.InQuery
             QC1.StaticInValues = values
         End If
 	End Sub
